@@ -1,0 +1,195 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormBPerfiles
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ButtonSeleccionar = New System.Windows.Forms.Button
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.DGVBuscar = New System.Windows.Forms.DataGridView
+        Me.Perfil = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.NombrePerfil = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Activo = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.PictureBox4 = New System.Windows.Forms.PictureBox
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox
+        Me.ButtonNuevo = New System.Windows.Forms.Button
+        Me.ButtonEditar = New System.Windows.Forms.Button
+        Me.ButtonAyuda = New System.Windows.Forms.Button
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'ButtonSeleccionar
+        '
+        Me.ButtonSeleccionar.Location = New System.Drawing.Point(409, 47)
+        Me.ButtonSeleccionar.Name = "ButtonSeleccionar"
+        Me.ButtonSeleccionar.Size = New System.Drawing.Size(83, 23)
+        Me.ButtonSeleccionar.TabIndex = 1
+        Me.ButtonSeleccionar.Text = "Seleccionar"
+        Me.ButtonSeleccionar.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.PowderBlue
+        Me.Label1.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlLightLight
+        Me.Label1.Location = New System.Drawing.Point(296, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(170, 23)
+        Me.Label1.TabIndex = 65
+        Me.Label1.Text = "Perfiles Busqueda"
+        '
+        'DGVBuscar
+        '
+        Me.DGVBuscar.AllowUserToAddRows = False
+        Me.DGVBuscar.AllowUserToDeleteRows = False
+        Me.DGVBuscar.AllowUserToOrderColumns = True
+        Me.DGVBuscar.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.DGVBuscar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGVBuscar.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Perfil, Me.NombrePerfil, Me.Activo})
+        Me.DGVBuscar.Location = New System.Drawing.Point(12, 73)
+        Me.DGVBuscar.Name = "DGVBuscar"
+        Me.DGVBuscar.ReadOnly = True
+        Me.DGVBuscar.RowTemplate.Height = 15
+        Me.DGVBuscar.Size = New System.Drawing.Size(492, 273)
+        Me.DGVBuscar.TabIndex = 0
+        '
+        'Perfil
+        '
+        Me.Perfil.DataPropertyName = "Perfil"
+        Me.Perfil.HeaderText = "Perfil"
+        Me.Perfil.Name = "Perfil"
+        Me.Perfil.ReadOnly = True
+        Me.Perfil.Width = 80
+        '
+        'NombrePerfil
+        '
+        Me.NombrePerfil.DataPropertyName = "NombrePerfil"
+        Me.NombrePerfil.HeaderText = "Nombre Perfil"
+        Me.NombrePerfil.Name = "NombrePerfil"
+        Me.NombrePerfil.ReadOnly = True
+        Me.NombrePerfil.Width = 300
+        '
+        'Activo
+        '
+        Me.Activo.DataPropertyName = "Activo"
+        Me.Activo.HeaderText = "Activo"
+        Me.Activo.Name = "Activo"
+        Me.Activo.ReadOnly = True
+        Me.Activo.Width = 50
+        '
+        'PictureBox4
+        '
+        Me.PictureBox4.BackColor = System.Drawing.Color.PowderBlue
+        Me.PictureBox4.Location = New System.Drawing.Point(-1, 352)
+        Me.PictureBox4.Name = "PictureBox4"
+        Me.PictureBox4.Size = New System.Drawing.Size(522, 32)
+        Me.PictureBox4.TabIndex = 67
+        Me.PictureBox4.TabStop = False
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.BackColor = System.Drawing.Color.PowderBlue
+        Me.PictureBox2.Location = New System.Drawing.Point(-1, 0)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(522, 45)
+        Me.PictureBox2.TabIndex = 64
+        Me.PictureBox2.TabStop = False
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.BackColor = System.Drawing.Color.Silver
+        Me.PictureBox3.Location = New System.Drawing.Point(-1, 44)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(522, 31)
+        Me.PictureBox3.TabIndex = 66
+        Me.PictureBox3.TabStop = False
+        '
+        'ButtonNuevo
+        '
+        Me.ButtonNuevo.Location = New System.Drawing.Point(12, 47)
+        Me.ButtonNuevo.Name = "ButtonNuevo"
+        Me.ButtonNuevo.Size = New System.Drawing.Size(83, 23)
+        Me.ButtonNuevo.TabIndex = 2
+        Me.ButtonNuevo.Text = "Nuevo"
+        Me.ButtonNuevo.UseVisualStyleBackColor = True
+        '
+        'ButtonEditar
+        '
+        Me.ButtonEditar.Location = New System.Drawing.Point(311, 47)
+        Me.ButtonEditar.Name = "ButtonEditar"
+        Me.ButtonEditar.Size = New System.Drawing.Size(83, 23)
+        Me.ButtonEditar.TabIndex = 3
+        Me.ButtonEditar.Text = "Editar"
+        Me.ButtonEditar.UseVisualStyleBackColor = True
+        '
+        'ButtonAyuda
+        '
+        Me.ButtonAyuda.BackColor = System.Drawing.Color.RoyalBlue
+        Me.ButtonAyuda.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ButtonAyuda.ForeColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.ButtonAyuda.Location = New System.Drawing.Point(472, 9)
+        Me.ButtonAyuda.Name = "ButtonAyuda"
+        Me.ButtonAyuda.Size = New System.Drawing.Size(20, 23)
+        Me.ButtonAyuda.TabIndex = 4
+        Me.ButtonAyuda.Text = "?"
+        Me.ButtonAyuda.UseVisualStyleBackColor = False
+        '
+        'FormBPerfiles
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(516, 381)
+        Me.Controls.Add(Me.ButtonAyuda)
+        Me.Controls.Add(Me.ButtonNuevo)
+        Me.Controls.Add(Me.ButtonEditar)
+        Me.Controls.Add(Me.ButtonSeleccionar)
+        Me.Controls.Add(Me.PictureBox4)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.DGVBuscar)
+        Me.Controls.Add(Me.PictureBox3)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FormBPerfiles"
+        Me.Text = "Perfiles"
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ButtonSeleccionar As System.Windows.Forms.Button
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents DGVBuscar As System.Windows.Forms.DataGridView
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents Perfil As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NombrePerfil As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Activo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonAyuda As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,4 @@
+Partial Class FormERecursos
+    Inherits System.Windows.Forms.Form
+
+End Class

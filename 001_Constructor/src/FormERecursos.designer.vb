@@ -1,0 +1,137 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormERecursos
+    Inherits System.Windows.Forms.Form
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents PanelUniEmbalaje As System.Windows.Forms.Panel
+    Friend WithEvents ButtonUniBorrar As System.Windows.Forms.Button
+    Friend WithEvents ButtonUniEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonUniNueva As System.Windows.Forms.Button
+    Friend WithEvents PanelCabeza As System.Windows.Forms.Panel
+    Friend WithEvents TxtUnidad As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ComboConStock As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboVigente As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtNombreClase As System.Windows.Forms.TextBox
+    Friend WithEvents TxtClase As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdRec As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ButtonGrabar As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblAccion As System.Windows.Forms.Label
+    Friend WithEvents ButtonEliminar As System.Windows.Forms.Button
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonStock As System.Windows.Forms.Button
+    Friend WithEvents ButtonCompras As System.Windows.Forms.Button
+    Friend WithEvents DGVUniEmbalaje As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ComboTipoCosto As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonAyudaUnidad As System.Windows.Forms.Button
+    Friend WithEvents ButtonAyudaClase As System.Windows.Forms.Button
+    Friend WithEvents TxtPUCompra As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TxtPCostoPromedio As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ButtonDuplicar As System.Windows.Forms.Button
+    Friend WithEvents PanelCostos As System.Windows.Forms.Panel
+    Friend WithEvents ButtonEspNueva As System.Windows.Forms.Button
+    Friend WithEvents ButtonEspEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonEspBorrar As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents PanelEspTecnicas As System.Windows.Forms.Panel
+    Friend WithEvents DGVRecursos As System.Windows.Forms.DataGridView
+    Public MOD_AccionActual As String
+    Public MOD_LlaveActual As Object
+    Public KeyBuscar As String
+    Public KeyBuscar1 As Long
+    Friend WithEvents ofdArchivo As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ButtonAyuda As System.Windows.Forms.Button
+    Friend WithEvents ButtonPrecios As System.Windows.Forms.Button
+    Friend WithEvents ButtonCambiaUnidad As System.Windows.Forms.Button
+    Friend WithEvents ButtonCambiaRecurso As System.Windows.Forms.Button
+    Friend WithEvents PanelCambiaRecurso As System.Windows.Forms.Panel
+    Friend WithEvents TxtNombreN2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombreA2 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaRecursoN2 As System.Windows.Forms.Button
+    Friend WithEvents TxtIdRecN2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdRecA2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents ButtonGrabar2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSalirCambiaRecurso As System.Windows.Forms.Button
+    Friend WithEvents IdAdjunto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Archivo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TxtUnidadN As System.Windows.Forms.TextBox
+    Friend WithEvents TxtUnidadV As System.Windows.Forms.TextBox
+    Friend WithEvents TxtPCProm As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonGrabarCosto As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents PanelPCosto As System.Windows.Forms.Panel
+    Friend WithEvents ButtonVer_His As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TxtIdRec3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombre3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents TxtUnidadA3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtUnidadN3 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaUnidadA3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonAyudaUnidadN3 As System.Windows.Forms.Button
+    Friend WithEvents TxtFactorN3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents ButtonGrabarCambioUnidad As System.Windows.Forms.Button
+    Friend WithEvents ButtonSalirCambiaUnidad As System.Windows.Forms.Button
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelCambiaUnidad As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabDetalle As System.Windows.Forms.TabControl
+    Friend WithEvents TabUni As System.Windows.Forms.TabPage
+    Friend WithEvents TabReceta As System.Windows.Forms.TabPage
+    Friend WithEvents DGVRecetas As System.Windows.Forms.DataGridView
+    Friend WithEvents PanelRecursos As System.Windows.Forms.Panel
+    Friend WithEvents ButtonVerRecurso As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecBorrar As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecNueva As System.Windows.Forms.Button
+    Friend WithEvents PanelVendible As System.Windows.Forms.Panel
+    Friend WithEvents ChkReceta As System.Windows.Forms.CheckBox
+    Friend WithEvents CHKComprable As System.Windows.Forms.CheckBox
+    Friend WithEvents CHKVendible As System.Windows.Forms.CheckBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TxtTotalReceta As System.Windows.Forms.TextBox
+    Friend WithEvents UniEmbalaje As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Factor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Precio As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ComboTipo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents ComboBienServ As System.Windows.Forms.ComboBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdRec As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Nombre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Unidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cantidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Precio1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Total As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Comentario As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txt_descrec As System.Windows.Forms.TextBox
+End Class

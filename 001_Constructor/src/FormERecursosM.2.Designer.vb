@@ -1,0 +1,69 @@
+Partial Class FormERecursosM
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelUniEmbalaje As System.Windows.Forms.Panel
+    Friend WithEvents ButtonUniBorrar As System.Windows.Forms.Button
+    Friend WithEvents ButtonUniEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonUniNueva As System.Windows.Forms.Button
+    Friend WithEvents PanelCabeza As System.Windows.Forms.Panel
+    Friend WithEvents TxtUnidad As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ComboConStock As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboVigente As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtNombreClase As System.Windows.Forms.TextBox
+    Friend WithEvents TxtClase As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdRec As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ButtonGrabar As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblAccion As System.Windows.Forms.Label
+    Friend WithEvents ButtonEliminar As System.Windows.Forms.Button
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ButtonStock As System.Windows.Forms.Button
+    Friend WithEvents ButtonCompras As System.Windows.Forms.Button
+    Friend WithEvents DGVUniEmbalaje As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ComboTipoCosto As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonAyudaUnidad As System.Windows.Forms.Button
+    Friend WithEvents ButtonAyudaClase As System.Windows.Forms.Button
+    Friend WithEvents TxtPUCompra As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TxtPCostoPromedio As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ButtonDuplicar As System.Windows.Forms.Button
+    Friend WithEvents PanelCostos As System.Windows.Forms.Panel
+    Friend WithEvents ButtonEspNueva As System.Windows.Forms.Button
+    Friend WithEvents ButtonEspEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonEspBorrar As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents PanelEspTecnicas As System.Windows.Forms.Panel
+    Friend WithEvents DGVRecursos As System.Windows.Forms.DataGridView
+    Friend WithEvents ofdArchivo As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ButtonAyuda As System.Windows.Forms.Button
+    Friend WithEvents ButtonPrecios As System.Windows.Forms.Button
+    Friend WithEvents ButtonCambiaUnidad As System.Windows.Forms.Button
+    Friend WithEvents ButtonCambiaRecurso As System.Windows.Forms.Button
+    Friend WithEvents PanelCambiaRecurso As System.Windows.Forms.Panel
+    Friend WithEvents TxtNombreN2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombreA2 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaRecursoN2 As System.Windows.Forms.Button
+    Friend WithEvents TxtIdRecN2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdRecA2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents ButtonGrabar2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSalirCambiaRecurso As System.Windows.Forms.Button
+    Friend WithEvents IdAdjunto As System.Windows.Forms.DataGridViewTextBoxColumn
+
+
+End Class

@@ -1,0 +1,70 @@
+Partial Class FormETrato
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ButtonEnviar As System.Windows.Forms.Button
+    Friend WithEvents ButtonAdjuntos As System.Windows.Forms.Button
+    Friend WithEvents ButtonNotas As System.Windows.Forms.Button
+    Friend WithEvents PanelUbicac As System.Windows.Forms.Panel
+    Friend WithEvents ButtonSelecMultiple As System.Windows.Forms.Button
+    Friend WithEvents ButtonUbicBorrar As System.Windows.Forms.Button
+    Friend WithEvents ButtonUbicEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonUbicNueva As System.Windows.Forms.Button
+    Friend WithEvents PanelCabeza As System.Windows.Forms.Panel
+    Friend WithEvents TxtIdRec As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaRecurso As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TxtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TxtNombrePartida As System.Windows.Forms.TextBox
+    Friend WithEvents TxtPartida As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombreArea As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtCodigoArea As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaAreaPartida As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TxtRecibe As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdRecibe As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaRecibe As System.Windows.Forms.Button
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TxtDigita As System.Windows.Forms.TextBox
+    Friend WithEvents DTPFEmision As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TxtObra As System.Windows.Forms.TextBox
+    Friend WithEvents LabelObra As System.Windows.Forms.Label
+    Friend WithEvents TxtNotas As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNroTratoObra As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtIdTCabeza As System.Windows.Forms.TextBox
+    Friend WithEvents LblAccion As System.Windows.Forms.Label
+    Friend WithEvents ButtonEliminar As System.Windows.Forms.Button
+    Friend WithEvents ButtonImprimir As System.Windows.Forms.Button
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonGrabar As System.Windows.Forms.Button
+    Friend WithEvents DGVUbicac As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents DGVTrateros As System.Windows.Forms.DataGridView
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PanelTrateros As System.Windows.Forms.Panel
+    Friend WithEvents ButtonTrSelecMultiple As System.Windows.Forms.Button
+    Friend WithEvents ButtonTrBorrar As System.Windows.Forms.Button
+    Friend WithEvents ButtonTrEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonTrNueva As System.Windows.Forms.Button
+    Friend WithEvents TxtPrecioPpto As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtIdDet As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSaldoCant As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TxtSumaCantDetPer As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TxtSumaCantDet As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents LblAvisoSaldo As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FormInfBodega
+    Inherits System.Windows.Forms.Form
+
+End Class

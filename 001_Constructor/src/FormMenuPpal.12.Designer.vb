@@ -1,0 +1,50 @@
+Partial Class FormMenuPpal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProductosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReasignacionCResultadosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformesToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonMantenedorPartidas As System.Windows.Forms.Button
+    Friend WithEvents IngresoPrefichaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalendarioDePagosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpresiónDeFoliosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DTEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfiguracionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdministracionDeFoliosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametrosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AceptacionYRechazoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VentaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NóminaDePagosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents SeguimientoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AgendaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TablasToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EstadosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MediosInformaciónToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OtrasGlosasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnviarMailMasivoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListadoActividadesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CotizacionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LibrosDTEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents BusquedaXRutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuscadorUniversalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblProyecto As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents LblCliente As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents CentralizacionACostoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentosDeCompraEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DGVRecursos As System.Windows.Forms.DataGridView
+    Friend WithEvents Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Fecha As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Descripcion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Menu1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Version As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ListadoGeneralDeFichasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SustentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SAlidaBodegaPetroleoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class FormMenuPpal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Soporte As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdSoporteDet As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Ver As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Omitir As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents ProductosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProductosToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnidadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotasVentaEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmisiónDTEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmisiónDTEEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmisiónDTEEmpresaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmisiónDTEGuíasDeDespachoEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotasDeVentaPorFacturarEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentosPorCobrarEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeguimientoEmpresaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfigurarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CotizacionToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VentasToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VendedorSeguimientoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformesToolStripMenuItemDTE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VentasDTEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FacturasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResporteGestionNvToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DescargaDeRemuneracionesNotaVentaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlameRemuneracionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BloqueoDocumentoDeCompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LimitaciónDeTipoMovimientoEnVoucherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TratamientoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EspesorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArmadoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoSeñalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CategoríaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoCotizacionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CondicionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureSuperior As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureEmpresa As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CotizacionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlanDeCuentasFavoritasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class FormMenuPpal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents AdministracionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmpresasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpcionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TablasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersonasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresupuestoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComprasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CostosObraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AvanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContabilidadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsuariosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsuariosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CambioDeClaveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersonasToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecursosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecursosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClasesDeRecursoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TiposDeCostoRecursoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnidadesDeEmbalajeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrgenciaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PartidasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GruposPartidasToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PorcentajesDePartidaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnidadesDePartidaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OtrosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CiudadesYComunasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonedasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FormasDePagoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BancosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TargetasDeCreditoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UbicacionDocumentosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParidadesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TablasContabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlanDeCuentasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpuestosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PerfilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoDeSucursalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LblEmpresa As System.Windows.Forms.Label
+    Friend WithEvents LblUsuario As System.Windows.Forms.Label
+    Friend WithEvents LblPeriodo As System.Windows.Forms.Label
+    Friend WithEvents CentrosDeResultadoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresupuestoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PartidasToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class FormMenuPpal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InicioDePartidasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EspecificacionesTecnicasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UbicacionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblFecha As System.Windows.Forms.Label
+    Friend WithEvents LblObra As System.Windows.Forms.Label
+    Friend WithEvents CambiaEmpresaObraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SolicitudDeRecursosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SolicitudDeCotizacionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdenDeCompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConvenioDeCompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PptoPedidoCompradoRecibidoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentosDeCompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalidaEnPartidaCompletaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TratosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EPagoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MaquinariaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SalidaEnPartidaCompletaToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents SalidaEnVariasUbicacionesToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents SalidasABodegaToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents DevolucionABodegaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SalidasADescuentoToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents DevolucionDescuentoToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents PrestamosAPersonasToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents DevolucionPrestamosAPersonasToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents TransferenciaAOtrasObrasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RecepcionDeOtrasObrasToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents InformesToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents MutualesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VouchersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LibrosContablesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ComprasToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents VentasToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents HonorariosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OtrasComprasToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents InformesToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents TipodDeDocumentoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PeriodosContablesToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ParamContToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents LibrosContablesToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents AnalisisDeCuentaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BalancesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents ButtonEmpresaObra As Button
+    Friend WithEvents ButtonPeriodosCont As Button
+End Class

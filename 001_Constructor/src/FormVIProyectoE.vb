@@ -1,0 +1,36 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class FormVIProyectoE
+    Inherits System.Windows.Forms.Form
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents txtOtrosCostos As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+
+    ''' <summary>
+    ''' These are public fields, not properties, so any caller can change them while the form is
+    ''' open and nothing on the form is notified of the change.
+    ''' </summary>
+    Public MOD_AccionActual As String
+    ''' <summary>
+    ''' This is typed Object, so it can hold a key of any type and starts as Nothing until a caller
+    ''' sets it.
+    ''' </summary>
+    Public MOD_LlaveActual As Object
+    ''' <summary>
+    ''' Long fields start at 0 until a caller assigns a value.
+    ''' </summary>
+    Public KeyBuscar As Long
+    Public KeyBuscar1 As Long
+    ''' <summary>
+    ''' This starts as Nothing, and Visual Basic's = operator treats Nothing and "" as equal, while
+    ''' String methods called on it throw a NullReferenceException.
+    ''' </summary>
+    Public XIdTipodesde As String
+    ''' <summary>
+    ''' This starts as False unless a caller sets it before the form uses it.
+    ''' </summary>
+    Public ClienteConCamposEspeciales As Boolean
+
+End Class

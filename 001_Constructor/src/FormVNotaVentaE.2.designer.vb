@@ -1,0 +1,67 @@
+Partial Class FormVNotaVentaE
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnverhisoco As System.Windows.Forms.Button
+    Friend WithEvents ButtonCuadro As System.Windows.Forms.Button
+    Friend WithEvents ButtonCuadroComparativo As System.Windows.Forms.Button
+    Friend WithEvents ButtonAyuda As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecRecibidos As System.Windows.Forms.Button
+    Friend WithEvents ButtonTerminar As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecTerminar As System.Windows.Forms.Button
+    Friend WithEvents ButtonDuplicar As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonEstado As System.Windows.Forms.Button
+    Friend WithEvents ButtonAprobado As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ComboTipoOC As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtEstadoAprobado As System.Windows.Forms.TextBox
+    Friend WithEvents TxtEstadoOC As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PanelTotales As System.Windows.Forms.Panel
+    Friend WithEvents TxtTituloIva As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNotasOC As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtIva As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTotal As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNeto As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExento As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TxtSuma As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonEnviar As System.Windows.Forms.Button
+    Friend WithEvents ButtonAdjuntos As System.Windows.Forms.Button
+    Friend WithEvents ButtonNotas As System.Windows.Forms.Button
+    Friend WithEvents PanelRecursos As System.Windows.Forms.Panel
+    Friend WithEvents ButtonLlenarSCMult As System.Windows.Forms.Button
+    Friend WithEvents ButtonLlenarSRMult As System.Windows.Forms.Button
+    Friend WithEvents ButtonLlenarPptoMult As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecBorrar As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecNueva As System.Windows.Forms.Button
+    Friend WithEvents PanelCabeza As System.Windows.Forms.Panel
+    Friend WithEvents ButtonAyudaSuc As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ComboModoOC As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtCambio As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents ButtonAyudaMoneda As System.Windows.Forms.Button
+    Friend WithEvents TxtMoneda As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TxtNombreSucursal As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ButtonAyudaPersona As System.Windows.Forms.Button
+    Friend WithEvents TxtAtencion As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaAtencion As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TxtIdAtencion As System.Windows.Forms.TextBox
+    Friend WithEvents TxtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TxtRut As System.Windows.Forms.TextBox
+    Friend WithEvents lblRut As System.Windows.Forms.Label
+    Friend WithEvents TxtIdPer As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,4 @@
+Public Class PayloadRequest
+    Public payload As String
+    Public key As String
+End Class
