@@ -1,0 +1,77 @@
+' The program's settings (My.Settings): the connection to the database server, kept encrypted as
+' FormLeeConeccion stores it, and the local working folder. User scope, saved by My.Settings.Save;
+' the values shipped stand in App.config.
+Namespace My
+
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
+
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                Return defaultInstance
+            End Get
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property TORVEREX_DireccionBD() As String
+            Get
+                Return CType(Me("TORVEREX_DireccionBD"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("TORVEREX_DireccionBD") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property TORVEREX_NombreBD() As String
+            Get
+                Return CType(Me("TORVEREX_NombreBD"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("TORVEREX_NombreBD") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property TORVEREX_UsuarioBD() As String
+            Get
+                Return CType(Me("TORVEREX_UsuarioBD"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("TORVEREX_UsuarioBD") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property TORVEREX_ClaveBD() As String
+            Get
+                Return CType(Me("TORVEREX_ClaveBD"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("TORVEREX_ClaveBD") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property TORVEREX_DirectorioLocal() As String
+            Get
+                Return CType(Me("TORVEREX_DirectorioLocal"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("TORVEREX_DirectorioLocal") = value
+            End Set
+        End Property
+    End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module MySettingsProperty
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
+        Friend ReadOnly Property Settings() As Global.Constructor.My.MySettings
+            Get
+                Return Global.Constructor.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

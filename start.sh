@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Starts one program under Mono (Xvfb where there is no display) with the stand-in servers it needs.
+# ./start.sh constructor | actualizador
+set -uo pipefail
+cd "$(dirname "$0")"
+top=$PWD
+out=$top/out
+case "${1:-constructor}" in
+  constructor) proj=001_Constructor/src/Constructor.vbproj; exe=Constructor ;;
+  actualizador) proj=002_ActualizadorAPP/src/ActualizadorAPP.vbproj; exe=ActualizadorAPP ;;
+  *) echo "usage: $0 constructor|actualizador"; exit 2 ;;
+esac
+for p in "$proj" stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj; do
+  dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || exit 1
+done
+. "$top/stubs/servidores.sh"
+trap detener_servidores EXIT
+iniciar_servidores "$out"
+export MONO_IOMAP=all
+cd "$out/art/bin/$exe/debug" && mono "$exe.exe"

@@ -1,0 +1,34 @@
+#!/usr/bin/env bash
+# Builds both programs, the stand-ins and the tests, starts the stand-in servers on 127.0.0.1
+# (and Xvfb where there is no display), runs the tests under Mono and prints 'N passed, N failed'.
+set -uo pipefail
+cd "$(dirname "$0")"
+top=$PWD
+out=$top/out
+rm -rf "$out/tests" && mkdir -p "$out/tests"
+
+for p in tests/*/*.vbproj stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj; do
+  dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || { echo "build failed: $p"; echo "0 passed, 1 failed"; exit 1; }
+done
+
+. "$top/stubs/servidores.sh"
+trap detener_servidores EXIT
+iniciar_servidores "$out"
+
+export MONO_IOMAP=all
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+status=0
+for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do
+  n=$(basename "$d" .dll)
+  mono "$runner" "$d" -noshadow -xml "$out/tests/$n.xml" || status=1
+done
+passed=0; failed=0
+for x in "$out"/tests/*.xml; do
+  p=$(grep -o 'passed="[0-9]*"' "$x" | head -1 | tr -dc 0-9); f=$(grep -o 'failed="[0-9]*"' "$x" | head -1 | tr -dc 0-9)
+  e=$(grep -o 'errors="[0-9]*"' "$x" | head -1 | tr -dc 0-9)
+  passed=$((passed + ${p:-0})); failed=$((failed + ${f:-0} + ${e:-0}))
+done
+[ "$failed" -gt 0 ] && status=1
+[ "$passed" -eq 0 ] && status=1
+echo "$passed passed, $failed failed"
+exit $status
