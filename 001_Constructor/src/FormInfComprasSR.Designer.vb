@@ -1,0 +1,185 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormInfComprasSR
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ButtonImprimir = New System.Windows.Forms.Button
+        Me.LabelObra = New System.Windows.Forms.Label
+        Me.TxtObra = New System.Windows.Forms.TextBox
+        Me.ButtonAyudaObra = New System.Windows.Forms.Button
+        Me.TxtNombreObra = New System.Windows.Forms.TextBox
+        Me.LabelDesde = New System.Windows.Forms.Label
+        Me.DTPDesde = New System.Windows.Forms.DateTimePicker
+        Me.LabelHasta = New System.Windows.Forms.Label
+        Me.DTPHasta = New System.Windows.Forms.DateTimePicker
+        Me.LabelEstado = New System.Windows.Forms.Label
+        Me.ComboEstado = New System.Windows.Forms.ComboBox
+        Me.LabelTipoInforme = New System.Windows.Forms.Label
+        Me.ComboTipoInforme = New System.Windows.Forms.ComboBox
+        Me.SuspendLayout()
+        '
+        'ButtonImprimir
+        '
+        Me.ButtonImprimir.Location = New System.Drawing.Point(12, 12)
+        Me.ButtonImprimir.Size = New System.Drawing.Size(83, 23)
+        Me.ButtonImprimir.Name = "ButtonImprimir"
+        Me.ButtonImprimir.TabIndex = 0
+        Me.ButtonImprimir.Text = "Imprimir"
+        Me.ButtonImprimir.UseVisualStyleBackColor = True
+        '
+        'LabelObra
+        '
+        Me.LabelObra.Location = New System.Drawing.Point(12, 51)
+        Me.LabelObra.Name = "LabelObra"
+        Me.LabelObra.AutoSize = True
+        Me.LabelObra.Text = "Obra"
+        '
+        'TxtObra
+        '
+        Me.TxtObra.Location = New System.Drawing.Point(110, 48)
+        Me.TxtObra.Size = New System.Drawing.Size(100, 20)
+        Me.TxtObra.Name = "TxtObra"
+        Me.TxtObra.TabIndex = 1
+        Me.TxtObra.Text = ""
+        '
+        'ButtonAyudaObra
+        '
+        Me.ButtonAyudaObra.Location = New System.Drawing.Point(213, 47)
+        Me.ButtonAyudaObra.Size = New System.Drawing.Size(25, 22)
+        Me.ButtonAyudaObra.Name = "ButtonAyudaObra"
+        Me.ButtonAyudaObra.TabIndex = 2
+        Me.ButtonAyudaObra.Text = "..."
+        Me.ButtonAyudaObra.UseVisualStyleBackColor = True
+        '
+        'TxtNombreObra
+        '
+        Me.TxtNombreObra.Location = New System.Drawing.Point(242, 48)
+        Me.TxtNombreObra.Size = New System.Drawing.Size(300, 20)
+        Me.TxtNombreObra.Name = "TxtNombreObra"
+        Me.TxtNombreObra.TabIndex = 3
+        Me.TxtNombreObra.Text = ""
+        Me.TxtNombreObra.ReadOnly = True
+        '
+        'LabelDesde
+        '
+        Me.LabelDesde.Location = New System.Drawing.Point(12, 79)
+        Me.LabelDesde.Name = "LabelDesde"
+        Me.LabelDesde.AutoSize = True
+        Me.LabelDesde.Text = "Desde"
+        '
+        'DTPDesde
+        '
+        Me.DTPDesde.Location = New System.Drawing.Point(110, 76)
+        Me.DTPDesde.Size = New System.Drawing.Size(100, 20)
+        Me.DTPDesde.Name = "DTPDesde"
+        Me.DTPDesde.TabIndex = 4
+        Me.DTPDesde.Text = ""
+        Me.DTPDesde.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        '
+        'LabelHasta
+        '
+        Me.LabelHasta.Location = New System.Drawing.Point(225, 79)
+        Me.LabelHasta.Name = "LabelHasta"
+        Me.LabelHasta.AutoSize = True
+        Me.LabelHasta.Text = "Hasta"
+        '
+        'DTPHasta
+        '
+        Me.DTPHasta.Location = New System.Drawing.Point(270, 76)
+        Me.DTPHasta.Size = New System.Drawing.Size(100, 20)
+        Me.DTPHasta.Name = "DTPHasta"
+        Me.DTPHasta.TabIndex = 5
+        Me.DTPHasta.Text = ""
+        Me.DTPHasta.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        '
+        'LabelEstado
+        '
+        Me.LabelEstado.Location = New System.Drawing.Point(12, 107)
+        Me.LabelEstado.Name = "LabelEstado"
+        Me.LabelEstado.AutoSize = True
+        Me.LabelEstado.Text = "Estado"
+        '
+        'ComboEstado
+        '
+        Me.ComboEstado.Location = New System.Drawing.Point(110, 103)
+        Me.ComboEstado.Size = New System.Drawing.Size(150, 21)
+        Me.ComboEstado.Name = "ComboEstado"
+        Me.ComboEstado.TabIndex = 6
+        Me.ComboEstado.Text = ""
+        Me.ComboEstado.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboEstado.Items.AddRange(New Object() {"Todos", "Pendiente", "Aprobado"})
+        '
+        'LabelTipoInforme
+        '
+        Me.LabelTipoInforme.Location = New System.Drawing.Point(12, 135)
+        Me.LabelTipoInforme.Name = "LabelTipoInforme"
+        Me.LabelTipoInforme.AutoSize = True
+        Me.LabelTipoInforme.Text = "Informe"
+        '
+        'ComboTipoInforme
+        '
+        Me.ComboTipoInforme.Location = New System.Drawing.Point(110, 131)
+        Me.ComboTipoInforme.Size = New System.Drawing.Size(300, 21)
+        Me.ComboTipoInforme.Name = "ComboTipoInforme"
+        Me.ComboTipoInforme.TabIndex = 7
+        Me.ComboTipoInforme.Text = ""
+        Me.ComboTipoInforme.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboTipoInforme.Items.AddRange(New Object() {"Solicitudes de Recurso Detallado", "Solicitudes de Recurso Pendientes"})
+        '
+        'FormInfComprasSR
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(560, 170)
+        Me.Controls.Add(Me.ComboTipoInforme)
+        Me.Controls.Add(Me.LabelTipoInforme)
+        Me.Controls.Add(Me.ComboEstado)
+        Me.Controls.Add(Me.LabelEstado)
+        Me.Controls.Add(Me.DTPHasta)
+        Me.Controls.Add(Me.LabelHasta)
+        Me.Controls.Add(Me.DTPDesde)
+        Me.Controls.Add(Me.LabelDesde)
+        Me.Controls.Add(Me.TxtNombreObra)
+        Me.Controls.Add(Me.ButtonAyudaObra)
+        Me.Controls.Add(Me.TxtObra)
+        Me.Controls.Add(Me.LabelObra)
+        Me.Controls.Add(Me.ButtonImprimir)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FormInfComprasSR"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Informes de Solicitudes de Recurso"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ButtonImprimir As System.Windows.Forms.Button
+    Friend WithEvents LabelObra As System.Windows.Forms.Label
+    Friend WithEvents TxtObra As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAyudaObra As System.Windows.Forms.Button
+    Friend WithEvents TxtNombreObra As System.Windows.Forms.TextBox
+    Friend WithEvents LabelDesde As System.Windows.Forms.Label
+    Friend WithEvents DTPDesde As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelHasta As System.Windows.Forms.Label
+    Friend WithEvents DTPHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelEstado As System.Windows.Forms.Label
+    Friend WithEvents ComboEstado As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelTipoInforme As System.Windows.Forms.Label
+    Friend WithEvents ComboTipoInforme As System.Windows.Forms.ComboBox
+End Class
