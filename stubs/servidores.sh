@@ -8,7 +8,8 @@ iniciar_servidores() {
     Xvfb :99 -screen 0 1280x1024x24 >"$out/logs/xvfb.log" 2>&1 & PIDS+=($!)
     export DISPLAY=:99
   fi
-  mono "$out/art/bin/ServidorSql/debug/ServidorSql.exe" >"$out/logs/servidorsql.log" 2>&1 & PIDS+=($!)
+  local sql=$(cd "$(dirname "${BASH_SOURCE[0]}")/ServidorSql" && pwd)
+  mono "$out/art/bin/ServidorSql/debug/ServidorSql.exe" --puerto 1433 --semilla "$sql/semilla.txt" --esquema "$sql/esquema.txt" >"$out/logs/servidorsql.log" 2>&1 & PIDS+=($!)
   mono "$out/art/bin/ServiciosWeb/debug/ServiciosWeb.exe" >"$out/logs/serviciosweb.log" 2>&1 & PIDS+=($!)
   sleep 2
 }

@@ -19,6 +19,7 @@ Module Inicio
         VELTEVIK_Conn_clave = decrypt(My.Settings.TORVEREX_ClaveBD)
         VELTEVIK_Coneccion = "Data Source=" & VELTEVIK_Conn_ftp & "; Initial Catalog=" & VELTEVIK_Conn_bdatos & "; Persist Security Info=True; User ID=" & VELTEVIK_Conn_usuario & "; Password=" & VELTEVIK_Conn_clave
         VELTEVIK_ConexionAdm = "Data Source=" & VELTEVIK_Conn_ftp & "; Initial Catalog=Administracion; Persist Security Info=True; User ID=" & VELTEVIK_Conn_usuario & "; Password=" & VELTEVIK_Conn_clave
+        VELTEVIK_ConexionSOPORTE = VELTEVIK_ConexionAdm
 
         Dim f As New FormAcceso
         If f.ShowDialog() <> DialogResult.OK Then Return

@@ -1,0 +1,257 @@
+' Stand-in for SQL Server (the store): tables per database kept in memory while the server runs,
+' loaded at start from the seed file, with the columns the program reads listed in the schema file.
+Imports System.Globalization
+Imports System.IO
+
+Public Class Tabla
+    Public Nombre As String
+    Public Columnas As New List(Of String)
+    Public Tipos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    Public Filas As New List(Of Dictionary(Of String, Object))
+
+    Public Function TieneColumna(ByVal col As String) As Boolean
+        Return Tipos.ContainsKey(col)
+    End Function
+
+    Public Sub AgregaColumna(ByVal col As String, ByVal tipo As String)
+        If Tipos.ContainsKey(col) Then Return
+        Columnas.Add(col)
+        Tipos(col) = tipo
+    End Sub
+
+    Public Function TipoDe(ByVal col As String) As String
+        Dim t As String = Nothing
+        If Tipos.TryGetValue(col, t) Then Return t
+        Return "nvarchar"
+    End Function
+
+    Public Function NuevaFila() As Dictionary(Of String, Object)
+        Return New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+    End Function
+
+    ' Next number for a numbered key column: one more than the largest stored.
+    Public Function SiguienteNumero(ByVal col As String) As Long
+        Dim max As Long = 0
+        For Each f In Filas
+            Dim v As Object = Nothing
+            If f.TryGetValue(col, v) AndAlso v IsNot Nothing AndAlso Valores.EsNumero(v) Then
+                If CLng(v) > max Then max = CLng(v)
+            End If
+        Next
+        Return max + 1
+    End Function
+End Class
+
+Public Class Almacen
+    ' Database name -> table name -> table, names case-insensitive.
+    Private Bases As New Dictionary(Of String, Dictionary(Of String, Tabla))(StringComparer.OrdinalIgnoreCase)
+    ' Schema: per table, the columns (and types) the program reads; per procedure whose result is
+    ' not one table, its columns; per table, its key column where the program names one.
+    Public ColumnasTabla As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
+    Public ColumnasProc As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
+    Public ClaveTabla As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+
+    Public Const BaseAdministracion As String = "Administracion"
+
+    ' The program reads its admin_* tables through both the admin connection and the client's own
+    ' one (TORVEREX_admin_usuarios_Inicio, admin_Usuarios from Abre_Coneccion), so they live in the
+    ' administration database whichever database the connection is in.
+    Public Function ObtenTabla(ByVal baseDatos As String, ByVal nombre As String) As Tabla
+        If nombre.StartsWith("admin", StringComparison.OrdinalIgnoreCase) Then baseDatos = BaseAdministracion
+        Dim tablas As Dictionary(Of String, Tabla) = Nothing
+        If Not Bases.TryGetValue(baseDatos, tablas) Then
+            tablas = New Dictionary(Of String, Tabla)(StringComparer.OrdinalIgnoreCase)
+            Bases(baseDatos) = tablas
+        End If
+        Dim t As Tabla = Nothing
+        If Not tablas.TryGetValue(nombre, t) Then
+            t = New Tabla With {.Nombre = nombre}
+            Dim cols As List(Of String()) = Nothing
+            If ColumnasTabla.TryGetValue(nombre, cols) Then
+                For Each c In cols
+                    t.AgregaColumna(c(0), c(1))
+                Next
+            End If
+            tablas(nombre) = t
+        End If
+        Return t
+    End Function
+
+    ' Schema lines:  tabla <Name>: Col [type], Col [type]...
+    '                proc <Procedure>: Col [type], ...
+    '                clave <Table>: Col
+    ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
+    ' datetime, date, varbinary.
+    Public Sub CargaEsquema(ByVal ruta As String)
+        For Each linea In File.ReadAllLines(ruta)
+            Dim l As String = linea.Trim()
+            If l = "" OrElse l.StartsWith("#") Then Continue For
+            Dim dos As Integer = l.IndexOf(":"c)
+            If dos < 0 Then Continue For
+            Dim cabeza() As String = l.Substring(0, dos).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+            If cabeza.Length <> 2 Then Continue For
+            Dim resto As String = l.Substring(dos + 1)
+            Select Case cabeza(0).ToLowerInvariant()
+                Case "clave"
+                    ClaveTabla(cabeza(1)) = resto.Trim()
+                Case "tabla", "proc"
+                    Dim destino = If(cabeza(0).ToLowerInvariant() = "tabla", ColumnasTabla, ColumnasProc)
+                    Dim cols As List(Of String()) = Nothing
+                    If Not destino.TryGetValue(cabeza(1), cols) Then
+                        cols = New List(Of String())
+                        destino(cabeza(1)) = cols
+                    End If
+                    For Each parte In resto.Split(","c)
+                        Dim p() As String = parte.Trim().Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+                        If p.Length = 0 Then Continue For
+                        If cols.Exists(Function(c) String.Equals(c(0), p(0), StringComparison.OrdinalIgnoreCase)) Then Continue For
+                        cols.Add(New String() {p(0), If(p.Length > 1, p(1).ToLowerInvariant(), "nvarchar")})
+                    Next
+            End Select
+        Next
+    End Sub
+
+    ' Seed lines:  [Database]
+    '              Table | Col=Value | Col=Value ...
+    ' {puerto} in a value stands for the port the server listens on.
+    Public Sub CargaSemilla(ByVal ruta As String, ByVal puerto As Integer)
+        Dim baseActual As String = BaseAdministracion
+        For Each linea In File.ReadAllLines(ruta)
+            Dim l As String = linea.Trim()
+            If l = "" OrElse l.StartsWith("#") Then Continue For
+            If l.StartsWith("[") AndAlso l.EndsWith("]") Then
+                baseActual = l.Substring(1, l.Length - 2).Trim()
+                Continue For
+            End If
+            Dim partes() As String = l.Split("|"c)
+            Dim t As Tabla = ObtenTabla(baseActual, partes(0).Trim())
+            Dim fila = t.NuevaFila()
+            For i As Integer = 1 To partes.Length - 1
+                Dim igual As Integer = partes(i).IndexOf("="c)
+                If igual < 0 Then Continue For
+                Dim col As String = partes(i).Substring(0, igual).Trim()
+                t.AgregaColumna(col, "nvarchar")
+                fila(col) = Valores.Convierte(partes(i).Substring(igual + 1).Trim().Replace("{puerto}", puerto.ToString()), t.TipoDe(col))
+            Next
+            t.Filas.Add(fila)
+        Next
+    End Sub
+End Class
+
+' Conversions and comparisons between the values the client sends and the stored ones.
+Public Module Valores
+    Public Function EsNumero(ByVal v As Object) As Boolean
+        Return TypeOf v Is Integer OrElse TypeOf v Is Long OrElse TypeOf v Is Short OrElse TypeOf v Is Byte OrElse
+            TypeOf v Is Decimal OrElse TypeOf v Is Double OrElse TypeOf v Is Single
+    End Function
+
+    Public Function TipoDeValor(ByVal v As Object) As String
+        If TypeOf v Is Integer Then Return "int"
+        If TypeOf v Is Long Then Return "bigint"
+        If TypeOf v Is Short Then Return "smallint"
+        If TypeOf v Is Byte Then Return "tinyint"
+        If TypeOf v Is Boolean Then Return "bit"
+        If TypeOf v Is Decimal Then Return "decimal"
+        If TypeOf v Is Double OrElse TypeOf v Is Single Then Return "float"
+        If TypeOf v Is DateTime Then Return "datetime"
+        If TypeOf v Is Byte() Then Return "varbinary"
+        Return "nvarchar"
+    End Function
+
+    Private Function ANumero(ByVal v As Object, ByRef d As Decimal) As Boolean
+        If TypeOf v Is Boolean Then d = If(CBool(v), 1D, 0D) : Return True
+        If EsNumero(v) Then
+            Try
+                d = Convert.ToDecimal(v)
+                Return True
+            Catch ex As OverflowException
+                Return False
+            End Try
+        End If
+        Dim s As String = CStr(v).Trim()
+        If s = "" Then d = 0D : Return True
+        Return Decimal.TryParse(s, NumberStyles.Float, CultureInfo.InvariantCulture, d)
+    End Function
+
+    ' Converts a value to a column type the way SQL Server would on assignment; Nothing is NULL.
+    Public Function Convierte(ByVal v As Object, ByVal tipo As String) As Object
+        If v Is Nothing OrElse TypeOf v Is DBNull Then Return Nothing
+        Dim d As Decimal
+        Select Case tipo
+            Case "int", "bigint", "smallint", "tinyint"
+                If TypeOf v Is DateTime OrElse TypeOf v Is Byte() OrElse Not ANumero(v, d) Then Return Nothing
+                d = Decimal.Truncate(d)
+                Select Case tipo
+                    Case "int" : Return CInt(d)
+                    Case "bigint" : Return CLng(d)
+                    Case "smallint" : Return CShort(d)
+                    Case Else : Return CByte(d)
+                End Select
+            Case "bit"
+                If TypeOf v Is String Then
+                    Dim s As String = CStr(v).Trim()
+                    If String.Equals(s, "true", StringComparison.OrdinalIgnoreCase) Then Return True
+                    If String.Equals(s, "false", StringComparison.OrdinalIgnoreCase) Then Return False
+                End If
+                If Not ANumero(v, d) Then Return Nothing
+                Return d <> 0D
+            Case "decimal", "money"
+                If TypeOf v Is DateTime OrElse TypeOf v Is Byte() OrElse Not ANumero(v, d) Then Return Nothing
+                Return d
+            Case "float"
+                If TypeOf v Is Double Then Return v
+                If TypeOf v Is DateTime OrElse TypeOf v Is Byte() OrElse Not ANumero(v, d) Then Return Nothing
+                Return CDbl(d)
+            Case "datetime", "date"
+                Dim f As DateTime
+                If TypeOf v Is DateTime Then
+                    f = CDate(v)
+                ElseIf TypeOf v Is String Then
+                    If Not DateTime.TryParse(CStr(v), CultureInfo.InvariantCulture, DateTimeStyles.None, f) AndAlso
+                       Not DateTime.TryParse(CStr(v), CultureInfo.GetCultureInfo("es-CL"), DateTimeStyles.None, f) Then Return Nothing
+                Else
+                    Return Nothing
+                End If
+                Return If(tipo = "date", f.Date, f)
+            Case "varbinary"
+                If TypeOf v Is Byte() Then Return v
+                Return Nothing
+            Case Else
+                If TypeOf v Is String Then Return v
+                If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+                If TypeOf v Is DateTime Then Return CDate(v).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+                If TypeOf v Is Byte() Then Return Nothing
+                Return Convert.ToString(v, CultureInfo.InvariantCulture)
+        End Select
+    End Function
+
+    ' Equality as a case-insensitive SQL Server column compares: the given value is first converted
+    ' to the stored column's type; strings ignore case and trailing blanks.
+    Public Function Iguales(ByVal guardado As Object, ByVal dado As Object, ByVal tipo As String) As Boolean
+        If guardado Is Nothing Then Return False
+        Dim v As Object = Convierte(dado, tipo)
+        If v Is Nothing Then Return False
+        If TypeOf guardado Is String Then
+            Return String.Equals(CStr(guardado).TrimEnd(), CStr(v).TrimEnd(), StringComparison.OrdinalIgnoreCase)
+        End If
+        If TypeOf guardado Is Byte() Then Return CType(guardado, Byte()).SequenceEqual(CType(v, Byte()))
+        Dim a As Decimal, b As Decimal
+        If (EsNumero(guardado) OrElse TypeOf guardado Is Boolean) AndAlso ANumero(guardado, a) AndAlso ANumero(v, b) Then Return a = b
+        Return guardado.Equals(v)
+    End Function
+
+    ' A value the procedures take as "not given": NULL, blank text, or 0 in an Id... parameter.
+    Public Function Vacio(ByVal nombre As String, ByVal v As Object) As Boolean
+        If v Is Nothing OrElse TypeOf v Is DBNull Then Return True
+        If TypeOf v Is String AndAlso CStr(v).Trim() = "" Then Return True
+        If EsId(nombre) Then
+            Dim d As Decimal
+            If ANumero(v, d) AndAlso d = 0D Then Return True
+        End If
+        Return False
+    End Function
+
+    Public Function EsId(ByVal nombre As String) As Boolean
+        Return nombre.StartsWith("Id", StringComparison.OrdinalIgnoreCase)
+    End Function
+End Module

@@ -1,0 +1,886 @@
+' Stand-in for SQL Server (the statements): reads TORVEREX_<Table>_<Verb> procedure calls and plain
+' SELECT/INSERT/UPDATE/DELETE on one table with a WHERE of col = value joined by AND, and acts on the
+' in-memory tables. What it can't read answers an empty result with the columns its select list
+' names.
+Imports System.Globalization
+Imports System.Text
+
+Public Class Parametro
+    Public Nombre As String
+    Public Valor As Object
+    Public Salida As Boolean
+    Public Tipo As String
+End Class
+
+Public Class Columna
+    Public Nombre As String
+    Public Tipo As String = "nvarchar"
+    Public Largo As Boolean
+    Public Escala As Integer
+End Class
+
+' One answer of one statement: a result set (Columnas not Nothing) or a count of rows.
+Public Class Conjunto
+    Public Columnas As List(Of Columna)
+    Public Filas As New List(Of Object())
+    Public Cuenta As Long
+    Public Comando As Integer
+    Public MensajeError As String
+
+    ' Converts each value to its column's type and sizes the columns for what they hold.
+    Public Sub Prepara()
+        For i As Integer = 0 To Columnas.Count - 1
+            Dim col As Columna = Columnas(i)
+            For Each f In Filas
+                f(i) = Valores.Convierte(f(i), col.Tipo)
+                If f(i) Is Nothing Then Continue For
+                If TypeOf f(i) Is String AndAlso CStr(f(i)).Length > 4000 Then col.Largo = True
+                If TypeOf f(i) Is Byte() AndAlso CType(f(i), Byte()).Length > 8000 Then col.Largo = True
+                If TypeOf f(i) Is Decimal Then
+                    Dim escala As Integer = (Decimal.GetBits(CDec(f(i)))(3) >> 16) And &HFF
+                    col.Escala = Math.Min(10, Math.Max(col.Escala, escala))
+                End If
+            Next
+        Next
+    End Sub
+End Class
+
+Public Class Respuesta
+    Public Conjuntos As New List(Of Conjunto)
+End Class
+
+Public Class Interprete
+    Public BaseDatos As String = "master"
+    Private Almacen As Almacen
+
+    Private Const CmdSelect As Integer = &HC1
+    Private Const CmdInsert As Integer = &HC3
+    Private Const CmdDelete As Integer = &HC4
+    Private Const CmdUpdate As Integer = &HC5
+    Private Const CmdExec As Integer = &HE0
+
+    Public Sub New(ByVal almacen As Almacen)
+        Me.Almacen = almacen
+    End Sub
+
+    Private Class Token
+        Public Clase As Char   ' i identifier, v variable, s string, n number, o symbol
+        Public Texto As String
+        Public Function Es(ByVal palabra As String) As Boolean
+            Return (Clase = "i"c OrElse Clase = "o"c) AndAlso String.Equals(Texto, palabra, StringComparison.OrdinalIgnoreCase)
+        End Function
+    End Class
+
+    ' A procedure argument: the column it names (the parameter name without @), its value, and
+    ' the client parameter it came from (for output parameters).
+    Private Class Argumento
+        Public Nombre As String
+        Public Valor As Object
+        Public Par As Parametro
+    End Class
+
+    ' The statement could not be read: the caller answers an empty result.
+    Private Class NoLegible
+        Inherits Exception
+    End Class
+
+#Region "Entrada"
+    Public Function EjecutaLote(ByVal texto As String, ByVal pars As List(Of Parametro)) As Respuesta
+        Dim resp As New Respuesta
+        SyncLock Almacen
+            Dim sentencias = Divide(Tokens(texto))
+            For i As Integer = 0 To sentencias.Count - 1
+                Try
+                    Sentencia(sentencias(i), pars, resp, i = 0)
+                Catch ex As Exception
+                    resp.Conjuntos.Add(New Conjunto With {.MensajeError = ex.Message})
+                End Try
+            Next
+        End SyncLock
+        Return resp
+    End Function
+
+    Public Function EjecutaProc(ByVal nombre As String, ByVal pars As List(Of Parametro)) As Respuesta
+        Dim resp As New Respuesta
+        SyncLock Almacen
+            Dim args As New List(Of Argumento)
+            For Each p In pars
+                args.Add(New Argumento With {.Nombre = p.Nombre.TrimStart("@"c), .Valor = p.Valor, .Par = p})
+            Next
+            Try
+                Procedimiento(nombre, args, resp)
+            Catch ex As Exception
+                resp.Conjuntos.Add(New Conjunto With {.MensajeError = ex.Message})
+            End Try
+        End SyncLock
+        Return resp
+    End Function
+
+    Private Sub Sentencia(ByVal s As List(Of Token), ByVal pars As List(Of Parametro), ByVal resp As Respuesta, ByVal primera As Boolean)
+        Dim cabeza As Token = s(0)
+        If cabeza.Es("exec") OrElse cabeza.Es("execute") OrElse (primera AndAlso cabeza.Clase = "i"c AndAlso Not EsInicio(cabeza)) Then
+            Ejecutar(s, If(cabeza.Clase = "i"c AndAlso Not EsInicio(cabeza), 0, 1), pars, resp)
+        ElseIf cabeza.Es("select") Then
+            resp.Conjuntos.Add(Seleccion(s, pars))
+        ElseIf cabeza.Es("insert") OrElse cabeza.Es("update") OrElse cabeza.Es("delete") Then
+            Dim c As New Conjunto With {.Comando = If(cabeza.Es("insert"), CmdInsert, If(cabeza.Es("update"), CmdUpdate, CmdDelete))}
+            Try
+                c.Cuenta = If(cabeza.Es("insert"), Insercion(s, pars), If(cabeza.Es("update"), Actualizacion(s, pars), Borrado(s, pars)))
+            Catch ex As NoLegible
+                c.Cuenta = 0
+            End Try
+            resp.Conjuntos.Add(c)
+        Else
+            resp.Conjuntos.Add(New Conjunto)
+        End If
+    End Sub
+#End Region
+
+#Region "Lectura del texto"
+    Private Function Tokens(ByVal t As String) As List(Of Token)
+        Dim r As New List(Of Token)
+        Dim i As Integer = 0
+        While i < t.Length
+            Dim c As Char = t(i)
+            If Char.IsWhiteSpace(c) Then
+                i += 1
+            ElseIf c = "-"c AndAlso i + 1 < t.Length AndAlso t(i + 1) = "-"c Then
+                While i < t.Length AndAlso t(i) <> vbLf
+                    i += 1
+                End While
+            ElseIf c = "/"c AndAlso i + 1 < t.Length AndAlso t(i + 1) = "*"c Then
+                Dim f As Integer = t.IndexOf("*/", i + 2)
+                i = If(f < 0, t.Length, f + 2)
+            ElseIf c = "'"c OrElse ((c = "N"c OrElse c = "n"c) AndAlso i + 1 < t.Length AndAlso t(i + 1) = "'"c) Then
+                If c <> "'"c Then i += 1
+                Dim sb As New StringBuilder
+                i += 1
+                While i < t.Length
+                    If t(i) = "'"c Then
+                        If i + 1 < t.Length AndAlso t(i + 1) = "'"c Then
+                            sb.Append("'"c) : i += 2
+                        Else
+                            i += 1 : Exit While
+                        End If
+                    Else
+                        sb.Append(t(i)) : i += 1
+                    End If
+                End While
+                r.Add(New Token With {.Clase = "s"c, .Texto = sb.ToString()})
+            ElseIf c = "["c OrElse c = """"c Then
+                Dim cierre As Char = If(c = "["c, "]"c, """"c)
+                Dim f As Integer = t.IndexOf(cierre, i + 1)
+                If f < 0 Then f = t.Length
+                r.Add(New Token With {.Clase = "i"c, .Texto = t.Substring(i + 1, f - i - 1)})
+                i = f + 1
+            ElseIf c = "@"c OrElse Char.IsLetter(c) OrElse c = "_"c OrElse c = "#"c Then
+                Dim j As Integer = i + 1
+                While j < t.Length AndAlso (Char.IsLetterOrDigit(t(j)) OrElse t(j) = "_"c OrElse t(j) = "@"c OrElse t(j) = "#"c OrElse t(j) = "$"c)
+                    j += 1
+                End While
+                r.Add(New Token With {.Clase = If(c = "@"c, "v"c, "i"c), .Texto = t.Substring(i, j - i)})
+                i = j
+            ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso i + 1 < t.Length AndAlso Char.IsDigit(t(i + 1))) Then
+                Dim j As Integer = i + 1
+                While j < t.Length AndAlso (Char.IsDigit(t(j)) OrElse t(j) = "."c)
+                    j += 1
+                End While
+                r.Add(New Token With {.Clase = "n"c, .Texto = t.Substring(i, j - i)})
+                i = j
+            Else
+                Dim dos As String = If(i + 1 < t.Length, t.Substring(i, 2), "")
+                If dos = "<=" OrElse dos = ">=" OrElse dos = "<>" OrElse dos = "!=" Then
+                    r.Add(New Token With {.Clase = "o"c, .Texto = dos}) : i += 2
+                Else
+                    r.Add(New Token With {.Clase = "o"c, .Texto = c.ToString()}) : i += 1
+                End If
+            End If
+        End While
+        Return r
+    End Function
+
+    Private Shared ReadOnly Inicios() As String = {"select", "insert", "update", "delete", "exec", "execute", "set", "declare",
+        "if", "begin", "end", "commit", "rollback", "use", "print", "return", "while", "create", "drop", "truncate", "alter"}
+
+    Private Function EsInicio(ByVal t As Token) As Boolean
+        Return t.Clase = "i"c AndAlso Inicios.Contains(t.Texto.ToLowerInvariant())
+    End Function
+
+    ' Splits a batch into statements at ";" and at the words that start one.
+    Private Function Divide(ByVal toks As List(Of Token)) As List(Of List(Of Token))
+        Dim r As New List(Of List(Of Token))
+        Dim actual As New List(Of Token)
+        Dim nivel As Integer = 0
+        For k As Integer = 0 To toks.Count - 1
+            Dim t As Token = toks(k)
+            If t.Es("(") Then nivel += 1
+            If t.Es(")") Then nivel -= 1
+            If nivel = 0 AndAlso t.Es(";") Then
+                If actual.Count > 0 Then r.Add(actual)
+                actual = New List(Of Token)
+                Continue For
+            End If
+            Dim corta As Boolean = nivel = 0 AndAlso actual.Count > 0 AndAlso EsInicio(t)
+            If corta AndAlso t.Es("set") AndAlso actual(0).Es("update") Then corta = False
+            If corta AndAlso t.Es("select") AndAlso (actual(0).Es("insert") OrElse toks(k - 1).Es("union") OrElse toks(k - 1).Es("all")) Then corta = False
+            If corta Then
+                r.Add(actual)
+                actual = New List(Of Token)
+            End If
+            actual.Add(t)
+        Next
+        If actual.Count > 0 Then r.Add(actual)
+        Return r
+    End Function
+
+    Private Function BuscaPar(ByVal pars As List(Of Parametro), ByVal nombre As String) As Parametro
+        For Each p In pars
+            If String.Equals(p.Nombre, nombre, StringComparison.OrdinalIgnoreCase) Then Return p
+        Next
+        Return Nothing
+    End Function
+
+    ' A value written in the statement: @parameter, literal, NULL, -number, getdate().
+    Private Function Valor(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro)) As Object
+        Dim t As Token = s(i)
+        Select Case t.Clase
+            Case "v"c
+                i += 1
+                If t.Texto.StartsWith("@@") Then Throw New NoLegible
+                Dim p As Parametro = BuscaPar(pars, t.Texto)
+                If p Is Nothing Then Throw New NoLegible
+                Return p.Valor
+            Case "s"c
+                i += 1
+                Return t.Texto
+            Case "n"c
+                i += 1
+                Return Numero(t.Texto)
+            Case Else
+                If t.Es("-") AndAlso i + 1 < s.Count AndAlso s(i + 1).Clase = "n"c Then
+                    i += 2
+                    Return -CDec(Numero(s(i - 1).Texto))
+                End If
+                If t.Es("null") Then i += 1 : Return Nothing
+                If t.Es("getdate") AndAlso i + 2 < s.Count AndAlso s(i + 1).Es("(") AndAlso s(i + 2).Es(")") Then
+                    i += 3
+                    Return DateTime.Now
+                End If
+                Throw New NoLegible
+        End Select
+    End Function
+
+    Private Function Numero(ByVal texto As String) As Object
+        If texto.Contains(".") Then Return Decimal.Parse(texto, CultureInfo.InvariantCulture)
+        Dim l As Long = Long.Parse(texto, CultureInfo.InvariantCulture)
+        If l <= Integer.MaxValue Then Return CInt(l)
+        Return l
+    End Function
+
+    ' [db.][schema.]name: returns the database (or Nothing) and the name.
+    Private Function NombreCompuesto(ByVal s As List(Of Token), ByRef i As Integer, ByRef baseDatos As String) As String
+        Dim partes As New List(Of String)
+        If s(i).Clase <> "i"c Then Throw New NoLegible
+        partes.Add(s(i).Texto) : i += 1
+        While i + 1 < s.Count AndAlso s(i).Es(".")
+            If s(i + 1).Es(".") Then
+                partes.Add("") : i += 1
+            Else
+                partes.Add(s(i + 1).Texto) : i += 2
+            End If
+        End While
+        baseDatos = If(partes.Count >= 3, partes(partes.Count - 3), Nothing)
+        Return partes(partes.Count - 1)
+    End Function
+
+    Private Function Fin(ByVal s As List(Of Token), ByVal i As Integer) As Boolean
+        Return i >= s.Count
+    End Function
+#End Region
+
+#Region "Procedimientos"
+    ' [EXEC] [@r =] name [@p =] value [OUTPUT], ...
+    Private Sub Ejecutar(ByVal s As List(Of Token), ByVal i As Integer, ByVal pars As List(Of Parametro), ByVal resp As Respuesta)
+        If i + 1 < s.Count AndAlso s(i).Clase = "v"c AndAlso s(i + 1).Es("=") Then i += 2
+        Dim bd As String = Nothing
+        Dim nombre As String = NombreCompuesto(s, i, bd)
+        Dim args As New List(Of Argumento)
+        While Not Fin(s, i)
+            Dim a As New Argumento
+            If i + 1 < s.Count AndAlso s(i).Clase = "v"c AndAlso s(i + 1).Es("=") Then
+                a.Nombre = s(i).Texto.TrimStart("@"c)
+                i += 2
+            End If
+            If s(i).Clase = "v"c AndAlso Not s(i).Texto.StartsWith("@@") Then
+                If a.Nombre Is Nothing Then a.Nombre = s(i).Texto.TrimStart("@"c)
+                a.Par = BuscaPar(pars, s(i).Texto)
+                If a.Par IsNot Nothing Then a.Valor = a.Par.Valor
+                i += 1
+            ElseIf s(i).Es("default") Then
+                i += 1
+            Else
+                Try
+                    a.Valor = Valor(s, i, pars)
+                Catch ex As NoLegible
+                    i += 1
+                End Try
+            End If
+            If Not Fin(s, i) AndAlso (s(i).Es("output") OrElse s(i).Es("out")) Then i += 1
+            args.Add(a)
+            If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1
+        End While
+        Dim antes As String = BaseDatos
+        If bd IsNot Nothing AndAlso bd <> "" Then BaseDatos = bd
+        Try
+            Procedimiento(nombre, args, resp)
+        Finally
+            BaseDatos = antes
+        End Try
+    End Sub
+
+    Private Shared ReadOnly VerbosGrabar() As String = {"grabar", "guardar", "insert", "nuevo", "agrega", "actualiza", "modifica"}
+    Private Shared ReadOnly VerbosBuscar() As String = {"busca", "edita", "selecciona", "llena", "lista", "consulta", "carga", "lee", "trae", "obtener", "mostrar", "inicio"}
+    Private Shared ReadOnly VerbosBorrar() As String = {"elimina", "borra"}
+
+    ' TORVEREX_<Table>_<Verb>: the verb says what is done to table <Table> with the arguments.
+    Private Sub Procedimiento(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim punto As Integer = nombre.LastIndexOf("."c)
+        If punto >= 0 Then nombre = nombre.Substring(punto + 1)
+        Dim tabla As String = Nothing, verbo As String = ""
+        Const Prefijo As String = "TORVEREX_"
+        If nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase) Then
+            ' The verb is the last part; a read verb may come before a last part that refines it
+            ' (TORVEREX_admin_usuariosopciones_Consultar_menu).
+            Dim partes() As String = nombre.Substring(Prefijo.Length).Split("_"c)
+            For k As Integer = partes.Length - 1 To 1 Step -1
+                Dim v As String = partes(k).ToLowerInvariant()
+                If k = partes.Length - 1 OrElse v = "ver" OrElse VerbosBuscar.Any(Function(x) v.StartsWith(x)) Then
+                    tabla = String.Join("_", partes, 0, k)
+                    verbo = v
+                    If k < partes.Length - 1 OrElse VerbosBuscar.Any(Function(x) v.StartsWith(x)) OrElse VerbosGrabar.Any(Function(x) v.StartsWith(x)) OrElse VerbosBorrar.Any(Function(x) v.StartsWith(x)) OrElse v = "ver" Then Exit For
+                End If
+            Next
+        End If
+        ' A procedure outside that naming is one the stand-in does not have: refused as SQL Server
+        ' refuses an unknown procedure.
+        If Not nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase) Then Throw New Exception("Could not find stored procedure '" & nombre & "'.")
+        Dim clase As String = ""
+        If tabla IsNot Nothing Then
+            If VerbosGrabar.Any(Function(v) verbo.StartsWith(v)) Then clase = "grabar"
+            If verbo = "ver" OrElse VerbosBuscar.Any(Function(v) verbo.StartsWith(v)) Then clase = "buscar"
+            If VerbosBorrar.Any(Function(v) verbo.StartsWith(v)) Then clase = "borrar"
+        End If
+        If clase = "" Then
+            ' Any other verb: an empty result, with the columns the schema lists for it.
+            Dim c As New Conjunto With {.Comando = CmdExec}
+            Dim cols As List(Of String()) = Nothing
+            If Almacen.ColumnasProc.TryGetValue(nombre, cols) Then
+                c.Columnas = cols.Select(Function(x) New Columna With {.Nombre = x(0), .Tipo = x(1)}).ToList()
+            End If
+            resp.Conjuntos.Add(c)
+            Return
+        End If
+
+        Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, tabla)
+        Select Case clase
+            Case "buscar"
+                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args), Nothing))
+            Case "borrar"
+                Dim filas = Filtra(t, args)
+                If Not args.Any(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then filas.Clear()
+                For Each f In filas
+                    t.Filas.Remove(f)
+                Next
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
+            Case "grabar"
+                Dim clave As String = Nothing
+                Dim fila = Graba(t, args, clave)
+                Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
+                hecho.Comando = CmdInsert
+                resp.Conjuntos.Add(hecho)
+                For Each a In args
+                    If a.Par IsNot Nothing AndAlso a.Par.Salida AndAlso a.Nombre IsNot Nothing AndAlso fila.ContainsKey(a.Nombre) Then a.Par.Valor = fila(a.Nombre)
+                Next
+        End Select
+    End Sub
+
+    ' Rows whose columns equal every non-empty argument that names a column.
+    Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
+        Dim filtros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)).ToList()
+        Return t.Filas.Where(Function(f) filtros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
+    End Function
+
+    Private Function Campo(ByVal f As Dictionary(Of String, Object), ByVal col As String) As Object
+        Dim v As Object = Nothing
+        f.TryGetValue(col, v)
+        Return v
+    End Function
+
+    ' Inserts or updates one row from the arguments. An Id... argument of 0 or empty gets the next
+    ' number (the table's key from the schema first, else the one whose name the table's name
+    ' holds, else the first); when every Id... argument is given, the row with those values is
+    ' updated if there is one.
+    Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String) As Dictionary(Of String, Object)
+        Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "").ToList()
+        For Each a In nombrados
+            t.AgregaColumna(a.Nombre, If(a.Valor IsNot Nothing, Valores.TipoDeValor(a.Valor), If(a.Par IsNot Nothing AndAlso a.Par.Tipo IsNot Nothing, a.Par.Tipo, "nvarchar")))
+        Next
+        Dim ids = nombrados.Where(Function(a) Valores.EsId(a.Nombre)).ToList()
+        Dim declarada As String = Nothing
+        If Almacen.ClaveTabla.TryGetValue(t.Nombre, declarada) Then
+            ids = nombrados.Where(Function(a) String.Equals(a.Nombre, declarada, StringComparison.OrdinalIgnoreCase)).ToList()
+        End If
+        Dim vacios = ids.Where(Function(a) Valores.Vacio(a.Nombre, a.Valor)).ToList()
+        Dim fila As Dictionary(Of String, Object) = Nothing
+        If vacios.Count > 0 Then
+            Dim nueva As Argumento = vacios.FirstOrDefault(Function(a) t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0 AndAlso a.Nombre.Length > 2)
+            If nueva Is Nothing Then nueva = vacios(0)
+            nueva.Valor = Valores.Convierte(t.SiguienteNumero(nueva.Nombre), t.TipoDe(nueva.Nombre))
+            clave = nueva.Nombre
+        ElseIf ids.Count > 0 Then
+            clave = ids(0).Nombre
+            fila = t.Filas.FirstOrDefault(Function(f) ids.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
+        End If
+        If fila Is Nothing Then
+            fila = t.NuevaFila()
+            t.Filas.Add(fila)
+        End If
+        For Each a In nombrados
+            fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
+        Next
+        Return fila
+    End Function
+
+    ' The rows as a result: the procedure's columns from the schema, else the table's (the key
+    ' first, so that ExecuteScalar reads it).
+    Private Function Resultado(ByVal proc As String, ByVal t As Tabla, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal clave As String) As Conjunto
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        Dim cols As List(Of String()) = Nothing
+        If Almacen.ColumnasProc.TryGetValue(proc, cols) Then
+            For Each x In cols
+                c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(t.TieneColumna(x(0)), t.TipoDe(x(0)), x(1))})
+            Next
+        Else
+            If clave IsNot Nothing Then c.Columnas.Add(New Columna With {.Nombre = t.Columnas.First(Function(n) String.Equals(n, clave, StringComparison.OrdinalIgnoreCase)), .Tipo = t.TipoDe(clave)})
+            For Each n In t.Columnas
+                If clave Is Nothing OrElse Not String.Equals(n, clave, StringComparison.OrdinalIgnoreCase) Then c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t.TipoDe(n)})
+            Next
+        End If
+        For Each f In filas
+            c.Filas.Add(c.Columnas.Select(Function(col) Campo(f, col.Nombre)).ToArray())
+        Next
+        Return c
+    End Function
+#End Region
+
+#Region "SQL"
+    ' One item of a select list: a column, isnull(column, value), rtrim(column), count/sum/max, or a
+    ' value.
+    Private Class Elemento
+        Public Nombre As String = ""
+        Public Columna As String
+        Public Defecto As Object
+        Public Agregado As String
+        Public Todas As Boolean
+        Public Recorta As Boolean
+        Public EsValor As Boolean
+        Public Valor As Object
+        Public Legible As Boolean = True
+    End Class
+
+    Private Function Seleccion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Conjunto
+        Dim i As Integer = 1
+        Dim tope As Integer = -1
+        Dim distintas As Boolean = False
+        If s.Count > i AndAlso s(i).Es("distinct") Then distintas = True : i += 1
+        If s.Count > i AndAlso s(i).Es("top") Then
+            i += 1
+            Dim conParen As Boolean = s(i).Es("(")
+            If conParen Then i += 1
+            Try
+                tope = CInt(Valor(s, i, pars))
+            Catch ex As Exception
+                tope = -1
+                i += 1
+            End Try
+            If conParen Then i += 1
+        End If
+        ' Select list up to FROM.
+        Dim items As New List(Of List(Of Token))
+        Dim actual As New List(Of Token)
+        Dim nivel As Integer = 0
+        While i < s.Count
+            Dim t As Token = s(i)
+            If t.Es("(") Then nivel += 1
+            If t.Es(")") Then nivel -= 1
+            If nivel = 0 AndAlso (t.Es("from") OrElse t.Es("where") OrElse t.Es("order")) Then Exit While
+            If nivel = 0 AndAlso t.Es(",") Then
+                items.Add(actual) : actual = New List(Of Token)
+            Else
+                actual.Add(t)
+            End If
+            i += 1
+        End While
+        If actual.Count > 0 Then items.Add(actual)
+        Dim elems = items.Select(Function(x) LeeElemento(x, pars)).ToList()
+
+        Dim t2 As Tabla = Nothing
+        Dim legible As Boolean = elems.All(Function(e) e.Legible)
+        Dim conds As New List(Of KeyValuePair(Of String, Object))
+        Dim orden As New List(Of KeyValuePair(Of String, Boolean))
+        Try
+            If i < s.Count AndAlso s(i).Es("from") Then
+                i += 1
+                Dim bd As String = Nothing
+                Dim nombre As String = NombreCompuesto(s, i, bd)
+                t2 = Almacen.ObtenTabla(If(String.IsNullOrEmpty(bd), BaseDatos, bd), nombre)
+                If i < s.Count AndAlso s(i).Es("as") Then i += 1
+                If i < s.Count AndAlso s(i).Clase = "i"c AndAlso Not (s(i).Es("where") OrElse s(i).Es("order") OrElse s(i).Es("with")) Then
+                    If s(i).Es("inner") OrElse s(i).Es("left") OrElse s(i).Es("right") OrElse s(i).Es("join") OrElse s(i).Es("group") OrElse s(i).Es("union") OrElse s(i).Es("cross") OrElse s(i).Es("full") Then Throw New NoLegible
+                    i += 1
+                End If
+                SaltaSugerencia(s, i)
+            ElseIf i < s.Count AndAlso Not s(i).Es("where") Then
+                Throw New NoLegible
+            End If
+            If i < s.Count AndAlso s(i).Es("where") Then
+                i += 1
+                conds = Condiciones(s, i, pars, "order")
+            End If
+            If i < s.Count AndAlso s(i).Es("order") Then
+                i += 2
+                While i < s.Count
+                    Dim bd As String = Nothing
+                    Dim col As String = NombreCompuesto(s, i, bd)
+                    Dim desc As Boolean = False
+                    If i < s.Count AndAlso (s(i).Es("asc") OrElse s(i).Es("desc")) Then desc = s(i).Es("desc") : i += 1
+                    orden.Add(New KeyValuePair(Of String, Boolean)(col, desc))
+                    If i < s.Count AndAlso s(i).Es(",") Then i += 1 Else Exit While
+                End While
+            End If
+            If i < s.Count Then Throw New NoLegible
+        Catch ex As NoLegible
+            legible = False
+        End Try
+
+        ' Columns of the result.
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        Dim fuentes As New List(Of Elemento)
+        For Each e In elems
+            If e.Todas Then
+                If t2 IsNot Nothing Then
+                    For Each n In t2.Columnas
+                        c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t2.TipoDe(n)})
+                        fuentes.Add(New Elemento With {.Columna = n})
+                    Next
+                End If
+                Continue For
+            End If
+            Dim tipo As String = "nvarchar"
+            If e.EsValor Then
+                tipo = If(e.Valor Is Nothing, "nvarchar", Valores.TipoDeValor(e.Valor))
+            ElseIf e.Agregado = "count" Then
+                tipo = "int"
+            ElseIf e.Columna IsNot Nothing AndAlso t2 IsNot Nothing AndAlso t2.TieneColumna(e.Columna) Then
+                tipo = t2.TipoDe(e.Columna)
+            ElseIf e.Defecto IsNot Nothing Then
+                tipo = Valores.TipoDeValor(e.Defecto)
+            End If
+            Dim nombre As String = e.Nombre
+            If nombre = "" AndAlso e.Columna IsNot Nothing AndAlso e.Agregado Is Nothing AndAlso Not e.Recorta AndAlso e.Defecto Is Nothing Then
+                nombre = If(t2 IsNot Nothing AndAlso t2.TieneColumna(e.Columna), t2.Columnas.First(Function(n) String.Equals(n, e.Columna, StringComparison.OrdinalIgnoreCase)), e.Columna)
+            End If
+            c.Columnas.Add(New Columna With {.Nombre = nombre, .Tipo = tipo})
+            fuentes.Add(e)
+        Next
+        If Not legible Then Return c
+
+        If t2 Is Nothing Then
+            ' No FROM: one row of values.
+            If fuentes.Any(Function(e) Not e.EsValor) Then Return c
+            c.Filas.Add(fuentes.Select(Function(e) e.Valor).ToArray())
+            Return c
+        End If
+
+        Dim filas = t2.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t2.TipoDe(k.Key)))).ToList()
+        For Each o In orden.AsEnumerable().Reverse()
+            Dim col As String = o.Key
+            Dim ordenadas = filas.OrderBy(Function(f) Campo(f, col), Comparer(Of Object).Create(AddressOf Compara))
+            filas = If(o.Value, filas.OrderByDescending(Function(f) Campo(f, col), Comparer(Of Object).Create(AddressOf Compara)), ordenadas).ToList()
+        Next
+        If fuentes.Any(Function(e) e.Agregado IsNot Nothing) Then
+            If fuentes.Any(Function(e) e.Agregado Is Nothing AndAlso Not e.EsValor) Then Return c
+            c.Filas.Add(fuentes.Select(Function(e) Agrega(e, filas)).ToArray())
+            Return c
+        End If
+        For Each f In filas
+            Dim nueva() As Object = fuentes.Select(Function(e) ValorElemento(e, f)).ToArray()
+            If distintas AndAlso c.Filas.Any(Function(x) Enumerable.Range(0, nueva.Length).All(Function(k) Compara(x(k), nueva(k)) = 0)) Then Continue For
+            c.Filas.Add(nueva)
+        Next
+        If tope >= 0 AndAlso c.Filas.Count > tope Then c.Filas.RemoveRange(tope, c.Filas.Count - tope)
+        Return c
+    End Function
+
+    Private Function Compara(ByVal a As Object, ByVal b As Object) As Integer
+        If a Is Nothing AndAlso b Is Nothing Then Return 0
+        If a Is Nothing Then Return -1
+        If b Is Nothing Then Return 1
+        If Valores.EsNumero(a) AndAlso Valores.EsNumero(b) Then Return Convert.ToDecimal(a).CompareTo(Convert.ToDecimal(b))
+        If TypeOf a Is DateTime AndAlso TypeOf b Is DateTime Then Return CDate(a).CompareTo(CDate(b))
+        Return String.Compare(Convert.ToString(a, CultureInfo.InvariantCulture), Convert.ToString(b, CultureInfo.InvariantCulture), StringComparison.OrdinalIgnoreCase)
+    End Function
+
+    Private Function ValorElemento(ByVal e As Elemento, ByVal f As Dictionary(Of String, Object)) As Object
+        If e.EsValor Then Return e.Valor
+        Dim v As Object = Campo(f, e.Columna)
+        If v Is Nothing Then v = e.Defecto
+        If e.Recorta AndAlso TypeOf v Is String Then v = CStr(v).Trim()
+        Return v
+    End Function
+
+    Private Function Agrega(ByVal e As Elemento, ByVal filas As List(Of Dictionary(Of String, Object))) As Object
+        If e.EsValor Then Return e.Valor
+        If e.Columna Is Nothing Then Return filas.Count
+        Dim vals = filas.Select(Function(f) ValorElemento(e, f)).Where(Function(v) v IsNot Nothing).ToList()
+        Select Case e.Agregado
+            Case "count"
+                Return vals.Count
+            Case "sum"
+                If vals.Count = 0 Then Return Nothing
+                Return vals.Sum(Function(v) Convert.ToDecimal(v))
+            Case Else
+                If vals.Count = 0 Then Return Nothing
+                Return vals.OrderByDescending(Function(v) v, Comparer(Of Object).Create(AddressOf Compara)).First()
+        End Select
+    End Function
+
+    Private Function LeeElemento(ByVal x As List(Of Token), ByVal pars As List(Of Parametro)) As Elemento
+        Dim e As New Elemento
+        ' Alias: "expr AS name", "name = expr", or "expr name".
+        If x.Count >= 3 AndAlso x(x.Count - 2).Es("as") Then
+            e.Nombre = x(x.Count - 1).Texto
+            x = x.Take(x.Count - 2).ToList()
+        ElseIf x.Count >= 3 AndAlso x(0).Clase = "i"c AndAlso x(1).Es("=") Then
+            e.Nombre = x(0).Texto
+            x = x.Skip(2).ToList()
+        ElseIf x.Count >= 2 AndAlso (x(x.Count - 1).Clase = "i"c OrElse x(x.Count - 1).Clase = "s"c) AndAlso Not x(x.Count - 2).Es(".") Then
+            e.Nombre = x(x.Count - 1).Texto
+            x = x.Take(x.Count - 1).ToList()
+        End If
+        Try
+            Dim i As Integer = 0
+            LeeExpresion(x, i, e, pars)
+            If i <> x.Count Then Throw New NoLegible
+        Catch ex As NoLegible
+            e.Legible = False
+        End Try
+        Return e
+    End Function
+
+    Private Sub LeeExpresion(ByVal x As List(Of Token), ByRef i As Integer, ByVal e As Elemento, ByVal pars As List(Of Parametro))
+        If x.Count = 0 Then Throw New NoLegible
+        Dim t As Token = x(i)
+        If t.Es("*") Then
+            e.Todas = True : i += 1 : Return
+        End If
+        If t.Es("(") Then
+            i += 1
+            LeeExpresion(x, i, e, pars)
+            If i >= x.Count OrElse Not x(i).Es(")") Then Throw New NoLegible
+            i += 1
+            Return
+        End If
+        If t.Clase = "i"c AndAlso i + 1 < x.Count AndAlso x(i + 1).Es("(") Then
+            Dim f As String = t.Texto.ToLowerInvariant()
+            If f = "getdate" Then
+                e.EsValor = True
+                e.Valor = Valor(x, i, pars)
+                Return
+            End If
+            i += 2
+            Select Case f
+                Case "count", "sum", "max"
+                    e.Agregado = f
+                    If x(i).Es("distinct") Then Throw New NoLegible
+                    If f = "count" AndAlso x(i).Es("*") Then
+                        i += 1
+                    Else
+                        LeeExpresion(x, i, e, pars)
+                    End If
+                Case "isnull"
+                    LeeExpresion(x, i, e, pars)
+                    If Not x(i).Es(",") Then Throw New NoLegible
+                    i += 1
+                    e.Defecto = Valor(x, i, pars)
+                Case "rtrim"
+                    e.Recorta = True
+                    LeeExpresion(x, i, e, pars)
+                Case Else
+                    Throw New NoLegible
+            End Select
+            If i >= x.Count OrElse Not x(i).Es(")") Then Throw New NoLegible
+            i += 1
+            Return
+        End If
+        If t.Clase = "i"c AndAlso Not t.Es("null") Then
+            Dim bd As String = Nothing
+            Dim col As String = NombreCompuesto(x, i, bd)
+            If i < x.Count AndAlso x(i).Es("*") AndAlso x(i - 1).Es(".") Then
+                e.Todas = True : i += 1 : Return
+            End If
+            If e.Columna IsNot Nothing OrElse e.EsValor Then Throw New NoLegible
+            e.Columna = col
+            Return
+        End If
+        e.EsValor = True
+        e.Valor = Valor(x, i, pars)
+    End Sub
+
+    ' col = value [AND col = value]... up to the given word or the end.
+    Private Function Condiciones(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro), ByVal hasta As String) As List(Of KeyValuePair(Of String, Object))
+        Dim r As New List(Of KeyValuePair(Of String, Object))
+        Do
+            Dim col As String, v As Object
+            Dim bd As String = Nothing
+            If s(i).Clase = "i"c AndAlso Not s(i).Es("null") Then
+                col = NombreCompuesto(s, i, bd)
+                If i >= s.Count OrElse Not s(i).Es("=") Then Throw New NoLegible
+                i += 1
+                v = Valor(s, i, pars)
+            Else
+                v = Valor(s, i, pars)
+                If i >= s.Count OrElse Not s(i).Es("=") Then Throw New NoLegible
+                i += 1
+                col = NombreCompuesto(s, i, bd)
+            End If
+            r.Add(New KeyValuePair(Of String, Object)(col, v))
+            If i < s.Count AndAlso s(i).Es("and") Then
+                i += 1
+            Else
+                Exit Do
+            End If
+        Loop
+        If i < s.Count AndAlso Not s(i).Es(hasta) Then Throw New NoLegible
+        Return r
+    End Function
+
+    Private Function TablaDe(ByVal s As List(Of Token), ByRef i As Integer) As Tabla
+        Dim bd As String = Nothing
+        Dim nombre As String = NombreCompuesto(s, i, bd)
+        SaltaSugerencia(s, i)
+        Return Almacen.ObtenTabla(If(String.IsNullOrEmpty(bd), BaseDatos, bd), nombre)
+    End Function
+
+    ' A table hint: [WITH] (nolock) and the like.
+    Private Sub SaltaSugerencia(ByVal s As List(Of Token), ByRef i As Integer)
+        Dim j As Integer = i
+        If j < s.Count AndAlso s(j).Es("with") Then j += 1
+        If j + 1 < s.Count AndAlso s(j).Es("(") AndAlso s(j + 1).Clase = "i"c AndAlso
+           {"nolock", "rowlock", "updlock", "holdlock", "readpast", "tablock", "tablockx", "xlock", "paglock", "readuncommitted", "readcommitted", "index"}.Contains(s(j + 1).Texto.ToLowerInvariant()) Then
+            While j < s.Count AndAlso Not s(j).Es(")")
+                j += 1
+            End While
+            i = j + 1
+        End If
+    End Sub
+
+    ' INSERT [INTO] table (cols) VALUES (values)[, (values)]
+    Private Function Insercion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Long
+        Dim i As Integer = 1
+        If s(i).Es("into") Then i += 1
+        Dim t As Tabla = TablaDe(s, i)
+        If Fin(s, i) OrElse Not s(i).Es("(") Then Throw New NoLegible
+        i += 1
+        Dim cols As New List(Of String)
+        Do
+            Dim bd As String = Nothing
+            cols.Add(NombreCompuesto(s, i, bd))
+            If s(i).Es(",") Then i += 1 Else Exit Do
+        Loop
+        If Not s(i).Es(")") OrElse Not s(i + 1).Es("values") Then Throw New NoLegible
+        i += 2
+        Dim nuevas As New List(Of Dictionary(Of String, Object))
+        Do
+            If Not s(i).Es("(") Then Throw New NoLegible
+            i += 1
+            Dim vals As New List(Of Object)
+            Do
+                vals.Add(Valor(s, i, pars))
+                If s(i).Es(",") Then i += 1 Else Exit Do
+            Loop
+            If Not s(i).Es(")") OrElse vals.Count <> cols.Count Then Throw New NoLegible
+            i += 1
+            Dim fila = t.NuevaFila()
+            For k As Integer = 0 To cols.Count - 1
+                t.AgregaColumna(cols(k), If(vals(k) Is Nothing, "nvarchar", Valores.TipoDeValor(vals(k))))
+                fila(cols(k)) = Valores.Convierte(vals(k), t.TipoDe(cols(k)))
+            Next
+            nuevas.Add(fila)
+            If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1 Else Exit Do
+        Loop
+        If Not Fin(s, i) Then Throw New NoLegible
+        Dim clave As String = Nothing
+        For Each fila In nuevas
+            If Almacen.ClaveTabla.TryGetValue(t.Nombre, clave) AndAlso Valores.Vacio(clave, Campo(fila, clave)) Then
+                fila(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+            End If
+            t.Filas.Add(fila)
+        Next
+        Return nuevas.Count
+    End Function
+
+    ' UPDATE table SET col = value, ... [WHERE conditions]
+    Private Function Actualizacion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Long
+        Dim i As Integer = 1
+        Dim t As Tabla = TablaDe(s, i)
+        If Fin(s, i) OrElse Not s(i).Es("set") Then Throw New NoLegible
+        i += 1
+        Dim cambios As New List(Of KeyValuePair(Of String, Object))
+        Do
+            Dim bd As String = Nothing
+            Dim col As String = NombreCompuesto(s, i, bd)
+            If Not s(i).Es("=") Then Throw New NoLegible
+            i += 1
+            cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1 Else Exit Do
+        Loop
+        Dim conds As New List(Of KeyValuePair(Of String, Object))
+        If Not Fin(s, i) Then
+            If Not s(i).Es("where") Then Throw New NoLegible
+            i += 1
+            conds = Condiciones(s, i, pars, "")
+            If Not Fin(s, i) Then Throw New NoLegible
+        End If
+        Dim filas = t.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t.TipoDe(k.Key)))).ToList()
+        For Each k In cambios
+            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", Valores.TipoDeValor(k.Value)))
+        Next
+        For Each f In filas
+            For Each k In cambios
+                f(k.Key) = Valores.Convierte(k.Value, t.TipoDe(k.Key))
+            Next
+        Next
+        Return filas.Count
+    End Function
+
+    ' DELETE [FROM] table [WHERE conditions]
+    Private Function Borrado(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Long
+        Dim i As Integer = 1
+        If Not Fin(s, i) AndAlso s(i).Es("from") Then i += 1
+        Dim t As Tabla = TablaDe(s, i)
+        Dim conds As New List(Of KeyValuePair(Of String, Object))
+        If Not Fin(s, i) Then
+            If Not s(i).Es("where") Then Throw New NoLegible
+            i += 1
+            conds = Condiciones(s, i, pars, "")
+            If Not Fin(s, i) Then Throw New NoLegible
+        End If
+        Dim filas = t.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t.TipoDe(k.Key)))).ToList()
+        For Each f In filas
+            t.Filas.Remove(f)
+        Next
+        Return filas.Count
+    End Function
+#End Region
+End Class
