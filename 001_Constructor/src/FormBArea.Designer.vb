@@ -1,0 +1,112 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormBArea
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TxtCodigoB = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.TxtNombreB = New System.Windows.Forms.TextBox
+        Me.ButtonBuscar = New System.Windows.Forms.Button
+        Me.ButtonSeleccionar = New System.Windows.Forms.Button
+        Me.DGVBuscar = New System.Windows.Forms.DataGridView
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Código"
+        '
+        'TxtCodigoB
+        '
+        Me.TxtCodigoB.Location = New System.Drawing.Point(122, 12)
+        Me.TxtCodigoB.Name = "TxtCodigoB"
+        Me.TxtCodigoB.Size = New System.Drawing.Size(175, 20)
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(312, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "Nombre"
+        '
+        'TxtNombreB
+        '
+        Me.TxtNombreB.Location = New System.Drawing.Point(422, 12)
+        Me.TxtNombreB.Name = "TxtNombreB"
+        Me.TxtNombreB.Size = New System.Drawing.Size(175, 20)
+        '
+        'ButtonBuscar
+        '
+        Me.ButtonBuscar.Location = New System.Drawing.Point(12, 44)
+        Me.ButtonBuscar.Name = "ButtonBuscar"
+        Me.ButtonBuscar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonBuscar.Text = "Buscar"
+        Me.ButtonBuscar.UseVisualStyleBackColor = True
+        '
+        'ButtonSeleccionar
+        '
+        Me.ButtonSeleccionar.Location = New System.Drawing.Point(112, 44)
+        Me.ButtonSeleccionar.Name = "ButtonSeleccionar"
+        Me.ButtonSeleccionar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonSeleccionar.Text = "Seleccionar"
+        Me.ButtonSeleccionar.UseVisualStyleBackColor = True
+        '
+        'DGVBuscar
+        '
+        Me.DGVBuscar.AllowUserToAddRows = False
+        Me.DGVBuscar.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGVBuscar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGVBuscar.Location = New System.Drawing.Point(12, 76)
+        Me.DGVBuscar.Name = "DGVBuscar"
+        Me.DGVBuscar.Size = New System.Drawing.Size(600, 346)
+        '
+        'FormBArea
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(640, 480)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TxtCodigoB)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.TxtNombreB)
+        Me.Controls.Add(Me.ButtonBuscar)
+        Me.Controls.Add(Me.ButtonSeleccionar)
+        Me.Controls.Add(Me.DGVBuscar)
+        Me.Name = "FormBArea"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Areas del Presupuesto"
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtCodigoB As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtNombreB As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonBuscar As System.Windows.Forms.Button
+    Friend WithEvents ButtonSeleccionar As System.Windows.Forms.Button
+    Friend WithEvents DGVBuscar As System.Windows.Forms.DataGridView
+End Class

@@ -1,0 +1,142 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormBCompraNVRecursosMultOC
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TxtIdRec = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.TxtNombre = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.TxtNroNV = New System.Windows.Forms.TextBox
+        Me.ButtonBuscar = New System.Windows.Forms.Button
+        Me.ButtonAgregar = New System.Windows.Forms.Button
+        Me.ButtonSalir = New System.Windows.Forms.Button
+        Me.DGVBuscar = New System.Windows.Forms.DataGridView
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Recurso"
+        '
+        'TxtIdRec
+        '
+        Me.TxtIdRec.Location = New System.Drawing.Point(122, 12)
+        Me.TxtIdRec.Name = "TxtIdRec"
+        Me.TxtIdRec.Size = New System.Drawing.Size(305, 20)
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(442, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "Nombre"
+        '
+        'TxtNombre
+        '
+        Me.TxtNombre.Location = New System.Drawing.Point(552, 12)
+        Me.TxtNombre.Name = "TxtNombre"
+        Me.TxtNombre.Size = New System.Drawing.Size(305, 20)
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(12, 43)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "Nro. NV"
+        '
+        'TxtNroNV
+        '
+        Me.TxtNroNV.Location = New System.Drawing.Point(122, 40)
+        Me.TxtNroNV.Name = "TxtNroNV"
+        Me.TxtNroNV.Size = New System.Drawing.Size(305, 20)
+        '
+        'ButtonBuscar
+        '
+        Me.ButtonBuscar.Location = New System.Drawing.Point(12, 72)
+        Me.ButtonBuscar.Name = "ButtonBuscar"
+        Me.ButtonBuscar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonBuscar.Text = "Buscar"
+        Me.ButtonBuscar.UseVisualStyleBackColor = True
+        '
+        'ButtonAgregar
+        '
+        Me.ButtonAgregar.Location = New System.Drawing.Point(112, 72)
+        Me.ButtonAgregar.Name = "ButtonAgregar"
+        Me.ButtonAgregar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonAgregar.Text = "Agregar"
+        Me.ButtonAgregar.UseVisualStyleBackColor = True
+        '
+        'ButtonSalir
+        '
+        Me.ButtonSalir.Location = New System.Drawing.Point(212, 72)
+        Me.ButtonSalir.Name = "ButtonSalir"
+        Me.ButtonSalir.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonSalir.Text = "Salir"
+        Me.ButtonSalir.UseVisualStyleBackColor = True
+        '
+        'DGVBuscar
+        '
+        Me.DGVBuscar.AllowUserToAddRows = False
+        Me.DGVBuscar.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGVBuscar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGVBuscar.Location = New System.Drawing.Point(12, 104)
+        Me.DGVBuscar.Name = "DGVBuscar"
+        Me.DGVBuscar.Size = New System.Drawing.Size(860, 398)
+        '
+        'FormBCompraNVRecursosMultOC
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(900, 560)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TxtIdRec)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.TxtNombre)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.TxtNroNV)
+        Me.Controls.Add(Me.ButtonBuscar)
+        Me.Controls.Add(Me.ButtonAgregar)
+        Me.Controls.Add(Me.ButtonSalir)
+        Me.Controls.Add(Me.DGVBuscar)
+        Me.Name = "FormBCompraNVRecursosMultOC"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Recursos de Notas de Venta"
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtIdRec As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtNroNV As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonBuscar As System.Windows.Forms.Button
+    Friend WithEvents ButtonAgregar As System.Windows.Forms.Button
+    Friend WithEvents ButtonSalir As System.Windows.Forms.Button
+    Friend WithEvents DGVBuscar As System.Windows.Forms.DataGridView
+End Class

@@ -1,0 +1,115 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormEObrasLlss
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LabelObra = New System.Windows.Forms.Label
+        Me.TxtObra = New System.Windows.Forms.TextBox
+        Me.ButtonNuevo = New System.Windows.Forms.Button
+        Me.ButtonEditar = New System.Windows.Forms.Button
+        Me.ButtonEliminar = New System.Windows.Forms.Button
+        Me.ButtonSalir = New System.Windows.Forms.Button
+        Me.DGVBuscar = New System.Windows.Forms.DataGridView
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelObra
+        '
+        Me.LabelObra.AutoSize = True
+        Me.LabelObra.Location = New System.Drawing.Point(12, 15)
+        Me.LabelObra.Name = "LabelObra"
+        Me.LabelObra.Text = "Obra"
+        '
+        'TxtObra
+        '
+        Me.TxtObra.Location = New System.Drawing.Point(122, 12)
+        Me.TxtObra.Name = "TxtObra"
+        Me.TxtObra.Size = New System.Drawing.Size(255, 20)
+        '
+        'ButtonNuevo
+        '
+        Me.ButtonNuevo.Location = New System.Drawing.Point(12, 44)
+        Me.ButtonNuevo.Name = "ButtonNuevo"
+        Me.ButtonNuevo.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonNuevo.Text = "Nuevo"
+        Me.ButtonNuevo.UseVisualStyleBackColor = True
+        '
+        'ButtonEditar
+        '
+        Me.ButtonEditar.Location = New System.Drawing.Point(112, 44)
+        Me.ButtonEditar.Name = "ButtonEditar"
+        Me.ButtonEditar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonEditar.Text = "Editar"
+        Me.ButtonEditar.UseVisualStyleBackColor = True
+        '
+        'ButtonEliminar
+        '
+        Me.ButtonEliminar.Location = New System.Drawing.Point(212, 44)
+        Me.ButtonEliminar.Name = "ButtonEliminar"
+        Me.ButtonEliminar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonEliminar.Text = "Eliminar"
+        Me.ButtonEliminar.UseVisualStyleBackColor = True
+        '
+        'ButtonSalir
+        '
+        Me.ButtonSalir.Location = New System.Drawing.Point(312, 44)
+        Me.ButtonSalir.Name = "ButtonSalir"
+        Me.ButtonSalir.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonSalir.Text = "Salir"
+        Me.ButtonSalir.UseVisualStyleBackColor = True
+        '
+        'DGVBuscar
+        '
+        Me.DGVBuscar.AllowUserToAddRows = False
+        Me.DGVBuscar.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGVBuscar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGVBuscar.Location = New System.Drawing.Point(12, 76)
+        Me.DGVBuscar.Name = "DGVBuscar"
+        Me.DGVBuscar.Size = New System.Drawing.Size(760, 346)
+        '
+        'FormEObrasLlss
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(800, 480)
+        Me.Controls.Add(Me.LabelObra)
+        Me.Controls.Add(Me.TxtObra)
+        Me.Controls.Add(Me.ButtonNuevo)
+        Me.Controls.Add(Me.ButtonEditar)
+        Me.Controls.Add(Me.ButtonEliminar)
+        Me.Controls.Add(Me.ButtonSalir)
+        Me.Controls.Add(Me.DGVBuscar)
+        Me.Name = "FormEObrasLlss"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Leyes Sociales"
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelObra As System.Windows.Forms.Label
+    Friend WithEvents TxtObra As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonEliminar As System.Windows.Forms.Button
+    Friend WithEvents ButtonSalir As System.Windows.Forms.Button
+    Friend WithEvents DGVBuscar As System.Windows.Forms.DataGridView
+End Class

@@ -1,0 +1,134 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormGanBuscar
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LabelObra = New System.Windows.Forms.Label
+        Me.TxtObra = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.TxtDescripcion = New System.Windows.Forms.TextBox
+        Me.ButtonBuscar = New System.Windows.Forms.Button
+        Me.ButtonNuevo = New System.Windows.Forms.Button
+        Me.ButtonEditar = New System.Windows.Forms.Button
+        Me.ButtonCarta = New System.Windows.Forms.Button
+        Me.DGVBuscar = New System.Windows.Forms.DataGridView
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelObra
+        '
+        Me.LabelObra.AutoSize = True
+        Me.LabelObra.Location = New System.Drawing.Point(12, 15)
+        Me.LabelObra.Name = "LabelObra"
+        Me.LabelObra.Text = "Obra"
+        '
+        'TxtObra
+        '
+        Me.TxtObra.Location = New System.Drawing.Point(122, 12)
+        Me.TxtObra.Name = "TxtObra"
+        Me.TxtObra.Size = New System.Drawing.Size(255, 20)
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(392, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "Descripción"
+        '
+        'TxtDescripcion
+        '
+        Me.TxtDescripcion.Location = New System.Drawing.Point(502, 12)
+        Me.TxtDescripcion.Name = "TxtDescripcion"
+        Me.TxtDescripcion.Size = New System.Drawing.Size(255, 20)
+        '
+        'ButtonBuscar
+        '
+        Me.ButtonBuscar.Location = New System.Drawing.Point(12, 44)
+        Me.ButtonBuscar.Name = "ButtonBuscar"
+        Me.ButtonBuscar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonBuscar.Text = "Buscar"
+        Me.ButtonBuscar.UseVisualStyleBackColor = True
+        '
+        'ButtonNuevo
+        '
+        Me.ButtonNuevo.Location = New System.Drawing.Point(112, 44)
+        Me.ButtonNuevo.Name = "ButtonNuevo"
+        Me.ButtonNuevo.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonNuevo.Text = "Nuevo"
+        Me.ButtonNuevo.UseVisualStyleBackColor = True
+        '
+        'ButtonEditar
+        '
+        Me.ButtonEditar.Location = New System.Drawing.Point(212, 44)
+        Me.ButtonEditar.Name = "ButtonEditar"
+        Me.ButtonEditar.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonEditar.Text = "Editar"
+        Me.ButtonEditar.UseVisualStyleBackColor = True
+        '
+        'ButtonCarta
+        '
+        Me.ButtonCarta.Location = New System.Drawing.Point(312, 44)
+        Me.ButtonCarta.Name = "ButtonCarta"
+        Me.ButtonCarta.Size = New System.Drawing.Size(95, 25)
+        Me.ButtonCarta.Text = "Carta"
+        Me.ButtonCarta.UseVisualStyleBackColor = True
+        '
+        'DGVBuscar
+        '
+        Me.DGVBuscar.AllowUserToAddRows = False
+        Me.DGVBuscar.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGVBuscar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGVBuscar.Location = New System.Drawing.Point(12, 76)
+        Me.DGVBuscar.Name = "DGVBuscar"
+        Me.DGVBuscar.Size = New System.Drawing.Size(760, 386)
+        '
+        'FormGanBuscar
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(800, 520)
+        Me.Controls.Add(Me.LabelObra)
+        Me.Controls.Add(Me.TxtObra)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.TxtDescripcion)
+        Me.Controls.Add(Me.ButtonBuscar)
+        Me.Controls.Add(Me.ButtonNuevo)
+        Me.Controls.Add(Me.ButtonEditar)
+        Me.Controls.Add(Me.ButtonCarta)
+        Me.Controls.Add(Me.DGVBuscar)
+        Me.Name = "FormGanBuscar"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Carta Gantt"
+        CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelObra As System.Windows.Forms.Label
+    Friend WithEvents TxtObra As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtDescripcion As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonBuscar As System.Windows.Forms.Button
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonCarta As System.Windows.Forms.Button
+    Friend WithEvents DGVBuscar As System.Windows.Forms.DataGridView
+End Class
