@@ -10,7 +10,7 @@ case "${1:-constructor}" in
   actualizador) proj=002_ActualizadorAPP/src/ActualizadorAPP.vbproj; exe=ActualizadorAPP ;;
   *) echo "usage: $0 constructor|actualizador"; exit 2 ;;
 esac
-for p in "$proj" stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj; do
+for p in "$proj" stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj stubs/Correo/Correo.vbproj; do
   dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || exit 1
 done
 . "$top/stubs/servidores.sh"

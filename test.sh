@@ -7,7 +7,7 @@ top=$PWD
 out=$top/out
 rm -rf "$out/tests" && mkdir -p "$out/tests"
 
-for p in tests/*/*.vbproj stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj; do
+for p in tests/*/*.vbproj stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj stubs/Correo/Correo.vbproj; do
   dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || { echo "build failed: $p"; echo "0 passed, 1 failed"; exit 1; }
 done
 

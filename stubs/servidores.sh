@@ -11,7 +11,23 @@ iniciar_servidores() {
   local sql=$(cd "$(dirname "${BASH_SOURCE[0]}")/ServidorSql" && pwd)
   mono "$out/art/bin/ServidorSql/debug/ServidorSql.exe" --puerto 1433 --semilla "$sql/semilla.txt" --esquema "$sql/esquema.txt" >"$out/logs/servidorsql.log" 2>&1 & PIDS+=($!)
   mono "$out/art/bin/ServiciosWeb/debug/ServiciosWeb.exe" >"$out/logs/serviciosweb.log" 2>&1 & PIDS+=($!)
+  iniciar_ftp "$out"
+  mono "$out/art/bin/Correo/debug/Correo.exe" --puerto 2525 --carpeta "$out/correo" >"$out/logs/correo.log" 2>&1 & PIDS+=($!)
   sleep 2
+}
+# FTP server for the attachments (stubs/ftp/vsftpd.conf, 127.0.0.1:2121, active mode), run as root:
+# local user adjuntos (password adjuntos, no shell) whose root is OUT/ftp, with the folder
+# CLIENT/COMPANY of each company in the seed (mempresas), where the program stores the files.
+iniciar_ftp() {
+  local out=$1 dir=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
+  id adjuntos >/dev/null 2>&1 || useradd -M -d "$out/ftp" -s /usr/sbin/nologin adjuntos
+  echo adjuntos:adjuntos | chpasswd
+  mkdir -p /var/run/vsftpd/empty "$out/ftp"
+  awk -F' *[|] *' '$1 == "mempresas" { for (i = 2; i <= NF; i++) { split($i, c, "="); v[c[1]] = c[2] }
+    print toupper(v["Cliente"]) "/" toupper(v["Empresa"]) }' "$dir/ServidorSql/semilla.txt" |
+    while read -r e; do mkdir -p "$out/ftp/$e"; done
+  chown -R adjuntos "$out/ftp"
+  vsftpd "$dir/ftp/vsftpd.conf" -olocal_root="$out/ftp" -ovsftpd_log_file="$out/logs/vsftpd.log" >"$out/logs/ftp.log" 2>&1 & PIDS+=($!)
 }
 detener_servidores() {
   [ ${#PIDS[@]} -gt 0 ] && kill "${PIDS[@]}" 2>/dev/null
