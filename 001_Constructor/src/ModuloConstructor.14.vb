@@ -165,6 +165,9 @@ Partial Module ModuloConstructor
     ''' </summary>
     Public Sub ConfiguracionInicial()
         Try
+            If System.Configuration.ConfigurationManager.AppSettings("urlbase") <> "" Then urlbase = System.Configuration.ConfigurationManager.AppSettings("urlbase")
+            If System.Configuration.ConfigurationManager.AppSettings("urlbaseDes") <> "" Then urlbaseDes = System.Configuration.ConfigurationManager.AppSettings("urlbaseDes")
+            If System.Configuration.ConfigurationManager.AppSettings("urlRSS") <> "" Then urlRSS = System.Configuration.ConfigurationManager.AppSettings("urlRSS")
             Dim SubdirectorioAuxilares As String
             Dim SubdirectorioAyuda As String
             Dim SubdirectorioPlantillas As String

@@ -200,6 +200,7 @@ Module ModuloConstructor
         VELTEVIK_ConnADM_bdatos = decrypt(System.Configuration.ConfigurationManager.AppSettings.Item("VELTEVIK_ConnADM_bdatos"))
         VELTEVIK_ConnADM_usuario = decrypt(System.Configuration.ConfigurationManager.AppSettings.Item("VELTEVIK_ConnADM_usuario"))
         VELTEVIK_ConnADM_clave = decrypt(System.Configuration.ConfigurationManager.AppSettings.Item("VELTEVIK_ConnADM_clave"))
+        If System.Configuration.ConfigurationManager.AppSettings.Item("urlbase") <> "" Then urlbase = System.Configuration.ConfigurationManager.AppSettings.Item("urlbase")
 
 
         VELTEVIK_ConeccionADM = "Data Source=" & VELTEVIK_ConnADM_ftp & "; Initial Catalog=" & VELTEVIK_ConnADM_bdatos & "; Persist Security Info=True; User ID=" & VELTEVIK_ConnADM_usuario & "; Password=" & VELTEVIK_ConnADM_clave
