@@ -23,7 +23,7 @@ Partial Module ModuloConstructor
             Dim deskey() As Byte = System.Text.Encoding.Unicode.GetBytes(key)
 
             sdes.Key = deskey
-            sdes.Mode = Security.Cryptography.CipherMode.ECB
+            sdes.Mode = CipherMode.ECB
 
             Dim encryptor As ICryptoTransform = sdes.CreateDecryptor()
             Dim desvalor() As Byte = Convert.FromBase64String(message)
