@@ -20,7 +20,7 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 status=0
 for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do
   n=$(basename "$d" .dll)
-  mono "$runner" "$d" -noshadow -xml "$out/tests/$n.xml" || status=1
+  timeout 1800 mono "$runner" "$d" -noshadow -parallel none -xml "$out/tests/$n.xml" || status=1
 done
 passed=0; failed=0
 for x in "$out"/tests/*.xml; do
