@@ -641,4 +641,380 @@ Partial Public Class ClaseFacturador
 
     End Function
 
+    ''' <summary>
+    ''' Reads the saved header, references and detail for iddtecabeza and returns the domestic
+    ''' document XML (types 33, 34, 43, 46, 52, 56, 61) as a string, as contruirdteexportacion does
+    ''' for the export document. The folio argument is used only for the Folio element.
+    ''' </summary>
+    Public Shared Function contruirdte(ByVal folio As String, ByVal iddtecabeza As Long) As String
+
+        If Val(iddtecabeza) = 0 Then Throw New System.Exception("Debe Grabar Documento")
+        Dim ID As String = ""
+        Dim wdteDoc As New DTEDefTypeDocumento
+        Dim wdteDocEncabezado As New DTEDefTypeDocumentoEncabezado
+        Dim wdteDocEncabezadoIdDoc As New DTEDefTypeDocumentoEncabezadoIdDoc
+        Dim wdteDocEncabezadoTotales As New DTEDefTypeDocumentoEncabezadoTotales
+        Dim tip, doc, desc As String
+        Dim acumNeto, acumIva, acumexento, acumivaret, acumcredec, totfac As Double
+        Dim tasaiva As String = ""
+        tip = ""
+        desc = ""
+
+        Abre_Coneccion(False)
+
+        Dim com As New SqlCommand
+        com.CommandText = "exec TORVEREX_FEVentadoccabeza_Editar @Cliente, @Empresa, @IdDTECabeza"
+        com.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        com.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        com.Parameters.AddWithValue("@IdDTECabeza", iddtecabeza)
+        com.Connection = Conn
+        Dim rs2 = com.ExecuteReader
+        If rs2.Read Then
+            tip = IIf(DBNull.Value.Equals(rs2.Item("TipoDTE")) = True, 0, rs2.Item("TipoDTE"))
+            doc = IIf(DBNull.Value.Equals(rs2.Item("Folio")) = True, "0", rs2.Item("Folio"))
+            ' As in the export document, the ID uses the stored folio: type "33" and folio "123"
+            ' give "T033F000000123".
+            ID = "T" & tip.PadLeft(3, "0") & "F" & doc.PadLeft(9, "0")
+            desc = IIf(DBNull.Value.Equals(rs2.Item("Descripcion")) = True, "", rs2.Item("Descripcion"))
+            wdteDoc.ID = ID
+
+            Select Case tip
+                Case "33"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item33
+                Case "34"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item34
+                Case "43"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item43
+                Case "46"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item46
+                Case "52"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item52
+                Case "56"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item56
+                Case "61"
+                    wdteDocEncabezadoIdDoc.TipoDTE = DTEType.Item61
+            End Select
+            wdteDocEncabezadoIdDoc.Folio = folio.ToString()
+            wdteDocEncabezadoIdDoc.FchEmis = Convert.ToDateTime(IIf(DBNull.Value.Equals(rs2.Item("FchEmis")) = True, "", rs2.Item("FchEmis"))).ToString("yyyy-MM-dd")
+
+            If Val(IIf(DBNull.Value.Equals(rs2.Item("tipodespacho")) = True, "0", rs2.Item("tipodespacho"))) > 0 Then
+                wdteDocEncabezadoIdDoc.TipoDespacho = rs2.Item("tipodespacho").ToString.Trim
+                wdteDocEncabezadoIdDoc.TipoDespachoSpecified = True
+            End If
+            ' The transfer indicator belongs to the dispatch guide (52) only.
+            If tip = "52" And Val(IIf(DBNull.Value.Equals(rs2.Item("indTraslado")) = True, "0", rs2.Item("indTraslado"))) > 0 Then
+                wdteDocEncabezadoIdDoc.IndTraslado = rs2.Item("indTraslado").ToString.Trim
+                wdteDocEncabezadoIdDoc.IndTrasladoSpecified = True
+            End If
+
+            '1 Servicios periodicidad mensual
+            '2 Otros servicios periodicos
+            '3 Factura de servicio
+            '4 Servicios de hoteleria
+            Select Case Val(IIf(DBNull.Value.Equals(rs2.Item("IndServicio")) = True, "0", rs2.Item("IndServicio")))
+                Case 1
+                    wdteDocEncabezadoIdDoc.IndServicio = DTEDefTypeDocumentoEncabezadoIdDocIndServicio.Item1
+                    wdteDocEncabezadoIdDoc.IndServicioSpecified = True
+                Case 2
+                    wdteDocEncabezadoIdDoc.IndServicio = DTEDefTypeDocumentoEncabezadoIdDocIndServicio.Item2
+                    wdteDocEncabezadoIdDoc.IndServicioSpecified = True
+                Case 3
+                    wdteDocEncabezadoIdDoc.IndServicio = DTEDefTypeDocumentoEncabezadoIdDocIndServicio.Item3
+                    wdteDocEncabezadoIdDoc.IndServicioSpecified = True
+                Case 4
+                    wdteDocEncabezadoIdDoc.IndServicio = DTEDefTypeDocumentoEncabezadoIdDocIndServicio.Item4
+                    wdteDocEncabezadoIdDoc.IndServicioSpecified = True
+            End Select
+
+            '1 = Contado
+            '2 = Crédito
+            '3 = Sin Costo (Entrega gratuita)
+            Dim FmaPago = IIf(DBNull.Value.Equals(rs2.Item("FmaPago")) = True, "1", rs2.Item("FmaPago")).ToString.Trim
+            If FmaPago = "2" Then
+                wdteDocEncabezadoIdDoc.FmaPago = DTEDefTypeDocumentoEncabezadoIdDocFmaPago.Item2
+            ElseIf FmaPago = "3" Then
+                wdteDocEncabezadoIdDoc.FmaPago = DTEDefTypeDocumentoEncabezadoIdDocFmaPago.Item3
+            Else
+                wdteDocEncabezadoIdDoc.FmaPago = DTEDefTypeDocumentoEncabezadoIdDocFmaPago.Item1
+            End If
+            wdteDocEncabezadoIdDoc.FmaPagoSpecified = True
+
+            If IIf(DBNull.Value.Equals(rs2.Item("TermPagoglosa")) = True, "", rs2.Item("TermPagoglosa").ToString.Trim) <> "" Then
+                wdteDocEncabezadoIdDoc.TermPagoGlosa = rs2.Item("TermPagoglosa").ToString.Trim.ToUpper
+            End If
+            If Not DBNull.Value.Equals(rs2.Item("FchVenc")) Then
+                wdteDocEncabezadoIdDoc.FchVenc = Convert.ToDateTime(rs2.Item("FchVenc")).ToString("yyyy-MM-dd")
+                wdteDocEncabezadoIdDoc.FchVencSpecified = True
+            End If
+
+            wdteDocEncabezado.IdDoc = wdteDocEncabezadoIdDoc
+
+            Dim wdteDocEncabezadoEmisor As New DTEDefTypeDocumentoEncabezadoEmisor()
+            Dim dtgen = TORVEREX_ObtenerParametrosEmpresa()
+            If dtgen.Rows.Count > 0 Then
+                If dtgen.Rows(0)("CodigoActiv").ToString.ToUpper = "" Then
+                    Throw New System.Exception("Debe registrar el Codigo de Actividad Economica de su Empresa")
+                End If
+                wdteDocEncabezadoEmisor.RUTEmisor = dtgen.Rows(0)("rut").ToString.ToUpper
+                wdteDocEncabezadoEmisor.RznSoc = dtgen.Rows(0)("RazonSocial").ToString.ToUpper
+                wdteDocEncabezadoEmisor.GiroEmis = dtgen.Rows(0)("Giro").ToString.ToUpper
+                wdteDocEncabezadoEmisor.Acteco = New String() {dtgen.Rows(0)("CodigoActiv").ToString.ToUpper}
+                wdteDocEncabezadoEmisor.DirOrigen = dtgen.Rows(0)("Direccion").ToString.ToUpper
+                wdteDocEncabezadoEmisor.CmnaOrigen = dtgen.Rows(0)("comuna").ToString.ToUpper
+                wdteDocEncabezadoEmisor.CiudadOrigen = dtgen.Rows(0)("ciudad").ToString.ToUpper
+                wdteDocEncabezadoEmisor.CorreoEmisor = dtgen.Rows(0)("Email").ToString.ToUpper
+                wdteDocEncabezadoEmisor.Telefono = New String() {dtgen.Rows(0)("Fonos").ToString.ToUpper}
+                ' The branch's tax office code is the document's own, when it has one.
+                If IIf(DBNull.Value.Equals(rs2.Item("CdgSIISucur")) = True, "", rs2.Item("CdgSIISucur").ToString.Trim) <> "" Then
+                    wdteDocEncabezadoEmisor.CdgSIISucur = rs2.Item("CdgSIISucur").ToString.Trim
+                End If
+                wdteDocEncabezadoEmisor.CdgVendedor = VELTEVIK_UsuarioNombre
+            Else
+                Throw New System.Exception("No Existen Datos de Emisor")
+            End If
+
+            wdteDocEncabezado.Emisor = wdteDocEncabezadoEmisor
+
+            ' Unlike the export document, the receiver is the document's own customer.
+            Dim wdteDocEncabezadoReceptor As New DTEDefTypeDocumentoEncabezadoReceptor
+            wdteDocEncabezadoReceptor.RUTRecep = IIf(DBNull.Value.Equals(rs2.Item("RutRecep")) = True, "", rs2.Item("RutRecep").ToString.Trim.ToUpper)
+            wdteDocEncabezadoReceptor.CdgIntRecep = Val(IIf(DBNull.Value.Equals(rs2.Item("CdgIntRecep")) = True, "0", rs2.Item("CdgIntRecep")))
+            wdteDocEncabezadoReceptor.RznSocRecep = IIf(DBNull.Value.Equals(rs2.Item("RznSocRecep")) = True, "", rs2.Item("RznSocRecep").ToString.Trim.ToUpper)
+            wdteDocEncabezadoReceptor.GiroRecep = IIf(DBNull.Value.Equals(rs2.Item("GiroRecep")) = True, "", rs2.Item("GiroRecep").ToString.Trim.ToUpper)
+            wdteDocEncabezadoReceptor.Contacto = IIf(DBNull.Value.Equals(rs2.Item("Contacto")) = True, "", rs2.Item("Contacto").ToString.Trim.ToUpper)
+            wdteDocEncabezadoReceptor.CorreoRecep = IIf(DBNull.Value.Equals(rs2.Item("CorreoRecep")) = True, "", rs2.Item("CorreoRecep").ToString.Trim)
+            wdteDocEncabezadoReceptor.DirRecep = IIf(DBNull.Value.Equals(rs2.Item("DirRecep")) = True, "", rs2.Item("DirRecep").ToString.Trim.ToUpper)
+            wdteDocEncabezadoReceptor.CmnaRecep = IIf(DBNull.Value.Equals(rs2.Item("CmnaRecep")) = True, "", rs2.Item("CmnaRecep").ToString.Trim.ToUpper)
+            wdteDocEncabezadoReceptor.CiudadRecep = IIf(DBNull.Value.Equals(rs2.Item("CiudadRecep")) = True, "", rs2.Item("CiudadRecep").ToString.Trim.ToUpper)
+            wdteDocEncabezado.Receptor = wdteDocEncabezadoReceptor
+
+            If IIf(DBNull.Value.Equals(rs2.Item("RutSolicita")) = True, "", rs2.Item("RutSolicita").ToString.Trim) <> "" Then
+                wdteDocEncabezado.RUTSolicita = rs2.Item("RutSolicita").ToString.Trim.ToUpper
+            End If
+
+            ' The transport block is built only when the document has a plate, a carrier or a
+            ' destination address.
+            Dim patente As String = IIf(DBNull.Value.Equals(rs2.Item("Patente")) = True, "", rs2.Item("Patente").ToString.Trim.ToUpper)
+            Dim ruttrans As String = IIf(DBNull.Value.Equals(rs2.Item("RutTrans")) = True, "", rs2.Item("RutTrans").ToString.Trim.ToUpper)
+            Dim dirdest As String = IIf(DBNull.Value.Equals(rs2.Item("DirDest")) = True, "", rs2.Item("DirDest").ToString.Trim.ToUpper)
+            If patente <> "" Or ruttrans <> "" Or dirdest <> "" Then
+                Dim wdteDocEncabezadotransporte As New DTEDefTypeDocumentoEncabezadoTransporte
+                If patente <> "" Then wdteDocEncabezadotransporte.Patente = patente
+                If ruttrans <> "" Then wdteDocEncabezadotransporte.RUTTrans = ruttrans
+                If dirdest <> "" Then
+                    wdteDocEncabezadotransporte.DirDest = dirdest
+                    wdteDocEncabezadotransporte.CmnaDest = IIf(DBNull.Value.Equals(rs2.Item("CmnaDest")) = True, "", rs2.Item("CmnaDest").ToString.Trim.ToUpper)
+                    wdteDocEncabezadotransporte.CiudadDest = IIf(DBNull.Value.Equals(rs2.Item("CiudadDest")) = True, "", rs2.Item("CiudadDest").ToString.Trim.ToUpper)
+                End If
+                wdteDocEncabezado.Transporte = wdteDocEncabezadotransporte
+            End If
+
+            acumNeto = IIf(DBNull.Value.Equals(rs2.Item("MntNeto")) = True, 0, rs2.Item("MntNeto"))
+            acumexento = IIf(DBNull.Value.Equals(rs2.Item("MntExe")) = True, 0, rs2.Item("MntExe"))
+            acumIva = IIf(DBNull.Value.Equals(rs2.Item("Iva")) = True, 0, rs2.Item("Iva"))
+            acumivaret = IIf(DBNull.Value.Equals(rs2.Item("IvaRet")) = True, 0, rs2.Item("IvaRet"))
+            acumcredec = IIf(DBNull.Value.Equals(rs2.Item("CredEC")) = True, 0, rs2.Item("CredEC"))
+            totfac = IIf(DBNull.Value.Equals(rs2.Item("MntTotal")) = True, 0, rs2.Item("MntTotal"))
+        End If
+        rs2.Close()
+        Cierra_Coneccion()
+
+        ' The VAT rate is the company's, from Opciones.
+        Abre_Coneccion(False)
+        Dim com2 As New SqlCommand
+        com2.CommandText = "SELECT IVA FROM Opciones WHERE Cliente=@Cliente and Empresa=@Empresa"
+        com2.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        com2.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        com2.Connection = Conn
+        Dim rs3 = com2.ExecuteReader
+        If rs3.Read Then
+            tasaiva = IIf(DBNull.Value.Equals(rs3.Item("IVA")) = True, "", rs3.Item("IVA").ToString.Trim)
+        End If
+        rs3.Close()
+        Cierra_Coneccion()
+
+        Abre_Coneccion(False)
+
+        Dim com6 As New SqlCommand
+        com6.CommandText = "exec TORVEREX_FEventadocref_buscar @IdDTECabeza"
+        com6.Parameters.AddWithValue("@IdDTECabeza", iddtecabeza)
+        com6.Connection = Conn
+        com6.CommandType = CommandType.Text
+        Dim da4 As SqlDataAdapter
+        da4 = New SqlDataAdapter(com6)
+        Dim dtref As New DataTable
+        da4.Fill(dtref)
+
+        If dtref.Rows.Count > 0 Then
+            Dim wdtedocreferencia(dtref.Rows.Count - 1) As DTEDefTypeDocumentoReferencia
+            For i = 0 To dtref.Rows.Count - 1
+                Dim wdtedocreferenciaitem As New DTEDefTypeDocumentoReferencia
+                wdtedocreferenciaitem.NroLinRef = i + 1
+                wdtedocreferenciaitem.TpoDocRef = IIf(DBNull.Value.Equals(dtref.Rows(i).Item("TpoDocRef")) = True, "0", dtref.Rows(i).Item("TpoDocRef"))
+                'Folio del documento referenciado (la factura de la NC o ND)
+                wdtedocreferenciaitem.FolioRef = IIf(DBNull.Value.Equals(dtref.Rows(i).Item("folioref")) = True, "", dtref.Rows(i).Item("folioref"))
+                wdtedocreferenciaitem.FchRef = Convert.ToDateTime(IIf(DBNull.Value.Equals(dtref.Rows(i).Item("fchref")) = True, "", dtref.Rows(i).Item("fchref"))).ToString("yyyy-MM-dd")
+                '1 Anula Documento, 2 Corrige Texto, 3 Corrige Montos
+                Select Case Val(IIf(DBNull.Value.Equals(dtref.Rows(i).Item("codref")) = True, 0, dtref.Rows(i).Item("codref")))
+                    Case 1
+                        wdtedocreferenciaitem.CodRef = DTEDefTypeDocumentoReferenciaCodRef.Item1
+                        wdtedocreferenciaitem.CodRefSpecified = True
+                    Case 2
+                        wdtedocreferenciaitem.CodRef = DTEDefTypeDocumentoReferenciaCodRef.Item2
+                        wdtedocreferenciaitem.CodRefSpecified = True
+                    Case 3
+                        wdtedocreferenciaitem.CodRef = DTEDefTypeDocumentoReferenciaCodRef.Item3
+                        wdtedocreferenciaitem.CodRefSpecified = True
+                End Select
+                wdtedocreferenciaitem.RazonRef = IIf(DBNull.Value.Equals(dtref.Rows(i).Item("razonref")) = True, "", dtref.Rows(i).Item("razonref"))
+                wdtedocreferencia.SetValue(wdtedocreferenciaitem, i)
+            Next
+            wdteDoc.Referencia = wdtedocreferencia
+        End If
+        Cierra_Coneccion()
+
+        Abre_Coneccion(False)
+        Dim comD As New SqlCommand
+        comD.CommandText = "exec TORVEREX_FEVentadocdetalle_buscar @Cliente, @Empresa, @IdDTECabeza"
+        comD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        comD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        comD.Parameters.AddWithValue("@IdDTECabeza", iddtecabeza.ToString)
+        comD.Connection = Conn
+        comD.CommandType = CommandType.Text
+        Dim daD As SqlDataAdapter
+        daD = New SqlDataAdapter(comD)
+        Dim dtD As New DataTable
+        daD.Fill(dtD)
+        If dtD.Rows.Count = 0 Then
+            Throw New System.Exception("No Existe Detalle de Documento")
+        End If
+        Dim wdteDocDetalle(dtD.Rows.Count - 1) As DTEDefTypeDocumentoDetalle
+        ' The lines' additional taxes, summed by code for the totals.
+        Dim impuestos As New Dictionary(Of String, Double)
+
+        For i = 0 To dtD.Rows.Count - 1
+            Dim wdteDocDetalleItem As New DTEDefTypeDocumentoDetalle
+            wdteDocDetalleItem.NroLinDet = i + 1
+
+            Dim wdteDocDetalleItemCdgItem As New DTEDefTypeDocumentoDetalleCdgItem
+            wdteDocDetalleItemCdgItem.TpoCodigo = ""
+            wdteDocDetalleItemCdgItem.VlrCodigo = dtD.Rows(i)("VlrCodigo").ToString
+            wdteDocDetalleItem.CdgItem = New DTEDefTypeDocumentoDetalleCdgItem() {wdteDocDetalleItemCdgItem}
+
+            Select Case Val(IIf(DBNull.Value.Equals(dtD.Rows(i)("indexe")) = True, 0, dtD.Rows(i)("indexe").ToString))
+                Case 1
+                    wdteDocDetalleItem.IndExe = DTEDefTypeDocumentoDetalleIndExe.Item1
+                    wdteDocDetalleItem.IndExeSpecified = True
+                Case 2
+                    wdteDocDetalleItem.IndExe = DTEDefTypeDocumentoDetalleIndExe.Item2
+                    wdteDocDetalleItem.IndExeSpecified = True
+                Case 3
+                    wdteDocDetalleItem.IndExe = DTEDefTypeDocumentoDetalleIndExe.Item3
+                    wdteDocDetalleItem.IndExeSpecified = True
+                Case 4
+                    wdteDocDetalleItem.IndExe = DTEDefTypeDocumentoDetalleIndExe.Item4
+                    wdteDocDetalleItem.IndExeSpecified = True
+                Case 5
+                    wdteDocDetalleItem.IndExe = DTEDefTypeDocumentoDetalleIndExe.Item5
+                    wdteDocDetalleItem.IndExeSpecified = True
+                Case 6
+                    wdteDocDetalleItem.IndExe = DTEDefTypeDocumentoDetalleIndExe.Item6
+                    wdteDocDetalleItem.IndExeSpecified = True
+            End Select
+
+            wdteDocDetalleItem.NmbItem = dtD.Rows(i)("NmbItem").ToString
+            ' As in the export document, only the last line falls back to the header description.
+            If i = dtD.Rows.Count - 1 And dtD.Rows(i)("DscItem").ToString = "" Then
+                wdteDocDetalleItem.DscItem = desc.Trim.ToUpper
+            Else
+                wdteDocDetalleItem.DscItem = dtD.Rows(i)("DscItem").ToString
+            End If
+
+            ' Quantities and prices may carry decimals, which the document writes with a point.
+            If CDbl(IIf(DBNull.Value.Equals(dtD.Rows(i)("QtyItem")) = True, 0, dtD.Rows(i)("QtyItem"))) > 0 Then
+                wdteDocDetalleItem.QtyItem = CDbl(dtD.Rows(i)("QtyItem")).ToString(Globalization.CultureInfo.InvariantCulture)
+                wdteDocDetalleItem.QtyItemSpecified = True
+            End If
+            If IIf(DBNull.Value.Equals(dtD.Rows(i)("unmditem")) = True, "", dtD.Rows(i)("unmditem").ToString.Trim) <> "" Then
+                wdteDocDetalleItem.UnmdItem = dtD.Rows(i)("unmditem").ToString.Trim
+            End If
+            If CDbl(IIf(DBNull.Value.Equals(dtD.Rows(i)("PrcItem")) = True, 0, dtD.Rows(i)("PrcItem"))) <> 0 Then
+                wdteDocDetalleItem.PrcItem = CDbl(dtD.Rows(i)("PrcItem")).ToString(Globalization.CultureInfo.InvariantCulture)
+                wdteDocDetalleItem.PrcItemSpecified = True
+            End If
+            If CDbl(IIf(DBNull.Value.Equals(dtD.Rows(i)("descuentomonto")) = True, 0, dtD.Rows(i)("descuentomonto"))) <> 0 Then
+                wdteDocDetalleItem.DescuentoPct = CDbl(IIf(DBNull.Value.Equals(dtD.Rows(i)("DescuentoPct")) = True, 0, dtD.Rows(i)("DescuentoPct"))).ToString(Globalization.CultureInfo.InvariantCulture)
+                wdteDocDetalleItem.DescuentoPctSpecified = True
+                wdteDocDetalleItem.DescuentoMonto = Math.Round(CDbl(dtD.Rows(i)("descuentomonto"))).ToString
+            End If
+
+            Dim codimp As String = IIf(DBNull.Value.Equals(dtD.Rows(i)("CodImpAdic")) = True, "", dtD.Rows(i)("CodImpAdic").ToString.Trim)
+            If Val(codimp) > 0 Then
+                wdteDocDetalleItem.CodImpAdic = New DTE.ImpAdicDTEType() {enumimpuesto(codimp)}
+                If Not impuestos.ContainsKey(codimp) Then impuestos.Add(codimp, 0)
+                impuestos(codimp) += CDbl(IIf(DBNull.Value.Equals(dtD.Rows(i)("ImpuestoValor")) = True, 0, dtD.Rows(i)("ImpuestoValor")))
+            End If
+
+            wdteDocDetalleItem.MontoItem = Math.Round(CDbl(dtD.Rows(i)("montoitem").ToString)).ToString
+
+            wdteDocDetalle.SetValue(wdteDocDetalleItem, i)
+        Next
+        Cierra_Coneccion()
+
+        ' Totals come from the header, the additional taxes from the lines, and the retained VAT
+        ' (code 15, as a purchase invoice retains it) from the header's IvaRet.
+        If acumNeto > 0 Then
+            wdteDocEncabezadoTotales.MntNeto = Math.Round(acumNeto).ToString
+            If tasaiva <> "" Then wdteDocEncabezadoTotales.TasaIVA = tasaiva
+            wdteDocEncabezadoTotales.IVA = Math.Round(acumIva).ToString
+        End If
+        If acumexento > 0 Then wdteDocEncabezadoTotales.MntExe = Math.Round(acumexento).ToString
+        Dim retenciones As New List(Of DTEDefTypeDocumentoEncabezadoTotalesImptoReten)
+        For Each imp In impuestos
+            Dim wdteDocImpto As New DTEDefTypeDocumentoEncabezadoTotalesImptoReten
+            wdteDocImpto.TipoImp = enumimpuesto(imp.Key)
+            wdteDocImpto.MontoImp = Math.Round(imp.Value).ToString
+            retenciones.Add(wdteDocImpto)
+        Next
+        If acumivaret > 0 Then
+            Dim wdteDocImpto As New DTEDefTypeDocumentoEncabezadoTotalesImptoReten
+            wdteDocImpto.TipoImp = DTE.ImpAdicDTEType.Item15
+            wdteDocImpto.MontoImp = Math.Round(acumivaret).ToString
+            retenciones.Add(wdteDocImpto)
+        End If
+        If retenciones.Count > 0 Then wdteDocEncabezadoTotales.ImptoReten = retenciones.ToArray
+        If acumcredec > 0 Then wdteDocEncabezadoTotales.CredEC = Math.Round(acumcredec).ToString
+        wdteDocEncabezadoTotales.MntTotal = Math.Round(totfac).ToString
+
+        wdteDocEncabezado.Totales = wdteDocEncabezadoTotales
+        wdteDoc.Encabezado = wdteDocEncabezado
+        wdteDoc.Detalle = wdteDocDetalle
+
+        Dim xeDoc As New DTEDefType
+        xeDoc.Item = wdteDoc
+        ' Written "1.0" whatever the current culture.
+        xeDoc.version = Convert.ToDecimal("1.0", Globalization.CultureInfo.InvariantCulture)
+
+        Dim strDTE As String = ""
+        Dim xs As New XmlSerializer(xeDoc.GetType)
+        Dim oSW = New System.Xml.XmlWriterSettings
+        oSW.Encoding = Encoding.GetEncoding("ISO-8859-1")
+        oSW.Indent = True
+        oSW.OmitXmlDeclaration = True
+        oSW.NewLineOnAttributes = False
+        Dim ns As XmlSerializerNamespaces
+        ns = New XmlSerializerNamespaces
+        ns.Add("", "http://www.sii.cl/SiiDte")
+
+        Using sw = New StringWriter()
+            Using wEr = XmlWriter.Create(sw, oSW)
+                xs.Serialize(wEr, xeDoc, ns)
+            End Using
+            strDTE = sw.ToString().Replace("q1:", "").Replace("xmlns=""http://www.sii.cl/SiiDte""", "").Replace("xmlns:q1=""http://www.sii.cl/SiiDte""", "")
+        End Using
+
+        Return remplazacaracter(strDTE)
+
+    End Function
+
 End Class

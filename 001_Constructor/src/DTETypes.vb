@@ -10,7 +10,8 @@
  System.Xml.Serialization.XmlRootAttribute("DTE", [Namespace]:="http://www.sii.cl/SiiDte", IsNullable:=false)>  _
 Public Class DTEDefType
     
-    <System.Xml.Serialization.XmlElementAttribute("Exportaciones", GetType(DTEDefTypeExportaciones))>  _
+    <System.Xml.Serialization.XmlElementAttribute("Documento", GetType(DTEDefTypeDocumento)),  _
+     System.Xml.Serialization.XmlElementAttribute("Exportaciones", GetType(DTEDefTypeExportaciones))>  _
     Public Item As Object
     
     <System.Xml.Serialization.XmlAttributeAttribute()>  _
@@ -320,6 +321,318 @@ End Enum
 <System.SerializableAttribute(),  _
  System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
 Public Enum DTEDefTypeExportacionesReferenciaCodRef
+    
+    <System.Xml.Serialization.XmlEnumAttribute("1")>  _
+    Item1
+    
+    <System.Xml.Serialization.XmlEnumAttribute("2")>  _
+    Item2
+    
+    <System.Xml.Serialization.XmlEnumAttribute("3")>  _
+    Item3
+End Enum
+
+''' <summary>A domestic document (types 33, 34, 43, 46, 52, 56, 61).</summary>
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumento
+    
+    Public Encabezado As DTEDefTypeDocumentoEncabezado
+    
+    <System.Xml.Serialization.XmlElementAttribute("Detalle")>  _
+    Public Detalle() As DTEDefTypeDocumentoDetalle
+    
+    <System.Xml.Serialization.XmlElementAttribute("Referencia")>  _
+    Public Referencia() As DTEDefTypeDocumentoReferencia
+    
+    <System.Xml.Serialization.XmlAttributeAttribute(DataType:="ID")>  _
+    Public ID As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezado
+    
+    Public IdDoc As DTEDefTypeDocumentoEncabezadoIdDoc
+    
+    Public Emisor As DTEDefTypeDocumentoEncabezadoEmisor
+    
+    Public Receptor As DTEDefTypeDocumentoEncabezadoReceptor
+    
+    Public RUTSolicita As String
+    
+    Public Transporte As DTEDefTypeDocumentoEncabezadoTransporte
+    
+    Public Totales As DTEDefTypeDocumentoEncabezadoTotales
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezadoIdDoc
+    
+    Public TipoDTE As DTEType
+    
+    Public Folio As String
+    
+    Public FchEmis As String
+    
+    Public TipoDespacho As String
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public TipoDespachoSpecified As Boolean
+    
+    Public IndTraslado As String
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public IndTrasladoSpecified As Boolean
+    
+    Public IndServicio As DTEDefTypeDocumentoEncabezadoIdDocIndServicio
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public IndServicioSpecified As Boolean
+    
+    Public FmaPago As DTEDefTypeDocumentoEncabezadoIdDocFmaPago
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public FmaPagoSpecified As Boolean
+    
+    Public TermPagoGlosa As String
+    
+    Public FchVenc As String
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public FchVencSpecified As Boolean
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezadoEmisor
+    
+    Public RUTEmisor As String
+    
+    Public RznSoc As String
+    
+    Public GiroEmis As String
+    
+    <System.Xml.Serialization.XmlElementAttribute("Telefono")>  _
+    Public Telefono() As String
+    
+    Public CorreoEmisor As String
+    
+    <System.Xml.Serialization.XmlElementAttribute("Acteco")>  _
+    Public Acteco() As String
+    
+    Public CdgSIISucur As String
+    
+    Public DirOrigen As String
+    
+    Public CmnaOrigen As String
+    
+    Public CiudadOrigen As String
+    
+    Public CdgVendedor As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezadoReceptor
+    
+    Public RUTRecep As String
+    
+    Public CdgIntRecep As String
+    
+    Public RznSocRecep As String
+    
+    Public GiroRecep As String
+    
+    Public Contacto As String
+    
+    Public CorreoRecep As String
+    
+    Public DirRecep As String
+    
+    Public CmnaRecep As String
+    
+    Public CiudadRecep As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezadoTransporte
+    
+    Public Patente As String
+    
+    Public RUTTrans As String
+    
+    Public DirDest As String
+    
+    Public CmnaDest As String
+    
+    Public CiudadDest As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezadoTotales
+    
+    Public MntNeto As String
+    
+    Public MntExe As String
+    
+    Public TasaIVA As String
+    
+    Public IVA As String
+    
+    <System.Xml.Serialization.XmlElementAttribute("ImptoReten")>  _
+    Public ImptoReten() As DTEDefTypeDocumentoEncabezadoTotalesImptoReten
+    
+    Public CredEC As String
+    
+    Public MntTotal As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoEncabezadoTotalesImptoReten
+    
+    Public TipoImp As DTE.ImpAdicDTEType
+    
+    Public MontoImp As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoDetalle
+    
+    Public NroLinDet As String
+    
+    <System.Xml.Serialization.XmlElementAttribute("CdgItem")>  _
+    Public CdgItem() As DTEDefTypeDocumentoDetalleCdgItem
+    
+    Public IndExe As DTEDefTypeDocumentoDetalleIndExe
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public IndExeSpecified As Boolean
+    
+    Public NmbItem As String
+    
+    Public DscItem As String
+    
+    Public QtyItem As String
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public QtyItemSpecified As Boolean
+    
+    Public UnmdItem As String
+    
+    Public PrcItem As String
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public PrcItemSpecified As Boolean
+    
+    Public DescuentoPct As String
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public DescuentoPctSpecified As Boolean
+    
+    Public DescuentoMonto As String
+    
+    <System.Xml.Serialization.XmlElementAttribute("CodImpAdic")>  _
+    Public CodImpAdic() As DTE.ImpAdicDTEType
+    
+    Public MontoItem As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoDetalleCdgItem
+    
+    Public TpoCodigo As String
+    
+    Public VlrCodigo As String
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Class DTEDefTypeDocumentoReferencia
+    
+    Public NroLinRef As String
+    
+    Public TpoDocRef As String
+    
+    Public FolioRef As String
+    
+    Public FchRef As String
+    
+    Public CodRef As DTEDefTypeDocumentoReferenciaCodRef
+    
+    <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+    Public CodRefSpecified As Boolean
+    
+    Public RazonRef As String
+End Class
+
+''' <summary>Domestic document types.</summary>
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Enum DTEType
+    
+    <System.Xml.Serialization.XmlEnumAttribute("33")>  _
+    Item33
+    
+    <System.Xml.Serialization.XmlEnumAttribute("34")>  _
+    Item34
+    
+    <System.Xml.Serialization.XmlEnumAttribute("43")>  _
+    Item43
+    
+    <System.Xml.Serialization.XmlEnumAttribute("46")>  _
+    Item46
+    
+    <System.Xml.Serialization.XmlEnumAttribute("52")>  _
+    Item52
+    
+    <System.Xml.Serialization.XmlEnumAttribute("56")>  _
+    Item56
+    
+    <System.Xml.Serialization.XmlEnumAttribute("61")>  _
+    Item61
+End Enum
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Enum DTEDefTypeDocumentoEncabezadoIdDocIndServicio
+    
+    <System.Xml.Serialization.XmlEnumAttribute("1")>  _
+    Item1
+    
+    <System.Xml.Serialization.XmlEnumAttribute("2")>  _
+    Item2
+    
+    <System.Xml.Serialization.XmlEnumAttribute("3")>  _
+    Item3
+    
+    <System.Xml.Serialization.XmlEnumAttribute("4")>  _
+    Item4
+End Enum
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Enum DTEDefTypeDocumentoEncabezadoIdDocFmaPago
+    
+    <System.Xml.Serialization.XmlEnumAttribute("1")>  _
+    Item1
+    
+    <System.Xml.Serialization.XmlEnumAttribute("2")>  _
+    Item2
+    
+    <System.Xml.Serialization.XmlEnumAttribute("3")>  _
+    Item3
+End Enum
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.sii.cl/SiiDte")>  _
+Public Enum DTEDefTypeDocumentoReferenciaCodRef
     
     <System.Xml.Serialization.XmlEnumAttribute("1")>  _
     Item1
