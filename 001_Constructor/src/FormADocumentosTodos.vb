@@ -494,4 +494,252 @@ Partial Public Class FormADocumentosTodos
         End If
     End Sub
 
+    ''' <summary>
+    ''' Loads into DGVBuscar the documents of one type waiting for approval, through that type's
+    ''' _Aprobar procedure with the same arguments as Buscar_OC, and reselects KeyBuscar in the
+    ''' key column when it is set.
+    ''' </summary>
+    Private Sub Buscar_Aprobar(ByVal Procedimiento As String, ByVal ColumnaClave As String, Optional ByVal TipoDoc As String = "")
+        Dim Da As SqlDataAdapter
+        Dim iSQL As String
+        Abre_Coneccion(False)
+        iSQL = "exec " & Procedimiento & " @Cliente,@Empresa,@Obra,@Desde,@Hasta,@TipoDoc,'',@Usuario"
+        Da = New SqlDataAdapter(iSQL, Conn)
+        Da.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Obra", IIf(VELTEVIK_Obra <> "", VELTEVIK_Obra, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Desde", IIf(xdesde <> "", xdesde, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Hasta", IIf(xhasta <> "", xhasta, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@TipoDoc", TipoDoc)
+        Da.SelectCommand.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
+        Da.SelectCommand.CommandTimeout = 1000
+        Dim Bs As New BindingSource()
+        Dim Dt As New DataTable
+        Try
+            Da.Fill(Dt)
+            Bs.DataSource = Dt
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        DGVBuscar.DataSource = Bs.DataSource
+        DGVBuscar.Refresh()
+        If KeyBuscar <> 0 And Dt.Columns.Contains(ColumnaClave) Then
+            Dim PRD As Integer = Bs.Find(ColumnaClave, KeyBuscar)
+            Bs.Position = PRD
+            DGVBuscar.DataSource = Bs
+            If PRD >= 0 Then
+                DGVBuscar.FirstDisplayedScrollingRowIndex = PRD
+            End If
+        End If
+    End Sub
+
+    Private Sub Buscar_RetencionesAdelantos(ByVal TipoDoc As String)
+        Buscar_Aprobar("TORVEREX_epAdminCabeza_AprobarRetAde", "IdEpAdmin", TipoDoc)
+    End Sub
+
+    Private Sub Buscar_DescargaRemuneraciones()
+        Buscar_Aprobar("TORVEREX_DescargaRemNotaVenta_Cabeza_Aprobar", "IdDescarga")
+    End Sub
+
+    Private Sub Buscar_AnticipoProv()
+        Buscar_Aprobar("TORVEREX_docanticipo_Aprobar", "IdNumero")
+    End Sub
+
+    Private Sub Buscar_Admin()
+        Buscar_Aprobar("TORVEREX_VIAdmin_Aprobar", "IdAdmin")
+    End Sub
+
+    Private Sub Buscar_Reserva()
+        Buscar_Aprobar("TORVEREX_VIReserva_Aprobar", "IdAdmin")
+    End Sub
+
+    Private Sub Buscar_Financiamiento()
+        Buscar_Aprobar("TORVEREX_VIFinanciamiento_Aprobar", "IdAdmin")
+    End Sub
+
+    Private Sub Buscar_Promesa()
+        Buscar_Aprobar("TORVEREX_VIPromesa_Aprobar", "IdAdmin")
+    End Sub
+
+    Private Sub Buscar_Escritura()
+        Buscar_Aprobar("TORVEREX_VIEscritura_Aprobar", "IdAdmin")
+    End Sub
+
+    Private Sub Buscar_Cotizacion()
+        Buscar_Aprobar("TORVEREX_VICotizCab_Aprobar", "IdCot")
+    End Sub
+
+    Private Sub Buscar_Proyecto()
+        Buscar_Aprobar("TORVEREX_VIproyecto_Aprobar", "IdDocumento")
+    End Sub
+
+    Private Sub Buscar_Producto()
+        Buscar_Aprobar("TORVEREX_VIProducto_Aprobar", "IdDocumento")
+    End Sub
+
+    Private Sub Buscar_NV()
+        Buscar_Aprobar("TORVEREX_Ventaoccabeza_Aprobar", "idadmin")
+    End Sub
+
+    ' True when the obra has approvers set up for this document type, so each approver signs in
+    ' his own slot; otherwise only the master approver can approve it.
+    Private Function Chequea_AprobNormal(ByVal TipoDoc As Object) As Boolean
+        Return Llena_EstadoAprobado(VELTEVIK_Obra, TipoDoc & "") = aEstadoAprobado(1)
+    End Function
+
+    ''' <summary>
+    ''' Approves the selected row as Aprobar_NV does: stamps today's date in the signed-in user's
+    ''' approver slot (or, for the master approver, makes him the only approver), saves the four
+    ''' slots through TORVEREX_mestadosaprob_Aprobar, sets the header status and e-mails the approvers.
+    ''' ColumnaNro names the document number column; without it the id is used.
+    ''' </summary>
+    Private Function Aprobar_Documento(ByVal TipoDoc As String, ByVal ColumnaId As String, ByVal ColumnaNro As String, Optional ByVal Maestro As Boolean = False) As Boolean
+        If IsNothing(DGVBuscar.CurrentCell) Then Return False
+        If Not DGVBuscar.CurrentCell.Selected Then Return False
+        Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
+        If Maestro Then
+            DGVBuscar("Usuario1", Fila).Value = VELTEVIK_Usuario
+            DGVBuscar("Usuario2", Fila).Value = "" : DGVBuscar("Usuario3", Fila).Value = "" : DGVBuscar("Usuario4", Fila).Value = ""
+            DGVBuscar("Fecha1", Fila).Value = FormatDateTime(Now, DateFormat.ShortDate)
+            DGVBuscar("Fecha2", Fila).Value = "" : DGVBuscar("Fecha3", Fila).Value = "" : DGVBuscar("Fecha4", Fila).Value = ""
+        ElseIf DGVBuscar("Usuario1", Fila).Value & "" = VELTEVIK_Usuario Then
+            DGVBuscar("Fecha1", Fila).Value = FormatDateTime(Now, DateFormat.ShortDate)
+        ElseIf DGVBuscar("Usuario2", Fila).Value & "" = VELTEVIK_Usuario Then
+            DGVBuscar("Fecha2", Fila).Value = FormatDateTime(Now, DateFormat.ShortDate)
+        ElseIf DGVBuscar("Usuario3", Fila).Value & "" = VELTEVIK_Usuario Then
+            DGVBuscar("Fecha3", Fila).Value = FormatDateTime(Now, DateFormat.ShortDate)
+        ElseIf DGVBuscar("Usuario4", Fila).Value & "" = VELTEVIK_Usuario Then
+            DGVBuscar("Fecha4", Fila).Value = FormatDateTime(Now, DateFormat.ShortDate)
+        Else
+            MsgBox("Atención. Debe usar opción Aprobador maestro. No se puede continuar ")
+            Return False
+        End If
+
+        Dim Llave As Long = Val(DGVBuscar(ColumnaId, Fila).Value & "")
+        Dim LlaveNro As String = Llave
+        If ColumnaNro <> "" AndAlso DGVBuscar.Columns.Contains(ColumnaNro) Then LlaveNro = DGVBuscar(ColumnaNro, Fila).Value & ""
+        Dim LlaveObra As String = DGVBuscar("Obra", Fila).Value & ""
+        Try
+            Abre_Coneccion(False)
+            Dim Cmd2 As New SqlCommand("TORVEREX_mestadosaprob_Aprobar", Conn)
+            Cmd2.CommandType = CommandType.StoredProcedure
+            Cmd2.CommandTimeout = 5000
+            Cmd2.Parameters.Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            Cmd2.Parameters.Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            Cmd2.Parameters.Add("@tipodoc", SqlDbType.VarChar, 20).Value = TipoDoc
+            Cmd2.Parameters.Add("@nrodoc", SqlDbType.BigInt).Value = Llave
+            For i As Integer = 1 To 4
+                Cmd2.Parameters.Add("@usuario" & i, SqlDbType.VarChar, 20).Value = DGVBuscar("Usuario" & i, Fila).Value
+            Next
+            For i As Integer = 1 To 4
+                Cmd2.Parameters.Add("@fecha" & i, SqlDbType.VarChar, 10).Value = DGVBuscar("Fecha" & i, Fila).Value
+            Next
+            Cmd2.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            Return False
+        End Try
+
+        Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, LlaveObra, TipoDoc, Llave, aEstadoAprobado(2), TipoDoc, LlaveNro)
+        Envia_Email_Aprobadores(LlaveObra, TipoDoc, TipoDoc, LlaveNro, Llave)
+        Return True
+    End Function
+
+    Private Sub Aprobar_DRemuneraciones()
+        If Aprobar_Documento(aTipoDocAprobadores(15), "IdDescarga", "") Then Buscar_DescargaRemuneraciones()
+    End Sub
+
+    Private Sub Aprobar_Anticipos()
+        If Aprobar_Documento(aTipoDocAprobadores(14), "IdNumero", "") Then Buscar_AnticipoProv()
+    End Sub
+
+    Private Sub Aprobar_Admin()
+        If Aprobar_Documento("AdminVI", "IdAdmin", "") Then Buscar_Admin()
+    End Sub
+
+    Private Sub Aprobar_Reserva()
+        If Aprobar_Documento("Reserva", "IdAdmin", "") Then Buscar_Reserva()
+    End Sub
+
+    Private Sub Aprobar_Finaciamiento()
+        If Aprobar_Documento("Financiamiento", "IdAdmin", "Numero") Then Buscar_Financiamiento()
+    End Sub
+
+    Private Sub Aprobar_Promesa()
+        If Aprobar_Documento("Promesa", "IdAdmin", "") Then Buscar_Promesa()
+    End Sub
+
+    Private Sub Aprobar_Escritura()
+        If Aprobar_Documento("Escritura", "IdAdmin", "") Then Buscar_Escritura()
+    End Sub
+
+    Private Sub Aprobar_Cotizacion()
+        If Aprobar_Documento("Cotizacion", "IdCot", "") Then Buscar_Cotizacion()
+    End Sub
+
+    Private Sub Aprobar_Proyecto()
+        If Aprobar_Documento("Proyecto", "IdDocumento", "") Then Buscar_Proyecto()
+    End Sub
+
+    Private Sub Aprobar_Producto()
+        If Aprobar_Documento("Producto", "IdDocumento", "") Then Buscar_Producto()
+    End Sub
+
+    ' The master approver of the row's obra becomes its only approver and approves it.
+    Private Sub ButtonAprobMaestro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAprobMaestro.Click
+        If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
+        If Not DGVBuscar.CurrentCell.Selected Then Exit Sub
+        Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
+        If Not Chequea_AprobMaestro(VELTEVIK_Usuario, DGVBuscar("Obra", Fila).Value & "") Then
+            MsgBox("Usted no es Aprobador maestro de esta Obra. No puede continuar.")
+            Exit Sub
+        End If
+        If MsgBox("Atención. Esta opción reemplazará los aprobadores actuales por el maestro y aprobará el documento. ¿ Desea continuar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            Exit Sub
+        End If
+        Dim Tipo As String = DGVBuscar("TipoDocApro", Fila).Value & ""
+        Dim ColumnaId As String = ""
+        For Each Col As String In {"IdOCabeza", "IdPar", "IdSCabeza", "IdSCotCabeza", "IdCabeza", "IdEpAdmin", "IdEpcabeza", "IdBCabeza", "IdLibroCabeza", "idMliq", "IdAdmin", "IdCot", "IdDocumento", "IdNumero", "IdDescarga"}
+            If DGVBuscar.Columns.Contains(Col) Then
+                ColumnaId = Col
+                Exit For
+            End If
+        Next
+        If ColumnaId = "" Then Exit Sub
+        Aprobar_Documento(Tipo, ColumnaId, IIf(DGVBuscar.Columns.Contains("NroOCObra"), "NroOCObra", ""), True)
+        buscar()
+    End Sub
+
+    ' Choosing another obra in the combo makes it the obra the lists are filtered by. Only the
+    ' user's choice counts: binding the list at load also moves the selection.
+    Private Sub ComboObra_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboObra.SelectedIndexChanged, ComboObra.TextChanged
+        If Not ComboObra.Focused Then Exit Sub
+        If ComboObra.Text = "" Or ComboObra.Text = VELTEVIK_Obra Then Exit Sub
+        If ComboObra.FindStringExact(ComboObra.Text) < 0 Then Exit Sub
+        VELTEVIK_Obra = ComboObra.Text
+        busca_ppto()
+        buscar()
+    End Sub
+
+    ' Text typed that names no obra of the list gives way to the obra in use.
+    Private Sub ComboObra_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboObra.LostFocus
+        If ComboObra.FindStringExact(ComboObra.Text) < 0 Then ComboObra.Text = VELTEVIK_Obra
+    End Sub
+
+    ' The approve buttons follow the row selected, as at the end of buscar.
+    Private Sub DGVBuscar_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.SelectionChanged
+        If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
+        If Not DGVBuscar.CurrentCell.Selected Then Exit Sub
+        If Not DGVBuscar.Columns.Contains("TipoDocApro") Then Exit Sub
+        If Not Chequea_AprobNormal(DGVBuscar.Item("TipoDocApro", DGVBuscar.CurrentCell.RowIndex).Value) Then
+            ButtonAprobMaestro.Enabled = True
+            ButtonAprobar.Enabled = False
+        Else
+            ButtonAprobMaestro.Enabled = False
+            ButtonAprobar.Enabled = True
+        End If
+    End Sub
+
 End Class

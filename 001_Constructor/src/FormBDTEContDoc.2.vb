@@ -11,11 +11,11 @@ Partial Public Class FormBDTEContDoc
 #Region "CODIGO DE FORMULARIO"
 
 
-    Private Sub FormBContDoc_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormBContDoc_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormBContDoc_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormBContDoc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         MOD_AccionActual = VELTEVIK_AccionActual
         wtipolibro = VELTEVIK_LlaveActual

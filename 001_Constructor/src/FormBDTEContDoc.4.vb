@@ -625,4 +625,104 @@ Partial Public Class FormBDTEContDoc
         End If
     End Sub
 
+    ''' <summary>
+    ''' Takes the received document into a project (as a purchase document) or, with no project,
+    ''' into the purchase book for the year and month given. The supplier is registered first when
+    ''' missing, the document's PDF is attached, and the acceptance (ACD or ERM) is sent to the SII.
+    ''' </summary>
+    Private Sub GrabarCabezaDTE(ByVal vid As String, ByVal vTipodte As String, ByVal vNumerodoc As String, ByVal vrut As String, ByVal vobra As String, ByVal fchdocumento As String, ByVal vTipoAceptacion As String, ByVal vano As Integer, ByVal vmes As Integer)
+        Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
+        Dim vrazon As String = DGVBuscar.Item("RazonSocial", Fila).Value.ToString
+        Dim vgiro As String = DGVBuscar.Item("giro", Fila).Value.ToString
+        Dim vneto As Double = Val(DGVBuscar.Item("neto", Fila).Value.ToString)
+        Dim vexento As Double = Val(DGVBuscar.Item("exento", Fila).Value.ToString)
+        Dim viva As Double = Val(DGVBuscar.Item("iva", Fila).Value.ToString)
+        Dim vtotal As Double = Val(DGVBuscar.Item("Total", Fila).Value.ToString)
+
+        ' A document already entered in a project or in the books is not entered twice.
+        If vobra <> "" Then
+            If Busca_NroDoc(vTipodte, Val(vNumerodoc), vrut, vobra) <> "No" Then
+                MsgBox("Documento ya se encuentra ingresado")
+                Exit Sub
+            End If
+        ElseIf Busca_NroDocConta(vTipodte, Val(vNumerodoc), vrut) <> "No" Then
+            MsgBox("Documento ya se encuentra ingresado en Contabilidad")
+            Exit Sub
+        End If
+
+        If MsgBox("El Documento sera Aceptado. ¿ Esta seguro ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        Dim xmldoc As XmlDocument = Nothing
+        Dim XIDENTIFICADOR As String = ""
+        Dim rutorigen As String = ""
+        Try
+            Dim xmlrecepcion As XmlDocument = ClaseFacturador.DTE_ObtenerXmlRecepcion(vid)
+            XIDENTIFICADOR = xmlrecepcion.GetElementsByTagName("SetDTE")(0).Attributes("ID").InnerText.ToString
+            xmldoc = ClaseFacturador.DTE_LeerDTERecepcion(xmlrecepcion, vTipodte, vNumerodoc, vrut)
+            Dim namespaceorigen As XmlNamespaceManager = New XmlNamespaceManager(xmldoc.NameTable)
+            namespaceorigen.AddNamespace("r", "http://www.sii.cl/SiiDte")
+            rutorigen = xmldoc.SelectSingleNode("r:DTE/r:Documento/r:Encabezado/r:Receptor/r:RUTRecep", namespaceorigen).InnerText
+        Catch ex As Exception
+            MsgBox("No es posible obtener Datos para Aceptar Documento")
+            Exit Sub
+        End Try
+
+        Try
+            If Chequea_Rut_Repetido(vrut) = 0 Then
+                GrabarPersona(vrut, vrazon, vgiro)
+            End If
+
+            Dim xid As String
+            Abre_Coneccion(False)
+            Dim Cmd As New SqlCommand
+            If vobra <> "" Then
+                Cmd.CommandText = "exec TORVEREX_compdoccabeza_GrabarDTE @Cliente,@Empresa,@Obra,@Ano,@Mes,@TipoDoc,@Rut,@RazonSocial,@NroDoc,@Fecha,@Exento,@Neto,@IVA,@Total,@Usuario,@IdDTE"
+                Cmd.Parameters.AddWithValue("@Obra", vobra)
+                Cmd.Parameters.AddWithValue("@IdDTE", Val(vid))
+            Else
+                Cmd.CommandText = "exec TORVEREX_contlibrocabeza_Importar @Cliente,@Empresa,@Libro,@Ano,@Mes,@TipoDoc,@Rut,@RazonSocial,@NroDoc,@Fecha,@Exento,@Neto,@IVA,@Total,@Usuario"
+                Cmd.Parameters.AddWithValue("@Libro", "LC")
+            End If
+            Cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+            Cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+            Cmd.Parameters.AddWithValue("@Ano", vano)
+            Cmd.Parameters.AddWithValue("@Mes", vmes)
+            Cmd.Parameters.AddWithValue("@TipoDoc", vTipodte)
+            Cmd.Parameters.AddWithValue("@Rut", vrut)
+            Cmd.Parameters.AddWithValue("@RazonSocial", vrazon)
+            Cmd.Parameters.AddWithValue("@NroDoc", Val(vNumerodoc))
+            Cmd.Parameters.AddWithValue("@Fecha", CDate(fchdocumento))
+            Cmd.Parameters.AddWithValue("@Exento", vexento)
+            Cmd.Parameters.AddWithValue("@Neto", vneto)
+            Cmd.Parameters.AddWithValue("@IVA", viva)
+            Cmd.Parameters.AddWithValue("@Total", vtotal)
+            Cmd.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
+            Cmd.Connection = Conn
+            xid = Cmd.ExecuteScalar & ""
+            Cierra_Coneccion()
+
+            Grabar_adjunto(IIf(vobra <> "", "DocComp", "Libro Cont."), xid, xmldoc)
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox("No es posible Grabar el Documento: " & ex.Message)
+            Exit Sub
+        End Try
+
+        ' The acceptance goes to the SII only for the types that admit it, as the rejection does.
+        Try
+            If Val(vTipodte) = 33 Or Val(vTipodte) = 34 Or Val(vTipodte) = 43 Then
+                ClaseFacturador.DTE_ACEPTACIONRECLAMODTE(vrut, vTipodte, vNumerodoc, vTipoAceptacion)
+            End If
+            ClaseFacturador.DTE_Aprobacioncomercial(rutorigen, vrut, fchdocumento, vTipodte, vNumerodoc, 0, "", vtotal, XIDENTIFICADOR, vid)
+        Catch ex As Exception
+            MsgBox("No es posible registrar Aceptacion: " + ex.Message)
+        End Try
+
+        PanelAcepta.Visible = False
+        MsgBox("Documento Aceptado Correctamente")
+        Buscar()
+    End Sub
+
 End Class

@@ -5,14 +5,14 @@ Imports System.Data.SqlClient
 Partial Public Class FormCotizacionVentaRECR
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormCotizacionVentaRECR_Activated(sender As Object, e As EventArgs)
+    Private Sub FormCotizacionVentaRECR_Activated(sender As Object, e As EventArgs) Handles Me.Activated
     End Sub
 
-    Private Sub FormCotizacionVentaRECR_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FormCotizacionVentaRECR_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormCotizacionVentaRECR_Load(sender As Object, e As EventArgs)
+    Private Sub FormCotizacionVentaRECR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MOD_AccionActual = VELTEVIK_AccionActual
         MOD_LlaveActual = VELTEVIK_LlaveActual
         widcotcabeza = VELTEVIK_LlaveActual2

@@ -440,4 +440,311 @@ Partial Public Class FormCotizacionVentaRECR
         dr.Close()
         Cierra_Coneccion()
     End Sub
+
+    Private Sub Inicia_Usuario()
+        ' Without the resources permission a new resource cannot be created from here.
+        If Valida_Usuario("B9", 2) = False Then
+            chckcrearrec.Enabled = False
+        End If
+    End Sub
+
+    ' Fills a sign-attribute combo from its glosa list (69 treatment, 70 thickness, 71 assembly,
+    ' 72 colour, 73 sign type).
+    Private Sub Llena_Glosa(ByVal Combo As ComboBox, ByVal Tipo As Integer)
+        Dim dt As New DataTable
+        Abre_Coneccion(False)
+        Dim da As New SqlDataAdapter("exec TORVEREX_MGlosas_Buscar @Cliente,@Empresa,@Tipo", Conn)
+        da.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        da.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+        da.SelectCommand.Parameters.AddWithValue("@Tipo", Tipo)
+        Try
+            da.Fill(dt)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        Dim Texto As String = Combo.Text
+        Combo.DataSource = dt
+        Combo.DisplayMember = "Nombre"
+        Combo.ValueMember = "Nombre"
+        Combo.Text = Texto
+    End Sub
+
+    Private Sub Llena_Tratamiento()
+        Llena_Glosa(ComboTratamiento, 69)
+    End Sub
+
+    Private Sub Llena_Espesor()
+        Llena_Glosa(ComboEspesor, 70)
+    End Sub
+
+    Private Sub Llena_Armado()
+        Llena_Glosa(ComboArmado, 71)
+    End Sub
+
+    Private Sub Llena_Color()
+        Llena_Glosa(ComboColor, 72)
+    End Sub
+
+    Private Sub Llena_TipoSeñal()
+        Llena_Glosa(ComboTipoSeñal, 73)
+    End Sub
+
+    ' Clears the resource chosen, as when another class is picked.
+    Private Sub limpiarDatosRec()
+        TxtIdRec.Text = ""
+        TxtNombre.Text = ""
+        TxtUnidad.Text = ""
+        TxtCantidad.Text = 0
+        TxtPrecio.Text = 0
+        TxtDescDet.Text = 0
+        TxtSubTot.Text = 0
+        TxtNotas.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Line subtotal: quantity times price less the discount percent.
+    ''' </summary>
+    Private Sub Calcula()
+        Try
+            If IsNumeric(TxtCantidad.Text) = False Then TxtCantidad.Text = 0
+            If IsNumeric(TxtPrecio.Text) = False Then TxtPrecio.Text = 0
+            If IsNumeric(TxtDescDet.Text) = False Then TxtDescDet.Text = 0
+            TxtSubTot.Text = ((CDbl(TxtCantidad.Text) * CDbl(TxtPrecio.Text)) - (CDbl(TxtCantidad.Text) * CDbl(TxtPrecio.Text) * CDbl(TxtDescDet.Text) / 100)).ToString("N2")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the quotation line in TORVEREX_VentaCotizacionDetalle_Grabar and keeps its id, so
+    ''' the screen goes on editing the saved line.
+    ''' </summary>
+    Private Sub Grabar()
+        Try
+            Abre_Coneccion(False)
+            Dim cm As New SqlCommand("TORVEREX_VentaCotizacionDetalle_Grabar", Conn)
+            cm.CommandType = CommandType.StoredProcedure
+            cm.Parameters.Add("@IdCotDetalle", SqlDbType.BigInt).Value = Val(txtCotDetalle.Text)
+            cm.Parameters.Add("@IdCotCabeza", SqlDbType.BigInt).Value = widcotcabeza
+            cm.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cm.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cm.Parameters.Add("@Tipo", SqlDbType.VarChar, 20).Value = ComboTipo.Text
+            cm.Parameters.Add("@IdRec", SqlDbType.VarChar, 20).Value = TxtIdRec.Text
+            cm.Parameters.Add("@Cantidad", SqlDbType.Money).Value = CDbl(TxtCantidad.Text)
+            cm.Parameters.Add("@Precio", SqlDbType.Money).Value = CDbl(TxtPrecio.Text)
+            cm.Parameters.Add("@DescDet", SqlDbType.Money).Value = CDbl(TxtDescDet.Text)
+            cm.Parameters.Add("@SubTot", SqlDbType.Money).Value = CDbl(TxtSubTot.Text)
+            cm.Parameters.Add("@Notas", SqlDbType.VarChar, 60).Value = TxtNotas.Text
+            cm.Parameters.Add("@Costo", SqlDbType.Money).Value = Val(TxtCosto.Text.Replace(",", ""))
+            cm.Parameters.Add("@PorcMargen1", SqlDbType.Money).Value = Val(TxtPorcMargen1.Text)
+            cm.Parameters.Add("@Margen1", SqlDbType.Money).Value = Val(TxtMargen1.Text.Replace(",", ""))
+            cm.Parameters.Add("@PorcMargen2", SqlDbType.Money).Value = Val(TxtPorcMargen2.Text)
+            cm.Parameters.Add("@Margen2", SqlDbType.Money).Value = Val(TxtMargen2.Text.Replace(",", ""))
+            cm.Parameters.Add("@SeñalInformativa", SqlDbType.VarChar, 2).Value = IIf(CheckSeñalInfor.Checked, "Si", "No")
+            cm.Parameters.Add("@IdPpto", SqlDbType.BigInt).Value = Val(txtIdPpto.Text)
+            cm.Parameters.Add("@IdArea", SqlDbType.BigInt).Value = Val(txtIdArea.Text)
+            cm.Parameters.Add("@Partida", SqlDbType.VarChar, 20).Value = txtPartida.Text
+            Dim Act As New SqlParameter("@IdCotDetalleAct", SqlDbType.BigInt)
+            Act.Direction = ParameterDirection.Output
+            cm.Parameters.Add(Act)
+            cm.ExecuteNonQuery()
+            Cierra_Coneccion()
+            If Not IsDBNull(Act.Value) AndAlso Val(Act.Value & "") <> 0 Then txtCotDetalle.Text = Act.Value
+            MOD_LlaveActual = txtCotDetalle.Text
+            MOD_AccionActual = "Editar"
+            MsgBox("Recurso grabado exitósamente")
+            Activa_Campos(3)
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the resources of the matrix for the search boxes and use type into DGVBuscarS.
+    ''' </summary>
+    Private Sub Buscar2()
+        Abre_Coneccion(False)
+        Dim da As New SqlDataAdapter("exec TORVEREX_mrecursos_VerRecursos @Cliente,@Empresa,@Obra,@IdRec,@Nombre,@Clase,@NombreClase,@TipoUso", Conn)
+        da.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        da.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+        da.SelectCommand.Parameters.AddWithValue("@Obra", If(VELTEVIK_Obra, ""))
+        da.SelectCommand.Parameters.AddWithValue("@IdRec", TxtIdRecS.Text)
+        da.SelectCommand.Parameters.AddWithValue("@Nombre", TxtNombreS.Text)
+        da.SelectCommand.Parameters.AddWithValue("@Clase", TxtClaseS.Text)
+        da.SelectCommand.Parameters.AddWithValue("@NombreClase", TxtNombreClaseS.Text)
+        da.SelectCommand.Parameters.AddWithValue("@TipoUso", ComboTipoUso.Text)
+        da.SelectCommand.CommandTimeout = 1000
+        Dim bs As New BindingSource
+        Dim dt As New DataTable
+        Try
+            da.Fill(dt)
+            bs.DataSource = dt
+        Catch ex As System.Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        DGVBuscarS.DataSource = bs.DataSource
+        DGVBuscarS.Refresh()
+        If KeyBuscarS <> "" Then
+            Dim indice As Integer = bs.Find("IdRecS", KeyBuscarS)
+            bs.Position = indice
+            DGVBuscarS.DataSource = bs
+            If indice >= 0 Then DGVBuscarS.FirstDisplayedScrollingRowIndex = indice
+        End If
+    End Sub
+
+    Private Sub ButtonBuscarS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscarS.Click
+        Buscar2()
+    End Sub
+
+    Private Sub ButtonAyudaRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaRec.Click
+        Dim f2 As New FormERecursosClase
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_AccionActual = "Seleccionar1"
+        f2.ShowDialog()
+        TxtClaseS.Text = VELTEVIK_varstr1
+    End Sub
+
+    Private Sub ButtonAyudaRecurso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaRecurso.Click
+        Dim ayuda As New FormBRecursos
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_LlaveActual6 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        ayuda.ShowDialog()
+        If VELTEVIK_varstr1 = "" Then Exit Sub
+        chckcrearrec.Checked = False
+        TxtIdRec.Text = VELTEVIK_varstr1
+        TxtNombre.Text = VELTEVIK_varstr2
+        TxtUnidad.Text = VELTEVIK_varstr3
+        TxtPrecio.Text = VELTEVIK_varnum1
+        BuscarRecursoSeñalInfo()
+        Calcula()
+    End Sub
+
+    Private Sub TxtIdRec_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIdRec.LostFocus
+        If TxtIdRec.Text = "" Then
+            TxtNombre.Text = ""
+            TxtUnidad.Text = ""
+            Exit Sub
+        End If
+        Abre_Coneccion(False)
+        Dim cmm As New SqlCommand
+        cmm.CommandText = "exec TORVEREX_Ventamrecursos_editar @Cliente,@Empresa,@IdRec"
+        cmm.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        cmm.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        cmm.Parameters.AddWithValue("@IdRec", TxtIdRec.Text)
+        cmm.Connection = Conn
+        Dim drr As SqlDataReader = cmm.ExecuteReader
+        If drr.Read Then
+            TxtNombre.Text = IIf(System.DBNull.Value.Equals(drr("Nombre")), "", drr("Nombre"))
+            TxtUnidad.Text = IIf(System.DBNull.Value.Equals(drr("Unidad")), "", drr("Unidad"))
+        Else
+            TxtNombre.Text = ""
+            TxtUnidad.Text = ""
+        End If
+        drr.Close()
+        Cierra_Coneccion()
+        Calcula()
+    End Sub
+
+    ' Quantity, price and discount recompute the line subtotal.
+    Private Sub TxtCantidad_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad.LostFocus, TxtPrecio.LostFocus, TxtDescDet.LostFocus
+        Calcula()
+    End Sub
+
+    Private Sub ButtonGloTratamiento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGloTratamiento.Click
+        Dim Forma As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 69
+        VELTEVIK_AccionActual = "Seleccionar"
+        Forma.ShowDialog()
+        Llena_Tratamiento()
+        ComboTratamiento.Text = VELTEVIK_varstr1
+    End Sub
+
+    Private Sub ButtonGloEspesor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGloEspesor.Click
+        Dim Forma As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 70
+        VELTEVIK_AccionActual = "Seleccionar"
+        Forma.ShowDialog()
+        Llena_Espesor()
+        ComboEspesor.Text = VELTEVIK_varstr1
+    End Sub
+
+    ' A sign line shows its dimensions and attributes; unchecking clears them.
+    Private Sub CheckSeñalInfor_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckSeñalInfor.CheckedChanged
+        PanelSeñalInf.Visible = CheckSeñalInfor.Checked
+        If Not CheckSeñalInfor.Checked Then
+            limpiarSeñalesInformativas()
+            chckcrearrec.Checked = False
+        End If
+    End Sub
+
+    ' A budget line takes its origin (budget and partida) from the partida search.
+    Private Sub ButtonOrigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOrigen.Click
+        Dim formbuscar As New FormBPartidas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varnum2 = 0
+        VELTEVIK_LlaveActual = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        formbuscar.ShowDialog()
+        If VELTEVIK_varstr1 = "" Then Exit Sub
+        txtPartida.Text = VELTEVIK_varstr1
+        txtNombrePartida.Text = VELTEVIK_varstr2
+        txtIdPpto.Text = VELTEVIK_varnum2
+        PanelAreaPartida.Visible = True
+        nombrePresupAreaPartida()
+    End Sub
+
+    Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
+        MOD_AccionActual = "Nuevo"
+        MOD_LlaveActual = 0
+        txtCotDetalle.Text = ""
+        Inicia_campos()
+        Activa_Campos(1)
+    End Sub
+
+    Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
+        MOD_AccionActual = "Editar"
+        Activa_Campos(2)
+    End Sub
+
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
+        Dim f2 As New FormAAyuda
+        VELTEVIK_LlaveActual = "FormCotizacionVentaRECR"
+        f2.Show()
+    End Sub
+
+    ' Prints the resource list for the resource and class shown.
+    Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
+        Dim reporte As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim printf As New FormInformes
+        Try
+            reporte.Load(VELTEVIK_RutaInformes & "\Lis_Recursos.rpt")
+            reporte.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
+            reporte.SetParameterValue("@cliente", VELTEVIK_Cliente)
+            reporte.SetParameterValue("@empresa", VELTEVIK_Empresa)
+            reporte.SetParameterValue("@idrec", TxtIdRec.Text)
+            reporte.SetParameterValue("@nombre", TxtNombre.Text)
+            reporte.SetParameterValue("@clase", TxtClaseS.Text)
+            reporte.SetParameterValue("@Nombreclase", TxtNombreClaseS.Text)
+            reporte.SetParameterValue("@vigente", ComboVigente.Text)
+            reporte.SetParameterValue("@constock", "")
+            reporte.SetParameterValue("@tipocosto", "")
+            printf.CrystalReportViewer1.ReportSource = reporte
+            printf.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class

@@ -149,4 +149,109 @@ Partial Public Class FormDETVentaDocEDesdeNV
         Next
 
     End Sub
+
+    Public MOD_AccionActual As String
+    Public MOD_LlaveActual As Object
+    Public MOD_LlaveActual2 As Object
+    ' Currency of the document, which notes to list ("Pendientes" or "Todos"), where the screen was
+    ' called from, and the decimals amounts are shown with.
+    Public zmoneda, zTipo, Wdesde, wDecimalesMoneda As String
+    Friend WithEvents TxtIdDetalle As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdPer As System.Windows.Forms.TextBox
+
+    ''' <summary>
+    ''' Takes from the document's header (MOD_LlaveActual2) the client and rate when the caller
+    ''' gave none, and the VAT rate the lines are taxed at.
+    ''' </summary>
+    Private Sub Llena_Cabeza()
+        txtiva.Text = Lee_Opciones("IVA")
+        If Val(MOD_LlaveActual2 & "") = 0 Then Exit Sub
+        Abre_Coneccion(False)
+        Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_FEVentadoccabeza_Editar @Cliente, @Empresa, @IdDTECabeza", Conn)
+        Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        Cmd.Parameters.AddWithValue("@IdDTECabeza", Val(MOD_LlaveActual2 & ""))
+        Dim DR As SqlClient.SqlDataReader = Cmd.ExecuteReader
+        If DR.Read Then
+            If Val(TxtIdPer.Text) = 0 Then TxtIdPer.Text = IIf(DBNull.Value.Equals(DR.Item("CdgIntRecep")), "0", DR.Item("CdgIntRecep"))
+            If zmoneda = "" Then zmoneda = IIf(DBNull.Value.Equals(DR.Item("TpoMoneda2")), "", DR.Item("TpoMoneda2"))
+            If Val(TxtCambio.Text) = 0 Then TxtCambio.Text = IIf(DBNull.Value.Equals(DR.Item("TpoCambio")), "1", DR.Item("TpoCambio"))
+        End If
+        DR.Close()
+        Cierra_Coneccion()
+    End Sub
+
+    Private Sub Inicia_campos()
+        TxtFactor.Text = "1"
+        TxtBodega.Text = ""
+        TxtFlete.Text = 0
+        TxtFleteUnitario.Text = 0
+        TxtFleteTotal.Text = 0
+        TxtNetoImp.Text = 0
+        TxtTotalImp.Text = 0
+        txtidguia.Text = 0
+        ComboConStock.Items.Clear()
+        ComboConStock.Items.AddRange(New Object() {"Si", "No"})
+        ComboConStock.SelectedIndex = 1
+    End Sub
+
+    Private Sub Inicia_Usuario()
+        ' Without the sales permission no line can be taken.
+        If Valida_Usuario("N2", 2) = False Then
+            pnBuscar.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' For a line already taken (TxtIdDetalle), shows its net amount and its sales note.
+    ''' </summary>
+    Private Sub Llena_Campos()
+        If Val(TxtIdDetalle.Text) = 0 Then Exit Sub
+        Abre_Coneccion(False)
+        Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_FEVentadocdetalle_editar @IdDetalle, @ClaseDoc", Conn)
+        Cmd.Parameters.AddWithValue("@IdDetalle", TxtIdDetalle.Text)
+        Cmd.Parameters.AddWithValue("@ClaseDoc", aClaseDocVta(1))
+        Dim DR As SqlClient.SqlDataReader = Cmd.ExecuteReader
+        If DR.Read Then
+            TxtNetoImp.Text = IIf(DBNull.Value.Equals(DR.Item("SubTot")), 0, DR.Item("SubTot"))
+            txtidguia.Text = IIf(DBNull.Value.Equals(DR.Item("IdGuia")), 0, DR.Item("IdGuia"))
+        End If
+        DR.Close()
+        Cierra_Coneccion()
+        TxtTotalImp.Text = MontoConIGV(TxtNetoImp.Text, 0, 1, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the client's sales-note lines (pending ones, or all for credit and debit notes) in the
+    ''' grid that holds the IdODetalle column.
+    ''' </summary>
+    Private Sub Buscar()
+        Dim Da As New SqlClient.SqlDataAdapter("exec TORVEREX_Ventaocdetalle_BuscarPorFacturar @Cliente,@Empresa,@Obra,@IdPer,@NroOCObra,@Moneda,@Tipo", Conn)
+        Da.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Obra", If(VELTEVIK_Obra, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@IdPer", Val(TxtIdPer.Text))
+        Da.SelectCommand.Parameters.AddWithValue("@NroOCObra", TxtNroNV.Text)
+        Da.SelectCommand.Parameters.AddWithValue("@Moneda", If(zmoneda, ""))
+        Da.SelectCommand.Parameters.AddWithValue("@Tipo", If(zTipo, ""))
+        Dim Dt As New DataTable
+        Abre_Coneccion(False)
+        Da.SelectCommand.Connection = Conn
+        Try
+            Da.Fill(Dt)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        If Not IsNothing(IdODetalle) AndAlso Not IsNothing(IdODetalle.DataGridView) Then
+            IdODetalle.DataGridView.DataSource = Dt
+        End If
+    End Sub
+
+    ' The amount with tax follows the net amount typed.
+    Private Sub TxtNetoImp_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNetoImp.LostFocus
+        If IsNumeric(TxtNetoImp.Text) = False Then TxtNetoImp.Text = 0
+        TxtTotalImp.Text = CDbl(MontoConIGV(TxtNetoImp.Text, 0, 1, 0)).ToString("N" & wDecimalesMoneda)
+    End Sub
+
 End Class

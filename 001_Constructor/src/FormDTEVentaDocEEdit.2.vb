@@ -494,4 +494,35 @@ Partial Public Class FormDTEVentaDocEEdit
 
     End Sub
 
+    ''' <summary>
+    ''' Checks the line, recomputes it and saves it, as the twin line screen does. Guides (52),
+    ''' and notes 56 and 61 may carry a zero quantity or price.
+    ''' </summary>
+    Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+        If TxtNombre.Text.Trim = "" Then
+            MsgBox("Debe agregar Nombre del Item.")
+            Exit Sub
+        End If
+        If IsNumeric(TxtCantidad.Text) Then
+            If (CDbl(TxtCantidad.Text) = 0) And (wtipodoc <> "52" And wtipodoc <> "61" And wtipodoc <> "56") Then
+                MsgBox("Debe agregar Cantidad valida distinta de 0.")
+                Exit Sub
+            End If
+        Else
+            MsgBox("Cantidad No es un numero valido.")
+            Exit Sub
+        End If
+        If IsNumeric(TxtPrecio.Text) Then
+            If (CDbl(TxtPrecio.Text) = 0) And (wtipodoc <> "52" And wtipodoc <> "61" And wtipodoc <> "56") Then
+                MsgBox("Debe agregar Precio valido distinta de 0.")
+                Exit Sub
+            End If
+        Else
+            MsgBox("Precio No es un numero valido.")
+            Exit Sub
+        End If
+        Calcula()
+        Grabar()
+    End Sub
+
 End Class

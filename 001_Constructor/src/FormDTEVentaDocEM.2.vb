@@ -32,7 +32,7 @@ Partial Public Class FormDTEVentaDocEM
     ''' Releases memory through ClearMemory when the form closes; nothing else is saved or closed
     ''' here.
     ''' </summary>
-    Private Sub FormECompraDoc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormECompraDoc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
     ''' <summary>
@@ -102,7 +102,7 @@ Partial Public Class FormDTEVentaDocEM
 
     End Sub
 
-    Private Sub FormECompraDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormECompraDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Llena Doc DTE
         DTparDoc = ParamObtenerDocumentosDTE()
 

@@ -518,8 +518,8 @@ Partial Public Class FormDTEVentaDocEM
         ' Suma 10000 with tolerance 1 allows 100, so Neto 8000 + Exento 1950 = 9950 passes. When
         ' Suma is 0, any difference is flagged. Math.Round rounds halves to even, so 2.5 becomes
         ' 2.
-        If Math.Abs(Math.Round(TxtNeto.Text) + Math.Round(TxtExento.Text) - Math.Round(TxtSuma.Text)) > (Math.Round(TxtSuma.Text) * xRangoTolerancia) / 100 Then
-            LblTotales.Text = "Totales NO coinciden. " + CStr(Math.Round(TxtNeto.Text) + Math.Round(TxtExento.Text)) + " // " + CStr(Math.Round(TxtSuma.Text))
+        If Math.Abs(Math.Round(CDbl(TxtNeto.Text)) + Math.Round(CDbl(TxtExento.Text)) - Math.Round(CDbl(TxtSuma.Text))) > (Math.Round(CDbl(TxtSuma.Text)) * xRangoTolerancia) / 100 Then
+            LblTotales.Text = "Totales NO coinciden. " + CStr(Math.Round(CDbl(TxtNeto.Text)) + Math.Round(CDbl(TxtExento.Text))) + " // " + CStr(Math.Round(CDbl(TxtSuma.Text)))
         Else
             ' The specific tax is checked only when the totals already agree, so the label shows
             ' at most one warning.
@@ -553,7 +553,7 @@ Partial Public Class FormDTEVentaDocEM
         If leer.Read = True Then
             ' Same tolerance rule, based on TxtEspecifico. Example: 500 with tolerance 2 allows
             ' 10. When TxtEspecifico is 0, any nonzero line sum is a mismatch.
-            If Math.Abs(Math.Round(TxtEspecifico.Text) - IIf(DBNull.Value.Equals(leer("SumaImp")) = True, 0, leer("SumaImp"))) > (Math.Round(TxtEspecifico.Text) * xRangoTolerancia) / 100 Then
+            If Math.Abs(Math.Round(CDbl(TxtEspecifico.Text)) - IIf(DBNull.Value.Equals(leer("SumaImp")) = True, 0, leer("SumaImp"))) > (Math.Round(CDbl(TxtEspecifico.Text)) * xRangoTolerancia) / 100 Then
                 Verifica_Especifico = False
             Else
                 Verifica_Especifico = True

@@ -116,7 +116,7 @@ Partial Public Class FormDTEVentaDocEM
                 If VELTEVIK_Empresa = "TORVEREX" Then
                     For Each filx As DataGridViewRow In DGVRecursos.Rows
                         If CInt(filx.Cells(1).Value) > 0 Then
-                            EXPORTA_CONTABILIDAD_TORVEREX()
+                            EXPORTA_CONTABILIDAD()
                             Exit For
                         End If
                     Next

@@ -2,13 +2,13 @@ Option Compare Text
 Partial Public Class FormEAvancePpto
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormEAvancePpto_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormEAvancePpto_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         
     End Sub
-    Private Sub FormEAvancePpto_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormEAvancePpto_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Call ClearMemory()
     End Sub
-    Private Sub FormEAvancePpto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormEAvancePpto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ButtonSalBodega.Text = "Nueva S." & VELTEVIK_AliasBodega
         MOD_AccionActual = VELTEVIK_AccionActual
         ' TxtIdAvance must be filled before Inicia_campos runs, because Inicia_campos reads it to

@@ -196,7 +196,7 @@ Partial Public Class FormEAvancePptoA
         ' The quantity is copied into shared state because the save reads it from there, not from
         ' the text box.
         ZcantAvance = TxtCantAAreaToda.Text
-        GRABA_AVANCETODAS()
+        Grabar_Avance()
         ActulizaGrillaRec_TodaElArea()
         ' Resetting to zero means a second click without a new quantity is rejected by the check
         ' above instead of saving the same advance again.

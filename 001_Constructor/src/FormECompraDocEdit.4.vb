@@ -261,7 +261,7 @@ Partial Public Class FormECompraDocEdit
     ''' The shared VELTEVIK_ variables are reset before the dialog opens. A cancelled dialog therefore
     ''' writes an empty unit and factor 0, not values left over from an earlier lookup.
     ''' </summary>
-    Private Sub ButtonAyudaUniEmbalaje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyudaUniEmbalaje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaUniEmbalaje.Click
         Dim f As New FormBUniEmbalaje
         VELTEVIK_varstr1 = ""
         VELTEVIK_varnum1 = 0
@@ -277,7 +277,7 @@ Partial Public Class FormECompraDocEdit
     End Sub
 
 
-    Private Sub ButtonAyudaRecurso1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyudaRecurso1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaRecurso1.Click
         Dim f As New FormBComprasOCRecursos
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
@@ -317,15 +317,15 @@ Partial Public Class FormECompraDocEdit
     End Sub
 
 
-    Private Sub TxtCantidad_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtCantidad_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad.LostFocus
         Call Calcula()
     End Sub
 
-    Private Sub TxtPrecioMoneda_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPrecioMoneda_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPrecioMoneda.LostFocus
         Call Calcula()
     End Sub
 
-    Private Sub TxtDescDet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDescDet_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescDet.LostFocus
         Call Calcula()
     End Sub
 
@@ -361,7 +361,7 @@ Partial Public Class FormECompraDocEdit
         End Try
     End Sub
 
-    Private Sub ButtonAyudaImpuesto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyudaImpuesto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaImpuesto.Click
         Dim f As New FormBImpEspecifico
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
@@ -382,7 +382,7 @@ Partial Public Class FormECompraDocEdit
     ''' This button and ButtonAyudaImpCuentaA fill the same box from different pickers; the last one
     ''' chosen wins.
     ''' </summary>
-    Private Sub ButtonAyudaImpCuenta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyudaImpCuenta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaImpCuenta.Click
         Dim f As New FormEPlanCuenta
         VELTEVIK_varstr1 = ""
         VELTEVIK_AccionActual = "Seleccionar"
@@ -390,7 +390,7 @@ Partial Public Class FormECompraDocEdit
         Me.TxtImpuestoCuenta.Text = VELTEVIK_varstr1
     End Sub
 
-    Private Sub ButtonAyudaImpCuentaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyudaImpCuentaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaImpCuentaA.Click
         Dim f As New FormBCuentasContables
         VELTEVIK_varstr1 = ""
         VELTEVIK_AccionActual = "Seleccionar"

@@ -6,7 +6,6 @@ Partial Public Class FormECompraOC
 
     Public WithEvents TxtEstadoAprobado As System.Windows.Forms.TextBox
 
-    Private WithEvents bs As BindingSource
 
     ''' <summary>
     ''' Activated fires every time the form regains focus, not only when it opens, so the detail

@@ -4,15 +4,15 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class FormEComprasgestion
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormEComprasgestion_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormEComprasgestion_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
     End Sub
 
-    Private Sub FormEComprasgestion_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormEComprasgestion_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormEComprasgestion_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormEComprasgestion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         MOD_AccionActual = VELTEVIK_AccionActual
         ' The id must also be in place before Inicia_campos, which loads the class list only for a

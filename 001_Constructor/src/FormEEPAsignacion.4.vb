@@ -343,13 +343,6 @@ Partial Public Class FormEEPAsignacion
         calcularcambio()
     End Sub
 
-    ''' <summary>
-    ''' Results of the last rate lookup. They keep their previous values when the lookup returns no
-    ''' row.
-    ''' </summary>
-    Private parEmpresa,
-    parDoc,
-    CambioAMonedaEmp As Object
 
     Private Sub calcularcambio()
         If TxtMoneda.Text <> "" Then

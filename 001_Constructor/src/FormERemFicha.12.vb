@@ -216,7 +216,7 @@ Partial Public Class FormERemFicha
     Private Sub calcula_Indem()
 
         Dim ufanterior As String = "01/" & ComboMes.Text & "/" & TxtAno.Text
-        ufanterior = DateAdd(DateInterval.Day, -1, ufanterior)
+        ufanterior = DateAdd(DateInterval.Day, -1, CDate(ufanterior))
 
         Dim parauf As Double = ObtieneValorMoneda(VELTEVIK_Fecha, "UF")
 

@@ -133,4 +133,92 @@ Partial Public Class FormERemFicha
     ''' </summary>
     Public IdFichaPago As Integer
 
+    ''' <summary>
+    ''' Binds Grilla to the rows of the procedure (Cliente, Empresa and the file's number) and, when
+    ''' Llave is not 0, puts the grid on the row whose Campo holds it.
+    ''' </summary>
+    Private Sub Llena_Grilla(ByVal Grilla As DataGridView, ByVal Procedimiento As String, ByVal Campo As String, ByVal Llave As Long)
+        Dim BS As New BindingSource
+        Dim DT As New DataTable
+        Call Abre_Coneccion(False)
+        Dim DA As New SqlClient.SqlDataAdapter("exec " & Procedimiento & " @Cliente, @Empresa, @NFicha", Conn)
+        DA.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        DA.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        DA.SelectCommand.Parameters.AddWithValue("@NFicha", TxtNficha.Text & "")
+        Try
+            DA.Fill(DT)
+            BS.DataSource = DT
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Call Cierra_Coneccion()
+        Grilla.AutoGenerateColumns = False
+        Grilla.DataSource = BS
+        If Llave <> 0 And DT.Columns.Contains(Campo) Then
+            Dim i As Integer = BS.Find(Campo, Llave)
+            BS.Position = i
+            If i >= 0 Then Grilla.FirstDisplayedScrollingRowIndex = i
+        End If
+    End Sub
+
+    Private Sub Llena_Detalle_GrillaCargas()
+        Llena_Grilla(DVDcargas, "TORVEREX_RemCargas_Buscar", "IdCarga", 0)
+    End Sub
+
+    Private Sub Llena_Detalle_GrillaVaca()
+        Llena_Grilla(DGVVaca, "TORVEREX_RemFichaVacaciones_Buscar", "IdVaca", 0)
+    End Sub
+
+    Private Sub Llena_GrillaAPV()
+        Llena_Grilla(DGVApv, "TORVEREX_RemFichaApv_Buscar", "IdremApv", KeyBuscarApv)
+    End Sub
+
+    Private Sub BuscarContrato()
+        Llena_Grilla(DGVContrato, "TORVEREX_RemContratoCabeza_Buscar", "IdContrato", 0)
+    End Sub
+
+    Private Sub BuscarPrestamos()
+        Llena_Grilla(DGVPrestamos, "TORVEREX_RemPrestamos_Buscar", "ID", KeyBuscarPres)
+    End Sub
+
+    ''' <summary>
+    ''' Number of family allowances (cargas) in force at the system date.
+    ''' </summary>
+    Private Sub Suma()
+        Dim Total As Integer = 0
+        For Each Fila As DataGridViewRow In DVDcargas.Rows
+            If Fila.IsNewRow Then Continue For
+            Dim Desde As Object = Fila.Cells("VigenciaDesde").Value
+            Dim Hasta As Object = Fila.Cells("VigenciaHasta").Value
+            If IsDate(Desde) AndAlso CDate(Desde) > VELTEVIK_Fecha Then Continue For
+            If IsDate(Hasta) AndAlso CDate(Hasta) < VELTEVIK_Fecha Then Continue For
+            Total = Total + 1
+        Next
+        TxtTotalCargas.Text = Total
+    End Sub
+
+    ''' <summary>
+    ''' Days of vacation taken: the sum of the Dias of the vacation lines.
+    ''' </summary>
+    Private Sub SumaVacaciones()
+        Dim Total As Double = 0
+        For Each Fila As DataGridViewRow In DGVVaca.Rows
+            If Fila.IsNewRow Then Continue For
+            If IsNumeric(Fila.Cells("Dias").Value) Then Total = Total + CDbl(Fila.Cells("Dias").Value)
+        Next
+        TxtDiasVacaTomados.Text = Total
+    End Sub
+
+    ''' <summary>
+    ''' The settlement must exist before its document is built: a new one is generated (saved), an
+    ''' existing one has its variables brought up to date.
+    ''' </summary>
+    Private Sub Generar()
+        If Val(TxtidContratof.Text) = 0 Then
+            grabarFiniquito()
+        Else
+            actualizavariablesfiniquito()
+        End If
+    End Sub
+
 End Class

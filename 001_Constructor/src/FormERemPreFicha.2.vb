@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class FormERemPreFicha
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormERemPreFicha_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormERemPreFicha_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblRut.Text = VELTEVIK_NombreIdPersona
         lblComuna.Text = VELTEVIK_NombreNivel3
         lblProvincia.Text = VELTEVIK_NombreNivel2
@@ -47,7 +47,7 @@ Partial Public Class FormERemPreFicha
         SumaVacaciones()
     End Sub
    
-    Private Sub FormERemPreFicha_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormERemPreFicha_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
     Private Sub Inicia_campos()

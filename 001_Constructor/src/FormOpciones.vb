@@ -97,4 +97,117 @@ Partial Public Class FormOpciones
     ''' that state.
     ''' </summary>
     Private Pais As String
+    ''' <summary>
+    ''' Name of an account of the chart (mplancuenta) of the year of VELTEVIK_Fecha; "" when unknown.
+    ''' </summary>
+    Private Function Nombre_Cuenta(ByVal Cuenta As String) As String
+        Nombre_Cuenta = ""
+        If Cuenta.Trim = "" Then Exit Function
+        Call Abre_Coneccion(False)
+        Dim Comando As New SqlClient.SqlCommand("exec TORVEREX_mplancuenta_editar @Cliente,@Empresa,@Ano,@Cuenta", Conn)
+        Comando.Parameters.AddWithValue("@Cliente", "" & VELTEVIK_Cliente)
+        Comando.Parameters.AddWithValue("@Empresa", "" & VELTEVIK_Empresa)
+        Comando.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
+        Comando.Parameters.AddWithValue("@Cuenta", Cuenta)
+        Dim resp As SqlClient.SqlDataReader = Comando.ExecuteReader
+        If resp.Read Then Nombre_Cuenta = IIf(IsDBNull(resp.Item("Nombre")), "", resp.Item("Nombre"))
+        resp.Close()
+        Call Cierra_Coneccion()
+    End Function
+
+    ''' <summary>
+    ''' Names of the accounts of the options (works, costs, invoices of advances and retentions).
+    ''' </summary>
+    Private Sub BuscarCuentas()
+        TxtNombreCuenta.Text = Nombre_Cuenta(TxtCuenta.Text)
+        TxtNombreCuentaCostos.Text = Nombre_Cuenta(TxtCuentaCostos.Text)
+        TxtNombreCuentaFacAdelantoEP.Text = Nombre_Cuenta(TxtCuentaFacAdelantoEP.Text)
+        TxtNombreCuentaFacRetencEP.Text = Nombre_Cuenta(TxtCuentaFacRetencEP.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Name of the cost centre (centro de resultado) of the options.
+    ''' </summary>
+    Private Sub BuscarCuentasC()
+        txtNombreCC.Text = ""
+        If txtCC.Text.Trim = "" Then Exit Sub
+        Dim DT As New DataTable
+        Call Abre_Coneccion(False)
+        Dim DA As New SqlClient.SqlDataAdapter("exec TORVEREX_mcresultados_buscar @Cliente,@Empresa,'Si'", Conn)
+        DA.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        DA.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        Try
+            DA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Call Cierra_Coneccion()
+        If Not DT.Columns.Contains("CResultado") Or Not DT.Columns.Contains("Descripcion") Then Exit Sub
+        For Each Fila As DataRow In DT.Rows
+            If Fila("CResultado").ToString = txtCC.Text Then txtNombreCC.Text = Fila("Descripcion").ToString
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Only the levels up to the number chosen in ComboVIRecNiv take a length.
+    ''' </summary>
+    Private Sub LlenaCamposVi()
+        Dim Niveles As Integer = Val(ComboVIRecNiv.Text)
+        Dim Cajas() As TextBox = {TxtVIRecNiv1, TxtVIRecNiv2, TxtVIRecNiv3, TxtVIRecNiv4, TxtVIRecNiv5}
+        For k As Integer = 0 To Cajas.Length - 1
+            Cajas(k).Enabled = (k < Niveles)
+            If k >= Niveles Then Cajas(k).Text = ""
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The company's default currency type: the country's currency and those it has conversions for.
+    ''' </summary>
+    Private Sub monedaempresa()
+        Dim Actual As String = cbmonedaemp.Text
+        Dim DT As New DataTable
+        Call Abre_Coneccion(False)
+        Dim DA As New SqlClient.SqlDataAdapter("exec TORVEREX_mconversionmoneda_Buscar @cliente,@empresa,'','',''", Conn)
+        DA.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente & "")
+        DA.SelectCommand.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa & "")
+        Try
+            DA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Call Cierra_Coneccion()
+        cbmonedaemp.Items.Clear()
+        If TxtMoneda.Text <> "" Then cbmonedaemp.Items.Add(TxtMoneda.Text)
+        If DT.Columns.Contains("Moneda") Then
+            For Each Fila As DataRow In DT.Rows
+                If Not cbmonedaemp.Items.Contains(Fila("Moneda").ToString) Then cbmonedaemp.Items.Add(Fila("Moneda").ToString)
+            Next
+        End If
+        cbmonedaemp.Text = Actual
+    End Sub
+
+    ''' <summary>
+    ''' The currencies of the countries (MPais) for the country's currency.
+    ''' </summary>
+    Private Sub monedapais()
+        Dim Actual As String = cbmonedaPais.Text
+        Dim DT As New DataTable
+        Try
+            Abre_Coneccion_ADM()
+            Dim DA As New SqlClient.SqlDataAdapter("exec TORVEREX_MPais_Buscar @pais", Conn)
+            DA.SelectCommand.Parameters.AddWithValue("@pais", "")
+            DA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Call Cierra_Coneccion()
+        cbmonedaPais.Items.Clear()
+        If DT.Columns.Contains("NombreMoneda") Then
+            For Each Fila As DataRow In DT.Rows
+                If Fila("NombreMoneda").ToString <> "" And Not cbmonedaPais.Items.Contains(Fila("NombreMoneda").ToString) Then cbmonedaPais.Items.Add(Fila("NombreMoneda").ToString)
+            Next
+        End If
+        cbmonedaPais.Text = Actual
+    End Sub
+
 End Class

@@ -33,4 +33,24 @@ Partial Public Class FormVIProyectoE
     ''' </summary>
     Public ClienteConCamposEspeciales As Boolean
 
+    ''' <summary>
+    ''' The project's units (products) in the chosen order, as the project view screen lists them.
+    ''' </summary>
+    Private Sub LlenaGrillaContactos()
+        Abre_Coneccion(False)
+        Dim CMD As New SqlClient.SqlDataAdapter("TORVEREX_VIProyectoDet_Buscar @IdDocumento,@Orden,@TipoDesde", Conn)
+        CMD.SelectCommand.Parameters.AddWithValue("@IdDocumento", Val(TxtIdDocumento.Text))
+        CMD.SelectCommand.Parameters.AddWithValue("@Orden", ComboOrden.Text)
+        CMD.SelectCommand.Parameters.AddWithValue("@TipoDesde", If(XIdTipodesde, ""))
+        Dim DataTable1 As New DataTable
+        Try
+            CMD.Fill(DataTable1)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Cierra_Coneccion()
+        DGVContactos.AutoGenerateColumns = False
+        DGVContactos.DataSource = DataTable1
+    End Sub
+
 End Class

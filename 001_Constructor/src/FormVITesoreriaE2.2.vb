@@ -3,13 +3,13 @@ Option Compare Text
 Partial Public Class FormVITesoreriaE2
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormVITesoreriaE2_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormVITesoreriaE2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
     End Sub
-    Private Sub FormVITesoreriaE2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormVITesoreriaE2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormVITesoreriaE2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormVITesoreriaE2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Copied before Inicia_campos and Llena_Campos, which both branch on MOD_AccionActual.
         MOD_AccionActual = VELTEVIK_AccionActual
         TxtIdTesoreria.Text = VELTEVIK_LlaveActual
@@ -77,12 +77,12 @@ Partial Public Class FormVITesoreriaE2
         txtGlosa.Text = ""
         TxtNroMovto.Text = ""
         CbTipoMov.Items.Clear()
-        CbTipoMov.Items.Add(aTipoMovto.Item(0))
-        CbTipoMov.Items.Add(aTipoMovto.Item(1))
+        CbTipoMov.Items.Add(aTipoMovto(0))
+        CbTipoMov.Items.Add(aTipoMovto(1))
         ' Needs aTipoMovto to hold at least two entries; index 0 is the default movement type.
         CbTipoMov.SelectedIndex = 0
-        TxtEstado.Text = aEstadoDoc.Item(0)
-        TxtEstadoAprobado.Text = aEstadoAprobado.Item(0)
+        TxtEstado.Text = aEstadoDoc(0)
+        TxtEstadoAprobado.Text = aEstadoAprobado(0)
         TxtTotalFin.Text = 0
         TxtPagadoFin.Text = 0
         TxtSaldoFin.Text = 0
@@ -283,7 +283,7 @@ Partial Public Class FormVITesoreriaE2
 
         ' Runs after every mode and overrides the mode's setting, so the approve button depends
         ' only on the approval state.
-        If TxtEstadoAprobado.Text = aEstadoAprobado.Item(0) Then
+        If TxtEstadoAprobado.Text = aEstadoAprobado(0) Then
             ButtonAprobado.Enabled = False
         Else
             ButtonAprobado.Enabled = True

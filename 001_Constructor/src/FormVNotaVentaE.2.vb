@@ -12,7 +12,7 @@ Partial Public Class FormVNotaVentaE
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub FormECompraOC_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormECompraOC_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
 
     End Sub
 
@@ -20,14 +20,14 @@ Partial Public Class FormVNotaVentaE
     ''' Corrige_EstadoLinea runs before ClearMemory on every close, whether the order was saved or
     ''' not.
     ''' </summary>
-    Private Sub FormECompraOC_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormECompraOC_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Corrige_EstadoLinea()
         ClearMemory()
     End Sub
 
 
-    Private Sub FormECompraOC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormECompraOC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The shared VELTEVIK_ values are taken once, on load. Anything that changes them later does
         ' not reach this form's fields.
         MOD_AccionActual = VELTEVIK_AccionActual

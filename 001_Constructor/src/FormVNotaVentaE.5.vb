@@ -512,5 +512,452 @@ Partial Public Class FormVNotaVentaE
 
     End Sub
 
+    ''' <summary>
+    ''' Recomputes the note's header totals from its lines, in the database.
+    ''' </summary>
+    Private Sub Suma()
+        Try
+            Abre_Coneccion(False)
+            Dim Comando As New SqlCommand
+            Comando.CommandText = "exec TORVEREX_Ventaoccabeza_Suma @Cliente, @Empresa, @IdOCabeza"
+            Comando.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+            Comando.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+            Comando.Parameters.AddWithValue("@IdOCabeza", Val(TxtIdOCabeza.Text))
+            Comando.Connection = Conn
+            Comando.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch Ex As Exception
+            Cierra_Coneccion()
+            MsgBox(Ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The payment terms stored on the client record for TxtIdPer, or "" when none.
+    ''' </summary>
+    Private Function Lee_FormaPago() As String
+        Dim dr As SqlDataReader
+        Abre_Coneccion(False)
+        Dim SQLCm As SqlCommand = New SqlCommand
+        SQLCm.CommandText = "exec TORVEREX_mperproveedores_Editar @cliente,@empresa,@idper"
+        SQLCm.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
+        SQLCm.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
+        SQLCm.Parameters.AddWithValue("@idper", TxtIdPer.Text)
+        SQLCm.Connection = Conn
+        dr = SQLCm.ExecuteReader
+        If dr.Read Then
+            Lee_FormaPago = IIf(DBNull.Value.Equals(dr("FormaPago")), "", dr("FormaPago"))
+        Else
+            Lee_FormaPago = ""
+        End If
+        dr.Close()
+        Cierra_Coneccion()
+    End Function
+
+    ''' <summary>
+    ''' Writes the payment terms in TxtFormaPago to the client record for TxtIdPer.
+    ''' </summary>
+    Private Sub Grabar_FormaPago()
+        Abre_Coneccion(False)
+        Dim SqlCm As SqlCommand = New SqlCommand
+        SqlCm.CommandText = "exec TORVEREX_mperproveedores_GrabarFormaPago @cliente,@empresa,@idper,@formapago"
+        SqlCm.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
+        SqlCm.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
+        SqlCm.Parameters.AddWithValue("@idper", TxtIdPer.Text)
+        SqlCm.Parameters.AddWithValue("@formapago", TxtFormaPago.Text)
+        SqlCm.Connection = Conn
+        SqlCm.ExecuteNonQuery()
+        Cierra_Coneccion()
+    End Sub
+
+    ''' <summary>
+    ''' Shows in TxtCambio the rate of the currency in TxtMoneda on the emission date, or 1 when
+    ''' there is no currency, no rate, or the company-currency rate is negative.
+    ''' </summary>
+    Private Sub calcularcambio()
+        If TxtMoneda.Text = "" Then
+            TxtCambio.Text = 1
+            Exit Sub
+        End If
+        Abre_Coneccion(False)
+        Dim cmd As New SqlCommand
+        cmd.CommandText = "exec TORVEREX_calculacambiomoneda_seleccionar @Cliente,@Empresa,@Moneda,@Fecha"
+        cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+        cmd.Parameters.AddWithValue("@Moneda", TxtMoneda.Text)
+        cmd.Parameters.AddWithValue("@Fecha", CStr(DTPFEmision.Value))
+        cmd.Connection = Conn
+        Dim dr As SqlDataReader = cmd.ExecuteReader
+        Dim Hay As Boolean = dr.Read
+        If Hay Then
+            parDoc = IIf(DBNull.Value.Equals(dr("parDoc")), "", dr("parDoc"))
+            CambioAMonedaEmp = IIf(DBNull.Value.Equals(dr("CombioAMonedaEmp")), "", dr("CombioAMonedaEmp"))
+        End If
+        dr.Close()
+        Cierra_Coneccion()
+        If Not Hay Or Val(CambioAMonedaEmp) < 0 Or Val(parDoc & "") = 0 Then
+            TxtCambio.Text = 1
+        Else
+            TxtCambio.Text = CDbl(parDoc).ToString("N5")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the signed-in user's name as the requester and loads the lines.
+    ''' </summary>
+    Private Sub Llena_Solicita()
+        Abre_Coneccion(False)
+        Dim cm As New SqlCommand
+        cm.CommandText = "exec TORVEREX_admin_usuarios_Editar @Cliente, @Usuario"
+        cm.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        cm.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
+        cm.Connection = Conn
+        Dim dr As SqlDataReader = cm.ExecuteReader
+        If dr.Read = True Then
+            TxtSolicita.Text = IIf(System.DBNull.Value.Equals(dr.Item("Nombre")), "", dr.Item("Nombre"))
+        End If
+        dr.Close()
+        Cierra_Coneccion()
+        Llena_Detalle()
+    End Sub
+
+    Private Sub ButtonRecBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecBorrar.Click
+        If IsNothing(DGVRecursos.CurrentCell) OrElse Not DGVRecursos.CurrentCell.Selected Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        ' A line already invoiced keeps its invoices; they must be removed first.
+        If Val(DGVRecursos.Item("CantCompra", DGVRecursos.CurrentCell.RowIndex).Value & "") <> 0 Or Val(DGVRecursos.Item("TotalCompra", DGVRecursos.CurrentCell.RowIndex).Value & "") <> 0 Then
+            MsgBox("Registro con Facturas. Debe eliminarlas para continuar.")
+            Exit Sub
+        End If
+        KeyBuscar = DGVRecursos.Item("IdODetalle", DGVRecursos.CurrentCell.RowIndex).Value
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim Comm1 As New SqlCommand("TORVEREX_Ventaocdetalle_Eliminar", Conn)
+            Comm1.CommandType = CommandType.StoredProcedure
+            Comm1.Parameters.Add("@IdODetalle", SqlDbType.BigInt).Value = DGVRecursos.Item("IdODetalle", DGVRecursos.CurrentCell.RowIndex).Value
+            Comm1.Parameters.Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            Comm1.Parameters.Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            Comm1.Parameters.Add("@Usuario", SqlDbType.VarChar, 20).Value = VELTEVIK_Usuario
+            Comm1.Parameters.Add("@fecha", SqlDbType.VarChar, 10).Value = VELTEVIK_Fecha
+            Comm1.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        Graba_Notas("Nota de Venta", CLng(Val(TxtIdOCabeza.Text)), "Modif.Rec.", "Elimina Producto de Nota de Venta Nº" + TxtNroOCObra.Text + " Obra:" + txtObra.Text)
+        WModif_Detalle = False
+        Suma()
+        Llena_Detalle()
+        Llena_Campos()
+        TxtEstadoAprobado.Text = aEstadoAprobado(0)
+        ButtonAprobado.Enabled = False
+        Borra_Aprobadores(aTipoDocAprobadores(26), Val(TxtIdOCabeza.Text))
+    End Sub
+
+    Private Sub ButtonRecTerminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecTerminar.Click
+        If IsNothing(DGVRecursos.CurrentCell) OrElse Not DGVRecursos.CurrentCell.Selected Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        KeyBuscar = DGVRecursos.Item("IdODetalle", DGVRecursos.CurrentCell.RowIndex).Value
+        If DGVRecursos.Item("EstadoLinea", DGVRecursos.CurrentCell.RowIndex).Value & "" = aEstadoLinea(0) Then
+            If MsgBox("¿ Esta seguro de dar por Terminada la linea ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Else
+            If MsgBox("¿ Esta seguro de dejar Pendiente la linea ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        End If
+        Abre_Coneccion(False)
+        Dim Comm1 As New SqlCommand("TORVEREX_Ventaocdetalle_Terminar", Conn)
+        Comm1.CommandType = CommandType.StoredProcedure
+        Comm1.Parameters.Add("@IdODetalle", SqlDbType.BigInt).Value = KeyBuscar
+        Try
+            Comm1.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        Suma()
+        Llena_Detalle()
+        Llena_Campos()
+    End Sub
+
+    Private Sub ButtonNotas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNotas.Click
+        Dim f As New FormEAuditoria
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Nota de Venta"
+        VELTEVIK_LlaveActual2 = Val(TxtIdOCabeza.Text)
+        VELTEVIK_LlaveActual3 = ""
+        VELTEVIK_LlaveActual4 = ""
+        f.ShowDialog()
+    End Sub
+
+    Private Sub ButtonAdjuntos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAdjuntos.Click
+        If Val(TxtIdOCabeza.Text) = 0 Then
+            MsgBox("Debe Grabar Documento")
+            Exit Sub
+        End If
+        Dim f As New FormEAdjuntos
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Nota de Venta"
+        VELTEVIK_LlaveActual2 = Val(TxtIdOCabeza.Text)
+        f.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Sends the note to its approvers: records them, mails them, and leaves the note sent.
+    ''' </summary>
+    Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnviar.Click
+        If TxtEstadoOC.Text = aEstadoDoc(2) Then
+            MsgBox("Documento Terminado. Debe cambiar de estado para continuar.")
+            Exit Sub
+        End If
+        If TxtEstadoAprobado.Text = aEstadoAprobado(2) Then
+            MsgBox("Documento Aprobado. Debe desaprobar para volver a enviar.")
+            Exit Sub
+        End If
+        Graba_Aprobadores(txtObra.Text, aTipoDocAprobadores(26), Val(TxtIdOCabeza.Text), Val(TxtTotal.Text) * Val(TxtCambio.Text))
+        Envia_Email_Aprobadores(txtObra.Text, aTipoDocAprobadores(26), "Nota de Venta", TxtNroOCObra.Text, Val(TxtIdOCabeza.Text))
+        ButtonAprobado.Enabled = True
+        TxtEstadoAprobado.Text = CHEQUEA_ESTADOAPROBADO(VELTEVIK_Cliente, VELTEVIK_Empresa, aTipoDocAprobadores(26), Val(TxtIdOCabeza.Text))
+        If TxtEstadoOC.Text = aEstadoDoc(0) Then
+            TxtEstadoOC.Text = aEstadoDoc(1)
+            Graba_Estados("Nota de Venta", Val(TxtIdOCabeza.Text), "Estado", TxtEstadoOC.Text)
+        End If
+        Grabar()
+        Graba_Notas("Nota de Venta", Val(TxtIdOCabeza.Text), "Enviar", "Envia Mail Aprobadores Nota de Venta Nº" & TxtNroOCObra.Text & " Obra:" & txtObra.Text)
+        MOD_AccionActual = "Editar"
+        MsgBox("Proceso terminado.")
+    End Sub
+
+    Private Sub ButtonAyudaPersona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPersona.Click
+        Dim f As New FormBPersonas
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = "Cliente"
+        VELTEVIK_LlaveActual3 = TxtRut.Text
+        f.ShowDialog()
+        TxtIdPer.Text = VELTEVIK_varnum1
+        TxtRut.Text = VELTEVIK_varstr1
+        TxtNombre.Text = VELTEVIK_varstr2
+        TxtIdAtencion.Text = 0
+        TxtAtencion.Text = ""
+        TxtSucursal.Text = 0
+        TxtNombreSucursal.Text = ""
+        If TxtFormaPago.Text = "" Then
+            TxtFormaPago.Text = Lee_FormaPago()
+        End If
+    End Sub
+
+    Private Sub ButtonAyudaAtencion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaAtencion.Click
+        Dim f As New FormBContactos
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_varnum2 = 0
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = TxtIdPer.Text
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtIdAtencion.Text = VELTEVIK_varnum1
+        TxtSucursal.Text = VELTEVIK_varnum2
+        TxtAtencion.Text = VELTEVIK_varstr1
+        TxtNombreSucursal.Text = ""
+        If Val(TxtSucursal.Text) <> 0 Then
+            Abre_Coneccion(False)
+            Dim Comando As New SqlCommand
+            Comando.CommandText = "exec TORVEREX_mpersucursales_editar @Sucursal"
+            Comando.Parameters.AddWithValue("@Sucursal", TxtSucursal.Text)
+            Comando.Connection = Conn
+            Dim Lector As SqlDataReader = Comando.ExecuteReader
+            If Lector.Read Then
+                TxtNombreSucursal.Text = IIf(DBNull.Value.Equals(Lector.Item("Descripcion")), "", Lector.Item("Descripcion"))
+            Else
+                TxtSucursal.Text = 0
+            End If
+            Lector.Close()
+            Cierra_Coneccion()
+        Else
+            TxtSucursal.Text = 0
+        End If
+    End Sub
+
+    Private Sub ButtonAyudaMoneda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaMoneda.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 12
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtMoneda.Text = VELTEVIK_varstr1
+        calcularcambio()
+    End Sub
+
+    Private Sub ButtonAyudaFormaPago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaFormaPago.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_LlaveActual = 13
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtFormaPago.Text = VELTEVIK_varstr1
+        ' The due date moves by the days of the payment terms chosen.
+        DTPFechaVence.Value = CALCULA_FVENCE(DTPFEmision.Value, DTPFEmision.Value, DTPFechaVence.Value, VELTEVIK_varnum1)
+    End Sub
+
+    Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRut.LostFocus
+        If TxtRut.Text = "" Then Exit Sub
+        If VELTEVIK_Pais = "Chile" Then
+            TxtRut.Text = Mid("00000000", 1, 10 - Len(TxtRut.Text)) & TxtRut.Text
+        End If
+        Abre_Coneccion(False)
+        Dim Comando As New SqlCommand
+        Comando.CommandText = "exec TORVEREX_mpersonas_editar @Cliente, @Empresa, '', @Rut"
+        Comando.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        Comando.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        Comando.Parameters.AddWithValue("@Rut", TxtRut.Text)
+        Comando.Connection = Conn
+        Dim Lector As SqlDataReader = Comando.ExecuteReader
+        If Lector.Read Then
+            TxtIdPer.Text = IIf(DBNull.Value.Equals(Lector.Item("IdPer")), "", Lector.Item("IdPer"))
+            TxtNombre.Text = IIf(DBNull.Value.Equals(Lector.Item("Nombre")), "", Lector.Item("Nombre"))
+        Else
+            MsgBox("Cliente No existe.")
+            TxtIdPer.Text = 0
+            TxtNombre.Text = ""
+        End If
+        Lector.Close()
+        Cierra_Coneccion()
+        If TxtFormaPago.Text = "" Then
+            TxtFormaPago.Text = Lee_FormaPago()
+        End If
+    End Sub
+
+    ' The VAT typed by hand gives the total with the net and exempt amounts.
+    Private Sub TxtIva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIva.LostFocus
+        TxtTotal.Text = (Val(TxtNeto.Text) + Val(TxtExento.Text) + Val(TxtIva.Text)).ToString("N2")
+    End Sub
+
+    Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
+        If Val(TxtIdOCabeza.Text) = 0 Then
+            MsgBox("Debe Grabar Documento")
+            Exit Sub
+        End If
+        Try
+            Dim NReporting As New Reporting(VELTEVIK_Cliente)
+            If TxtEstadoAprobado.Text = aEstadoAprobado(2) Then
+                NReporting.BuscaReporte(VELTEVIK_Empresa, "Imp_NotaVentaCF")
+            Else
+                NReporting.BuscaReporte(VELTEVIK_Empresa, "Imp_NotaVentaSF")
+            End If
+            Dim Parametros As ArrayList = New ArrayList
+            Dim ParamItem As List(Of String)
+            ParamItem = New List(Of String)
+            ParamItem.Add("Empresa") : ParamItem.Add(VELTEVIK_Empresa) : ParamItem.Add(False)
+            Parametros.Add(ParamItem)
+            ParamItem = New List(Of String)
+            ParamItem.Add("IdOCabeza") : ParamItem.Add(TxtIdOCabeza.Text) : ParamItem.Add(False)
+            Parametros.Add(ParamItem)
+            NReporting.CargaParametros(Parametros)
+            NReporting.ShowDialog()
+        Catch Ex As Exception
+            MsgBox(Ex.Message.ToString)
+        End Try
+    End Sub
+
+    Private Sub ButtonEstado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEstado.Click
+        Dim f As New FormEEstados
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Nota de Venta"
+        VELTEVIK_LlaveActual2 = Val(TxtIdOCabeza.Text)
+        VELTEVIK_LlaveActual3 = Val(TxtNroOCObra.Text)
+        f.ShowDialog()
+    End Sub
+
+    Private Sub ButtonAprobado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAprobado.Click
+        Dim Maprob As New FormEEstadosAprob
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = aTipoDocAprobadores(26)
+        VELTEVIK_LlaveActual2 = Val(TxtIdOCabeza.Text)
+        VELTEVIK_LlaveActual3 = Val(TxtNroOCObra.Text)
+        VELTEVIK_LlaveActual4 = IIf(TxtEstadoOC.Text = "Terminado", "No", "Si")
+        VELTEVIK_LlaveActual5 = ""
+        VELTEVIK_varstr1 = TxtEstadoAprobado.Text
+        Maprob.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
+                TxtEstadoAprobado.Text = VELTEVIK_varstr1
+                Graba_Notas("Nota de Venta", Val(TxtIdOCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " + TxtEstadoAprobado.Text + ". " + "Nota de Venta Nº" + TxtNroOCObra.Text + " " + "Obra:" + txtObra.Text)
+            End If
+        Else
+            TxtEstadoAprobado.Text = CHEQUEA_ESTADOAPROBADO(VELTEVIK_Cliente, VELTEVIK_Empresa, aTipoDocAprobadores(26), Val(TxtIdOCabeza.Text))
+        End If
+        Grabar()
+    End Sub
+
+    ' After any of the multiple selections the lines, totals and header are reloaded and the
+    ' note goes back to waiting for approval.
+    Private Sub Recarga_TrasSeleccion()
+        Suma()
+        Llena_Detalle()
+        Llena_Campos()
+        TxtEstadoAprobado.Text = aEstadoAprobado(0)
+        ButtonAprobado.Enabled = False
+        Borra_Aprobadores(aTipoDocAprobadores(26), Val(TxtIdOCabeza.Text))
+    End Sub
+
+    Private Sub ButtonLlenarPptoMult_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLlenarPptoMult.Click
+        Dim xId As Long
+        Abre_Coneccion(False)
+        Dim cm As New SqlCommand
+        cm.CommandText = "exec TORVEREX_mobras_Editar @Cliente, @Empresa, @Obra"
+        cm.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+        cm.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+        cm.Parameters.AddWithValue("@Obra", If(VELTEVIK_Obra, ""))
+        cm.Connection = Conn
+        Dim dr As SqlDataReader = cm.ExecuteReader
+        If dr.Read Then
+            xId = Val(dr.Item("IdPptoTrabajo") & "")
+            dr.Close()
+            Cierra_Coneccion()
+        Else
+            dr.Close()
+            Cierra_Coneccion()
+            MsgBox("No encontro Obra.")
+            Exit Sub
+        End If
+        Dim myform As New FormBRecursosPresupuestoOCMult
+        VELTEVIK_LlaveActual = xId
+        VELTEVIK_LlaveActual2 = TxtIdOCabeza.Text
+        VELTEVIK_LlaveActual3 = TxtCambio.Text
+        VELTEVIK_LlaveActual4 = Mid(ComboModoOC.Text, 1, 2)
+        VELTEVIK_AccionActual = "Seleccionar"
+        myform.ShowDialog()
+        Recarga_TrasSeleccion()
+    End Sub
+
+    Private Sub ButtonLlenarSRMult_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLlenarSRMult.Click
+        Dim myform As New FormBCompraSRRecursosMultOC
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = TxtIdOCabeza.Text
+        VELTEVIK_LlaveActual3 = TxtCambio.Text
+        VELTEVIK_LlaveActual4 = Mid(ComboModoOC.Text, 1, 2)
+        VELTEVIK_LlaveActual5 = False
+        VELTEVIK_LlaveActual8 = False
+        myform.ShowDialog()
+        Recarga_TrasSeleccion()
+    End Sub
+
+    Private Sub ButtonLlenarSCMult_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLlenarSCMult.Click
+        Dim myform As New FormBCompraSCRecursosMultOC
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = TxtIdOCabeza.Text
+        VELTEVIK_LlaveActual2 = TxtIdPer.Text
+        VELTEVIK_LlaveActual3 = TxtCambio.Text
+        VELTEVIK_LlaveActual4 = ComboModoOC.Text
+        VELTEVIK_LlaveActual5 = False
+        myform.ShowDialog()
+        Recarga_TrasSeleccion()
+    End Sub
 
 End Class

@@ -486,7 +486,7 @@ Partial Public Class FormVentaDocE
     End Sub
 
 
-    Private Sub DGVRecursos_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVRecursos.DoubleClick
+    Private Sub DGVRecursos_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVRecursos.DoubleClick, ButtonVerGuia.Click
         Dim vform As FormVentaDocE
         vform = New FormVentaDocE
         If Not IsNothing(DGVRecursos.CurrentCell) Then

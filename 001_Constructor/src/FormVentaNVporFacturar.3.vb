@@ -8,7 +8,7 @@ Partial Public Class FormVentaNVporFacturar
     ''' Builds every header and line in memory first and only then writes them, so a validation stop
     ''' in the loop writes nothing.
     ''' </summary>
-    Private Sub ButtonSeleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSeleccionar.Click
+    Private Sub ButtonSeleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSeleccionar.Click, ButtonFacturar.Click
         Dim rowInit As UltraGridBand = Grilla2.DisplayLayout.Bands(0)
         Dim row As UltraGridRow
         Dim llave As String

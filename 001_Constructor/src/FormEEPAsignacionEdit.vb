@@ -1,0 +1,144 @@
+Option Compare Text
+
+Imports System.Data.SqlClient
+
+''' <summary>
+''' Edits one line of a subcontract assignment tied to the site budget: area, item and resource
+''' of the budget with its quantity, price and factor.
+''' VELTEVIK_LlaveActual is the IdEPAdminDet (0 for a new line), VELTEVIK_LlaveActual2 the IdEPAdmin,
+''' VELTEVIK_LlaveActual3 the exchange rate, VELTEVIK_LlaveActual4 the contract mode and
+''' VELTEVIK_LlaveActual5 the rate to the company currency. Table EPAdminDetalle.
+''' </summary>
+Public Class FormEEPAsignacionEdit
+    Public MOD_AccionActual As String
+    Public MOD_IdEPAdmin As Long
+    Public MOD_Cambio As Double
+    Public MOD_Modo As String
+    Public MOD_CambioAMonedaEmp As Double
+
+    Private Sub FormEEPAsignacionEdit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ClearMemory()
+    End Sub
+
+    Private Sub FormEEPAsignacionEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        MOD_AccionActual = VELTEVIK_AccionActual
+        TxtIdEPAdminDet.Text = Val(VELTEVIK_LlaveActual & "")
+        MOD_IdEPAdmin = Val(VELTEVIK_LlaveActual2 & "")
+        MOD_Cambio = Val(Replace(VELTEVIK_LlaveActual3 & "", ",", "."))
+        MOD_Modo = VELTEVIK_LlaveActual4 & ""
+        MOD_CambioAMonedaEmp = Val(Replace(VELTEVIK_LlaveActual5 & "", ",", "."))
+        Inicia_campos()
+        If Val(TxtIdEPAdminDet.Text) <> 0 Then
+            Llena_Campos()
+        End If
+    End Sub
+
+    Private Sub Inicia_campos()
+        TxtIdEPAdminDet.Enabled = False
+        TxtTotAsig.Enabled = False
+        ComboTipoUbicacion.Items.Clear()
+        ComboTipoUbicacion.Items.Add("Area")
+        ComboTipoUbicacion.Items.Add("Partida")
+        ComboTipoUbicacion.Items.Add("Recurso")
+        ComboTipoUbicacion.SelectedIndex = 1
+        TxtCodigoArea.Text = ""
+        TxtPartida.Text = ""
+        TxtIdRec.Text = ""
+        TxtIdAnalisis.Text = 0
+        TxtIdDet.Text = 0
+        TxtFactor.Text = 1
+        TxtDescripcion.Text = ""
+        TxtUnidadEP.Text = ""
+        TxtCantAsig.Text = 0
+        TxtPrecio.Text = 0
+        TxtTotAsig.Text = 0
+        TxtNotas.Text = ""
+    End Sub
+
+    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
+        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
+    End Function
+
+    Private Sub Llena_Campos()
+        Abre_Coneccion(False)
+        Dim cmd As New SqlCommand("exec TORVEREX_epadmindetalle_editar @IdEPAdminDet", Conn)
+        cmd.Parameters.AddWithValue("@IdEPAdminDet", Val(TxtIdEPAdminDet.Text))
+        Dim dr As SqlDataReader = cmd.ExecuteReader()
+        If dr.Read Then
+            ComboTipoUbicacion.Text = Campo(dr, "TipoUbicacion")
+            TxtCodigoArea.Text = Campo(dr, "CodigoArea")
+            TxtPartida.Text = Campo(dr, "Partida")
+            TxtIdRec.Text = Campo(dr, "IdRec")
+            TxtIdAnalisis.Text = Val(Campo(dr, "IdAnalisis"))
+            TxtIdDet.Text = Val(Campo(dr, "IdDet"))
+            TxtFactor.Text = IIf(Val(Campo(dr, "Factor")) = 0, 1, Val(Campo(dr, "Factor")))
+            TxtDescripcion.Text = Campo(dr, "Descripcion")
+            TxtUnidadEP.Text = Campo(dr, "UnidadEP")
+            TxtCantAsig.Text = Val(Campo(dr, "CantAsig"))
+            TxtPrecio.Text = Val(Campo(dr, "Precio"))
+            TxtTotAsig.Text = Val(Campo(dr, "TotAsig"))
+            TxtNotas.Text = Campo(dr, "Notas")
+        End If
+        dr.Close()
+        Cierra_Coneccion()
+    End Sub
+
+    Private Sub Calcula_Total()
+        TxtTotAsig.Text = Math.Round(Val(TxtCantAsig.Text) * Val(TxtPrecio.Text) * IIf(Val(TxtFactor.Text) = 0, 1, Val(TxtFactor.Text)), 2)
+    End Sub
+
+    Private Sub Montos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantAsig.Leave, TxtPrecio.Leave, TxtFactor.Leave
+        Calcula_Total()
+    End Sub
+
+    Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+        If MOD_IdEPAdmin = 0 Then
+            MsgBox("Debe grabar el contrato antes de agregar lineas.")
+            Return
+        End If
+        If TxtCodigoArea.Text.Trim = "" Or TxtPartida.Text.Trim = "" Then
+            MsgBox("Debe ingresar Area y Partida del presupuesto.")
+            Return
+        End If
+        If TxtDescripcion.Text.Trim = "" Then
+            MsgBox("Debe ingresar Descripcion.")
+            Return
+        End If
+        Calcula_Total()
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_epadmindetalle_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdEPAdminDet", SqlDbType.BigInt).Value = Val(TxtIdEPAdminDet.Text)
+            cmd.Parameters.Add("@IdEPAdmin", SqlDbType.BigInt).Value = MOD_IdEPAdmin
+            cmd.Parameters.Add("@TipoUbicacion", SqlDbType.VarChar, 20).Value = ComboTipoUbicacion.Text
+            cmd.Parameters.Add("@CodigoArea", SqlDbType.VarChar, 10).Value = TxtCodigoArea.Text.Trim
+            cmd.Parameters.Add("@Partida", SqlDbType.VarChar, 15).Value = TxtPartida.Text.Trim
+            cmd.Parameters.Add("@IdDet", SqlDbType.BigInt).Value = Val(TxtIdDet.Text)
+            cmd.Parameters.Add("@IdRec", SqlDbType.VarChar, 20).Value = TxtIdRec.Text.Trim
+            cmd.Parameters.Add("@IdAnalisis", SqlDbType.BigInt).Value = Val(TxtIdAnalisis.Text)
+            cmd.Parameters.Add("@Factor", SqlDbType.Money).Value = IIf(Val(TxtFactor.Text) = 0, 1, Val(TxtFactor.Text))
+            cmd.Parameters.Add("@Descripcion", SqlDbType.VarChar, 100).Value = TxtDescripcion.Text.Trim
+            cmd.Parameters.Add("@UnidadEP", SqlDbType.VarChar, 10).Value = TxtUnidadEP.Text
+            cmd.Parameters.Add("@CantAsig", SqlDbType.Money).Value = Val(TxtCantAsig.Text)
+            cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = Val(TxtPrecio.Text)
+            cmd.Parameters.Add("@TotAsig", SqlDbType.Money).Value = Val(TxtTotAsig.Text)
+            ' The line total in the company currency, with the contract's rate.
+            cmd.Parameters.Add("@TotAsigMonedaEmp", SqlDbType.Money).Value = Math.Round(Val(TxtTotAsig.Text) * IIf(MOD_CambioAMonedaEmp = 0, 1, MOD_CambioAMonedaEmp), 2)
+            cmd.Parameters.Add("@Notas", SqlDbType.VarChar, 200).Value = TxtNotas.Text
+            Dim prmAct As SqlParameter = cmd.Parameters.Add("@IdEPAdminDetAct", SqlDbType.BigInt)
+            prmAct.Direction = ParameterDirection.Output
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+            TxtIdEPAdminDet.Text = prmAct.Value
+            Me.Close()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ButtonSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSalir.Click
+        Me.Close()
+    End Sub
+End Class

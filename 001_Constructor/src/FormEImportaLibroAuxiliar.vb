@@ -1,0 +1,112 @@
+Option Compare Text
+
+Imports System.Data.SqlClient
+Imports Microsoft.VisualBasic.FileIO
+
+''' <summary>
+''' Imports documents into an auxiliary book (purchases or sales) of a month from a ";" separated text
+''' file with a header row and the columns TipoDoc;Rut;RazonSocial;NroDoc;Fecha;Exento;Neto;IVA;Total,
+''' one TORVEREX_contlibrocabeza_Importar call per document, as the book import screens do.
+''' </summary>
+Public Class FormEImportaLibroAuxiliar
+    Private Tabla As DataTable
+
+    Private Sub FormEImportaLibroAuxiliar_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ClearMemory()
+    End Sub
+
+    Private Sub FormEImportaLibroAuxiliar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ComboLibro.Items.Clear()
+        ComboLibro.Items.Add("LC - Compras")
+        ComboLibro.Items.Add("LV - Ventas")
+        ComboLibro.SelectedIndex = 0
+        TxtAno.Text = Year(VELTEVIK_Fecha)
+        ComboMes.Items.Clear()
+        For i As Integer = 1 To 12
+            ComboMes.Items.Add(i.ToString)
+        Next
+        ComboMes.Text = Month(VELTEVIK_Fecha).ToString
+        TxtArchivo.Text = ""
+        DGVDetalle.ReadOnly = True
+        ButtonImportar.Enabled = False
+    End Sub
+
+    Private Sub ButtonArchivo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonArchivo.Click
+        OpenFileDialog1.Filter = "Archivos de texto (*.csv;*.txt)|*.csv;*.txt|Todos (*.*)|*.*"
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        TxtArchivo.Text = OpenFileDialog1.FileName
+        Tabla = New DataTable
+        For Each col As String In New String() {"TipoDoc", "Rut", "RazonSocial", "NroDoc", "Fecha", "Exento", "Neto", "IVA", "Total"}
+            Tabla.Columns.Add(col, GetType(String))
+        Next
+        Try
+            Using Parser As New TextFieldParser(TxtArchivo.Text, System.Text.Encoding.Default)
+                Parser.TextFieldType = FieldType.Delimited
+                Parser.SetDelimiters(";")
+                If Not Parser.EndOfData Then Parser.ReadFields()
+                While Not Parser.EndOfData
+                    Dim Campos As String() = Parser.ReadFields()
+                    If Campos.Length < 9 Then Continue While
+                    Tabla.Rows.Add(Campos(0).Trim, Campos(1).Trim, Campos(2).Trim, Campos(3).Trim, Campos(4).Trim,
+                                   Campos(5).Trim, Campos(6).Trim, Campos(7).Trim, Campos(8).Trim)
+                End While
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+        DGVDetalle.DataSource = Tabla
+        ButtonImportar.Enabled = (Tabla.Rows.Count > 0)
+    End Sub
+
+    Private Sub ButtonImportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportar.Click
+        If Not IsNumeric(TxtAno.Text) Or Not IsNumeric(ComboMes.Text) Then
+            MsgBox("Debe indicar año y mes.")
+            Exit Sub
+        End If
+        If CHEQUEA_PERIODO(Val(ComboMes.Text), Val(TxtAno.Text)) = False Then
+            MsgBox("Periodo cerrado.")
+            Exit Sub
+        End If
+        For Each Fila As DataRow In Tabla.Rows
+            If Not IsDate(Fila("Fecha")) Or Not IsNumeric(Fila("NroDoc")) Or Not IsNumeric(Fila("Total")) Then
+                MsgBox("Línea con datos no válidos: documento " & Fila("NroDoc") & " " & Fila("Rut"))
+                Exit Sub
+            End If
+        Next
+        Dim Libro As String = Microsoft.VisualBasic.Left(ComboLibro.Text, 2)
+        Dim Cantidad As Integer = 0
+        Try
+            Abre_Coneccion(False)
+            For Each Fila As DataRow In Tabla.Rows
+                Dim Cmd As New SqlCommand("exec TORVEREX_contlibrocabeza_Importar @Cliente,@Empresa,@Libro,@Ano,@Mes,@TipoDoc,@Rut,@RazonSocial,@NroDoc,@Fecha,@Exento,@Neto,@IVA,@Total,@Usuario", Conn)
+                Cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+                Cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+                Cmd.Parameters.AddWithValue("@Libro", Libro)
+                Cmd.Parameters.AddWithValue("@Ano", CInt(TxtAno.Text))
+                Cmd.Parameters.AddWithValue("@Mes", CInt(ComboMes.Text))
+                Cmd.Parameters.AddWithValue("@TipoDoc", Fila("TipoDoc") & "")
+                Cmd.Parameters.AddWithValue("@Rut", ChequeaRut(Fila("Rut") & "") & "")
+                Cmd.Parameters.AddWithValue("@RazonSocial", Fila("RazonSocial") & "")
+                Cmd.Parameters.AddWithValue("@NroDoc", CLng(Fila("NroDoc")))
+                Cmd.Parameters.AddWithValue("@Fecha", CDate(Fila("Fecha")))
+                Cmd.Parameters.AddWithValue("@Exento", Val(Fila("Exento") & ""))
+                Cmd.Parameters.AddWithValue("@Neto", Val(Fila("Neto") & ""))
+                Cmd.Parameters.AddWithValue("@IVA", Val(Fila("IVA") & ""))
+                Cmd.Parameters.AddWithValue("@Total", Val(Fila("Total") & ""))
+                Cmd.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
+                Cmd.ExecuteNonQuery()
+                Cantidad += 1
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Cierra_Coneccion()
+        MsgBox("Documentos importados: " & Cantidad)
+        ButtonImportar.Enabled = False
+    End Sub
+
+    Private Sub ButtonSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSalir.Click
+        Me.Close()
+    End Sub
+End Class
