@@ -1,6 +1,6 @@
 ' The program's settings (My.Settings): the connection to the database server, kept encrypted as
 ' FormLeeConeccion stores it, and the local working folder. User scope, saved by My.Settings.Save;
-' the values shipped stand in App.config.
+' the values shipped point at the database stand-in on this machine (127.0.0.1).
 Namespace My
 
     Partial Friend NotInheritable Class MySettings
@@ -14,7 +14,7 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("PPP57-52-PPP48-53-PPP53-53-PPP54-52-PPP56-52-PPP54-52-PPP56-52-PPP54-52-PPP57-52-PPP52-52-PPP57-52-PPP50-53-PPP49-53-PPP49-53-PPP")>
         Public Property TORVEREX_DireccionBD() As String
             Get
                 Return CType(Me("TORVEREX_DireccionBD"), String)
@@ -24,7 +24,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("PPP56-54-PPP57-54-PPP55-55-PPP57-55-PPP53-57-PPP54-54-PPP56-54-PPP")>
         Public Property TORVEREX_NombreBD() As String
             Get
                 Return CType(Me("TORVEREX_NombreBD"), String)
@@ -34,7 +34,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("PPP48-48-49-PPP49-48-49-PPP57-48-49-PPP49-49-49-PPP")>
         Public Property TORVEREX_UsuarioBD() As String
             Get
                 Return CType(Me("TORVEREX_UsuarioBD"), String)
@@ -44,7 +44,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("PPP48-48-49-PPP49-48-49-PPP57-48-49-PPP49-49-49-PPP")>
         Public Property TORVEREX_ClaveBD() As String
             Get
                 Return CType(Me("TORVEREX_ClaveBD"), String)

@@ -1,0 +1,35 @@
+Imports Constructor
+
+' The start of the main program: sign-in (FormAcceso through Control_Acceso against the
+' database stand-in), then the company and work (FormParametros).
+Public Class AccesoTests
+
+    <Fact>
+    Public Sub Ingreso_UsuarioSembrado_EligeEmpresaYObra()
+        Using d As New Dialogos
+            Dim f = Ingresar("demo123")
+            Assert.True(f.DialogResult = DialogResult.OK, String.Join(" | ", d.Vistos))
+            Assert.Equal("ADMIN", VELTEVIK_Usuario)
+            f.Dispose()
+
+            Dim p = ElegirEmpresaYObra()
+            Assert.Equal("EMP1", p.TxtEmpresa.Text)
+            Assert.Contains("OBRA1", p.ComboObra.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Obra"))))
+            Assert.Equal(DialogResult.OK, p.DialogResult)
+            Assert.Equal("OBRA1", VELTEVIK_Obra)
+            Assert.Empty(d.Vistos)
+            p.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Ingreso_ClaveErronea_EsRechazado()
+        Using d As New Dialogos
+            Dim f = Ingresar("otra")
+            Assert.NotEqual(DialogResult.OK, f.DialogResult)
+            Assert.Contains(d.Vistos, Function(v) v.Contains("Usuario o Clave incorrecta"))
+            f.Dispose()
+        End Using
+    End Sub
+
+End Class

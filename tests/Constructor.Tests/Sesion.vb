@@ -1,0 +1,37 @@
+Imports Constructor
+
+''' <summary>
+''' Test helper: the main program's start up to the menu, as Inicio.Main runs it, with the seeded
+''' client, user, company and work of the database stand-in.
+''' </summary>
+Public Module Sesion
+
+    Public Function Ingresar(ByVal clave As String) As FormAcceso
+        Lee_Coneccion()
+        Dim f As New FormAcceso
+        f.Show()
+        f.TxtCliente.Text = "DEMO"
+        f.TxtUsuario.Text = "ADMIN"
+        f.TxtClave.Text = clave
+        f.OK.PerformClick()
+        Return f
+    End Function
+
+    Public Function ElegirEmpresaYObra() As FormParametros
+        Dim p As New FormParametros
+        p.Show()
+        p.ButtonAyudaEmpresa.PerformClick()
+        p.OK.PerformClick()
+        Return p
+    End Function
+
+    ''' <summary>Signs in and chooses the company and work once for the tests that need a session.</summary>
+    Public Sub Iniciar()
+        If VELTEVIK_Obra <> "" Then Return
+        Using d As New Dialogos
+            Ingresar("demo123").Dispose()
+            ElegirEmpresaYObra().Dispose()
+        End Using
+    End Sub
+
+End Module
