@@ -1040,28 +1040,6 @@ Partial Public Class FormDTEVentaDocE
         Cierra_Coneccion()
     End Sub
 
-    ''' <summary>
-    ''' True when the header VELTEVIK_IdLibroCabeza has at least one detail line. The idrec value itself
-    ''' is never read.
-    ''' </summary>
-    Private Function chequea_recursos()
-        Abre_Coneccion(False)
-        Dim Comando As New SqlCommand
-        With Comando
-            ' Matches on idcabeza only, without client or company, unlike the address lookup.
-            .CommandText = String.Format("select  idrec from Ventadocdetalle where idcabeza=@IdCabeza")
-            .Parameters.AddWithValue("@IdCabeza", VELTEVIK_IdLibroCabeza)
-            .Connection = Conn
-        End With
-        Dim lee As SqlDataReader = Comando.ExecuteReader()
-
-        If lee.Read = True Then
-            Return (True)
-        Else
-            Return (False)
-        End If
-
-    End Function
 
 
 
@@ -1959,85 +1937,76 @@ Partial Public Class FormDTEVentaDocE
         End If
 
     End Sub
-    Public Sub Contabilizar()
-        If Val(VELTEVIK_IdLibroCabeza = 0) Then
+    ''' <summary>
+    ''' Stamps the document as the purchase screen stamps its own: takes a folio of the CAF when it
+    ''' has none, builds, validates and signs the DTE, sends it to the SII and keeps the track id;
+    ''' then the document goes to the books.
+    ''' </summary>
+    Private Sub btn_dtetimbrar_Click(sender As Object, e As EventArgs) Handles btn_dtetimbrar.Click
+        If Val(VELTEVIK_IdLibroCabeza & "") = 0 Then
             MsgBox("No es posible Validar Documento. Debe Grabar")
             Exit Sub
         End If
+        If DGVRecursos.Rows.Count = 0 Then
+            MsgBox("No es posible Validar Documento. Debe Agregar Detalle")
+            Exit Sub
+        End If
+        If TxtEstadoDTE.Text <> aEstadoDTE(0) Then
+            MsgBox("Documento ya fue enviado al SII")
+            Exit Sub
+        End If
+        Dim iIdTipoDoc As Long = Val(ComboTipoDoc.SelectedValue & "")
         Me.Cursor = Cursors.WaitCursor
         Try
-            Abre_Coneccion(False)
-            Dim CMD7 As New SqlCommand
-            ' The folio is written from TxtNroDoc before the document is marked as sent.
-            CMD7.CommandText = String.Format("update FE_DocCabeza set Folio = @Folio where cliente = @Cliente and  empresa = @Empresa and iddtecabeza = @IdDTECabeza")
-            CMD7.Connection = Conn
-            CMD7.Parameters.AddWithValue("@Folio", TxtNroDoc.Text)
-            CMD7.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
-            CMD7.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-            CMD7.Parameters.AddWithValue("@IdDTECabeza", VELTEVIK_IdLibroCabeza)
-            CMD7.ExecuteNonQuery()
-            Cierra_Coneccion()
-            ' The linked ledger header gets the same number only when one exists.
-            If Val(TxtIdCabeza.Text) <> 0 Then
-                GRABAR_CAMPO("NroDoc", TxtNroDoc.Text, TxtIdCabeza.Text)
-            End If
-        Catch ex As Exception
-            Me.Cursor = Cursors.Default
-            MsgBox(ex.ToString)
-            Exit Sub
-        End Try
-
-
-        ' An unsent document is reloaded so the form shows the folio just stored.
-        If TxtEstadoDTE.Text = aEstadoDTE(0) Then
-
-            Inicia_campos()
-            Llena_Campos()
-            Activa_Campos(3)
-
-        End If
-
-        Try
-            Try
-                Dim msg37652 As String
-                msg37652 = "434"
-                If msg37652.Length > 0 Then
-                    'ok
-                    ClaseFacturador.Actualiza_EstadoDTE(aEstadoDTE(2), msg37652, VELTEVIK_IdLibroCabeza)
-
-                    ' State aEstadoDTE(2) blocks the preview button's check, so preview is also
-                    ' disabled here to match.
-                    TxtEstadoDTE.Text = aEstadoDTE(2)
-                    Activa_Campos(3)
-                    btn_verificasii.Enabled = True
-                    btn_dtevalidaver.Enabled = False
-                    MsgBox("DTE Enviado a contabilidad")
-
-                Else
-                    MsgBox("No se pudo Completar el Proceso de Envio , Intente Nuevamente - COD:" & msg37652)
+            If Val(TxtNroDoc.Text) < 1 Then
+                Dim aFolio As String = ClaseFacturador.obtenerfolio(iIdTipoDoc)
+                If aFolio = "" Or aFolio = "0" Then
+                    MsgBox("No es posible obtener folio (Folios No Disponibles/Archivo CAF No Vigente)")
                     Exit Sub
                 End If
-
+                Abre_Coneccion(False)
+                Dim oComando As New SqlCommand("update FE_DocCabeza set Folio = @Folio where cliente = @Cliente and empresa = @Empresa and iddtecabeza = @IdDTECabeza", Conn)
+                oComando.Parameters.AddWithValue("@Folio", aFolio)
+                oComando.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+                oComando.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+                oComando.Parameters.AddWithValue("@IdDTECabeza", Val(VELTEVIK_IdLibroCabeza))
+                oComando.ExecuteNonQuery()
+                Cierra_Coneccion()
+                TxtNroDoc.Text = aFolio
+            End If
+            Dim aDTEGenerado As String
+            Try
+                aDTEGenerado = ClaseFacturador.contruirdte(TxtNroDoc.Text, Val(VELTEVIK_IdLibroCabeza))
             Catch ex As Exception
-                MsgBox("No es posible generar Documento Revise sus datos: " & ex.Message)
+                MsgBox("Datos de Documento Incorrecto Revise sus Datos : " & ex.Message)
                 Exit Sub
-
             End Try
-
+            Try
+                ClaseFacturador.DTE_validar(aDTEGenerado)
+            Catch ex As Exception
+                MsgBox("No es posible Validar Documento Revise sus datos: " & ex.Message)
+                Exit Sub
+            End Try
+            ClaseFacturador.DTE_Generar(aDTEGenerado)
+            ClaseFacturador.DTE_VistoBueno(iIdTipoDoc, TxtNroDoc.Text)
+            Dim aTrackId As String = ClaseFacturador.DTE_ENVIAR(iIdTipoDoc, TxtNroDoc.Text)
+            ClaseFacturador.Actualiza_EstadoDTE(aEstadoDTE(1), aTrackId, Val(VELTEVIK_IdLibroCabeza))
+            TxtEstadoDTE.Text = aEstadoDTE(1)
+            If Val(TxtIdCabeza.Text) <> 0 Then GRABAR_CAMPO("NroDoc", TxtNroDoc.Text, TxtIdCabeza.Text)
+            Graba_Notas("Doc.DTE", Val(VELTEVIK_IdLibroCabeza), "Timbrar", "Envia al SII " & ComboTipoDoc.Text & " Nº" & TxtNroDoc.Text & " Sucursal:" & TxtObra.Text)
+            Llena_Campos()
+            Activa_Campos(3)
+            MsgBox("DTE Enviado Correctamente al SII")
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox("No es posible generar Documento Revise sus datos: " & ex.Message)
+            Exit Sub
         Finally
             Me.Cursor = Cursors.Default
         End Try
-
-
-        ' Exports only when there is no ledger entry, the state is past aEstadoDTE(0), and no
-        ' header id is set.
-        If Val(TxtIdLibroCabeza.Text) = 0 And TxtEstadoDTE.Text <> aEstadoDTE(0) And Val(TxtIdCabeza.Text) = 0 Then
+        If Val(TxtIdLibroCabeza.Text) = 0 And Val(TxtIdCabeza.Text) = 0 Then
             EXPORTA_CONTABILIDAD()
         End If
-
-    End Sub
-    Private Sub btn_dtetimbrar_Click(sender As Object, e As EventArgs) Handles btn_dtetimbrar.Click
-        Me.Contabilizar()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles imprimirdte.Click

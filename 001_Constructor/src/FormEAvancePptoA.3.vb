@@ -176,7 +176,6 @@ Partial Public Class FormEAvancePptoA
 
         ' Columns are created only when n is 0, so the first call must pass 0 and later reloads
         ' must not. Otherwise Columns.Add throws DuplicateNameException for names already present.
-        ' tabla must already hold a DataTable, since Clear runs before this.
         If n = 0 Then
             tabla.Columns.Add("IdAvanceDet", GetType(Int64))
             tabla.Columns.Add("IdAvance", GetType(Int64))

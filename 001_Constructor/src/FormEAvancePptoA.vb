@@ -122,7 +122,7 @@ Partial Public Class FormEAvancePptoA
     ''' This is a public field, so code outside the form can replace the table or share the same
     ''' instance. Rows changed through any holder of the reference are the same rows seen here.
     ''' </summary>
-    Public tabla As DataTable
+    Public tabla As New DataTable
 
     ''' <summary>
     ''' These Z fields are public and writable by other code. This class gives them no defaults
@@ -296,7 +296,7 @@ Partial Public Class FormEAvancePptoA
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        Llena_Campos(0)
+        Llena_Campos(1)
         Suma()
     End Sub
 
@@ -315,7 +315,7 @@ Partial Public Class FormEAvancePptoA
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        Llena_Campos(0)
+        Llena_Campos(1)
         Suma()
     End Sub
 
@@ -328,7 +328,7 @@ Partial Public Class FormEAvancePptoA
     Private Sub ButtonUtil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUtil.Click
         Dim f As New FormUtilAvancePpto
         f.ShowDialog()
-        Llena_Campos(0)
+        Llena_Campos(1)
         Suma()
     End Sub
 

@@ -1834,7 +1834,7 @@ Partial Public Class FormECompraDocEdit
         TxtFactor.Text = 1
         TxtCantidad.Text = 1.ToString("N5")
         TxtPrecioMoneda.Text = xValor.ToString("N5")
-        TxtPrecio.Text = (xValor * IIf(wcambio = 0, 1, wcambio)).ToString("N5")
+        TxtPrecio.Text = (xValor * CDbl(IIf(wcambio = 0, 1, wcambio))).ToString("N5")
         TxtSubTot.Text = TxtPrecio.Text
         Calcula()
     End Sub

@@ -136,7 +136,7 @@ Public Class FormEConciliacion
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.SelectedRows
-                Dim cmd As New SqlClient.SqlCommand("TORVEREX_contmovtodetalle_Conciliar", Conn)
+                Dim cmd As New SqlClient.SqlCommand("TORVEREX_contmovtodetalle_ActualizaConciliacion", Conn)
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.Parameters.Add("@IdMovtoDet", SqlDbType.BigInt).Value = Fila.Cells("IdMovtoDet").Value
                 cmd.Parameters.Add("@IdCCabeza", SqlDbType.BigInt).Value = IIf(Conciliar, MOD_IdCCabeza, 0)

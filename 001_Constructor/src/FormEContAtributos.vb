@@ -3,9 +3,9 @@ Option Compare Text
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Per user of the client, the voucher movement types (aTipoMovto) the user may not use (table
-''' ContTipoMovtoAtrib). A checked type is left out of the voucher screens' type list, as their
-''' BuscarAtrib reads it.
+''' Per user of the client (admin_usuarios), the voucher movement types (aTipoMovto) the user may
+''' not use (table ContTipoMovtoAtrib). A checked type is left out of the voucher screens' type list,
+''' as their BuscarAtrib reads it.
 ''' </summary>
 Public Class FormEContAtributos
     Private Tabla As DataTable
@@ -25,24 +25,44 @@ Public Class FormEContAtributos
     End Sub
 
     Private Sub Buscar()
+        ' One row per user of the client, with the four flags off until a stored row says otherwise.
         Tabla = New DataTable
+        Tabla.Columns.Add("Usuario", GetType(String))
+        For i As Integer = 0 To 3
+            Tabla.Columns.Add(aTipoMovto(i), GetType(Boolean))
+        Next
+        Dim Usuarios As New DataTable
+        Dim Limites As New DataTable
         Abre_Coneccion(False)
-        Dim da As New SqlDataAdapter("exec TORVEREX_ContTipoMovtoAtrib_Buscar @Cliente", Conn)
-        da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        Dim daU As New SqlDataAdapter("select Usuario from admin_usuarios where CodigoCliente = @Cliente", Conn)
+        daU.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        Dim daL As New SqlDataAdapter("exec TORVEREX_ContTipoMovtoAtrib_Buscar @Cliente", Conn)
+        daL.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         Try
-            da.Fill(Tabla)
+            daU.Fill(Usuarios)
+            daL.Fill(Limites)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
-        ' Missing flags count as "allowed", so the check boxes never hold DBNull.
-        For Each Fila As DataRow In Tabla.Rows
+        For Each U As DataRow In Usuarios.Rows
+            Dim Fila As DataRow = Tabla.NewRow
+            Fila("Usuario") = U("Usuario").ToString
             For i As Integer = 0 To 3
-                If Tabla.Columns.Contains(aTipoMovto(i)) AndAlso DBNull.Value.Equals(Fila(aTipoMovto(i))) Then Fila(aTipoMovto(i)) = False
+                Fila(aTipoMovto(i)) = False
             Next
+            For Each L As DataRow In Limites.Rows
+                If L("Usuario").ToString = Fila("Usuario").ToString Then
+                    For i As Integer = 0 To 3
+                        If Limites.Columns.Contains(aTipoMovto(i)) AndAlso Not DBNull.Value.Equals(L(aTipoMovto(i))) Then Fila(aTipoMovto(i)) = CBool(L(aTipoMovto(i)))
+                    Next
+                End If
+            Next
+            Tabla.Rows.Add(Fila)
         Next
+        Tabla.AcceptChanges()
         DGVUsuarios.DataSource = Tabla
-        If DGVUsuarios.Columns.Contains("Usuario") Then DGVUsuarios.Columns("Usuario").ReadOnly = True
+        DGVUsuarios.Columns("Usuario").ReadOnly = True
         DGVUsuarios.Refresh()
     End Sub
 

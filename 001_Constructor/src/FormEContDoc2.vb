@@ -160,4 +160,116 @@ Partial Public Class FormEContDoc2
         Cierra_Coneccion()
     End Sub
 
+    Private Sub ButtonAdjuntos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAdjuntos.Click
+        Dim formulario As New FormEAdjuntos
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Libro Cont."
+        VELTEVIK_LlaveActual2 = Val(TxtIdLibroCabeza.Text)
+        formulario.MOD_EDITA = IIf(ButtonGrabar.Enabled Or ButtonEditar.Enabled, "Si", "No")
+        formulario.MOD_ELIMINA = IIf(ButtonEliminar.Enabled, "Si", "No")
+        formulario.ShowDialog()
+    End Sub
+
+    Private Sub ButtonNotas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNotas.Click
+        Dim formulario As New FormEAuditoria
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Libro Cont."
+        VELTEVIK_LlaveActual2 = Val(TxtIdLibroCabeza.Text)
+        formulario.ShowDialog()
+    End Sub
+
+    Private Sub ButtonAyudaPersona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPersona.Click
+        Dim formulario As New FormBPersonas
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual3 = TxtRut.Text
+        VELTEVIK_varnum1 = 0
+        formulario.ShowDialog()
+        If Val(VELTEVIK_varnum1 & "") <> 0 Then
+            TxtIdPer.Text = VELTEVIK_varnum1
+            TxtRut.Text = VELTEVIK_varstr1
+            TxtNombre.Text = VELTEVIK_varstr4
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The person of the Rut typed, from Personas.
+    ''' </summary>
+    Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRut.LostFocus
+        If TxtRut.Text.Trim = "" Then Exit Sub
+        Abre_Coneccion(False)
+        Dim comando As New SqlCommand("exec TORVEREX_mpersonas_buscarrut @Cliente1,@Empresa,0,@Rut", Conn)
+        comando.Parameters.AddWithValue("@Cliente1", VELTEVIK_Cliente & "")
+        comando.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        comando.Parameters.AddWithValue("@Rut", TxtRut.Text.Trim)
+        Dim leer As SqlDataReader = comando.ExecuteReader()
+        If leer.Read Then
+            TxtIdPer.Text = IIf(DBNull.Value.Equals(leer("IdPer")), "0", leer("IdPer"))
+            TxtNombre.Text = IIf(DBNull.Value.Equals(leer("RazonSocial")), "", leer("RazonSocial"))
+        Else
+            TxtIdPer.Text = "0"
+            TxtNombre.Text = ""
+            MsgBox(VELTEVIK_NombreIdPersona & " no existe en Personas.")
+        End If
+        leer.Close()
+        Cierra_Coneccion()
+    End Sub
+
+    Private Sub ButtonRecEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecEditar.Click
+        EditarLinea()
+    End Sub
+
+    Private Sub ButtonRecBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecBorrar.Click
+        If IsNothing(DGVClases.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_contlibrodetalle_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cmd.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cmd.Parameters.Add("@IdLibroCabeza", SqlDbType.BigInt).Value = Val(TxtIdLibroCabeza.Text)
+            cmd.Parameters.Add("@IdLibroDetalle", SqlDbType.BigInt).Value = Val(DGVClases.Item("IdLibroDetalle", DGVClases.CurrentCell.RowIndex).Value & "")
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+            Graba_Notas("Libro Cont.", Val(TxtIdLibroCabeza.Text), "Modif.Rec.", "Elimina linea de " + ComboTipoDoc.Text + " Nº" + TxtNroDoc.Text + " NroCorr:" + TxtNroCorr.Text)
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        KeyBuscar = 0
+        Llena_Campos()
+        Calcula_Totales()
+    End Sub
+
+    ''' <summary>
+    ''' The document in the ledger's standard format (Imp_LibroContable).
+    ''' </summary>
+    Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
+        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim vista As New FormInformes
+        Try
+            rpt.Load(VELTEVIK_RutaInformes & "\Imp_LibroContable.rpt")
+            rpt.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
+            Dim crConnectionInfo As New CrystalDecisions.Shared.ConnectionInfo
+            For Each crtable As CrystalDecisions.CrystalReports.Engine.Table In rpt.Database.Tables
+                crConnectionInfo.ServerName = VELTEVIK_Conn_ftp
+                crConnectionInfo.DatabaseName = VELTEVIK_Conn_bdatos
+                crConnectionInfo.UserID = VELTEVIK_Conn_usuario
+                crConnectionInfo.Password = VELTEVIK_Conn_clave
+                Dim crtableLogoninfo As CrystalDecisions.Shared.TableLogOnInfo = crtable.LogOnInfo
+                crtableLogoninfo.ConnectionInfo = crConnectionInfo
+                crtable.ApplyLogOnInfo(crtableLogoninfo)
+                crtable.Location = VELTEVIK_Conn_bdatos & ".dbo." & crtable.Name
+            Next
+            rpt.SetParameterValue("@IdlibroCabeza", TxtIdLibroCabeza.Text)
+            vista.CrystalReportViewer1.ReportSource = rpt
+            vista.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class

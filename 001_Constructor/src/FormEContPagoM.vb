@@ -314,4 +314,41 @@ Partial Public Class FormEContPagoM
         Cierra_Coneccion()
     End Sub
 
+    Private Sub DGVBuscar_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVBuscar.CellFormatting  'Permite formatear los DataGrid
+        Dim nombreCol = DGVBuscar.Columns(e.ColumnIndex).Name
+        Try
+            ' The search grid also formats its TotalDebe and TotalHaber columns.
+            If nombreCol = "Debe1" Or nombreCol = "Haber1" Or nombreCol = "TotalDebe" Or nombreCol = "TotalHaber" Then
+                If Not IsDBNull(e.Value) Or e.Value.ToString() <> "" Then
+                    e.Value = CDbl(e.Value).ToString("N" & VELTEVIK_DecimalesMoneda)
+                    e.FormattingApplied = True
+                End If
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub DGVCuentas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVCuentas.CellFormatting
+        'Permite formatear los DataGrid
+        Dim nombreCol = DGVCuentas.Columns(e.ColumnIndex).Name
+        Try
+            If nombreCol = "Debe" Or nombreCol = "Haber" Then
+
+                ' A DBNull value gives "" from ToString, so it skips formatting. Nothing or
+                ' non-numeric text throws in CDbl or ToString, and the empty Catch leaves the cell
+                ' unformatted.
+                If Not IsDBNull(e.Value) Or e.Value.ToString() <> "" Then
+                    ' With VELTEVIK_DecimalesMoneda = 2, 1234.5 is shown as "1,234.50", using the
+                    ' current culture's separators.
+                    e.Value = CDbl(e.Value).ToString("N" & VELTEVIK_DecimalesMoneda)
+                    e.FormattingApplied = True
+                End If
+
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
 End Class

@@ -175,7 +175,7 @@ Public Class FormEPersonas
             Abre_Coneccion(False)
             Dim cmd As New SqlClient.SqlCommand("TORVEREX_mpersonas_Eliminar", Conn)
             cmd.CommandType = CommandType.StoredProcedure
-            cmd.Parameters.Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cmd.Parameters.Add("@cliente1", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
             cmd.Parameters.Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
             cmd.Parameters.Add("@idper", SqlDbType.BigInt).Value = Val(TxtIdPer.Text)
             cmd.ExecuteNonQuery()

@@ -72,10 +72,6 @@ Partial Public Class FormERecursos
         ComboBienServ.Items.Add("Bien")
         ComboBienServ.Items.Add("Servicio")
         ComboBienServ.SelectedIndex = 0
-        ComboImputable.Items.Clear()
-        ComboImputable.Items.Add("Si")
-        ComboImputable.Items.Add("No")
-        ComboImputable.SelectedIndex = 0
         txt_descrec.Text = ""
         PanelCambiaRecurso.Visible = False
         PanelCambiaUnidad.Visible = False
@@ -103,7 +99,6 @@ Partial Public Class FormERecursos
             TxtPCostoPromedio.Text = IIf(IsDBNull(Dr("PCostoPromedio")), 0, Dr("PCostoPromedio"))
             ComboBienServ.Text = IIf(IsDBNull(Dr("BienServ")), "Bien", Dr("BienServ"))
             ComboTipo.Text = IIf(IsDBNull(Dr("Tipo")), "", Dr("Tipo"))
-            ComboImputable.Text = IIf(IsDBNull(Dr("Imputable")), "Si", Dr("Imputable"))
             CHKComprable.Checked = (IIf(IsDBNull(Dr("Comprable")), "Si", Dr("Comprable")) = "Si")
             CHKVendible.Checked = (IIf(IsDBNull(Dr("Vendible")), "No", Dr("Vendible")) = "Si")
             ChkReceta.Checked = (IIf(IsDBNull(Dr("Receta")), "No", Dr("Receta")) = "Si")
@@ -219,7 +214,6 @@ Partial Public Class FormERecursos
             Cmd.Parameters.Add("@tipocosto", SqlDbType.VarChar, 20).Value = ComboTipoCosto.Text
             Cmd.Parameters.Add("@bienserv", SqlDbType.VarChar, 20).Value = ComboBienServ.Text
             Cmd.Parameters.Add("@tipo", SqlDbType.VarChar, 20).Value = ComboTipo.Text
-            Cmd.Parameters.Add("@imputable", SqlDbType.VarChar, 2).Value = ComboImputable.Text
             Cmd.Parameters.Add("@comprable", SqlDbType.VarChar, 2).Value = IIf(CHKComprable.Checked, "Si", "No")
             Cmd.Parameters.Add("@vendible", SqlDbType.VarChar, 2).Value = IIf(CHKVendible.Checked, "Si", "No")
             Cmd.Parameters.Add("@receta", SqlDbType.VarChar, 2).Value = IIf(ChkReceta.Checked, "Si", "No")

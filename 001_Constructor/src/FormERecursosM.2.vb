@@ -141,7 +141,7 @@ Partial Public Class FormERecursosM
         End If
     End Sub
 
-    Private Sub btnCodigo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCodigo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCodigo.Click
         Dim _FormBProductosMX As FormBProductosMX = New FormBProductosMX()
         VELTEVIK_LlaveActual = 99
         _FormBProductosMX.ShowDialog()

@@ -157,10 +157,10 @@ Partial Public Class FormVCotizacionaE
     ''' </summary>
     Private Sub Llena_Campos()
         Abre_Coneccion(False)
-        Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacioncabeza_Editar @Cliente, @Empresa, @IdCotCabeza", Conn)
+        Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacioncabeza_Editar @Cliente, @Empresa, @IdCotizacion", Conn)
         Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        Cmd.Parameters.AddWithValue("@IdCotCabeza", Val(TxtIdCotizacion.Text))
+        Cmd.Parameters.AddWithValue("@IdCotizacion", Val(TxtIdCotizacion.Text))
         Dim Dr As SqlClient.SqlDataReader = Cmd.ExecuteReader
         If Dr.Read Then
             For i As Integer = 0 To Dr.FieldCount - 1
@@ -212,10 +212,10 @@ Partial Public Class FormVCotizacionaE
     Private Sub Llena_Detalle()
         Dim Dt As New DataTable
         Abre_Coneccion(False)
-        Dim Da As New SqlClient.SqlDataAdapter("exec TORVEREX_VentaCotizacionDetalle_Buscar @Cliente,@Empresa,@IdCotCabeza", Conn)
+        Dim Da As New SqlClient.SqlDataAdapter("exec TORVEREX_VentaCotizacionDetalle_Buscar @Cliente,@Empresa,@IdCotizacion", Conn)
         Da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         Da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        Da.SelectCommand.Parameters.AddWithValue("@IdCotCabeza", Val(TxtIdCotizacion.Text))
+        Da.SelectCommand.Parameters.AddWithValue("@IdCotizacion", Val(TxtIdCotizacion.Text))
         Try
             Da.Fill(Dt)
         Catch ex As Exception
@@ -233,20 +233,32 @@ Partial Public Class FormVCotizacionaE
         End If
     End Sub
 
-    ' Conditions the quotation may carry, with its own marked.
+    ' Conditions the quotation may carry (the conditions list), with its own marked Seleccionado.
     Private Sub Llena_Condiciones()
         Dim Dt As New DataTable
+        Dim DtCot As New DataTable
         Abre_Coneccion(False)
-        Dim Da As New SqlClient.SqlDataAdapter("exec TORVEREX_VentaCotizacionCondiciones_Buscar @Cliente,@Empresa,@IdCotCabeza", Conn)
+        Dim Da As New SqlClient.SqlDataAdapter("exec TORVEREX_VentaCotizacionCond_Buscar @Cliente,@Empresa", Conn)
         Da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         Da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        Da.SelectCommand.Parameters.AddWithValue("@IdCotCabeza", Val(TxtIdCotizacion.Text))
+        Dim DaCot As New SqlClient.SqlDataAdapter("exec TORVEREX_VentaCotizacionCondiciones_Buscar @Cliente,@Empresa,@IdCotizacion", Conn)
+        DaCot.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        DaCot.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        DaCot.SelectCommand.Parameters.AddWithValue("@IdCotizacion", Val(TxtIdCotizacion.Text))
         Try
             Da.Fill(Dt)
+            If Val(TxtIdCotizacion.Text) <> 0 Then DaCot.Fill(DtCot)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
+        Dt.Columns.Add("Seleccionado", GetType(String))
+        For Each Fila As DataRow In Dt.Rows
+            Fila("Seleccionado") = "No"
+            If Dt.Columns.Contains("IdCondicion") And DtCot.Columns.Contains("IdCondicion") Then
+                If DtCot.Select("IdCondicion = " & Val(Fila("IdCondicion") & "")).Length > 0 Then Fila("Seleccionado") = "Si"
+            End If
+        Next
         DGVCondiciones.DataSource = Dt
     End Sub
 
@@ -269,7 +281,6 @@ Partial Public Class FormVCotizacionaE
             Dim Cmd As New SqlClient.SqlCommand("TORVEREX_VentaCotizacioncabeza_Grabar", Conn)
             Cmd.CommandType = CommandType.StoredProcedure
             With Cmd.Parameters
-                .Add("@IdCotCabeza", SqlDbType.BigInt).Value = Val(TxtIdCotizacion.Text)
                 .Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
                 .Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
                 .Add("@Obra", SqlDbType.VarChar, 10).Value = TxtObra.Text
@@ -292,15 +303,17 @@ Partial Public Class FormVCotizacionaE
                 .Add("@Vendedor", SqlDbType.VarChar, 20).Value = ComboVendedor.Text
                 .Add("@Usuario", SqlDbType.VarChar, 20).Value = VELTEVIK_Usuario
             End With
-            Dim Act As New SqlClient.SqlParameter("@IdCotCabezaAct", SqlDbType.BigInt)
-            Act.Direction = ParameterDirection.Output
+            ' A new quotation (id 0) comes back with the id it was given.
+            Dim Act As New SqlClient.SqlParameter("@IdCotizacion", SqlDbType.BigInt)
+            Act.Direction = ParameterDirection.InputOutput
+            Act.Value = Val(TxtIdCotizacion.Text)
             Cmd.Parameters.Add(Act)
             Cmd.ExecuteNonQuery()
             If Not IsDBNull(Act.Value) AndAlso Val(Act.Value & "") <> 0 Then TxtIdCotizacion.Text = Act.Value
             For Each Fila As DataGridViewRow In DGVCondiciones.Rows
                 If Fila.IsNewRow Then Continue For
-                Dim CmdC As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacionCondiciones_Grabar @IdCotCabeza,@IdCondicion,@Seleccionado", Conn)
-                CmdC.Parameters.AddWithValue("@IdCotCabeza", Val(TxtIdCotizacion.Text))
+                Dim CmdC As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacionCondiciones_Grabar @IdCotizacion,@IdCondicion,@Seleccionado", Conn)
+                CmdC.Parameters.AddWithValue("@IdCotizacion", Val(TxtIdCotizacion.Text))
                 CmdC.Parameters.AddWithValue("@IdCondicion", Val(Fila.Cells("idCondicion").Value & ""))
                 CmdC.Parameters.AddWithValue("@Seleccionado", IIf(Fila.Cells("Sel").Value = True, "Si", "No"))
                 CmdC.ExecuteNonQuery()
@@ -316,10 +329,10 @@ Partial Public Class FormVCotizacionaE
     Private Sub Suma()
         Try
             Abre_Coneccion(False)
-            Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacioncabeza_Suma @Cliente, @Empresa, @IdCotCabeza", Conn)
+            Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacioncabeza_Suma @Cliente, @Empresa, @IdCotizacion", Conn)
             Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-            Cmd.Parameters.AddWithValue("@IdCotCabeza", Val(TxtIdCotizacion.Text))
+            Cmd.Parameters.AddWithValue("@IdCotizacion", Val(TxtIdCotizacion.Text))
             Cmd.ExecuteNonQuery()
             Cierra_Coneccion()
         Catch ex As Exception
@@ -423,10 +436,10 @@ Partial Public Class FormVCotizacionaE
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Try
             Abre_Coneccion(False)
-            Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacioncabeza_Eliminar @Cliente,@Empresa,@IdCotCabeza", Conn)
+            Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacioncabeza_Eliminar @Cliente,@Empresa,@IdCotizacion", Conn)
             Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-            Cmd.Parameters.AddWithValue("@IdCotCabeza", Val(TxtIdCotizacion.Text))
+            Cmd.Parameters.AddWithValue("@IdCotizacion", Val(TxtIdCotizacion.Text))
             Cmd.ExecuteNonQuery()
             Cierra_Coneccion()
         Catch ex As Exception
@@ -446,9 +459,9 @@ Partial Public Class FormVCotizacionaE
             Abre_Coneccion(False)
             Dim Cmd As New SqlClient.SqlCommand("TORVEREX_VentaCotizacioncabeza_Duplicar", Conn)
             Cmd.CommandType = CommandType.StoredProcedure
-            Cmd.Parameters.Add("@IdCotCabeza", SqlDbType.BigInt).Value = Val(TxtIdCotizacion.Text)
+            Cmd.Parameters.Add("@IdCotizacion", SqlDbType.BigInt).Value = Val(TxtIdCotizacion.Text)
             Cmd.Parameters.Add("@Usuario", SqlDbType.VarChar, 20).Value = VELTEVIK_Usuario
-            Dim Act As New SqlClient.SqlParameter("@IdCotCabezaAct", SqlDbType.BigInt)
+            Dim Act As New SqlClient.SqlParameter("@IdCotizacionAct", SqlDbType.BigInt)
             Act.Direction = ParameterDirection.Output
             Cmd.Parameters.Add(Act)
             Cmd.ExecuteNonQuery()
@@ -528,8 +541,8 @@ Partial Public Class FormVCotizacionaE
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Try
             Abre_Coneccion(False)
-            Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacionDetalle_Eliminar @IdCotDetalle", Conn)
-            Cmd.Parameters.AddWithValue("@IdCotDetalle", Val(DGVRecursos.Item("IdCotizacionDet", DGVRecursos.CurrentCell.RowIndex).Value & ""))
+            Dim Cmd As New SqlClient.SqlCommand("exec TORVEREX_VentaCotizacionDetalle_Eliminar @IdCotizacionDet", Conn)
+            Cmd.Parameters.AddWithValue("@IdCotizacionDet", Val(DGVRecursos.Item("IdCotizacionDet", DGVRecursos.CurrentCell.RowIndex).Value & ""))
             Cmd.ExecuteNonQuery()
             Cierra_Coneccion()
         Catch ex As Exception
@@ -559,7 +572,7 @@ Partial Public Class FormVCotizacionaE
             Abre_Coneccion(False)
             Dim Cmd As New SqlClient.SqlCommand("TORVEREX_VentaCotizacionDetalle_duplicarUnLinea", Conn)
             Cmd.CommandType = CommandType.StoredProcedure
-            Cmd.Parameters.Add("@IdCotDetalle", SqlDbType.BigInt).Value = Val(DGVRecursos.Item("IdCotizacionDet", DGVRecursos.CurrentCell.RowIndex).Value & "")
+            Cmd.Parameters.Add("@IdCotizacionDet", SqlDbType.BigInt).Value = Val(DGVRecursos.Item("IdCotizacionDet", DGVRecursos.CurrentCell.RowIndex).Value & "")
             Cmd.Parameters.Add("@lineas", SqlDbType.Int).Value = Val(TxtLineas.Text)
             Cmd.ExecuteNonQuery()
             Cierra_Coneccion()
@@ -658,7 +671,7 @@ Partial Public Class FormVCotizacionaE
             ParamItem.Add("Empresa") : ParamItem.Add(VELTEVIK_Empresa) : ParamItem.Add(False)
             Parametros.Add(ParamItem)
             ParamItem = New List(Of String)
-            ParamItem.Add("IdCotCabeza") : ParamItem.Add(TxtIdCotizacion.Text) : ParamItem.Add(False)
+            ParamItem.Add("IdCotizacion") : ParamItem.Add(TxtIdCotizacion.Text) : ParamItem.Add(False)
             Parametros.Add(ParamItem)
             NReporting.CargaParametros(Parametros)
             NReporting.ShowDialog()

@@ -17,7 +17,7 @@ Partial Module ModuloConstructor
         Dim cmd As New SqlCommand
         ' The text has no placeholders, so String.Format returns it unchanged. The values travel
         ' only as parameters.
-        cmd.CommandText = String.Format("exec TORVEREX_Admin_TipoDoc_Editar @TipoDoc", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_Admin_TipoDoc_Editar @TipoDoc")
         cmd.Parameters.AddWithValue("@TipoDoc", If(TipoDoc, ""))
         ' CommandTimeout is in seconds, so 15000 allows about 4 hours 10 minutes before a timeout.
         cmd.CommandTimeout = 15000
@@ -63,7 +63,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_Admin_TipoDoc_Editar @TipoDoc", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_Admin_TipoDoc_Editar @TipoDoc")
         cmd.Parameters.AddWithValue("@TipoDoc", If(vTipoDoc, ""))
         cmd.CommandTimeout = 15000
         cmd.Connection = Conn
@@ -87,7 +87,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_Admin_TipoDoc_Editar @TipoDoc", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_Admin_TipoDoc_Editar @TipoDoc")
         cmd.Parameters.AddWithValue("@TipoDoc", If(vtipodoc, ""))
         cmd.CommandTimeout = 15000
         cmd.Connection = Conn
