@@ -19,13 +19,13 @@ Public NotInheritable Class Dialogos
         reloj.Start()
     End Sub
 
+    ' One window a tick, the last one opened, once it is showing: a window still loading may be the
+    ' owner of the message box in front of it.
     Private Sub Cerrar(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.Modal AndAlso Not previos.Contains(f) Then
-                Vistos.Add(f.GetType().Name & ": " & Texto(f))
-                f.Close()
-            End If
-        Next
+        Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not previos.Contains(x))
+        If f Is Nothing Then Return
+        Vistos.Add(f.GetType().Name & ": " & Texto(f))
+        f.Close()
     End Sub
 
     ' A message box keeps its message in a private field; other windows show their caption.
