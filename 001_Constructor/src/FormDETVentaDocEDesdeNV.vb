@@ -66,11 +66,11 @@ Partial Public Class FormDETVentaDocEDesdeNV
     Friend WithEvents TxtTotalImp As System.Windows.Forms.TextBox
     Friend WithEvents TxtNetoImp As System.Windows.Forms.TextBox
 
-    Private Sub FormECompraDocEdit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormECompraDocEdit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormECompraDocEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormECompraDocEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MOD_AccionActual = VELTEVIK_AccionActual
         MOD_LlaveActual = VELTEVIK_LlaveActual
         MOD_LlaveActual2 = VELTEVIK_LlaveActual2
