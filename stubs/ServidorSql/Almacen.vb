@@ -50,6 +50,13 @@ Public Class Almacen
     Public ColumnasTabla As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
     Public ColumnasProc As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
     Public ClaveTabla As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    ' Another name of a table; per table, the column a procedure parameter of another name stands
+    ' for; per procedure, the column each argument of an exec stands for, in order; per numbering
+    ' procedure, the column it answers and the table column it numbers on.
+    Public AliasTabla As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    Public AliasColumna As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
+    Public ParametrosProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+    Public SiguienteProc As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
 
@@ -57,6 +64,8 @@ Public Class Almacen
     ' one (TORVEREX_admin_usuarios_Inicio, admin_Usuarios from Abre_Coneccion), so they live in the
     ' administration database whichever database the connection is in.
     Public Function ObtenTabla(ByVal baseDatos As String, ByVal nombre As String) As Tabla
+        Dim otro As String = Nothing
+        If AliasTabla.TryGetValue(nombre, otro) Then nombre = otro
         If nombre.StartsWith("admin", StringComparison.OrdinalIgnoreCase) Then baseDatos = BaseAdministracion
         Dim tablas As Dictionary(Of String, Tabla) = Nothing
         If Not Bases.TryGetValue(baseDatos, tablas) Then
@@ -80,6 +89,10 @@ Public Class Almacen
     ' Schema lines:  tabla <Name>: Col [type], Col [type]...
     '                proc <Procedure>: Col [type], ...
     '                clave <Table>: Col
+    '                alias <Name>: <Table>                    (another name of the table)
+    '                alias <Table>: param=Col, ...            (a procedure parameter that stands for a column)
+    '                parametros <Procedure>: Col, Col, ...    (what each argument of an exec stands for, in order; blank: none)
+    '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
     Public Sub CargaEsquema(ByVal ruta As String)
@@ -94,6 +107,26 @@ Public Class Almacen
             Select Case cabeza(0).ToLowerInvariant()
                 Case "clave"
                     ClaveTabla(cabeza(1)) = resto.Trim()
+                Case "alias"
+                    If resto.Contains("=") Then
+                        Dim cols As Dictionary(Of String, String) = Nothing
+                        If Not AliasColumna.TryGetValue(cabeza(1), cols) Then
+                            cols = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                            AliasColumna(cabeza(1)) = cols
+                        End If
+                        For Each parte In resto.Split(","c)
+                            Dim p() As String = parte.Split("="c)
+                            If p.Length = 2 Then cols(p(0).Trim()) = p(1).Trim()
+                        Next
+                    Else
+                        AliasTabla(cabeza(1)) = resto.Trim()
+                    End If
+                Case "parametros"
+                    ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
+                Case "siguiente"
+                    Dim p() As String = resto.Split("="c)
+                    Dim destino() As String = p(1).Trim().Split("."c)
+                    SiguienteProc(cabeza(1)) = New String() {p(0).Trim(), destino(0), destino(1)}
                 Case "tabla", "proc"
                     Dim destino = If(cabeza(0).ToLowerInvariant() = "tabla", ColumnasTabla, ColumnasProc)
                     Dim cols As List(Of String()) = Nothing
@@ -108,6 +141,24 @@ Public Class Almacen
                         cols.Add(New String() {p(0), If(p.Length > 1, p(1).ToLowerInvariant(), "nvarchar")})
                     Next
             End Select
+        Next
+        ' What the schema says under another name of a table counts for the table.
+        For Each a In AliasTabla
+            Dim cols As List(Of String()) = Nothing
+            If ColumnasTabla.TryGetValue(a.Key, cols) Then
+                Dim destino As List(Of String()) = Nothing
+                If Not ColumnasTabla.TryGetValue(a.Value, destino) Then
+                    destino = New List(Of String())
+                    ColumnasTabla(a.Value) = destino
+                End If
+                For Each c In cols
+                    If Not destino.Exists(Function(x) String.Equals(x(0), c(0), StringComparison.OrdinalIgnoreCase)) Then destino.Add(c)
+                Next
+            End If
+            Dim clave As String = Nothing
+            If ClaveTabla.TryGetValue(a.Key, clave) AndAlso Not ClaveTabla.ContainsKey(a.Value) Then ClaveTabla(a.Value) = clave
+            Dim nombres As Dictionary(Of String, String) = Nothing
+            If AliasColumna.TryGetValue(a.Key, nombres) AndAlso Not AliasColumna.ContainsKey(a.Value) Then AliasColumna(a.Value) = nombres
         Next
     End Sub
 

@@ -1,7 +1,7 @@
 ' Stand-in for SQL Server (the statements): reads TORVEREX_<Table>_<Verb> procedure calls and plain
-' SELECT/INSERT/UPDATE/DELETE on one table with a WHERE of col = value joined by AND, and acts on the
-' in-memory tables. What it can't read answers an empty result with the columns its select list
-' names.
+' SELECT (also joined by UNION)/INSERT/UPDATE/DELETE on one table with a WHERE of col = value
+' joined by AND, and acts on the in-memory tables. What it can't read answers an empty result with
+' the columns its select list names.
 Imports System.Globalization
 Imports System.Text
 
@@ -71,12 +71,21 @@ Public Class Interprete
         End Function
     End Class
 
-    ' A procedure argument: the column it names (the parameter name without @), its value, and
-    ' the client parameter it came from (for output parameters).
+    ' A procedure argument: the column it names (the parameter name without @), its value, the
+    ' client parameter it came from (for output parameters), whether it is an output one, and
+    ' whether an exec passed it by position (without "@name =").
     Private Class Argumento
         Public Nombre As String
         Public Valor As Object
         Public Par As Parametro
+        Public Salida As Boolean
+        Public Posicional As Boolean
+
+        ' An output parameter sent without a value only waits for an answer: it is neither
+        ' stored nor matched (an input-output one with a value is both).
+        Public Function SoloRespuesta() As Boolean
+            Return Salida AndAlso (Valor Is Nothing OrElse TypeOf Valor Is DBNull)
+        End Function
     End Class
 
     ' The statement could not be read: the caller answers an empty result.
@@ -105,7 +114,7 @@ Public Class Interprete
         SyncLock Almacen
             Dim args As New List(Of Argumento)
             For Each p In pars
-                args.Add(New Argumento With {.Nombre = p.Nombre.TrimStart("@"c), .Valor = p.Valor, .Par = p})
+                args.Add(New Argumento With {.Nombre = p.Nombre.TrimStart("@"c), .Valor = p.Valor, .Par = p, .Salida = p.Salida})
             Next
             Try
                 Procedimiento(nombre, args, resp)
@@ -121,7 +130,7 @@ Public Class Interprete
         If cabeza.Es("exec") OrElse cabeza.Es("execute") OrElse (primera AndAlso cabeza.Clase = "i"c AndAlso Not EsInicio(cabeza)) Then
             Ejecutar(s, If(cabeza.Clase = "i"c AndAlso Not EsInicio(cabeza), 0, 1), pars, resp)
         ElseIf cabeza.Es("select") Then
-            resp.Conjuntos.Add(Seleccion(s, pars))
+            resp.Conjuntos.Add(Union(s, pars))
         ElseIf cabeza.Es("insert") OrElse cabeza.Es("update") OrElse cabeza.Es("delete") Then
             Dim c As New Conjunto With {.Comando = If(cabeza.Es("insert"), CmdInsert, If(cabeza.Es("update"), CmdUpdate, CmdDelete))}
             Try
@@ -306,9 +315,10 @@ Public Class Interprete
         Dim nombre As String = NombreCompuesto(s, i, bd)
         Dim args As New List(Of Argumento)
         While Not Fin(s, i)
-            Dim a As New Argumento
+            Dim a As New Argumento With {.Posicional = True}
             If i + 1 < s.Count AndAlso s(i).Clase = "v"c AndAlso s(i + 1).Es("=") Then
                 a.Nombre = s(i).Texto.TrimStart("@"c)
+                a.Posicional = False
                 i += 2
             End If
             If s(i).Clase = "v"c AndAlso Not s(i).Texto.StartsWith("@@") Then
@@ -325,7 +335,10 @@ Public Class Interprete
                     i += 1
                 End Try
             End If
-            If Not Fin(s, i) AndAlso (s(i).Es("output") OrElse s(i).Es("out")) Then i += 1
+            If Not Fin(s, i) AndAlso (s(i).Es("output") OrElse s(i).Es("out")) Then
+                a.Salida = a.Par IsNot Nothing
+                i += 1
+            End If
             args.Add(a)
             If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1
         End While
@@ -346,6 +359,8 @@ Public Class Interprete
     Private Sub Procedimiento(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim punto As Integer = nombre.LastIndexOf("."c)
         If punto >= 0 Then nombre = nombre.Substring(punto + 1)
+        ' An RPC names the procedure as written, quoted or not: [TORVEREX_...].
+        nombre = nombre.Trim().TrimStart("["c).TrimEnd("]"c)
         Dim tabla As String = Nothing, verbo As String = ""
         Const Prefijo As String = "TORVEREX_"
         If nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase) Then
@@ -364,6 +379,30 @@ Public Class Interprete
         ' A procedure outside that naming is one the stand-in does not have: refused as SQL Server
         ' refuses an unknown procedure.
         If Not nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase) Then Throw New Exception("Could not find stored procedure '" & nombre & "'.")
+        ' Arguments an exec passes by position stand for the columns the schema lists for the
+        ' procedure, in order (the caller's variable names do not count, as in SQL Server).
+        Dim orden As List(Of String) = Nothing
+        If Almacen.ParametrosProc.TryGetValue(nombre, orden) Then
+            For k As Integer = 0 To Math.Min(orden.Count, args.Count) - 1
+                If args(k).Posicional Then args(k).Nombre = If(orden(k) = "", Nothing, orden(k))
+            Next
+        End If
+        ' A numbering procedure: one more than the largest value of the column among the rows
+        ' the arguments select.
+        Dim siguiente() As String = Nothing
+        If Almacen.SiguienteProc.TryGetValue(nombre, siguiente) Then
+            Dim tn As Tabla = Almacen.ObtenTabla(BaseDatos, siguiente(1))
+            Dim max As Long = 0
+            For Each f In Filtra(tn, args)
+                Dim d As Decimal
+                Dim v As Object = Campo(f, siguiente(2))
+                If v IsNot Nothing AndAlso Decimal.TryParse(Convert.ToString(v, CultureInfo.InvariantCulture), NumberStyles.Float, CultureInfo.InvariantCulture, d) AndAlso d > max Then max = CLng(Decimal.Truncate(d))
+            Next
+            Dim n As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = siguiente(0), .Tipo = "bigint"}}}
+            n.Filas.Add(New Object() {max + 1})
+            resp.Conjuntos.Add(n)
+            Return
+        End If
         Dim clase As String = ""
         If tabla IsNot Nothing Then
             If VerbosGrabar.Any(Function(v) verbo.StartsWith(v)) Then clase = "grabar"
@@ -382,6 +421,14 @@ Public Class Interprete
         End If
 
         Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, tabla)
+        ' A parameter the schema gives another column name in this table stands for that column.
+        Dim nombres As Dictionary(Of String, String) = Nothing
+        If Almacen.AliasColumna.TryGetValue(t.Nombre, nombres) Then
+            For Each a In args
+                Dim col As String = Nothing
+                If a.Nombre IsNot Nothing AndAlso nombres.TryGetValue(a.Nombre, col) Then a.Nombre = col
+            Next
+        End If
         Select Case clase
             Case "buscar"
                 resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args), Nothing))
@@ -398,15 +445,25 @@ Public Class Interprete
                 Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
+                ' Output parameters come back with the saved row's value: <Column>Act (the
+                ' program's way of reading back a key or number) that column, else the column
+                ' of their own name.
                 For Each a In args
-                    If a.Par IsNot Nothing AndAlso a.Par.Salida AndAlso a.Nombre IsNot Nothing AndAlso fila.ContainsKey(a.Nombre) Then a.Par.Valor = fila(a.Nombre)
+                    If Not a.Salida OrElse a.Nombre Is Nothing Then Continue For
+                    Dim col As String = a.Nombre
+                    If col.EndsWith("Act", StringComparison.OrdinalIgnoreCase) Then
+                        Dim base As String = col.Substring(0, col.Length - 3)
+                        If nombres IsNot Nothing AndAlso nombres.ContainsKey(base) Then base = nombres(base)
+                        If fila.ContainsKey(base) Then col = base
+                    End If
+                    If fila.ContainsKey(col) Then a.Par.Valor = fila(col)
                 Next
         End Select
     End Sub
 
     ' Rows whose columns equal every non-empty argument that names a column.
     Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
-        Dim filtros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)).ToList()
+        Dim filtros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)).ToList()
         Return t.Filas.Where(Function(f) filtros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
     End Function
 
@@ -421,7 +478,7 @@ Public Class Interprete
     ' holds, else the first); when every Id... argument is given, the row with those values is
     ' updated if there is one.
     Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String) As Dictionary(Of String, Object)
-        Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "").ToList()
+        Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "" AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In nombrados
             t.AgregaColumna(a.Nombre, If(a.Valor IsNot Nothing, Valores.TipoDeValor(a.Valor), If(a.Par IsNot Nothing AndAlso a.Par.Tipo IsNot Nothing, a.Par.Tipo, "nvarchar")))
         Next
@@ -451,8 +508,9 @@ Public Class Interprete
         Return fila
     End Function
 
-    ' The rows as a result: the procedure's columns from the schema, else the table's (the key
-    ' first, so that ExecuteScalar reads it).
+    ' The rows as a result: the procedure's columns from the schema first (those the table
+    ' lacks come NULL), else the key first (so that ExecuteScalar reads it); then the table's
+    ' other columns.
     Private Function Resultado(ByVal proc As String, ByVal t As Tabla, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal clave As String) As Conjunto
         Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
         Dim cols As List(Of String()) = Nothing
@@ -460,12 +518,12 @@ Public Class Interprete
             For Each x In cols
                 c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(t.TieneColumna(x(0)), t.TipoDe(x(0)), x(1))})
             Next
-        Else
-            If clave IsNot Nothing Then c.Columnas.Add(New Columna With {.Nombre = t.Columnas.First(Function(n) String.Equals(n, clave, StringComparison.OrdinalIgnoreCase)), .Tipo = t.TipoDe(clave)})
-            For Each n In t.Columnas
-                If clave Is Nothing OrElse Not String.Equals(n, clave, StringComparison.OrdinalIgnoreCase) Then c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t.TipoDe(n)})
-            Next
+        ElseIf clave IsNot Nothing Then
+            c.Columnas.Add(New Columna With {.Nombre = t.Columnas.First(Function(n) String.Equals(n, clave, StringComparison.OrdinalIgnoreCase)), .Tipo = t.TipoDe(clave)})
         End If
+        For Each n In t.Columnas
+            If Not c.Columnas.Exists(Function(x) String.Equals(x.Nombre, n, StringComparison.OrdinalIgnoreCase)) Then c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t.TipoDe(n)})
+        Next
         For Each f In filas
             c.Filas.Add(c.Columnas.Select(Function(col) Campo(f, col.Nombre)).ToArray())
         Next
@@ -487,6 +545,74 @@ Public Class Interprete
         Public Valor As Object
         Public Legible As Boolean = True
     End Class
+
+    ' SELECT ... UNION [ALL] SELECT ... [ORDER BY columns of the result].
+    Private Function Union(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Conjunto
+        Dim partes As New List(Of List(Of Token)) From {New List(Of Token)}
+        Dim todas As Boolean = False
+        Dim nivel As Integer = 0
+        For k As Integer = 0 To s.Count - 1
+            If s(k).Es("(") Then nivel += 1
+            If s(k).Es(")") Then nivel -= 1
+            If nivel = 0 AndAlso s(k).Es("union") Then
+                If k + 1 < s.Count AndAlso s(k + 1).Es("all") Then todas = True : k += 1
+                partes.Add(New List(Of Token))
+                Continue For
+            End If
+            partes(partes.Count - 1).Add(s(k))
+        Next
+        If partes.Count = 1 Then Return Seleccion(s, pars)
+        ' The ORDER BY after the last part orders the whole result.
+        Dim ultima As List(Of Token) = partes(partes.Count - 1)
+        Dim orden As New List(Of Token)
+        nivel = 0
+        For k As Integer = 0 To ultima.Count - 2
+            If ultima(k).Es("(") Then nivel += 1
+            If ultima(k).Es(")") Then nivel -= 1
+            If nivel = 0 AndAlso ultima(k).Es("order") AndAlso ultima(k + 1).Es("by") Then
+                orden = ultima.Skip(k + 2).ToList()
+                partes(partes.Count - 1) = ultima.Take(k).ToList()
+                Exit For
+            End If
+        Next
+        Dim c As Conjunto = Nothing
+        For Each parte In partes
+            If parte.Count = 0 OrElse Not parte(0).Es("select") Then Return New Conjunto With {.Comando = CmdSelect, .Columnas = If(c IsNot Nothing, c.Columnas, New List(Of Columna))}
+            Dim r As Conjunto = Seleccion(parte, pars)
+            If c Is Nothing Then
+                c = r
+                Continue For
+            End If
+            If r.Columnas.Count <> c.Columnas.Count Then
+                c.Filas.Clear()
+                Return c
+            End If
+            c.Filas.AddRange(r.Filas)
+        Next
+        If Not todas Then
+            Dim unicas As New List(Of Object())
+            For Each f In c.Filas
+                If Not unicas.Any(Function(x) Enumerable.Range(0, f.Length).All(Function(k) Compara(x(k), f(k)) = 0)) Then unicas.Add(f)
+            Next
+            c.Filas = unicas
+        End If
+        Dim claves As New List(Of KeyValuePair(Of Integer, Boolean))
+        Dim i As Integer = 0
+        While i < orden.Count
+            Dim col As Integer = c.Columnas.FindIndex(Function(x) orden(i).Clase = "i"c AndAlso String.Equals(x.Nombre, orden(i).Texto, StringComparison.OrdinalIgnoreCase))
+            i += 1
+            Dim desc As Boolean = i < orden.Count AndAlso orden(i).Es("desc")
+            If i < orden.Count AndAlso (orden(i).Es("asc") OrElse orden(i).Es("desc")) Then i += 1
+            If col >= 0 Then claves.Add(New KeyValuePair(Of Integer, Boolean)(col, desc))
+            If i < orden.Count AndAlso orden(i).Es(",") Then i += 1
+        End While
+        For Each o In claves.AsEnumerable().Reverse()
+            Dim k As Integer = o.Key
+            Dim comp = Comparer(Of Object).Create(AddressOf Compara)
+            c.Filas = If(o.Value, c.Filas.OrderByDescending(Function(f) f(k), comp), c.Filas.OrderBy(Function(f) f(k), comp)).ToList()
+        Next
+        Return c
+    End Function
 
     Private Function Seleccion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Conjunto
         Dim i As Integer = 1
