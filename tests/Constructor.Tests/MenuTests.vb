@@ -1,0 +1,23 @@
+Imports Constructor
+
+' The menu: FormMenuPpal opens after the sign-in, enables each entry by the options the user holds
+' (the seed grants Personas, B1, alone) and opens the entry's screen.
+Public Class MenuTests
+
+    <Fact>
+    Public Sub Menu_HabilitaLoPermitidoYAbrePersonas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim m As New FormMenuPpal
+            m.Show()
+            Assert.True(m.PersonasToolStripMenuItem1.Enabled)
+            Assert.False(m.PrestamosAPersonasToolStripMenuItem1.Enabled)
+
+            d.Vistos.Clear()
+            m.PersonasToolStripMenuItem1.PerformClick()
+            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormBPersonas"))
+            m.Dispose()
+        End Using
+    End Sub
+
+End Class
