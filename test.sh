@@ -11,11 +11,12 @@ for p in tests/*/*.vbproj stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWe
   dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || { echo "build failed: $p"; echo "0 passed, 1 failed"; exit 1; }
 done
 
+(exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && { echo "port 1433 is already in use"; echo "0 passed, 1 failed"; exit 1; }
 . "$top/stubs/servidores.sh"
 trap detener_servidores EXIT
 iniciar_servidores "$out"
 
-export MONO_IOMAP=all
+export MONO_IOMAP=all CARPETA_CORREO="$out/correo"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 status=0
 for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do

@@ -352,7 +352,7 @@ Public Class Interprete
     End Sub
 
     Private Shared ReadOnly VerbosGrabar() As String = {"grabar", "guardar", "insert", "nuevo", "agrega", "actualiza", "modifica"}
-    Private Shared ReadOnly VerbosBuscar() As String = {"busca", "edita", "selecciona", "llena", "lista", "consulta", "carga", "lee", "trae", "obtener", "mostrar", "inicio"}
+    Private Shared ReadOnly VerbosBuscar() As String = {"busca", "edita", "selecciona", "llena", "lista", "consulta", "carga", "lee", "trae", "obtener", "mostrar", "inicio", "enviamail"}
     Private Shared ReadOnly VerbosBorrar() As String = {"elimina", "borra"}
 
     ' TORVEREX_<Table>_<Verb>: the verb says what is done to table <Table> with the arguments.
