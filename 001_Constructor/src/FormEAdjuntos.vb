@@ -76,10 +76,10 @@ Public Class FormEAdjuntos
         If ofdArchivo.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim K As Integer
             Dim Tope As Integer = Len(ofdArchivo.FileName)
-            ' Scans back to the last "\". With "C:\docs\a.pdf" K stops at 8 and Nombre is "a.pdf";
-            ' with no "\" K ends at 0 and the whole name is kept.
+            ' Scans back to the last "\" or "/". With "C:\docs\a.pdf" K stops at 8 and Nombre is
+            ' "a.pdf"; with no separator K ends at 0 and the whole name is kept.
             For K = Tope To 1 Step -1
-                If Mid(ofdArchivo.FileName, K, 1) = "\" Then Exit For
+                If Mid(ofdArchivo.FileName, K, 1) = "\" Or Mid(ofdArchivo.FileName, K, 1) = "/" Then Exit For
             Next K
             Nombre = Mid(ofdArchivo.FileName, K + 1)
 
