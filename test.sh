@@ -4,7 +4,7 @@
 set -uo pipefail
 cd "$(dirname "$0")"
 top=$PWD
-out=$top/out
+out=${SALIDA:-$top/out}
 rm -rf "$out/tests" && mkdir -p "$out/tests"
 
 for p in tests/*/*.vbproj stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj stubs/Correo/Correo.vbproj; do
