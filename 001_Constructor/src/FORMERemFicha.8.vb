@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class FormERemFicha
     Inherits System.Windows.Forms.Form
 
-    Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
         TxtNficha.Text = 0
         Inicia_campos()
         Llena_Campos()

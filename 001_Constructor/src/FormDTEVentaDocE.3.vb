@@ -2973,6 +2973,8 @@ Partial Public Class FormDTEVentaDocE
                 .Add("@ivaret", SqlDbType.Money).Value = Val(TxtIvaRet.Text.Replace(",", "").Replace(".", ""))
                 .Add("@Descripcion", SqlDbType.VarChar, 100).Value = TxtDescripcion.Text
                 .Add("@ClaseDoc", SqlDbType.VarChar, 20).Value = DefineOrigenDTE()
+                .Add("@TipoDocTorverex", SqlDbType.VarChar, 20).Value = vTipoDoc
+                .Add("@EstadoSII", SqlDbType.VarChar, 20).Value = TxtEstadoDTE.Text
             End With
             Dim Act As New SqlClient.SqlParameter("@IdDTECabezaAct", SqlDbType.BigInt)
             Act.Direction = ParameterDirection.Output

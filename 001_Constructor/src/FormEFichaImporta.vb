@@ -110,4 +110,115 @@ Partial Public Class FormEFichaImporta
     ''' nothing a BindingSource already points at unless its DataSource is set again.
     ''' </summary>
     Dim tableFichas As DataTable
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
+        Dim formulario As New FormAAyuda
+        VELTEVIK_LlaveActual = "FormEFichaImporta"
+        formulario.Show()
+    End Sub
+
+    Private Sub ButtonAyudaUbicacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaUbicacion.Click
+        ofdArchivo.FileName = ""
+        ofdArchivo.Filter = "Archivos de texto (*.csv;*.txt)|*.csv;*.txt|Todos (*.*)|*.*"
+        If ofdArchivo.ShowDialog() = DialogResult.OK Then TxtUbicacion.Text = ofdArchivo.FileName
+    End Sub
+
+    ''' <summary>
+    ''' Reads the file of TxtUbicacion: a first line of column names (those of the grid) and one
+    ''' file per line, separated by ";" (or "," when the first line has no ";").
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Not IO.File.Exists(TxtUbicacion.Text) Then
+            MsgBox("Debe indicar la ubicacion del archivo.")
+            Exit Sub
+        End If
+        Label1.Visible = True
+        Label1.Refresh()
+        tableFichas = New DataTable
+        Try
+            Dim Separador As String = IIf(IO.File.ReadLines(TxtUbicacion.Text).First().Contains(";"), ";", ",")
+            Using Lector As New TextFieldParser(TxtUbicacion.Text, System.Text.Encoding.Default)
+                Lector.TextFieldType = FieldType.Delimited
+                Lector.SetDelimiters(Separador)
+                For Each Columna As String In Lector.ReadFields()
+                    tableFichas.Columns.Add(Columna.Trim)
+                Next
+                While Not Lector.EndOfData
+                    Dim Campos() As String = Lector.ReadFields()
+                    Dim Fila As DataRow = tableFichas.NewRow()
+                    For i As Integer = 0 To Math.Min(Campos.Length, tableFichas.Columns.Count) - 1
+                        Fila(i) = Campos(i).Trim
+                    Next
+                    tableFichas.Rows.Add(Fila)
+                End While
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Label1.Visible = False
+        Binding = New BindingSource
+        Binding.DataSource = tableFichas
+        DgImporta.AutoGenerateColumns = False
+        DgImporta.DataSource = Binding
+        lbltotReg.Text = tableFichas.Rows.Count
+    End Sub
+
+    Private Function V(ByVal Fila As DataRow, ByVal Columna As String) As String
+        If Not Fila.Table.Columns.Contains(Columna) Then Return ""
+        Return Fila(Columna).ToString
+    End Function
+
+    ''' <summary>
+    ''' Sends every file read through TORVEREX_ValidaImportaFichas and reports how many the
+    ''' procedure took and which it refused.
+    ''' </summary>
+    Private Sub ButtonImportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportar.Click
+        If tableFichas Is Nothing OrElse tableFichas.Rows.Count = 0 Then
+            MsgBox("Debe cargar el archivo primero.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Importa " & tableFichas.Rows.Count & " fichas ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Dim Importadas As Integer = 0
+        Dim Rechazadas As String = ""
+        For Each Fila As DataRow In tableFichas.Rows
+                Dim Resultado As String = Grabar(VELTEVIK_Cliente, VELTEVIK_Empresa, V(Fila, "IdFicha"), V(Fila, "NFicha"), V(Fila, "IdPer"), _
+                    V(Fila, "Rut"), V(Fila, "Nombre"), V(Fila, "Mes"), V(Fila, "Ano"), V(Fila, "Apellido1"), V(Fila, "Apellido2"), _
+                    V(Fila, "Nombres"), V(Fila, "FNacimiento"), V(Fila, "Nacionalidad"), V(Fila, "Estudios"), V(Fila, "ECivil"), V(Fila, "Sexo"), _
+                    V(Fila, "SMilitar"), V(Fila, "Estado"), V(Fila, "FPago"), V(Fila, "ValeVista"), V(Fila, "Banco"), V(Fila, "Sucursal"), _
+                    V(Fila, "NCuenta"), V(Fila, "AFP"), V(Fila, "PorcFondoAFP"), V(Fila, "PorcAdicAFP"), V(Fila, "CCotVolAFP"), _
+                    V(Fila, "MonedaCotVolAFP"), V(Fila, "PorcCotVolAFP"), V(Fila, "CINP"), V(Fila, "PorcCotINP"), V(Fila, "CodExCaja"), _
+                    V(Fila, "CodRegImpo"), V(Fila, "CIsapre"), V(Fila, "Isapre"), V(Fila, "PorcIsapre"), V(Fila, "PesosIsapre"), V(Fila, "UFIsapre"), _
+                    V(Fila, "CLey18566"), V(Fila, "PorcLey18566"), V(Fila, "PesosLey18566"), V(Fila, "CCajaComp"), V(Fila, "CajaComp"), _
+                    V(Fila, "Obra"), V(Fila, "Labor"), V(Fila, "Cargo1"), V(Fila, "Area"), V(Fila, "Partida"), V(Fila, "Recurso"), _
+                    V(Fila, "TipoDeposito"), V(Fila, "Formapagorem"), V(Fila, "ValeVista1"), V(Fila, "TipoCuenta"), V(Fila, "CodINE"), _
+                    V(Fila, "TipoMO"), V(Fila, "NumTarjeta"), V(Fila, "FichaPrivada"), V(Fila, "FIVaca"), V(Fila, "AnoOEmp"), V(Fila, "VacProg"), _
+                    V(Fila, "DiasVaca"), V(Fila, "FIngreso"), V(Fila, "FTermContrato"), V(Fila, "FContratoVig"), V(Fila, "FInicioContra"), _
+                    V(Fila, "CertSueldo"), V(Fila, "CertHono"), V(Fila, "CerHonSA"), V(Fila, "CAFP"), V(Fila, "NombreAreaAct"), _
+                    V(Fila, "NombrePartidaAct"), V(Fila, "IdRec"), V(Fila, "TipoTrabajador"), V(Fila, "CodAfp"), V(Fila, "CodAfpPrevired"), _
+                    V(Fila, "CodIsapre"), V(Fila, "CodIsaprePrev"), V(Fila, "CodCaja"), V(Fila, "CodCajaPrev"), V(Fila, "NombrePTP"), _
+                    V(Fila, "PorcenPTP"), V(Fila, "AfiliadoVoluntario"), V(Fila, "NumFun"), V(Fila, "RutPagadorSub"), V(Fila, "PagadorSubsidio"), _
+                    V(Fila, "TipoPlazoContrato"), V(Fila, "Cresultado"), V(Fila, "DerechoSegCesantia"), V(Fila, "CotVolInp"), _
+                    V(Fila, "AporSustTasa"), V(Fila, "AporSustNumPer"), V(Fila, "AporSustDesde"), V(Fila, "AporSustHasta"), V(Fila, "TramoAsigFam"), _
+                    V(Fila, "MayorEdad"), V(Fila, "ContratoAdicional"), V(Fila, "CentralizaGeneral"), V(Fila, "TrabajadorJoven"), _
+                    V(Fila, "IngresoVacaciones"), V(Fila, "FhastaVacaciones"), V(Fila, "DiasCorridoVaca"), V(Fila, "DiasVacaCorre"), _
+                    V(Fila, "DiasVacaTomados"), V(Fila, "SaldoDiasVaca"), V(Fila, "EsContratoAdicional"), V(Fila, "IdSucursal"), _
+                    V(Fila, "TotalCargas"), V(Fila, "InstitucionAPVIndiv"), V(Fila, "CodsAPVIndiv"), V(Fila, "NumContratoAPVIndiv"), _
+                    V(Fila, "FormaPagoAPVIndiv"), V(Fila, "MontoAPVIndiv"), V(Fila, "MontoAPVUFIndiv"), V(Fila, "MontoAPVPorcIndiv"), _
+                    V(Fila, "InstitucionAPVColecTraba"), V(Fila, "CodsAPVColecTraba"), V(Fila, "NumContratoAPVColecTraba"), _
+                    V(Fila, "FormaPagoAPVColecTraba"), V(Fila, "MontoAPVColecTraba"), V(Fila, "MontoAPVUFColecTraba"), _
+                    V(Fila, "MontoAPVPorcColecTraba"), V(Fila, "InstitucionAPVColecEmp"), V(Fila, "CodsAPVColecEmp"), _
+                    V(Fila, "NumContratoAPVColecEmp"), V(Fila, "FormaPagoAPVColecEmp"), V(Fila, "MontoAPVColecEmp"), V(Fila, "MontoAPVUFColecEmp"), _
+                    V(Fila, "MontoAPVPorcColecEmp"), V(Fila, "InstitucionAPVDepConv"), V(Fila, "CodsAPVDepConv"), V(Fila, "NumContratoAPVDepConv"), _
+                    V(Fila, "FormaPagoAPVDepConv"), V(Fila, "MontoAPVDepConv"), V(Fila, "MontoAPVUFDepConv"), V(Fila, "MontoAPVPorcDepConv"), _
+                    V(Fila, "InstitucionAPVIndiv2"), V(Fila, "CodsAPVIndiv2"), V(Fila, "NumContratoAPVIndiv2"), V(Fila, "FormaPagoAPVIndiv2"), _
+                    V(Fila, "MontoAPVIndiv2"), V(Fila, "MontoAPVUFIndiv2"), V(Fila, "MontoAPVPorcIndiv2"), V(Fila, "Cgratificacion"), _
+                    V(Fila, "Estratero"), V(Fila, "unidad"), V(Fila, "factor"), V(Fila, "unidad2"), V(Fila, "afpsc"), V(Fila, "codafpsc"), "")
+                If Resultado = "" Or Resultado = "No" Then
+                    Rechazadas = Rechazadas & " " & V(Fila, "Rut")
+                Else
+                    Importadas = Importadas + 1
+                End If
+        Next
+        MsgBox("Fichas importadas: " & Importadas & IIf(Rechazadas <> "", vbCrLf & "No importadas:" & Rechazadas, ""))
+    End Sub
+
 End Class

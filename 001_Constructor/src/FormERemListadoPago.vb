@@ -96,4 +96,109 @@ Partial Public Class FormERemListadoPago
         End Try
     End Sub
 
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
+        Dim formulario As New FormAAyuda
+        VELTEVIK_LlaveActual = "FormERemListadoPago"
+        formulario.Show()
+    End Sub
+
+    Private Sub ButtonAyudaCodVar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCodVar.Click
+        Dim Seleccion As New FormBRemVariables
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual2 = Txtano.Text
+        VELTEVIK_LlaveActual3 = ComboMes.Text
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        Seleccion.ShowDialog()
+        If VELTEVIK_varstr2 <> "" Then
+            TxtCodVar.Text = VELTEVIK_varstr2
+            TxtNombre.Text = VELTEVIK_varstr1
+        End If
+    End Sub
+
+    Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
+        buscarNBco()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the payroll file in the bank format chosen.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If ListBoxNominaGenerar.Text = "Banco Chile 2" Then
+            GeneraNominaPagoBchile2()
+        Else
+            MsgBox("Formato de nómina no disponible: " & ListBoxNominaGenerar.Text)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The bank's own fields (charge account, agreement, payroll number and the delivery options)
+    ''' are asked only for the formats of Banco de Chile, the ones that use them.
+    ''' </summary>
+    Private Sub ListBoxNominaGenerar_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxNominaGenerar.SelectedValueChanged
+        Dim BancoChile As Boolean = ListBoxNominaGenerar.Text.StartsWith("Chile") Or ListBoxNominaGenerar.Text.StartsWith("Banco Chile")
+        For Each c As Control In New Control() {Label4, txtCtaCargo, Label7, txtDescrip, Label25, txtCodConvenio, Label8, txtidNomina, lblendoso, CboTipoEndoso, lblMedioPago, cboMedioPago, lblValeVista, cboValeVista, lblVirtual, cboVirtual}
+            c.Visible = BancoChile
+        Next
+    End Sub
+
+    Private Sub ButtonExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportar.Click
+        SaveFile.FileName = ""
+        SaveFile.ShowDialog()
+        If SaveFile.FileName <> "" Then
+            Try
+                Me.Exportador.Export(Grilla, SaveFile.FileName)
+                MsgBox("Exportacion completa")
+            Catch ex As Exception
+                MsgBox("Error al Exportar : " & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the payroll file (ficha) of the row.
+    ''' </summary>
+    Private Sub Grilla_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grilla.DoubleClick
+        If IsNothing(Grilla.ActiveRow) Then Exit Sub
+        If Not Grilla.DisplayLayout.Bands(0).Columns.Exists("IdFicha") Then Exit Sub
+        Dim f As New FormERemFicha
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = Grilla.ActiveRow.Cells("IdFicha").Value
+        f.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The detail of the payments of the month by payment form, as listed on the screen.
+    ''' </summary>
+    Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
+        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim vista As New FormInformes
+        Try
+            rpt.Load(VELTEVIK_RutaInformes & "\Inf_RemListadoPago.rpt")
+            rpt.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
+            Dim ci As New CrystalDecisions.Shared.ConnectionInfo
+            For Each tabla As CrystalDecisions.CrystalReports.Engine.Table In rpt.Database.Tables
+                ci.ServerName = VELTEVIK_Conn_ftp
+                ci.DatabaseName = VELTEVIK_Conn_bdatos
+                ci.UserID = VELTEVIK_Conn_usuario
+                ci.Password = VELTEVIK_Conn_clave
+                Dim tli As CrystalDecisions.Shared.TableLogOnInfo = tabla.LogOnInfo
+                tli.ConnectionInfo = ci
+                tabla.ApplyLogOnInfo(tli)
+                tabla.Location = VELTEVIK_Conn_bdatos & ".dbo." & tabla.Name
+            Next
+            rpt.SetParameterValue("@Cliente", VELTEVIK_Cliente)
+            rpt.SetParameterValue("@Empresa", VELTEVIK_Empresa)
+            rpt.SetParameterValue("@Ano", Txtano.Text)
+            rpt.SetParameterValue("@Mes", ComboMes.Text)
+            rpt.SetParameterValue("@CodVar", TxtCodVar.Text)
+            rpt.SetParameterValue("@Resultado", ComboCResultado.Text.Replace("Todos", ""))
+            rpt.SetParameterValue("@FormaPago", ComboFormapagorem.Text)
+            vista.CrystalReportViewer1.ReportSource = rpt
+            vista.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class

@@ -1,3 +1,4 @@
+Imports System.Data.SqlClient
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FormERemPreFicha
     Inherits System.Windows.Forms.Form
@@ -118,6 +119,686 @@ Partial Class FormERemPreFicha
             If IsNumeric(Fila.Cells("Dias").Value) Then Total = Total + CDbl(Fila.Cells("Dias").Value)
         Next
         TxtDiasVacaTomados.Text = Total
+    End Sub
+
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
+        Dim f As New FormAAyuda
+        VELTEVIK_LlaveActual = "FormERemFicha"
+        f.Show()
+    End Sub
+
+    Private Sub ButtonAyudaAFP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaAFP.Click
+        Dim f As New FormBAFP
+        ' VELTEVIK_varnum1 ends up in the fund percentage and VELTEVIK_varnum2 in the additional percentage.
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_varnum2 = 0
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtAFP.Text = VELTEVIK_varstr1
+        TxtCodAfp.Text = VELTEVIK_varstr2
+        TxtCodAfpPrevired.Text = VELTEVIK_varstr3
+        TxtPorcAdicAFP.Text = VELTEVIK_varnum2
+        TxtPorcFondoAFP.Text = VELTEVIK_varnum1
+    End Sub
+
+    ''' <summary>
+    ''' Area, item (partida) and resource of the work's budget where the file's cost is charged.
+    ''' </summary>
+    Private Sub ButtonAyudaAreaPartida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaAreaPartida.Click
+        Dim IdPptoTrabajo As Long = 0
+        Abre_Coneccion(False)
+        Dim Comando As New SqlClient.SqlCommand("exec TORVEREX_mobras_Editar @Cliente,@Empresa,@Obra", Conn)
+        Comando.Parameters.AddWithValue("@Cliente", "" & VELTEVIK_Cliente)
+        Comando.Parameters.AddWithValue("@Empresa", "" & VELTEVIK_Empresa)
+        Comando.Parameters.AddWithValue("@Obra", IIf(TxtObra.Text <> "", TxtObra.Text, "" & VELTEVIK_Obra))
+        Dim DR As SqlClient.SqlDataReader = Comando.ExecuteReader
+        If DR.Read Then IdPptoTrabajo = IIf(DBNull.Value.Equals(DR.Item("IdPptoTrabajo")), 0, DR.Item("IdPptoTrabajo"))
+        DR.Close()
+        Cierra_Coneccion()
+        If IdPptoTrabajo = 0 Then
+            MsgBox("No encontro Obra.")
+            Exit Sub
+        End If
+        Dim FormA As New FormBAreaPartidaRec2
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varnum2 = 0
+        VELTEVIK_LlaveActual = IdPptoTrabajo
+        VELTEVIK_AccionActual = "Seleccionar"
+        FormA.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            TxtArea.Text = VELTEVIK_varstr1
+            TxtPartida.Text = VELTEVIK_varstr2
+            TxtRecurso.Text = VELTEVIK_varstr3
+            TxtIdRec.Text = VELTEVIK_varnum2
+        End If
+    End Sub
+
+    Private Sub ButtonAyudaBanco_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaBanco.Click
+        Dim f As New FormBGlosas1
+        VELTEVIK_varstr1 = ""
+        ' Same case-insensitive match as the account-type lookup; it decides which VELTEVIK_LlaveActual
+        ' the lookup form sees.
+        If VELTEVIK_Pais.ToUpper() = "Chile" Then
+            VELTEVIK_LlaveActual = 1
+        Else
+            VELTEVIK_LlaveActual = 16
+        End If
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtBanco.Text = VELTEVIK_varstr1
+    End Sub
+
+    Private Sub ButtonAyudaCajaComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCajaComp.Click
+        Dim f As New FormBGlosasRut
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 3
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtCajaComp.Text = VELTEVIK_varstr1
+        TxtCodCajaPrev.Text = VELTEVIK_varstr2
+    End Sub
+
+    Private Sub ButtonAyudaCargo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCargo.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 31
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then TxtCargo1.Text = VELTEVIK_varstr1
+    End Sub
+
+    Private Sub ButtonAyudaEstudios_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaEstudios.Click
+
+        Dim f As New FormBGlosas
+        ' Cleared first, so closing the dialog without making a selection empties TxtEstudios
+        ' unless the dialog sets this value itself.
+        VELTEVIK_varstr1 = ""
+
+        ' ToUpper makes the country match case-insensitive here, as well as under Option Compare
+        ' Text.
+        If VELTEVIK_Pais.ToUpper = "CHILE" Then
+            VELTEVIK_LlaveActual = 24
+
+        Else
+            VELTEVIK_LlaveActual = 55
+        End If
+
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtEstudios.Text = VELTEVIK_varstr1
+
+
+    End Sub
+
+    Private Sub ButtonAyudaInstApv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaInstApv.Click
+        Ayuda_GlosaRut(7, TxtInstitucionAPVIndiv, TxtCodIntsAPVIndiv)
+    End Sub
+
+    Private Sub ButtonAyudaInstaApv2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaInstaApv2.Click
+        Ayuda_GlosaRut(7, TxtInstitucionAPVColecTraba, TxtCodIntsAPVColecTraba)
+    End Sub
+
+    Private Sub ButtonAyudaIsapre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaIsapre.Click
+        Dim f As New FormBIsapre
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtIsapre.Text = VELTEVIK_varstr1
+        TxtCodIsapre.Text = VELTEVIK_varstr2
+        TxtCodIsaprePrev.Text = VELTEVIK_varstr3
+    End Sub
+
+    Private Sub ButtonAyudaPersona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPersona.Click
+        Dim f As New FormBPersonas
+        ' These shared globals carry the selection back from FormBPersonas. They are reset first
+        ' so values from an earlier lookup are not copied in.
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varstr4 = ""
+        VELTEVIK_varstr5 = ""
+        VELTEVIK_varstr6 = ""
+        VELTEVIK_varstr7 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = ""
+        ' The current RUT is handed to the lookup form through VELTEVIK_LlaveActual3.
+        VELTEVIK_LlaveActual3 = TxtRut.Text
+        f.ShowDialog()
+        TxtIdPer.Text = VELTEVIK_varnum1
+        TxtRut.Text = VELTEVIK_varstr1
+        TxtNombre.Text = VELTEVIK_varstr7 + " " + VELTEVIK_varstr5 + " " + VELTEVIK_varstr6
+        TxtApellido1.Text = VELTEVIK_varstr5
+        TxtApellido2.Text = VELTEVIK_varstr6
+        TxtNombres.Text = VELTEVIK_varstr7
+    End Sub
+
+    ''' <summary>
+    ''' The branch (address) of the person where the employee works.
+    ''' </summary>
+    Private Sub ButtonAyudaSuc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaSuc.Click
+        If Val(TxtIdPer.Text) = 0 Then Exit Sub
+        Dim f As New FormBPersonasSucursal
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = TxtIdPer.Text
+        VELTEVIK_LlaveActual2 = TxtNombre.Text
+        VELTEVIK_varnum1 = 0
+        f.ShowDialog()
+        If Val(VELTEVIK_varnum1 & "") <> 0 Then
+            txtIdSucursal.Text = VELTEVIK_varnum1
+            TxtTipoSucursal.Text = VELTEVIK_varstr1
+            TxtDireccion.Text = VELTEVIK_varstr3
+            TxtComuna.Text = VELTEVIK_varstr4
+            TxtProvincia.Text = VELTEVIK_varstr5
+            TxtTelefono.Text = VELTEVIK_varstr7
+            TxtTelefono2.Text = VELTEVIK_varstr8
+        End If
+    End Sub
+
+    Private Sub ButtonAyudaSucursal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaSucursal.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 19
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtSucursal.Text = VELTEVIK_varstr1
+    End Sub
+
+    Private Sub ButtonAyudaValeVista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaTipoCta.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        ' Option Compare Text makes this comparison case-insensitive, so the upper-cased country
+        ' still matches "Chile".
+        If VELTEVIK_Pais.ToUpper() = "Chile" Then
+            VELTEVIK_LlaveActual = 42
+        Else
+            VELTEVIK_LlaveActual = 53
+        End If
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        TxtTipoCuenta.Text = VELTEVIK_varstr1
+    End Sub
+
+    Private Sub ButtonEditarAPV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditarAPV.Click
+        If IsNothing(DGVApv.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        KeyBuscarApv = Val(DGVApv.Item("IdremApv", DGVApv.CurrentCell.RowIndex).Value & "")
+        Graba_Apv(DGVApv.Rows(DGVApv.CurrentCell.RowIndex))
+    End Sub
+
+    Private Sub ButtonEditarCarga_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditarCarga.Click
+        If IsNothing(DVDcargas.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        Abre_Carga("Editar", DVDcargas.Item("IdCarga", DVDcargas.CurrentCell.RowIndex).Value)
+    End Sub
+
+    Private Sub ButtonEditarVaca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditarVaca.Click
+        If IsNothing(DGVVaca.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        Dim F As DataGridViewRow = DGVVaca.Rows(DGVVaca.CurrentCell.RowIndex)
+        Graba_Vacacion(F.Cells("IdVaca").Value, F.Cells("Desde").Value & "", F.Cells("Hasta").Value & "", F.Cells("Dias").Value & "", F.Cells("NumCertificado").Value & "")
+    End Sub
+
+    Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
+
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            Exit Sub
+        End If
+        ' Deletion goes ahead only if Control_Eliminacion does not answer "No".
+        Dim Ideliminar As String = Control_Eliminacion("FICHAREM", Xidficha)
+        If Ideliminar = "No" Then
+            MsgBox("El registro esta en uso o El periodo se encuentra Cerrado. No se puede eliminar.")
+            Exit Sub
+        End If
+
+        Try
+
+            Abre_Coneccion(False)
+            Dim Comando_eliminar_remficha As New Data.SqlClient.SqlCommand("TORVEREX_remficha_Eliminar", Conn)
+            Comando_eliminar_remficha.CommandType = CommandType.StoredProcedure
+
+            Dim Param1 As New SqlParameter("@IdFicha", SqlDbType.BigInt)
+            ' Xidficha is a string. A non-numeric value fails when the command runs and ends in
+            ' the Catch message.
+            Param1.Value = Xidficha
+            Comando_eliminar_remficha.Parameters.Add(Param1)
+
+            Dim Param8 As New SqlParameter("@NFicha", SqlDbType.VarChar, 10)
+            Param8.Value = TxtNficha.Text
+            Comando_eliminar_remficha.Parameters.Add(Param8)
+
+            Dim Lectura_eliminar_remficha As SqlDataReader
+            ' The procedure is run only for its effect; no rows are read.
+            Lectura_eliminar_remficha = Comando_eliminar_remficha.ExecuteReader()
+            Cierra_Coneccion()
+
+            ' The form closes only if no exception was raised.
+            Me.Close()
+
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+        End Try
+    End Sub
+
+    Private Sub ButtonEliminarAPV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarAPV.Click
+        If IsNothing(DGVApv.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemFichaApv_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdremApv", SqlDbType.BigInt).Value = Val(DGVApv.Item("IdremApv", DGVApv.CurrentCell.RowIndex).Value & "")
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        KeyBuscarApv = 0
+        Llena_GrillaAPV()
+    End Sub
+
+    Private Sub ButtonEliminarCarga_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarCarga.Click
+        If IsNothing(DVDcargas.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim Comando As New SqlClient.SqlCommand("TORVEREX_Remcarga_Eliminar", Conn)
+            Comando.CommandType = CommandType.StoredProcedure
+            Comando.Parameters.Add("@Idcarga", SqlDbType.Int).Value = Val(DVDcargas.Item("IdCarga", DVDcargas.CurrentCell.RowIndex).Value & "")
+            Comando.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_Detalle_GrillaCargas()
+        Suma()
+    End Sub
+
+    Private Sub ButtonEliminarVaca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarVaca.Click
+        If IsNothing(DGVVaca.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemFichaVacaciones_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdVaca", SqlDbType.BigInt).Value = Val(DGVVaca.Item("IdVaca", DGVVaca.CurrentCell.RowIndex).Value & "")
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_Detalle_GrillaVaca()
+        SumaVacaciones()
+        CalcularSaldoVacaciones()
+    End Sub
+
+    Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
+        If Val(Xidficha) = 0 Then Exit Sub
+        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim vista As New FormInformes
+        Try
+            rpt.Load(VELTEVIK_RutaInformes & "\Inf_RemFicha.rpt")
+            rpt.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
+            Dim ci As New CrystalDecisions.Shared.ConnectionInfo
+            For Each tabla As CrystalDecisions.CrystalReports.Engine.Table In rpt.Database.Tables
+                ci.ServerName = VELTEVIK_Conn_ftp
+                ci.DatabaseName = VELTEVIK_Conn_bdatos
+                ci.UserID = VELTEVIK_Conn_usuario
+                ci.Password = VELTEVIK_Conn_clave
+                Dim tli As CrystalDecisions.Shared.TableLogOnInfo = tabla.LogOnInfo
+                tli.ConnectionInfo = ci
+                tabla.ApplyLogOnInfo(tli)
+                tabla.Location = VELTEVIK_Conn_bdatos & ".dbo." & tabla.Name
+            Next
+            rpt.SetParameterValue("@IdFicha", Val(Xidficha))
+            vista.CrystalReportViewer1.ReportSource = rpt
+            vista.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub ButtonNuevaCarga_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevaCarga.Click
+        If TxtNficha.Text.Trim = "" Or Val(Xidficha) = 0 Then
+            MsgBox("Debe grabar la ficha primero.")
+            Exit Sub
+        End If
+        Abre_Carga("Nuevo", 0)
+    End Sub
+
+    Private Sub ButtonNuevaVac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevaVac.Click
+        If TxtNficha.Text.Trim = "" Or Val(Xidficha) = 0 Then
+            MsgBox("Debe grabar la ficha primero.")
+            Exit Sub
+        End If
+        Graba_Vacacion(0, "", "", "", "")
+    End Sub
+
+    Private Sub ButtonNuevoAPV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevoAPV.Click
+        If TxtNficha.Text.Trim = "" Or Val(Xidficha) = 0 Then
+            MsgBox("Debe grabar la ficha primero.")
+            Exit Sub
+        End If
+        Graba_Apv(Nothing)
+    End Sub
+
+    Private Sub CheckBoxCAFP_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxCAFP.CheckedChanged
+        PanelAFP.Enabled = CheckBoxCAFP.Checked
+        CheckBoxCINP.Enabled = Not CheckBoxCAFP.Checked
+    End Sub
+
+    Private Sub CheckBoxCCajaComp_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxCCajaComp.CheckedChanged
+        PanelCaja.Enabled = CheckBoxCCajaComp.Checked
+    End Sub
+
+    Private Sub CheckBoxCINP_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxCINP.CheckedChanged
+        PanelINP.Enabled = CheckBoxCINP.Checked
+        CheckBoxCAFP.Enabled = Not CheckBoxCINP.Checked
+    End Sub
+
+    Private Sub CheckBoxCIsapre_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxCIsapre.CheckedChanged
+        PanelIsapre1.Enabled = CheckBoxCIsapre.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The unemployment insurance's AFP applies only with the right to it.
+    ''' </summary>
+    Private Sub ComboDerechoSegCesantia_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboDerechoSegCesantia.SelectedIndexChanged
+        Dim Derecho As Boolean = (ComboDerechoSegCesantia.Text = aComboDerechoSegCesantia(0))
+        txtafpsc.Enabled = Derecho
+        txtcodafpsc.Enabled = Derecho
+        btnayudaafpSC.Enabled = Derecho
+    End Sub
+
+    ''' <summary>
+    ''' Vacations accrue from the hiring date.
+    ''' </summary>
+    Private Sub DTPFIngreso_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPFIngreso.TextChanged
+        DtpIngresoVacaciones.Value = DTPFIngreso.Value
+    End Sub
+
+    ''' <summary>
+    ''' The AFP of the unemployment insurance.
+    ''' </summary>
+    Private Sub btnayudaafpSC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnayudaafpSC.Click
+        Dim formbaf As New FormBAFP
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        formbaf.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            txtafpsc.Text = VELTEVIK_varstr1
+            txtcodafpsc.Text = VELTEVIK_varstr2
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The factor converts the unit of time to the month: by the month it is 1.
+    ''' </summary>
+    Private Sub cb_utiempo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_utiempo.SelectedIndexChanged
+        If cb_utiempo.Text = "Mes" Then txtfactor.Text = 1
+        txtfactor.Enabled = (cb_utiempo.Text <> "Mes")
+    End Sub
+
+    ''' <summary>
+    ''' A piece worker, or staff outside the works, carries no cost-download parameters.
+    ''' </summary>
+    Private Sub chk_tratero_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_tratero.CheckedChanged
+        PanelCentraliza.Enabled = Not chk_tratero.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Opens a code table with RUT (FormBGlosasRut) of the given type and returns the chosen
+    ''' entry's name and code in the two boxes.
+    ''' </summary>
+    Private Sub Ayuda_GlosaRut(ByVal Tipo As Integer, ByVal CajaNombre As TextBox, ByVal CajaCodigo As TextBox)
+        Dim f As New FormBGlosasRut
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_LlaveActual = Tipo
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            CajaNombre.Text = VELTEVIK_varstr1
+            CajaCodigo.Text = VELTEVIK_varstr2
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Family allowances (cargas): edited in FormERemCargas, listed and counted again on return.
+    ''' </summary>
+    Private Sub Abre_Carga(ByVal Accion As String, ByVal IdCarga As Object)
+        Dim f As New FormERemCargas
+        VELTEVIK_AccionActual = Accion
+        VELTEVIK_LlaveActual = IdCarga
+        VELTEVIK_LlaveActual2 = TxtNficha.Text
+        f.ShowDialog()
+        Llena_Detalle_GrillaCargas()
+        Suma()
+    End Sub
+
+    ''' <summary>
+    ''' A vacation taken: its dates, its days (the calendar days between them unless typed) and its
+    ''' certificate, saved as a line of the file (IdVaca 0 = new).
+    ''' </summary>
+    Private Sub Graba_Vacacion(ByVal IdVaca As Object, ByVal Desde As String, ByVal Hasta As String, ByVal Dias As String, ByVal Certificado As String)
+        Desde = InputBox("Desde (fecha)", "Vacaciones", Desde)
+        If Not IsDate(Desde) Then Exit Sub
+        Hasta = InputBox("Hasta (fecha)", "Vacaciones", IIf(Hasta = "", Desde, Hasta))
+        If Not IsDate(Hasta) OrElse CDate(Hasta) < CDate(Desde) Then Exit Sub
+        Dias = InputBox("Días", "Vacaciones", IIf(Dias = "", DateDiff(DateInterval.Day, CDate(Desde), CDate(Hasta)) + 1, Dias))
+        If Not IsNumeric(Dias) Then Exit Sub
+        Certificado = InputBox("Nº Certificado", "Vacaciones", Certificado)
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemFichaVacaciones_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdVaca", SqlDbType.BigInt).Value = Val(IdVaca & "")
+            cmd.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cmd.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cmd.Parameters.Add("@NFicha", SqlDbType.VarChar, 10).Value = TxtNficha.Text
+            cmd.Parameters.Add("@Desde", SqlDbType.DateTime).Value = CDate(Desde)
+            cmd.Parameters.Add("@Hasta", SqlDbType.DateTime).Value = CDate(Hasta)
+            cmd.Parameters.Add("@Dias", SqlDbType.Float).Value = CDbl(Dias)
+            cmd.Parameters.Add("@NumCertificado", SqlDbType.VarChar, 20).Value = Certificado
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_Detalle_GrillaVaca()
+        SumaVacaciones()
+        CalcularSaldoVacaciones()
+    End Sub
+
+    ''' <summary>
+    ''' An APV of the file: institution (table 7), contract, payment form, amount and kind, saved as
+    ''' a line of the file (IdremApv 0 = new).
+    ''' </summary>
+    Private Sub Graba_Apv(ByVal F As DataGridViewRow)
+        Dim Institucion As String = "", Codigo As String = ""
+        If F IsNot Nothing Then
+            Institucion = F.Cells("NombreIavp").Value & ""
+            Codigo = F.Cells("CodIntsAPV").Value & ""
+        End If
+        Dim fb As New FormBGlosasRut
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_LlaveActual = 7
+        VELTEVIK_AccionActual = "Seleccionar"
+        fb.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            Institucion = VELTEVIK_varstr1
+            Codigo = VELTEVIK_varstr2
+        End If
+        If Institucion = "" Then Exit Sub
+        Dim Contrato As String = InputBox("Nº Contrato", "APV", If(F Is Nothing, "", F.Cells("NumContratoAPV").Value & ""))
+        Dim FormaPago As String = InputBox("Forma de Pago", "APV", If(F Is Nothing, "", F.Cells("FormaPagoApv").Value & ""))
+        Dim Monto As String = InputBox("Monto " & VELTEVIK_SignoMoneda, "APV", If(F Is Nothing, "0", F.Cells("MontoAPV").Value & ""))
+        Dim Tipo As String = InputBox("Tipo APV", "APV", If(F Is Nothing, "", F.Cells("TipoAPV").Value & ""))
+        If Not IsNumeric(Monto) Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemFichaApv_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdremApv", SqlDbType.BigInt).Value = If(F Is Nothing, 0, Val(F.Cells("IdremApv").Value & ""))
+            cmd.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cmd.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cmd.Parameters.Add("@NFicha", SqlDbType.VarChar, 10).Value = TxtNficha.Text
+            cmd.Parameters.Add("@IdfichaAPV", SqlDbType.BigInt).Value = Val(Xidficha)
+            cmd.Parameters.Add("@CodIntsAPV", SqlDbType.VarChar, 20).Value = Codigo
+            cmd.Parameters.Add("@NombreIavp", SqlDbType.VarChar, 100).Value = Institucion
+            cmd.Parameters.Add("@NumContratoAPV", SqlDbType.VarChar, 30).Value = Contrato
+            cmd.Parameters.Add("@FormaPagoApv", SqlDbType.VarChar, 30).Value = FormaPago
+            cmd.Parameters.Add("@MontoAPV", SqlDbType.Money).Value = CDbl(Monto)
+            cmd.Parameters.Add("@TipoAPV", SqlDbType.VarChar, 30).Value = Tipo
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_GrillaAPV()
+    End Sub
+
+    ''' <summary>
+    ''' Binds Grilla to the rows of the procedure (Cliente, Empresa and the file's number) and, when
+    ''' Llave is not 0, puts the grid on the row whose Campo holds it.
+    ''' </summary>
+    Private Sub Llena_Grilla(ByVal Grilla As DataGridView, ByVal Procedimiento As String, ByVal Campo As String, ByVal Llave As Long)
+        Dim BS As New BindingSource
+        Dim DT As New DataTable
+        Call Abre_Coneccion(False)
+        Dim DA As New SqlClient.SqlDataAdapter("exec " & Procedimiento & " @Cliente, @Empresa, @NFicha", Conn)
+        DA.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        DA.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        DA.SelectCommand.Parameters.AddWithValue("@NFicha", TxtNficha.Text & "")
+        Try
+            DA.Fill(DT)
+            BS.DataSource = DT
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Call Cierra_Coneccion()
+        Grilla.AutoGenerateColumns = False
+        Grilla.DataSource = BS
+        If Llave <> 0 And DT.Columns.Contains(Campo) Then
+            Dim i As Integer = BS.Find(Campo, Llave)
+            BS.Position = i
+            If i >= 0 Then Grilla.FirstDisplayedScrollingRowIndex = i
+        End If
+    End Sub
+
+    Private Sub Llena_Detalle_GrillaCargas()
+        Llena_Grilla(DVDcargas, "TORVEREX_RemCargas_Buscar", "IdCarga", 0)
+    End Sub
+
+    Private Sub Llena_Detalle_GrillaVaca()
+        Llena_Grilla(DGVVaca, "TORVEREX_RemFichaVacaciones_Buscar", "IdVaca", 0)
+    End Sub
+
+    ''' <summary>
+    ''' Vacation balance: days accrued less days taken, never below 0.
+    ''' </summary>
+    Private Sub CalcularSaldoVacaciones()
+        Dim Saldo As Double = Val(TxtDiasVacaCorre.Text) - Val(TxtDiasVacaTomados.Text)
+        TxtSaldoDiasVaca.Text = IIf(Saldo < 0, 0, Saldo.ToString("N2"))
+    End Sub
+
+    Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+        If TxtRut.Text.Trim = "" Then
+            MsgBox("Debe ingresar " & VELTEVIK_NombreIdPersona & ".")
+            Exit Sub
+        End If
+        Grabar()
+        If Val(Xidficha) <> 0 Then
+            MOD_AccionActual = "Editar"
+            Activa_Campos(3)
+        End If
+    End Sub
+
+    Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
+        If Val(Xidficha) = 0 Then Exit Sub
+        MOD_AccionActual = "Editar"
+        Activa_Campos(2)
+    End Sub
+
+    Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
+        MOD_AccionActual = "Nuevo"
+        Xidficha = 0
+        Inicia_campos()
+        Activa_Campos(1)
+    End Sub
+
+    Private Sub CheckBoxCCotVolAFP_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxCCotVolAFP.TextChanged
+
+    End Sub
+
+    Private Sub ComboFormapagorem_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboFormapagorem.TextChanged
+
+        ' PanelFPago2 is shown for all five payment methods. Index 2 also shows PanelPago4, and
+        ' index 4 also shows PanelPago3. Text that matches none of the methods leaves the panels
+        ' as they were.
+        If ComboFormapagorem.Text = aformapagorem(0) Then
+            PanelPago3.Visible = False
+            PanelFPago2.Visible = True
+            PanelPago4.Visible = False
+        ElseIf ComboFormapagorem.Text = aformapagorem(1) Then
+            PanelPago3.Visible = False
+            PanelFPago2.Visible = True
+            PanelPago4.Visible = False
+        ElseIf ComboFormapagorem.Text = aformapagorem(2) Then
+            PanelPago3.Visible = False
+            PanelFPago2.Visible = True
+            PanelPago4.Visible = True
+        ElseIf ComboFormapagorem.Text = aformapagorem(3) Then
+            PanelPago3.Visible = False
+            PanelFPago2.Visible = True
+            PanelPago4.Visible = False
+
+        ElseIf ComboFormapagorem.Text = aformapagorem(4) Then
+            PanelPago3.Visible = True
+            PanelFPago2.Visible = True
+            PanelPago4.Visible = False
+
+        End If
+    End Sub
+
+    Private Sub ComboNacionalidad_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboNacionalidad.SelectedIndexChanged
+
+        ' Under Option Compare Text this matches "Extranjero" in any letter case. Any other choice
+        ' clears and locks the country.
+        If ComboNacionalidad.SelectedItem.ToString = "Extranjero" Then
+            txtPais.ReadOnly = False
+        Else
+            txtPais.ReadOnly = True
+            txtPais.Text = ""
+        End If
+
     End Sub
 
 End Class

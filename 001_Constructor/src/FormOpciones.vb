@@ -210,4 +210,193 @@ Partial Public Class FormOpciones
         cbmonedaPais.Text = Actual
     End Sub
 
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
+        Dim formulario As New FormAAyuda
+        VELTEVIK_LlaveActual = "FormOpciones"
+        formulario.Show()
+    End Sub
+
+    Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
+        MOD_AccionActual = "Editar"
+        Activa_Campos(2)
+    End Sub
+
+    ''' <summary>
+    ''' Chooses an account from the chart (FormEPlanCuenta) or from the account list
+    ''' (FormBCuentasContables, the "A" buttons) into the code and name boxes.
+    ''' </summary>
+    Private Sub Ayuda_Cuenta(ByVal Lista As Boolean, ByVal Cuenta As TextBox, ByVal Nombre As TextBox)
+        Dim frm As Form
+        If Lista Then
+            frm = New FormBCuentasContables
+        Else
+            frm = New FormEPlanCuenta
+        End If
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        frm.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            Cuenta.Text = VELTEVIK_varstr1
+            Nombre.Text = VELTEVIK_varstr2
+        End If
+    End Sub
+
+    Private Sub ButtonAyudaCuenta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuenta.Click
+        Ayuda_Cuenta(False, TxtCuenta, TxtNombreCuenta)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaA.Click
+        Ayuda_Cuenta(True, TxtCuenta, TxtNombreCuenta)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaCostos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaCostos.Click
+        Ayuda_Cuenta(False, TxtCuentaCostos, TxtNombreCuentaCostos)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaCostosA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaCostosA.Click
+        Ayuda_Cuenta(True, TxtCuentaCostos, TxtNombreCuentaCostos)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaFacAdelantoEP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaFacAdelantoEP.Click
+        Ayuda_Cuenta(False, TxtCuentaFacAdelantoEP, TxtNombreCuentaFacAdelantoEP)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaFacAdelantoEPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaFacAdelantoEPA.Click
+        Ayuda_Cuenta(True, TxtCuentaFacAdelantoEP, TxtNombreCuentaFacAdelantoEP)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaFacRetencEP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaFacRetencEP.Click
+        Ayuda_Cuenta(False, TxtCuentaFacRetencEP, TxtNombreCuentaFacRetencEP)
+    End Sub
+
+    Private Sub ButtonAyudaCuentaFacRetencEPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuentaFacRetencEPA.Click
+        Ayuda_Cuenta(True, TxtCuentaFacRetencEP, TxtNombreCuentaFacRetencEP)
+    End Sub
+
+    ' An account typed by hand shows its name from the chart.
+    Private Sub TxtCuenta_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCuenta.LostFocus
+        TxtNombreCuenta.Text = Nombre_Cuenta(TxtCuenta.Text)
+    End Sub
+
+    Private Sub TxtCuentaCostos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCuentaCostos.LostFocus
+        TxtNombreCuentaCostos.Text = Nombre_Cuenta(TxtCuentaCostos.Text)
+    End Sub
+
+    Private Sub TxtCuentaFacAdelantoEP_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCuentaFacAdelantoEP.LostFocus
+        TxtNombreCuentaFacAdelantoEP.Text = Nombre_Cuenta(TxtCuentaFacAdelantoEP.Text)
+    End Sub
+
+    Private Sub Buttonayudamoneda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonayudamoneda.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 12
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then TxtMoneda.Text = VELTEVIK_varstr1
+    End Sub
+
+    ''' <summary>
+    ''' Only the levels up to the number chosen take a length.
+    ''' </summary>
+    Private Sub Niveles(ByVal Combo As ComboBox, ByVal Cajas() As TextBox)
+        Dim n As Integer = Val(Combo.Text)
+        For k As Integer = 0 To Cajas.Length - 1
+            Cajas(k).Enabled = (k < n)
+            If k >= n Then Cajas(k).Text = ""
+        Next
+    End Sub
+
+    Private Sub ComboRecNiv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboRecNiv.SelectedIndexChanged
+        Niveles(ComboRecNiv, {TxtRecNiv1, TxtRecNiv2, TxtRecNiv3, TxtRecNiv4, TxtRecNiv5})
+    End Sub
+
+    Private Sub ComboParNiv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboParNiv.SelectedIndexChanged
+        Niveles(ComboParNiv, {TxtParNiv1, TxtParNiv2, TxtParNiv3, TxtParNiv4, TxtParNiv5})
+    End Sub
+
+    Private Sub ComboConNiv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboConNiv.SelectedIndexChanged
+        Niveles(ComboConNiv, {TxtConNiv1, TxtConNiv2, TxtConNiv3, TxtConNiv4, TxtConNiv5})
+    End Sub
+
+    Private Sub ComboVIRecNiv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboVIRecNiv.SelectedIndexChanged
+        LlenaCamposVi()
+    End Sub
+
+    ''' <summary>
+    ''' The database folder applies to a local database only.
+    ''' </summary>
+    Private Sub ComboTipoConexBD_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboTipoConexBD.SelectedValueChanged
+        TxtCarpetaBD.Enabled = (ComboTipoConexBD.Text = "Local")
+    End Sub
+
+    ''' <summary>
+    ''' Resources for petrol and gasoline (machinery fuel), chosen from the resources.
+    ''' </summary>
+    Private Function Ayuda_Recurso() As String
+        Dim f1 As New FormBRecursos
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_LlaveActual6 = ""
+        VELTEVIK_LlaveActual8 = aComboTipoUsoRec(0)
+        VELTEVIK_AccionActual = "Seleccionar"
+        f1.ShowDialog()
+        Return VELTEVIK_varstr1
+    End Function
+
+    Private Sub ButtonAyudaRecBencina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaRecBencina.Click
+        Dim IdRec As String = Ayuda_Recurso()
+        If IdRec <> "" Then TxtIdRec_Bencina.Text = IdRec
+    End Sub
+
+    Private Sub ButtonAyudaRecPetroleo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaRecPetroleo.Click
+        Dim IdRec As String = Ayuda_Recurso()
+        If IdRec <> "" Then TxtIdRec_Petroleo.Text = IdRec
+    End Sub
+
+    ''' <summary>
+    ''' The company's country; its currency comes with it.
+    ''' </summary>
+    Private Sub ButtonAyudaPais_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPais.Click
+        Dim f As New FormBPais
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr2 <> "" Then
+            TxtPais.Text = VELTEVIK_varstr2
+            If VELTEVIK_varstr3 <> "" Then cbmonedaPais.Text = VELTEVIK_varstr3
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Area and item of the work's budget for the default charge, with their names.
+    ''' </summary>
+    Private Sub ButtonAyudaAreaPartida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaAreaPartida.Click
+        Dim IdPptoTrabajo As Long = 0
+        Abre_Coneccion(False)
+        Dim Comando As New SqlClient.SqlCommand("exec TORVEREX_mobras_Editar @Cliente,@Empresa,@Obra", Conn)
+        Comando.Parameters.AddWithValue("@Cliente", "" & VELTEVIK_Cliente)
+        Comando.Parameters.AddWithValue("@Empresa", "" & VELTEVIK_Empresa)
+        Comando.Parameters.AddWithValue("@Obra", "" & VELTEVIK_Obra)
+        Dim DR As SqlClient.SqlDataReader = Comando.ExecuteReader
+        If DR.Read Then IdPptoTrabajo = IIf(DBNull.Value.Equals(DR.Item("IdPptoTrabajo")), 0, DR.Item("IdPptoTrabajo"))
+        DR.Close()
+        Cierra_Coneccion()
+        Dim FormA As New FormBAreaPartidaRec2
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varnum1 = 0
+        VELTEVIK_LlaveActual = IdPptoTrabajo
+        VELTEVIK_AccionActual = "Seleccionar"
+        FormA.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            TxtCodigoArea.Text = VELTEVIK_varstr1
+            TxtPartida.Text = VELTEVIK_varstr2
+            CargaAreaPartida(0, TxtCodigoArea.Text)
+        End If
+    End Sub
+
 End Class

@@ -222,4 +222,298 @@ Partial Public Class FormVITesoreriaE2
         End If
     End Sub
 
+    Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
+        MOD_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        Inicia_campos()
+        TxtIdTesoreria.Text = 0
+        DGVPagos.DataSource = Nothing
+        DGVDoctos.DataSource = Nothing
+        Activa_Campos(1)
+    End Sub
+
+    Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
+        If Val(TxtIdTesoreria.Text) = 0 Then Exit Sub
+        MOD_AccionActual = "Editar"
+        Activa_Campos(2)
+    End Sub
+
+    Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+        If Val(TxtIdPer.Text) = 0 Then
+            MsgBox("Debe ingresar " & VELTEVIK_NombreIdPersona & ".")
+            Exit Sub
+        End If
+        Dim Nuevo As Boolean = (Val(TxtIdTesoreria.Text) = 0)
+        Grabar()
+        If Val(TxtIdTesoreria.Text) = 0 Then Exit Sub
+        If Nuevo Then
+            Graba_Estados("Tesoreria", Val(TxtIdTesoreria.Text), "Estado", TxtEstado.Text)
+            Graba_Notas("Tesoreria", Val(TxtIdTesoreria.Text), "Crea", "Crea Movimiento de Tesoreria Nº" & TxtIdTesoreria.Text)
+        Else
+            Graba_Notas("Tesoreria", Val(TxtIdTesoreria.Text), "Modifica", "Modifica Movimiento de Tesoreria Nº" & TxtIdTesoreria.Text)
+        End If
+        MOD_AccionActual = "Editar"
+        Activa_Campos(2)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the header; a new movement gets its number back in TxtIdTesoreria.
+    ''' </summary>
+    Private Sub Grabar()
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VITesoreriaCab_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            Dim Id As SqlParameter = cmd.Parameters.Add("@IdTesoreria", SqlDbType.BigInt)
+            Id.Value = Val(TxtIdTesoreria.Text)
+            Id.Direction = ParameterDirection.InputOutput
+            cmd.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cmd.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cmd.Parameters.Add("@IdFinanciamiento", SqlDbType.BigInt).Value = Val(TxtIdFinanciamiento.Text)
+            cmd.Parameters.Add("@IdAdmin", SqlDbType.BigInt).Value = Val(TxtIdAdmin.Text)
+            cmd.Parameters.Add("@IdPer", SqlDbType.BigInt).Value = Val(TxtIdPer.Text)
+            cmd.Parameters.Add("@Fecha", SqlDbType.DateTime).Value = DTPFecha.Value
+            cmd.Parameters.Add("@Glosa", SqlDbType.VarChar, 200).Value = txtGlosa.Text
+            cmd.Parameters.Add("@NroMovto", SqlDbType.VarChar, 20).Value = TxtNroMovto.Text
+            cmd.Parameters.Add("@TipoMov", SqlDbType.VarChar, 20).Value = CbTipoMov.Text
+            cmd.Parameters.Add("@Estado", SqlDbType.VarChar, 20).Value = TxtEstado.Text
+            cmd.Parameters.Add("@EstadoAprobado", SqlDbType.VarChar, 20).Value = TxtEstadoAprobado.Text
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+            TxtIdTesoreria.Text = Id.Value
+            VELTEVIK_LlaveActual = TxtIdTesoreria.Text
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
+        If Val(TxtIdTesoreria.Text) = 0 Then Exit Sub
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VITesoreriaCab_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdTesoreria", SqlDbType.BigInt).Value = Val(TxtIdTesoreria.Text)
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+            Me.Close()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnviar.Click
+        envioPDF()
+    End Sub
+
+    Private Sub ButtonNotas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNotas.Click
+        Dim formulario As New FormEAuditoria
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Tesoreria"
+        VELTEVIK_LlaveActual2 = Val(TxtIdTesoreria.Text)
+        formulario.ShowDialog()
+    End Sub
+
+    Private Sub ButtonAprobado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAprobado.Click
+        Dim MiForm As New FormEEstadosAprob
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = "Tesoreria"
+        VELTEVIK_LlaveActual2 = Val(TxtIdTesoreria.Text)
+        VELTEVIK_LlaveActual3 = Val(TxtIdTesoreria.Text)
+        VELTEVIK_LlaveActual4 = IIf(TxtEstado.Text = aEstadoDoc(2), "No", "Si")
+        VELTEVIK_LlaveActual5 = ""
+        VELTEVIK_varstr1 = ""
+        MiForm.ShowDialog()
+        If VELTEVIK_varstr1 <> "" And TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
+            TxtEstadoAprobado.Text = VELTEVIK_varstr1
+            Grabar()
+            Graba_Notas("Tesoreria", Val(TxtIdTesoreria.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". Tesoreria Nº" & TxtIdTesoreria.Text)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' After a payment or a document changes, the installments, payments and documents and their
+    ''' totals are read again.
+    ''' </summary>
+    Private Sub Refresca_Detalles()
+        Llena_DetalleFinan()
+        totalizaFinanciamiento()
+        Llena_DetallePagos()
+        totalizaPagos()
+        Llena_DetalleDoctos()
+        totalizaDoctos()
+        totalPagado()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the payment of the installment chosen (a new one, or the one taken with Editar).
+    ''' </summary>
+    Private Sub ButtonPagoNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPagoNuevo.Click
+        If Val(TxtIdTesoreria.Text) = 0 Then
+            MsgBox("Debe grabar el movimiento primero.")
+            Exit Sub
+        End If
+        If Val(txtIdDetFinanciamiento.Text) = 0 Then
+            MsgBox("Debe seleccionar una cuota.")
+            Exit Sub
+        End If
+        If Not IsNumeric(txtSaldoPagar.Text) OrElse CDbl(txtSaldoPagar.Text) <= 0 Then
+            MsgBox("Monto a pagar no valido.")
+            Exit Sub
+        End If
+        calculaTotalPesosCobro()
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VITesoreriaDetFin_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            Dim Id As SqlParameter = cmd.Parameters.Add("@IdDetTesoreria", SqlDbType.BigInt)
+            Id.Value = Val(TxtIdDetTesoreria.Text)
+            Id.Direction = ParameterDirection.InputOutput
+            cmd.Parameters.Add("@IdTesoreria", SqlDbType.BigInt).Value = Val(TxtIdTesoreria.Text)
+            cmd.Parameters.Add("@IdDetFinan", SqlDbType.BigInt).Value = Val(txtIdDetFinanciamiento.Text)
+            cmd.Parameters.Add("@FechaVctoFin", SqlDbType.DateTime).Value = DTPFVctoPago.Value
+            cmd.Parameters.Add("@FechaParidad", SqlDbType.DateTime).Value = DTPFechaCobro.Value
+            cmd.Parameters.Add("@Paridad", SqlDbType.Float).Value = CDbl(txtparidadcobro.Text)
+            cmd.Parameters.Add("@ValorCuotaMProy", SqlDbType.Float).Value = CDbl(txtSaldoPagar.Text)
+            cmd.Parameters.Add("@ValorCuotaMPais", SqlDbType.Float).Value = CDbl(TxtTotalPesosCobro.Text)
+            cmd.Parameters.Add("@Notas", SqlDbType.VarChar, 200).Value = TxtNotas.Text
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+            KeyBuscar1 = Id.Value
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        TxtIdDetTesoreria.Text = 0
+        editandoDetTesoreria = False
+        desCuotas()
+        Refresca_Detalles()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the chosen payment into the payment fields to be changed and saved again.
+    ''' </summary>
+    Private Sub ButtonPagoEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPagoEditar.Click
+        If IsNothing(DGVPagos.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        Dim F As DataGridViewRow = DGVPagos.Rows(DGVPagos.CurrentCell.RowIndex)
+        TxtIdDetTesoreria.Text = F.Cells("IdDetTesoreria").Value
+        txtIdDetFinanciamiento.Text = F.Cells("IdDetFinan").Value
+        If IsDate(F.Cells("FechaVctoFin").Value) Then DTPFVctoPago.Value = F.Cells("FechaVctoFin").Value
+        If IsDate(F.Cells("FechaParidad").Value) Then DTPFechaCobro.Value = F.Cells("FechaParidad").Value
+        txtparidadcobro.Text = F.Cells("Paridad").Value & ""
+        txtSaldoPagar.Text = F.Cells("ValorCuotaMProy").Value & ""
+        TxtTotalPesosCobro.Text = F.Cells("ValorCuotaMPais").Value & ""
+        TxtNotas.Text = F.Cells("Notas1").Value & ""
+        KeyBuscar1 = Val(TxtIdDetTesoreria.Text)
+        editandoDetTesoreria = True
+        habCuotas()
+        ButtonPagoNuevo.Enabled = True
+    End Sub
+
+    Private Sub ButtonPagosBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPagosBorrar.Click
+        If IsNothing(DGVPagos.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VITesoreriaDetFin_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdDetTesoreria", SqlDbType.BigInt).Value = Val(DGVPagos.Item("IdDetTesoreria", DGVPagos.CurrentCell.RowIndex).Value & "")
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        KeyBuscar1 = 0
+        Refresca_Detalles()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the bank document of the fields (a new one, or the one taken with Editar).
+    ''' </summary>
+    Private Sub ButtonDoctoNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDoctoNuevo.Click
+        If Val(TxtIdTesoreria.Text) = 0 Then
+            MsgBox("Debe grabar el movimiento primero.")
+            Exit Sub
+        End If
+        If Not IsNumeric(TxtMontodoc.Text) OrElse CDbl(TxtMontodoc.Text) <= 0 Then
+            MsgBox("Monto Doc. no valido.")
+            Exit Sub
+        End If
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VITesoreriaDetPago_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            Dim Id As SqlParameter = cmd.Parameters.Add("@IdDetPago", SqlDbType.BigInt)
+            Id.Value = Val(TxtIdDetPago.Text)
+            Id.Direction = ParameterDirection.InputOutput
+            cmd.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cmd.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cmd.Parameters.Add("@IdTesoreria", SqlDbType.BigInt).Value = Val(TxtIdTesoreria.Text)
+            cmd.Parameters.Add("@FVcto", SqlDbType.DateTime).Value = DTPFVcto.Value
+            cmd.Parameters.Add("@TipoDoc", SqlDbType.VarChar, 50).Value = txttipodoc.Text
+            cmd.Parameters.Add("@BancoDoc", SqlDbType.VarChar, 50).Value = txtbancodoc.Text
+            cmd.Parameters.Add("@Monto", SqlDbType.Float).Value = CDbl(TxtMontodoc.Text)
+            cmd.Parameters.Add("@NumDoc", SqlDbType.VarChar, 30).Value = TxtNumDoc.Text
+            cmd.Parameters.Add("@Notas", SqlDbType.VarChar, 200).Value = TxtNotasDocto.Text
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        TxtIdDetPago.Text = 0
+        TxtMontodoc.Text = ""
+        TxtNumDoc.Text = ""
+        TxtNotasDocto.Text = ""
+        Llena_DetalleDoctos()
+        totalizaDoctos()
+        determinaEstadoTes()
+    End Sub
+
+    Private Sub ButtonDoctoEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDoctoEditar.Click
+        If IsNothing(DGVDoctos.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        Dim F As DataGridViewRow = DGVDoctos.Rows(DGVDoctos.CurrentCell.RowIndex)
+        TxtIdDetPago.Text = F.Cells("IdDetPago").Value
+        If IsDate(F.Cells("FVcto").Value) Then DTPFVcto.Value = F.Cells("FVcto").Value
+        txttipodoc.Text = F.Cells("TipoDoc").Value & ""
+        txtbancodoc.Text = F.Cells("BancoDoc").Value & ""
+        TxtMontodoc.Text = F.Cells("Monto").Value & ""
+        TxtNumDoc.Text = F.Cells("NumDoc").Value & ""
+        TxtNotasDocto.Text = F.Cells("Notas").Value & ""
+    End Sub
+
+    Private Sub ButtonDoctoBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDoctoBorrar.Click
+        If IsNothing(DGVDoctos.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VITesoreriaDetPago_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdDetPago", SqlDbType.BigInt).Value = Val(DGVDoctos.Item("IdDetPago", DGVDoctos.CurrentCell.RowIndex).Value & "")
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_DetalleDoctos()
+        totalizaDoctos()
+    End Sub
+
 End Class
