@@ -118,7 +118,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_admin_TipoDoc_Editar1 @Codigo,@Libro", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_admin_TipoDoc_Editar1 @Codigo,@Libro")
         cmd.Parameters.AddWithValue("@Codigo", If(vcodigo, ""))
         cmd.Parameters.AddWithValue("@Libro", If(vLibro, ""))
         cmd.CommandTimeout = 15000
@@ -265,7 +265,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_maprobaciones_editar @Cliente,@Empresa,@Obra,@Tipo", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_maprobaciones_editar @Cliente,@Empresa,@Obra,@Tipo")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@Obra", If(varobra, ""))
@@ -479,7 +479,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_mrecursos_Editar @Cliente,@Empresa,@IdRec", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_mrecursos_Editar @Cliente,@Empresa,@IdRec")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@IdRec", If(widrec, ""))
@@ -504,7 +504,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_mrecursos_Editar @Cliente,@Empresa,@IdRec", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_mrecursos_Editar @Cliente,@Empresa,@IdRec")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@IdRec", If(widrec, ""))
@@ -580,7 +580,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_mobras_Editar @Cliente,@Empresa,@Obra", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_mobras_Editar @Cliente,@Empresa,@Obra")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@Obra", If(wobra, ""))
@@ -605,7 +605,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_mobras_Editar @Cliente,@Empresa,@Obra", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_mobras_Editar @Cliente,@Empresa,@Obra")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@Obra", If(wobra, ""))
@@ -632,7 +632,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_mrecursos_Editar @Cliente,@Empresa,@IdRec", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_mrecursos_Editar @Cliente,@Empresa,@IdRec")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@IdRec", If(widrec, ""))
