@@ -17,6 +17,7 @@ trap detener_servidores EXIT
 iniciar_servidores "$out"
 
 export MONO_IOMAP=all CARPETA_CORREO="$out/correo"
+export CARPETA_DTE="$out/art/bin/ServiciosWeb/debug/datos"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 status=0
 for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do

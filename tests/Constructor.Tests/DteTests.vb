@@ -1,0 +1,86 @@
+Imports System.Data.SqlClient
+Imports System.Xml
+Imports Constructor
+
+' Electronic invoice: a sales document saved in FormDTEVentaDocE and stamped with btn_dtetimbrar
+' reaches the document service stand-in (which test.sh starts and which keeps what it generates
+' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
+' data, and the screen stores the service's answer (state and track id).
+Public Class DteTests
+
+    <Fact>
+    Public Sub Timbrar_EnviaLaFacturaAlServicioYGuardaLaRespuesta()
+        Iniciar()
+        Dim rut As String = "77" & (DateTime.Now.Ticks \ 10000000) Mod 1000000 & "-5"
+        Dim id As Long
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                ' Choosing the type from the list (the receipt comes first) resets the header as it does for a user.
+                f.ComboTipoDoc.SelectedValue = "33"
+                f.TxtIdPer.Text = 1
+                f.TxtRut.Text = rut
+                f.TxtNombre.Text = "Ferreteria Sur"
+                f.txtgiro.Text = "Ferreteria"
+                f.txtdireccion.Text = "Calle 1"
+                f.txtcomuna.Text = "Temuco"
+                f.txtciudad.Text = "Temuco"
+                f.TxtNeto.Text = 10000
+                f.TxtIva.Text = 1900
+                f.TxtTotal.Text = 11900
+                f.ButtonGrabar.PerformClick()
+                id = Val(f.TxtIdDTECabeza.Text)
+            End Using
+            Assert.NotEqual(0L, id)
+            ' The line as FormDTEVentaDocEEditM's save writes it (TORVEREX_FEventadocdetalle_Grabar).
+            Using c As New SqlConnection(VELTEVIK_Coneccion)
+                c.Open()
+                Dim cmd As New SqlCommand("INSERT INTO FE_DocDetalle (IdDTECabeza, VlrCodigo, indexe, NmbItem, QtyItem, unmditem, PrcItem, montoitem) VALUES (@Id, 'CEM01', 0, 'Cemento', 2, 'UN', 5000, 10000)", c)
+                cmd.Parameters.AddWithValue("@Id", id)
+                cmd.ExecuteNonQuery()
+            End Using
+
+            Dim folio As String
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.btn_dtetimbrar.PerformClick()
+                folio = f.TxtNroDoc.Text
+            End Using
+            Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
+
+            ' What the service generated: the document of that folio, with its receiver and lines.
+            Dim carpeta As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1")
+            Dim emitido As String = IO.Path.Combine(carpeta, "emitidos", "T33F" & folio & ".xml")
+            Assert.True(IO.File.Exists(emitido), "no document " & emitido)
+            Dim xml As New XmlDocument
+            xml.Load(emitido)
+            Dim encabezado As XmlElement = xml.DocumentElement("Documento")("Encabezado")
+            Assert.Equal(folio, encabezado("IdDoc")("Folio").InnerText)
+            Assert.Equal(rut.ToUpper(), encabezado("Receptor")("RUTRecep").InnerText)
+            Assert.Equal("11900", encabezado("Totales")("MntTotal").InnerText)
+            Assert.Equal("Cemento", xml.DocumentElement("Documento")("Detalle")("NmbItem").InnerText)
+
+            ' The answer stored: the state the screen reads back and the track id of the send.
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                Assert.Equal(folio, f.TxtNroDoc.Text)
+                Assert.Equal(aEstadoDTE(1), f.TxtEstadoDTE.Text)
+            End Using
+            Dim cabeza As New DataTable
+            Using a As New SqlDataAdapter("exec TORVEREX_FEVentadoccabeza_Editar @Cliente, @Empresa, @IdDTECabeza", VELTEVIK_Coneccion)
+                a.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+                a.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+                a.SelectCommand.Parameters.AddWithValue("@IdDTECabeza", id)
+                a.Fill(cabeza)
+            End Using
+            Dim track As String = cabeza.Rows(0)("trackid").ToString()
+            Assert.True(IO.File.Exists(IO.Path.Combine(carpeta, "envios", track & ".txt")), "no send " & track)
+            Assert.EndsWith("T33F" & folio & ".xml", IO.File.ReadAllText(IO.Path.Combine(carpeta, "envios", track & ".txt")))
+        End Using
+    End Sub
+
+End Class
