@@ -10,6 +10,10 @@ Public NotInheritable Class Dialogos
     Private ReadOnly reloj As New Timer With {.Interval = 100}
     Private ReadOnly previos As New HashSet(Of Form)
     Public ReadOnly Vistos As New List(Of String)
+    ''' <summary>Called with each window just before it is closed, so a test can read its fields.</summary>
+    Public AlVer As Action(Of Form)
+    ''' <summary>When set, a file dialog is accepted with this file name instead of being closed.</summary>
+    Public Archivo As String
 
     Public Sub New()
         For Each f As Form In Application.OpenForms
@@ -25,8 +29,22 @@ Public NotInheritable Class Dialogos
         Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not previos.Contains(x))
         If f Is Nothing Then Return
         Vistos.Add(f.GetType().Name & ": " & Texto(f))
+        If AlVer IsNot Nothing Then AlVer(f)
+        If Archivo IsNot Nothing AndAlso Aceptar(f) Then Return
         f.Close()
     End Sub
+
+    ' Mono shows a file dialog as a form that keeps its dialog in "owner"; the dialog keeps the
+    ' file name box and the Save/Open button in private fields.
+    Private Function Aceptar(ByVal f As Form) As Boolean
+        Dim campos As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim duenio As FieldInfo = f.GetType().GetField("owner", campos)
+        Dim dialogo As FileDialog = If(duenio Is Nothing, Nothing, TryCast(duenio.GetValue(f), FileDialog))
+        If dialogo Is Nothing Then Return False
+        CType(GetType(FileDialog).GetField("fileNameComboBox", campos).GetValue(dialogo), ComboBox).Text = Archivo
+        CType(GetType(FileDialog).GetField("openSaveButton", campos).GetValue(dialogo), Button).PerformClick()
+        Return True
+    End Function
 
     ' A message box keeps its message in a private field; other windows show their caption.
     Private Shared Function Texto(ByVal f As Form) As String
