@@ -353,11 +353,11 @@ Partial Public Class FormEContPagoM4
     'DESMARCAR TEODA LAS TESOREIAS
     Private Sub ButtomInsertarSelVI_Click(sender As System.Object, e As System.EventArgs) Handles BorrarSeleTesorVI.Click
         Dim I As Integer
-        For I = 0 To DGVDTE.RowCount - 1
-            DGVDTE.Item("Sel", I).Value = False
+        For I = 0 To DGVTesoVI.RowCount - 1
+            DGVTesoVI.Item("SelT", I).Value = False
             ' The back colour mirrors the check state: white for unmarked, light yellow for
             ' marked.
-            DGVDTE.Rows(I).DefaultCellStyle.BackColor = Color.White
+            DGVTesoVI.Rows(I).DefaultCellStyle.BackColor = Color.White
         Next
     End Sub
     '********************************************

@@ -3,11 +3,11 @@ Option Compare Text
 Partial Public Class FormEMaq
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormEMaq_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FormEMaq_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormEMaq_Load(sender As Object, e As System.EventArgs)
+    Private Sub FormEMaq_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         lblRut.Text = "Prov." & VELTEVIK_NombreID
         MOD_AccionActual = VELTEVIK_AccionActual
         ' Set before Inicia_campos, which never touches TxtIdMaq, so the key passed in survives

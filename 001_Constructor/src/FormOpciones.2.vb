@@ -3,15 +3,15 @@ Option Compare Text
 Partial Public Class FormOpciones
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormOpciones_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormOpciones_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
 
     End Sub
 
-    Private Sub FormOpciones_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormOpciones_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
-    Private Sub FormOpciones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormOpciones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Labels are rebuilt from the configured aliases on every load, so changes to an alias
         ' show the next time the form opens.
