@@ -742,4 +742,34 @@ Partial Public Class FormERemFicha
         Llena_GrillaAPV()
     End Sub
 
+    ''' <summary>
+    ''' The worker's labour (labor), from code table 52 (the table the labour buttons of the
+    ''' machinery tariff screens open).
+    ''' </summary>
+    Private Sub ButtonAyudaLabor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaLabor.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 52
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then TxtLabor.Text = VELTEVIK_varstr1
+    End Sub
+
+    ''' <summary>
+    ''' The payer of the subsidy (the menu's Pagadores de Subsidio, table 11 of FormBGlosas1): its
+    ''' name and its code.
+    ''' </summary>
+    Private Sub ButtonAyudaPagadorSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPagadorSub.Click
+        Dim f As New FormBGlosas1
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_LlaveActual = 11
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            TxtPagadorSubsidio.Text = VELTEVIK_varstr1
+            TxtRutPagadorSub.Text = VELTEVIK_varstr2
+        End If
+    End Sub
+
 End Class

@@ -758,7 +758,7 @@ Partial Class FormERemPreFicha
 
     End Sub
 
-    Private Sub ComboFormapagorem_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboFormapagorem.TextChanged
+    Private Sub ComboFormapagorem_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboFormapagorem.TextChanged, ComboFormapagorem.SelectedIndexChanged
 
         ' PanelFPago2 is shown for all five payment methods. Index 2 also shows PanelPago4, and
         ' index 4 also shows PanelPago3. Text that matches none of the methods leaves the panels
@@ -799,6 +799,232 @@ Partial Class FormERemPreFicha
             txtPais.Text = ""
         End If
 
+    End Sub
+
+    ' APV institutions (table 7), one button per kind of APV, as on FormERemFicha.
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Ayuda_GlosaRut(7, TxtInstitucionAPVIndiv2, TxtCodIntsAPVIndiv2)
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Ayuda_GlosaRut(7, TxtInstitucionAPVDepConv, TxtCodIntsAPVDepConv)
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Ayuda_GlosaRut(7, TxtInstitucionAPVColecEmp, TxtCodIntsAPVColecEmp)
+    End Sub
+
+    ' Former-regime funds (table 9) and their severance funds (table 11).
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Ayuda_GlosaRut(9, TxtNombreExCajaReg, TxtCodExCaja)
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Ayuda_GlosaRut(11, TxtNombreExCajaDesa, TxtCodRegImpo)
+    End Sub
+
+    ''' <summary>
+    ''' The worker's labour (labor), from code table 52 (the table the labour buttons of the
+    ''' machinery tariff screens open).
+    ''' </summary>
+    Private Sub ButtonAyudaLabor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaLabor.Click
+        Dim f As New FormBGlosas
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_LlaveActual = 52
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then TxtLabor.Text = VELTEVIK_varstr1
+    End Sub
+
+    ''' <summary>
+    ''' The payer of the subsidy (the menu's Pagadores de Subsidio, table 11 of FormBGlosas1): its
+    ''' name and its code.
+    ''' </summary>
+    Private Sub ButtonAyudaPagadorSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPagadorSub.Click
+        Dim f As New FormBGlosas1
+        VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_LlaveActual = 11
+        VELTEVIK_AccionActual = "Seleccionar"
+        f.ShowDialog()
+        If VELTEVIK_varstr1 <> "" Then
+            TxtPagadorSubsidio.Text = VELTEVIK_varstr1
+            TxtRutPagadorSub.Text = VELTEVIK_varstr2
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' An indefinite contract has no end date.
+    ''' </summary>
+    Private Sub ComboTipoPlazoContrato_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboTipoPlazoContrato.TextChanged
+        DTPFTermContrato.Enabled = (ComboTipoPlazoContrato.Text <> aComboTipoPlazoContrato(1))
+    End Sub
+
+    ''' <summary>
+    ''' The contract in force cannot start before the contract does.
+    ''' </summary>
+    Private Sub DTPFInicioContra_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPFInicioContra.TextChanged
+        If DTPFContratoVig.Value < DTPFInicioContra.Value Then DTPFContratoVig.Value = DTPFInicioContra.Value
+    End Sub
+
+    ''' <summary>
+    ''' Vacation days accrued between the vacation start and end dates, counted as FormERemFicha
+    ''' does: 15 a year of 365 days, 1.25 a month of 30 days and 1.25/30 a day; then the balance.
+    ''' </summary>
+    Private Sub DtpVacaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DtpIngresoVacaciones.TextChanged, DtpFhastaVacaciones.TextChanged
+        Dim Dias As Long = DateDiff(DateInterval.Day, DtpIngresoVacaciones.Value, DtpFhastaVacaciones.Value)
+        If Dias < 0 Then Exit Sub
+        Dim Anios As Long = Dias \ 365
+        Dim Meses As Long = (Dias Mod 365) \ 30
+        Dim Resto As Long = (Dias Mod 365) Mod 30
+        Dim Total As Decimal = CDec(Anios * 15) + CDec(Meses * 1.25) + CDec(Resto * 0.041666667)
+        TxtDiasVacaCorre.Text = Total.ToString("N2")
+        SumaVacaciones()
+        CalcularSaldoVacaciones()
+    End Sub
+
+    Private Sub TxtNficha_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNficha.LostFocus
+        If TxtNficha.Text.Trim = "" Or Not PanelCabeza.Enabled Then Exit Sub
+        If chequea_numeroFicha(0) = False Then MsgBox("Número de Ficha Ya Existe")
+    End Sub
+
+    ''' <summary>
+    ''' True means the file number is free in the cost centre and period. A mode other than 0 also
+    ''' counts the current file as a match.
+    ''' </summary>
+    Private Function chequea_numeroFicha(ByVal modo As Integer) As Boolean
+        Abre_Coneccion(False)
+        Dim Consulta As New SqlClient.SqlCommand
+        If modo = 0 Then
+            Consulta.CommandText = "select idficha from RemFicha where Cliente=@Cliente and Empresa=@Empresa and CResultado=@CResultado and NFicha=@NFicha and Idficha <>@Idficha and Mes=@Mes and Ano=@Ano"
+            Consulta.Parameters.AddWithValue("@Idficha", Val(Xidficha))
+        Else
+            Consulta.CommandText = "select idficha from RemFicha where Cliente=@Cliente and Empresa=@Empresa and CResultado=@CResultado and NFicha=@NFicha  and Mes=@Mes and Ano=@Ano"
+        End If
+        Consulta.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        Consulta.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        Consulta.Parameters.AddWithValue("@CResultado", TxtCresultado.Text)
+        Consulta.Parameters.AddWithValue("@NFicha", TxtNficha.Text)
+        Consulta.Parameters.AddWithValue("@Mes", ComboMes.Text)
+        Consulta.Parameters.AddWithValue("@Ano", TxtAno.Text)
+        Consulta.Connection = Conn
+        Dim Lector As SqlClient.SqlDataReader = Consulta.ExecuteReader
+        Dim Retorno As Boolean = Not Lector.Read
+        Lector.Close()
+        Cierra_Coneccion()
+        Return Retorno
+    End Function
+
+    Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRut.LostFocus
+        If TxtRut.Text = "" Then Exit Sub
+        TxtRut.Text = ChequeaRut(TxtRut.Text)
+        Chequea_existerut()
+    End Sub
+
+    ''' <summary>
+    ''' The person of the RUT fills the file's person and name, as on FormERemFicha; True only
+    ''' when it exists and is in force (Vigente "Si").
+    ''' </summary>
+    Private Function Chequea_existerut() As Boolean
+        Chequea_existerut = False
+        Abre_Coneccion(False)
+        Dim Comando As New SqlCommand("exec TORVEREX_mpersonas_editar @Cliente, @Empresa, '', @Rut", Conn)
+        Comando.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        Comando.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        Comando.Parameters.AddWithValue("@Rut", TxtRut.Text & "")
+        Dim DR As SqlDataReader = Comando.ExecuteReader()
+        If DR.Read Then
+            TxtIdPer.Text = IIf(DBNull.Value.Equals(DR("IdPer")), "", DR("IdPer"))
+            TxtApellido1.Text = IIf(DBNull.Value.Equals(DR("Apellido1")), "", DR("Apellido1"))
+            TxtApellido2.Text = IIf(DBNull.Value.Equals(DR("Apellido2")), "", DR("Apellido2"))
+            TxtNombres.Text = IIf(DBNull.Value.Equals(DR("Nombres")), "", DR("Nombres"))
+            TxtNombre.Text = TxtNombres.Text + " " + TxtApellido1.Text + " " + TxtApellido2.Text
+            If IIf(DBNull.Value.Equals(DR("Vigente")), "", DR("Vigente")) = "Si" Then
+                Chequea_existerut = True
+            Else
+                MsgBox("Persona Inhabilitada. No se puede continuar.")
+                TxtIdPer.Text = 0
+                TxtNombre.Text = ""
+            End If
+        Else
+            MsgBox("Persona No existe.")
+            TxtIdPer.Text = 0
+            TxtNombre.Text = ""
+        End If
+        DR.Close()
+        Cierra_Coneccion()
+    End Function
+
+    ''' <summary>
+    ''' Assigning the pre-file to a work: the panel (folded to height 0 on load) opens with the
+    ''' file's number, cost centre and period.
+    ''' </summary>
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        If Val(Xidficha) = 0 Then
+            MsgBox("Debe grabar la ficha primero.")
+            Exit Sub
+        End If
+        txtnficha2.Text = TxtNficha.Text
+        cb_cr.Text = TxtCresultado.Text
+        If Val(TxtAno.Text) > 0 And Val(ComboMes.Text) > 0 Then
+            DTPPeriodoasig.Value = New Date(Val(TxtAno.Text), Val(ComboMes.Text), 1)
+        Else
+            DTPPeriodoasig.Value = VELTEVIK_Fecha
+        End If
+        Dim Alto As Integer = 0
+        For Each c As Control In Pnl_Asignar.Controls
+            Alto = Math.Max(Alto, c.Bottom)
+        Next
+        Pnl_Asignar.Height = Alto + 6
+    End Sub
+
+    ''' <summary>
+    ''' Assigns: the file takes the panel's number, cost centre (and its work) and period when that
+    ''' number is free there, and is saved.
+    ''' </summary>
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        If txtnficha2.Text.Trim = "" Or cb_cr.Text.Trim = "" Then
+            MsgBox("Debe ingresar número de ficha y centro de resultado.")
+            Exit Sub
+        End If
+        Dim Antes() As String = {TxtNficha.Text, TxtCresultado.Text, TxtObra.Text, TxtAno.Text, ComboMes.Text}
+        TxtNficha.Text = txtnficha2.Text
+        TxtCresultado.Text = cb_cr.Text
+        TxtObra.Text = txt_obraasig.Text
+        TxtAno.Text = Year(DTPPeriodoasig.Value)
+        ComboMes.Text = Month(DTPPeriodoasig.Value)
+        If chequea_numeroFicha(0) = False Then
+            MsgBox("Número de Ficha Ya Existe")
+            TxtNficha.Text = Antes(0)
+            TxtCresultado.Text = Antes(1)
+            TxtObra.Text = Antes(2)
+            TxtAno.Text = Antes(3)
+            ComboMes.Text = Antes(4)
+            Exit Sub
+        End If
+        Grabar()
+        Pnl_Asignar.Height = 0
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Pnl_Asignar.Height = 0
+    End Sub
+
+    ''' <summary>
+    ''' The work (obra) of the chosen cost centre.
+    ''' </summary>
+    Private Sub cb_cr_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_cr.TextChanged
+        txt_obraasig.Text = ""
+        If cb_cr.Text.Trim = "" Then Exit Sub
+        Abre_Coneccion(False)
+        Dim Consulta As New SqlClient.SqlCommand("select obra from mobras where Cliente=@Cliente and Empresa=@Empresa and Cresultado=@Cresultado", Conn)
+        Consulta.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        Consulta.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        Consulta.Parameters.AddWithValue("@Cresultado", cb_cr.Text)
+        Dim Lector As SqlClient.SqlDataReader = Consulta.ExecuteReader
+        If Lector.Read Then txt_obraasig.Text = IIf(DBNull.Value.Equals(Lector.Item("Obra")), "", Lector.Item("Obra"))
+        Lector.Close()
+        Cierra_Coneccion()
     End Sub
 
 End Class

@@ -372,4 +372,54 @@ Partial Public Class FormESoporte
         End If
     End Sub
 
+    ''' <summary>
+    ''' Sends the message typed: it is saved as a line (action "Mensaje") of the request, from the
+    ''' user, and the message history is listed again.
+    ''' </summary>
+    Private Sub BtnEnviarMensaje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEnviarMensaje.Click
+        If Val(TxtIdSoporte.Text) = 0 Then
+            MsgBox("Debe grabar la solicitud primero.")
+            Exit Sub
+        End If
+        If TxtMensajeria.Text.Trim = "" Then Exit Sub
+        Try
+            Abre_Coneccion_Soporte()
+            Dim cmd As New SqlClient.SqlCommand("TORVEREX_SoporteDetalle_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@Id", SqlDbType.BigInt).Value = 0
+            cmd.Parameters.Add("@IdSoporte", SqlDbType.BigInt).Value = Val(TxtIdSoporte.Text)
+            cmd.Parameters.Add("@Usuario", SqlDbType.VarChar, 30).Value = VELTEVIK_Usuario & ""
+            cmd.Parameters.Add("@Accion", SqlDbType.VarChar, 50).Value = "Mensaje"
+            cmd.Parameters.Add("@Fecha", SqlDbType.DateTime).Value = Now.Date
+            cmd.Parameters.Add("@Hora", SqlDbType.VarChar, 10).Value = Now.ToString("HH:mm")
+            cmd.Parameters.Add("@Comentario", SqlDbType.Text).Value = TxtMensajeria.Text
+            cmd.Parameters.Add("@De", SqlDbType.VarChar, 30).Value = VELTEVIK_Usuario & ""
+            cmd.Parameters.Add("@Para", SqlDbType.VarChar, 50).Value = ComboResponsable.Text
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+            Exit Sub
+        End Try
+        TxtMensajeria.Text = ""
+        Llena_Notas()
+        Dim dt As New DataTable
+        Abre_Coneccion_Soporte()
+        Dim da As New SqlClient.SqlDataAdapter("exec TORVEREX_SoporteDetalle_Buscar @IdSoporte", Conn)
+        da.SelectCommand.Parameters.AddWithValue("@IdSoporte", Val(TxtIdSoporte.Text))
+        Try
+            da.Fill(dt)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        DGVHistorialM.AutoGenerateColumns = False
+        If dt.Columns.Contains("Accion") Then
+            DGVHistorialM.DataSource = New DataView(dt, "Accion = 'Mensaje'", "", DataViewRowState.CurrentRows)
+        Else
+            DGVHistorialM.DataSource = dt
+        End If
+    End Sub
+
 End Class

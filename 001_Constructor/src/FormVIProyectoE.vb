@@ -80,6 +80,7 @@ Partial Public Class FormVIProyectoE
         LlenaGrillaContactos()
         ' Runs after the units grid is filled, because it sums that grid's rows.
         total()
+        Llena_ListasPrecios()
 
 
         If Val(TxtIdDocumento.Text) <> 0 Then
@@ -584,11 +585,25 @@ Partial Public Class FormVIProyectoE
     End Sub
 
     ''' <summary>
-    ''' The units of the project, in the order chosen, are read again.
+    ''' The units of the project, in the order chosen, are read again; the products panel lists
+    ''' those whose name holds the text given.
     ''' </summary>
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         LlenaGrillaContactos()
         total()
+        Dim DT As DataTable = TryCast(DGVContactos.DataSource, DataTable)
+        ListBClaseN1.DataSource = Nothing
+        If DT Is Nothing OrElse Not DT.Columns.Contains("NombreProd") OrElse Not DT.Columns.Contains("IdProyDet") Then Exit Sub
+        ListBClaseN1.DisplayMember = "NombreProd"
+        ListBClaseN1.ValueMember = "IdProyDet"
+        ListBClaseN1.DataSource = New DataView(DT, "NombreProd LIKE '%" & txtNombreProd.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'", "NombreProd", DataViewRowState.CurrentRows)
+    End Sub
+
+    ''' <summary>
+    ''' The product chosen in the products panel goes into the detail panel.
+    ''' </summary>
+    Private Sub ListBClaseN1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBClaseN1.DoubleClick
+        If TypeOf ListBClaseN1.SelectedItem Is DataRowView Then Edita_Unidad(ListBClaseN1.SelectedItem)
     End Sub
 
     ''' <summary>
@@ -629,6 +644,508 @@ Partial Public Class FormVIProyectoE
             TxtCiudad.Text = VELTEVIK_varstr1
             TxtComuna.Text = VELTEVIK_varstr2
         End If
+    End Sub
+
+
+    ''' <summary>
+    ''' The approvers of the project (approvals of works' documents, group 1, of the project's code).
+    ''' </summary>
+    Private Sub ButtonAprobadores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAprobadores.Click
+        Dim FormPase As New FormBAprobadores
+        VELTEVIK_LlaveActual = 1
+        VELTEVIK_LlaveActual2 = TxtCodProyecto.Text
+        FormPase.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Sends the project to its approvers by mail, as the financing screen sends its plans: the
+    ''' approvals are recorded, the state moves on and the project is saved.
+    ''' </summary>
+    Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnviar.Click
+        If Val(TxtIdDocumento.Text) = 0 Then Exit Sub
+        If TxtEstadoAprobado.Text = aEstadoAprobado(2) Then
+            MsgBox("Documento Aprobado. Debe desaprobar para volver a enviar.")
+            Exit Sub
+        End If
+        Lee_Aprobadores_Mail(TxtCodProyecto.Text, XIdTipodesde, XIdTipodesde, TxtIdDocumento.Text, 0)
+        Graba_Aprobadores(TxtCodProyecto.Text, XIdTipodesde, Val(TxtIdDocumento.Text), 0)
+        If Llena_EstadoAprobado(TxtCodProyecto.Text, XIdTipodesde) <> aEstadoAprobado(2) Then
+            TxtEstadoAprobado.Text = aEstadoAprobado(2)
+        Else
+            TxtEstadoAprobado.Text = aEstadoAprobado(1)
+        End If
+        If TxtEstado.Text = aEstadoDoc(0) Then
+            TxtEstado.Text = aEstadoDoc(1)
+            Graba_Estados(XIdTipodesde, Val(TxtIdDocumento.Text), "Estado", TxtEstado.Text)
+        End If
+        ButtonGrabar_Click(ButtonGrabar, EventArgs.Empty)
+        Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Enviar", "Envia Mail Aprobadores Proyecto " & TxtCodProyecto.Text)
+        MsgBox("Proceso terminado.")
+    End Sub
+
+    ''' <summary>
+    ''' The kinds of financing of the project (FormVIFinanciminetoTipos, keyed by the project's code).
+    ''' </summary>
+    Private Sub btn_tipofi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_tipofi.Click
+        If TxtCodProyecto.Text.Trim = "" Then Exit Sub
+        Dim f As New FormVIFinanciminetoTipos
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = TxtCodProyecto.Text
+        VELTEVIK_LlaveActual2 = "Tipos de Financiamiento " & TxtNombreProyecto.Text
+        f.ShowDialog()
+    End Sub
+
+    ' The units' specific data (role, address, delivery and the extra fields) are edited in the
+    ' units grid: Editar opens those columns, Limpiar drops the changes, Actualizar saves them.
+    Private ReadOnly ColumnasDatosEspecificos() As String = {"Rol", "Direccion", "FechaEntrega", "NombreNivel1", "NombreNivel2", "NombreNivel3", "NombreNivel4", "CampoTexto1", "CampoTexto2", "CampoTexto3", "CampoTexto4"}
+
+    Private Sub Edita_DatosEspecificos(ByVal Edita As Boolean)
+        DGVContactos.ReadOnly = Not Edita
+        For Each Columna As DataGridViewColumn In DGVContactos.Columns
+            Columna.ReadOnly = Not (Edita And ColumnasDatosEspecificos.Contains(Columna.Name))
+        Next
+    End Sub
+
+    Private Sub ButtonEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEdit.Click
+        If Val(TxtIdDocumento.Text) = 0 Then Exit Sub
+        Edita_DatosEspecificos(True)
+    End Sub
+
+    Private Sub ButtonElim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElim.Click
+        Edita_DatosEspecificos(False)
+        LlenaGrillaContactos()
+        total()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the specific data of every unit through TORVEREX_VIProyectoDet_ActualizaDatosEspecificos,
+    ''' as FormVIProyectoEDatosEspecificos does (a date of 1/1/1900 or none goes as "").
+    ''' </summary>
+    Private Sub ButtonActualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonActualizar.Click
+        DGVContactos.EndEdit()
+        Dim DT As DataTable = TryCast(DGVContactos.DataSource, DataTable)
+        If DT Is Nothing OrElse Not DT.Columns.Contains("IdProyDet") Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            For Each Fila As DataRow In DT.Rows
+                If Fila.RowState = DataRowState.Deleted Then Continue For
+                Dim cmd As New SqlCommand("TORVEREX_VIProyectoDet_ActualizaDatosEspecificos", Conn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.Add("@idProyDet", SqlDbType.BigInt).Value = Val(Fila("IdProyDet") & "")
+                For Each Campo As String In ColumnasDatosEspecificos
+                    If Campo = "FechaEntrega" Then Continue For
+                    cmd.Parameters.Add("@" & Campo, SqlDbType.VarChar, If(Campo = "Direccion", 200, 100)).Value = If(DT.Columns.Contains(Campo), Fila(Campo) & "", "")
+                Next
+                Dim Fecha As String = ""
+                If DT.Columns.Contains("FechaEntrega") AndAlso IsDate(Fila("FechaEntrega")) AndAlso CDate(Fila("FechaEntrega")) <> CDate("1/1/1900") Then
+                    Fecha = FormatDateTime(CDate(Fila("FechaEntrega")), DateFormat.ShortDate)
+                End If
+                cmd.Parameters.Add("@FechaEntrega", SqlDbType.VarChar, 100).Value = Fecha
+                cmd.ExecuteNonQuery()
+            Next
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.Message.ToString)
+        End Try
+        Edita_DatosEspecificos(False)
+        LlenaGrillaContactos()
+        total()
+    End Sub
+
+    ' A unit (product) of the project, in the detail panel: TxtIdProyDetalle holds its line, 0 for a
+    ' new one.
+    Private Sub btnNuevoProyDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevoProyDet.Click
+        TxtIdProyDetalle.Text = 0
+        CodIdProyDet.Text = ""
+        Cod_ProyGrilla.Text = ""
+        TxtIdRec.Text = ""
+        TxtNombre.Text = ""
+        TxtUnidad.Text = ""
+        txtPrecio.Text = 0
+        TxtDescuento.Text = 0
+        txtUbicacion.Text = ""
+        txtTerreno.Text = 0
+        txtConstruido.Text = 0
+        txtFechaEntrega.Value = VELTEVIK_Fecha
+        TxtNroRol.Text = ""
+        TxtDirAsignada.Text = ""
+        CboBloqueo.Text = "No"
+        TxtTexto1.Text = ""
+        TxtTexto2.Text = ""
+        TxtTexto3.Text = ""
+        TxtTexto4.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' The unit the grid is on, into the detail panel.
+    ''' </summary>
+    Private Sub ButtonConEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConEditar.Click
+        If DGVContactos.CurrentRow Is Nothing OrElse Not TypeOf DGVContactos.CurrentRow.DataBoundItem Is DataRowView Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        Edita_Unidad(DGVContactos.CurrentRow.DataBoundItem)
+    End Sub
+
+    Private Sub Edita_Unidad(ByVal F As DataRowView)
+        Dim V = Function(Campo As String) If(F.Row.Table.Columns.Contains(Campo), F(Campo) & "", "")
+        TxtIdProyDetalle.Text = Val(V("IdProyDet"))
+        CodIdProyDet.Text = V("IdProyDet")
+        Cod_ProyGrilla.Text = V("CodProd")
+        TxtIdRec.Text = V("idrec")
+        TxtNombre.Text = V("NombreProd")
+        TxtUnidad.Text = V("UniProd")
+        txtPrecio.Text = Val(V("Precio"))
+        TxtDescuento.Text = Val(V("Descuento"))
+        txtUbicacion.Text = V("Ubicacion")
+        txtTerreno.Text = Val(V("MtTerreno"))
+        txtConstruido.Text = Val(V("MtConstruido"))
+        If IsDate(V("FechaEntrega")) Then txtFechaEntrega.Value = CDate(V("FechaEntrega"))
+        TxtNroRol.Text = V("Rol")
+        TxtDirAsignada.Text = V("Direccion")
+        CboBloqueo.Text = V("Bloqueado")
+        TxtTexto1.Text = V("CampoTexto1")
+        TxtTexto2.Text = V("CampoTexto2")
+        TxtTexto3.Text = V("CampoTexto3")
+        TxtTexto4.Text = V("CampoTexto4")
+    End Sub
+
+    Private Sub ButtonConBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConBorrar.Click
+        If IsNothing(DGVContactos.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VIProyectoDet_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdProyDet", SqlDbType.BigInt).Value = Val(DGVContactos.Item("IdProyDet", DGVContactos.CurrentCell.RowIndex).Value & "")
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        LlenaGrillaContactos()
+        total()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the unit of the detail panel as a line of the project (TORVEREX_VIProyectoDet_Grabar,
+    ''' the columns the units grid lists).
+    ''' </summary>
+    Private Sub Grabar_Producto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Grabar_Producto.Click
+        If Val(TxtIdDocumento.Text) = 0 Then
+            MsgBox("Debe grabar el proyecto primero.")
+            Exit Sub
+        End If
+        If TxtNombre.Text.Trim = "" Then
+            MsgBox("Debe ingresar el Nombre del Producto.")
+            Exit Sub
+        End If
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VIProyectoDet_Grabar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdProyDet", SqlDbType.BigInt).Value = Val(TxtIdProyDetalle.Text)
+            cmd.Parameters.Add("@IdProy", SqlDbType.BigInt).Value = Val(TxtIdDocumento.Text)
+            cmd.Parameters.Add("@CodProd", SqlDbType.VarChar, 30).Value = Cod_ProyGrilla.Text
+            cmd.Parameters.Add("@idrec", SqlDbType.BigInt).Value = Val(TxtIdRec.Text)
+            cmd.Parameters.Add("@NombreProd", SqlDbType.VarChar, 100).Value = TxtNombre.Text
+            cmd.Parameters.Add("@UniProd", SqlDbType.VarChar, 20).Value = TxtUnidad.Text
+            cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = Val(txtPrecio.Text)
+            cmd.Parameters.Add("@Descuento", SqlDbType.Money).Value = Val(TxtDescuento.Text)
+            cmd.Parameters.Add("@Ubicacion", SqlDbType.VarChar, 20).Value = txtUbicacion.Text
+            cmd.Parameters.Add("@MtTerreno", SqlDbType.Float).Value = Val(txtTerreno.Text)
+            cmd.Parameters.Add("@MtConstruido", SqlDbType.Float).Value = Val(txtConstruido.Text)
+            cmd.Parameters.Add("@FechaEntrega", SqlDbType.DateTime).Value = txtFechaEntrega.Value.Date
+            cmd.Parameters.Add("@Rol", SqlDbType.VarChar, 100).Value = TxtNroRol.Text
+            cmd.Parameters.Add("@Direccion", SqlDbType.VarChar, 200).Value = TxtDirAsignada.Text
+            cmd.Parameters.Add("@Bloqueado", SqlDbType.VarChar, 2).Value = CboBloqueo.Text
+            cmd.Parameters.Add("@CampoTexto1", SqlDbType.VarChar, 100).Value = TxtTexto1.Text
+            cmd.Parameters.Add("@CampoTexto2", SqlDbType.VarChar, 100).Value = TxtTexto2.Text
+            cmd.Parameters.Add("@CampoTexto3", SqlDbType.VarChar, 100).Value = TxtTexto3.Text
+            cmd.Parameters.Add("@CampoTexto4", SqlDbType.VarChar, 100).Value = TxtTexto4.Text
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+            Exit Sub
+        End Try
+        btnNuevoProyDet_Click(btnNuevoProyDet, EventArgs.Empty)
+        LlenaGrillaContactos()
+        total()
+    End Sub
+
+
+    ' Price lists of the project (VIListaPrecioCab, its lines VIListaPrecioDet: a price and a
+    ' discount for each unit).
+    Private Sub Llena_ListasPrecios()
+        Dim DT As New DataTable
+        Abre_Coneccion(False)
+        Dim DA As New SqlDataAdapter("exec TORVEREX_VIListaPrecioCab_Buscar @Cliente,@Empresa,@IdProy", Conn)
+        AgregaParametro(DA.SelectCommand, "@Cliente", VELTEVIK_Cliente)
+        AgregaParametro(DA.SelectCommand, "@Empresa", VELTEVIK_Empresa)
+        AgregaParametro(DA.SelectCommand, "@IdProy", Val(TxtIdDocumento.Text))
+        Try
+            DA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Cierra_Coneccion()
+        If Not DT.Columns.Contains("IdCab") Or Not DT.Columns.Contains("Nombre") Then Exit Sub
+        For Each Combo As ComboBox In New ComboBox() {cmbListaPrecios, cmbListaPreciosActual}
+            Combo.DataSource = Nothing
+            Combo.DisplayMember = "Nombre"
+            Combo.ValueMember = "IdCab"
+            Combo.DataSource = DT.Copy
+        Next
+    End Sub
+
+    Private Function Lineas_ListaPrecio(ByVal IdCab As Long) As DataTable
+        Dim DT As New DataTable
+        Abre_Coneccion(False)
+        Dim DA As New SqlDataAdapter("exec TORVEREX_VIListaPrecioDet_Buscar @IdCab", Conn)
+        AgregaParametro(DA.SelectCommand, "@IdCab", IdCab)
+        Try
+            DA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Cierra_Coneccion()
+        Return DT
+    End Function
+
+    Private Function Lista_Elegida(ByVal Combo As ComboBox) As Long
+        If Combo.SelectedIndex < 0 OrElse Combo.SelectedValue Is Nothing OrElse TypeOf Combo.SelectedValue Is DataRowView Then Return 0
+        Return Val(Combo.SelectedValue & "")
+    End Function
+
+    ''' <summary>
+    ''' The lines of the list chosen, to see, export or delete.
+    ''' </summary>
+    Private Sub cmbListaPreciosActual_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbListaPreciosActual.SelectedIndexChanged
+        Dim IdCab As Long = Lista_Elegida(cmbListaPreciosActual)
+        TxtIdCab.Text = IdCab
+        Dim DT As DataTable = If(IdCab = 0, New DataTable, Lineas_ListaPrecio(IdCab))
+        DGVDetalle.AutoGenerateColumns = False
+        DGVDetalle.DataSource = DT
+        Grilla.DataSource = DT
+    End Sub
+
+    ''' <summary>
+    ''' A list must be chosen to apply it.
+    ''' </summary>
+    Private Sub cmbListaPrecios_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbListaPrecios.SelectedIndexChanged
+        ButtonAplicarLista.Enabled = (Lista_Elegida(cmbListaPrecios) <> 0)
+    End Sub
+
+    Private Sub ButtonConsultaListaPrecios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConsultaListaPrecios.Click
+        Llena_ListasPrecios()
+    End Sub
+
+    ''' <summary>
+    ''' The units take the price and discount of their line in the list chosen
+    ''' (TORVEREX_VIProyectoDet_ActualizaListaPrecio, as the discount button does), and the list
+    ''' becomes the active one.
+    ''' </summary>
+    Private Sub ButtonAplicarLista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAplicarLista.Click
+        Dim IdCab As Long = Lista_Elegida(cmbListaPrecios)
+        If IdCab = 0 Then
+            MsgBox("Debe seleccionar una Lista de Precios.")
+            Exit Sub
+        End If
+        Dim DT As DataTable = Lineas_ListaPrecio(IdCab)
+        Dim Campo As String = IIf(DT.Columns.Contains("IdProyDet1"), "IdProyDet1", "IdProyDet")
+        If Not DT.Columns.Contains(Campo) Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            For Each Fila As DataRow In DT.Rows
+                Dim cmd As New SqlCommand("TORVEREX_VIProyectoDet_ActualizaListaPrecio", Conn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.Add("@IdProyDet", SqlDbType.Int).Value = Val(Fila(Campo) & "")
+                cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = Val(If(DT.Columns.Contains("PrecioLista"), Fila("PrecioLista") & "", "0"))
+                cmd.Parameters.Add("@Descuento", SqlDbType.Money).Value = Val(If(DT.Columns.Contains("DescuentoLista"), Fila("DescuentoLista") & "", "0"))
+                cmd.ExecuteNonQuery()
+            Next
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.Message.ToString)
+        End Try
+        txtListaPrecioActiva.Text = cmbListaPrecios.Text
+        LlenaGrillaContactos()
+        total()
+    End Sub
+
+    Private Sub ButtonEliminarListaPrecio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarListaPrecio.Click
+        Dim IdCab As Long = Lista_Elegida(cmbListaPreciosActual)
+        If IdCab = 0 Then
+            MsgBox("Debe seleccionar una Lista de Precios.")
+            Exit Sub
+        End If
+        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            Abre_Coneccion(False)
+            Dim cmd As New SqlCommand("TORVEREX_VIListaPrecioCab_Eliminar", Conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.Add("@IdCab", SqlDbType.BigInt).Value = IdCab
+            cmd.ExecuteNonQuery()
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_ListasPrecios()
+    End Sub
+
+    Private Sub ButtonExportarListaPrecio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportarListaPrecio.Click
+        SaveFile.FileName = ""
+        SaveFile.ShowDialog()
+        If SaveFile.FileName <> "" Then
+            Try
+                Exportador.Export(Grilla, SaveFile.FileName)
+            Catch ex As Exception
+                MsgBox(ex.Message.ToString)
+            End Try
+            MsgBox("Exportacion completa", MsgBoxStyle.Information)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A text file chosen: a first line of column names (those of the grids) and a line per row,
+    ''' separated by ";" (or "," when the first line has no ";"). Nothing when none is chosen.
+    ''' </summary>
+    Private Function Lee_Archivo() As DataTable
+        Dim Dialogo As New OpenFileDialog
+        If Dialogo.ShowDialog() <> DialogResult.OK OrElse Not IO.File.Exists(Dialogo.FileName) Then Return Nothing
+        Dim DT As New DataTable
+        Try
+            Dim Separador As String = IIf(IO.File.ReadLines(Dialogo.FileName).First().Contains(";"), ";", ",")
+            Using Lector As New FileIO.TextFieldParser(Dialogo.FileName, System.Text.Encoding.Default)
+                Lector.TextFieldType = FileIO.FieldType.Delimited
+                Lector.SetDelimiters(Separador)
+                For Each Columna As String In Lector.ReadFields()
+                    DT.Columns.Add(Columna.Trim)
+                Next
+                While Not Lector.EndOfData
+                    Dim Campos() As String = Lector.ReadFields()
+                    Dim Fila As DataRow = DT.NewRow()
+                    For i As Integer = 0 To Math.Min(Campos.Length, DT.Columns.Count) - 1
+                        Fila(i) = Campos(i).Trim
+                    Next
+                    DT.Rows.Add(Fila)
+                End While
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return Nothing
+        End Try
+        Return DT
+    End Function
+
+    Private Function Dato(ByVal Fila As DataRow, ByVal Columna As String) As String
+        If Not Fila.Table.Columns.Contains(Columna) Then Return ""
+        Return Fila(Columna).ToString
+    End Function
+
+    ''' <summary>
+    ''' Units read from a file (columns of the units grid) are added to the project.
+    ''' </summary>
+    Private Sub ButtonImportaDetalleProyecto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportaDetalleProyecto.Click
+        If Val(TxtIdDocumento.Text) = 0 Then
+            MsgBox("Debe grabar el proyecto primero.")
+            Exit Sub
+        End If
+        Dim DT As DataTable = Lee_Archivo()
+        If DT Is Nothing Then Exit Sub
+        Dim n As Integer = 0
+        Try
+            Abre_Coneccion(False)
+            For Each Fila As DataRow In DT.Rows
+                If Dato(Fila, "NombreProd").Trim = "" Then Continue For
+                Dim cmd As New SqlCommand("TORVEREX_VIProyectoDet_Grabar", Conn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.Add("@IdProyDet", SqlDbType.BigInt).Value = 0
+                cmd.Parameters.Add("@IdProy", SqlDbType.BigInt).Value = Val(TxtIdDocumento.Text)
+                cmd.Parameters.Add("@CodProd", SqlDbType.VarChar, 30).Value = Dato(Fila, "CodProd")
+                cmd.Parameters.Add("@idrec", SqlDbType.BigInt).Value = Val(Dato(Fila, "idrec"))
+                cmd.Parameters.Add("@NombreProd", SqlDbType.VarChar, 100).Value = Dato(Fila, "NombreProd")
+                cmd.Parameters.Add("@UniProd", SqlDbType.VarChar, 20).Value = Dato(Fila, "UniProd")
+                cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = Val(Dato(Fila, "Precio"))
+                cmd.Parameters.Add("@Descuento", SqlDbType.Money).Value = Val(Dato(Fila, "Descuento"))
+                cmd.Parameters.Add("@Ubicacion", SqlDbType.VarChar, 20).Value = Dato(Fila, "Ubicacion")
+                cmd.Parameters.Add("@MtTerreno", SqlDbType.Float).Value = Val(Dato(Fila, "MtTerreno"))
+                cmd.Parameters.Add("@MtConstruido", SqlDbType.Float).Value = Val(Dato(Fila, "MtConstruido"))
+                cmd.Parameters.Add("@Rol", SqlDbType.VarChar, 100).Value = Dato(Fila, "Rol")
+                cmd.Parameters.Add("@Direccion", SqlDbType.VarChar, 200).Value = Dato(Fila, "Direccion")
+                cmd.ExecuteNonQuery()
+                n = n + 1
+            Next
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        MsgBox(n & " registros importados.")
+        LlenaGrillaContactos()
+        total()
+    End Sub
+
+    ''' <summary>
+    ''' A price list read from a file (a line per unit: IdProyDet or CodProd, PrecioLista and
+    ''' DescuentoLista) is saved under the name given.
+    ''' </summary>
+    Private Sub ButtonImportaListaPrecios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportaListaPrecios.Click
+        If Val(TxtIdDocumento.Text) = 0 Then
+            MsgBox("Debe grabar el proyecto primero.")
+            Exit Sub
+        End If
+        Dim DT As DataTable = Lee_Archivo()
+        If DT Is Nothing Then Exit Sub
+        Dim Nombre As String = InputBox("Nombre de la Lista de Precios", "Lista de Precios")
+        If Nombre.Trim = "" Then Exit Sub
+        ' Units of the project by their code, for lines that give the code only.
+        Dim Unidades As New Dictionary(Of String, Long)
+        Dim DTU As DataTable = TryCast(DGVContactos.DataSource, DataTable)
+        If DTU IsNot Nothing AndAlso DTU.Columns.Contains("CodProd") AndAlso DTU.Columns.Contains("IdProyDet") Then
+            For Each U As DataRow In DTU.Rows
+                Unidades(U("CodProd") & "") = Val(U("IdProyDet") & "")
+            Next
+        End If
+        Try
+            Abre_Coneccion(False)
+            Dim cab As New SqlCommand("TORVEREX_VIListaPrecioCab_Grabar", Conn)
+            cab.CommandType = CommandType.StoredProcedure
+            cab.Parameters.Add("@IdCab", SqlDbType.BigInt).Value = 0
+            cab.Parameters.Add("@Cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
+            cab.Parameters.Add("@Empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
+            cab.Parameters.Add("@IdProy", SqlDbType.BigInt).Value = Val(TxtIdDocumento.Text)
+            cab.Parameters.Add("@Nombre", SqlDbType.VarChar, 100).Value = Nombre
+            Dim IdCab As Long = Val(cab.ExecuteScalar() & "")
+            For Each Fila As DataRow In DT.Rows
+                Dim IdProyDet As Long = Val(Dato(Fila, "IdProyDet"))
+                If IdProyDet = 0 And Unidades.ContainsKey(Dato(Fila, "CodProd")) Then IdProyDet = Unidades(Dato(Fila, "CodProd"))
+                If IdProyDet = 0 Then Continue For
+                Dim det As New SqlCommand("TORVEREX_VIListaPrecioDet_Grabar", Conn)
+                det.CommandType = CommandType.StoredProcedure
+                det.Parameters.Add("@IdDet", SqlDbType.BigInt).Value = 0
+                det.Parameters.Add("@IdCab", SqlDbType.BigInt).Value = IdCab
+                det.Parameters.Add("@IdProyDet", SqlDbType.BigInt).Value = IdProyDet
+                det.Parameters.Add("@CodProd", SqlDbType.VarChar, 30).Value = Dato(Fila, "CodProd")
+                det.Parameters.Add("@PrecioLista", SqlDbType.Money).Value = Val(Dato(Fila, "PrecioLista"))
+                det.Parameters.Add("@DescuentoLista", SqlDbType.Money).Value = Val(Dato(Fila, "DescuentoLista"))
+                det.ExecuteNonQuery()
+            Next
+            Cierra_Coneccion()
+        Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
+        End Try
+        Llena_ListasPrecios()
     End Sub
 
 End Class
