@@ -5,8 +5,10 @@ iniciar_servidores() {
   mkdir -p "$out/logs"
   PIDS=()
   if [ -z "${DISPLAY:-}" ]; then
-    Xvfb :99 -screen 0 1280x1024x24 >"$out/logs/xvfb.log" 2>&1 & PIDS+=($!)
-    export DISPLAY=:99
+    # Xvfb picks a free display and writes its number to the file.
+    Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$out/logs/display" >"$out/logs/xvfb.log" 2>&1 & PIDS+=($!)
+    for _ in $(seq 50); do [ -s "$out/logs/display" ] && break; sleep 0.1; done
+    export DISPLAY=:$(cat "$out/logs/display")
   fi
   local sql=$(cd "$(dirname "${BASH_SOURCE[0]}")/ServidorSql" && pwd)
   mono "$out/art/bin/ServidorSql/debug/ServidorSql.exe" --puerto 1433 --semilla "$sql/semilla.txt" --esquema "$sql/esquema.txt" >"$out/logs/servidorsql.log" 2>&1 & PIDS+=($!)
