@@ -592,7 +592,6 @@ Partial Class FormERemPreFicha
         Me.TxtIdPer.Visible = False
         Me.PanelPersonal.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.PanelPersonal.Controls.Add(Me.Label27)
-        Me.PanelPersonal.Controls.Add(Me.Button8)
         Me.PanelPersonal.Controls.Add(Me.Label133)
         Me.PanelPersonal.Controls.Add(Me.ComboBoxEsContratoAdicional)
         Me.PanelPersonal.Controls.Add(Me.TxtCresultado)
@@ -616,12 +615,11 @@ Partial Class FormERemPreFicha
         Me.Label27.Size = New System.Drawing.Size(150, 13)
         Me.Label27.TabIndex = 550
         Me.Label27.Text = "Derecho a Asignación Familiar"
-        Me.Button8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button8.Location = New System.Drawing.Point(816, 69)
+        Me.Button8.Location = New System.Drawing.Point(146, 40)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(18, 19)
+        Me.Button8.Size = New System.Drawing.Size(100, 30)
         Me.Button8.TabIndex = 541
-        Me.Button8.Text = "?"
+        Me.Button8.Text = "Salir"
         Me.Button8.UseVisualStyleBackColor = True
         Me.Label133.AutoSize = True
         Me.Label133.Location = New System.Drawing.Point(24, 69)
@@ -2303,14 +2301,13 @@ Partial Class FormERemPreFicha
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 30)
         Me.Button7.TabIndex = 1537
-        Me.Button7.Text = "Eliminar"
+        Me.Button7.Text = "Asignar"
         Me.Button7.UseVisualStyleBackColor = True
-        Me.Button6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button6.Location = New System.Drawing.Point(396, 33)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(18, 19)
+        Me.Button6.Size = New System.Drawing.Size(100, 30)
         Me.Button6.TabIndex = 408
-        Me.Button6.Text = "?"
+        Me.Button6.Text = "Asignar"
         Me.Button6.UseVisualStyleBackColor = True
         Me.Label122.AutoSize = True
         Me.Label122.Location = New System.Drawing.Point(428, 36)
@@ -3408,9 +3405,9 @@ Partial Class FormERemPreFicha
         Me.TxtAnoOEmp.Size = New System.Drawing.Size(130, 20)
         Me.PanelVacaBoton.Location = New System.Drawing.Point(685, 445)
         Me.DGVVaca.Location = New System.Drawing.Point(8, 635)
-        Me.Button6.Location = New System.Drawing.Point(8, 143)
+        Me.Button6.Location = New System.Drawing.Point(8, 8)
         Me.Pnl_Asignar.Name = "Pnl_Asignar"
-        Me.Pnl_Asignar.Location = New System.Drawing.Point(8, 8)
+        Me.Pnl_Asignar.Location = New System.Drawing.Point(8, 44)
         Me.Pnl_Asignar.Size = New System.Drawing.Size(926, 65)
         Me.Pnl_Asignar.AutoScroll = True
         Me.Button7.Location = New System.Drawing.Point(8, 8)
@@ -3451,9 +3448,10 @@ Partial Class FormERemPreFicha
         Me.PanelVacaCabeza.Controls.Add(Me.TxtAnoOEmp)
         Me.TabPage12.Controls.Add(Me.PanelVacaBoton)
         Me.TabPage12.Controls.Add(Me.DGVVaca)
-        Me.PanelApv.Controls.Add(Me.Button6)
+        Me.TabPage6.Controls.Add(Me.Button6)
         Me.TabPage6.Controls.Add(Me.Pnl_Asignar)
         Me.Pnl_Asignar.Controls.Add(Me.Button7)
+        Me.Pnl_Asignar.Controls.Add(Me.Button8)
         Me.Pnl_Asignar.Controls.Add(Me.txt_obraasig)
         Me.Pnl_Asignar.Controls.Add(Me.txtnficha2)
         Me.Pnl_Asignar.Controls.Add(Me.cb_cr)
