@@ -1,0 +1,48 @@
+Imports Constructor
+
+' The shared code-table screen FormBGlosas (Monedas, Formas de Pago, Mutuales... each menu entry gives
+' its list number): an entry saved in one list is listed there, not in another, and is handed back
+' to the caller when chosen.
+Public Class GlosasTests
+
+    Private Shared Function Abrir(ByVal lista As Integer, ByVal accion As String) As FormBGlosas
+        VELTEVIK_AccionActual = accion
+        VELTEVIK_LlaveActual = lista
+        Dim f As New FormBGlosas
+        f.Show()
+        Return f
+    End Function
+
+    Private Shared Function Nombres(ByVal f As FormBGlosas) As List(Of String)
+        Return f.DGVBuscar.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("Nombre").Value)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub Glosa_SeGrabaEnSuListaYSeDevuelveAlElegirla()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = Abrir(12, "Buscar")
+                f.ButtonNuevo.PerformClick()
+                f.TxtCodigo.Text = "USD"
+                f.TxtNombre.Text = "Dolar"
+                f.TxtValor.Text = "950"
+                f.ButtonGrabar.PerformClick()
+                Assert.Contains("Dolar", Nombres(f))
+            End Using
+            Using otra = Abrir(13, "Buscar")
+                Assert.DoesNotContain("Dolar", Nombres(otra))
+            End Using
+
+            VELTEVIK_varstr1 = ""
+            Using f = Abrir(12, "Seleccionar")
+                f.DGVBuscar.CurrentCell = f.DGVBuscar.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Nombre").Value) = "Dolar").Cells("Nombre")
+                f.ButtonSeleccionar.PerformClick()
+            End Using
+            Assert.Equal("Dolar", VELTEVIK_varstr1)
+            Assert.Equal(950.0, VELTEVIK_varnum1)
+            Assert.Equal("USD", VELTEVIK_varstr4)
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+End Class
