@@ -16,5 +16,5 @@ done
 . "$top/stubs/servidores.sh"
 trap detener_servidores EXIT
 iniciar_servidores "$out"
-export MONO_IOMAP=all
+export MONO_IOMAP=all LANG=es_CL.UTF-8
 cd "$out/art/bin/$exe/debug" && mono "$exe.exe"
