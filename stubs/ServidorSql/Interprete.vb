@@ -363,22 +363,19 @@ Public Class Interprete
         nombre = nombre.Trim().TrimStart("["c).TrimEnd("]"c)
         Dim tabla As String = Nothing, verbo As String = ""
         Const Prefijo As String = "TORVEREX_"
-        If nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase) Then
-            ' The verb is the last part; a read verb may come before a last part that refines it
-            ' (TORVEREX_admin_usuariosopciones_Consultar_menu).
-            Dim partes() As String = nombre.Substring(Prefijo.Length).Split("_"c)
-            For k As Integer = partes.Length - 1 To 1 Step -1
-                Dim v As String = partes(k).ToLowerInvariant()
-                If k = partes.Length - 1 OrElse v = "ver" OrElse VerbosBuscar.Any(Function(x) v.StartsWith(x)) Then
-                    tabla = String.Join("_", partes, 0, k)
-                    verbo = v
-                    If k < partes.Length - 1 OrElse VerbosBuscar.Any(Function(x) v.StartsWith(x)) OrElse VerbosGrabar.Any(Function(x) v.StartsWith(x)) OrElse VerbosBorrar.Any(Function(x) v.StartsWith(x)) OrElse v = "ver" Then Exit For
-                End If
-            Next
-        End If
-        ' A procedure outside that naming is one the stand-in does not have: refused as SQL Server
-        ' refuses an unknown procedure.
-        If Not nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase) Then Throw New Exception("Could not find stored procedure '" & nombre & "'.")
+        ' The verb is the last part; a read verb may come before a last part that refines it
+        ' (TORVEREX_admin_usuariosopciones_Consultar_menu). Names without the prefix
+        ' (Admin_sesion_guardar, ContBoletaGarantia_Buscar) follow the same rule; a name with no
+        ' verb the rules know gets an empty result, as anything the stand-in can't read.
+        Dim partes() As String = If(nombre.StartsWith(Prefijo, StringComparison.OrdinalIgnoreCase), nombre.Substring(Prefijo.Length), nombre).Split("_"c)
+        For k As Integer = partes.Length - 1 To 1 Step -1
+            Dim v As String = partes(k).ToLowerInvariant()
+            If k = partes.Length - 1 OrElse v = "ver" OrElse VerbosBuscar.Any(Function(x) v.StartsWith(x)) Then
+                tabla = String.Join("_", partes, 0, k)
+                verbo = v
+                If k < partes.Length - 1 OrElse VerbosBuscar.Any(Function(x) v.StartsWith(x)) OrElse VerbosGrabar.Any(Function(x) v.StartsWith(x)) OrElse VerbosBorrar.Any(Function(x) v.StartsWith(x)) OrElse v = "ver" Then Exit For
+            End If
+        Next
         ' Arguments an exec passes by position stand for the columns the schema lists for the
         ' procedure, in order (the caller's variable names do not count, as in SQL Server).
         Dim orden As List(Of String) = Nothing
