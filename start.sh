@@ -4,7 +4,7 @@
 set -uo pipefail
 cd "$(dirname "$0")"
 top=$PWD
-out=$top/out
+out=${SALIDA:-$top/out}
 case "${1:-constructor}" in
   constructor) proj=001_Constructor/src/Constructor.vbproj; exe=Constructor ;;
   actualizador) proj=002_ActualizadorAPP/src/ActualizadorAPP.vbproj; exe=ActualizadorAPP ;;
