@@ -10,10 +10,10 @@ case "${1:-constructor}" in
   actualizador) proj=002_ActualizadorAPP/src/ActualizadorAPP.vbproj; exe=ActualizadorAPP ;;
   *) echo "usage: $0 constructor|actualizador"; exit 2 ;;
 esac
-for p in "$proj" stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj stubs/Correo/Correo.vbproj; do
+. "$top/stubs/servidores.sh"
+for p in "$proj" $SERVIDORES; do
   dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || exit 1
 done
-. "$top/stubs/servidores.sh"
 trap detener_servidores EXIT
 iniciar_servidores "$out"
 export MONO_IOMAP=all LANG=es_CL.UTF-8

@@ -7,12 +7,12 @@ top=$PWD
 out=${SALIDA:-$top/out}
 rm -rf "$out/tests" && mkdir -p "$out/tests"
 
-for p in tests/*/*.vbproj stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj stubs/Correo/Correo.vbproj; do
+. "$top/stubs/servidores.sh"
+for p in tests/*/*.vbproj $SERVIDORES; do
   dotnet build "$p" -v q -nologo --artifacts-path "$out/art" || { echo "build failed: $p"; echo "0 passed, 1 failed"; exit 1; }
 done
 
 (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && { echo "port 1433 is already in use"; echo "0 passed, 1 failed"; exit 1; }
-. "$top/stubs/servidores.sh"
 trap detener_servidores EXIT
 iniciar_servidores "$out"
 

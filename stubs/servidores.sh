@@ -1,5 +1,7 @@
 # Starts and stops the stand-in servers on 127.0.0.1 for test.sh and start.sh (sourced, not run).
 # iniciar_servidores OUT: OUT/art holds the builds; logs go to OUT/logs.
+# The projects of the servers it starts, from the project's root, for the scripts to build:
+SERVIDORES="stubs/ServidorSql/ServidorSql.vbproj stubs/ServiciosWeb/ServiciosWeb.vbproj stubs/Correo/Correo.vbproj"
 iniciar_servidores() {
   local out=$1
   mkdir -p "$out/logs"
