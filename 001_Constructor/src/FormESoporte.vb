@@ -422,4 +422,20 @@ Partial Public Class FormESoporte
         End If
     End Sub
 
+    Private Sub ButtonAyudaMedioInf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaMedioInf.Click
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+    End Sub
+
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+
+    End Sub
+
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
+
+    End Sub
+
 End Class

@@ -1148,4 +1148,12 @@ Partial Public Class FormVIProyectoE
         Llena_ListasPrecios()
     End Sub
 
+    Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
+
+    End Sub
+
+    Private Sub cboGlosaPie_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboGlosaPie.SelectedIndexChanged
+
+    End Sub
+
 End Class
