@@ -59,22 +59,6 @@ Public Class FormBIsapre
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -84,10 +68,10 @@ Public Class FormBIsapre
     ''' Hands the chosen row back through the shared values the caller reads after ShowDialog.
     ''' </summary>
     Private Sub Seleccionar()
-        If Not HayFila() Then Exit Sub
-        VELTEVIK_varstr1 = Valor("Isapre")
-        VELTEVIK_varstr2 = Valor("CodIsapre")
-        VELTEVIK_varstr3 = Valor("CodIsaprePrev")
+        If Not HayFila(DGVBuscar) Then Exit Sub
+        VELTEVIK_varstr1 = Valor(DGVBuscar, "Isapre")
+        VELTEVIK_varstr2 = Valor(DGVBuscar, "CodIsapre")
+        VELTEVIK_varstr3 = Valor(DGVBuscar, "CodIsaprePrev")
         Me.Close()
     End Sub
 
@@ -98,11 +82,6 @@ Public Class FormBIsapre
     Private Sub DGVBuscar_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.DoubleClick
         Seleccionar()
     End Sub
-
-    Private Function Celda(ByVal Fila As DataGridViewRow, ByVal Columna As String) As String
-        Dim v As Object = Fila.Cells(Columna).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
 
     ''' <summary>
     ''' Saves every row of the grid; a row without IdIsapre is a new one and gets its number on save.
@@ -132,7 +111,7 @@ Public Class FormBIsapre
     End Sub
 
     Private Sub Eliminar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -142,7 +121,7 @@ Public Class FormBIsapre
             CMD.CommandType = CommandType.StoredProcedure
             CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
             CMD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-            CMD.Parameters.AddWithValue("@IdIsapre", Val(Valor("IdIsapre")))
+            CMD.Parameters.AddWithValue("@IdIsapre", Val(Valor(DGVBuscar, "IdIsapre")))
             CMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString)

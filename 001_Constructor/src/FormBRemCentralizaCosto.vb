@@ -72,22 +72,6 @@ Public Class FormBRemCentralizaCosto
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -120,7 +104,7 @@ Public Class FormBRemCentralizaCosto
     End Sub
 
     Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -130,7 +114,7 @@ Public Class FormBRemCentralizaCosto
             CMD.CommandType = CommandType.StoredProcedure
             CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
             CMD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-            CMD.Parameters.AddWithValue("@IdCentraliza", Val(Valor("IdCentraliza")))
+            CMD.Parameters.AddWithValue("@IdCentraliza", Val(Valor(DGVBuscar, "IdCentraliza")))
             CMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString)

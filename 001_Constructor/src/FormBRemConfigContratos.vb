@@ -63,22 +63,6 @@ Public Class FormBRemConfigContratos
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -88,8 +72,8 @@ Public Class FormBRemConfigContratos
     ''' Hands the chosen row back through the shared values the caller reads after ShowDialog.
     ''' </summary>
     Private Sub Seleccionar()
-        If Not HayFila() Then Exit Sub
-        VELTEVIK_varstr1 = Valor("Uso")
+        If Not HayFila(DGVBuscar) Then Exit Sub
+        VELTEVIK_varstr1 = Valor(DGVBuscar, "Uso")
         Me.Close()
     End Sub
 
@@ -106,12 +90,12 @@ Public Class FormBRemConfigContratos
     End Sub
 
     Private Sub Editar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         Dim f As New FormERemConfigContratos
         VELTEVIK_AccionActual = "Editar"
-        VELTEVIK_LlaveActual = Valor("Uso")
-        VELTEVIK_LlaveActual2 = Val(Valor("Id"))
-        KeyBuscar = Valor("Id")
+        VELTEVIK_LlaveActual = Valor(DGVBuscar, "Uso")
+        VELTEVIK_LlaveActual2 = Val(Valor(DGVBuscar, "Id"))
+        KeyBuscar = Valor(DGVBuscar, "Id")
         f.ShowDialog()
     End Sub
 

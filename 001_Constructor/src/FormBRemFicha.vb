@@ -98,22 +98,6 @@ Public Class FormBRemFicha
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -123,16 +107,16 @@ Public Class FormBRemFicha
     ''' Hands the chosen row back through the shared values the caller reads after ShowDialog.
     ''' </summary>
     Private Sub Seleccionar()
-        If Not HayFila() Then Exit Sub
-        VELTEVIK_LlaveActual2 = Val(Valor("IdFicha"))
-        VELTEVIK_LlaveActual3 = Valor("Apellido1")
-        VELTEVIK_LlaveActual4 = Valor("Apellido2")
-        VELTEVIK_LlaveActual5 = Valor("Nombres")
-        VELTEVIK_LlaveActual6 = Valor("Rut")
-        VELTEVIK_LlaveActual7 = Valor("Cargo1")
-        VELTEVIK_LlaveActual8 = Valor("IdPer")
-        VELTEVIK_LlaveActual9 = Valor("NFicha")
-        VELTEVIK_LlaveActual10 = Valor("CResultado")
+        If Not HayFila(DGVBuscar) Then Exit Sub
+        VELTEVIK_LlaveActual2 = Val(Valor(DGVBuscar, "IdFicha"))
+        VELTEVIK_LlaveActual3 = Valor(DGVBuscar, "Apellido1")
+        VELTEVIK_LlaveActual4 = Valor(DGVBuscar, "Apellido2")
+        VELTEVIK_LlaveActual5 = Valor(DGVBuscar, "Nombres")
+        VELTEVIK_LlaveActual6 = Valor(DGVBuscar, "Rut")
+        VELTEVIK_LlaveActual7 = Valor(DGVBuscar, "Cargo1")
+        VELTEVIK_LlaveActual8 = Valor(DGVBuscar, "IdPer")
+        VELTEVIK_LlaveActual9 = Valor(DGVBuscar, "NFicha")
+        VELTEVIK_LlaveActual10 = Valor(DGVBuscar, "CResultado")
         Me.Close()
     End Sub
 
@@ -149,11 +133,11 @@ Public Class FormBRemFicha
     End Sub
 
     Private Sub Editar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         Dim f As New FormERemFicha
         VELTEVIK_AccionActual = "Editar"
-        VELTEVIK_LlaveActual = Val(Valor("IdFicha"))
-        KeyBuscar = Valor("IdFicha")
+        VELTEVIK_LlaveActual = Val(Valor(DGVBuscar, "IdFicha"))
+        KeyBuscar = Valor(DGVBuscar, "IdFicha")
         f.ShowDialog()
     End Sub
 

@@ -80,22 +80,6 @@ Public Class FormBRemIMSS
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -106,15 +90,15 @@ Public Class FormBRemIMSS
     End Sub
 
     Private Sub Editar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         Dim f As New FormERemIMSS
         VELTEVIK_AccionActual = "Editar"
         ' The edit screen reads the row's type in slot 1 and its id in slot 4.
-        VELTEVIK_LlaveActual = Val(Valor("Tipo"))
+        VELTEVIK_LlaveActual = Val(Valor(DGVBuscar, "Tipo"))
         VELTEVIK_LlaveActual2 = Val(TxtAno.Text)
         VELTEVIK_LlaveActual3 = Val(ComboMes.Text)
-        VELTEVIK_LlaveActual4 = Val(Valor("Id"))
-        KeyBuscar = Valor("Id")
+        VELTEVIK_LlaveActual4 = Val(Valor(DGVBuscar, "Id"))
+        KeyBuscar = Valor(DGVBuscar, "Id")
         f.ShowDialog()
     End Sub
 

@@ -82,22 +82,6 @@ Public Class FormBRemImpSubsidioMX
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -108,13 +92,13 @@ Public Class FormBRemImpSubsidioMX
     End Sub
 
     Private Sub Editar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         Dim f As New FormERemImpSubsidioMX
         VELTEVIK_AccionActual = "Editar"
-        VELTEVIK_LlaveActual = Valor("Tramo")
+        VELTEVIK_LlaveActual = Valor(DGVBuscar, "Tramo")
         VELTEVIK_LlaveActual2 = Val(TxtAno.Text)
         VELTEVIK_LlaveActual3 = Val(ComboMes.Text)
-        KeyBuscar = Valor("Tramo")
+        KeyBuscar = Valor(DGVBuscar, "Tramo")
         f.ShowDialog()
     End Sub
 

@@ -57,22 +57,6 @@ Public Class FormBRemInformes
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -85,15 +69,15 @@ Public Class FormBRemInformes
     End Sub
 
     Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         Dim f As New FormERemConfiguraContratosEdit
-        KeyBuscar = Valor("Id")
-        f.Desplegar(Val(Valor("Id")), xUso)
+        KeyBuscar = Valor(DGVBuscar, "Id")
+        f.Desplegar(Val(Valor(DGVBuscar, "Id")), xUso)
         Buscar()
     End Sub
 
     Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -103,7 +87,7 @@ Public Class FormBRemInformes
             CMD.CommandType = CommandType.StoredProcedure
             CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
             CMD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-            CMD.Parameters.AddWithValue("@Id", Val(Valor("Id")))
+            CMD.Parameters.AddWithValue("@Id", Val(Valor(DGVBuscar, "Id")))
             CMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString)

@@ -90,22 +90,6 @@ Public Class FormBRemPreFicha
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
@@ -116,11 +100,11 @@ Public Class FormBRemPreFicha
     End Sub
 
     Private Sub Editar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         Dim f As New FormERemPreFicha
         VELTEVIK_AccionActual = "Editar"
-        VELTEVIK_LlaveActual = Val(Valor("IdFicha"))
-        KeyBuscar = Valor("IdFicha")
+        VELTEVIK_LlaveActual = Val(Valor(DGVBuscar, "IdFicha"))
+        KeyBuscar = Valor(DGVBuscar, "IdFicha")
         f.ShowDialog()
     End Sub
 

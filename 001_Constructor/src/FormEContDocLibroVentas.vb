@@ -52,10 +52,6 @@ Public Class FormEContDocLibroVentas
         ButtonRecBorrar.Enabled = Editable And Existe
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Llena_Campos()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_contBolVenta_cabeza_editar @IdLibroCabeza", Conn)

@@ -88,10 +88,6 @@ Public Class FormEContMovEdit
         Carga_Persona()
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlClient.SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     ''' <summary>
     ''' Shows the account name of the year of the movement date; returns False for an unknown account.
     ''' </summary>

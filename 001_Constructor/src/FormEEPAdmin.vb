@@ -30,10 +30,6 @@ Public Class FormEEPAdmin
         If Val(TxtIdEPAdmin.Text) = 0 Then Abre_Datos()
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Llena_Campos()
         Dim Existe As Boolean = Val(TxtIdEPAdmin.Text) <> 0
         If Existe Then

@@ -50,10 +50,6 @@ Public Class FormEEPFacturar
         wIdPer = 0
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Carga_Origen()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_epcabeza_editar @IdEPCabeza", Conn)

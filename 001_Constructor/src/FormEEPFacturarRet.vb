@@ -50,10 +50,6 @@ Public Class FormEEPFacturarRet
         wIdPer = 0
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Carga_Origen()
         wIdEPAdmin = MOD_LlaveActual
         Abre_Coneccion(False)

@@ -47,10 +47,6 @@ Public Class FormEPartidaSubEdit
         End If
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Llena_Campos()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_obrapresupdet_editar @IdDet", Conn)

@@ -97,10 +97,6 @@ Public Class FormEPersonas
         Cierra_Coneccion()
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlClient.SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Function SiNo(ByVal Marca As CheckBox) As String
         Return IIf(Marca.Checked, "Si", "No")
     End Function

@@ -63,10 +63,6 @@ Public Class FormEPersonasDir
         Cierra_Coneccion()
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlClient.SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         If TxtDescripcion.Text.Trim = "" Then
             MsgBox("Debe ingresar Descripcion.")

@@ -108,10 +108,6 @@ Public Class FormEPlanCuenta
         Cierra_Coneccion()
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlClient.SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub DGVBuscar_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.SelectionChanged
         If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
         Llena_Cuenta(DGVBuscar.Item("Cuenta", DGVBuscar.CurrentCell.RowIndex).Value.ToString)

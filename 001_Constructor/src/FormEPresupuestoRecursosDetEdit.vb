@@ -37,10 +37,6 @@ Public Class FormEPresupuestoRecursosDetEdit
         End If
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Llena_Campos()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_obrapresupanalisisdet_editar @Id", Conn)

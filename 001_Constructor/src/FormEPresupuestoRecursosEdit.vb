@@ -35,10 +35,6 @@ Public Class FormEPresupuestoRecursosEdit
         End If
     End Sub
 
-    Private Function Campo(ByVal Reader As SqlDataReader, ByVal Nombre As String) As String
-        Return IIf(DBNull.Value.Equals(Reader.Item(Nombre)), "", Reader.Item(Nombre).ToString)
-    End Function
-
     Private Sub Llena_Campos()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_obrapresupanalisis_editar @Cliente,@Empresa,@IdPpto,@Partida,@IdAnalisis", Conn)

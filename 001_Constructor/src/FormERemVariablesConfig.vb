@@ -66,31 +66,10 @@ Public Class FormERemVariablesConfig
         End If
     End Sub
 
-    ''' <summary>
-    ''' The text of a column of the current row; "" for an empty cell.
-    ''' </summary>
-    Private Function Valor(ByVal Columna As String) As String
-        Dim v As Object = DGVBuscar.Item(Columna, DGVBuscar.CurrentCell.RowIndex).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
-
-    Private Function HayFila() As Boolean
-        If IsNothing(DGVBuscar.CurrentCell) OrElse DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).IsNewRow Then
-            MsgBox("Debe seleccionar un registro.")
-            Return False
-        End If
-        Return True
-    End Function
-
 
     Private Sub ButtonBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBuscar.Click
         Buscar()
     End Sub
-
-    Private Function Celda(ByVal Fila As DataGridViewRow, ByVal Columna As String) As String
-        Dim v As Object = Fila.Cells(Columna).Value
-        Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString.Trim)
-    End Function
 
     ''' <summary>
     ''' Saves every row of the grid; a row without IdGrillaDet is a new one and gets its number on save.
@@ -121,7 +100,7 @@ Public Class FormERemVariablesConfig
     End Sub
 
     Private Sub Eliminar()
-        If Not HayFila() Then Exit Sub
+        If Not HayFila(DGVBuscar) Then Exit Sub
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -131,7 +110,7 @@ Public Class FormERemVariablesConfig
             CMD.CommandType = CommandType.StoredProcedure
             CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
             CMD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-            CMD.Parameters.AddWithValue("@IdGrillaDet", Val(Valor("IdGrillaDet")))
+            CMD.Parameters.AddWithValue("@IdGrillaDet", Val(Valor(DGVBuscar, "IdGrillaDet")))
             CMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString)
