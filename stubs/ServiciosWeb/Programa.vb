@@ -89,6 +89,8 @@ Module Programa
                 Acceso.GetAccesosActualizador(ctx, cuerpo)
             Case "DATA/GETDATA", "DATA/REGDATA"
                 Acceso.Datos(ctx, cuerpo)
+            Case "PLANOK/PAGOS", "PLANOK/MARCAPAGOS"
+                PlanOK.Atender(ctx, partes(partes.Length - 1))
             Case Else
                 Responder(ctx, 404, "text/plain", "No existe: " & ruta)
         End Select
