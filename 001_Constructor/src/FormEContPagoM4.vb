@@ -126,8 +126,7 @@ Partial Public Class FormEContPagoM4
     ''' </summary>
     Public ArrayPago() As String
     ''' <summary>
-    ''' The list is Nothing until a New List is assigned. Calling Add or Count before that throws
-    ''' NullReferenceException.
+    ''' The payments of the last PlanOK listing, emptied and refilled by GetPagosPlanOK.
     ''' </summary>
-    Private _ClassPago As List(Of ClassPago)
+    Private _ClassPago As New List(Of ClassPago)
 End Class
