@@ -405,6 +405,9 @@ Public Class Interprete
             If VerbosGrabar.Any(Function(v) verbo.StartsWith(v)) Then clase = "grabar"
             If verbo = "ver" OrElse VerbosBuscar.Any(Function(v) verbo.StartsWith(v)) Then clase = "buscar"
             If VerbosBorrar.Any(Function(v) verbo.StartsWith(v)) Then clase = "borrar"
+            ' An Importar whose result the schema lists (TORVEREX_VITesoreriaDetPago_Importar) reads
+            ' the rows its arguments select: those the program saved to be imported.
+            If verbo = "importar" AndAlso Almacen.ColumnasProc.ContainsKey(nombre) Then clase = "buscar"
         End If
         If clase = "" Then
             ' Any other verb: an empty result, with the columns the schema lists for it.
