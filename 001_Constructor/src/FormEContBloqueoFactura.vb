@@ -11,11 +11,11 @@ Public Class FormEContBloqueoFactura
         lblRut.Text = VELTEVIK_NombreID
         lblRutbloq.Text = VELTEVIK_NombreID
         Dim Desde As String = Fechas_Retornar_Desde()
-        DTPFechaIni.Text = Desde.ToString
-        DTPFechaIniBloqueados.Text = Desde.ToString
+        DTPFechaIni.Value = Desde.ToString
+        DTPFechaIniBloqueados.Value = Desde.ToString
         Dim Hasta As String = Fechas_Retornar_Hasta()
-        DTPFechaFin.Text = Hasta.ToString
-        DTPFechaFinBloqueados.Text = Hasta.ToString
+        DTPFechaFin.Value = Hasta.ToString
+        DTPFechaFinBloqueados.Value = Hasta.ToString
         LlenarCBBDocs(TipoDoc_Buscar(VELTEVIK_Pais, "Compras"))
         ' Both checkbox columns must exist before any search or batch runs, because the batch
         ' loops and click handlers read the cell named "checkBoxColumn" on every row.

@@ -146,16 +146,16 @@ Partial Public Class FormERemPreFicha
                 TxtAnoOEmp.Text = IIf(System.DBNull.Value.Equals(DR("AnoOEmp")), "", DR("AnoOEmp"))
                 ' Assigning Text to a DateTimePicker parses the string with the current culture.
                 ' The NULL default 01/01/1900 is unaffected by day and month order.
-                DtpVacProg.Text = IIf(System.DBNull.Value.Equals(DR("VacProg")), "01/01/1900", DR("VacProg"))
+                DtpVacProg.Value = IIf(System.DBNull.Value.Equals(DR("VacProg")), "01/01/1900", DR("VacProg"))
                 ' This box is written again further down from DiasVacaCorre. The later assignment
                 ' is what stays on screen, so moving either line changes which column is
                 ' displayed.
                 TxtDiasVacaCorre.Text = IIf(System.DBNull.Value.Equals(DR("DiasVaca")), "", DR("DiasVaca"))
-                DTPFIngreso.Text = IIf(System.DBNull.Value.Equals(DR("FIngreso")), "01/01/1900", DR("FIngreso"))
-                DTPFTermContrato.Text = IIf(System.DBNull.Value.Equals(DR("FTermContrato")), "01/01/1900", DR("FTermContrato"))
-                DTPFContratoVig.Text = IIf(System.DBNull.Value.Equals(DR("FContratoVig")), "01/01/1900", DR("FContratoVig"))
+                DTPFIngreso.Value = IIf(System.DBNull.Value.Equals(DR("FIngreso")), "01/01/1900", DR("FIngreso"))
+                DTPFTermContrato.Value = IIf(System.DBNull.Value.Equals(DR("FTermContrato")), "01/01/1900", DR("FTermContrato"))
+                DTPFContratoVig.Value = IIf(System.DBNull.Value.Equals(DR("FContratoVig")), "01/01/1900", DR("FContratoVig"))
                 DTPFInicioContra.Value = IIf(System.DBNull.Value.Equals(DR("FInicioContra")), "01/01/1900", DR("FInicioContra"))
-                DTPFecha1Cot.Text = IIf(System.DBNull.Value.Equals(DR("Fecha1Cot")), "01/01/1900", DR("Fecha1Cot"))
+                DTPFecha1Cot.Value = IIf(System.DBNull.Value.Equals(DR("Fecha1Cot")), "01/01/1900", DR("Fecha1Cot"))
                 If IIf(System.DBNull.Value.Equals(DR("CertSueldo")), "", DR("CertSueldo")) = "Si" Then
                     txtCertSueldo.Checked = True
                 Else
@@ -211,14 +211,14 @@ Partial Public Class FormERemPreFicha
                 TxtCotVolInp.Text = IIf(System.DBNull.Value.Equals(DR("CotVolInp")), "", DR("CotVolInp"))
                 TxtAporSustTasa.Text = IIf(System.DBNull.Value.Equals(DR("AporSustTasa")), "", DR("AporSustTasa"))
                 TxtAporSustNumPer.Text = IIf(System.DBNull.Value.Equals(DR("AporSustNumPer")), "", DR("AporSustNumPer"))
-                DtpAporSustDesde.Text = IIf(System.DBNull.Value.Equals(DR("AporSustDesde")), "01/01/1900", DR("AporSustDesde"))
-                DtpAporSustHasta.Text = IIf(System.DBNull.Value.Equals(DR("AporSustHasta")), "01/01/1900", DR("AporSustHasta"))
+                DtpAporSustDesde.Value = IIf(System.DBNull.Value.Equals(DR("AporSustDesde")), "01/01/1900", DR("AporSustDesde"))
+                DtpAporSustHasta.Value = IIf(System.DBNull.Value.Equals(DR("AporSustHasta")), "01/01/1900", DR("AporSustHasta"))
                 ComboTramoAsigFam.Text = IIf(System.DBNull.Value.Equals(DR("TramoAsigFam")), "", DR("TramoAsigFam"))
                 ComboMayorEdad.Text = IIf(System.DBNull.Value.Equals(DR("MayorEdad")), "", DR("MayorEdad"))
                 ComboCentralizaGeneral.Text = IIf(System.DBNull.Value.Equals(DR("CentralizaGeneral")), "", DR("CentralizaGeneral"))
                 ComboTrabajadorJoven.Text = IIf(System.DBNull.Value.Equals(DR("TrabajadorJoven")), "", DR("TrabajadorJoven"))
-                DtpIngresoVacaciones.Text = IIf(System.DBNull.Value.Equals(DR("IngresoVacaciones")), "01/01/1900", DR("IngresoVacaciones"))
-                DtpFhastaVacaciones.Text = IIf(System.DBNull.Value.Equals(DR("FhastaVacaciones")), "01/01/1900", DR("FhastaVacaciones"))
+                DtpIngresoVacaciones.Value = IIf(System.DBNull.Value.Equals(DR("IngresoVacaciones")), "01/01/1900", DR("IngresoVacaciones"))
+                DtpFhastaVacaciones.Value = IIf(System.DBNull.Value.Equals(DR("FhastaVacaciones")), "01/01/1900", DR("FhastaVacaciones"))
                 TxtDiasCorridoVaca.Text = IIf(System.DBNull.Value.Equals(DR("DiasCorridoVaca")), "", DR("DiasCorridoVaca"))
                 ' This line determines the final contents of TxtDiasVacaCorre, overriding the
                 ' DiasVaca value assigned above.

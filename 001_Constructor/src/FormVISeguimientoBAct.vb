@@ -197,10 +197,10 @@ Public Class FormVISeguimientoBAct
         ComboEstado.Items.Add(estadolin(0))
         ComboEstado.Items.Add(estadolin(1))
         ' For example, VELTEVIK_Fecha in 2024 gives 01/01/2023 to 01/01/2026.
-        DTPAgendadoDesde.Text = "01/01/" & Year(VELTEVIK_Fecha) - 1
-        DTPDesde.Text = "01/01/" & Year(VELTEVIK_Fecha) - 1
-        DTPAgendadoHasta.Text = "01/01/" & Year(VELTEVIK_Fecha) + 2
-        DTPHasta.Text = "01/01/" & Year(VELTEVIK_Fecha) + 2
+        DTPAgendadoDesde.Value = "01/01/" & Year(VELTEVIK_Fecha) - 1
+        DTPDesde.Value = "01/01/" & Year(VELTEVIK_Fecha) - 1
+        DTPAgendadoHasta.Value = "01/01/" & Year(VELTEVIK_Fecha) + 2
+        DTPHasta.Value = "01/01/" & Year(VELTEVIK_Fecha) + 2
         ComboEstado.SelectedIndex = 0
         ButtonEditar.Enabled = True
         Llena_ComboProyecto()

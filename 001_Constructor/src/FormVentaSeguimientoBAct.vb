@@ -273,11 +273,11 @@ Public Class FormVentaSeguimientoBAct
         ' The range runs from January 1 of the year before VELTEVIK_Fecha to January 1 two years after
         ' it. For year Y that is 01/01/(Y-1) to 01/01/(Y+2). Day and month are both 01, so the
         ' string reads the same whatever the culture's day/month order.
-        DTPAgendadoDesde.Text = "01/01/" & Year(VELTEVIK_Fecha) - 1
-        DTPDesde.Text = "01/01/" & Year(VELTEVIK_Fecha) - 1
+        DTPAgendadoDesde.Value = "01/01/" & Year(VELTEVIK_Fecha) - 1
+        DTPDesde.Value = "01/01/" & Year(VELTEVIK_Fecha) - 1
 
-        DTPAgendadoHasta.Text = "01/01/" & Year(VELTEVIK_Fecha) + 2
-        DTPHasta.Text = "01/01/" & Year(VELTEVIK_Fecha) + 2
+        DTPAgendadoHasta.Value = "01/01/" & Year(VELTEVIK_Fecha) + 2
+        DTPHasta.Value = "01/01/" & Year(VELTEVIK_Fecha) + 2
 
         ButtonEditar.Enabled = True
 
