@@ -207,6 +207,7 @@ Partial Public Class FormMenuPpal
         Dim MyForm As New FormAdminENovedades
         VELTEVIK_AccionActual = "Buscar"
         VELTEVIK_LlaveActual6 = ""
+        MyForm.version = LKLBLVERSION.Text
         MyForm.ShowDialog()
     End Sub
 
