@@ -102,8 +102,8 @@ Public Class FormBPersonasMult
             MsgBox("Debe grabar el trato antes de agregar personas.")
             Return
         End If
-        Dim wCantidad As Double = Val(TxtCantidad.Text)
-        Dim wPrecio As Double = Val(TxtPrecio.Text)
+        Dim wCantidad As Double = CDbl(IIf(IsNumeric(TxtCantidad.Text), TxtCantidad.Text, 0))
+        Dim wPrecio As Double = CDbl(IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0))
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In Lista

@@ -95,7 +95,7 @@ Public Class FormBUbicacionesMultEP
     End Sub
 
     Private Sub Calcula_Total()
-        TxtTotAvance.Text = Math.Round(Val(TxtCantAvance.Text) * wprecio * wfactor, 2)
+        TxtTotAvance.Text = Math.Round(CDbl(IIf(IsNumeric(TxtCantAvance.Text), TxtCantAvance.Text, 0)) * wprecio * wfactor, 2)
     End Sub
 
     Private Sub TxtCantAvance_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantAvance.Leave
@@ -103,15 +103,15 @@ Public Class FormBUbicacionesMultEP
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
-        If Val(TxtCantAvance.Text) = 0 Then
+        If CDbl(IIf(IsNumeric(TxtCantAvance.Text), TxtCantAvance.Text, 0)) = 0 Then
             MsgBox("Debe especificar cantidad.")
             Exit Sub
         End If
-        If Val(TxtCantAvance.Text) > Val(TxtCantSaldo.Text) Then
+        If CDbl(IIf(IsNumeric(TxtCantAvance.Text), TxtCantAvance.Text, 0)) > CDbl(IIf(IsNumeric(TxtCantSaldo.Text), TxtCantSaldo.Text, 0)) Then
             If MsgBox("Cantidad excede el saldo de la ubicacion. ¿ Continua ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         End If
         Calcula_Total()
-        Dim CantAvance As Double = Val(TxtCantAvance.Text)
+        Dim CantAvance As Double = CDbl(IIf(IsNumeric(TxtCantAvance.Text), TxtCantAvance.Text, 0))
         Try
             Abre_Coneccion(False)
             Dim cmd As New SqlCommand("TORVEREX_epdetalleubic_Grabar", Conn)
@@ -125,7 +125,7 @@ Public Class FormBUbicacionesMultEP
             cmd.Parameters.Add("@CantAvance", SqlDbType.Money).Value = CantAvance
             cmd.Parameters.Add("@CantAnterior", SqlDbType.Money).Value = wCantAnterior
             cmd.Parameters.Add("@CantAcum", SqlDbType.Money).Value = wCantAnterior + CantAvance
-            cmd.Parameters.Add("@TotAvance", SqlDbType.Money).Value = Val(TxtTotAvance.Text)
+            cmd.Parameters.Add("@TotAvance", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtTotAvance.Text), TxtTotAvance.Text, 0))
             cmd.Parameters.Add("@TotAnterior", SqlDbType.Money).Value = Math.Round(wCantAnterior * wprecio * wfactor, 2)
             cmd.Parameters.Add("@TotAcum", SqlDbType.Money).Value = Math.Round((wCantAnterior + CantAvance) * wprecio * wfactor, 2)
             cmd.Parameters.Add("@IdEPDetalleUbicAct", SqlDbType.BigInt).Direction = ParameterDirection.Output

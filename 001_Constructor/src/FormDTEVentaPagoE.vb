@@ -97,7 +97,7 @@ Public Class FormDTEVentaPagoE
             MsgBox("Debe especificar Forma de Pago.")
             Return
         End If
-        If Val(TxtMonto.Text) = 0 Then
+        If CDbl(IIf(IsNumeric(TxtMonto.Text), TxtMonto.Text, 0)) = 0 Then
             MsgBox("Debe especificar Monto.")
             Return
         End If
@@ -113,7 +113,7 @@ Public Class FormDTEVentaPagoE
             cmd.Parameters.Add("@FormaPago", SqlDbType.VarChar, 40).Value = TxtFormaPago.Text
             cmd.Parameters.Add("@OpcionPago", SqlDbType.VarChar, 40).Value = TxtOpcionPago.Text
             cmd.Parameters.Add("@FActualiza", SqlDbType.DateTime).Value = DtpFActualiza.Value.Date
-            cmd.Parameters.Add("@MontoCredito", SqlDbType.Money).Value = Val(TxtMonto.Text)
+            cmd.Parameters.Add("@MontoCredito", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtMonto.Text), TxtMonto.Text, 0))
             cmd.Parameters.Add("@Banco", SqlDbType.VarChar, 50).Value = TxtBanco.Text
             cmd.Parameters.Add("@NroCuenta", SqlDbType.VarChar, 30).Value = TxtNroCuenta.Text
             cmd.Parameters.Add("@TipoCuenta", SqlDbType.VarChar, 30).Value = TxtTipoCuenta.Text

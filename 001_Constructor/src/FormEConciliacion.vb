@@ -94,7 +94,7 @@ Public Class FormEConciliacion
                 Libro += Val(Fila.Item("Debe").ToString) - Val(Fila.Item("Haber").ToString)
             End If
         Next
-        LblDiferencia.Text = (Val(TxtSaldoBanco.Text) - Libro).ToString("N0")
+        LblDiferencia.Text = (CDbl(IIf(IsNumeric(TxtSaldoBanco.Text), TxtSaldoBanco.Text, 0)) - Libro).ToString("N0")
     End Sub
 
     Private Function Grabar_Cabeza() As Boolean
@@ -108,7 +108,7 @@ Public Class FormEConciliacion
             cmd.Parameters.Add("@cuenta", SqlDbType.VarChar, 20).Value = MOD_Cuenta
             cmd.Parameters.Add("@ano", SqlDbType.Int).Value = Val(TxtAno.Text)
             cmd.Parameters.Add("@mes", SqlDbType.Int).Value = Val(TxtMes.Text)
-            cmd.Parameters.Add("@saldobanco", SqlDbType.Money).Value = Val(TxtSaldoBanco.Text)
+            cmd.Parameters.Add("@saldobanco", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtSaldoBanco.Text), TxtSaldoBanco.Text, 0))
             Dim prmAct As SqlClient.SqlParameter = cmd.Parameters.Add("@IdCCabezaAct", SqlDbType.BigInt)
             prmAct.Direction = ParameterDirection.Output
             cmd.ExecuteNonQuery()

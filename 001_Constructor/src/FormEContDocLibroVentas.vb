@@ -94,7 +94,7 @@ Public Class FormEContDocLibroVentas
     End Sub
 
     Private Sub TxtNeto_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNeto.Leave, TxtExento.Leave, TxtIva.Leave
-        TxtTotal.Text = Val(TxtNeto.Text) + Val(TxtExento.Text) + Val(TxtIva.Text)
+        TxtTotal.Text = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0)) + CDbl(IIf(IsNumeric(TxtExento.Text), TxtExento.Text, 0)) + CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
@@ -120,10 +120,10 @@ Public Class FormEContDocLibroVentas
             cmd.Parameters.Add("@TipoDoc", SqlDbType.VarChar, 20).Value = TxtTipoDoc.Text.Trim
             cmd.Parameters.Add("@NroDesde", SqlDbType.BigInt).Value = Val(TxtNroDesde.Text)
             cmd.Parameters.Add("@NroHasta", SqlDbType.BigInt).Value = Val(TxtNroHasta.Text)
-            cmd.Parameters.Add("@Neto", SqlDbType.Money).Value = Val(TxtNeto.Text)
-            cmd.Parameters.Add("@Exento", SqlDbType.Money).Value = Val(TxtExento.Text)
-            cmd.Parameters.Add("@Iva", SqlDbType.Money).Value = Val(TxtIva.Text)
-            cmd.Parameters.Add("@Total", SqlDbType.Money).Value = Val(TxtNeto.Text) + Val(TxtExento.Text) + Val(TxtIva.Text)
+            cmd.Parameters.Add("@Neto", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0))
+            cmd.Parameters.Add("@Exento", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtExento.Text), TxtExento.Text, 0))
+            cmd.Parameters.Add("@Iva", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
+            cmd.Parameters.Add("@Total", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0)) + CDbl(IIf(IsNumeric(TxtExento.Text), TxtExento.Text, 0)) + CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
             cmd.Parameters.Add("@Usuario", SqlDbType.VarChar, 20).Value = VELTEVIK_Usuario
             Dim prmAct As SqlParameter = cmd.Parameters.Add("@IdLibroCabezaAct", SqlDbType.BigInt)
             prmAct.Direction = ParameterDirection.Output

@@ -172,7 +172,7 @@ Public Class FormEContMovEdit
             MsgBox("Cuenta No existe.")
             Return
         End If
-        If Val(TxtDebe.Text) <> 0 And Val(TxtHaber.Text) <> 0 Then
+        If CDbl(IIf(IsNumeric(TxtDebe.Text), TxtDebe.Text, 0)) <> 0 And CDbl(IIf(IsNumeric(TxtHaber.Text), TxtHaber.Text, 0)) <> 0 Then
             MsgBox("La linea lleva Debe o Haber, no ambos.")
             Return
         End If
@@ -193,8 +193,8 @@ Public Class FormEContMovEdit
             Cmd.Parameters.Add("@rut", SqlDbType.VarChar, 30).Value = TxtRut.Text
             Cmd.Parameters.Add("@cresultado", SqlDbType.VarChar, 20).Value = TxtCResultado.Text
             Cmd.Parameters.Add("@glosa", SqlDbType.VarChar, 50).Value = TxtGlosa.Text
-            Cmd.Parameters.Add("@debe", SqlDbType.Money).Value = Val(TxtDebe.Text)
-            Cmd.Parameters.Add("@haber", SqlDbType.Money).Value = Val(TxtHaber.Text)
+            Cmd.Parameters.Add("@debe", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtDebe.Text), TxtDebe.Text, 0))
+            Cmd.Parameters.Add("@haber", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtHaber.Text), TxtHaber.Text, 0))
             Cmd.Parameters.Add("@IdLibroRef", SqlDbType.BigInt).Value = wIdLibroRef
             Dim PrmAct As SqlClient.SqlParameter = Cmd.Parameters.Add("@IdMovtoDetAct", SqlDbType.BigInt)
             PrmAct.Direction = ParameterDirection.Output

@@ -59,8 +59,8 @@ Public Class FormEEPAdelantoFacturar
             wIdEPAdmin = Val(Campo(dr, "IdEPAdmin"))
             TxtOrigen.Text = "Adelanto " & Campo(dr, "Descripcion")
             TxtNeto.Text = Val(Campo(dr, "Neto"))
-            TxtIva.Text = Math.Round(Val(TxtNeto.Text) * Val(Lee_Opciones("Iva")) / 100)
-            TxtTotal.Text = Val(TxtNeto.Text) + Val(TxtIva.Text)
+            TxtIva.Text = Math.Round(CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0)) * Val(Lee_Opciones("Iva")) / 100)
+            TxtTotal.Text = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0)) + CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
         End If
         dr.Close()
         Cierra_Coneccion()
@@ -89,7 +89,7 @@ Public Class FormEEPAdelantoFacturar
     End Sub
 
     Private Sub Montos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNeto.Leave, TxtExento.Leave, TxtIva.Leave
-        TxtTotal.Text = Val(TxtNeto.Text) + Val(TxtExento.Text) + Val(TxtIva.Text)
+        TxtTotal.Text = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0)) + CDbl(IIf(IsNumeric(TxtExento.Text), TxtExento.Text, 0)) + CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
@@ -101,7 +101,7 @@ Public Class FormEEPAdelantoFacturar
             MsgBox("Documento ya existe.")
             Return
         End If
-        TxtTotal.Text = Val(TxtNeto.Text) + Val(TxtExento.Text) + Val(TxtIva.Text)
+        TxtTotal.Text = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0)) + CDbl(IIf(IsNumeric(TxtExento.Text), TxtExento.Text, 0)) + CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
         Try
             Abre_Coneccion(False)
             Dim cmd As New SqlCommand("TORVEREX_compdoccabeza_GrabarEP", Conn)
@@ -119,10 +119,10 @@ Public Class FormEEPAdelantoFacturar
             cmd.Parameters.Add("@FechaDoc", SqlDbType.DateTime).Value = DtpFechaDoc.Value.Date
             cmd.Parameters.Add("@FechaVence", SqlDbType.DateTime).Value = DtpFechaVence.Value.Date
             cmd.Parameters.Add("@Moneda", SqlDbType.VarChar, 20).Value = TxtMoneda.Text
-            cmd.Parameters.Add("@Neto", SqlDbType.Money).Value = Val(TxtNeto.Text)
-            cmd.Parameters.Add("@Exento", SqlDbType.Money).Value = Val(TxtExento.Text)
-            cmd.Parameters.Add("@Iva", SqlDbType.Money).Value = Val(TxtIva.Text)
-            cmd.Parameters.Add("@Total", SqlDbType.Money).Value = Val(TxtTotal.Text)
+            cmd.Parameters.Add("@Neto", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtNeto.Text), TxtNeto.Text, 0))
+            cmd.Parameters.Add("@Exento", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtExento.Text), TxtExento.Text, 0))
+            cmd.Parameters.Add("@Iva", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtIva.Text), TxtIva.Text, 0))
+            cmd.Parameters.Add("@Total", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtTotal.Text), TxtTotal.Text, 0))
             cmd.Parameters.Add("@Usuario", SqlDbType.VarChar, 20).Value = VELTEVIK_Usuario
             cmd.Parameters.Add("@IdCabezaAct", SqlDbType.BigInt).Direction = ParameterDirection.Output
             cmd.ExecuteNonQuery()

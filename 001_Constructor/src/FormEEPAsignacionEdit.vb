@@ -80,7 +80,7 @@ Public Class FormEEPAsignacionEdit
     End Sub
 
     Private Sub Calcula_Total()
-        TxtTotAsig.Text = Math.Round(Val(TxtCantAsig.Text) * Val(TxtPrecio.Text) * IIf(Val(TxtFactor.Text) = 0, 1, Val(TxtFactor.Text)), 2)
+        TxtTotAsig.Text = Math.Round(CDbl(IIf(IsNumeric(TxtCantAsig.Text), TxtCantAsig.Text, 0)) * CDbl(IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0)) * IIf(CDbl(IIf(IsNumeric(TxtFactor.Text), TxtFactor.Text, 0)) = 0, 1, CDbl(IIf(IsNumeric(TxtFactor.Text), TxtFactor.Text, 0))), 2)
     End Sub
 
     Private Sub Montos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantAsig.Leave, TxtPrecio.Leave, TxtFactor.Leave
@@ -113,14 +113,14 @@ Public Class FormEEPAsignacionEdit
             cmd.Parameters.Add("@IdDet", SqlDbType.BigInt).Value = Val(TxtIdDet.Text)
             cmd.Parameters.Add("@IdRec", SqlDbType.VarChar, 20).Value = TxtIdRec.Text.Trim
             cmd.Parameters.Add("@IdAnalisis", SqlDbType.BigInt).Value = Val(TxtIdAnalisis.Text)
-            cmd.Parameters.Add("@Factor", SqlDbType.Money).Value = IIf(Val(TxtFactor.Text) = 0, 1, Val(TxtFactor.Text))
+            cmd.Parameters.Add("@Factor", SqlDbType.Money).Value = IIf(CDbl(IIf(IsNumeric(TxtFactor.Text), TxtFactor.Text, 0)) = 0, 1, CDbl(IIf(IsNumeric(TxtFactor.Text), TxtFactor.Text, 0)))
             cmd.Parameters.Add("@Descripcion", SqlDbType.VarChar, 100).Value = TxtDescripcion.Text.Trim
             cmd.Parameters.Add("@UnidadEP", SqlDbType.VarChar, 10).Value = TxtUnidadEP.Text
-            cmd.Parameters.Add("@CantAsig", SqlDbType.Money).Value = Val(TxtCantAsig.Text)
-            cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = Val(TxtPrecio.Text)
-            cmd.Parameters.Add("@TotAsig", SqlDbType.Money).Value = Val(TxtTotAsig.Text)
+            cmd.Parameters.Add("@CantAsig", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtCantAsig.Text), TxtCantAsig.Text, 0))
+            cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0))
+            cmd.Parameters.Add("@TotAsig", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtTotAsig.Text), TxtTotAsig.Text, 0))
             ' The line total in the company currency, with the contract's rate.
-            cmd.Parameters.Add("@TotAsigMonedaEmp", SqlDbType.Money).Value = Math.Round(Val(TxtTotAsig.Text) * IIf(MOD_CambioAMonedaEmp = 0, 1, MOD_CambioAMonedaEmp), 2)
+            cmd.Parameters.Add("@TotAsigMonedaEmp", SqlDbType.Money).Value = Math.Round(CDbl(IIf(IsNumeric(TxtTotAsig.Text), TxtTotAsig.Text, 0)) * IIf(MOD_CambioAMonedaEmp = 0, 1, MOD_CambioAMonedaEmp), 2)
             cmd.Parameters.Add("@Notas", SqlDbType.VarChar, 200).Value = TxtNotas.Text
             Dim prmAct As SqlParameter = cmd.Parameters.Add("@IdEPAdminDetAct", SqlDbType.BigInt)
             prmAct.Direction = ParameterDirection.Output

@@ -62,7 +62,7 @@ Public Class FormEEPAsignacionEdit2
     End Sub
 
     Private Sub Calcula_Total()
-        TxtTotAsig.Text = Math.Round(Val(TxtCantAsig.Text) * Val(TxtPrecio.Text), 2)
+        TxtTotAsig.Text = Math.Round(CDbl(IIf(IsNumeric(TxtCantAsig.Text), TxtCantAsig.Text, 0)) * CDbl(IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0)), 2)
     End Sub
 
     Private Sub Montos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantAsig.Leave, TxtPrecio.Leave
@@ -94,11 +94,11 @@ Public Class FormEEPAsignacionEdit2
             cmd.Parameters.Add("@Factor", SqlDbType.Money).Value = 1
             cmd.Parameters.Add("@Descripcion", SqlDbType.VarChar, 100).Value = TxtDescripcion.Text.Trim
             cmd.Parameters.Add("@UnidadEP", SqlDbType.VarChar, 10).Value = TxtUnidadEP.Text
-            cmd.Parameters.Add("@CantAsig", SqlDbType.Money).Value = Val(TxtCantAsig.Text)
-            cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = Val(TxtPrecio.Text)
-            cmd.Parameters.Add("@TotAsig", SqlDbType.Money).Value = Val(TxtTotAsig.Text)
+            cmd.Parameters.Add("@CantAsig", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtCantAsig.Text), TxtCantAsig.Text, 0))
+            cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0))
+            cmd.Parameters.Add("@TotAsig", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtTotAsig.Text), TxtTotAsig.Text, 0))
             ' The line total in the company currency, with the contract's rate.
-            cmd.Parameters.Add("@TotAsigMonedaEmp", SqlDbType.Money).Value = Math.Round(Val(TxtTotAsig.Text) * IIf(MOD_CambioAMonedaEmp = 0, 1, MOD_CambioAMonedaEmp), 2)
+            cmd.Parameters.Add("@TotAsigMonedaEmp", SqlDbType.Money).Value = Math.Round(CDbl(IIf(IsNumeric(TxtTotAsig.Text), TxtTotAsig.Text, 0)) * IIf(MOD_CambioAMonedaEmp = 0, 1, MOD_CambioAMonedaEmp), 2)
             cmd.Parameters.Add("@Notas", SqlDbType.VarChar, 200).Value = TxtNotas.Text
             Dim prmAct As SqlParameter = cmd.Parameters.Add("@IdEPAdminDetAct", SqlDbType.BigInt)
             prmAct.Direction = ParameterDirection.Output

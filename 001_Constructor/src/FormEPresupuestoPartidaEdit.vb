@@ -83,7 +83,7 @@ Public Class FormEPresupuestoPartidaEdit
     End Sub
 
     Private Sub Calcula_Total()
-        TxtSubTotal.Text = Math.Round(Val(TxtCantidad.Text) * Val(TxtPUnitario.Text), 4)
+        TxtSubTotal.Text = Math.Round(CDbl(IIf(IsNumeric(TxtCantidad.Text), TxtCantidad.Text, 0)) * CDbl(IIf(IsNumeric(TxtPUnitario.Text), TxtPUnitario.Text, 0)), 4)
     End Sub
 
     Private Sub Montos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad.Leave, TxtPUnitario.Leave
@@ -110,8 +110,8 @@ Public Class FormEPresupuestoPartidaEdit
             cmd.Parameters.Add("@tipolinea", SqlDbType.VarChar, 20).Value = ComboTipoLinea.Text
             cmd.Parameters.Add("@partida", SqlDbType.VarChar, 15).Value = TxtPartida.Text.Trim
             cmd.Parameters.Add("@descripcion", SqlDbType.VarChar, 50).Value = TxtDescripcion.Text.Trim
-            cmd.Parameters.Add("@cantidad", SqlDbType.Decimal).Value = CDec(Val(TxtCantidad.Text))
-            cmd.Parameters.Add("@subtotal", SqlDbType.Decimal).Value = CDec(Val(TxtSubTotal.Text))
+            cmd.Parameters.Add("@cantidad", SqlDbType.Decimal).Value = CDec(CDbl(IIf(IsNumeric(TxtCantidad.Text), TxtCantidad.Text, 0)))
+            cmd.Parameters.Add("@subtotal", SqlDbType.Decimal).Value = CDec(CDbl(IIf(IsNumeric(TxtSubTotal.Text), TxtSubTotal.Text, 0)))
             cmd.Parameters.Add("@comentario", SqlDbType.VarChar, 50).Value = TxtComentario.Text
             cmd.Parameters.Add("@orden", SqlDbType.Decimal).Value = CDec(MOD_Orden)
             cmd.Parameters.Add("@idpptoFrom", SqlDbType.BigInt).Value = Val(TxtIdPpto.Text)

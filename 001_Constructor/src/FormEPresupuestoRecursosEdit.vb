@@ -73,7 +73,7 @@ Public Class FormEPresupuestoRecursosEdit
     End Sub
 
     Private Sub Calcula_Total()
-        TxtValorTotal.Text = Math.Round(Val(TxtCantidad.Text) * Val(TxtPUnitario.Text), 4)
+        TxtValorTotal.Text = Math.Round(CDbl(IIf(IsNumeric(TxtCantidad.Text), TxtCantidad.Text, 0)) * CDbl(IIf(IsNumeric(TxtPUnitario.Text), TxtPUnitario.Text, 0)), 4)
     End Sub
 
     Private Sub Montos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad.Leave, TxtPUnitario.Leave
@@ -97,9 +97,9 @@ Public Class FormEPresupuestoRecursosEdit
             cmd.Parameters.Add("@Partida", SqlDbType.VarChar, 15).Value = TxtPartida.Text
             cmd.Parameters.Add("@IdRec", SqlDbType.VarChar, 20).Value = TxtIdRec.Text.Trim
             cmd.Parameters.Add("@TipoCosto", SqlDbType.VarChar, 20).Value = TxtTipoCosto.Text
-            cmd.Parameters.Add("@Cantidad", SqlDbType.Float).Value = Val(TxtCantidad.Text)
-            cmd.Parameters.Add("@PUnitario", SqlDbType.Money).Value = Val(TxtPUnitario.Text)
-            cmd.Parameters.Add("@ValorTotal", SqlDbType.Money).Value = Val(TxtValorTotal.Text)
+            cmd.Parameters.Add("@Cantidad", SqlDbType.Float).Value = CDbl(IIf(IsNumeric(TxtCantidad.Text), TxtCantidad.Text, 0))
+            cmd.Parameters.Add("@PUnitario", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtPUnitario.Text), TxtPUnitario.Text, 0))
+            cmd.Parameters.Add("@ValorTotal", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtValorTotal.Text), TxtValorTotal.Text, 0))
             cmd.Parameters.Add("@Comentario", SqlDbType.VarChar, 50).Value = TxtComentario.Text
             Dim prmAct As SqlParameter = cmd.Parameters.Add("@IdAnalisisAct", SqlDbType.BigInt)
             prmAct.Direction = ParameterDirection.Output

@@ -97,9 +97,9 @@ Public Class FormERemuneraLlssEdit
             CMD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
             CMD.Parameters.AddWithValue("@IdRemun", xIdRemun)
             CMD.Parameters.AddWithValue("@NombreRec", TxtNombreRec.Text)
-            CMD.Parameters.AddWithValue("@Porcentaje", Val(TxtPorcentaje.Text))
-            CMD.Parameters.AddWithValue("@SubTotalProy", Val(TxtSubTotalProy.Text))
-            CMD.Parameters.AddWithValue("@SubTotalReal", Val(TxtSubTotalReal.Text))
+            CMD.Parameters.AddWithValue("@Porcentaje", CDbl(IIf(IsNumeric(TxtPorcentaje.Text), TxtPorcentaje.Text, 0)))
+            CMD.Parameters.AddWithValue("@SubTotalProy", CDbl(IIf(IsNumeric(TxtSubTotalProy.Text), TxtSubTotalProy.Text, 0)))
+            CMD.Parameters.AddWithValue("@SubTotalReal", CDbl(IIf(IsNumeric(TxtSubTotalReal.Text), TxtSubTotalReal.Text, 0)))
             CMD.ExecuteNonQuery()
             TxtIdRemunLlss.Text = ParId.Value.ToString
             Cierra_Coneccion()
@@ -154,8 +154,8 @@ Public Class FormERemuneraLlssEdit
     ''' </summary>
     Private Sub TxtPorcentaje_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPorcentaje.TextChanged
         If Not TxtPorcentaje.Focused Then Exit Sub
-        TxtSubTotalProy.Text = Math.Round(xSumaProy * Val(TxtPorcentaje.Text) / 100, 2)
-        TxtSubTotalReal.Text = Math.Round(xSumaReal * Val(TxtPorcentaje.Text) / 100, 2)
+        TxtSubTotalProy.Text = Math.Round(xSumaProy * CDbl(IIf(IsNumeric(TxtPorcentaje.Text), TxtPorcentaje.Text, 0)) / 100, 2)
+        TxtSubTotalReal.Text = Math.Round(xSumaReal * CDbl(IIf(IsNumeric(TxtPorcentaje.Text), TxtPorcentaje.Text, 0)) / 100, 2)
     End Sub
 
 End Class

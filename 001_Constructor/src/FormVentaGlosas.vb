@@ -62,7 +62,7 @@ Public Class FormVentaGlosas
         If Not IsNothing(DGVBuscar.CurrentCell) Then
             Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
             VELTEVIK_varstr1 = DGVBuscar.Item("Nombre", Fila).Value & ""
-            VELTEVIK_varnum1 = Val(DGVBuscar.Item("Valor", Fila).Value & "")
+            VELTEVIK_varnum1 = CDbl(IIf(IsNumeric(DGVBuscar.Item("Valor", Fila).Value), DGVBuscar.Item("Valor", Fila).Value, 0))
             VELTEVIK_varstr4 = DGVBuscar.Item("Codigo", Fila).Value & ""
             Me.Close()
         End If
@@ -86,7 +86,7 @@ Public Class FormVentaGlosas
             Cmd.Parameters.AddWithValue("@Tipo", MOD_Tipo)
             Cmd.Parameters.AddWithValue("@Codigo", Trim(TxtCodigo.Text))
             Cmd.Parameters.AddWithValue("@Nombre", Trim(TxtNombre.Text))
-            Cmd.Parameters.AddWithValue("@Valor", Val(TxtValor.Text))
+            Cmd.Parameters.AddWithValue("@Valor", CDbl(IIf(IsNumeric(TxtValor.Text), TxtValor.Text, 0)))
             Cmd.Parameters.AddWithValue("@NombreAnterior", MOD_NombreAnterior)
             Cmd.Connection = Conn
             Cmd.ExecuteNonQuery()
