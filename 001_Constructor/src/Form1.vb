@@ -398,11 +398,11 @@ Public Class Form1
         ' CurrentCell is Nothing when the grid has no rows.
         If Not IsNothing(DGVParametros.CurrentCell) Then
             If DGVParametros.CurrentCell.Selected = True Then
-                KeyBuscar = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_AccionActual = "Editar"
                 ' The row values reach FormVIParametrosEdit only through these globals, so they
                 ' must be set before ShowDialog.
-                VELTEVIK_LlaveActual = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value ' Codigo 
+                VELTEVIK_LlaveActual = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value ' Codigo 
                 VELTEVIK_LlaveActual2 = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value ' variables
                 VELTEVIK_LlaveActual3 = DGVParametros.Item("TipoDato", DGVParametros.CurrentCell.RowIndex).Value ' variables
                 VELTEVIK_LlaveActual4 = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value ' Nombre 
@@ -430,7 +430,7 @@ Public Class Form1
                 Dim cmd As New SqlClient.SqlCommand("TORVEREX_VIParametrosRecibe_Limpiar", Conn)
                 cmd.CommandType = CommandType.StoredProcedure
                 Dim param01 As New SqlClient.SqlParameter("@idContDet", SqlDbType.BigInt)
-                param01.Value = DGVParametros.Item("idContDet", DGVParametros.CurrentCell.RowIndex).Value
+                param01.Value = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
                 cmd.Parameters.Add(param01)
                 ' A failure is only shown. The connection is still closed and the grid reloaded.
                 Try

@@ -62,7 +62,7 @@ Public Class FormAEstadoPago
                 ' Key and number are read before the save because Buscar below rebinds the grid,
                 ' and the later status change must use this row, not whichever row is current
                 ' after the reload.
-                LlaveEPCabeza = DGVBuscar("IdEpcabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
+                LlaveEPCabeza = DGVBuscar("IdEpCabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
                 NoEP = Me.DGVBuscar("NroEP", Me.DGVBuscar.CurrentCell.RowIndex).Value.ToString
 
                 Try
@@ -85,7 +85,7 @@ Public Class FormAEstadoPago
                     cm.Parameters.Add(p3)
 
                     Dim p4 As SqlParameter = New SqlParameter("@nrodoc", SqlDbType.BigInt)
-                    p4.Value = Me.DGVBuscar("IdEpcabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
+                    p4.Value = Me.DGVBuscar("IdEpCabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
                     cm.Parameters.Add(p4)
 
                     Dim p5 As SqlParameter = New SqlParameter("@usuario1", SqlDbType.VarChar, 20)
@@ -269,9 +269,9 @@ Public Class FormAEstadoPago
             If Me.DGVBuscar.CurrentCell.Selected = True Then
                 ' The edit form reads these globals, so they must be set before ShowDialog.
                 VELTEVIK_AccionActual = "Editar"
-                VELTEVIK_LlaveActual = Me.DGVBuscar("IdEpcabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = Me.DGVBuscar("IdEpCabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
                 ' Kept so Buscar can reselect this row after the edit form closes.
-                KeyBuscar = Me.DGVBuscar("IdEpcabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
+                KeyBuscar = Me.DGVBuscar("IdEpCabeza", Me.DGVBuscar.CurrentCell.RowIndex).Value
                 MyFormEp.ShowDialog()
                 Call Buscar()
             End If

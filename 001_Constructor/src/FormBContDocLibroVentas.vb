@@ -437,7 +437,7 @@ Public Class FormBContDocLibroVentas
                         strLinea = strLinea & (DGVBuscar.Item("FechaVence", i).Value) & ";"
                         strLinea = strLinea & (DGVBuscar.Item("Suma", i).Value) & ";"
                         strLinea = strLinea & (DGVBuscar.Item("Neto", i).Value) & ";"
-                        strLinea = strLinea & (DGVBuscar.Item("Exento", i).Value) & ";"
+                        strLinea = strLinea & (DGVBuscar.Item("exento", i).Value) & ";"
                         strLinea = strLinea & (DGVBuscar.Item("Iva", i).Value) & ";"
                         strLinea = strLinea & (DGVBuscar.Item("Total", i).Value)
 

@@ -70,7 +70,7 @@ Public Class FormBContEResulCabeza
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual = DGVBuscar.Item("IdERCabeza", _
                     DGVBuscar.CurrentCell.RowIndex).Value
-                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("Nombre", _
+                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("nombre", _
                     DGVBuscar.CurrentCell.RowIndex).Value
                     KeyBuscar = DGVBuscar.Item("IdERCabeza", _
                     DGVBuscar.CurrentCell.RowIndex).Value
@@ -81,7 +81,7 @@ Public Class FormBContEResulCabeza
                         ' globals and the form closes without opening anything.
                         VELTEVIK_varnum1 = DGVBuscar.Item("IdERCabeza", _
                           DGVBuscar.CurrentCell.RowIndex).Value
-                        VELTEVIK_varstr1 = DGVBuscar.Item("Nombre", _
+                        VELTEVIK_varstr1 = DGVBuscar.Item("nombre", _
                           DGVBuscar.CurrentCell.RowIndex).Value
                         Me.Close()
                     End If

@@ -355,12 +355,12 @@ Partial Public Class FormBDTEContDoc
                 vrut = DGVBuscar.Item("Rut", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                 vid = DGVBuscar.Item("id", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                 vrazon = DGVBuscar.Item("RazonSocial", DGVBuscar.CurrentCell.RowIndex).Value.ToString
-                vgiro = DGVBuscar.Item("giro", DGVBuscar.CurrentCell.RowIndex).Value.ToString
-                vnetodoc = DGVBuscar.Item("neto", DGVBuscar.CurrentCell.RowIndex).Value.ToString
-                vexdoc = DGVBuscar.Item("exento", DGVBuscar.CurrentCell.RowIndex).Value.ToString
-                viva = DGVBuscar.Item("iva", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                vgiro = DGVBuscar.Item("Giro", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                vnetodoc = DGVBuscar.Item("Neto", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                vexdoc = DGVBuscar.Item("Exento", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                viva = DGVBuscar.Item("Iva", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                 vtiva = DGVBuscar.Item("TasaIVA", DGVBuscar.CurrentCell.RowIndex).Value.ToString
-                vacteco = DGVBuscar.Item("acteco", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                vacteco = DGVBuscar.Item("Acteco", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                 XIdRazones = cb_tiporeclamo.SelectedValue.ToString
                 Dim fchdte As String = ""
                 Dim rutorigen As String = ""
@@ -633,10 +633,10 @@ Partial Public Class FormBDTEContDoc
     Private Sub GrabarCabezaDTE(ByVal vid As String, ByVal vTipodte As String, ByVal vNumerodoc As String, ByVal vrut As String, ByVal vobra As String, ByVal fchdocumento As String, ByVal vTipoAceptacion As String, ByVal vano As Integer, ByVal vmes As Integer)
         Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
         Dim vrazon As String = DGVBuscar.Item("RazonSocial", Fila).Value.ToString
-        Dim vgiro As String = DGVBuscar.Item("giro", Fila).Value.ToString
-        Dim vneto As Double = Val(DGVBuscar.Item("neto", Fila).Value.ToString)
-        Dim vexento As Double = Val(DGVBuscar.Item("exento", Fila).Value.ToString)
-        Dim viva As Double = Val(DGVBuscar.Item("iva", Fila).Value.ToString)
+        Dim vgiro As String = DGVBuscar.Item("Giro", Fila).Value.ToString
+        Dim vneto As Double = Val(DGVBuscar.Item("Neto", Fila).Value.ToString)
+        Dim vexento As Double = Val(DGVBuscar.Item("Exento", Fila).Value.ToString)
+        Dim viva As Double = Val(DGVBuscar.Item("Iva", Fila).Value.ToString)
         Dim vtotal As Double = Val(DGVBuscar.Item("Total", Fila).Value.ToString)
 
         ' A document already entered in a project or in the books is not entered twice.

@@ -72,7 +72,7 @@ Public Class FormBDecimales
             If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
             ' The key is kept before saving so that the reload in Buscar can find this row again
             ' and scroll back to it.
-            KeyBuscar = DGVBuscar("campo", DGVBuscar.CurrentCell.RowIndex).Value
+            KeyBuscar = DGVBuscar("Campo", DGVBuscar.CurrentCell.RowIndex).Value
 
             Try
                 Abre_Coneccion(False)

@@ -307,7 +307,7 @@ Public Class FormBObraFechas
                 txtPrev_DiasPerdidos.Text = DGVGlosa.Item("Prev_DiasPerdidos", DGVGlosa.CurrentCell.RowIndex).Value
                 ' Column lookup by name ignores case, so "id" finds the column named ID. MOD_idAux
                 ' is Int16, so an id above 32767 throws OverflowException on this assignment.
-                MOD_idAux = DGVGlosa.Item("id", DGVGlosa.CurrentCell.RowIndex).Value
+                MOD_idAux = DGVGlosa.Item("ID", DGVGlosa.CurrentCell.RowIndex).Value
                 cmbAnio.Text = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
                 ' The grid stores months as 1–12; subtracting 1 gives the cmbMes index, e.g. 12
                 ' gives "Diciembre".
@@ -359,7 +359,7 @@ Public Class FormBObraFechas
 
             ' Deletes the row under the grid's current cell, not the one loaded by Editar. With no
             ' current row CurrentCell is Nothing and this line throws.
-            Dim Ap_Id As New SqlClient.SqlParameter("@id", SqlDbType.Int) : Ap_Id.Value = CInt(DGVGlosa.Item("id", DGVGlosa.CurrentCell.RowIndex).Value) : cm.Parameters.Add(Ap_Id)
+            Dim Ap_Id As New SqlClient.SqlParameter("@id", SqlDbType.Int) : Ap_Id.Value = CInt(DGVGlosa.Item("ID", DGVGlosa.CurrentCell.RowIndex).Value) : cm.Parameters.Add(Ap_Id)
 
             Try
                 cm.ExecuteReader()

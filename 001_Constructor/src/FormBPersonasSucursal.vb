@@ -91,7 +91,7 @@ Public Class FormBPersonasSucursal
         If IsNothing(DGVBuscar.CurrentCell) = False Then
             If DGVBuscar.CurrentCell.Selected = True Then
                 If Param = "Seleccionar" Then
-                    VELTEVIK_varnum1 = DGVBuscar("sucursal", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_varnum1 = DGVBuscar("Sucursal", DGVBuscar.CurrentCell.RowIndex).Value
                     ' A DBNull cell gives "" through ToString, so empty fields come back as empty
                     ' strings.
                     VELTEVIK_varstr1 = DGVBuscar("TipoSucursal", DGVBuscar.CurrentCell.RowIndex).Value.ToString
@@ -103,7 +103,7 @@ Public Class FormBPersonasSucursal
                     VELTEVIK_varstr7 = DGVBuscar("Telefono", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                     VELTEVIK_varstr8 = DGVBuscar("Telefono2", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                     VELTEVIK_varstr9 = DGVBuscar("Celular", DGVBuscar.CurrentCell.RowIndex).Value.ToString
-                    VELTEVIK_varstr10 = DGVBuscar("fax", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                    VELTEVIK_varstr10 = DGVBuscar("Fax", DGVBuscar.CurrentCell.RowIndex).Value.ToString
 
                     ' The caller reads VELTEVIK_varnum1 and VELTEVIK_varstr1 to VELTEVIK_varstr10 after this form
                     ' closes.

@@ -363,7 +363,7 @@ Public Class FormBRecursosPresupuestoOCMult
     Private Sub SeleccionarAreaPartida()
         If Not IsNothing(DGVBuscar.CurrentCell) Then
             If DGVBuscar.CurrentCell.Selected = True Then
-                Dim codRec As String = DGVBuscar.Item("idRec", DGVBuscar.CurrentCell.RowIndex).Value
+                Dim codRec As String = DGVBuscar.Item("IdRec", DGVBuscar.CurrentCell.RowIndex).Value
                 Dim reader As SqlClient.SqlDataReader
                 Dim dtb As New DataTable
                 Dim bds As New BindingSource
@@ -877,7 +877,7 @@ Public Class FormBRecursosPresupuestoOCMult
             If DGVareaPartida.CurrentCell.Selected = True Then
                 txtCodArea.Text = DGVareaPartida.Item("CodigoArea", DGVareaPartida.CurrentCell.RowIndex).Value
                 txtCodPartida.Text = DGVareaPartida.Item("Partida", DGVareaPartida.CurrentCell.RowIndex).Value
-                txtNomArea.Text = DGVareaPartida.Item("NombreArea", DGVareaPartida.CurrentCell.RowIndex).Value
+                txtNomArea.Text = DGVareaPartida.Item("nombreArea", DGVareaPartida.CurrentCell.RowIndex).Value
                 txtNomPartida.Text = DGVareaPartida.Item("NombrePar", DGVareaPartida.CurrentCell.RowIndex).Value
             End If
         End If

@@ -64,7 +64,7 @@ Public Class FormBRemMovPersonal
                 If Param = "Editar" Then
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual = DGVBuscar.Item("IdMovP", DGVBuscar.CurrentCell.RowIndex).Value
-                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("Idficha", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("IdFicha", DGVBuscar.CurrentCell.RowIndex).Value
                     ' Remembered so the next Buscar can find this row again and scroll to it.
                     KeyBuscar = DGVBuscar.Item("IdMovP", DGVBuscar.CurrentCell.RowIndex).Value
                     ' CInt needs numeric year and month text here.
@@ -74,7 +74,7 @@ Public Class FormBRemMovPersonal
             Else
                 If Param = "Seleccionar" Then
                     VELTEVIK_LlaveActual = DGVBuscar.Item("IdMovP", DGVBuscar.CurrentCell.RowIndex).Value
-                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("Idficha", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("IdFicha", DGVBuscar.CurrentCell.RowIndex).Value
                     Me.Close()
                 End If
             End If

@@ -80,7 +80,7 @@ Public Class FormBUbicacionesMult
                 ' TxtTotal gets TotalSaldo here, not the typed quantity's value, until
                 ' calcular_total runs.
                 TxtCantidad.Text = CDbl(DGVBuscar.Item("CantSaldo", DGVBuscar.CurrentCell.RowIndex).Value).ToString("N4")
-                TxtPrecio.Text = CDbl(DGVBuscar.Item("Precio", DGVBuscar.CurrentCell.RowIndex).Value).ToString("N2")
+                TxtPrecio.Text = CDbl(DGVBuscar.Item("precio", DGVBuscar.CurrentCell.RowIndex).Value).ToString("N2")
                 TxtTotal.Text = CDbl(DGVBuscar.Item("TotalSaldo", DGVBuscar.CurrentCell.RowIndex).Value).ToString("N2")
                 PanelGrabar.Enabled = True
             End If

@@ -164,12 +164,12 @@ Partial Public Class FormCotizacionVentaRECR
 
         If Not IsNothing(DGVBuscarS.CurrentCell) Then
             If DGVBuscarS.CurrentCell.Selected = True Then
-                TxtIdRec.Text = DGVBuscarS.Item("IdRecS", DGVBuscarS.CurrentCell.RowIndex).Value
+                TxtIdRec.Text = DGVBuscarS.Item("IdrecS", DGVBuscarS.CurrentCell.RowIndex).Value
                 TxtNombre.Text = DGVBuscarS.Item("NombreS", DGVBuscarS.CurrentCell.RowIndex).Value
                 TxtUnidad.Text = DGVBuscarS.Item("UnidadS", DGVBuscarS.CurrentCell.RowIndex).Value
                 TxtCantidad.Text = 0
                 Dim Pecio As Double = DGVBuscarS.Item("TarifaNetaS", DGVBuscarS.CurrentCell.RowIndex).Value
-                KeyBuscar = DGVBuscarS.Item("IdRecS", DGVBuscarS.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVBuscarS.Item("IdrecS", DGVBuscarS.CurrentCell.RowIndex).Value
                 ' Quantity, price, cost and margins are reset only when the grid's net tariff is
                 ' non-zero. A zero tariff leaves the previous figures in place.
                 If Pecio <> 0 Then

@@ -149,7 +149,7 @@ Public Class FormEAdjuntos
                 cmd.CommandType = CommandType.StoredProcedure
 
                 Dim parama1 As New SqlParameter("@idadjunto", SqlDbType.BigInt)
-                parama1.Value = DGVRecursos.Item("idadjunto", DGVRecursos.CurrentCell.RowIndex).Value
+                parama1.Value = DGVRecursos.Item("IdAdjunto", DGVRecursos.CurrentCell.RowIndex).Value
 
                 cmd.Parameters.Add(parama1)
 
@@ -163,7 +163,7 @@ Public Class FormEAdjuntos
                     Dim vale As Boolean = True
                     ' Rebuilds the stored name from the same parts as the upload, with the number
                     ' passed through Val.
-                    nombre = TxtTipoDoc.Text & Val(TxtNroDoc.Text) & " " & DGVRecursos.Item("archivo", DGVRecursos.CurrentCell.RowIndex).Value.ToString
+                    nombre = TxtTipoDoc.Text & Val(TxtNroDoc.Text) & " " & DGVRecursos.Item("Archivo", DGVRecursos.CurrentCell.RowIndex).Value.ToString
                     vale = Borrar_Archivo(nombre)
                 Catch ex As Exception
 

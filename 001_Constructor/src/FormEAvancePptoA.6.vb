@@ -28,14 +28,14 @@ Partial Public Class FormEAvancePptoA
     Private Sub ActulizaGrillaRec_UnRecurso_PorModPtto()
         ' Val gives 0 for an empty or non-numeric id, so rows without an IdAvanceDet are never
         ' refreshed.
-        If Val(DGVRecursos.Item("idavanceDet", DGVRecursos.CurrentCell.RowIndex).Value) = 0 Then Exit Sub
+        If Val(DGVRecursos.Item("IdAvanceDet", DGVRecursos.CurrentCell.RowIndex).Value) = 0 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Dim ZapAvanceRec As New DataSet
         Abre_Coneccion()
         Dim CMD As SqlCommand = New SqlCommand
         CMD.CommandText = "exec TORVEREX_obraavancedet_buscar1UnRecurso @IdAvanceDet"
         ' The id is passed as a parameter, not built into the command text.
-        CMD.Parameters.AddWithValue("@IdAvanceDet", Val(DGVRecursos.Item("idavanceDet", DGVRecursos.CurrentCell.RowIndex).Value))
+        CMD.Parameters.AddWithValue("@IdAvanceDet", Val(DGVRecursos.Item("IdAvanceDet", DGVRecursos.CurrentCell.RowIndex).Value))
         CMD.Connection = Conn
         ' CommandTimeout is in seconds: 15000 s is about 4 h 10 min before the call gives up.
         CMD.CommandTimeout = 15000

@@ -321,7 +321,7 @@ Public Class FormEAyuda
                     Dim par_idadjunto As New SqlParameter("@idadjunto", SqlDbType.BigInt)
                     ' The hidden IdAdjunto column carries the key that identifies the row to
                     ' delete.
-                    par_idadjunto.Value = DGVArchivos.Item("idadjunto", DGVArchivos.CurrentCell.RowIndex).Value
+                    par_idadjunto.Value = DGVArchivos.Item("IdAdjunto", DGVArchivos.CurrentCell.RowIndex).Value
                     CMD.Parameters.Add(par_idadjunto)
 
                     CMD.ExecuteReader()

@@ -365,7 +365,7 @@ Partial Public Class FormECompraDocEdit1
         If Not IsNothing(DGVBuscar1.CurrentCell) Then
             If DGVBuscar1.CurrentCell.Selected Then
                 '''<---- Moneda 
-                If DGVBuscar1.Item("moneda", DGVBuscar1.CurrentCell.RowIndex).Value <> wmoneda Then
+                If DGVBuscar1.Item("Moneda", DGVBuscar1.CurrentCell.RowIndex).Value <> wmoneda Then
                     MsgBox("Moneda del documento seleccionado NO coincide con moneda del documento actual.")
                     Exit Sub
                 Else

@@ -450,7 +450,7 @@ Partial Public Class FormECompraDocEdit1M
         If Not IsNothing(DGVBuscar1.CurrentCell) Then
             If DGVBuscar1.CurrentCell.Selected Then
                 ' Verificacion de moneda de guia vs. este documento
-                If DGVBuscar1("moneda", DGVBuscar1.CurrentCell.RowIndex).Value <> wmoneda Then
+                If DGVBuscar1("Moneda", DGVBuscar1.CurrentCell.RowIndex).Value <> wmoneda Then
                     MsgBox("Moneda del documento seleccionado NO coincide con moneda del documento actual.")
                     Exit Sub
                 End If

@@ -403,7 +403,7 @@ Public Class FormEComprasGestionDetCos
             Comm.Parameters.Add(PUCantPorGastar)
 
             Dim PUPunitPorGastar = New SqlParameter("@PUnitPorGastar", SqlDbType.Money)
-            PUPunitPorGastar.Value = DGVRecursos.Item("PUnitPorGastar", DGVRecursos.CurrentCell.RowIndex).Value
+            PUPunitPorGastar.Value = DGVRecursos.Item("PunitPorGastar", DGVRecursos.CurrentCell.RowIndex).Value
             Comm.Parameters.Add(PUPunitPorGastar)
 
             DR = Comm.ExecuteReader()
@@ -452,7 +452,7 @@ Public Class FormEComprasGestionDetCos
                 comando = New SqlCommand()
                 comando.CommandText = "exec TORVEREX_ComprasGestionGastosAvance_suma @IdAvance,@IdRec"
                 comando.Parameters.AddWithValue("@IdAvance", DGVRecursos.Item("IdAvance", DGVRecursos.CurrentCell.RowIndex).Value)
-                comando.Parameters.AddWithValue("@IdRec", DGVRecursos.Item("Idrec", DGVRecursos.CurrentCell.RowIndex).Value)
+                comando.Parameters.AddWithValue("@IdRec", DGVRecursos.Item("IdRec", DGVRecursos.CurrentCell.RowIndex).Value)
                 comando.Connection = Conn
 
                 reader = comando.ExecuteReader()

@@ -34,8 +34,8 @@ Partial Public Class FormEComprasgestion
             ' The row is recomputed here rather than reloaded. Proyectado is bought plus
             ' still-to-buy, and Diferencia is budget minus Proyectado.
             DGVRecursos.Item("PorComprarValor", DGVRecursos.CurrentCell.RowIndex).Value = DGVRecursos.Item("PorComprarCant", DGVRecursos.CurrentCell.RowIndex).Value * DGVRecursos.Item("PorComprarPrecio", DGVRecursos.CurrentCell.RowIndex).Value
-            DGVRecursos.Item("Proyectado", DGVRecursos.CurrentCell.RowIndex).Value = DGVRecursos.Item("CompradoValor", DGVRecursos.CurrentCell.RowIndex).Value + (DGVRecursos.Item("PorComprarPrecio", DGVRecursos.CurrentCell.RowIndex).Value * DGVRecursos.Item("PorComprarcant", DGVRecursos.CurrentCell.RowIndex).Value)
-            DGVRecursos.Item("Diferencia", DGVRecursos.CurrentCell.RowIndex).Value = DGVRecursos.Item("PptoValor", DGVRecursos.CurrentCell.RowIndex).Value - (DGVRecursos.Item("CompradoValor", DGVRecursos.CurrentCell.RowIndex).Value + (DGVRecursos.Item("PorComprarPrecio", DGVRecursos.CurrentCell.RowIndex).Value * DGVRecursos.Item("PorComprarcant", DGVRecursos.CurrentCell.RowIndex).Value))
+            DGVRecursos.Item("Proyectado", DGVRecursos.CurrentCell.RowIndex).Value = DGVRecursos.Item("CompradoValor", DGVRecursos.CurrentCell.RowIndex).Value + (DGVRecursos.Item("PorComprarPrecio", DGVRecursos.CurrentCell.RowIndex).Value * DGVRecursos.Item("PorComprarCant", DGVRecursos.CurrentCell.RowIndex).Value)
+            DGVRecursos.Item("Diferencia", DGVRecursos.CurrentCell.RowIndex).Value = DGVRecursos.Item("PptoValor", DGVRecursos.CurrentCell.RowIndex).Value - (DGVRecursos.Item("CompradoValor", DGVRecursos.CurrentCell.RowIndex).Value + (DGVRecursos.Item("PorComprarPrecio", DGVRecursos.CurrentCell.RowIndex).Value * DGVRecursos.Item("PorComprarCant", DGVRecursos.CurrentCell.RowIndex).Value))
 
 
             ' Suma runs after the row values change so it works from the new figures.

@@ -215,19 +215,19 @@ Partial Public Class FormEContDoc2
                     _TipoTotal.Value = DGVClases.Item("TipoTotal", DGVClases.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(_TipoTotal)
                     Dim _CuentaContable As SqlClient.SqlParameter = New SqlClient.SqlParameter("@cuentacontable", SqlDbType.VarChar, 20)
-                    _CuentaContable.Value = DGVClases.Item("cuentacontable", DGVClases.CurrentCell.RowIndex).Value
+                    _CuentaContable.Value = DGVClases.Item("CuentaContable", DGVClases.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(_CuentaContable)
                     Dim _Clasificador As SqlClient.SqlParameter = New SqlClient.SqlParameter("@clasificador", SqlDbType.VarChar, 20)
-                    _Clasificador.Value = DGVClases.Item("clasificador", DGVClases.CurrentCell.RowIndex).Value
+                    _Clasificador.Value = DGVClases.Item("Clasificador", DGVClases.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(_Clasificador)
                     Dim _cresultado As SqlClient.SqlParameter = New SqlClient.SqlParameter("@cresultado", SqlDbType.VarChar, 20)
-                    _cresultado.Value = DGVClases.Item("cresultado", DGVClases.CurrentCell.RowIndex).Value
+                    _cresultado.Value = DGVClases.Item("CResultado", DGVClases.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(_cresultado)
                     Dim _descripcion As SqlClient.SqlParameter = New SqlClient.SqlParameter("@descripcion", SqlDbType.VarChar, 50)
-                    _descripcion.Value = DGVClases.Item("descripcion", DGVClases.CurrentCell.RowIndex).Value
+                    _descripcion.Value = DGVClases.Item("Descripcion", DGVClases.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(_descripcion)
                     Dim _valor As SqlClient.SqlParameter = New SqlClient.SqlParameter("@valor", SqlDbType.Money)
-                    _valor.Value = DGVClases.Item("valor", DGVClases.CurrentCell.RowIndex).Value
+                    _valor.Value = DGVClases.Item("Valor", DGVClases.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(_valor)
 
                     Dim _IdLibroDetalleAct As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdLibroDetalleAct", SqlDbType.BigInt)

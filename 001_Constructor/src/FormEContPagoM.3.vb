@@ -331,7 +331,7 @@ Partial Public Class FormEContPagoM
             ' the Catch shows in a message box.
             DGVCuentas.Columns("Debe").DisplayIndex = 8
             DGVCuentas.Columns("Haber").DisplayIndex = 9
-            DGVCuentas.Columns("Cresultado").DisplayIndex = 10
+            DGVCuentas.Columns("CResultado").DisplayIndex = 10
             DGVCuentas.Columns("Glosa").DisplayIndex = 11
 
             Chequea_Total()

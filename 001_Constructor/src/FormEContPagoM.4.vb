@@ -533,7 +533,7 @@ Partial Public Class FormEContPagoM
 
             Cierra_Coneccion()
 
-            CHEQUEA_LINEA = DGVBuscar.Item("idmovto1", DGVBuscar.CurrentCell.RowIndex).Value
+            CHEQUEA_LINEA = DGVBuscar.Item("IdMovto1", DGVBuscar.CurrentCell.RowIndex).Value
 
             ' Only this output value is returned; callers go ahead only on "No".
             CHEQUEA_LINEA = ParamResultado.Value

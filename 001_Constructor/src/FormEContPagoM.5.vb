@@ -181,7 +181,7 @@ Partial Public Class FormEContPagoM
 
         Finally
             Cierra_Coneccion()
-            DGVBuscar.Columns("rut1").HeaderText = VELTEVIK_NombreID
+            DGVBuscar.Columns("Rut1").HeaderText = VELTEVIK_NombreID
         End Try
 
     End Sub

@@ -380,7 +380,7 @@ Partial Public Class FormEContPagoM4
         For I = 0 To DGVDTE.RowCount - 1
             ' Grid column names are matched case-insensitively, so "Seldte" is the same column as
             ' "SelDTE".
-            DGVDTE.Item("Seldte", I).Value = False
+            DGVDTE.Item("SelDTE", I).Value = False
             DGVDTE.Rows(I).DefaultCellStyle.BackColor = Color.White
         Next
     End Sub

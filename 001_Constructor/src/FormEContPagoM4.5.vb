@@ -35,7 +35,7 @@ Partial Public Class FormEContPagoM4
             Dim PARAMETRO_fechavence As New SqlParameter("@fechavence", SqlDbType.VarChar, 10) : PARAMETRO_fechavence.Value = Me.DGVBuscar.Item("FechaVence1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_fechavence)
             Dim PARAMETRO_idlibrocabeza As New SqlParameter("@idlibrocabeza", SqlDbType.BigInt) : PARAMETRO_idlibrocabeza.Value = Me.DGVBuscar.Item("IdLibroCabeza1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_idlibrocabeza)
             Dim PARAMETRO_idper As New SqlParameter("@idper", SqlDbType.BigInt) : PARAMETRO_idper.Value = Me.DGVBuscar.Item("IdPer1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_idper)
-            Dim PARAMETRO_rut As New SqlParameter("@rut", SqlDbType.VarChar, 30) : PARAMETRO_rut.Value = Me.DGVBuscar.Item("Rut1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_rut)
+            Dim PARAMETRO_rut As New SqlParameter("@rut", SqlDbType.VarChar, 30) : PARAMETRO_rut.Value = Me.DGVBuscar.Item("rut1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_rut)
             Dim PARAMETRO_cresultado As New SqlParameter("@cresultado", SqlDbType.VarChar, 20) : PARAMETRO_cresultado.Value = Me.DGVBuscar.Item("CResultado1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_cresultado)
             Dim PARAMETRO_glosa As New SqlParameter("@glosa", SqlDbType.VarChar, 100) : PARAMETRO_glosa.Value = Me.DGVBuscar.Item("Glosa1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_glosa)
             ' The debit sent here is taken from the Haber1 column and the credit below from Debe1,
@@ -48,7 +48,7 @@ Partial Public Class FormEContPagoM4
             Dim PARAMETRO_resultado As New SqlParameter("@Resultado", SqlDbType.VarChar, 10) : PARAMETRO_resultado.Direction = ParameterDirection.Output : COMANDO_cuentas.Parameters.Add(PARAMETRO_resultado)
             COMANDO_cuentas.ExecuteReader()
             Cierra_Coneccion()
-            CHEQUEA_LINEA = Me.DGVBuscar.Item("idmovto1", Me.DGVBuscar.CurrentCell.RowIndex).Value
+            CHEQUEA_LINEA = Me.DGVBuscar.Item("IdMovto1", Me.DGVBuscar.CurrentCell.RowIndex).Value
             ' The method returns the @Resultado output of the procedure and overwrites the
             ' assignment on the line above.
             CHEQUEA_LINEA = PARAMETRO_resultado.Value
@@ -75,7 +75,7 @@ Partial Public Class FormEContPagoM4
             Dim PARAMETRO_fechavence As New SqlParameter("@fechavence", SqlDbType.VarChar, 10) : PARAMETRO_fechavence.Value = Me.DGVBuscar.Item("FechaVence1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_fechavence)
             Dim PARAMETRO_idlibrocabeza As New SqlParameter("@idlibrocabeza", SqlDbType.BigInt) : PARAMETRO_idlibrocabeza.Value = Me.DGVBuscar.Item("IdLibroCabeza1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_idlibrocabeza)
             Dim PARAMETRO_idper As New SqlParameter("@idper", SqlDbType.BigInt) : PARAMETRO_idper.Value = Me.DGVBuscar.Item("IdPer1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_idper)
-            Dim PARAMETRO_rut As New SqlParameter("@rut", SqlDbType.VarChar, 30) : PARAMETRO_rut.Value = Me.DGVBuscar.Item("Rut1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_rut)
+            Dim PARAMETRO_rut As New SqlParameter("@rut", SqlDbType.VarChar, 30) : PARAMETRO_rut.Value = Me.DGVBuscar.Item("rut1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_rut)
             Dim PARAMETRO_cresultado As New SqlParameter("@cresultado", SqlDbType.VarChar, 20) : PARAMETRO_cresultado.Value = Me.DGVBuscar.Item("CResultado1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_cresultado)
             Dim PARAMETRO_glosa As New SqlParameter("@glosa", SqlDbType.VarChar, 50) : PARAMETRO_glosa.Value = Me.DGVBuscar.Item("Glosa1", Me.DGVBuscar.CurrentCell.RowIndex).Value : COMANDO_cuentas.Parameters.Add(PARAMETRO_glosa)
             ' As in CHEQUEA_LINEA, Haber1 goes to @debe and Debe1 to @haber. For example, a ledger

@@ -187,7 +187,7 @@ Partial Public Class FormEContPagoM4
                 crInforme.SetParameterValue("@Cuenta", DGVCuentas.Item("Cuenta", DGVCuentas.CurrentCell.RowIndex).Value.ToString.Trim)
                 crInforme.SetParameterValue("@Tipo", "Solo pendientes")
                 crInforme.SetParameterValue("@Clasificador", "")
-                crInforme.SetParameterValue("@Rut", DGVCuentas.Item("Rut", DGVCuentas.CurrentCell.RowIndex).Value.ToString.Trim)
+                crInforme.SetParameterValue("@Rut", DGVCuentas.Item("rut", DGVCuentas.CurrentCell.RowIndex).Value.ToString.Trim)
                 crInforme.SetParameterValue("@Orden", "Fecha Emision")
                 crInforme.SetParameterValue("@Mes", 0)
                 crInforme.SetParameterValue("@Cuenta1", "")
@@ -305,7 +305,7 @@ Partial Public Class FormEContPagoM4
                     prmLibros11.Value = DGVCuentas.Item("IdPer", DGVCuentas.CurrentCell.RowIndex).Value
                     cm.Parameters.Add(prmLibros11)
                     Dim prmLibros12 As New SqlClient.SqlParameter("@rut", SqlDbType.VarChar, 30)
-                    prmLibros12.Value = DGVCuentas.Item("Rut", DGVCuentas.CurrentCell.RowIndex).Value
+                    prmLibros12.Value = DGVCuentas.Item("rut", DGVCuentas.CurrentCell.RowIndex).Value
                     cm.Parameters.Add(prmLibros12)
                     Dim prmLibros13 As New SqlClient.SqlParameter("@cresultado", SqlDbType.VarChar, 20)
                     prmLibros13.Value = DGVCuentas.Item("CResultado", DGVCuentas.CurrentCell.RowIndex).Value

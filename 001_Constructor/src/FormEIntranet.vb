@@ -366,7 +366,7 @@ Public Class FormEIntranet
                     Dim Par As New SqlClient.SqlParameter("@idadjunto", SqlDbType.BigInt)
                     ' The row is read before Llena_Grilla rebinds the grid. After the rebind the
                     ' CurrentCell index no longer refers to this file.
-                    Par.Value = DGVArchivos("idadjunto", DGVArchivos.CurrentCell.RowIndex).Value
+                    Par.Value = DGVArchivos("IdAdjunto", DGVArchivos.CurrentCell.RowIndex).Value
                     Comm.Parameters.Add(Par)
 
                     ' The attachment row is removed first and the stored file second. The return

@@ -505,7 +505,7 @@ Partial Public Class FormEMaqConsumo
         If Not IsNothing(DGVBuscar.CurrentCell) Then
             If DGVBuscar.CurrentCell.Selected = True Then
                 ' KeyBuscar is set so Llena_Detalle tries to reposition the grid after reloading.
-                KeyBuscar = (DGVBuscar.Item("idMConsumodet", DGVBuscar.CurrentCell.RowIndex).Value)
+                KeyBuscar = (DGVBuscar.Item("IdMConsumoDet", DGVBuscar.CurrentCell.RowIndex).Value)
 
                 If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
@@ -517,7 +517,7 @@ Partial Public Class FormEMaqConsumo
                     .Connection = Conn
 
                     Dim campo1 As New SqlParameter("@idMConsumodet", SqlDbType.BigInt)
-                    campo1.Value = DGVBuscar.Item("idMConsumodet", DGVBuscar.CurrentCell.RowIndex).Value
+                    campo1.Value = DGVBuscar.Item("IdMConsumoDet", DGVBuscar.CurrentCell.RowIndex).Value
                     .Parameters.Add(campo1)
 
                     Try

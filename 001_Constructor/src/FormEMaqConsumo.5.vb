@@ -143,7 +143,7 @@ Partial Public Class FormEMaqConsumo
                 Dim f As New FormEMaqRepartir
                 ' The ten values are joined with "|" in a fixed order that FormEMaqRepartir splits
                 ' by position. A value that contains "|" would shift every field after it.
-                f.Tag = txtTodo.Text & "|" & txtSumaCant.Text & "|" & DGVBuscar.Item("IdMConsumoCab", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("IdMConsumoDet", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("IdDet", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("CodigoArea", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("NombreArea", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("Partida", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("NombrePArtida", DGVBuscar.CurrentCell.RowIndex).Value & "|" & txtPUnitarios.Text
+                f.Tag = txtTodo.Text & "|" & txtSumaCant.Text & "|" & DGVBuscar.Item("IdMConsumoCab", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("IdMConsumoDet", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("IdDet", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("CodigoArea", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("NombreArea", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("Partida", DGVBuscar.CurrentCell.RowIndex).Value & "|" & DGVBuscar.Item("NombrePartida", DGVBuscar.CurrentCell.RowIndex).Value & "|" & txtPUnitarios.Text
                 f.ShowDialog()
             Else
                 MsgBox("Debe seleccionar un registro.")

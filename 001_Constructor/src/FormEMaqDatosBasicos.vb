@@ -428,11 +428,11 @@ Public Class FormEMaqDatosBasicos
         If IsNothing(DGVParametros.CurrentCell) = False Then
             If DGVParametros.CurrentCell.Selected = True Then
                 ' KeyBuscar is set before the dialog so the reload below lands back on this row.
-                KeyBuscar = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_AccionActual = "Editar"
                 ' The edit dialog receives its inputs only through these globals: the IdContDet,
                 ' the name and the data type.
-                VELTEVIK_LlaveActual = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = DGVParametros.Item("TipoDato", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value
@@ -450,7 +450,7 @@ Public Class FormEMaqDatosBasicos
         If IsNothing(DGVParametros.CurrentCell) = False Then
             If DGVParametros.CurrentCell.Selected = True Then
                 ' KeyBuscar is kept so the reloaded grid returns to the cleared row.
-                KeyBuscar = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
 
                 ' "No" leaves the value untouched. Any other answer goes on to clear it.
                 If (MsgBox("¿ Esta seguro de Limpiar el Valor ?", MsgBoxStyle.YesNo) = MsgBoxResult.No) Then
@@ -461,7 +461,7 @@ Public Class FormEMaqDatosBasicos
                 Dim dr As SqlClient.SqlDataReader
                 cmm.CommandType = CommandType.StoredProcedure
                 Dim parm01 As New SqlClient.SqlParameter("@idContDet", SqlDbType.BigInt)
-                parm01.Value = DGVParametros.Item("idContDet", DGVParametros.CurrentCell.RowIndex).Value
+                parm01.Value = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
                 cmm.Parameters.Add(parm01)
                 Try
                     dr = cmm.ExecuteReader()

@@ -220,8 +220,8 @@ Public Class FormEMaqTrayectos
                 ' Column lookup by name ignores case, so "desde" and "hasta" find the Desde and
                 ' Hasta columns. These hidden boxes carry the ids that grabar and Eliminar send.
                 TxtCodigo.Text = DGVBuscar.Item("Codigo", DGVBuscar.CurrentCell.RowIndex).Value
-                TxtDesde.Text = DGVBuscar.Item("desde", DGVBuscar.CurrentCell.RowIndex).Value
-                TxtHasta.Text = DGVBuscar.Item("hasta", DGVBuscar.CurrentCell.RowIndex).Value
+                TxtDesde.Text = DGVBuscar.Item("Desde", DGVBuscar.CurrentCell.RowIndex).Value
+                TxtHasta.Text = DGVBuscar.Item("Hasta", DGVBuscar.CurrentCell.RowIndex).Value
                 TxtDistancia.Text = DGVBuscar.Item("Distancia", DGVBuscar.CurrentCell.RowIndex).Value
                 TxtIdMaq.Text = DGVBuscar.Item("IdMaq", DGVBuscar.CurrentCell.RowIndex).Value
                 TxtIdMaqDet.Text = DGVBuscar.Item("IdMaqDet", DGVBuscar.CurrentCell.RowIndex).Value

@@ -146,7 +146,7 @@ Partial Public Class FormEPartidasSub
 
         If Not IsNothing(DGVRecursos.CurrentCell) = True Then
             If DGVRecursos.CurrentCell.Selected Then
-                KeyBuscar = DGVRecursos.Item("Idanalisis", DGVRecursos.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVRecursos.Item("IdAnalisis", DGVRecursos.CurrentCell.RowIndex).Value
                 ' A non-numeric Cantidad on the row skips the save, the totals and the reload
                 ' entirely.
                 If IsNumeric(DGVRecursos.Item("Cantidad", DGVRecursos.CurrentCell.RowIndex).Value) Then
@@ -165,11 +165,11 @@ Partial Public Class FormEPartidasSub
                             comd.Parameters.Add(parte)
 
                             Dim par1 As New SqlParameter("@idAnalisis", SqlDbType.BigInt)
-                            par1.Value = Val(DGVRecursos.Item("idAnalisis", DGVRecursos.CurrentCell.RowIndex).Value)
+                            par1.Value = Val(DGVRecursos.Item("IdAnalisis", DGVRecursos.CurrentCell.RowIndex).Value)
                             comd.Parameters.Add(par1)
 
                             Dim par2 As New SqlParameter("@idppto", SqlDbType.BigInt)
-                            par2.Value = Val(DGVRecursos.Item("idppto", DGVRecursos.CurrentCell.RowIndex).Value)
+                            par2.Value = Val(DGVRecursos.Item("IdPpto", DGVRecursos.CurrentCell.RowIndex).Value)
                             comd.Parameters.Add(par2)
 
                             Dim par3 As New SqlParameter("@partida", SqlDbType.VarChar, 15)
@@ -352,8 +352,8 @@ Partial Public Class FormEPartidasSub
                 KeyBuscar = DGVPartidas.Item("IdDet", DGVPartidas.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = DGVPartidas.Item("CodigoArea", DGVPartidas.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = TxtIdPpto.Text
-                VELTEVIK_LlaveActual4 = DGVPartidas.Item("partida1", DGVPartidas.CurrentCell.RowIndex).Value
-                VELTEVIK_LlaveActual5 = DGVPartidas.Item("partidapertenece", DGVPartidas.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual4 = DGVPartidas.Item("Partida1", DGVPartidas.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual5 = DGVPartidas.Item("PartidaPertenece", DGVPartidas.CurrentCell.RowIndex).Value
 
                 VELTEVIK_varnum1 = 1000
                 VELTEVIK_varstr1 = ""
@@ -535,7 +535,7 @@ Partial Public Class FormEPartidasSub
     Private Sub ButtonDuplicaRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDuplicaRec.Click
         If Not IsNothing(DGVRecursos.CurrentCell) = True Then
             If DGVRecursos.CurrentCell.Selected Then
-                Dim wIdRec As String = DGVRecursos.Item("Idrec", DGVRecursos.CurrentCell.RowIndex).Value
+                Dim wIdRec As String = DGVRecursos.Item("IdRec", DGVRecursos.CurrentCell.RowIndex).Value
                 ' widrecnuevo is cleared first so an id left over from an earlier duplication is
                 ' never passed to the procedure or to the editor below.
                 widrecnuevo = ""

@@ -31,7 +31,7 @@ Partial Public Class FormEPartidasSub
             ' Both procedures read the grid's current row. That row must not change between this
             ' call and graba_subanalsis, or the resource and the analysis come from different
             ' rows.
-            sqlparam.Value = DGVRecursos.Item("Idrec", DGVRecursos.CurrentCell.RowIndex).Value
+            sqlparam.Value = DGVRecursos.Item("IdRec", DGVRecursos.CurrentCell.RowIndex).Value
             cmdtemp.Parameters.Add(sqlparam)
 
             sqlparam = New SqlClient.SqlParameter("@IdRecAct", SqlDbType.VarChar, 20)

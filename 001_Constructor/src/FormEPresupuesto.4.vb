@@ -461,7 +461,7 @@ Partial Public Class FormEPresupuesto
                     ' The area to delete is identified by budget id plus Codigoarea, read from the
                     ' current row, not by IdArea.
                     Dim Par_codigoarea As New SqlParameter("@Codigoarea", SqlDbType.VarChar, 10)
-                    Par_codigoarea.Value = Me.DGVAreas("Codigoarea", Me.DGVAreas.CurrentCell.RowIndex).Value
+                    Par_codigoarea.Value = Me.DGVAreas("CodigoArea", Me.DGVAreas.CurrentCell.RowIndex).Value
                     Cmd.Parameters.Add(Par_codigoarea)
 
                     Cmd.ExecuteReader()

@@ -528,7 +528,7 @@ Public Class FormEPresupuestoArea
 
 
                             Dim prmidppto = New SqlParameter("@idppto", SqlDbType.BigInt)
-                            prmidppto.Value = Val(DGVPartidas("idppto", DGVPartidas.CurrentCell.RowIndex).Value)
+                            prmidppto.Value = Val(DGVPartidas("IdPpto", DGVPartidas.CurrentCell.RowIndex).Value)
                             cm.Parameters.Add(prmidppto)
 
                             Dim prmiddet = New SqlParameter("@iddet", SqlDbType.BigInt)
@@ -536,7 +536,7 @@ Public Class FormEPresupuestoArea
                             cm.Parameters.Add(prmiddet)
 
                             Dim prmorden = New SqlParameter("@orden", SqlDbType.Float)
-                            prmorden.Value = CDbl(DGVPartidas("orden", DGVPartidas.CurrentCell.RowIndex).Value)
+                            prmorden.Value = CDbl(DGVPartidas("Orden", DGVPartidas.CurrentCell.RowIndex).Value)
                             cm.Parameters.Add(prmorden)
 
 
@@ -557,7 +557,7 @@ Public Class FormEPresupuestoArea
                             cm.Parameters.Add(prmiddet)
 
                             Dim prmidppto = New SqlParameter("@idppto", SqlDbType.BigInt)
-                            prmidppto.Value = Val(DGVPartidas("idppto", DGVPartidas.CurrentCell.RowIndex).Value)
+                            prmidppto.Value = Val(DGVPartidas("IdPpto", DGVPartidas.CurrentCell.RowIndex).Value)
                             cm.Parameters.Add(prmidppto)
 
                             Dim prmcantidad As New SqlParameter("@Cantidad", SqlDbType.Float)
@@ -573,19 +573,19 @@ Public Class FormEPresupuestoArea
                             cm.Parameters.Add(prmDescripcion)
 
                             Dim prmCodigoPu As New SqlParameter("@CodigoPu", SqlDbType.VarChar, 50)
-                            prmCodigoPu.Value = DGVPartidas("CodigoPu", DGVPartidas.CurrentCell.RowIndex).Value
+                            prmCodigoPu.Value = DGVPartidas("CodigoPU", DGVPartidas.CurrentCell.RowIndex).Value
                             cm.Parameters.Add(prmCodigoPu)
 
                             cm.ExecuteReader()
 
                             Cierra_Coneccion()
 
-                            If IsNumeric(DGVPartidas("Punitario", DGVPartidas.CurrentCell.RowIndex).Value) Then
+                            If IsNumeric(DGVPartidas("PUnitario", DGVPartidas.CurrentCell.RowIndex).Value) Then
                                 ' Assigning this cell raises CellValueChanged again for the
                                 ' Subtotal cell, so this handler runs once more for it. The grid
                                 ' is not reloaded, so the total is computed locally. For example,
                                 ' Cantidad 2.5 times Punitario 1200 gives 3000.
-                                DGVPartidas("Subtotal", DGVPartidas.CurrentCell.RowIndex).Value = DGVPartidas("Cantidad", DGVPartidas.CurrentCell.RowIndex).Value * DGVPartidas("Punitario", DGVPartidas.CurrentCell.RowIndex).Value
+                                DGVPartidas("SubTotal", DGVPartidas.CurrentCell.RowIndex).Value = DGVPartidas("Cantidad", DGVPartidas.CurrentCell.RowIndex).Value * DGVPartidas("PUnitario", DGVPartidas.CurrentCell.RowIndex).Value
                             End If
 
                         End If

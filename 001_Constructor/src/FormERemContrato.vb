@@ -317,9 +317,9 @@ Public Class FormERemContrato
         If Not IsNothing(DGVParam.CurrentCell) Then
             ' A current cell that is not selected counts as no selection.
             If DGVParam.CurrentCell.Selected = True Then
-                KeyBuscar = DGVParam.Item("IdContDet", DGVParam.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParam.Item("IdContdet", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_AccionActual = "Editar"
-                VELTEVIK_LlaveActual = DGVParam.Item("IdContDet", DGVParam.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = DGVParam.Item("IdContdet", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = DGVParam.Item("Nombre", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = DGVParam.Item("TipoDato", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = DGVParam.Item("IdParametro", DGVParam.CurrentCell.RowIndex).Value
@@ -349,7 +349,7 @@ Public Class FormERemContrato
                 cmd.CommandType = CommandType.StoredProcedure
 
                 Dim pid As New SqlClient.SqlParameter("@idContDet", SqlDbType.BigInt)
-                pid.Value = DGVParam.Item("idContDet", DGVParam.CurrentCell.RowIndex).Value
+                pid.Value = DGVParam.Item("IdContdet", DGVParam.CurrentCell.RowIndex).Value
                 cmd.Parameters.Add(pid)
                 ' A failure is only reported. The connection is still closed and the header and
                 ' grid are reloaded.
@@ -504,15 +504,15 @@ Public Class FormERemContrato
                         cmd.CommandType = CommandType.StoredProcedure
 
                         Dim pidctd As New SqlClient.SqlParameter("@IdContDet", SqlDbType.BigInt)
-                        pidctd.Value = Val(DGVBuscarV.Item("IdConDet", DGVBuscarV.CurrentCell.RowIndex).Value)
+                        pidctd.Value = Val(DGVBuscarV.Item("IdCondet", DGVBuscarV.CurrentCell.RowIndex).Value)
                         cmd.Parameters.Add(pidctd)
 
                         Dim pidc As New SqlClient.SqlParameter("@IdContrato", SqlDbType.BigInt)
-                        pidc.Value = Val(DGVBuscarV.Item("IdContrato2", DGVBuscarV.CurrentCell.RowIndex).Value)
+                        pidc.Value = Val(DGVBuscarV.Item("idcontrato2", DGVBuscarV.CurrentCell.RowIndex).Value)
                         cmd.Parameters.Add(pidc)
 
                         Dim pcodvar As New SqlClient.SqlParameter("@Codvar", SqlDbType.VarChar, 5)
-                        pcodvar.Value = DGVBuscarV.Item("Codvar", DGVBuscarV.CurrentCell.RowIndex).Value
+                        pcodvar.Value = DGVBuscarV.Item("CodVar", DGVBuscarV.CurrentCell.RowIndex).Value
                         cmd.Parameters.Add(pcodvar)
 
                         Dim pmonto As New SqlClient.SqlParameter("@Valor", SqlDbType.Money)

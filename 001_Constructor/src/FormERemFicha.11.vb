@@ -19,7 +19,7 @@ Partial Public Class FormERemFicha
                 Dim IParam As New SqlClient.SqlParameter("@idcontrato", SqlDbType.BigInt)
                 ' The id deleted comes from the current row of DGVContrato. TxtidContratof only
                 ' decides whether deletion is allowed.
-                IParam.Value = DGVContrato.Item("idcontrato", DGVContrato.CurrentCell.RowIndex).Value
+                IParam.Value = DGVContrato.Item("IdContrato", DGVContrato.CurrentCell.RowIndex).Value
                 CMD.Parameters.Add(IParam)
 
                 Dim IParam2 As New SqlClient.SqlParameter("@cliente", SqlDbType.VarChar, 10)
@@ -236,10 +236,10 @@ Partial Public Class FormERemFicha
             ' before editing.
             If DGVParam.CurrentCell.Selected Then
 
-                KeyBuscar = DGVParam.Item("IdContDet", DGVParam.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParam.Item("IdContdet", DGVParam.CurrentCell.RowIndex).Value
 
                 VELTEVIK_AccionActual = "Editar"
-                VELTEVIK_LlaveActual = DGVParam.Item("IdContDet", DGVParam.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = DGVParam.Item("IdContdet", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = DGVParam.Item("Nombre3", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = DGVParam.Item("TipoDato", DGVParam.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = DGVParam.Item("IdParametro", DGVParam.CurrentCell.RowIndex).Value
@@ -274,7 +274,7 @@ Partial Public Class FormERemFicha
                     CMD = New SqlClient.SqlCommand("TORVEREX_RemContratoDetalleParam_Limpiar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     Dim IParam As New SqlClient.SqlParameter("@idContDet", SqlDbType.BigInt)
-                    IParam.Value = DGVParam.Item("idContDet", DGVParam.CurrentCell.RowIndex).Value
+                    IParam.Value = DGVParam.Item("IdContdet", DGVParam.CurrentCell.RowIndex).Value
                     CMD.Parameters.Add(IParam)
 
 
@@ -322,15 +322,15 @@ Partial Public Class FormERemFicha
                             CMD.CommandType = CommandType.StoredProcedure
 
                             Dim IParam As New SqlClient.SqlParameter("@IdContDet", SqlDbType.BigInt)
-                            IParam.Value = Val(DGVBuscarV.Item("IdConDet", DGVBuscarV.CurrentCell.RowIndex).Value)
+                            IParam.Value = Val(DGVBuscarV.Item("IdCondet", DGVBuscarV.CurrentCell.RowIndex).Value)
                             CMD.Parameters.Add(IParam)
 
                             Dim IParam2 As New SqlClient.SqlParameter("@IdContrato", SqlDbType.BigInt)
-                            IParam2.Value = Val(DGVBuscarV.Item("IdContrato2", DGVBuscarV.CurrentCell.RowIndex).Value)
+                            IParam2.Value = Val(DGVBuscarV.Item("idcontrato2", DGVBuscarV.CurrentCell.RowIndex).Value)
                             CMD.Parameters.Add(IParam2)
 
                             Dim IParam3 As New SqlClient.SqlParameter("@Codvar", SqlDbType.VarChar, 5)
-                            IParam3.Value = DGVBuscarV.Item("Codvar", DGVBuscarV.CurrentCell.RowIndex).Value
+                            IParam3.Value = DGVBuscarV.Item("CodVar", DGVBuscarV.CurrentCell.RowIndex).Value
                             CMD.Parameters.Add(IParam3)
 
                             Dim IParam21 As New SqlClient.SqlParameter("@Valor", SqlDbType.Money)

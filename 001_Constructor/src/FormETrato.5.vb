@@ -266,7 +266,7 @@ Partial Public Class FormETrato
                 cParam = New SqlParameter("@IdTDetalleper", SqlDbType.BigInt)
                 ' DataGridView looks up columns by name without regard to case, so this finds the
                 ' IdTDetallePer column.
-                cParam.Value = DGVTrateros.Item("IdTDetalleper", DGVTrateros.CurrentCell.RowIndex).Value
+                cParam.Value = DGVTrateros.Item("IdTDetallePer", DGVTrateros.CurrentCell.RowIndex).Value
                 Cmd.Parameters.Add(cParam)
 
                 Try

@@ -79,13 +79,13 @@ Public Class FormETratoCuadrilla
         If IsNothing(DGVBuscar.CurrentCell) = False Then
             If DGVBuscar.CurrentCell.Selected = True Then
                 If Param = "Editar" Then
-                    KeyBuscar = DGVBuscar.Item("IdFicha", DGVBuscar.CurrentCell.RowIndex).Value
-                    Dim IdFichaSel As Long = DGVBuscar.Item("IdFicha", DGVBuscar.CurrentCell.RowIndex).Value
+                    KeyBuscar = DGVBuscar.Item("idFicha", DGVBuscar.CurrentCell.RowIndex).Value
+                    Dim IdFichaSel As Long = DGVBuscar.Item("idFicha", DGVBuscar.CurrentCell.RowIndex).Value
                     ' Or evaluates both sides, so RemFicha is read even when L34 level 1 is
                     ' granted. Either condition allows editing.
                     If Valida_Usuario("L34", 1) Or Lee_Tabla("RemFicha", "IdFicha=" & IdFichaSel, "FichaPrivada") = "No" Then
                         VELTEVIK_AccionActual = "Editar"
-                        VELTEVIK_LlaveActual = DGVBuscar.Item("IdFicha", DGVBuscar.CurrentCell.RowIndex).Value
+                        VELTEVIK_LlaveActual = DGVBuscar.Item("idFicha", DGVBuscar.CurrentCell.RowIndex).Value
                         F.ShowDialog()
                     Else
                         MsgBox("Usuario sin permiso. No se puede continuar.")
@@ -94,7 +94,7 @@ Public Class FormETratoCuadrilla
                 ElseIf Param = "Seleccionar" Then
                     ' The chosen worker is handed back through the VELTEVIK_LlaveActual2..7 globals
                     ' before the form closes.
-                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("IdFicha", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_LlaveActual2 = DGVBuscar.Item("idFicha", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_LlaveActual3 = DGVBuscar.Item("Apellido1", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_LlaveActual4 = DGVBuscar.Item("Apellido2", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_LlaveActual5 = DGVBuscar.Item("Nombres", DGVBuscar.CurrentCell.RowIndex).Value
@@ -308,13 +308,13 @@ Public Class FormETratoCuadrilla
             ' "".
             IdTratero = IIf(IsDBNull(DGVBuscar.Item("IdTratero", DGVBuscar.CurrentCell.RowIndex).Value), 0, DGVBuscar.Item("IdTratero", DGVBuscar.CurrentCell.RowIndex).Value)
             valPorcentaje = IIf(IsDBNull(DGVBuscar.Item("Porcentaje", DGVBuscar.CurrentCell.RowIndex).Value), 0, DGVBuscar.Item("Porcentaje", DGVBuscar.CurrentCell.RowIndex).Value)
-            numCuadrilla = IIf(IsDBNull(DGVBuscar.Item("cuadrilla", DGVBuscar.CurrentCell.RowIndex).Value), 0, DGVBuscar.Item("cuadrilla", DGVBuscar.CurrentCell.RowIndex).Value)
+            numCuadrilla = IIf(IsDBNull(DGVBuscar.Item("Cuadrilla", DGVBuscar.CurrentCell.RowIndex).Value), 0, DGVBuscar.Item("Cuadrilla", DGVBuscar.CurrentCell.RowIndex).Value)
 
             If IsNothing(DGVBuscar.CurrentCell) = False Then
                 If DGVBuscar.CurrentCell.Selected = True Then
                     ' KeyBuscar keeps the IdTratero so the reload in Buscar can scroll back to
                     ' this row.
-                    KeyBuscar = DGVBuscar.Item("Idtratero", DGVBuscar.CurrentCell.RowIndex).Value
+                    KeyBuscar = DGVBuscar.Item("IdTratero", DGVBuscar.CurrentCell.RowIndex).Value
                     Call Abre_Coneccion(False)
                     Dim Comando As New SqlCommand
                     Comando.CommandText = "exec TORVEREX_TratoCuadrillaDet_Grabar @IdTratero,@Fecha,@Cuadrilla,@Porcentaje,@Asiste,@Estado,@Capataz"

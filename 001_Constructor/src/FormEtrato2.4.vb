@@ -185,7 +185,7 @@ Partial Public Class FormEtrato2
                 Dim MSqlCmd As New SqlClient.SqlCommand("TORVEREX_tratodetalleper_Eliminar", Conn)
                 MSqlCmd.CommandType = CommandType.StoredProcedure
                 Dim MParam1 As New SqlClient.SqlParameter("@IdTDetalleper", SqlDbType.BigInt)
-                MParam1.Value = DGVTrateros.Item("IdTDetalleper", DGVTrateros.CurrentCell.RowIndex).Value
+                MParam1.Value = DGVTrateros.Item("IdTDetallePer", DGVTrateros.CurrentCell.RowIndex).Value
                 MSqlCmd.Parameters.Add(MParam1)
                 Try
                     MSqlCmd.ExecuteReader()

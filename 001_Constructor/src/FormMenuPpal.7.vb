@@ -413,9 +413,9 @@ Partial Public Class FormMenuPpal
             For w As Integer = 2 To DgImportacab.Columns.Count() - 1
                 nombrecampo = DgImportacab.Columns(w).Name
                 If SwBlanquea = True Then
-                    graba_linea_encuesta(nombrecampo, False, DgImportacab.Item("Idsoporte", i).Value)
+                    graba_linea_encuesta(nombrecampo, False, DgImportacab.Item("idsoporte", i).Value)
                 Else
-                    graba_linea_encuesta(nombrecampo, IIf(DBNull.Value.Equals(DgImportacab.Item(DgImportacab.Columns(w).Name, i).Value), "", DgImportacab.Item(DgImportacab.Columns(w).Name, i).Value), DgImportacab.Item("Idsoporte", i).Value)
+                    graba_linea_encuesta(nombrecampo, IIf(DBNull.Value.Equals(DgImportacab.Item(DgImportacab.Columns(w).Name, i).Value), "", DgImportacab.Item(DgImportacab.Columns(w).Name, i).Value), DgImportacab.Item("idsoporte", i).Value)
 
                 End If
 

@@ -114,7 +114,7 @@ Public Class FormRemObligadaPrevired
 
         ' With Option Compare Text, "no" also counts as a title row. A missing current cell is let
         ' through here so the message below handles it.
-        If IsNothing(DGVBuscar.CurrentCell) = False AndAlso DGVBuscar.Item("Imputable", DGVBuscar.CurrentCell.RowIndex).Value = "NO" Then
+        If IsNothing(DGVBuscar.CurrentCell) = False AndAlso DGVBuscar.Item("imputable", DGVBuscar.CurrentCell.RowIndex).Value = "NO" Then
             MsgBox("Fila de Título no es editable")
             Exit Sub
         End If

@@ -176,15 +176,15 @@ Public Class FormVIAdminB
             If DGVBuscar.CurrentCell.Selected = True Then
                 If Param = "Editar" Then
                     VELTEVIK_AccionActual = "Editar"
-                    VELTEVIK_LlaveActual = DGVBuscar.Item("IdaDMIN", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_LlaveActual = DGVBuscar.Item("IdAdmin", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_LlaveActual2 = "AdminVI"
-                    KeyBuscar = DGVBuscar.Item("IdaDMIN", DGVBuscar.CurrentCell.RowIndex).Value
+                    KeyBuscar = DGVBuscar.Item("IdAdmin", DGVBuscar.CurrentCell.RowIndex).Value
                     '->Carga formulario
                     Datos.ShowDialog()
                 ElseIf Param = "Seleccionar" Then
                     ' The picked row goes back to the caller through these globals before the form
                     ' closes.
-                    VELTEVIK_varnum1 = DGVBuscar.Item("IdaDMIN", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_varnum1 = DGVBuscar.Item("IdAdmin", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_varnum2 = DGVBuscar.Item("NroAdmin", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_varnum3 = DGVBuscar.Item("IdPer", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_varstr1 = DGVBuscar.Item("Rut", DGVBuscar.CurrentCell.RowIndex).Value

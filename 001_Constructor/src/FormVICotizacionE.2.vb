@@ -121,7 +121,7 @@ Partial Public Class FormVICotizacionE
 
             DGV1.Columns("dividendoUF").HeaderText = "Dividendo ($)"
             DGV1.Columns("dividendoPeso").HeaderText = "Dividendo (S/.)"
-            DGV1.Columns("rentaExigida").HeaderText = "Renta Exigida (S/.)"
+            DGV1.Columns("RentaExigida").HeaderText = "Renta Exigida (S/.)"
 
         End If
 

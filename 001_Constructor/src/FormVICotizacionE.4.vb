@@ -85,7 +85,7 @@ Partial Public Class FormVICotizacionE
                 cmd.CommandType = CommandType.StoredProcedure
 
                 Dim ParIdAdjunto As New SqlParameter("@idadjunto", SqlDbType.BigInt)
-                ParIdAdjunto.Value = Me.DGVAdjuntos.Item("idadjunto", Me.DGVAdjuntos.CurrentCell.RowIndex).Value
+                ParIdAdjunto.Value = Me.DGVAdjuntos.Item("IdAdjunto", Me.DGVAdjuntos.CurrentCell.RowIndex).Value
                 cmd.Parameters.Add(ParIdAdjunto)
 
                 Try
@@ -295,12 +295,12 @@ Partial Public Class FormVICotizacionE
             If DGVParametros.CurrentCell.Selected = True Then
                 ' Remembering the edited IdContDet lets BuscarGrillaDatos reselect and scroll to
                 ' that row after the dialog closes.
-                Me.KeyBuscar = Me.DGVParametros.Item("IdContDet", Me.DGVParametros.CurrentCell.RowIndex).Value
+                Me.KeyBuscar = Me.DGVParametros.Item("IdContdet", Me.DGVParametros.CurrentCell.RowIndex).Value
 
                 ' The edit dialog reads its arguments from these globals, so they must be set
                 ' before ShowDialog.
                 VELTEVIK_AccionActual = "Editar"
-                VELTEVIK_LlaveActual = Me.DGVParametros.Item("IdContDet", Me.DGVParametros.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = Me.DGVParametros.Item("IdContdet", Me.DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = Me.DGVParametros.Item("Nombre", Me.DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = Me.DGVParametros.Item("TipoDato", Me.DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = Me.DGVParametros.Item("Nombre", Me.DGVParametros.CurrentCell.RowIndex).Value
@@ -332,7 +332,7 @@ Partial Public Class FormVICotizacionE
                 cmd.CommandType = CommandType.StoredProcedure
 
                 Dim ParIDParam As New SqlParameter("@idContDet", SqlDbType.BigInt)
-                ParIDParam.Value = Me.DGVParametros.Item("idContDet", Me.DGVParametros.CurrentCell.RowIndex).Value
+                ParIDParam.Value = Me.DGVParametros.Item("IdContdet", Me.DGVParametros.CurrentCell.RowIndex).Value
                 cmd.Parameters.Add(ParIDParam)
 
                 Try

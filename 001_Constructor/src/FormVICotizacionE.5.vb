@@ -411,7 +411,7 @@ Partial Public Class FormVICotizacionE
                 ' Changes to a cell that is not the selected current cell are ignored, so nothing
                 ' is saved for them.
                 If DGVParametros.CurrentCell.Selected = True Then
-                    Dim tipoDato As String = DGVParametros.Item("Tipodato", DGVParametros.CurrentCell.RowIndex).Value.ToString
+                    Dim tipoDato As String = DGVParametros.Item("TipoDato", DGVParametros.CurrentCell.RowIndex).Value.ToString
                     Dim valorCelda As String = DGVParametros.Item("Valor", DGVParametros.CurrentCell.RowIndex).Value.ToString
 
                     ' Rows whose Tipodato equals the first aRemVarFormato entry must hold a
@@ -437,7 +437,7 @@ Partial Public Class FormVICotizacionE
 
                         cmd.CommandType = CommandType.StoredProcedure
                         Dim prmIdContDet As New SqlParameter("@IdContDet", SqlDbType.BigInt)
-                        prmIdContDet.Value = Val(DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value.ToString)
+                        prmIdContDet.Value = Val(DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value.ToString)
                         cmd.Parameters.Add(prmIdContDet)
 
                         ' The stored value is sent as text of at most 300 characters, whatever its

@@ -185,7 +185,7 @@ Public Class FormVIFacturacionDireccionRoles
             SqlCmd.CommandType = CommandType.StoredProcedure
 
             Dim parametroidProydet As SqlParameter = New SqlParameter("@idProyDet", SqlDbType.BigInt)
-            parametroidProydet.Value = DGVDetalle("idProyDet", DGVDetalle.CurrentCell.RowIndex).Value
+            parametroidProydet.Value = DGVDetalle("IdProyDet", DGVDetalle.CurrentCell.RowIndex).Value
             SqlCmd.Parameters.Add(parametroidProydet)
 
             Dim parametroIdAdminDet As SqlParameter = New SqlParameter("@IdAdminDet", SqlDbType.BigInt)

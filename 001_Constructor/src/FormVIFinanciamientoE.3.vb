@@ -246,10 +246,10 @@ Partial Public Class FormVIFinanciamientoE
             If DGVParametros.CurrentCell.Selected = True Then
                 txtIdDetFinanciamiento.Text = DGVParametros.Item("IdDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
                 comboTipoFinanciamiento.Text = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value
-                DTPFecha.Value = DGVParametros.Item("fechavcto", DGVParametros.CurrentCell.RowIndex).Value
+                DTPFecha.Value = DGVParametros.Item("FechaVcto", DGVParametros.CurrentCell.RowIndex).Value
                 totalUF.Text = DGVParametros.Item("Valor", DGVParametros.CurrentCell.RowIndex).Value
-                txttipodoc.Text = DGVParametros.Item("Formapago", DGVParametros.CurrentCell.RowIndex).Value.ToString
-                TxtMontoPagado.Text = DGVParametros.Item("Valorpagado", DGVParametros.CurrentCell.RowIndex).Value
+                txttipodoc.Text = DGVParametros.Item("FormaPago", DGVParametros.CurrentCell.RowIndex).Value.ToString
+                TxtMontoPagado.Text = DGVParametros.Item("valorpagado", DGVParametros.CurrentCell.RowIndex).Value
                 ComboBanco.Text = DGVParametros.Item("EntidadFinanciera", DGVParametros.CurrentCell.RowIndex).Value
 
 
@@ -276,9 +276,9 @@ Partial Public Class FormVIFinanciamientoE
                     Exit Sub
                 End If
 
-                txtIdDetFinanciamiento.Text = DGVParametros.Item("iddetfinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
+                txtIdDetFinanciamiento.Text = DGVParametros.Item("IdDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
 
-                KeyBuscar = Val(DGVParametros.Item("iddetfinanciamiento", DGVParametros.CurrentCell.RowIndex).Value)
+                KeyBuscar = Val(DGVParametros.Item("IdDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value)
 
 
                 ValorR = DGVParametros.Item("valorpagado", DGVParametros.CurrentCell.RowIndex).Value
@@ -554,7 +554,7 @@ Partial Public Class FormVIFinanciamientoE
             If DGVParametros.CurrentCell.Selected = True Then
 
                 ' Passes the selected row's plan id, or "" when no row is selected.
-                VELTEVIK_LlaveActual2 = DGVParametros.Item("idfinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual2 = DGVParametros.Item("IdFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
             End If
         End If
 

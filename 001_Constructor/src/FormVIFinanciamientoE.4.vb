@@ -18,8 +18,8 @@ Partial Public Class FormVIFinanciamientoE
         If Not IsNothing(DGVBuscar.CurrentCell) Then
             If DGVBuscar.CurrentCell.Selected = True Then
                 VELTEVIK_LlaveActual = DGVBuscar.Item("IdAdmin", DGVBuscar.CurrentCell.RowIndex).Value
-                VELTEVIK_LlaveActual2 = DGVBuscar.Item("idfinanciamiento1", DGVBuscar.CurrentCell.RowIndex).Value
-                VELTEVIK_LlaveActual3 = DGVBuscar.Item("iddetfinanciamiento1", DGVBuscar.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual2 = DGVBuscar.Item("IdFinanciamiento1", DGVBuscar.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual3 = DGVBuscar.Item("IdDetFinanciamiento1", DGVBuscar.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = DGVBuscar.Item("IdPer", DGVBuscar.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual5 = DGVBuscar.Item("Nombre1", DGVBuscar.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual6 = DGVBuscar.Item("Rut", DGVBuscar.CurrentCell.RowIndex).Value
@@ -296,7 +296,7 @@ Partial Public Class FormVIFinanciamientoE
 
         If Not IsNothing(DGVParametros.CurrentCell) Then
             If DGVParametros.CurrentCell.Selected = True Then
-                VELTEVIK_LlaveActual2 = DGVParametros.Item("idfinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual2 = DGVParametros.Item("IdFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
             End If
         End If
 

@@ -352,7 +352,7 @@ Public Class FormVIParametrosRecibeE
 
         ' A current cell that is not selected counts as no selection.
         If DGVBuscar.CurrentCell.Selected Then
-            KeyBuscar = DGVBuscar.Item("IdContDet", DGVBuscar.CurrentCell.RowIndex).Value
+            KeyBuscar = DGVBuscar.Item("IdContdet", DGVBuscar.CurrentCell.RowIndex).Value
 
             'Aqui llama a editar
             VELTEVIK_AccionActual = "Editar"
@@ -411,7 +411,7 @@ Public Class FormVIParametrosRecibeE
 
 
             Dim Param1 As New SqlParameter("@idContDet", SqlDbType.BigInt)
-            Param1.Value = DGVBuscar.Item("idContDet", DGVBuscar.CurrentCell.RowIndex).Value
+            Param1.Value = DGVBuscar.Item("IdContdet", DGVBuscar.CurrentCell.RowIndex).Value
             miComando.Parameters.Add(Param1)
 
             Try
@@ -459,16 +459,16 @@ Public Class FormVIParametrosRecibeE
                     Dim Param1 As New SqlParameter("@IdContDet", SqlDbType.BigInt)
                     ' Grid column lookups by name ignore case, so "IdConDet" and "IdContrato2"
                     ' find the designer columns IdCondet and idcontrato2.
-                    Param1.Value = Val(DGVBuscarV.Item("IdConDet", DGVBuscarV.CurrentCell.RowIndex).Value)
+                    Param1.Value = Val(DGVBuscarV.Item("IdCondet", DGVBuscarV.CurrentCell.RowIndex).Value)
                     miComando.Parameters.Add(Param1)
 
                     Dim Param2 As New SqlParameter("@IdContrato", SqlDbType.BigInt)
-                    Param2.Value = Val(DGVBuscarV.Item("IdContrato2", DGVBuscarV.CurrentCell.RowIndex).Value)
+                    Param2.Value = Val(DGVBuscarV.Item("idcontrato2", DGVBuscarV.CurrentCell.RowIndex).Value)
                     miComando.Parameters.Add(Param2)
 
 
                     Dim Param4 As New SqlParameter("@Codvar", SqlDbType.VarChar, 5)
-                    Param4.Value = DGVBuscarV.Item("Codvar", DGVBuscarV.CurrentCell.RowIndex).Value
+                    Param4.Value = DGVBuscarV.Item("CodVar", DGVBuscarV.CurrentCell.RowIndex).Value
                     miComando.Parameters.Add(Param4)
 
                     Dim Param5 As New SqlParameter("@Valor", SqlDbType.Money)
@@ -507,7 +507,7 @@ Public Class FormVIParametrosRecibeE
 
         If DGVBuscar.CurrentCell.Selected Then
 
-            KeyBuscar = DGVBuscar.Item("IdContDet", DGVBuscar.CurrentCell.RowIndex).Value
+            KeyBuscar = DGVBuscar.Item("IdContdet", DGVBuscar.CurrentCell.RowIndex).Value
 
             'Aqui llama a editar
 
@@ -515,7 +515,7 @@ Public Class FormVIParametrosRecibeE
 
             ' Row values travel to the edit dialog through the shared VELTEVIK_ keys, set before
             ' ShowDialog. They overwrite what this form read on Load, which is not read again.
-            VELTEVIK_LlaveActual = DGVBuscar.Item("IdContDet", DGVBuscar.CurrentCell.RowIndex).Value
+            VELTEVIK_LlaveActual = DGVBuscar.Item("IdContdet", DGVBuscar.CurrentCell.RowIndex).Value
             VELTEVIK_LlaveActual2 = DGVBuscar.Item("Nombre", DGVBuscar.CurrentCell.RowIndex).Value
             VELTEVIK_LlaveActual3 = DGVBuscar.Item("TipoDato", DGVBuscar.CurrentCell.RowIndex).Value
             VELTEVIK_LlaveActual4 = DGVBuscar.Item("IdParametro", DGVBuscar.CurrentCell.RowIndex).Value

@@ -627,7 +627,7 @@ Public Class FormVIProductosE
                 Dim Cmd As New SqlCommand("TORVEREX_madjuntos_Eliminar", Conn)
                 Cmd.CommandType = CommandType.StoredProcedure
                 Dim param1 As SqlParameter = New SqlParameter("@idadjunto", SqlDbType.BigInt)
-                param1.Value = DGVAdjuntos.Item("idadjunto", DGVAdjuntos.CurrentCell.RowIndex).Value
+                param1.Value = DGVAdjuntos.Item("IdAdjunto", DGVAdjuntos.CurrentCell.RowIndex).Value
                 Cmd.Parameters.Add(param1)
                 Try
                     Dim dr0 As SqlDataReader = Cmd.ExecuteReader
@@ -741,9 +741,9 @@ Public Class FormVIProductosE
 
         If Not IsNothing(DGVParametros.CurrentCell) Then
             If DGVParametros.CurrentCell.Selected Then
-                KeyBuscar = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_AccionActual = "Editar"
-                VELTEVIK_LlaveActual = DGVParametros.Item("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = DGVParametros.Item("TipoDato", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = DGVParametros.Item("Nombre", DGVParametros.CurrentCell.RowIndex).Value
@@ -773,7 +773,7 @@ Public Class FormVIProductosE
                 Cmd.CommandType = CommandType.StoredProcedure
 
                 Dim param0 As SqlParameter = New SqlParameter("@idContDet", SqlDbType.BigInt)
-                param0.Value = DGVParametros.Item("idContDet", DGVParametros.CurrentCell.RowIndex).Value
+                param0.Value = DGVParametros.Item("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
                 Cmd.Parameters.Add(param0)
 
                 Try

@@ -92,9 +92,9 @@ Public Class FormVIProyectoMeta
             DGVGlosa.DataSource = ds.Tables("Calendario")
 
             'Ordena las columnas segun el orden deseado
-            DGVGlosa.Columns("id").DisplayIndex = 0
+            DGVGlosa.Columns("ID").DisplayIndex = 0
             DGVGlosa.Columns("Anio").DisplayIndex = 1
-            DGVGlosa.Columns("mes").DisplayIndex = 2
+            DGVGlosa.Columns("Mes").DisplayIndex = 2
             DGVGlosa.Columns("VentaCantProy").DisplayIndex = 3
             DGVGlosa.Columns("VentaCantProyAcum").DisplayIndex = 4
             DGVGlosa.Columns("PUnitario").DisplayIndex = 5
@@ -327,7 +327,7 @@ Public Class FormVIProyectoMeta
                 txtVentaMontoProy.Text = DGVGlosa.Item("VentaMontoProy", DGVGlosa.CurrentCell.RowIndex).Value
                 txtPUnitario.Text = DGVGlosa.Item("PUnitario", DGVGlosa.CurrentCell.RowIndex).Value
                 txtVentaMontoReal.Text = DGVGlosa.Item("VentaMontoReal", DGVGlosa.CurrentCell.RowIndex).Value
-                MOD_idAux = DGVGlosa.Item("id", DGVGlosa.CurrentCell.RowIndex).Value
+                MOD_idAux = DGVGlosa.Item("ID", DGVGlosa.CurrentCell.RowIndex).Value
                 MOD_anoAux = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
                 MOD_mesAux = DGVGlosa.Item("Mes", DGVGlosa.CurrentCell.RowIndex).Value
                 cmbAnio.Text = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
@@ -395,7 +395,7 @@ Public Class FormVIProyectoMeta
             Dim Paramid As New SqlParameter("@id", SqlDbType.Int)
             ' Deletes the grid's current row, which can differ from the row Editar loaded into
             ' MOD_idAux.
-            Paramid.Value = CInt(DGVGlosa.Item("id", DGVGlosa.CurrentCell.RowIndex).Value)
+            Paramid.Value = CInt(DGVGlosa.Item("ID", DGVGlosa.CurrentCell.RowIndex).Value)
             Cmdinsert.Parameters.Add(Paramid)
             Try
                 Cmdinsert.ExecuteReader()

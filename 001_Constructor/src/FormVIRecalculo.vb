@@ -100,7 +100,7 @@ Public Class FormVIRecalculo
         If VELTEVIK_Pais.ToUpper = "PERU" Then
             LblMonedaTotPag.Text = "$"
             DGVParametros.Columns("Valor").HeaderText = "Total ($)"
-            DGVParametros.Columns("Valorpagado").HeaderText = "Pagado ($)"
+            DGVParametros.Columns("valorpagado").HeaderText = "Pagado ($)"
             DGVParametros.Columns("Saldo").HeaderText = "Saldo ($)"
             DGVPagos.Columns("ParidadAlVcto").HeaderText = "Tipo de Cambio al Vcto."
             DGVPagos.Columns("ValorCuotaMPais").HeaderText = "Pago (S/.)"

@@ -172,12 +172,12 @@ Public Class FormVIReservaB
                 If Param = "Editar" Then
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual2 = "Reserva"
-                    VELTEVIK_LlaveActual = DGVBuscar.Item("IdAdmin", DGVBuscar.CurrentCell.RowIndex).Value
-                    KeyBuscar = DGVBuscar.Item("IdAdmin", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_LlaveActual = DGVBuscar.Item("idAdmin", DGVBuscar.CurrentCell.RowIndex).Value
+                    KeyBuscar = DGVBuscar.Item("idAdmin", DGVBuscar.CurrentCell.RowIndex).Value
                     f.ShowDialog()
                 ElseIf Param = "Seleccionar" Then
                     ' The chosen IdReserva is handed back to the caller through VELTEVIK_varnum1.
-                    VELTEVIK_varnum1 = DGVBuscar.Item("IdReserva", DGVBuscar.CurrentCell.RowIndex).Value
+                    VELTEVIK_varnum1 = DGVBuscar.Item("idreserva", DGVBuscar.CurrentCell.RowIndex).Value
                     Me.Close()
                 End If
             End If
@@ -280,7 +280,7 @@ Public Class FormVIReservaB
         
         ' This needs a current cell; with no row selected, CurrentCell is Nothing and this line
         ' throws.
-        Dim idcot As Integer = DGVBuscar.Item("IdReserva", DGVBuscar.CurrentCell.RowIndex).Value
+        Dim idcot As Integer = DGVBuscar.Item("idreserva", DGVBuscar.CurrentCell.RowIndex).Value
         Dim dtCot As New DataTable  
         
         Dim dacot As New SqlDataAdapter("exec ppp " & idcot.ToString, Conn)
@@ -310,7 +310,7 @@ Public Class FormVIReservaB
         Sql = "EXEC TORVEREX_VIProductoDet_Buscar 'Reserva',@IdReserva"
 
         Dim da As New SqlDataAdapter(Sql, conn)
-        da.SelectCommand.Parameters.AddWithValue("@IdReserva", DGVBuscar.Item("IdReserva", DGVBuscar.CurrentCell.RowIndex).Value)
+        da.SelectCommand.Parameters.AddWithValue("@IdReserva", DGVBuscar.Item("idreserva", DGVBuscar.CurrentCell.RowIndex).Value)
         Dim bsLista As New BindingSource
         Dim dt As New DataTable
 

@@ -461,8 +461,8 @@ Public Class FormVISeguimientoDocumentalB
             ' A row that already exists (IdAdminDocum > 0) is always saved, even when it is being
             ' emptied. A new row (IdAdminDocum = 0) is saved only once it has an entry date or
             ' notes, so untouched tasks create no records.
-            If (Val(DGVBuscar.Item("IdAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value) > 0 _
-                Or (Val(DGVBuscar.Item("IdAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value) = 0 _
+            If (Val(DGVBuscar.Item("idAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value) > 0 _
+                Or (Val(DGVBuscar.Item("idAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value) = 0 _
                     And (Trim(MEntrada) <> "" Or MNotas <> ""))) Then
 
                 ' If the save throws, XIdAdminDocum stays 0 and the grid cell is not changed.
@@ -473,7 +473,7 @@ Public Class FormVISeguimientoDocumentalB
                 CMD.CommandType = CommandType.StoredProcedure
 
                 Dim ParID As New SqlParameter("@Id", SqlDbType.BigInt)
-                ParID.Value = DGVBuscar.Item("IdAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value
+                ParID.Value = DGVBuscar.Item("idAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value
                 CMD.Parameters.Add(ParID)
 
                 Dim ParIdAdmin As New SqlParameter("@IdAdmin", SqlDbType.BigInt)
@@ -510,8 +510,8 @@ Public Class FormVISeguimientoDocumentalB
 
                 ' Only a new row takes the id returned in @IdAdminDocum. Writing it back makes the
                 ' next edit of that row update the record instead of inserting another.
-                If Val(DGVBuscar.Item("IdAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value) = 0 Then
-                    DGVBuscar.Item("IdAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value = XIdAdminDocum
+                If Val(DGVBuscar.Item("idAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value) = 0 Then
+                    DGVBuscar.Item("idAdminDocum", DGVBuscar.CurrentCell.RowIndex).Value = XIdAdminDocum
                 End If
             End If
         Catch ex As Exception

@@ -262,7 +262,7 @@ Public Class FormVISeguimientoDocumentalE
 
             ' Rows that already have an Id are always saved. A row with Id 0 is inserted only once
             ' it has an entry date, so clearing dates on an unsaved row never creates a record.
-            If Val(DGVBuscar.Item("id", DGVBuscar.CurrentCell.RowIndex).Value) > 0 Or (Val(DGVBuscar.Item("id", DGVBuscar.CurrentCell.RowIndex).Value) = 0 And Not Trim(FechaEntrada) = "") Then
+            If Val(DGVBuscar.Item("Id", DGVBuscar.CurrentCell.RowIndex).Value) > 0 Or (Val(DGVBuscar.Item("Id", DGVBuscar.CurrentCell.RowIndex).Value) = 0 And Not Trim(FechaEntrada) = "") Then
 
 
                 XIdAdminDocum = 0
@@ -295,8 +295,8 @@ Public Class FormVISeguimientoDocumentalE
 
                 ' A new row gets the Id returned by the procedure. The next edit of the same row
                 ' then sends a non-zero Id instead of inserting again.
-                If Val(DGVBuscar.Item("id", DGVBuscar.CurrentCell.RowIndex).Value) = 0 Then
-                    DGVBuscar.Item("id", DGVBuscar.CurrentCell.RowIndex).Value = XIdAdminDocum
+                If Val(DGVBuscar.Item("Id", DGVBuscar.CurrentCell.RowIndex).Value) = 0 Then
+                    DGVBuscar.Item("Id", DGVBuscar.CurrentCell.RowIndex).Value = XIdAdminDocum
                 End If
 
             End If   'If Val(DGVBuscar.Item("id", DGVBuscar.CurrentCell.RowIndex).Value) > 0 Or ..

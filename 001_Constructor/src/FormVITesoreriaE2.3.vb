@@ -263,9 +263,9 @@ Partial Public Class FormVITesoreriaE2
         habCuotas()
         If Not IsNothing(DGVParametros.CurrentCell) Then
             If DGVParametros.CurrentCell.Selected = True Then
-                TxtIdFinanciamiento.Text = DGVParametros.Item("idfinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
-                txtIdDetFinanciamiento.Text = DGVParametros.Item("idDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
-                KeyBuscar = DGVParametros.Item("idDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
+                TxtIdFinanciamiento.Text = DGVParametros.Item("IdFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
+                txtIdDetFinanciamiento.Text = DGVParametros.Item("IdDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros.Item("IdDetFinanciamiento", DGVParametros.CurrentCell.RowIndex).Value
                 ' The rate for the session date is set before Llena_DatosFinanciamiento, which
                 ' uses it to compute the peso total.
                 txtparidadcobro.Text = ObtieneValorMoneda(VELTEVIK_Fecha, "UF")

@@ -216,7 +216,7 @@ Partial Public Class FormVNotaVentaRECR
     Private Sub SeleccionarS()
         If Not IsNothing(Me.DGVBuscarS.CurrentCell) Then
             If Me.DGVBuscarS.CurrentCell.Selected = True Then
-                TxtIdRec.Text = DGVBuscarS.Item("IdRecS", DGVBuscarS.CurrentCell.RowIndex).Value
+                TxtIdRec.Text = DGVBuscarS.Item("IdrecS", DGVBuscarS.CurrentCell.RowIndex).Value
                 TxtNombre.Text = DGVBuscarS.Item("NombreS", DGVBuscarS.CurrentCell.RowIndex).Value
                 TxtUnidad.Text = DGVBuscarS.Item("UnidadS", DGVBuscarS.CurrentCell.RowIndex).Value
                 ' The quantity is reset to 0 and shown as "0.00" (N2). A non-numeric price becomes
@@ -257,7 +257,7 @@ Partial Public Class FormVNotaVentaRECR
             If Me.DGVBuscarS.CurrentCell.Selected = True Then
                 Dim sqlomando As SqlClient.SqlCommand
                 Dim sqllector As SqlClient.SqlDataReader
-                Dim IdRecS As String = DGVBuscarS.Item("IdRecS", DGVBuscarS.CurrentCell.RowIndex).Value
+                Dim IdRecS As String = DGVBuscarS.Item("IdrecS", DGVBuscarS.CurrentCell.RowIndex).Value
 
                 Dim IdPptoTrabajo As Long = 0
                 Abre_Coneccion(False)
@@ -285,7 +285,7 @@ Partial Public Class FormVNotaVentaRECR
                 sqllector.Close()
                 Cierra_Coneccion()
 
-                TxtIdRecA.Text = DGVBuscarS.Item("IdRecS", DGVBuscarS.CurrentCell.RowIndex).Value
+                TxtIdRecA.Text = DGVBuscarS.Item("IdrecS", DGVBuscarS.CurrentCell.RowIndex).Value
                 TxtNombreA.Text = DGVBuscarS.Item("NombreS", DGVBuscarS.CurrentCell.RowIndex).Value
 
                 Abre_Coneccion(False)

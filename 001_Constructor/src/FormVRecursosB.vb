@@ -107,7 +107,7 @@ Public Class FormVRecursosB
                         VELTEVIK_varstr2 = DGVBuscar("Nombre", DGVBuscar.CurrentCell.RowIndex).Value
                         VELTEVIK_varstr3 = DGVBuscar("Unidad", DGVBuscar.CurrentCell.RowIndex).Value
                         VELTEVIK_varstr4 = DGVBuscar("TipoCosto", DGVBuscar.CurrentCell.RowIndex).Value
-                        VELTEVIK_varnum1 = DGVBuscar("TarifaNeta", DGVBuscar.CurrentCell.RowIndex).Value
+                        VELTEVIK_varnum1 = DGVBuscar("tarifaneta", DGVBuscar.CurrentCell.RowIndex).Value
                         Close()
                         Exit Sub
                     End If

@@ -99,11 +99,11 @@ Public Class FormVentaBRecursosFactruados
         VELTEVIK_EmisionDTETipoGuia = 1
         If IsNothing(DGVBuscar.CurrentCell) = False Then
             If DGVBuscar.CurrentCell.Selected = True Then
-                VELTEVIK_EmisionDTETipoGuia = IIf(DGVBuscar.Item("TipoDte", DGVBuscar.CurrentCell.RowIndex).Value = 52, 2, 1)
+                VELTEVIK_EmisionDTETipoGuia = IIf(DGVBuscar.Item("Tipodte", DGVBuscar.CurrentCell.RowIndex).Value = 52, 2, 1)
 
                 ' Types 35 and 0 open FormVentaDocE; every other type opens FormDTEVentaDocE. Both
                 ' forms are created up front, even though only one is shown.
-                If DGVBuscar.Item("TipoDte", DGVBuscar.CurrentCell.RowIndex).Value = 35 Or DGVBuscar.Item("TipoDte", DGVBuscar.CurrentCell.RowIndex).Value = 0 Then
+                If DGVBuscar.Item("Tipodte", DGVBuscar.CurrentCell.RowIndex).Value = 35 Or DGVBuscar.Item("Tipodte", DGVBuscar.CurrentCell.RowIndex).Value = 0 Then
 
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual = DGVBuscar.Item("IdDteCabeza", DGVBuscar.CurrentCell.RowIndex).Value

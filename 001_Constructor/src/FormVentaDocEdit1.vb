@@ -840,7 +840,7 @@ Public Class FormVentaDocEdit1
 
                 ' The note must be in the header's currency, because its balance becomes the
                 ' currency price of this line.
-                If DGVBuscar1.Item("moneda", DGVBuscar1.CurrentCell.RowIndex).Value <> wmoneda Then
+                If DGVBuscar1.Item("Moneda", DGVBuscar1.CurrentCell.RowIndex).Value <> wmoneda Then
                     MsgBox("Moneda del documento seleccionado NO coincide con moneda del documento actual.")
                     Exit Sub
                 End If

@@ -492,9 +492,9 @@ Public Class FormEEPDatosBasicos
         If Not IsNothing(DGVParametros.CurrentCell) Then
             If DGVParametros.CurrentCell.Selected = True Then
                 ' Remembered so BuscarGrillaDatos reselects this row after the reload.
-                KeyBuscar = DGVParametros("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_AccionActual = "Editar"
-                VELTEVIK_LlaveActual = DGVParametros("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
+                VELTEVIK_LlaveActual = DGVParametros("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = DGVParametros("Nombre", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual3 = DGVParametros("TipoDato", DGVParametros.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual4 = DGVParametros("Nombre", DGVParametros.CurrentCell.RowIndex).Value
@@ -515,13 +515,13 @@ Public Class FormEEPDatosBasicos
 
         If Not IsNothing(DGVParametros.CurrentCell) Then
             If DGVParametros.CurrentCell.Selected = True Then
-                KeyBuscar = DGVParametros("IdContdet", DGVParametros.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVParametros("IdContDet", DGVParametros.CurrentCell.RowIndex).Value
 
                 If MsgBox("¿ Esta seguro de Limpiar el Valor ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
                 Abre_Coneccion(False)
                 Dim cmd As New SqlCommand("TORVEREX_VIParametrosRecibe_Limpiar", Conn)
                 cmd.CommandType = CommandType.StoredProcedure
-                Dim parm2 As New SqlParameter("@idContDet", SqlDbType.BigInt) : parm2.Value = DGVParametros("idContDet", DGVParametros.CurrentCell.RowIndex).Value : cmd.Parameters.Add(parm2)
+                Dim parm2 As New SqlParameter("@idContDet", SqlDbType.BigInt) : parm2.Value = DGVParametros("IdContDet", DGVParametros.CurrentCell.RowIndex).Value : cmd.Parameters.Add(parm2)
                 Try
                     ' Errors are shown and the grid is reloaded anyway, so it reflects what the
                     ' database holds.
