@@ -37,7 +37,7 @@ Public Class FormBPersonasSucursal
         ' Redefine encabezados de la grilla segun Configuracion del Cliente
         DGVBuscar.Columns("Comuna").HeaderText = VELTEVIK_NombreNivel3
         DGVBuscar.Columns("Provincia").HeaderText = VELTEVIK_NombreNivel2
-        DGVBuscar.Columns("region").HeaderText = VELTEVIK_NombreNivel1
+        DGVBuscar.Columns("Region").HeaderText = VELTEVIK_NombreNivel1
 
     End Sub
 
