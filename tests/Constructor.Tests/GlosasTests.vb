@@ -25,9 +25,11 @@ Public Class GlosasTests
                 f.ButtonNuevo.PerformClick()
                 f.TxtCodigo.Text = "USD"
                 f.TxtNombre.Text = "Dolar"
-                f.TxtValor.Text = "950"
+                f.TxtValor.Text = "1020,5"
                 f.ButtonGrabar.PerformClick()
                 Assert.Contains("Dolar", Nombres(f))
+                f.DGVBuscar.CurrentCell = f.DGVBuscar.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Nombre").Value) = "Dolar").Cells("Nombre")
+                Assert.Equal("1020,5", f.DGVBuscar.CurrentRow.Cells("Valor").FormattedValue)
             End Using
             Using otra = Abrir(13, "Buscar")
                 Assert.DoesNotContain("Dolar", Nombres(otra))
@@ -39,7 +41,7 @@ Public Class GlosasTests
                 f.ButtonSeleccionar.PerformClick()
             End Using
             Assert.Equal("Dolar", VELTEVIK_varstr1)
-            Assert.Equal(950.0, VELTEVIK_varnum1)
+            Assert.Equal(1020.5, VELTEVIK_varnum1)
             Assert.Equal("USD", VELTEVIK_varstr4)
             Assert.Empty(d.Vistos)
         End Using

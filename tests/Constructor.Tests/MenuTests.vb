@@ -20,4 +20,19 @@ Public Class MenuTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Novedades_MuestraLaVersionDelPrograma()
+        Iniciar()
+        Using d As New Dialogos
+            Dim titulo As String = Nothing
+            d.AlVer = Sub(f) If TypeOf f Is FormAdminENovedades Then titulo = CType(f, FormAdminENovedades).Label1.Text
+            Dim m As New FormMenuPpal
+            m.Show()
+            ' The button sits on a panel the menu keeps hidden, so its click is raised directly.
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.ButtonNovedades, {EventArgs.Empty})
+            Assert.EndsWith(VELTEVIK_Version, titulo)
+            m.Dispose()
+        End Using
+    End Sub
+
 End Class
