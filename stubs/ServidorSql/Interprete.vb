@@ -502,6 +502,12 @@ Public Class Interprete
         For Each a In nombrados
             fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
         Next
+        ' A save that does not pass the table's declared key numbers it, as an INSERT does
+        ' (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that Id).
+        If declarada IsNot Nothing AndAlso ids.Count = 0 AndAlso Valores.Vacio(declarada, Campo(fila, declarada)) Then
+            fila(declarada) = Valores.Convierte(t.SiguienteNumero(declarada), t.TipoDe(declarada))
+            clave = declarada
+        End If
         Return fila
     End Function
 
