@@ -102,7 +102,7 @@ Public Class FormBGestionNV
             Return DT
         End Using
     End Function
-    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
     End Sub
 
     Private Sub Grilla_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grilla1.InitializeLayout

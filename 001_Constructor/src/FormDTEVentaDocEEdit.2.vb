@@ -213,7 +213,7 @@ Partial Public Class FormDTEVentaDocEEdit
         Calcula()
     End Sub
 
-    Private Sub TxtPrecioMoneda_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPrecioMoneda_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPrecioMoneda.LostFocus
         Calcula()
     End Sub
 

@@ -47,7 +47,7 @@ Partial Public Class FormDTEVentaDocEEdit
 
     End Sub
 
-    Private Sub TxtPorcRetencion_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtPorcRetencion_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPorcRetencion.KeyPress
         ' Only letters and symbol-category characters are rejected. Digits, punctuation such as
         ' '.', ',' and '-', and control keys like Backspace still pass, so the text can still fail
         ' to convert.
@@ -56,19 +56,19 @@ Partial Public Class FormDTEVentaDocEEdit
         End If
     End Sub
 
-    Private Sub TxtAvance_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtAvance_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtAvance.KeyPress
         If Char.IsLetter(e.KeyChar) Or Char.IsSymbol(e.KeyChar) Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub TxtRetencionFacturada_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtRetencionFacturada_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRetencionFacturada.KeyPress
         If Char.IsLetter(e.KeyChar) Or Char.IsSymbol(e.KeyChar) Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub TxtRetencionNoFacturada_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtRetencionNoFacturada_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRetencionNoFacturada.KeyPress
         If Char.IsLetter(e.KeyChar) Or Char.IsSymbol(e.KeyChar) Then
             e.Handled = True
         End If
@@ -78,7 +78,7 @@ Partial Public Class FormDTEVentaDocEEdit
 
     End Sub
 
-    Private Sub ChkRetencion_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ChkRetencion_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkRetencion.CheckedChanged
         ' A retention line always has quantity 1 and the box is locked. Unchecking zeroes every
         ' retention field and gives quantity back to the user at 0.
         If Me.ChkRetencion.Checked Then
@@ -104,7 +104,7 @@ Partial Public Class FormDTEVentaDocEEdit
         Calcula_Size()
     End Sub
 
-    Private Sub TxtPorcRetencion_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtPorcRetencion_Leave(sender As System.Object, e As System.EventArgs) Handles TxtPorcRetencion.Leave
         ' Recalculates only while the box is editable.
         If Me.TxtPorcRetencion.Enabled = True Then
             CalculaRetencion()
@@ -112,14 +112,14 @@ Partial Public Class FormDTEVentaDocEEdit
         End If
     End Sub
 
-    Private Sub TxtAvance_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtAvance_Leave(sender As System.Object, e As System.EventArgs) Handles TxtAvance.Leave
         If Me.TxtAvance.Enabled = True Then
             CalculaRetencion()
             Calcula()
         End If
     End Sub
 
-    Private Sub CBBTipoRetencion_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CBBTipoRetencion_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CBBTipoRetencion.SelectedIndexChanged
         CalculaRetencion()
         Calcula()
     End Sub
@@ -160,7 +160,7 @@ Partial Public Class FormDTEVentaDocEEdit
         End If
     End Sub
 
-    Private Sub ComboObra1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ComboObra1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboObra1.SelectedIndexChanged
         ' The chosen work's code goes straight into the result code box.
         Me.TxtCResultado.Text = Me.ComboObra1.Text
     End Sub
@@ -375,7 +375,7 @@ Partial Public Class FormDTEVentaDocEEdit
     End Sub
 
 
-    Private Sub ButtonAyudaCResultado_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonAyudaCResultado_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAyudaCResultado.Click
         Dim f As New FormBGlosas2
         ' Cleared first so the box receives only what the pick dialog leaves in VELTEVIK_varstr1.
         VELTEVIK_varstr1 = ""

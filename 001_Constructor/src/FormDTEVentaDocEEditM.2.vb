@@ -12,11 +12,11 @@ Imports Infragistics.Win.UltraWinEditors
 Partial Public Class FormDTEVentaDocEEditM
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormECompraDocEdit_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FormECompraDocEdit_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ModuloConstructor.ClearMemory()
     End Sub
 
-    Private Sub FormECompraDocEdit_Load(sender As Object, e As EventArgs)
+    Private Sub FormECompraDocEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MOD_AccionActual = VELTEVIK_AccionActual
         MOD_LlaveActual = VELTEVIK_LlaveActual
         MOD_LlaveActual2 = VELTEVIK_LlaveActual2

@@ -59,7 +59,7 @@ Partial Public Class FormDTEVentaDocEM
         TxtTotal.Text = CDbl(TxtTotal.Text).ToString("N" & VELTEVIK_DecimalesMoneda)
     End Sub
 
-    Private Sub txtcredconst_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtcredconst_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcredconst.LostFocus
         Calcula_Totales(0)
     End Sub
     Private Sub ButtonVerContab_Click(sender As Object, e As EventArgs) Handles ButtonVerContab.Click

@@ -4,15 +4,15 @@ Partial Public Class FormECompraDocEdit1M
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub FormECompraDocEdit_Activated(sender As Object, e As System.EventArgs)
+    Private Sub FormECompraDocEdit_Activated(sender As Object, e As System.EventArgs) Handles MyBase.Activated
 
     End Sub
 
-    Private Sub FormECompraDocEdit_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormECompraDocEdit_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormECompraDocEdit_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FormECompraDocEdit_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         Label12.Visible = True

@@ -646,27 +646,27 @@ Public Class FormECompraSREditMult
 
     End Sub
 
-    Private Sub TxtUnidad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtUnidad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtUnidad.TextChanged
 
     End Sub
 
-    Private Sub TxtNombre_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtNombre_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNombre.TextChanged
 
     End Sub
 
-    Private Sub TxtIdRec_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtIdRec_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtIdRec.TextChanged
 
     End Sub
 
-    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
 
     End Sub
 
-    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
 
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
 
     End Sub
 End Class

@@ -347,7 +347,7 @@ Public Class FormEComprasGestionTodas
 
 
     End Sub
-    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
 
     End Sub
     Private Sub Grilla_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grilla1.InitializeLayout

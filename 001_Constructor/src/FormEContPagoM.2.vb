@@ -10,10 +10,10 @@ Partial Public Class FormEContPagoM
     ''' <summary>
     ''' ClearMemory runs whenever the form closes.
     ''' </summary>
-    Private Sub FormEContPagoM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormEContPagoM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
-    Private Sub FormEContPagoM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormEContPagoM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblRut.Text = VELTEVIK_NombreID
         'Columna en grilla
         DGVBuscar.Columns.Item("rut1").HeaderText = VELTEVIK_NombreID

@@ -1192,7 +1192,7 @@ Public Class FormEDTE_Detalle
 
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Dim wcorreo As String
         Dim wclave As String

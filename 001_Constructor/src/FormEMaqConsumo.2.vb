@@ -3,10 +3,10 @@ Option Compare Text
 Partial Public Class FormEMaqConsumo
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormEMaqConsumo_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FormEMaqConsumo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
-    Private Sub FormEMaqConsumo_Load(sender As Object, e As EventArgs)
+    Private Sub FormEMaqConsumo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The action and the three keys are copied from the shared VELTEVIK_ values before any loader
         ' runs, because each loader after this point reads these fields.
         MOD_AccionActual = VELTEVIK_AccionActual

@@ -299,13 +299,13 @@ Partial Public Class FormEMaqConsumo
         Calcula()
     End Sub
 
-    Private Sub TxtDesdeHasta_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDesdeHasta_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDesdeHasta.TextChanged
         ' Route tariff is distance times unit price times capacity. For example, 10 × 2 × 6 gives
         ' 120.00.
         txtTarifaTrayecto.Text = ((CDbl(txtDistancia.Text) * CDbl(txtPUnitarios.Text)) * CDbl(txtCapacidad.Text)).ToString("N2")
     End Sub
 
-    Private Sub txtDistancia_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDistancia_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDistancia.LostFocus
         txtTarifaTrayecto.Text = ((CDbl(txtDistancia.Text) * CDbl(txtPUnitarios.Text)) * CDbl(txtCapacidad.Text)).ToString("N2")
     End Sub
 

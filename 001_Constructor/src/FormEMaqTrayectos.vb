@@ -8,7 +8,7 @@ Public Class FormEMaqTrayectos
     Dim Vista As New DataView
     Public KeyBuscar As Long
 
-    Private Sub FormEMaqTrayectos_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormEMaqTrayectos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
     End Sub
 

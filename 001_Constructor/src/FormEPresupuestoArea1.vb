@@ -407,7 +407,7 @@ Public Class FormEPresupuestoArea1
 
     End Sub
 
-    Private Sub DGVPartidas_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVPartidas_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVPartidas.DoubleClick
         VerPartida()
     End Sub
 

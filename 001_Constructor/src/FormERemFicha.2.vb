@@ -13,7 +13,7 @@ Imports System.Data.SqlTypes
 Partial Public Class FormERemFicha
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormERemFicha_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormERemFicha_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Labels take the country's wording from the VELTEVIK_ settings, so nothing in this screen
         ' hard-codes one country's terms.
@@ -100,7 +100,7 @@ Partial Public Class FormERemFicha
 
     End Sub
 
-    Private Sub FormERemFicha_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormERemFicha_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
     ''' <summary>

@@ -238,7 +238,7 @@ Public Class FormGConBalanceCR
     End Sub
 
 
-    Private Sub DGVBuscar_DoubleClick(sender As Object, e As System.EventArgs)
+    Private Sub DGVBuscar_DoubleClick(sender As Object, e As System.EventArgs) Handles DGVBuscar.DoubleClick
         Ver_Vouchers()
     End Sub
 
@@ -249,7 +249,7 @@ Public Class FormGConBalanceCR
     Private Sub ButtonAnalisis_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAnalisis.Click
     End Sub
 
-    Private Sub DGVBuscar_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGVBuscar_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
 
     End Sub
 

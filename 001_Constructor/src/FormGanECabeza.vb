@@ -5,7 +5,7 @@ Public Class FormGanECabeza
     Public MOD_AccionActual As String
     Public MOD_LlaveActual As Object
 
-    Private Sub FormEEmpresas_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormEEmpresas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
 
     Private Sub FormEEmpresas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

@@ -11,7 +11,7 @@ Partial Public Class FormInfBodega
     ''' Fills every tab's site fields, combo lists and default date ranges. The combos' option text
     ''' must match the strings the print handlers test and send.
     ''' </summary>
-    Private Sub FormInfBodega_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormInfBodega_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The comparison obeys Option Compare Text, so "no" or "NO" also unlocks the site fields.
         ' Any other value, including an empty one, fixes all seven tabs to the current site and

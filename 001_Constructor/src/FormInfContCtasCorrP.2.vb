@@ -3,12 +3,12 @@ Option Compare Text
 Partial Public Class FormInfContCtasCorrP
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormInfContCtasCorrP_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormInfContCtasCorrP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
     End Sub
 
 
-    Private Sub FormInfContCtasCorrP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormInfContCtasCorrP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
 
@@ -16,7 +16,7 @@ Partial Public Class FormInfContCtasCorrP
     ''' Reads the shared VELTEVIK_ values once, so the caller must set them before the form loads; later
     ''' changes to them do not reach this form.
     ''' </summary>
-    Private Sub FormInfContCtasCorrP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormInfContCtasCorrP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cursor = Cursors.WaitCursor
 
         MOD_AccionActual = VELTEVIK_AccionActual

@@ -10,9 +10,9 @@ Public Class FormInfContPagos
     Public MOD_LlaveActual
     Public widctacont As Long
 
-    Private Sub FormInfContPagos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) 
+    Private Sub FormInfContPagos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
-    Private Sub FormInfContPagos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) 
+    Private Sub FormInfContPagos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
     Private Sub FormInfContPagos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

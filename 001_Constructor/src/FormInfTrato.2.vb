@@ -1,7 +1,7 @@
 Partial Public Class FormInfTrato
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormInfBodega_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormInfBodega_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
 
     ''' <summary>

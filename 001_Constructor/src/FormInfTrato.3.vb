@@ -21,7 +21,7 @@ Partial Public Class FormInfTrato
     ''' Fills every tab with the current project and its name, sets the default filters and date
     ''' ranges, and reads the project's work budget id into wppto.
     ''' </summary>
-    Private Sub FormInfBodega_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FormInfBodega_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' Each tab has its own project box, and each print button reads only its own TxtObraN, so
         ' all eight are seeded with the same project here.

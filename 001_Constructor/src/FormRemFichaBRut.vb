@@ -21,14 +21,14 @@ Public Class FormRemFichaBRut
     Public xiva As Int64
 
     Private dtAnccho As DataTable
-    Private Sub FormBCompraOCRecursosMultDoc_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormBCompraOCRecursosMultDoc_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
 
-    Private Sub FormBCompraOCRecursosMultDoc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormBCompraOCRecursosMultDoc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormBCompraOCRecursosMultDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormBCompraOCRecursosMultDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         MOD_AccionActual = VELTEVIK_AccionActual
         KeyBuscar = 0

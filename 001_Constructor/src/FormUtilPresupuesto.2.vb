@@ -16,10 +16,9 @@ Partial Public Class FormUtilPresupuesto
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' This method has no Handles clause, so it runs only if it is subscribed to FormClosing with
-    ''' AddHandler. Without that subscription, ClearMemory is never called when the form closes.
+    ''' ClearMemory runs whenever the form closes.
     ''' </summary>
-    Private Sub FormUtilPresupuesto_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormUtilPresupuesto_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' FormClosing fires before the close is final, and this handler does not check e.Cancel.
         ' ClearMemory therefore also runs when another handler cancels the close, and the form
         ' stays open afterward.

@@ -3,7 +3,7 @@ Option Compare Text
 Partial Public Class FormUtilPresupuesto
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormUtilPresupuesto_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormUtilPresupuesto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The current budget arrives in these shared globals. Lookup handlers below overwrite
         ' VELTEVIK_LlaveActual, so it must be read here before any dialog opens.
         xIdPpto = VELTEVIK_LlaveActual

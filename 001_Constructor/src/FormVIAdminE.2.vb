@@ -3,7 +3,7 @@ Partial Public Class FormVIAdminE
 
     'Evento que limpia la Memoria de Variables del Sistema
 
-    Private Sub FormVICotizacionE_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormVICotizacionE_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Stored before ClearMemory is called so the record id is kept. Val gives 0 for empty or
         ' non-numeric text.
         VELTEVIK_varnum1 = Val(TxtIdAdmin.Text)

@@ -75,7 +75,7 @@ Partial Public Class FormVIAdminE
 
         End Try
     End Sub
-    Private Sub TxtEstado_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtEstado_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEstado.TextChanged
 
 
     End Sub

@@ -9,7 +9,7 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class FormVICotizacionE
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormVICotizacionE_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormVICotizacionE_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Leaves the quote id in VELTEVIK_varnum1 after closing. It is 0 for an unsaved quote or
         ' non-numeric text.
         VELTEVIK_varnum1 = Val(TxtIdCot.Text)

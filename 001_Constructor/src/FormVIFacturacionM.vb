@@ -37,9 +37,9 @@ Public Class FormVIFacturacionM
     Private Cab_tipoMoneda As String
 
     Private dtAnccho As DataTable
-    Private Sub FormBCompraOCRecursosMultDoc_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormBCompraOCRecursosMultDoc_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
-    Private Sub FormBCompraOCRecursosMultDoc_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormBCompraOCRecursosMultDoc_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
     End Sub
     ''' <summary>
@@ -225,10 +225,10 @@ Public Class FormVIFacturacionM
         ' Obra column.
         Graba_Notas("Nota de Venta", Val(Grilla2.ActiveRow.Cells("IdOCabeza").Value), "Modif.Rec.", "Modifica Nota de Venta Nº" & Grilla2.ActiveRow.Cells("IdOCabeza").Value & " Sucursal:" & Grilla2.ActiveRow.Cells("Obra").Value)
     End Sub
-    Private Sub ButtonEditarNV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonEditarNV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditarNV.Click
         Editar("Editar")
     End Sub
-    Private Sub ButtonEditarLineaNv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonEditarLineaNv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditarLineaNv.Click
         Editar_linea()
     End Sub
 
@@ -1273,10 +1273,10 @@ Public Class FormVIFacturacionM
 
     End Function
 
-    Private Sub DTPFechaDoc_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTPFechaDoc_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPFechaDoc.ValueChanged
         informaValorParidad()
     End Sub
-    Private Sub DTPFechaDoc_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTPFechaDoc_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPFechaDoc.Leave
         Buscar()
     End Sub
     Private Sub ButtonSeleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSeleccionar.Click

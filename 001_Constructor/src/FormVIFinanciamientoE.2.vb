@@ -7,7 +7,7 @@ Partial Public Class FormVIFinanciamientoE
     ''' Reads the VELTEVIK_ globals the caller set before opening the form. Inicia_campos must run before
     ''' Llena_Campos, because the loaded header overwrites the defaults.
     ''' </summary>
-    Private Sub FormVIFinanciamientoE_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormVIFinanciamientoE_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MOD_AccionActual = VELTEVIK_AccionActual
         TxtIdAdmin.Text = VELTEVIK_LlaveActual8
         XIdTipodesde = VELTEVIK_LlaveActual2

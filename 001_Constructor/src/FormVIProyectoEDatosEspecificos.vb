@@ -184,7 +184,7 @@ Public Class FormVIProyectoEDatosEspecificos
         txtTotal.Text = totaliza.ToString("N2")
         TxtCantidad.Text = cantidad.ToString("N2")
     End Sub
-    Private Sub DGVDetalle_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVDetalle_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVDetalle.DoubleClick
         total()
     End Sub
     Private Sub ButtonNotas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNotas.Click

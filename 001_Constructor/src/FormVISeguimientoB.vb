@@ -49,7 +49,7 @@ Public Class FormVISeguimientoB
         Nuevo()
 
     End Sub
-    Private Sub ButtonSeleccionar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonSeleccionar_Click(sender As Object, e As EventArgs) Handles ButtonSeleccionar.Click
 
         Editar("Seleccionar")
 

@@ -361,7 +361,7 @@ Public Class FormVISeguimientoDocumentalB
         f.Show()
     End Sub
 
-    Private Sub DGVBuscar_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVBuscar_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.DoubleClick
         Editar(MOD_AccionActual)
     End Sub
 

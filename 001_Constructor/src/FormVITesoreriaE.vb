@@ -273,7 +273,7 @@ Public Class FormVITesoreriaE
         End Try
     End Sub
 
-    Private Sub ButtonEnviar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonEnviar_Click(sender As Object, e As EventArgs) Handles ButtonEnviar.Click
         If TxtEstadoAprobado.Text <> aEstadoAprobado(2) Then
             Call Lee_Aprobadores_Mail("", XIdTipodesde, XIdTipodesde, TxtIdFinanciamiento.Text, 0)
             Call Graba_Aprobadores("", XIdTipodesde, Val(TxtIdFinanciamiento.Text), 0)

@@ -9,7 +9,7 @@ Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ProgressBar
 Partial Public Class FormVNotaVentaRECR
     Inherits System.Windows.Forms.Form
 
-   Private Sub FormVNotaVentaRECR_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+   Private Sub FormVNotaVentaRECR_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
       ClearMemory()
    End Sub
 
@@ -18,7 +18,7 @@ Partial Public Class FormVNotaVentaRECR
    ''' and Inicia_campos resets every field before Llena_Campos overwrites them with the stored
    ''' line.
    ''' </summary>
-   Private Sub FormVNotaVentaRECR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub FormVNotaVentaRECR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
       MOD_AccionActual = VELTEVIK_AccionActual
 
       MOD_LlaveActual = VELTEVIK_LlaveActual

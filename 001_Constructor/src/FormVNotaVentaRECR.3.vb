@@ -178,7 +178,7 @@ Partial Class FormVNotaVentaRECR
         DTPFFVcto.Value = VELTEVIK_Fecha
     End Sub
 
-    Private Sub ButtonAyudaRecurso_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonAyudaRecurso_Click(sender As Object, e As EventArgs) Handles ButtonAyudaRecurso.Click
         Dim ayudanota As New FormBRecursos
 
         ' Shared values are cleared first, so closing the selector without choosing leaves the
@@ -208,7 +208,7 @@ Partial Class FormVNotaVentaRECR
 
     End Sub
 
-    Private Sub TxtIdRec_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TxtIdRec_LostFocus(sender As Object, e As EventArgs) Handles TxtIdRec.LostFocus
 
         If TxtIdRec.Text <> "" Then
             Abre_Coneccion()
@@ -323,7 +323,7 @@ Partial Class FormVNotaVentaRECR
     End Sub
 
 
-    Private Sub DTPHasta_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub DTPHasta_ValueChanged(sender As Object, e As EventArgs) Handles DTPHasta.ValueChanged
 
         CalcularFecha_Cantidad()
         ' The recalculation runs only when quantity and price are both nonzero and the range is
@@ -361,7 +361,7 @@ Partial Class FormVNotaVentaRECR
         ComboBoxHabitacion.ValueMember = "Ubicacion"
     End Sub
 
-    Private Sub DTPDesde_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub DTPDesde_ValueChanged(sender As Object, e As EventArgs) Handles DTPDesde.ValueChanged
         Dim hoy As DateTime = DateTime.Now
         Dim manana As DateTime = hoy.AddDays(15)
         ' The billing date follows the start date, 15 days earlier. For example, a start on the
@@ -422,11 +422,11 @@ Partial Class FormVNotaVentaRECR
         End Try
     End Sub
 
-    Private Sub ButtonNuevo_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonNuevo_Click(sender As Object, e As EventArgs) Handles ButtonNuevo.Click
         Nuevo()
     End Sub
 
-    Private Sub ButtonAyudaClase_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonAyudaClase_Click(sender As Object, e As EventArgs) Handles ButtonAyudaClase.Click
 
         Dim ayudanota As New FormERecursosClase
         VELTEVIK_varstr1 = ""
@@ -437,7 +437,7 @@ Partial Class FormVNotaVentaRECR
 
     End Sub
 
-    Private Sub ButtonBuscar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonBuscar_Click(sender As Object, e As EventArgs) Handles ButtonBuscar.Click
         Buscar()
     End Sub
 
@@ -445,7 +445,7 @@ Partial Class FormVNotaVentaRECR
         EditarB("Editar")
     End Sub
 
-    Private Sub ButtonSeleccionar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonSeleccionar_Click(sender As Object, e As EventArgs) Handles ButtonSeleccionar.Click
         EditarB("Seleccionar")
     End Sub
 
@@ -517,7 +517,7 @@ Partial Class FormVNotaVentaRECR
 
     End Sub
 
-    Private Sub DGVBuscar_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DGVBuscar_DoubleClick(sender As Object, e As EventArgs) Handles DGVBuscar.DoubleClick
         EditarB("Seleccionar")
     End Sub
 

@@ -108,7 +108,7 @@ Partial Public Class FormVNotaVentaRECR
     End Sub
 
 
-    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
         Dim f2 = New FormAAyuda
         ' VELTEVIK_LlaveActual is cleared before the help form opens. Show is non-modal, so this method
         ' returns at once.

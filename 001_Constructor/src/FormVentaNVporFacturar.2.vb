@@ -6,7 +6,7 @@ Partial Public Class FormVentaNVporFacturar
     Private WithEvents Grilla2 As Constructor.Grilla
 
 
-    Private Sub FormVentaNVporFacturar_Activated(sender As Object, e As EventArgs)
+    Private Sub FormVentaNVporFacturar_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
 
     End Sub
