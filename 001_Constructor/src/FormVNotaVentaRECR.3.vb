@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Class FormVNotaVentaRECR
     Inherits System.Windows.Forms.Form
 
-    Private Sub ButtonGrabar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonGrabar_Click(sender As Object, e As EventArgs) Handles ButtonGrabar.Click
 
         If TxtIdRec.Text = "" Or TxtNombre.Text = "" Then
             MsgBox("Debe agregar Codigo Valido.")
@@ -441,7 +441,7 @@ Partial Class FormVNotaVentaRECR
         Buscar()
     End Sub
 
-    Private Sub ButtonEditar_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonEditar_Click(sender As Object, e As EventArgs) Handles ButtonEditar.Click
         EditarB("Editar")
     End Sub
 
