@@ -411,7 +411,7 @@ Public Class FormEConActivoFEdit
         End If
     End Sub
 
-    Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRut.LostFocus
         Carga_Rut()
     End Sub
 

@@ -245,7 +245,7 @@ Public Class FormECuentaVarias
         Buscar1()
     End Sub
 
-    Private Sub DataGridView1_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub DataGridView1_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
         If Not IsNothing(DataGridView1.CurrentCell) Then
             If DataGridView1.CurrentCell.Selected Then
                 DataGridView1.CancelEdit()
@@ -254,7 +254,7 @@ Public Class FormECuentaVarias
         End If
     End Sub
 
-    Private Sub DGVBuscar_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub DGVBuscar_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DGVBuscar.DataError
         If Not IsNothing(DGVBuscar.CurrentCell) Then
             If DGVBuscar.CurrentCell.Selected Then
                 DGVBuscar.CancelEdit()

@@ -5,13 +5,11 @@ Partial Public Class FormInfTrato
     End Sub
 
     ''' <summary>
-    ''' This handler has no Handles clause, so it runs only if it is attached somewhere else, for
-    ''' example with AddHandler. FormClosing fires before the form closes, and another handler can
-    ''' still cancel the close through e.Cancel, so the form may stay open after ClearMemory has
-    ''' run.
+    ''' FormClosing fires before the form closes, and another handler can still cancel the close
+    ''' through e.Cancel, so the form may stay open after ClearMemory has run.
     ''' </summary>
     Private Sub FormInfTrato_FormClosing(ByVal sender As Object, _
-                                         ByVal e As System.Windows.Forms.FormClosingEventArgs)
+                                         ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Nothing here sets e.Cancel, so this step never holds the close back.
         Call ClearMemory()
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class FormVIAdminE
     End Sub
 
     'Formulario Carga
-    Private Sub FormVICotizacionE_Load_1(sender As System.Object, e As System.EventArgs)
+    Private Sub FormVICotizacionE_Load_1(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Copies the caller's shared VELTEVIK_ values into this form before anything else runs, because
         ' the reset, the loads and the mode choice below all read them.
         MOD_AccionActual = VELTEVIK_AccionActual

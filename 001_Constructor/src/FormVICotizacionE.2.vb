@@ -17,7 +17,7 @@ Partial Public Class FormVICotizacionE
 
     End Sub
 
-    Private Sub FormVICotizacionE_Load_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormVICotizacionE_Load_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The session values are copied before anything else because Llena_Campos decides whether
         ' to load a quote from TxtIdCot.

@@ -449,7 +449,7 @@ Partial Class FormVNotaVentaRECR
         EditarB("Seleccionar")
     End Sub
 
-    Private Sub DGVBuscar_CellContentClick_1(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGVBuscar_CellContentClick_1(sender As Object, e As DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
         EditarB("Seleccionar")
     End Sub
 
