@@ -6,12 +6,12 @@ Imports Constructor
 ''' </summary>
 Public Module Sesion
 
-    Public Function Ingresar(ByVal clave As String) As FormAcceso
+    Public Function Ingresar(ByVal clave As String, Optional ByVal usuario As String = "ADMIN") As FormAcceso
         Lee_Coneccion()
         Dim f As New FormAcceso
         f.Show()
         f.TxtCliente.Text = "DEMO"
-        f.TxtUsuario.Text = "ADMIN"
+        f.TxtUsuario.Text = usuario
         f.TxtClave.Text = clave
         f.OK.PerformClick()
         Return f
