@@ -497,6 +497,12 @@ Public Class Interprete
         End If
         If fila Is Nothing Then
             fila = t.NuevaFila()
+            ' A declared key the save does not pass is numbered on the new row (madjuntos: IdAdjunto).
+            If declarada IsNot Nothing AndAlso ids.Count = 0 Then
+                t.AgregaColumna(declarada, "bigint")
+                fila(declarada) = Valores.Convierte(t.SiguienteNumero(declarada), t.TipoDe(declarada))
+                clave = declarada
+            End If
             t.Filas.Add(fila)
         End If
         For Each a In nombrados
@@ -506,8 +512,8 @@ Public Class Interprete
     End Function
 
     ' The rows as a result: the procedure's columns from the schema first (those the table
-    ' lacks come NULL), else the key first (so that ExecuteScalar reads it); then the table's
-    ' other columns.
+    ' lacks come NULL, or from the column they are another name of), else the key first (so that
+    ' ExecuteScalar reads it); then the table's other columns.
     Private Function Resultado(ByVal proc As String, ByVal t As Tabla, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal clave As String) As Conjunto
         Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
         Dim cols As List(Of String()) = Nothing
@@ -521,8 +527,10 @@ Public Class Interprete
         For Each n In t.Columnas
             If Not c.Columnas.Exists(Function(x) String.Equals(x.Nombre, n, StringComparison.OrdinalIgnoreCase)) Then c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t.TipoDe(n)})
         Next
+        Dim nombres As Dictionary(Of String, String) = Nothing
+        Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
         For Each f In filas
-            c.Filas.Add(c.Columnas.Select(Function(col) Campo(f, col.Nombre)).ToArray())
+            c.Filas.Add(c.Columnas.Select(Function(col) If(Not t.TieneColumna(col.Nombre) AndAlso nombres IsNot Nothing AndAlso nombres.ContainsKey(col.Nombre), Campo(f, nombres(col.Nombre)), Campo(f, col.Nombre))).ToArray())
         Next
         Return c
     End Function
