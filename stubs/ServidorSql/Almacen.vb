@@ -57,6 +57,9 @@ Public Class Almacen
     Public AliasColumna As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
     Public ParametrosProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Public SiguienteProc As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
+    ' Per table, what a save copies from a row of another table, as the procedure's join would:
+    ' {other table, "dest=src,...", "otherCol=col,..."} (copia lines, in order).
+    Public CopiaTabla As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
 
@@ -93,6 +96,8 @@ Public Class Almacen
     '                alias <Table>: param=Col, ...            (a procedure parameter that stands for a column)
     '                parametros <Procedure>: Col, Col, ...    (what each argument of an exec stands for, in order; blank: none)
     '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
+    '                copia <Table>: Col[=OtherCol], ... de <Other> por OtherCol[=Col], ...
+    '                                                         (a save copies those columns from the last matching row of Other)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
     Public Sub CargaEsquema(ByVal ruta As String)
@@ -123,6 +128,15 @@ Public Class Almacen
                     End If
                 Case "parametros"
                     ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
+                Case "copia"
+                    Dim m = Text.RegularExpressions.Regex.Match(resto, "^(.*)\bde\s+(\w+)\s+por\s+(.*)$")
+                    If Not m.Success Then Continue For
+                    Dim lista As List(Of String()) = Nothing
+                    If Not CopiaTabla.TryGetValue(cabeza(1), lista) Then
+                        lista = New List(Of String())
+                        CopiaTabla(cabeza(1)) = lista
+                    End If
+                    lista.Add(New String() {m.Groups(2).Value, m.Groups(1).Value, m.Groups(3).Value})
                 Case "siguiente"
                     Dim p() As String = resto.Split("="c)
                     Dim destino() As String = p(1).Trim().Split("."c)

@@ -497,8 +497,8 @@ Public Class Interprete
         End If
         If fila Is Nothing Then
             fila = t.NuevaFila()
-            ' A declared key the save does not pass is numbered on the new row (madjuntos: IdAdjunto).
-            If declarada IsNot Nothing AndAlso ids.Count = 0 Then
+            ' A declared Id... key the save does not pass is numbered on the new row (madjuntos: IdAdjunto).
+            If declarada IsNot Nothing AndAlso ids.Count = 0 AndAlso Valores.EsId(declarada) Then
                 t.AgregaColumna(declarada, "bigint")
                 fila(declarada) = Valores.Convierte(t.SiguienteNumero(declarada), t.TipoDe(declarada))
                 clave = declarada
@@ -508,8 +508,29 @@ Public Class Interprete
         For Each a In nombrados
             fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
         Next
+        Copia(t, fila)
         Return fila
     End Function
+
+    ' What the schema says a save of the table takes from another table (copia lines): the
+    ' columns of the last saved row of the other table whose columns equal the saved row's (the
+    ' approvers of a document's approval state from the work's approvers, then their names and
+    ' mails from the users).
+    Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object))
+        Dim lista As List(Of String()) = Nothing
+        If Not Almacen.CopiaTabla.TryGetValue(t.Nombre, lista) Then Return
+        For Each c In lista
+            Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, c(0))
+            Dim pares = c(2).Split(","c).Select(Function(x) x.Split("="c).Select(Function(y) y.Trim()).ToArray()).ToList()
+            Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), Campo(fila, p(p.Length - 1)), otra.TipoDe(p(0)))))
+            If fuente Is Nothing Then Continue For
+            For Each parte In c(1).Split(","c)
+                Dim p() As String = parte.Split("="c).Select(Function(y) y.Trim()).ToArray()
+                t.AgregaColumna(p(0), otra.TipoDe(p(p.Length - 1)))
+                fila(p(0)) = Valores.Convierte(Campo(fuente, p(p.Length - 1)), t.TipoDe(p(0)))
+            Next
+        Next
+    End Sub
 
     ' The rows as a result: the procedure's columns from the schema first (those the table
     ' lacks come NULL, or from the column they are another name of), else the key first (so that
