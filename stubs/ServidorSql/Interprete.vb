@@ -506,17 +506,39 @@ Public Class Interprete
             fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
         Next
         ' A save that does not pass the table's declared key numbers it, as an INSERT does
-        ' (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that Id).
+        ' (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that Id;
+        ' madjuntos: IdAdjunto).
         If declarada IsNot Nothing AndAlso ids.Count = 0 AndAlso Valores.Vacio(declarada, Campo(fila, declarada)) Then
             fila(declarada) = Valores.Convierte(t.SiguienteNumero(declarada), t.TipoDe(declarada))
             clave = declarada
         End If
+        Copia(t, fila)
         Return fila
     End Function
 
+    ' What the schema says a save of the table takes from another table (copia lines): the
+    ' columns of the last saved row of the other table whose columns equal the saved row's (the
+    ' approvers of a document's approval state from the work's approvers, then their names and
+    ' mails from the users).
+    Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object))
+        Dim lista As List(Of String()) = Nothing
+        If Not Almacen.CopiaTabla.TryGetValue(t.Nombre, lista) Then Return
+        For Each c In lista
+            Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, c(0))
+            Dim pares = c(2).Split(","c).Select(Function(x) x.Split("="c).Select(Function(y) y.Trim()).ToArray()).ToList()
+            Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), Campo(fila, p(p.Length - 1)), otra.TipoDe(p(0)))))
+            If fuente Is Nothing Then Continue For
+            For Each parte In c(1).Split(","c)
+                Dim p() As String = parte.Split("="c).Select(Function(y) y.Trim()).ToArray()
+                t.AgregaColumna(p(0), otra.TipoDe(p(p.Length - 1)))
+                fila(p(0)) = Valores.Convierte(Campo(fuente, p(p.Length - 1)), t.TipoDe(p(0)))
+            Next
+        Next
+    End Sub
+
     ' The rows as a result: the procedure's columns from the schema first (those the table
-    ' lacks come NULL), else the key first (so that ExecuteScalar reads it); then the table's
-    ' other columns.
+    ' lacks come NULL, or from the column they are another name of), else the key first (so that
+    ' ExecuteScalar reads it); then the table's other columns.
     Private Function Resultado(ByVal proc As String, ByVal t As Tabla, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal clave As String) As Conjunto
         Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
         Dim cols As List(Of String()) = Nothing
@@ -530,8 +552,10 @@ Public Class Interprete
         For Each n In t.Columnas
             If Not c.Columnas.Exists(Function(x) String.Equals(x.Nombre, n, StringComparison.OrdinalIgnoreCase)) Then c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t.TipoDe(n)})
         Next
+        Dim nombres As Dictionary(Of String, String) = Nothing
+        Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
         For Each f In filas
-            c.Filas.Add(c.Columnas.Select(Function(col) Campo(f, col.Nombre)).ToArray())
+            c.Filas.Add(c.Columnas.Select(Function(col) If(Not t.TieneColumna(col.Nombre) AndAlso nombres IsNot Nothing AndAlso nombres.ContainsKey(col.Nombre), Campo(f, nombres(col.Nombre)), Campo(f, col.Nombre))).ToArray())
         Next
         Return c
     End Function
