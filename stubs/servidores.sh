@@ -14,7 +14,7 @@ iniciar_servidores() {
   fi
   local sql=$(cd "$(dirname "${BASH_SOURCE[0]}")/ServidorSql" && pwd)
   mono "$out/art/bin/ServidorSql/debug/ServidorSql.exe" --puerto 1433 --semilla "$sql/semilla.txt" --esquema "$sql/esquema.txt" >"$out/logs/servidorsql.log" 2>&1 & PIDS+=($!)
-  mono "$out/art/bin/ServiciosWeb/debug/ServiciosWeb.exe" >"$out/logs/serviciosweb.log" 2>&1 & PIDS+=($!)
+  mono "$out/art/bin/ServiciosWeb/debug/ServiciosWeb.exe" 5080 "$(dirname "$sql")/ServiciosWeb/archivos" >"$out/logs/serviciosweb.log" 2>&1 & PIDS+=($!)
   iniciar_ftp "$out"
   mono "$out/art/bin/Correo/debug/Correo.exe" --puerto 2525 --carpeta "$out/correo" >"$out/logs/correo.log" 2>&1 & PIDS+=($!)
   sleep 2

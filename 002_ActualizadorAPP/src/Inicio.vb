@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Start of the updater: its variables, then the sign-in (FormAcceso.Iniciar), which gives back
-''' the version the server holds for this client, or "" when it was cancelled.
+''' the version the server holds for this client, or "" when it was cancelled; then the files the
+''' update server holds for that version (TraerArchivos).
 ''' </summary>
 Module Inicio
 
@@ -10,7 +11,15 @@ Module Inicio
         Dim f As New FormAcceso
         Dim version As String = f.Iniciar()
         If version = "" Then Return
-        MsgBox(version)
+        Dim archivos As String
+        Try
+            ' The update server's address is the ServiceSoap endpoint of App.config.
+            archivos = New WS_Actualizador.ServiceSoapClient().TraerArchivos(New WS_Actualizador.TraerArchivosRequest(version)).TraerArchivosResult
+        Catch ex As Exception
+            MsgBox("No se pudo consultar el servidor de actualizaciones: " & ex.Message)
+            Return
+        End Try
+        MsgBox("Archivos de la versión " & version & ":" & vbCrLf & archivos)
     End Sub
 
 End Module

@@ -4,7 +4,7 @@
 ' document SOAP services (wsDTE, wsDTECFG) and the updater's TraerArchivos. One HttpListener on
 ' 127.0.0.1 answers every operation from the request it gets.
 '
-' Start:  mono ServiciosWeb.exe [port]     (else the setting "puerto", else 5080)
+' Start:  mono ServiciosWeb.exe [port [archivos]]     (port: else the setting "puerto", else 5080)
 ' Who it knows: usuarios.txt beside the exe (or the file the setting "usuarios" names), read on
 ' every sign-in, one user a line:  cliente;usuario;clave;version   ("#" starts a comment).
 ' A cliente/usuario/clave not in that file is refused (HTTP 401). The programs send those three
@@ -17,7 +17,8 @@
 ' track id), cesiones\, historial.txt, config.txt (name=value; the issuer's RUT, RUT_ENVIA,
 ' FECHA_RESOLUCION and NRO_RESOLUCION are written there by hand), and recepciones\: suppliers'
 ' documents are the XML files put in recepciones\entrada\. TraerArchivos lists the files of
-' datos\archivos\<version>\.
+' ARCHIVOS\<version>\, where ARCHIVOS is the second argument (servidores.sh gives the folder
+' archivos\ beside this file), else datos\archivos.
 
 Imports System.IO
 Imports System.Net
@@ -26,6 +27,7 @@ Imports System.Text
 Module Programa
 
     Public CarpetaDatos As String
+    Public CarpetaArchivos As String
 
     Public Sub Main(ByVal args As String())
         Dim puerto As String = If(args.Length > 0, args(0), System.Configuration.ConfigurationManager.AppSettings("puerto"))
@@ -34,6 +36,7 @@ Module Programa
         If String.IsNullOrEmpty(CarpetaDatos) Then CarpetaDatos = "datos"
         CarpetaDatos = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CarpetaDatos)
         Directory.CreateDirectory(CarpetaDatos)
+        CarpetaArchivos = If(args.Length > 1, args(1), Path.Combine(CarpetaDatos, "archivos"))
 
         Dim oyente As New HttpListener
         oyente.Prefixes.Add("http://127.0.0.1:" & puerto & "/")

@@ -377,14 +377,14 @@ Module Soap
 #End Region
 
     ''' <summary>
-    ''' TraerArchivos(version): the names of the files in datos\archivos\&lt;version&gt;\, one a line.
+    ''' TraerArchivos(version): the names of the files in CarpetaArchivos\&lt;version&gt;\, one a line.
     ''' </summary>
     Private Sub TraerArchivos(ByVal ctx As HttpListenerContext, ByVal p As Peticion)
         Dim version As String = p.Param("version").Trim()
         For Each c As Char In Path.GetInvalidFileNameChars()
             version = version.Replace(c, "_"c)
         Next
-        Dim carpeta As String = Path.Combine(CarpetaDatos, "archivos", version)
+        Dim carpeta As String = Path.Combine(CarpetaArchivos, version)
         Dim nombres As String = ""
         If version <> "" AndAlso Directory.Exists(carpeta) Then
             nombres = String.Join(vbCrLf, Directory.GetFiles(carpeta).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))

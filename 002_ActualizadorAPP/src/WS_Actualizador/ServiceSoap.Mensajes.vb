@@ -45,11 +45,16 @@ Namespace WS_Actualizador
     End Class
     
     ''' <summary>
-    ''' Client of ServiceSoap over the binding and address it is given.
+    ''' Client of ServiceSoap over the endpoint for WS_Actualizador.ServiceSoap in App.config
+    ''' (system.serviceModel/client), or over the binding and address it is given.
     ''' </summary>
     Partial Public Class ServiceSoapClient
         Inherits System.ServiceModel.ClientBase(Of ActualizadorAPP.WS_Actualizador.ServiceSoap)
         Implements ActualizadorAPP.WS_Actualizador.ServiceSoap
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
         
         Public Sub New(ByVal binding As System.ServiceModel.Channels.Binding, ByVal remoteAddress As System.ServiceModel.EndpointAddress)
             MyBase.New(binding, remoteAddress)
