@@ -12,6 +12,10 @@ Module Inicio
         Dim version As String = f.Iniciar()
         If version = "" Then Return
         Dim archivos As String
+        ' Under Mono the WCF client ends its request through the synchronization context of the
+        ' thread that made it; this one's (the windows') is blocked while the call waits, and the
+        ' call would then wait until it times out. So the call is made with none.
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         Try
             ' The update server's address is the ServiceSoap endpoint of App.config.
             archivos = New WS_Actualizador.ServiceSoapClient().TraerArchivos(New WS_Actualizador.TraerArchivosRequest(version)).TraerArchivosResult
