@@ -11,6 +11,8 @@ iniciar_servidores() {
     Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$out/logs/display" >"$out/logs/xvfb.log" 2>&1 & PIDS+=($!)
     for _ in $(seq 50); do [ -s "$out/logs/display" ] && break; sleep 0.1; done
     export DISPLAY=:$(cat "$out/logs/display")
+    # A window manager on that display, as a desktop has: with none, Mono never activates a window.
+    openbox >"$out/logs/openbox.log" 2>&1 & PIDS+=($!)
   fi
   local sql=$(cd "$(dirname "${BASH_SOURCE[0]}")/ServidorSql" && pwd)
   mono "$out/art/bin/ServidorSql/debug/ServidorSql.exe" --puerto 1433 --semilla "$sql/semilla.txt" --esquema "$sql/esquema.txt" >"$out/logs/servidorsql.log" 2>&1 & PIDS+=($!)
