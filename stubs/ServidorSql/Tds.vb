@@ -535,7 +535,7 @@ Public Class Escritor
             Case "money"
                 If v Is Nothing Then B(0) : Return
                 Dim m As Long = CLng(Decimal.Round(CDec(v) * 10000D))
-                B(8) : Entero(CInt(m >> 32)) : Entero(CInt(m And &HFFFFFFFFL))
+                B(8) : Entero(CInt(m >> 32)) : Bytes(BitConverter.GetBytes(CUInt(m And &HFFFFFFFFL)))
             Case "float"
                 If v Is Nothing Then B(0) : Return
                 B(8) : Bytes(BitConverter.GetBytes(CDbl(v)))
