@@ -57,6 +57,14 @@ Public Class Almacen
     Public AliasColumna As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
     Public ParametrosProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Public SiguienteProc As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
+    ' Per procedure, the parameters that are a mode or a flag, not a column (never matched), and
+    ' the columns a search matches by containment besides names and descriptions; per kind of
+    ' record TORVEREX_CONTROL_ELIMINA is asked about, its table and key column.
+    Public ModoProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+    Public ContieneProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+    Public ControlTipo As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
+    ' Per table, per column a save numbers, the columns whose rows it numbers among.
+    Public NumeraTabla As New Dictionary(Of String, Dictionary(Of String, List(Of String)))(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
 
@@ -86,13 +94,32 @@ Public Class Almacen
         Return t
     End Function
 
+    ' The columns of a table's key from the schema (empty when none is stated).
+    Public Function Claves(ByVal tabla As String) As List(Of String)
+        Dim clave As String = Nothing
+        If Not ClaveTabla.TryGetValue(tabla, clave) Then Return New List(Of String)
+        Return clave.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToList()
+    End Function
+
+    ' The tables of a database that hold rows.
+    Public Function Tablas(ByVal baseDatos As String) As List(Of Tabla)
+        Dim deLaBase As Dictionary(Of String, Tabla) = Nothing
+        If Not Bases.TryGetValue(baseDatos, deLaBase) Then Return New List(Of Tabla)
+        Return deLaBase.Values.ToList()
+    End Function
+
     ' Schema lines:  tabla <Name>: Col [type], Col [type]...
     '                proc <Procedure>: Col [type], ...
-    '                clave <Table>: Col
+    '                clave <Table>: Col, Col=param, ...       (the key a save finds its row by; Col=param: the
+    '                                                          column's stored value comes in param, as a rename's old name)
+    '                numera <Table>: Col por Col, ...         (a save numbers Col among the rows sharing those columns)
     '                alias <Name>: <Table>                    (another name of the table)
     '                alias <Table>: param=Col, ...            (a procedure parameter that stands for a column)
     '                parametros <Procedure>: Col, Col, ...    (what each argument of an exec stands for, in order; blank: none)
     '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
+    '                modo <Procedure>: param, ...             (parameters that are a mode or a flag: not matched)
+    '                contiene <Procedure>: Col, ...           (free-text filters matched by containment)
+    '                control <Kind>: <Table>.Col              (what TORVEREX_CONTROL_ELIMINA's @Tipo names)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
     Public Sub CargaEsquema(ByVal ruta As String)
@@ -121,6 +148,19 @@ Public Class Almacen
                     Else
                         AliasTabla(cabeza(1)) = resto.Trim()
                     End If
+                Case "modo", "contiene"
+                    Dim lista = resto.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToList()
+                    If cabeza(0).ToLowerInvariant() = "modo" Then ModoProc(cabeza(1)) = lista Else ContieneProc(cabeza(1)) = lista
+                Case "numera"
+                    Dim p() As String = resto.Split(New String() {" por "}, StringSplitOptions.None)
+                    Dim cols As Dictionary(Of String, List(Of String)) = Nothing
+                    If Not NumeraTabla.TryGetValue(cabeza(1), cols) Then
+                        cols = New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+                        NumeraTabla(cabeza(1)) = cols
+                    End If
+                    cols(p(0).Trim()) = If(p.Length > 1, p(1).Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToList(), New List(Of String))
+                Case "control"
+                    ControlTipo(cabeza(1)) = resto.Trim().Split("."c).Select(Function(x) x.Trim()).ToArray()
                 Case "parametros"
                     ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
                 Case "siguiente"
@@ -300,6 +340,10 @@ Public Module Valores
             If ANumero(v, d) AndAlso d = 0D Then Return True
         End If
         Return False
+    End Function
+
+    Public Function EsTipoNumero(ByVal tipo As String) As Boolean
+        Return {"int", "bigint", "smallint", "tinyint", "decimal", "money", "float"}.Contains(tipo)
     End Function
 
     Public Function EsId(ByVal nombre As String) As Boolean

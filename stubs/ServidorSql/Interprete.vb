@@ -351,7 +351,7 @@ Public Class Interprete
         End Try
     End Sub
 
-    Private Shared ReadOnly VerbosGrabar() As String = {"grabar", "guardar", "insert", "nuevo", "agrega", "actualiza", "modifica"}
+    Private Shared ReadOnly VerbosGrabar() As String = {"grabar", "guardar", "insert", "nuevo", "agrega", "actualiza", "modifica", "crea"}
     Private Shared ReadOnly VerbosBuscar() As String = {"busca", "edita", "selecciona", "llena", "lista", "consulta", "carga", "lee", "trae", "obtener", "mostrar", "inicio", "enviamail"}
     Private Shared ReadOnly VerbosBorrar() As String = {"elimina", "borra"}
 
@@ -400,6 +400,17 @@ Public Class Interprete
             resp.Conjuntos.Add(n)
             Return
         End If
+        ' A parameter the schema states is a mode or a flag stands for no column.
+        Dim modos As List(Of String) = Nothing
+        If Almacen.ModoProc.TryGetValue(nombre, modos) Then
+            For Each a In args
+                If a.Nombre IsNot Nothing AndAlso modos.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase) Then a.Nombre = Nothing
+            Next
+        End If
+        If String.Equals(tabla, "CONTROL", StringComparison.OrdinalIgnoreCase) AndAlso verbo = "elimina" Then
+            ControlElimina(args, resp)
+            Return
+        End If
         Dim clase As String = ""
         If tabla IsNot Nothing Then
             If VerbosGrabar.Any(Function(v) verbo.StartsWith(v)) Then clase = "grabar"
@@ -428,7 +439,7 @@ Public Class Interprete
         End If
         Select Case clase
             Case "buscar"
-                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args), Nothing))
+                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, verbo), Nothing))
             Case "borrar"
                 Dim filas = Filtra(t, args)
                 If Not args.Any(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then filas.Clear()
@@ -439,29 +450,64 @@ Public Class Interprete
             Case "grabar"
                 Dim clave As String = Nothing
                 Dim fila = Graba(t, args, clave)
+                ' A caller that asks for output parameters gets them alone, as from a procedure
+                ' that answers through them: a reader it has not closed has them then (FormEObras).
                 Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
+                If args.Any(Function(a) a.Salida) Then hecho = New Conjunto With {.Cuenta = 1}
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
-                ' Output parameters come back with the saved row's value: <Column>Act (the
-                ' program's way of reading back a key or number) that column, else the column
-                ' of their own name.
+                ' Output parameters come back with the saved row's value: <Column>Act or
+                ' <Column>Out (the program's way of reading back a key or number) that column,
+                ' else the column of their own name; a result code (@Result...) 0, the callers'
+                ' "done"; any other number the saved key. None comes back NULL.
                 For Each a In args
-                    If Not a.Salida OrElse a.Nombre Is Nothing Then Continue For
-                    Dim col As String = a.Nombre
-                    If col.EndsWith("Act", StringComparison.OrdinalIgnoreCase) Then
-                        Dim base As String = col.Substring(0, col.Length - 3)
-                        If nombres IsNot Nothing AndAlso nombres.ContainsKey(base) Then base = nombres(base)
-                        If fila.ContainsKey(base) Then col = base
-                    End If
-                    If fila.ContainsKey(col) Then a.Par.Valor = fila(col)
+                    If Not a.Salida OrElse a.Nombre Is Nothing OrElse a.Par Is Nothing Then Continue For
+                    Dim col As String = ColumnaDeSalida(a.Nombre, fila, nombres)
+                    Dim v As Object = Nothing
+                    If col IsNot Nothing Then v = Valores.Convierte(fila(col), If(a.Par.Tipo, "nvarchar"))
+                    If v Is Nothing AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then v = 0
+                    If v Is Nothing AndAlso clave IsNot Nothing Then v = Valores.Convierte(Campo(fila, clave), If(a.Par.Tipo, "nvarchar"))
+                    If v Is Nothing Then v = If(Valores.EsTipoNumero(a.Par.Tipo), Valores.Convierte(0, a.Par.Tipo), CObj(""))
+                    a.Par.Valor = v
                 Next
         End Select
     End Sub
 
-    ' Rows whose columns equal every non-empty argument that names a column.
-    Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
-        Dim filtros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)).ToList()
-        Return t.Filas.Where(Function(f) filtros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
+    ' Rows whose columns equal every non-empty argument that names a column. In a read (verb
+    ' given): a number 0 is "any" as an empty value is; a name or description (Nombre...,
+    ' Descripcion..., RazonSocial..., Glosa...) or a column the schema's `contiene` line lists
+    ' matches by containment, except in an Editar; an Editar that selects its record by a key of 0
+    ' or empty and by nothing else besides the client and company answers no row.
+    Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento), Optional ByVal proc As String = Nothing, Optional ByVal verbo As String = Nothing) As List(Of Dictionary(Of String, Object))
+        Dim lectura As Boolean = verbo IsNot Nothing
+        Dim editar As Boolean = lectura AndAlso verbo.StartsWith("edita")
+        Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso t.TieneColumna(a.Nombre)).ToList()
+        Dim filtros = nombrados.Where(Function(a) Not Valores.Vacio(a.Nombre, a.Valor) AndAlso Not (lectura AndAlso EsCero(a.Valor))).ToList()
+        If editar AndAlso nombrados.Count > filtros.Count AndAlso Not filtros.Any(Function(a) Not EsAmbito(a.Nombre)) Then Return New List(Of Dictionary(Of String, Object))
+        Dim contiene As List(Of String) = Nothing
+        If proc Is Nothing OrElse Not Almacen.ContieneProc.TryGetValue(proc, contiene) Then contiene = New List(Of String)
+        Return t.Filas.Where(Function(f) filtros.All(Function(a)
+                                                         Dim v As Object = Campo(f, a.Nombre)
+                                                         If lectura AndAlso Not editar AndAlso TypeOf v Is String AndAlso TypeOf a.Valor Is String AndAlso
+                                                            (EsTextoLibre(a.Nombre) OrElse contiene.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)) Then
+                                                             Return CStr(v).IndexOf(CStr(a.Valor).Trim(), StringComparison.OrdinalIgnoreCase) >= 0
+                                                         End If
+                                                         Return Valores.Iguales(v, a.Valor, t.TipoDe(a.Nombre))
+                                                     End Function)).ToList()
+    End Function
+
+    Private Shared Function EsCero(ByVal v As Object) As Boolean
+        Return Valores.EsNumero(v) AndAlso Convert.ToDecimal(v) = 0D
+    End Function
+
+    ' The client and company (and the work) every row of a company carries.
+    Private Shared Function EsAmbito(ByVal col As String) As Boolean
+        Return {"cliente", "cliente1", "codigocliente", "empresa", "obra"}.Contains(col.ToLowerInvariant())
+    End Function
+
+    ' A name or description the search screens offer as free text.
+    Private Shared Function EsTextoLibre(ByVal col As String) As Boolean
+        Return {"nombre", "descripcion", "razonsocial", "glosa"}.Any(Function(x) col.StartsWith(x, StringComparison.OrdinalIgnoreCase))
     End Function
 
     Private Function Campo(ByVal f As Dictionary(Of String, Object), ByVal col As String) As Object
@@ -470,40 +516,131 @@ Public Class Interprete
         Return v
     End Function
 
-    ' Inserts or updates one row from the arguments. An Id... argument of 0 or empty gets the next
-    ' number (the table's key from the schema first, else the one whose name the table's name
-    ' holds, else the first); when every Id... argument is given, the row with those values is
-    ' updated if there is one.
+    ' The column an output parameter reads back: <Column>Act or <Column>Out (through the table's
+    ' parameter aliases), else its own name; Nothing when the row has neither.
+    Private Function ColumnaDeSalida(ByVal nombre As String, ByVal fila As Dictionary(Of String, Object), ByVal nombres As Dictionary(Of String, String)) As String
+        Dim base As String = BaseDeSalida(nombre, nombres)
+        If base IsNot Nothing AndAlso fila.ContainsKey(base) Then Return base
+        If fila.ContainsKey(nombre) Then Return nombre
+        Return Nothing
+    End Function
+
+    Private Function BaseDeSalida(ByVal nombre As String, ByVal nombres As Dictionary(Of String, String)) As String
+        If nombre.Length <= 3 OrElse Not (nombre.EndsWith("Act", StringComparison.OrdinalIgnoreCase) OrElse nombre.EndsWith("Out", StringComparison.OrdinalIgnoreCase)) Then Return Nothing
+        Dim base As String = nombre.Substring(0, nombre.Length - 3)
+        If nombres IsNot Nothing AndAlso nombres.ContainsKey(base) Then base = nombres(base)
+        Return base
+    End Function
+
+    ' Next number of a column: one more than the largest number it holds (numbers kept as text
+    ' count) among the rows sharing the given values of the columns the schema's `numera` line
+    ' lists; without one, an Id... column across the table, any other (NroAvance...) among the
+    ' rows of the same client and company.
+    Private Function Siguiente(ByVal t As Tabla, ByVal col As String, ByVal args As List(Of Argumento)) As Long
+        Dim por As List(Of String) = Nothing
+        Dim cols As Dictionary(Of String, List(Of String)) = Nothing
+        If Not Almacen.NumeraTabla.TryGetValue(t.Nombre, cols) OrElse Not cols.TryGetValue(col, por) Then
+            por = If(Valores.EsId(col), New List(Of String), New List(Of String) From {"Cliente", "Cliente1", "CodigoCliente", "Empresa"})
+        End If
+        Dim ambito = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso por.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)).ToList()
+        Dim max As Long = 0
+        For Each f In t.Filas
+            If Not ambito.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))) Then Continue For
+            Dim d As Decimal
+            Dim v As Object = Campo(f, col)
+            If v IsNot Nothing AndAlso Decimal.TryParse(Convert.ToString(v, CultureInfo.InvariantCulture), NumberStyles.Float, CultureInfo.InvariantCulture, d) AndAlso d > max Then max = CLng(Decimal.Truncate(d))
+        Next
+        Return max + 1
+    End Function
+
+    ' Inserts or updates one row from the arguments. The key is the schema's `clave` (one or
+    ' several columns), else the Id... arguments. A key column given empty (0 or blank) is
+    ' numbered and the row is new: of several Id... columns the one whose name the table's name
+    ' holds, else the first; of a stated key its single column or its Id... or number columns. A
+    ' column the caller asks back as a number (<Column>Act / <Column>Out) and passes empty or not at
+    ' all is numbered on a new row too. Otherwise the row whose key columns equal the given ones is
+    ' updated, only the columns passed changing; without such a row one is added.
     Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String) As Dictionary(Of String, Object)
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "" AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In nombrados
             t.AgregaColumna(a.Nombre, If(a.Valor IsNot Nothing, Valores.TipoDeValor(a.Valor), If(a.Par IsNot Nothing AndAlso a.Par.Tipo IsNot Nothing, a.Par.Tipo, "nvarchar")))
         Next
+        ' Key column -> the parameter that carries its stored value.
+        Dim declaradas As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        For Each c In Almacen.Claves(t.Nombre)
+            Dim p() As String = c.Split("="c)
+            declaradas(p(0).Trim()) = p(p.Length - 1).Trim()
+        Next
         Dim ids = nombrados.Where(Function(a) Valores.EsId(a.Nombre)).ToList()
-        Dim declarada As String = Nothing
-        If Almacen.ClaveTabla.TryGetValue(t.Nombre, declarada) Then
-            ids = nombrados.Where(Function(a) String.Equals(a.Nombre, declarada, StringComparison.OrdinalIgnoreCase)).ToList()
-        End If
         Dim vacios = ids.Where(Function(a) Valores.Vacio(a.Nombre, a.Valor)).ToList()
+        Dim columnaDe = Function(a As Argumento) a.Nombre
+        If declaradas.Count > 0 Then
+            ids = nombrados.Where(Function(a) declaradas.Values.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList()
+            columnaDe = Function(a As Argumento) declaradas.First(Function(k) String.Equals(k.Value, a.Nombre, StringComparison.OrdinalIgnoreCase)).Key
+            vacios = ids.Where(Function(a) declaradas.ContainsKey(a.Nombre) AndAlso (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso
+                (declaradas.Count = 1 OrElse Valores.EsId(a.Nombre) OrElse Valores.EsTipoNumero(t.TipoDe(a.Nombre)))).ToList()
+        End If
         Dim fila As Dictionary(Of String, Object) = Nothing
+        Dim numeradas As New List(Of String)
         If vacios.Count > 0 Then
             Dim nueva As Argumento = vacios.FirstOrDefault(Function(a) t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0 AndAlso a.Nombre.Length > 2)
             If nueva Is Nothing Then nueva = vacios(0)
-            nueva.Valor = Valores.Convierte(t.SiguienteNumero(nueva.Nombre), t.TipoDe(nueva.Nombre))
             clave = nueva.Nombre
+            numeradas.AddRange(If(declaradas.Count > 0, vacios, New List(Of Argumento) From {nueva}).Select(Function(a) a.Nombre))
         ElseIf ids.Count > 0 Then
             clave = ids(0).Nombre
-            fila = t.Filas.FirstOrDefault(Function(f) ids.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
+            fila = t.Filas.FirstOrDefault(Function(f) ids.All(Function(a) Valores.Iguales(Campo(f, columnaDe(a)), a.Valor, t.TipoDe(columnaDe(a)))))
         End If
-        If fila Is Nothing Then
+        Dim nueva_fila As Boolean = fila Is Nothing
+        If nueva_fila Then
             fila = t.NuevaFila()
-            t.Filas.Add(fila)
+            ' Numbers the caller asks back.
+            Dim nombres As Dictionary(Of String, String) = Nothing
+            Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
+            For Each a In args.Where(Function(x) x.Salida AndAlso x.Nombre IsNot Nothing AndAlso x.Par IsNot Nothing AndAlso Valores.EsTipoNumero(x.Par.Tipo))
+                Dim base As String = BaseDeSalida(a.Nombre, nombres)
+                If base Is Nothing OrElse numeradas.Contains(base, StringComparer.OrdinalIgnoreCase) Then Continue For
+                Dim dada As Argumento = nombrados.FirstOrDefault(Function(x) String.Equals(x.Nombre, base, StringComparison.OrdinalIgnoreCase))
+                If dada IsNot Nothing AndAlso Not Valores.Vacio("Id", dada.Valor) Then Continue For
+                t.AgregaColumna(base, a.Par.Tipo)
+                numeradas.Add(base)
+            Next
         End If
         For Each a In nombrados
             fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
         Next
+        For Each col In numeradas
+            fila(col) = Valores.Convierte(Siguiente(t, col, args), t.TipoDe(col))
+            Dim dada As Argumento = nombrados.FirstOrDefault(Function(x) String.Equals(x.Nombre, col, StringComparison.OrdinalIgnoreCase))
+            If dada IsNot Nothing Then dada.Valor = fila(col)
+        Next
+        If nueva_fila Then t.Filas.Add(fila)
         Return fila
     End Function
+
+    ' TORVEREX_CONTROL_ELIMINA @cliente, @empresa, @Tipo, @Clave, @Fecha, @Resultado OUTPUT: the
+    ' callers refuse the delete when @Resultado is "No" and go on otherwise. The record of kind
+    ' @Tipo (the schema's `control` line: its table and key column; else a column of the kind's
+    ' name outside the tables whose name holds it) is used when a row of another table of the
+    ' company holds @Clave in that column: then "No", else "Si".
+    Private Sub ControlElimina(ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim dato = Function(n As String) args.FirstOrDefault(Function(a) String.Equals(a.Nombre, n, StringComparison.OrdinalIgnoreCase))
+        Dim tipo As String = Convert.ToString(If(dato("Tipo")?.Valor, "")).Trim()
+        Dim valorClave As String = Convert.ToString(If(dato("Clave")?.Valor, ""), CultureInfo.InvariantCulture).Trim()
+        Dim empresa As Object = dato("Empresa")?.Valor
+        Dim destino() As String = Nothing
+        If Not Almacen.ControlTipo.TryGetValue(tipo, destino) Then destino = New String() {Nothing, tipo}
+        Dim usado As Boolean = False
+        For Each t In Almacen.Tablas(BaseDatos)
+            If String.Equals(t.Nombre, destino(0), StringComparison.OrdinalIgnoreCase) OrElse Not t.TieneColumna(destino(1)) Then Continue For
+            If destino(0) Is Nothing AndAlso t.Nombre.IndexOf(tipo, StringComparison.OrdinalIgnoreCase) >= 0 Then Continue For
+            If t.Filas.Any(Function(f) Valores.Iguales(Campo(f, destino(1)), valorClave, t.TipoDe(destino(1))) AndAlso
+                               (empresa Is Nothing OrElse Not f.ContainsKey("Empresa") OrElse Valores.Iguales(Campo(f, "Empresa"), empresa, t.TipoDe("Empresa")))) Then usado = True
+        Next
+        Dim r As Argumento = dato("Resultado")
+        If r IsNot Nothing AndAlso r.Par IsNot Nothing Then r.Par.Valor = If(usado, "No", "Si")
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+    End Sub
 
     ' The rows as a result: the procedure's columns from the schema first (those the table
     ' lacks come NULL), else the key first (so that ExecuteScalar reads it); then the table's
@@ -945,7 +1082,7 @@ Public Class Interprete
         If Not Fin(s, i) Then Throw New NoLegible
         Dim clave As String = Nothing
         For Each fila In nuevas
-            If Almacen.ClaveTabla.TryGetValue(t.Nombre, clave) AndAlso Valores.Vacio(clave, Campo(fila, clave)) Then
+            If Almacen.ClaveTabla.TryGetValue(t.Nombre, clave) AndAlso clave.IndexOfAny({","c, "="c}) < 0 AndAlso Valores.Vacio(clave, Campo(fila, clave)) Then
                 fila(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
             End If
             t.Filas.Add(fila)
