@@ -56,7 +56,7 @@ Partial Public Class FormEContMov
     Private Sub FormEContMov_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        DGVCuentas.Columns("rut").HeaderText = VELTEVIK_NombreID
+        DGVCuentas.Columns("Rut").HeaderText = VELTEVIK_NombreID
 
         'Almacena parametros originales de inicio
         MOD_AccionActual = VELTEVIK_AccionActual

@@ -57,6 +57,8 @@ Public Class Almacen
     Public AliasColumna As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
     Public ParametrosProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Public SiguienteProc As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
+    ' Per procedure, the rule it follows (Reglas.vb).
+    Public ReglasProc As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
 
@@ -93,6 +95,7 @@ Public Class Almacen
     '                alias <Table>: param=Col, ...            (a procedure parameter that stands for a column)
     '                parametros <Procedure>: Col, Col, ...    (what each argument of an exec stands for, in order; blank: none)
     '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
+    '                regla <Procedure>: <rule> ...           (the rule of a procedure: see Reglas.vb)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
     Public Sub CargaEsquema(ByVal ruta As String)
@@ -121,6 +124,8 @@ Public Class Almacen
                     Else
                         AliasTabla(cabeza(1)) = resto.Trim()
                     End If
+                Case "regla"
+                    ReglasProc(cabeza(1)) = resto.Trim()
                 Case "parametros"
                     ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
                 Case "siguiente"

@@ -49,7 +49,7 @@ Public Class Respuesta
     Public Conjuntos As New List(Of Conjunto)
 End Class
 
-Public Class Interprete
+Partial Public Class Interprete
     Public BaseDatos As String = "master"
     Private Almacen As Almacen
 
@@ -406,6 +406,8 @@ Public Class Interprete
             If verbo = "ver" OrElse VerbosBuscar.Any(Function(v) verbo.StartsWith(v)) Then clase = "buscar"
             If VerbosBorrar.Any(Function(v) verbo.StartsWith(v)) Then clase = "borrar"
         End If
+        ' A procedure the schema gives a rule (Reglas.vb) follows it, whatever its verb.
+        If Regla(nombre, args, resp) Then Return
         If clase = "" Then
             ' Any other verb: an empty result, with the columns the schema lists for it.
             Dim c As New Conjunto With {.Comando = CmdExec}

@@ -1,0 +1,341 @@
+' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
+' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
+' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
+'   busca <Table> [Col=value...]        the rows of <Table> its arguments select (checks: whether the
+'                                       record, period or code exists, and its state)
+'   cuenta <Table> <Name> [sin <Col>] [Col=value...]
+'                                       one row, Name = how many rows its arguments (and the values)
+'                                       select, not counting those whose Col equals its argument
+'   suma <Header> <Lines> <Key>: Col = term [+|- term]..., ...
+'                                       sets the columns of the selected header rows, in order, from
+'                                       its lines (those with the header's Key); a term is sum(Col) of
+'                                       the lines, iva(Col): Col by the company's IVA (opciones) / 100
+'                                       to the unit, a header column, or a number
+'   estado <Table> [crea]: Col = value, ...
+'                                       sets the columns of the rows the other arguments select (crea:
+'                                       adds the row when there is none); a value is @param or text;
+'                                       @param(3 Col, 4 Col...) = value sets the column the argument
+'                                       names by number; @Out = Si/No answers the output parameter
+'                                       Si when a row was set, else No
+'   copia <Table> <Key> [<Lines> <LineKey>]
+'                                       copies the selected rows with the next Key, and their lines
+'   copia <Source> a <Table>: Col = value, ...
+'                                       adds to <Table>, with the arguments and values, each row of
+'                                       <Source> it does not hold yet (Source's first column counts)
+'   graba <Table>                       saves to <Table> as a save verb does
+' Output parameters then come back with the row's column of their name (less Act or Out), else the
+' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
+Imports System.Globalization
+
+Partial Public Class Interprete
+
+    ' True when the procedure has a rule and it answered.
+    Private Function Regla(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+        If String.Equals(nombre, "TORVEREX_admin_usuariosopciones_Buscar", StringComparison.OrdinalIgnoreCase) Then
+            Dim modo As String = If(args.Count > 1, Convert.ToString(args(1).Valor), "")
+            If modo = "" OrElse String.Equals(modo, "GETUSUARIOS", StringComparison.OrdinalIgnoreCase) Then
+                resp.Conjuntos.Add(OpcionesUsuarios(nombre, args, modo <> ""))
+                Return True
+            End If
+        End If
+        Dim texto As String = Nothing
+        If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
+        Dim dos As Integer = texto.IndexOf(":"c)
+        Dim cabeza() As String = If(dos >= 0, texto.Substring(0, dos), texto).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+        Dim cambios As List(Of String()) = Asignaciones(If(dos >= 0, texto.Substring(dos + 1), ""))
+        Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1))
+        Select Case cabeza(0).ToLowerInvariant()
+            Case "busca"
+                Renombra(t, args)
+                Dim filas = Filtra(t, args).Where(Function(f) Fijos(cabeza, 2).All(Function(k) Valores.Iguales(Campo(f, k(0)), k(1), t.TipoDe(k(0))))).ToList()
+                resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+                If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
+            Case "cuenta"
+                Renombra(t, args)
+                Dim sin As String = If(cabeza.Length > 4 AndAlso cabeza(3).ToLowerInvariant() = "sin", cabeza(4), Nothing)
+                Dim fuera As Argumento = args.FirstOrDefault(Function(a) sin IsNot Nothing AndAlso String.Equals(a.Nombre, sin, StringComparison.OrdinalIgnoreCase))
+                Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Fijos(cabeza, 3).All(Function(k) Valores.Iguales(Campo(f, k(0)), k(1), t.TipoDe(k(0))))).ToList()
+                If fuera IsNot Nothing AndAlso Not Valores.Vacio(fuera.Nombre, fuera.Valor) Then filas = filas.Where(Function(f) Not Valores.Iguales(Campo(f, sin), fuera.Valor, t.TipoDe(sin))).ToList()
+                Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = cabeza(2), .Tipo = "int"}}}
+                c.Filas.Add(New Object() {filas.Count})
+                resp.Conjuntos.Add(c)
+            Case "suma"
+                Renombra(t, args)
+                Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+                Dim filas = Selecciona(t, args, Nothing)
+                For Each f In filas
+                    Dim propias = lineas.Filas.Where(Function(l) Valores.Iguales(Campo(l, cabeza(3)), Campo(f, cabeza(3)), lineas.TipoDe(cabeza(3)))).ToList()
+                    For Each x In cambios
+                        t.AgregaColumna(x(0), "money")
+                        f(x(0)) = Valores.Convierte(Expresion(x(1), f, propias), t.TipoDe(x(0)))
+                    Next
+                Next
+                resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+                If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
+            Case "estado"
+                Renombra(t, args)
+                Dim usados As New List(Of Argumento)
+                For Each x In cambios
+                    For Each lado In x
+                        If lado.StartsWith("@") Then usados.AddRange(args.Where(Function(a) a.Nombre IsNot Nothing AndAlso String.Equals(a.Nombre, NombreDe(lado), StringComparison.OrdinalIgnoreCase)))
+                    Next
+                Next
+                Dim filas = Selecciona(t, args, usados)
+                If filas.Count = 0 AndAlso cabeza.Length > 2 AndAlso cabeza(2).ToLowerInvariant() = "crea" Then
+                    Dim nueva = t.NuevaFila()
+                    For Each a In args.Where(Function(y) y.Nombre IsNot Nothing AndAlso Not usados.Contains(y) AndAlso Not y.SoloRespuesta())
+                        t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
+                        nueva(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
+                    Next
+                    t.Filas.Add(nueva)
+                    filas.Add(nueva)
+                End If
+                For Each x In cambios
+                    If x(0).StartsWith("@") AndAlso Not x(0).Contains("(") Then
+                        ' @Out = Si/No: the output parameter says whether a row was set.
+                        Dim dos2() As String = x(1).Split("/"c)
+                        For Each a In args.Where(Function(y) y.Par IsNot Nothing AndAlso String.Equals(y.Nombre, NombreDe(x(0)), StringComparison.OrdinalIgnoreCase))
+                            a.Par.Valor = If(filas.Count > 0, dos2(0), dos2(dos2.Length - 1))
+                        Next
+                        Continue For
+                    End If
+                    Dim col As String = ColumnaDe(x(0), args)
+                    If col Is Nothing Then Continue For
+                    Dim v As Object = ValorDe(x(1), args)
+                    t.AgregaColumna(col, If(v Is Nothing, "nvarchar", Valores.TipoDeValor(v)))
+                    For Each f In filas
+                        f(col) = Valores.Convierte(v, t.TipoDe(col))
+                    Next
+                Next
+                resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+                If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
+            Case "copia"
+                If cabeza.Length > 3 AndAlso cabeza(2).ToLowerInvariant() = "a" Then
+                    CopiaA(nombre, t, Almacen.ObtenTabla(BaseDatos, cabeza(3)), cambios, args, resp)
+                    Return True
+                End If
+                Renombra(t, args)
+                Dim clave As String = cabeza(2)
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                For Each f In Selecciona(t, args, Nothing)
+                    Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                    nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+                    t.Filas.Add(nueva)
+                    nuevas.Add(nueva)
+                    If cabeza.Length > 4 Then
+                        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3))
+                        Dim claveLinea As String = cabeza(4)
+                        For Each l In lineas.Filas.Where(Function(y) Valores.Iguales(Campo(y, clave), f(clave), lineas.TipoDe(clave))).ToList()
+                            Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                            copia(clave) = nueva(clave)
+                            copia(claveLinea) = Valores.Convierte(lineas.SiguienteNumero(claveLinea), lineas.TipoDe(claveLinea))
+                            lineas.Filas.Add(copia)
+                        Next
+                    End If
+                Next
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, clave))
+                If nuevas.Count > 0 Then Salidas(args, nuevas(0), clave)
+            Case "graba"
+                Renombra(t, args)
+                Dim clave As String = Nothing
+                Dim fila = Graba(t, args, clave)
+                Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
+                hecho.Comando = CmdInsert
+                resp.Conjuntos.Add(hecho)
+                Salidas(args, fila, clave)
+            Case Else
+                Return False
+        End Select
+        Return True
+    End Function
+
+    ' "Col=value" words of a rule's head from the given position on (other words are skipped).
+    Private Function Fijos(ByVal cabeza() As String, ByVal desde As Integer) As List(Of String())
+        Return cabeza.Skip(desde).Where(Function(w) w.Contains("=")).Select(Function(w) w.Split(New Char() {"="c}, 2)).ToList()
+    End Function
+
+    ' "Col = value, ..." split at the commas outside parentheses.
+    Private Function Asignaciones(ByVal texto As String) As List(Of String())
+        Dim r As New List(Of String())
+        Dim nivel As Integer = 0, desde As Integer = 0
+        For k As Integer = 0 To texto.Length
+            If k < texto.Length AndAlso texto(k) = "("c Then nivel += 1
+            If k < texto.Length AndAlso texto(k) = ")"c Then nivel -= 1
+            If k = texto.Length OrElse (texto(k) = ","c AndAlso nivel = 0) Then
+                Dim parte As String = texto.Substring(desde, k - desde)
+                Dim igual As Integer = parte.IndexOf("="c)
+                If igual > 0 Then r.Add(New String() {parte.Substring(0, igual).Trim(), parte.Substring(igual + 1).Trim()})
+                desde = k + 1
+            End If
+        Next
+        Return r
+    End Function
+
+    Private Function NombreDe(ByVal lado As String) As String
+        Dim p As Integer = lado.IndexOf("("c)
+        Return If(p >= 0, lado.Substring(1, p - 1), lado.Substring(1)).Trim()
+    End Function
+
+    Private Function Arg(ByVal args As List(Of Argumento), ByVal nombre As String) As Argumento
+        Return args.FirstOrDefault(Function(a) a.Nombre IsNot Nothing AndAlso String.Equals(a.Nombre, nombre, StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    ' The column an assignment sets: its name, or for @param(3 Col, 4 Col) the one the argument's
+    ' number picks (Nothing when it picks none).
+    Private Function ColumnaDe(ByVal lado As String, ByVal args As List(Of Argumento)) As String
+        If Not lado.StartsWith("@") Then Return lado
+        Dim a As Argumento = Arg(args, NombreDe(lado))
+        If a Is Nothing Then Return Nothing
+        Dim p As Integer = lado.IndexOf("("c)
+        For Each opcion In lado.Substring(p + 1).TrimEnd(")"c).Split(","c)
+            Dim w() As String = opcion.Trim().Split(" "c)
+            If w.Length = 2 AndAlso Convert.ToString(a.Valor, CultureInfo.InvariantCulture).Trim() = w(0) Then Return w(1)
+        Next
+        Return Nothing
+    End Function
+
+    Private Function ValorDe(ByVal lado As String, ByVal args As List(Of Argumento)) As Object
+        If Not lado.StartsWith("@") Then Return lado
+        Dim a As Argumento = Arg(args, NombreDe(lado))
+        Return If(a Is Nothing, Nothing, a.Valor)
+    End Function
+
+    ' A parameter the schema gives another column name in this table stands for that column.
+    Private Sub Renombra(ByVal t As Tabla, ByVal args As List(Of Argumento))
+        Dim nombres As Dictionary(Of String, String) = Nothing
+        If Not Almacen.AliasColumna.TryGetValue(t.Nombre, nombres) Then Return
+        For Each a In args
+            Dim col As String = Nothing
+            If a.Nombre IsNot Nothing AndAlso nombres.TryGetValue(a.Nombre, col) Then a.Nombre = col
+        Next
+    End Sub
+
+    ' The rows the arguments (less those used as values) select; none when no argument selects,
+    ' so that a rule never acts on a whole table.
+    Private Function Selecciona(ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal usados As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
+        Dim filtros = args.Where(Function(a) (usados Is Nothing OrElse Not usados.Contains(a)) AndAlso a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)).ToList()
+        If filtros.Count = 0 Then Return New List(Of Dictionary(Of String, Object))
+        Return Filtra(t, filtros)
+    End Function
+
+    ' Output parameters take the row's column of their name (less Act or Out), else the key's value.
+    Private Sub Salidas(ByVal args As List(Of Argumento), ByVal fila As Dictionary(Of String, Object), ByVal clave As String)
+        For Each a In args
+            If Not a.Salida OrElse a.Par Is Nothing OrElse a.Nombre Is Nothing Then Continue For
+            Dim col As String = a.Nombre
+            For Each sufijo In {"Act", "Out"}
+                If Not fila.ContainsKey(col) AndAlso col.Length > sufijo.Length AndAlso col.EndsWith(sufijo, StringComparison.OrdinalIgnoreCase) Then col = col.Substring(0, col.Length - sufijo.Length)
+            Next
+            If Not fila.ContainsKey(col) AndAlso clave IsNot Nothing Then col = clave
+            If fila.ContainsKey(col) Then a.Par.Valor = fila(col)
+        Next
+    End Sub
+
+    ' term [+|- term]...: sum(Col) of the lines, iva(Col), a column of the row, a number.
+    Private Function Expresion(ByVal texto As String, ByVal fila As Dictionary(Of String, Object), ByVal lineas As List(Of Dictionary(Of String, Object))) As Decimal
+        Dim total As Decimal = 0D
+        Dim signo As Decimal = 1D
+        For Each parte In System.Text.RegularExpressions.Regex.Split(texto, "([+-])")
+            Dim w As String = parte.Trim()
+            If w = "" Then Continue For
+            If w = "+" Then signo = 1D : Continue For
+            If w = "-" Then signo = -1D : Continue For
+            Dim v As Decimal
+            If w.StartsWith("sum(", StringComparison.OrdinalIgnoreCase) Then
+                Dim col As String = w.Substring(4).TrimEnd(")"c).Trim()
+                v = lineas.Sum(Function(l) ANumero(Campo(l, col)))
+            ElseIf w.StartsWith("iva(", StringComparison.OrdinalIgnoreCase) Then
+                v = Decimal.Round(ANumero(Campo(fila, w.Substring(4).TrimEnd(")"c).Trim())) * PorcentajeIva(fila) / 100D, 0, MidpointRounding.AwayFromZero)
+            ElseIf Not Decimal.TryParse(w, NumberStyles.Float, CultureInfo.InvariantCulture, v) Then
+                v = ANumero(Campo(fila, w))
+            End If
+            total += signo * v
+        Next
+        Return total
+    End Function
+
+    Private Function ANumero(ByVal v As Object) As Decimal
+        Dim d As Object = Valores.Convierte(v, "decimal")
+        Return If(d Is Nothing, 0D, CDec(d))
+    End Function
+
+    ' The IVA percentage of the row's company (opciones.IVA), else of the first company.
+    Private Function PorcentajeIva(ByVal fila As Dictionary(Of String, Object)) As Decimal
+        Dim op As Tabla = Almacen.ObtenTabla(BaseDatos, "opciones")
+        Dim propia = op.Filas.FirstOrDefault(Function(o) Valores.Iguales(Campo(o, "Empresa"), Campo(fila, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(o, "Cliente"), Campo(fila, "Cliente"), "nvarchar"))
+        If propia Is Nothing Then propia = op.Filas.FirstOrDefault()
+        Return If(propia Is Nothing, 0D, ANumero(Campo(propia, "IVA")))
+    End Function
+
+    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments.
+    Private Sub CopiaA(ByVal nombre As String, ByVal origen As Tabla, ByVal t As Tabla, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Renombra(t, args)
+        Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()).ToList()
+        For Each a In propios
+            t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
+        Next
+        Dim primera As String = origen.Columnas.FirstOrDefault()
+        Dim nuevas As New List(Of Dictionary(Of String, Object))
+        If primera Is Nothing Then
+            resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+            Return
+        End If
+        For Each o In origen.Filas
+            Dim ya As Boolean = t.Filas.Any(Function(f) Valores.Iguales(Campo(f, primera), Campo(o, primera), origen.TipoDe(primera)) AndAlso
+                propios.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
+            If ya Then Continue For
+            Dim nueva = t.NuevaFila()
+            For Each col In origen.Columnas
+                t.AgregaColumna(col, origen.TipoDe(col))
+                nueva(col) = Campo(o, col)
+            Next
+            For Each a In propios
+                nueva(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
+            Next
+            For Each x In cambios
+                t.AgregaColumna(x(0), "nvarchar")
+                nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
+            Next
+            t.Filas.Add(nueva)
+            nuevas.Add(nueva)
+        Next
+        resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+    End Sub
+
+    ' TORVEREX_admin_usuariosopciones_Buscar @cliente, '', @letramenu: the options of that menu
+    ' (CodigoOpcion, Nombre, from the catalog admin_opciones); with 'GETUSUARIOS', @idmenu: each user
+    ' of the client with its rights on that option (CodigoOpcion, usuario, Ver, Crear, Editar,
+    ' Eliminar; Denegado where the user has no row), as FormEPermisosUsuarios shows them.
+    Private Function OpcionesUsuarios(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal porUsuario As Boolean) As Conjunto
+        Dim cliente As Object = If(args.Count > 0, args(0).Valor, Nothing)
+        Dim letra As String = If(args.Count > 2, Convert.ToString(args(2).Valor), "").Trim()
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        If Not porUsuario Then
+            For Each n In {"CodigoOpcion", "Nombre", "Menu"}
+                c.Columnas.Add(New Columna With {.Nombre = n})
+            Next
+            For Each o In Almacen.ObtenTabla(BaseDatos, "admin_opciones").Filas
+                If letra <> "" AndAlso Not Valores.Iguales(Campo(o, "Menu"), letra, "nvarchar") Then Continue For
+                c.Filas.Add(New Object() {Campo(o, "CodigoOpcion"), Campo(o, "Nombre"), Campo(o, "Menu")})
+            Next
+            Return c
+        End If
+        Dim opcion As Object = If(args.Count > 3, args(3).Valor, Nothing)
+        Dim derechos() As String = {"Ver", "Crear", "Editar", "Eliminar"}
+        For Each n In {"CodigoOpcion", "usuario"}.Concat(derechos)
+            c.Columnas.Add(New Columna With {.Nombre = n})
+        Next
+        Dim permisos As Tabla = Almacen.ObtenTabla(BaseDatos, "admin_usuariosopciones")
+        For Each u In Almacen.ObtenTabla(BaseDatos, "admin_usuarios").Filas
+            If Not Valores.Iguales(Campo(u, "Cliente"), cliente, "nvarchar") AndAlso Not Valores.Iguales(Campo(u, "CodigoCliente"), cliente, "nvarchar") Then Continue For
+            Dim p = permisos.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, "Cliente"), cliente, "nvarchar") AndAlso
+                Valores.Iguales(Campo(f, "Usuario"), Campo(u, "Usuario"), "nvarchar") AndAlso Valores.Iguales(Campo(f, "Opcion"), opcion, "nvarchar"))
+            Dim fila As New List(Of Object) From {opcion, Campo(u, "Usuario")}
+            For Each d In derechos
+                fila.Add(If(p Is Nothing OrElse Campo(p, d) Is Nothing, "Denegado", Campo(p, d)))
+            Next
+            c.Filas.Add(fila.ToArray())
+        Next
+        Return c
+    End Function
+End Class
