@@ -65,4 +65,115 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' Cambio de Clave: a wrong current password is refused; the right one changes ADMIN's password, and
+    ' the new one signs in. The seed's password is put back at the end.
+    <Fact>
+    Public Sub CambioDeClave_LaNuevaIngresa()
+        Iniciar()
+        Using d As New Dialogos
+            Dim cambia = Sub(actual As String, nueva As String)
+                             Using c As New FormECambioClave
+                                 c.Show()
+                                 c.TxtClaveActual.Text = actual
+                                 c.TxtClaveNueva.Text = nueva
+                                 c.TxtClaveConfirma.Text = nueva
+                                 c.ButtonGrabar.PerformClick()
+                             End Using
+                         End Sub
+            cambia("otra", "nueva77")
+            cambia("demo123", "nueva77")
+            Assert.Equal(New String() {"MessageBoxForm: La clave actual no es correcta.", "MessageBoxForm: Clave cambiada."}, d.Vistos.ToArray())
+            Try
+                Using f = Ingresar("demo123")
+                    Assert.NotEqual(DialogResult.OK, f.DialogResult)
+                End Using
+                Using f = Ingresar("nueva77")
+                    Assert.Equal(DialogResult.OK, f.DialogResult)
+                End Using
+            Finally
+                cambia("nueva77", "demo123")
+            End Try
+        End Using
+    End Sub
+
+    ' Perfiles: saving a new profile builds its rights rows, one per option, denied; "Permitir todo"
+    ' allows the four rights of the chosen menu's options only (the list's first entry shows all).
+    <Fact>
+    Public Sub Perfil_CreaSusDerechosYPermiteUnMenu()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using p As New FormEPerfiles
+                p.Show()
+                p.ButtonNuevo.PerformClick()
+                p.TxtPerfil.Text = "CONTA"
+                p.TxtNombrePerfil.Text = "Contabilidad"
+                p.ComboActivo.Text = "Si"
+                p.ButtonGrabar.PerformClick()
+                p.ListMenu.SelectedIndex = 7
+                Dim menu = Filas(p.DGVOpciones)
+                Assert.NotEmpty(menu)
+                Assert.All(menu, Sub(r) Assert.Equal("Denegado", CStr(r.Cells("Ver").Value)))
+                p.ButtonEditar.PerformClick()
+                p.ButtonPermitirTodo.PerformClick()
+                Assert.All(Filas(p.DGVOpciones), Sub(r) Assert.Equal("Permitido", CStr(r.Cells("Eliminar").Value)))
+                p.ListMenu.SelectedIndex = 0
+                Dim todas = Filas(p.DGVOpciones)
+                Assert.True(todas.Count > menu.Count)
+                Assert.Equal(menu.Count, todas.Where(Function(r) CStr(r.Cells("Ver").Value) = "Permitido").Count())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Notas de Venta: the note's net, VAT (the company's 19 %) and total are the sums of its lines,
+    ' summed when a line is saved from the note (the lines are entered with the note's line dialog).
+    <Fact>
+    Public Sub NotaVenta_SumaNetoIvaYTotal()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = ""
+            VELTEVIK_LlaveActual3 = ""
+            Dim id As String
+            Using n As New FormVNotaVentaE
+                n.Show()
+                n.TxtIdPer.Text = "1"
+                n.TxtRut.Text = "76.123.456-7"
+                n.TxtFormaPago.Text = "Contado"
+                n.TxtMoneda.Text = "Peso"
+                n.TxtCambio.Text = "1"
+                n.txtNombreDD.Text = "Obra Demo"
+                n.ButtonGrabar.PerformClick()
+                id = n.TxtIdOCabeza.Text
+            End Using
+            For Each precio In {"1000", "1500"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = id
+                Using l As New FormVNotaVentaEE
+                    l.Show()
+                    l.TxtNombre.Text = "Ceramica"
+                    l.TxtCantidad.Text = "10"
+                    l.TxtPrecio.Text = precio
+                    l.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            d.AlVer = Sub(f) If TypeOf f Is FormVNotaVentaEE Then CType(f, FormVNotaVentaEE).ButtonGrabar.PerformClick()
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using n As New FormVNotaVentaE
+                n.Show()
+                n.ButtonEditar.PerformClick()
+                n.DGVRecursos.CurrentCell = n.DGVRecursos.Rows(0).Cells("IdODetalle")
+                n.ButtonRecEditar.PerformClick()
+                Assert.True(CDbl(n.TxtNeto.Text) = 25000.0, n.TxtNeto.Text & " " & String.Join(" | ", d.Vistos))
+                Assert.Equal(4750.0, CDbl(n.TxtIva.Text))
+                Assert.Equal(29750.0, CDbl(n.TxtTotal.Text))
+            End Using
+        End Using
+    End Sub
+
 End Class
