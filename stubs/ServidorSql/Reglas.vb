@@ -1,12 +1,15 @@
 ' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
 ' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
 ' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
-'   busca <Table> [Col=value...]        the rows of <Table> its arguments select (checks: whether the
-'                                       record, period or code exists, and its state)
+'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...]
+'                                       the rows of <Table> its arguments select (checks: whether the
+'                                       record, period or code exists, and its state), and the values;
+'                                       (Col!=value: other values)
+'   por <Arg>: value = rule; ...        the rule the argument's value picks
 '   cuenta <Table> <Name> [sin <Col>] [Col=value...]
 '                                       one row, Name = how many rows its arguments (and the values)
 '                                       select, not counting those whose Col equals its argument
-'   suma <Header> <Lines> <Key>: Col = term [+|- term]..., ...
+'   suma <Header> <Lines> <Key>[=<LineKey>]: Col = term [+|- term]..., ...
 '                                       sets the columns of the selected header rows, in order, from
 '                                       its lines (those with the header's Key); a term is sum(Col) of
 '                                       the lines, iva(Col): Col by the company's IVA (opciones) / 100
@@ -22,7 +25,15 @@
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> it does not hold yet (Source's first column counts)
+'   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
+'                                       one row per value of the columns among the rows the
+'                                       arguments select, with the terms over the group's rows (a
+'                                       plain column: the first row's value)
+'   copialineas <Lines> <Key> <FromArg> <LineKey>
+'                                       copies the lines of document FromArg to document Key, with
+'                                       the next LineKey
 '   graba <Table>                       saves to <Table> as a save verb does
+' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
 Imports System.Globalization
@@ -40,21 +51,39 @@ Partial Public Class Interprete
         End If
         Dim texto As String = Nothing
         If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
+        ' por <Arg>: value = rule; value = rule; ...   the rule the argument's value picks (none: the
+        ' plain answer).
+        If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then
+            Dim dos1 As Integer = texto.IndexOf(":"c)
+            Dim elegido As Argumento = Arg(args, texto.Substring(4, dos1 - 4).Trim())
+            Dim valor As String = If(elegido Is Nothing, "", Convert.ToString(elegido.Valor, CultureInfo.InvariantCulture).Trim())
+            Dim casos = texto.Substring(dos1 + 1).Split(";"c).Select(Function(x) x.Split(New Char() {"="c}, 2)).Where(Function(x) x.Length = 2)
+            Dim caso = casos.FirstOrDefault(Function(x) String.Equals(x(0).Trim(), valor, StringComparison.OrdinalIgnoreCase))
+            If caso Is Nothing Then Return False
+            texto = caso(1).Trim()
+        End If
         Dim dos As Integer = texto.IndexOf(":"c)
         Dim cabeza() As String = If(dos >= 0, texto.Substring(0, dos), texto).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
         Dim cambios As List(Of String()) = Asignaciones(If(dos >= 0, texto.Substring(dos + 1), ""))
         Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1))
+        ' Arg>Col: the argument stands for that column here; -Arg: the argument selects nothing.
+        For Each w In cabeza.Skip(2)
+            Dim a As Argumento = Arg(args, w.TrimStart("-"c).Split(">"c)(0))
+            If a Is Nothing Then Continue For
+            If w.StartsWith("-") Then a.Nombre = Nothing
+            If w.Contains(">"c) Then a.Nombre = w.Split(">"c)(1)
+        Next
         Select Case cabeza(0).ToLowerInvariant()
             Case "busca"
                 Renombra(t, args)
-                Dim filas = Filtra(t, args).Where(Function(f) Fijos(cabeza, 2).All(Function(k) Valores.Iguales(Campo(f, k(0)), k(1), t.TipoDe(k(0))))).ToList()
+                Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2))).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
                 Renombra(t, args)
                 Dim sin As String = If(cabeza.Length > 4 AndAlso cabeza(3).ToLowerInvariant() = "sin", cabeza(4), Nothing)
                 Dim fuera As Argumento = args.FirstOrDefault(Function(a) sin IsNot Nothing AndAlso String.Equals(a.Nombre, sin, StringComparison.OrdinalIgnoreCase))
-                Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Fijos(cabeza, 3).All(Function(k) Valores.Iguales(Campo(f, k(0)), k(1), t.TipoDe(k(0))))).ToList()
+                Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 3))).ToList()
                 If fuera IsNot Nothing AndAlso Not Valores.Vacio(fuera.Nombre, fuera.Valor) Then filas = filas.Where(Function(f) Not Valores.Iguales(Campo(f, sin), fuera.Valor, t.TipoDe(sin))).ToList()
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = cabeza(2), .Tipo = "int"}}}
                 c.Filas.Add(New Object() {filas.Count})
@@ -64,7 +93,8 @@ Partial Public Class Interprete
                 Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
                 Dim filas = Selecciona(t, args, Nothing)
                 For Each f In filas
-                    Dim propias = lineas.Filas.Where(Function(l) Valores.Iguales(Campo(l, cabeza(3)), Campo(f, cabeza(3)), lineas.TipoDe(cabeza(3)))).ToList()
+                    Dim claves() As String = (cabeza(3) & "=" & cabeza(3)).Split("="c)
+                    Dim propias = lineas.Filas.Where(Function(l) Valores.Iguales(Campo(l, claves(1)), Campo(f, claves(0)), lineas.TipoDe(claves(1)))).ToList()
                     For Each x In cambios
                         t.AgregaColumna(x(0), "money")
                         f(x(0)) = Valores.Convierte(Expresion(x(1), f, propias), t.TipoDe(x(0)))
@@ -135,6 +165,44 @@ Partial Public Class Interprete
                 Next
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, clave))
                 If nuevas.Count > 0 Then Salidas(args, nuevas(0), clave)
+            Case "agrupa"
+                Renombra(t, args)
+                Dim grupo() As String = cabeza(2).Split(","c).Select(Function(x) x.Trim()).ToArray()
+                Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+                For Each n In grupo
+                    c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = t.TipoDe(n)})
+                Next
+                For Each x In cambios
+                    c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(EsColumna(x(1)), t.TipoDe(x(1)), "decimal")})
+                Next
+                Dim filas = Filtra(t, args)
+                For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
+                    Dim primera = g.First()
+                    Dim fila As New List(Of Object)
+                    For Each n In grupo
+                        fila.Add(Campo(primera, n))
+                    Next
+                    For Each x In cambios
+                        fila.Add(If(EsColumna(x(1)), Campo(primera, x(1)), CObj(Expresion(x(1), primera, g.ToList()))))
+                    Next
+                    c.Filas.Add(fila.ToArray())
+                Next
+                resp.Conjuntos.Add(c)
+            Case "copialineas"
+                ' copialineas <Lines> <Key> <FromArg> <LineKey>: the lines of the FromArg document, copied
+                ' to the Key document with new line numbers.
+                Dim hacia As Argumento = Arg(args, cabeza(2)), desde As Argumento = Arg(args, cabeza(3))
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                If hacia IsNot Nothing AndAlso desde IsNot Nothing AndAlso Not Valores.Vacio(cabeza(2), desde.Valor) AndAlso Not Valores.Vacio(cabeza(2), hacia.Valor) Then
+                    For Each l In t.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(2)), desde.Valor, t.TipoDe(cabeza(2)))).ToList()
+                        Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                        copia(cabeza(2)) = Valores.Convierte(hacia.Valor, t.TipoDe(cabeza(2)))
+                        copia(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
+                        t.Filas.Add(copia)
+                        nuevas.Add(copia)
+                    Next
+                End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Case "graba"
                 Renombra(t, args)
                 Dim clave As String = Nothing
@@ -147,6 +215,12 @@ Partial Public Class Interprete
                 Return False
         End Select
         Return True
+    End Function
+
+    ' The row has each Col=value (Col!=value: has not).
+    Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String())) As Boolean
+        Return fijos.All(Function(k) If(k(0).EndsWith("!"), Not Valores.Iguales(Campo(f, k(0).TrimEnd("!"c)), k(1), t.TipoDe(k(0).TrimEnd("!"c))),
+            Valores.Iguales(Campo(f, k(0)), k(1), t.TipoDe(k(0)))))
     End Function
 
     ' "Col=value" words of a rule's head from the given position on (other words are skipped).
@@ -252,6 +326,13 @@ Partial Public Class Interprete
             total += signo * v
         Next
         Return total
+    End Function
+
+    ' A term that is a plain column name (its value is taken as it is).
+    Private Function EsColumna(ByVal termino As String) As Boolean
+        Dim d As Decimal
+        Return System.Text.RegularExpressions.Regex.IsMatch(termino.Trim(), "^[A-Za-z_][A-Za-z0-9_]*$") AndAlso
+            Not Decimal.TryParse(termino, NumberStyles.Float, CultureInfo.InvariantCulture, d)
     End Function
 
     Private Function ANumero(ByVal v As Object) As Decimal
