@@ -176,4 +176,47 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' Searches through a procedure named for other rows: "Credito Clientes" (the universal search)
+    ' lists a customer saved in Personas; "Un Permiso y sus Usuarios" lists the menu's options and
+    ' each user's rights on the chosen one.
+    <Fact>
+    Public Sub Busquedas_CreditoClientesYPermisosDeUnaOpcion()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = ""
+            Using e As New FormEPersonas
+                e.Show()
+                e.TxtRut.Text = "77.555.444-3"
+                e.TxtRazonSocial.Text = "Inmobiliaria Cordillera"
+                e.TxtNombre.Text = "Cordillera"
+                e.CheckBCliente.Checked = True
+                e.ButtonGrabar.PerformClick()
+            End Using
+            Using b As New FormBuscadorUniversal
+                b.ztipo = "CCLI"
+                b.Show()
+                Dim r = Filas(b.DGVBuscar)
+                Assert.Contains(r, Function(x) CStr(x.Cells("RazonSocial").Value) = "Inmobiliaria Cordillera")
+                Assert.DoesNotContain(r, Function(x) CStr(x.Cells("Cliente").Value) <> "Si")
+            End Using
+
+            Using p As New FormEPermisosUsuarios
+                p.Show()
+                p.ListMenu.SelectedIndex = 2
+                Dim opciones = Filas(p.DGMenu)
+                Assert.Contains(opciones, Function(x) CStr(x.Cells(0).Value) = "B1")
+                Assert.All(opciones, Sub(x) Assert.StartsWith("B", CStr(x.Cells(0).Value)))
+                Dim b1 = opciones.First(Function(x) CStr(x.Cells(0).Value) = "B1")
+                p.DGMenu.CurrentCell = b1.Cells(1)
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                    Invoke(p.DGMenu, {New DataGridViewCellEventArgs(1, b1.Index)})
+                Dim admin = Filas(p.DGVOpciones).Single(Function(x) CStr(x.Cells(1).Value) = "ADMIN")
+                Assert.Equal("Permitido", CStr(admin.Cells("Ver").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
