@@ -4,7 +4,7 @@
 '   busca <Table> [Col=value...] [Arg>Col...] [-Arg...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
-'                                       (Col!=value: other values)
+'                                       (Col!=value: other values; value @Arg: the argument's)
 '   por <Arg>: value = rule; ...        the rule the argument's value picks
 '   cuenta <Table> <Name> [sin <Col>] [Col=value...]
 '                                       one row, Name = how many rows its arguments (and the values)
@@ -76,14 +76,14 @@ Partial Public Class Interprete
         Select Case cabeza(0).ToLowerInvariant()
             Case "busca"
                 Renombra(t, args)
-                Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2))).ToList()
+                Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
                 Renombra(t, args)
                 Dim sin As String = If(cabeza.Length > 4 AndAlso cabeza(3).ToLowerInvariant() = "sin", cabeza(4), Nothing)
                 Dim fuera As Argumento = args.FirstOrDefault(Function(a) sin IsNot Nothing AndAlso String.Equals(a.Nombre, sin, StringComparison.OrdinalIgnoreCase))
-                Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 3))).ToList()
+                Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 3), args)).ToList()
                 If fuera IsNot Nothing AndAlso Not Valores.Vacio(fuera.Nombre, fuera.Valor) Then filas = filas.Where(Function(f) Not Valores.Iguales(Campo(f, sin), fuera.Valor, t.TipoDe(sin))).ToList()
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = cabeza(2), .Tipo = "int"}}}
                 c.Filas.Add(New Object() {filas.Count})
@@ -218,9 +218,14 @@ Partial Public Class Interprete
     End Function
 
     ' The row has each Col=value (Col!=value: has not).
-    Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String())) As Boolean
-        Return fijos.All(Function(k) If(k(0).EndsWith("!"), Not Valores.Iguales(Campo(f, k(0).TrimEnd("!"c)), k(1), t.TipoDe(k(0).TrimEnd("!"c))),
-            Valores.Iguales(Campo(f, k(0)), k(1), t.TipoDe(k(0)))))
+    ' A value @Arg is that argument's.
+    Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
+        For Each k In fijos
+            Dim col As String = k(0).TrimEnd("!"c)
+            Dim v As Object = ValorDe(k(1), args)
+            If Valores.Iguales(Campo(f, col), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
+        Next
+        Return True
     End Function
 
     ' "Col=value" words of a rule's head from the given position on (other words are skipped).
