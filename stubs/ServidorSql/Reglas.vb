@@ -20,8 +20,9 @@
 '                                       @param(3 Col, 4 Col...) = value sets the column the argument
 '                                       names by number; @Out = Si/No answers the output parameter
 '                                       Si when a row was set, else No
-'   copia <Table> <Key> [<Lines> <LineKey>]
+'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>]
 '                                       copies the selected rows with the next Key, and their lines
+'                                       (those whose LinesKey is the row's Key) with the next LineKey
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> it does not hold yet (Source's first column counts)
@@ -145,7 +146,8 @@ Partial Public Class Interprete
                     Return True
                 End If
                 Renombra(t, args)
-                Dim clave As String = cabeza(2)
+                Dim claves() As String = (cabeza(2) & "=" & cabeza(2)).Split("="c)
+                Dim clave As String = claves(0), enlace As String = claves(1)
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
                 For Each f In Selecciona(t, args, Nothing)
                     Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
@@ -155,9 +157,9 @@ Partial Public Class Interprete
                     If cabeza.Length > 4 Then
                         Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3))
                         Dim claveLinea As String = cabeza(4)
-                        For Each l In lineas.Filas.Where(Function(y) Valores.Iguales(Campo(y, clave), f(clave), lineas.TipoDe(clave))).ToList()
+                        For Each l In lineas.Filas.Where(Function(y) Valores.Iguales(Campo(y, enlace), f(clave), lineas.TipoDe(enlace))).ToList()
                             Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
-                            copia(clave) = nueva(clave)
+                            copia(enlace) = nueva(clave)
                             copia(claveLinea) = Valores.Convierte(lineas.SiguienteNumero(claveLinea), lineas.TipoDe(claveLinea))
                             lineas.Filas.Add(copia)
                         Next
