@@ -177,7 +177,8 @@ Partial Public Class Interprete
                 For Each x In cambios
                     c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(EsColumna(x(1)), t.TipoDe(x(1)), "decimal")})
                 Next
-                Dim filas = Filtra(t, args)
+                ' With arguments, only the rows they select (none when none selects); without, all.
+                Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, Nothing), t.Filas.ToList())
                 For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)
