@@ -14,6 +14,8 @@ Public Class ReglasTests
     Public Sub Periodo_AbreVouchersYUnVoucherSuma()
         Iniciar()
         Using d As New Dialogos
+            ' A seed may hold the month's period already; then both saves are refused.
+            Dim yaHabia As Boolean = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha)) <> ""
             For vez As Integer = 1 To 2
                 VELTEVIK_AccionActual = "Nuevo"
                 VELTEVIK_LlaveActual = 0
@@ -22,7 +24,8 @@ Public Class ReglasTests
                     p.ButtonGrabar.PerformClick()
                 End Using
             Next
-            Assert.Equal(New String() {"MessageBoxForm: Periodo ya existe."}, d.Vistos.ToArray())
+            Assert.Equal(Enumerable.Repeat("MessageBoxForm: Periodo ya existe.", If(yaHabia, 2, 1)), d.Vistos)
+            Assert.Equal("Abierto", Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha)))
 
             d.Vistos.Clear()
             Dim m As New FormMenuPpal
@@ -46,6 +49,7 @@ Public Class ReglasTests
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
             VELTEVIK_LlaveActual2 = "Editable"
+            Dim id As String
             Using v As New FormEContMov
                 v.Show()
                 v.ComboTipoMovto.Text = aTipoMovto(0)
@@ -55,9 +59,10 @@ Public Class ReglasTests
                 Assert.Equal(2, Filas(v.DGVCuentas).Count)
                 Assert.Equal(1500.0, CDbl(v.TxtTotalDebe.Text))
                 Assert.Equal(1500.0, CDbl(v.TxtTotalHaber.Text))
+                id = v.TxtIdMovto.Text
             End Using
             b.ButtonBuscar.PerformClick()
-            Dim r = Filas(b.DGVBuscar).Single()
+            Dim r = Filas(b.DGVBuscar).Single(Function(x) CStr(x.Cells("IdMovto").Value) = id)
             Assert.Equal(1500.0, CDbl(r.Cells("totaldebe").Value))
             Assert.Equal(1500.0, CDbl(r.Cells("totalhaber").Value))
             b.Close()
