@@ -57,10 +57,10 @@ Public Class Almacen
     Public AliasColumna As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
     Public ParametrosProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Public SiguienteProc As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
-    ' Per procedure, the rule it follows (Reglas.vb).
-    Public ReglasProc As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
+    ' Per procedure, the rule it follows (Reglas.vb).
+    Public ReglasProc As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     ' The program reads its admin_* tables through both the admin connection and the client's own
     ' one (TORVEREX_admin_usuarios_Inicio, admin_Usuarios from Abre_Coneccion), so they live in the
@@ -95,9 +95,9 @@ Public Class Almacen
     '                alias <Table>: param=Col, ...            (a procedure parameter that stands for a column)
     '                parametros <Procedure>: Col, Col, ...    (what each argument of an exec stands for, in order; blank: none)
     '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
-    '                regla <Procedure>: <rule> ...           (the rule of a procedure: see Reglas.vb)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
+    ' Rules:         regla <Procedure>: <rule> ...            (the rule of a procedure: see Reglas.vb)
     Public Sub CargaEsquema(ByVal ruta As String)
         For Each linea In File.ReadAllLines(ruta)
             Dim l As String = linea.Trim()
@@ -124,14 +124,14 @@ Public Class Almacen
                     Else
                         AliasTabla(cabeza(1)) = resto.Trim()
                     End If
-                Case "regla"
-                    ReglasProc(cabeza(1)) = resto.Trim()
                 Case "parametros"
                     ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
                 Case "siguiente"
                     Dim p() As String = resto.Split("="c)
                     Dim destino() As String = p(1).Trim().Split("."c)
                     SiguienteProc(cabeza(1)) = New String() {p(0).Trim(), destino(0), destino(1)}
+                Case "regla"
+                    ReglasProc(cabeza(1)) = resto.Trim()
                 Case "tabla", "proc"
                     Dim destino = If(cabeza(0).ToLowerInvariant() = "tabla", ColumnasTabla, ColumnasProc)
                     Dim cols As List(Of String()) = Nothing
