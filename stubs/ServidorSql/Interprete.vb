@@ -405,6 +405,9 @@ Partial Public Class Interprete
             If VerbosGrabar.Any(Function(v) verbo.StartsWith(v)) Then clase = "grabar"
             If verbo = "ver" OrElse VerbosBuscar.Any(Function(v) verbo.StartsWith(v)) Then clase = "buscar"
             If VerbosBorrar.Any(Function(v) verbo.StartsWith(v)) Then clase = "borrar"
+            ' An Importar whose result the schema lists (TORVEREX_VITesoreriaDetPago_Importar) reads
+            ' the rows its arguments select: those the program saved to be imported.
+            If verbo = "importar" AndAlso Almacen.ColumnasProc.ContainsKey(nombre) Then clase = "buscar"
         End If
         ' A procedure the schema gives a rule (Reglas.vb) follows it, whatever its verb.
         If Regla(nombre, args, resp) Then Return
@@ -504,6 +507,12 @@ Partial Public Class Interprete
         For Each a In nombrados
             fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
         Next
+        ' A save that does not pass the table's declared key numbers it, as an INSERT does
+        ' (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that Id).
+        If declarada IsNot Nothing AndAlso ids.Count = 0 AndAlso Valores.Vacio(declarada, Campo(fila, declarada)) Then
+            fila(declarada) = Valores.Convierte(t.SiguienteNumero(declarada), t.TipoDe(declarada))
+            clave = declarada
+        End If
         Return fila
     End Function
 
