@@ -33,6 +33,8 @@
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
 '                                       copies the lines of document FromArg to document Key, with
 '                                       the next LineKey
+'   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
+'                                       line moved by 3 passes its neighbour)
 '   graba <Table>                       saves to <Table> as a save verb does
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
@@ -206,6 +208,14 @@ Partial Public Class Interprete
                     Next
                 End If
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+            Case "ordena"
+                ' ordena <Table> <Col>: the selected rows renumbered 1, 3, 5... in their Col order.
+                Renombra(t, args)
+                Dim filas = Selecciona(t, args, Nothing).OrderBy(Function(f) ANumero(Campo(f, cabeza(2)))).ToList()
+                For i As Integer = 0 To filas.Count - 1
+                    filas(i)(cabeza(2)) = Valores.Convierte(1 + 2 * i, t.TipoDe(cabeza(2)))
+                Next
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = filas.Count})
             Case "graba"
                 Renombra(t, args)
                 Dim clave As String = Nothing
