@@ -3,7 +3,7 @@ Partial Public Class FormVIAdminE
 
     'Evento que limpia la Memoria de Variables del Sistema
 
-    Private Sub FormVICotizacionE_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormVICotizacionE_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Stored before ClearMemory is called so the record id is kept. Val gives 0 for empty or
         ' non-numeric text.
         VELTEVIK_varnum1 = Val(TxtIdAdmin.Text)
@@ -11,7 +11,7 @@ Partial Public Class FormVIAdminE
     End Sub
 
     'Formulario Carga
-    Private Sub FormVICotizacionE_Load_1(sender As System.Object, e As System.EventArgs)
+    Private Sub FormVICotizacionE_Load_1(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Copies the caller's shared VELTEVIK_ values into this form before anything else runs, because
         ' the reset, the loads and the mode choice below all read them.
         MOD_AccionActual = VELTEVIK_AccionActual

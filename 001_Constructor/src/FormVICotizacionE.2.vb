@@ -9,7 +9,7 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class FormVICotizacionE
     Inherits System.Windows.Forms.Form
 
-    Private Sub FormVICotizacionE_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormVICotizacionE_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Leaves the quote id in VELTEVIK_varnum1 after closing. It is 0 for an unsaved quote or
         ' non-numeric text.
         VELTEVIK_varnum1 = Val(TxtIdCot.Text)
@@ -17,7 +17,7 @@ Partial Public Class FormVICotizacionE
 
     End Sub
 
-    Private Sub FormVICotizacionE_Load_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormVICotizacionE_Load_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The session values are copied before anything else because Llena_Campos decides whether
         ' to load a quote from TxtIdCot.
