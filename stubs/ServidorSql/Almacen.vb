@@ -71,6 +71,8 @@ Public Class Almacen
     Public NumeraTabla As New Dictionary(Of String, Dictionary(Of String, List(Of String)))(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
+    ' Per procedure, the rule it follows (Reglas.vb).
+    Public ReglasProc As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     ' The program reads its admin_* tables through both the admin connection and the client's own
     ' one (TORVEREX_admin_usuarios_Inicio, admin_Usuarios from Abre_Coneccion), so they live in the
@@ -129,6 +131,7 @@ Public Class Almacen
     '                control <Kind>: <Table>.Col              (what TORVEREX_CONTROL_ELIMINA's @Tipo names)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
+    ' Rules:         regla <Procedure>: <rule> ...            (the rule of a procedure: see Reglas.vb)
     Public Sub CargaEsquema(ByVal ruta As String)
         For Each linea In File.ReadAllLines(ruta)
             Dim l As String = linea.Trim()
@@ -183,6 +186,8 @@ Public Class Almacen
                     Dim p() As String = resto.Split("="c)
                     Dim destino() As String = p(1).Trim().Split("."c)
                     SiguienteProc(cabeza(1)) = New String() {p(0).Trim(), destino(0), destino(1)}
+                Case "regla"
+                    ReglasProc(cabeza(1)) = resto.Trim()
                 Case "tabla", "proc"
                     Dim destino = If(cabeza(0).ToLowerInvariant() = "tabla", ColumnasTabla, ColumnasProc)
                     Dim cols As List(Of String()) = Nothing
