@@ -501,8 +501,9 @@ Partial Public Class Interprete
                                                      End Function)).ToList()
     End Function
 
+    ' 0, as a number or as the text "0" (FormBContMov sends an empty voucher number as "0").
     Private Shared Function EsCero(ByVal v As Object) As Boolean
-        Return Valores.EsNumero(v) AndAlso Convert.ToDecimal(v) = 0D
+        Return Valores.EsNumero(v) AndAlso Convert.ToDecimal(v) = 0D OrElse TypeOf v Is String AndAlso CStr(v).Trim() = "0"
     End Function
 
     ' The client and company (and the work) every row of a company carries.

@@ -120,22 +120,22 @@ Public Class RegistrosTests
             VELTEVIK_AccionActual = "Buscar"
             Using f As New FormEPlanCuenta
                 f.Show()
-                For Each c In {New String() {"2101", "Proveedores"}, New String() {"9901", "Cuenta sin uso"}}
+                For Each c In {New String() {"4101", "Ventas"}, New String() {"9901", "Cuenta sin uso"}}
                     f.ButtonNuevo.PerformClick()
                     f.TxtCuenta.Text = c(0)
                     f.TxtNombre.Text = c(1)
                     f.ButtonGrabar.PerformClick()
                 Next
-                f.TxtCuentaB.Text = "21"
+                f.TxtCuentaB.Text = "41"
                 f.ButtonBuscar.PerformClick()
-                Assert.Equal(New String() {"2101"}, Textos(f.DGVBuscar, "Cuenta").ToArray())
+                Assert.Equal(New String() {"4101"}, Textos(f.DGVBuscar, "Cuenta").ToArray())
 
                 f.TxtCuentaB.Text = ""
                 f.ButtonBuscar.PerformClick()
                 f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).First(Function(r) CStr(r.Cells("Cuenta").Value) = "9901").Cells("Cuenta")
                 f.ButtonEliminar.PerformClick()
                 Assert.DoesNotContain("9901", Textos(f.DGVBuscar, "Cuenta"))
-                Assert.Contains("2101", Textos(f.DGVBuscar, "Cuenta"))
+                Assert.Contains("4101", Textos(f.DGVBuscar, "Cuenta"))
             End Using
             Assert.Equal(New String() {"MessageBoxForm"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
         End Using
