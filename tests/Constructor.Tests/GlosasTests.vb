@@ -14,7 +14,7 @@ Public Class GlosasTests
     End Function
 
     Private Shared Function Nombres(ByVal f As FormBGlosas) As List(Of String)
-        Return f.DGVBuscar.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("Nombre").Value)).ToList()
+        Return Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("Nombre").Value)).ToList()
     End Function
 
     <Fact>

@@ -27,7 +27,7 @@ Public Class PersonasTests
                 b.Show()
                 b.TxtRut.Text = "76.123.456-7"
                 b.ButtonBuscar.PerformClick()
-                Dim filas = b.DGVBuscar.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
+                Dim filas = Sesion.Filas(b.DGVBuscar)
                 Assert.Single(filas)
                 Assert.Equal("Constructora Andina Ltda.", CStr(filas(0).Cells("RazonSocial").Value))
             End Using

@@ -12,7 +12,7 @@ Public Class PlanOKTests
         f.Tab.SelectedTab = f.TabPageVI
         f.TxtCodProy.Text = "7"
         f.BuscartesoreriaB.PerformClick()
-        Return f.DGVTesoVI.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
+        Return Filas(f.DGVTesoVI)
     End Function
 
     <Fact>

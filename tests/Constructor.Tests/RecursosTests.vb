@@ -39,7 +39,7 @@ Public Class RecursosTests
                 b.Show()
                 b.TxtIdRec.Text = "REC-T01"
                 b.ButtonBuscar.PerformClick()
-                Dim filas = b.DGVBuscar.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
+                Dim filas = Sesion.Filas(b.DGVBuscar)
                 Assert.Single(filas)
                 Assert.Equal("Cemento Especial 25 kg", CStr(filas(0).Cells("Nombre").Value))
                 Assert.Empty(d.Vistos)

@@ -5,10 +5,6 @@ Imports Constructor
 ' free-text searches, mode parameters and the "may delete" check.
 Public Class RegistrosTests
 
-    Private Shared Function Filas(ByVal g As DataGridView) As List(Of DataGridViewRow)
-        Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
-    End Function
-
     Private Shared Function Textos(ByVal g As DataGridView, ByVal col As String) As List(Of String)
         Return Filas(g).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
     End Function

@@ -4,10 +4,6 @@ Imports Constructor
 ' period check, the sums of a document's lines, the password change, the profiles' rights rows.
 Public Class ReglasTests
 
-    Private Shared Function Filas(ByVal g As DataGridView) As List(Of DataGridViewRow)
-        Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
-    End Function
-
     ' Periodos Contables: the current month's period is created, a second one is refused; then the
     ' Vouchers entry opens and a two-line voucher is saved and listed with its totals.
     <Fact>

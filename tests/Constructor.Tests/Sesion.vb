@@ -25,6 +25,11 @@ Public Module Sesion
         Return p
     End Function
 
+    ''' <summary>The rows of a grid, without the line for a new row.</summary>
+    Public Function Filas(ByVal g As DataGridView) As List(Of DataGridViewRow)
+        Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
+    End Function
+
     ''' <summary>Signs in and chooses the company and work once for the tests that need a session.</summary>
     Public Sub Iniciar()
         If VELTEVIK_Obra <> "" Then Return
