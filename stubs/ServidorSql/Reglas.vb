@@ -224,6 +224,45 @@ Partial Public Class Interprete
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
                 Salidas(args, fila, clave)
+            Case "duplica"
+                ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
+                ' NewArg argument gives (Key), with the next Number; none when that code is empty.
+                Renombra(t, args)
+                Dim nuevo As Argumento = Arg(args, cabeza(3))
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                If nuevo IsNot Nothing AndAlso Not Valores.Vacio(cabeza(2), nuevo.Valor) Then
+                    nuevo.Nombre = Nothing
+                    For Each f In Selecciona(t, args, Nothing)
+                        Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                        nueva(cabeza(2)) = Valores.Convierte(nuevo.Valor, t.TipoDe(cabeza(2)))
+                        If cabeza.Length > 4 Then nueva(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
+                        nuevas.Add(nueva)
+                    Next
+                    t.Filas.AddRange(nuevas)
+                End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, cabeza(2)))
+            Case "copiadoc"
+                ' copiadoc <Lines> <Key> <FromArg> <LineKey> [<Lines> <LineKey>]...: as copialineas, for
+                ' each of the tables of a document (its areas, lines, analysis...), all linked by Key.
+                Dim hacia As Argumento = Arg(args, cabeza(2)), desde As Argumento = Arg(args, cabeza(3))
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                If hacia IsNot Nothing AndAlso desde IsNot Nothing AndAlso Not Valores.Vacio(cabeza(2), desde.Valor) AndAlso Not Valores.Vacio(cabeza(2), hacia.Valor) Then
+                    Dim pares As New List(Of String()) From {New String() {cabeza(1), cabeza(4)}}
+                    For k As Integer = 5 To cabeza.Length - 2 Step 2
+                        pares.Add(New String() {cabeza(k), cabeza(k + 1)})
+                    Next
+                    For Each par In pares
+                        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, par(0))
+                        For Each l In lineas.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(2)), desde.Valor, lineas.TipoDe(cabeza(2)))).ToList()
+                            Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                            copia(cabeza(2)) = Valores.Convierte(hacia.Valor, lineas.TipoDe(cabeza(2)))
+                            copia(par(1)) = Valores.Convierte(lineas.SiguienteNumero(par(1)), lineas.TipoDe(par(1)))
+                            lineas.Filas.Add(copia)
+                            If lineas Is t Then nuevas.Add(copia)
+                        Next
+                    Next
+                End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Case Else
                 Return False
         End Select
