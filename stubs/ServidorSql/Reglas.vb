@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
+﻿' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
 ' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
 ' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
 '   busca <Table> [Col=value...] [Arg>Col...] [-Arg...]
@@ -235,11 +235,28 @@ Partial Public Class Interprete
                     For Each f In Selecciona(t, args, Nothing)
                         Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                         nueva(cabeza(2)) = Valores.Convierte(nuevo.Valor, t.TipoDe(cabeza(2)))
-                        If cabeza.Length > 4 Then nueva(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
+                        If cabeza.Length > 4 AndAlso Not cabeza(4).Contains(">"c) AndAlso Not cabeza(4).StartsWith("-") Then nueva(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
                         nuevas.Add(nueva)
                     Next
                     t.Filas.AddRange(nuevas)
                 End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, cabeza(2)))
+            Case "repite"
+                ' repite <Table> <Key> <TimesArg>: the selected row copied as many times as the
+                ' argument says, each copy with the next Key.
+                Renombra(t, args)
+                Dim veces As Argumento = Arg(args, cabeza(3))
+                Dim cuantas As Integer = If(veces Is Nothing, 0, CInt(ANumero(veces.Valor)))
+                If veces IsNot Nothing Then veces.Nombre = Nothing
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                For Each f In Selecciona(t, args, Nothing)
+                    For k As Integer = 1 To cuantas
+                        Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                        nueva(cabeza(2)) = Valores.Convierte(t.SiguienteNumero(cabeza(2)), t.TipoDe(cabeza(2)))
+                        t.Filas.Add(nueva)
+                        nuevas.Add(nueva)
+                    Next
+                Next
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, cabeza(2)))
             Case "copiadoc"
                 ' copiadoc <Lines> <Key> <FromArg> <LineKey> [<Lines> <LineKey>]...: as copialineas, for
