@@ -16,7 +16,7 @@ Partial Public Class FormEContPagoM
     Private Sub FormEContPagoM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblRut.Text = VELTEVIK_NombreID
         'Columna en grilla
-        DGVBuscar.Columns.Item("rut1").HeaderText = VELTEVIK_NombreID
+        DGVBuscar.Columns.Item("Rut1").HeaderText = VELTEVIK_NombreID
 
         'Año
         TxtAno.Text = Year(VELTEVIK_Fecha)
