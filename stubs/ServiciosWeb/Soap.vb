@@ -470,6 +470,10 @@ Module Soap
     ''' </summary>
     Private Sub GetConfig(ByVal ctx As HttpListenerContext, ByVal p As Peticion, ByVal certificado As Boolean)
         Dim d As Dictionary(Of String, String) = LeerConfig(p)
+        ' The settings the service keeps (RegDatosIntercambio, UploadCert) are answered blank while unset.
+        For Each k As String In {"ESTADODTE_USER", "ESTADODTE_HOST", "ESTADODTE_PORT", "ESTADODTE_HOST_POP", "ESTADODTE_PORT_POP", "ESTADODTE_TLS/SSL", "ESTADODTE_PASSWORD", "RUTA_CERTIFICADO", "CLAVE_CERTIFICADO"}
+            If Not certificado AndAlso Not d.ContainsKey(k) Then d(k) = ""
+        Next
         If certificado AndAlso Not d.ContainsKey("Emision") Then
             Resultado(ctx, p, "01", "No hay certificado cargado", "")
             Return
