@@ -224,6 +224,23 @@ Partial Public Class Interprete
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
                 Salidas(args, fila, clave)
+            Case "antes"
+                ' antes <Table> <Col> <Arg> [Col=value...]: the rows the other arguments select whose
+                ' date Col is before the Arg's date (the orders past their due date at that day).
+                Renombra(t, args)
+                Dim limite As Argumento = Arg(args, cabeza(3))
+                Dim dia As Object = If(limite Is Nothing, Nothing, Valores.Convierte(limite.Valor, "datetime"))
+                Dim filas = Filtra(t, args.Where(Function(a) a IsNot limite).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 4), args) AndAlso dia IsNot Nothing AndAlso
+                    Valores.Convierte(Campo(f, cabeza(2)), "datetime") IsNot Nothing AndAlso CDate(Valores.Convierte(Campo(f, cabeza(2)), "datetime")) < CDate(dia)).ToList()
+                resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+            Case "borra"
+                ' borra <Table>: deletes the rows the arguments select (none when none selects).
+                Renombra(t, args)
+                Dim filas = Selecciona(t, args, Nothing)
+                For Each f In filas
+                    t.Filas.Remove(f)
+                Next
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case Else
                 Return False
         End Select
