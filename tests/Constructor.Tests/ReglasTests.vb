@@ -224,4 +224,28 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' Ordenes de Compra Vencidas: of the work's orders, those due before the chosen day and not
+    ' closed.
+    <Fact>
+    Public Sub OrdenesVencidas_LasPendientesYaVencidas()
+        Iniciar()
+        Abre_Coneccion(False)
+        For Each o In {New With {.Id = 911, .Dias = -5, .Estado = "Pendiente"}, New With {.Id = 912, .Dias = 5, .Estado = "Pendiente"},
+                       New With {.Id = 913, .Dias = -5, .Estado = "Terminado"}}
+            Dim cmd As New SqlClient.SqlCommand("insert into compoccabeza (Cliente, Empresa, Obra, IdOCabeza, FechaVence, EstadoOC) values (@c, @e, @o, @id, @f, @s)", Conn)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+            cmd.Parameters.AddWithValue("@id", o.Id)
+            cmd.Parameters.AddWithValue("@f", Today.AddDays(o.Dias))
+            cmd.Parameters.AddWithValue("@s", o.Estado)
+            cmd.ExecuteNonQuery()
+        Next
+        Cierra_Coneccion()
+        Using f As New FormEOCVencidas
+            f.Show()
+            Assert.Equal({911L}, Filas(f.DGVBuscar).Select(Function(r) CLng(r.Cells("IdOCabeza").Value)).Where(Function(x) x > 910).ToArray())
+        End Using
+    End Sub
+
 End Class
