@@ -224,6 +224,15 @@ Partial Public Class Interprete
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
                 Salidas(args, fila, clave)
+            Case "borra"
+                ' borra <Table>: deletes the rows the arguments select (none when none selects), as
+                ' an Eliminar does for a name without its table apart (TORVEREX_mobrasCalendarioEliminar).
+                Renombra(t, args)
+                Dim filas = Selecciona(t, args, Nothing)
+                For Each f In filas
+                    t.Filas.Remove(f)
+                Next
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case Else
                 Return False
         End Select
