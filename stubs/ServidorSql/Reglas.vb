@@ -290,7 +290,9 @@ Partial Public Class Interprete
                     Valores.Convierte(Campo(f, cabeza(2)), "datetime") IsNot Nothing AndAlso CDate(Valores.Convierte(Campo(f, cabeza(2)), "datetime")) < CDate(dia)).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
             Case "borra"
-                ' borra <Table>: deletes the rows the arguments select (none when none selects).
+                ' borra <Table>: deletes the rows the arguments select (none when none selects), as
+                ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
+                ' TORVEREX_mobrasCalendarioEliminar).
                 Renombra(t, args)
                 Dim filas = Selecciona(t, args, Nothing)
                 For Each f In filas
