@@ -393,6 +393,8 @@ Partial Public Class Interprete
             For Each sufijo In {"Act", "Out"}
                 If Not fila.ContainsKey(col) AndAlso col.Length > sufijo.Length AndAlso col.EndsWith(sufijo, StringComparison.OrdinalIgnoreCase) Then col = col.Substring(0, col.Length - sufijo.Length)
             Next
+            ' A result code (@Result...) that names no column answers 0, the callers' "done", as after a save.
+            If Not fila.ContainsKey(col) AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then a.Par.Valor = 0 : Continue For
             If Not fila.ContainsKey(col) AndAlso clave IsNot Nothing Then col = clave
             If fila.ContainsKey(col) Then a.Par.Valor = fila(col)
         Next
