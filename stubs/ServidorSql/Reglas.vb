@@ -224,6 +224,10 @@ Partial Public Class Interprete
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
                 Salidas(args, fila, clave)
+                ' A result code (@Result...) that names no column answers 0, the callers' "done", as after a save.
+                For Each a In args.Where(Function(x) x.Salida AndAlso x.Par IsNot Nothing AndAlso x.Nombre IsNot Nothing AndAlso x.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) AndAlso Not fila.ContainsKey(x.Nombre))
+                    a.Par.Valor = 0
+                Next
             Case "duplica"
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
                 ' NewArg argument gives (Key), with the next Number; none when that code is empty.
@@ -393,8 +397,6 @@ Partial Public Class Interprete
             For Each sufijo In {"Act", "Out"}
                 If Not fila.ContainsKey(col) AndAlso col.Length > sufijo.Length AndAlso col.EndsWith(sufijo, StringComparison.OrdinalIgnoreCase) Then col = col.Substring(0, col.Length - sufijo.Length)
             Next
-            ' A result code (@Result...) that names no column answers 0, the callers' "done", as after a save.
-            If Not fila.ContainsKey(col) AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then a.Par.Valor = 0 : Continue For
             If Not fila.ContainsKey(col) AndAlso clave IsNot Nothing Then col = clave
             If fila.ContainsKey(col) Then a.Par.Valor = fila(col)
         Next
