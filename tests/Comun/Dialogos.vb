@@ -9,6 +9,7 @@ Public NotInheritable Class Dialogos
 
     Private ReadOnly reloj As New Timer With {.Interval = 100}
     Private ReadOnly previos As New HashSet(Of Form)
+    Private ReadOnly aceptados As New HashSet(Of FileDialog)
     Public ReadOnly Vistos As New List(Of String)
     ''' <summary>Called with each window just before it is closed, so a test can read its fields.</summary>
     Public AlVer As Action(Of Form)
@@ -41,8 +42,12 @@ Public NotInheritable Class Dialogos
         Dim duenio As FieldInfo = f.GetType().GetField("owner", campos)
         Dim dialogo As FileDialog = If(duenio Is Nothing, Nothing, TryCast(duenio.GetValue(f), FileDialog))
         If dialogo Is Nothing Then Return False
+        ' Once a dialog: a dialog that stays open after its button (a message it showed) is closed.
+        If Not aceptados.Add(dialogo) Then Return False
         CType(GetType(FileDialog).GetField("fileNameComboBox", campos).GetValue(dialogo), ComboBox).Text = Archivo
-        CType(GetType(FileDialog).GetField("openSaveButton", campos).GetValue(dialogo), Button).PerformClick()
+        ' Clicked after this tick, so that a message the dialog shows is closed by a later tick.
+        Dim boton As Button = CType(GetType(FileDialog).GetField("openSaveButton", campos).GetValue(dialogo), Button)
+        f.BeginInvoke(New MethodInvoker(AddressOf boton.PerformClick))
         Return True
     End Function
 
