@@ -435,13 +435,7 @@ Partial Public Class Interprete
 
         Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, tabla)
         ' A parameter the schema gives another column name in this table stands for that column.
-        Dim nombres As Dictionary(Of String, String) = Nothing
-        If Almacen.AliasColumna.TryGetValue(t.Nombre, nombres) Then
-            For Each a In args
-                Dim col As String = Nothing
-                If a.Nombre IsNot Nothing AndAlso nombres.TryGetValue(a.Nombre, col) Then a.Nombre = col
-            Next
-        End If
+        Renombra(t, args)
         Select Case clase
             Case "buscar"
                 resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, verbo), Nothing))
@@ -461,21 +455,27 @@ Partial Public Class Interprete
                 If args.Any(Function(a) a.Salida) Then hecho = New Conjunto With {.Cuenta = 1}
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
-                ' Output parameters come back with the saved row's value: <Column>Act or
-                ' <Column>Out (the program's way of reading back a key or number) that column,
-                ' else the column of their own name; a result code (@Result...) 0, the callers'
-                ' "done"; any other number the saved key. None comes back NULL.
-                For Each a In args
-                    If Not a.Salida OrElse a.Nombre Is Nothing OrElse a.Par Is Nothing Then Continue For
-                    Dim col As String = ColumnaDeSalida(a.Nombre, fila, nombres)
-                    Dim v As Object = Nothing
-                    If col IsNot Nothing Then v = Valores.Convierte(fila(col), If(a.Par.Tipo, "nvarchar"))
-                    If v Is Nothing AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then v = 0
-                    If v Is Nothing AndAlso clave IsNot Nothing Then v = Valores.Convierte(Campo(fila, clave), If(a.Par.Tipo, "nvarchar"))
-                    If v Is Nothing Then v = If(Valores.EsTipoNumero(a.Par.Tipo), Valores.Convierte(0, a.Par.Tipo), CObj(""))
-                    a.Par.Valor = v
-                Next
+                SalidasDeGrabacion(t, args, fila, clave)
         End Select
+    End Sub
+
+    ' Output parameters of a save come back with the saved row's value: <Column>Act or
+    ' <Column>Out (the program's way of reading back a key or number) that column, else the
+    ' column of their own name; a result code (@Result...) 0, the callers' "done"; any other
+    ' number the saved key. None comes back NULL.
+    Private Sub SalidasDeGrabacion(ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal fila As Dictionary(Of String, Object), ByVal clave As String)
+        Dim nombres As Dictionary(Of String, String) = Nothing
+        Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
+        For Each a In args
+            If Not a.Salida OrElse a.Nombre Is Nothing OrElse a.Par Is Nothing Then Continue For
+            Dim col As String = ColumnaDeSalida(a.Nombre, fila, nombres)
+            Dim v As Object = Nothing
+            If col IsNot Nothing Then v = Valores.Convierte(fila(col), If(a.Par.Tipo, "nvarchar"))
+            If v Is Nothing AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then v = 0
+            If v Is Nothing AndAlso clave IsNot Nothing Then v = Valores.Convierte(Campo(fila, clave), If(a.Par.Tipo, "nvarchar"))
+            If v Is Nothing Then v = If(Valores.EsTipoNumero(a.Par.Tipo), Valores.Convierte(0, a.Par.Tipo), CObj(""))
+            a.Par.Valor = v
+        Next
     End Sub
 
     ' Rows whose columns equal every non-empty argument that names a column. In a read (verb

@@ -223,11 +223,7 @@ Partial Public Class Interprete
                 Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
-                Salidas(args, fila, clave)
-                ' A result code (@Result...) that names no column answers 0, the callers' "done", as after a save.
-                For Each a In args.Where(Function(x) x.Salida AndAlso x.Par IsNot Nothing AndAlso x.Nombre IsNot Nothing AndAlso x.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) AndAlso Not fila.ContainsKey(x.Nombre))
-                    a.Par.Valor = 0
-                Next
+                SalidasDeGrabacion(t, args, fila, clave)
             Case "duplica"
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
                 ' NewArg argument gives (Key), with the next Number; none when that code is empty.
