@@ -529,10 +529,16 @@ Module Soap
         Resultado(ctx, p, "00", "Certificado cargado", "")
     End Sub
 
-    ''' <summary>ActualizaCAF(tipoDTE, nombrearchivo): records which folio file is in force for a type.</summary>
+    ''' <summary>ActualizaCAF(tipoDTE, nombrearchivo): records which folio file (the CAF's text) is in force
+    ''' for a type, and its range of folios in the client's database (Folios.vb).</summary>
     Private Sub ActualizaCAF(ByVal ctx As HttpListenerContext, ByVal p As Peticion)
         If p.Param("tipoDTE").Trim() = "" OrElse p.Param("nombrearchivo").Trim() = "" Then
             Resultado(ctx, p, "01", "Falta tipoDTE o nombrearchivo", "")
+            Return
+        End If
+        Dim falla As String = Folios.RegistraRango(p.Cliente, p.Empresa, p.Param("nombrearchivo"))
+        If falla <> "" Then
+            Resultado(ctx, p, "01", falla, "")
             Return
         End If
         Dim d As Dictionary(Of String, String) = LeerConfig(p)

@@ -785,6 +785,8 @@ Partial Public Class Interprete
     End Function
 
     Private Function Seleccion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Conjunto
+        ' Several tables joined (Interprete.Junta.vb).
+        If s.Any(Function(x) x.Es("join")) Then Return Junta(s, pars)
         Dim i As Integer = 1
         Dim tope As Integer = -1
         Dim distintas As Boolean = False

@@ -9,9 +9,9 @@
 '   cuenta <Table> <Name> [sin <Col>] [Col=value...]
 '                                       one row, Name = how many rows its arguments (and the values)
 '                                       select, not counting those whose Col equals its argument
-'   suma <Header> <Lines> <Key>[=<LineKey>]: Col = term [+|- term]..., ...
+'   suma <Header> <Lines> <Key>[=<LineKey>][,<Key>...]: Col = term [+|- term]..., ...
 '                                       sets the columns of the selected header rows, in order, from
-'                                       its lines (those with the header's Key); a term is sum(Col) of
+'                                       its lines (those with the header's Keys); a term is sum(Col) of
 '                                       the lines, iva(Col): Col by the company's IVA (opciones) / 100
 '                                       to the unit, a header column, or a number
 '   estado <Table> [crea]: Col = value, ...
@@ -96,8 +96,8 @@ Partial Public Class Interprete
                 Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
                 Dim filas = Selecciona(t, args, Nothing)
                 For Each f In filas
-                    Dim claves() As String = (cabeza(3) & "=" & cabeza(3)).Split("="c)
-                    Dim propias = lineas.Filas.Where(Function(l) Valores.Iguales(Campo(l, claves(1)), Campo(f, claves(0)), lineas.TipoDe(claves(1)))).ToList()
+                    Dim claves = cabeza(3).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
+                    Dim propias = lineas.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lineas.TipoDe(c(1))))).ToList()
                     For Each x In cambios
                         t.AgregaColumna(x(0), "money")
                         f(x(0)) = Valores.Convierte(Expresion(x(1), f, propias), t.TipoDe(x(0)))
@@ -299,6 +299,13 @@ Partial Public Class Interprete
                     t.Filas.Remove(f)
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
+            Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
+            Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
+            Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
+            Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
+            Case "valoresmes" : ValoresMes(nombre, args, resp)
+            Case "calcula" : Calcula(args, resp)
+            Case "nomina" : Nomina(nombre, cabeza, args, resp)
             Case Else
                 Return False
         End Select

@@ -1,0 +1,33 @@
+' Stand-in for SQL Server (the rules of a budget's totals): the `sumaareas` form of a regla line,
+' TORVEREX_obrapresup_SumaAreas (FormEPresupuesto.Suma after an area is saved or deleted). An item's
+' own total from its analysis lines is a plain `suma` (TORVEREX_mpartidas_Suma).
+Partial Public Class Interprete
+
+    ' sumaareas <Budget> <Areas> <Lines>: each area of the selected budgets that has item lines (the
+    ' lines of its IdPpto and CodigoArea) takes VUnitario = the lines' SubTotal summed and Total =
+    ' Cantidad x VUnitario, as the area screen works out its Total; an area without lines keeps the
+    ' price typed for it. Then the budget's Suma is its areas' Total summed. Answers the budgets.
+    Private Sub SumaAreas(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Renombra(t, args)
+        Dim areas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3))
+        For Each c In {"VUnitario", "Total"}
+            areas.AgregaColumna(c, "decimal")
+        Next
+        t.AgregaColumna("Suma", "decimal")
+        Dim filas = Selecciona(t, args, Nothing)
+        For Each f In filas
+            Dim propias = areas.Filas.Where(Function(a) Valores.Iguales(Campo(a, "IdPpto"), Campo(f, "IdPpto"), areas.TipoDe("IdPpto"))).ToList()
+            For Each a In propias
+                Dim suyas = lineas.Filas.Where(Function(l) Valores.Iguales(Campo(l, "IdPpto"), Campo(a, "IdPpto"), lineas.TipoDe("IdPpto")) AndAlso
+                                                   Valores.Iguales(Campo(l, "CodigoArea"), Campo(a, "CodigoArea"), lineas.TipoDe("CodigoArea"))).ToList()
+                If suyas.Count = 0 Then Continue For
+                Dim unitario As Decimal = suyas.Sum(Function(l) ANumero(Campo(l, "SubTotal")))
+                a("VUnitario") = Valores.Convierte(unitario, areas.TipoDe("VUnitario"))
+                a("Total") = Valores.Convierte(ANumero(Campo(a, "Cantidad")) * unitario, areas.TipoDe("Total"))
+            Next
+            f("Suma") = Valores.Convierte(propias.Sum(Function(a) ANumero(Campo(a, "Total"))), t.TipoDe("Suma"))
+        Next
+        resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+    End Sub
+End Class
