@@ -64,12 +64,10 @@ Partial Public Class Interprete
                 Next
                 filas = unidas
             End While
-            ' Columns of the result, named and typed as their tables hold them.
+            ' Columns of the result, named as the select list writes them and typed as their tables hold them.
             For Each e In elegidas
                 Dim t As Tabla = TablaDeReferencia(e.Key, tablas)
-                Dim nombre As String = e.Value
-                If t IsNot Nothing AndAlso String.Equals(nombre, e.Key.Columna, StringComparison.OrdinalIgnoreCase) AndAlso t.TieneColumna(nombre) Then nombre = t.Columnas.First(Function(n) String.Equals(n, e.Key.Columna, StringComparison.OrdinalIgnoreCase))
-                c.Columnas.Add(New Columna With {.Nombre = nombre, .Tipo = If(t Is Nothing, "nvarchar", t.TipoDe(e.Key.Columna))})
+                c.Columnas.Add(New Columna With {.Nombre = e.Value, .Tipo = If(t Is Nothing, "nvarchar", t.TipoDe(e.Key.Columna))})
             Next
             If i < s.Count AndAlso s(i).Es("where") Then
                 i += 1

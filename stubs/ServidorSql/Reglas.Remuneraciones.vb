@@ -23,6 +23,23 @@ Partial Public Class Interprete
         SalidasDeGrabacion(t, args, fila, clave)
     End Sub
 
+    ' grillas <Grids> <UserGrids>: TORVEREX_Remgrillausuario_buscar @Cliente, @Empresa, @Uso, @Usuario,
+    ' control. With control 0 (FormBRemGrillas without user control: Vista Ingreso Variables and the
+    ' reports' setup) every grid of the use (RemGrillas, as FormERemGrillasEdit saves them); else the
+    ' grids given to the user (Remgrillausuario, Atribuciones Usuarios), by the arguments given.
+    Private Sub Grillas(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim control As Argumento = args.LastOrDefault(Function(a) a.Nombre Is Nothing AndAlso Valores.EsNumero(a.Valor))
+        If control IsNot Nothing AndAlso ANumero(control.Valor) = 0D Then
+            Dim usuario As Argumento = Arg(args, "Usuario")
+            If usuario IsNot Nothing Then usuario.Nombre = Nothing
+            Dim todas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1))
+            resp.Conjuntos.Add(Resultado(nombre, todas, Filtra(todas, args, nombre, "buscar"), Nothing))
+            Return
+        End If
+        Dim propias As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+        resp.Conjuntos.Add(Resultado(nombre, propias, Filtra(propias, args, nombre, "buscar"), Nothing))
+    End Sub
+
     ' valoresmes: TORVEREX_RemVariablesValor_Buscar @Cliente, @Empresa, @Apellido1, @Apellido2, @Obra (the
     ' result centre), @Mes, @Ano, @IdGrilla, @Nomina, @Orden (apellido1 or NFicha). One row per employee
     ' file of the month and centre: the ten columns FormEVariablesValor pins (IdFicha, Nficha, Rut,

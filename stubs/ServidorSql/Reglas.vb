@@ -303,6 +303,7 @@ Partial Public Class Interprete
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
+            Case "grillas" : Grillas(nombre, t, cabeza, args, resp)
             Case "valoresmes" : ValoresMes(nombre, args, resp)
             Case "calcula" : Calcula(args, resp)
             Case "nomina" : Nomina(nombre, cabeza, args, resp)

@@ -1,0 +1,239 @@
+Imports System.Reflection
+Imports Constructor
+
+' Remuneraciones on records made through its screens: the month's period, variables of Modelo de
+' Cálculo (DSB, DBO and DLQ = DSB + DBO * 2), a grid of DSB and DBO (Vista Ingreso Variables), two
+' persons with a branch and their employee files in result centre CRD, and the month's values typed
+' in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with Revisión
+' Cálculo, and the payment list with its bank file.
+Public Class RemuneracionesTests
+
+    Private Const Centro As String = "CRD"
+    Private Shared grilla As Long
+
+    ' Types a value into a cell of the grid, as a user does.
+    Private Shared Sub Escribe(ByVal g As DataGridView, ByVal fila As Integer, ByVal columna As String, ByVal texto As String)
+        g.CurrentCell = g.Rows(fila).Cells(columna)
+        g.BeginEdit(True)
+        g.EditingControl.Text = texto
+        g.EndEdit()
+    End Sub
+
+    ' Once for the class (the database is shared by the run).
+    Private Shared Sub Preparar()
+        Iniciar()
+        VELTEVIK_CResultado = Centro
+        If grilla <> 0 Then Return
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            If Estado_PeriodoR(ano, mes) = "" Then
+                VELTEVIK_AccionActual = "Seleccionar"
+                VELTEVIK_LlaveActual2 = "SiDuplicar"
+                VELTEVIK_LlaveActual3 = ""
+                Using p As New FormBPeriodoR
+                    p.Show()
+                    p.ButtonNuevo.PerformClick()
+                End Using
+            End If
+            VELTEVIK_EstadoPeriodoRem = Estado_PeriodoR(ano, mes)
+            ' Cambio Centro Resultado: the centre is made there and chosen.
+            VELTEVIK_AccionActual = "Seleccionar"
+            Using c As New FormBGlosas2
+                c.Show()
+                c.ButtonNuevo.PerformClick()
+                c.TxtCResultado.Text = Centro
+                c.ButtonGrabar.PerformClick()
+            End Using
+
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = ano
+            VELTEVIK_LlaveActual3 = mes
+            Using v As New FormBRemVariables
+                v.Show()
+                ' The grid's rows, entered in its table. Mono's grid shows a row added to its table once
+                ' the next one is added, so a last blank row brings the formula's in and is not saved.
+                Dim tabla = CType(CType(v.DGVBuscar.DataSource, BindingSource).DataSource, DataTable)
+                For Each x In {({"DSB", "Sueldo base", ""}), ({"DBO", "Bono", ""}), ({"DLQ", "Liquido", "DSB + DBO * 2"}), ({"", "", ""})}
+                    Dim r As DataRow = tabla.NewRow()
+                    r("CodVar") = x(0) : r("Nombre") = x(1) : r("NAlias") = x(0) : r("Formula") = x(2)
+                    tabla.Rows.Add(r)
+                Next
+                v.ButtonGrabar.PerformClick()
+            End Using
+
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual4 = "ConfiguraVariables"
+            VELTEVIK_LlaveActual6 = "UsoEnVaria"
+            Using g As New FormERemGrillasEdit
+                g.Show()
+                g.TxtNombre.Text = "Grilla D"
+                g.ButtonGrabar.PerformClick()
+                grilla = CLng(g.TxtId.Text)
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = grilla
+            VELTEVIK_LlaveActual2 = ano
+            VELTEVIK_LlaveActual3 = mes
+            Using c As New FormERemVariablesConfig
+                c.Show()
+                For Each codigo In {"DSB", "DBO"}
+                    d.AlVer = Sub(f)
+                                  Dim b = TryCast(f, FormBRemVariables)
+                                  If b Is Nothing Then Return
+                                  b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("CodVar").Value) = codigo).Cells("CodVar")
+                                  b.ButtonSeleccionar.PerformClick()
+                              End Sub
+                    c.ButtonAgregar.PerformClick()
+                Next
+                d.AlVer = Nothing
+            End Using
+
+            For Each p In {({"15.111.222-3", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16.333.444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = ""
+                Dim idPer As String
+                Using e As New FormEPersonas
+                    e.Show()
+                    e.TxtRut.Text = p(0)
+                    e.TxtNombre.Text = p(4) & " " & p(2)
+                    e.TxtRazonSocial.Text = p(4) & " " & p(2) & " " & p(3)
+                    e.TxtApellido1.Text = p(2)
+                    e.TxtApellido2.Text = p(3)
+                    e.TxtNombres.Text = p(4)
+                    e.ButtonGrabar.PerformClick()
+                    idPer = e.TxtIdPer.Text
+                End Using
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = idPer
+                Using s As New FormEPersonasDir
+                    s.Show()
+                    s.TxtDescripcion.Text = "Casa"
+                    s.TxtDireccion.Text = "Calle " & p(1)
+                    s.TxtComuna.Text = "Nunoa"
+                    s.TxtProvincia.Text = "Santiago"
+                    s.ButtonGrabar.PerformClick()
+                End Using
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                Using f As New FormERemFicha
+                    f.Show()
+                    f.TxtRut.Text = p(0)
+                    GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtRut, New Object() {EventArgs.Empty})
+                    d.AlVer = Sub(w)
+                                  Dim b = TryCast(w, FormBPersonasSucursal)
+                                  If b Is Nothing Then Return
+                                  b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar)(0).Cells("Sucursal")
+                                  b.ButtonSeleccionar.PerformClick()
+                              End Sub
+                    f.ButtonAyudaSuc.PerformClick()
+                    d.AlVer = Nothing
+                    f.TxtNficha.Text = p(1)
+                    f.TxtCresultado.Text = Centro
+                    f.TxtCelular.Text = "912345678"
+                    f.TxtEmail.Text = p(4).ToLower() & "@demo.cl"
+                    f.TxtBanco.Text = p(5)
+                    f.TxtNCuenta.Text = p(6)
+                    For Each k In {f.CheckBoxCAFP, f.CheckBoxCIsapre, f.CheckBoxCINP, f.CheckBoxCCajaComp}
+                        k.Checked = False
+                    Next
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+
+            ' Ingreso Valores del Mes: each file's base pay and bonus, typed in the grid's cells.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = grilla
+            VELTEVIK_LlaveActual2 = ano
+            VELTEVIK_LlaveActual3 = mes
+            Using v As New FormEVariablesValor
+                v.Show()
+                For Each x In {({"1", "DSB", "600000"}), ({"1", "DBO", "50000"}), ({"2", "DSB", "450000"})}
+                    Escribe(v.DGVBuscar, Filas(v.DGVBuscar).First(Function(r) CStr(r.Cells("Nficha").Value) = x(0)).Index, x(1), x(2))
+                Next
+            End Using
+        End Using
+    End Sub
+
+    ' Ingreso Valores del Mes: one row per file of the month and centre, a column per variable of
+    ' the grid by its alias, holding what was typed (0 where nothing was).
+    <Fact>
+    Public Sub ValoresDelMes_UnaFilaPorFichaYUnaColumnaPorVariable()
+        Preparar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = grilla
+            VELTEVIK_LlaveActual2 = Year(VELTEVIK_Fecha)
+            VELTEVIK_LlaveActual3 = Month(VELTEVIK_Fecha)
+            Using v As New FormEVariablesValor
+                v.Show()
+                Dim lista = Sesion.Filas(v.DGVBuscar)
+                Assert.Equal({"2", "1"}, lista.Select(Function(r) CStr(r.Cells("Nficha").Value)).ToArray())
+                Assert.Equal({"DSB", "DBO"}, v.DGVBuscar.Columns.Cast(Of DataGridViewColumn)().Skip(10).Take(2).Select(Function(c) c.Name).ToArray())
+                Assert.Equal({600000D, 50000D}, {CDec(lista(1).Cells("DSB").Value), CDec(lista(1).Cells("DBO").Value)})
+                Assert.Equal({450000D, 0D}, {CDec(lista(0).Cells("DSB").Value), CDec(lista(0).Cells("DBO").Value)})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Proceso Cálculo works DLQ = DSB + DBO * 2 out per file; Revisión Cálculo lists it per employee
+    ' with its formula and the aliases it names.
+    <Fact>
+    Public Sub Calculo_RevisionMuestraLaFormulaYElValorPorFicha()
+        Preparar()
+        Using d As New Dialogos
+            Using c As New FormERemCalculo
+                c.Show()
+                c.ButtonCalcular.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Proceso Terminado.", d.Vistos)
+            Using r As New FormERemRevision
+                r.Show()
+                r.TxtCodVar.Text = "DLQ"
+                r.ButtonBuscar.PerformClick()
+                Dim lista = Sesion.Filas(r.DGVBuscar)
+                Assert.Equal({"15.111.222-3", "16.333.444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
+                Assert.All(lista, Sub(x) Assert.Equal("DSB + DBO * 2", CStr(x.Cells("Formula").Value)))
+                Assert.All(lista, Sub(x) Assert.Equal("DSB, DBO", CStr(x.Cells("CamposFormula").Value)))
+                Assert.Equal({700000D, 450000D}, lista.Select(Function(x) CDec(x.Cells("Valor").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Nómina de Pago: each file's net pay (DLQ) with its bank, and the bank file written with both.
+    <Fact>
+    Public Sub NominaDePago_ListaElLiquidoYEscribeElArchivo()
+        Preparar()
+        Using d As New Dialogos
+            Using c As New FormERemCalculo
+                c.Show()
+                c.ButtonCalcular.PerformClick()
+            End Using
+            VELTEVIK_LlaveActual = 1
+            Using n As New FormERemListadoPago
+                n.Show()
+                n.TxtCodVar.Text = "DLQ"
+                n.ButtonBuscar.PerformClick()
+                Dim filas = n.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Where(Function(x) CStr(x.Cells("CResultado").Value) = Centro).ToList()
+                Assert.Equal({700000D, 450000D}, filas.OrderBy(Function(x) CStr(x.Cells("NFicha").Value)).Select(Function(x) CDec(x.Cells("Valor").Value)).ToArray())
+                Assert.All(filas, Sub(x) Assert.Equal("Banco Uno", CStr(x.Cells("Banco").Value)))
+                n.ComboCResultado.SelectedValue = Centro
+                n.ListBoxNominaGenerar.SelectedItem = "Banco Chile 2"
+                ' The installed program's folder for the files it writes.
+                IO.Directory.CreateDirectory(VELTEVIK_RutaAuxiliares)
+                n.Button1.PerformClick()
+            End Using
+            ' The file the screen says it wrote.
+            Dim aviso As String = d.Vistos.Single(Function(x) x.Contains("Finalizo Generacion de Archivo"))
+            Dim lineas = IO.File.ReadAllLines(aviso.Substring(aviso.IndexOf("Ruta: ") + 6))
+            Assert.Equal(3, lineas.Length)
+            Assert.Contains("0000001150000", lineas(0))
+            Assert.Contains("JUAN PEREZ SOTO", lineas(2))
+            Assert.Contains("0000000700000", lineas(2))
+        End Using
+    End Sub
+
+End Class
