@@ -83,4 +83,28 @@ Public Class DteTests
         End Using
     End Sub
 
+    ' Administración de Folios: a CAF of guides (52, folios 301 to 400) loaded there reaches the
+    ' document service, which records its range: the screen lists it, refuses it the second time,
+    ' and the type's next folio is the range's first.
+    <Fact>
+    Public Sub Folios_ElRangoCargadoSeListaNoSeRepiteYDaElFolio()
+        Iniciar()
+        Dim caf As String = IO.Path.Combine(IO.Path.GetTempPath(), "caf52-" & Guid.NewGuid().ToString("N") & ".xml")
+        IO.File.WriteAllText(caf, "<AUTORIZACION><CAF version=""1.0""><DA><RE>76000000-0</RE><RS>Empresa Demo</RS><TD>52</TD><RNG><D>301</D><H>400</H></RNG><FA>2026-12-01</FA></DA></CAF></AUTORIZACION>")
+        Using d As New Dialogos
+            Using f As New FormEDteFolios
+                f.Show()
+                f.ComboTipoDoc.SelectedValue = "52"
+                For vez As Integer = 1 To 2
+                    f.TxtArchivo.Text = caf
+                    f.ButtonCargarCAF.PerformClick()
+                Next
+                Dim rango = Filas(f.DGVFolios).Single()
+                Assert.Equal({301L, 400L, 301L}, {CLng(rango.Cells("Desde").Value), CLng(rango.Cells("Hasta").Value), CLng(rango.Cells("FOLIO_ACTUAL").Value)})
+            End Using
+            Assert.Equal({"MessageBoxForm: Datos Actualizados Correctamente", "MessageBoxForm: El rango de folios 301 - 400 ya esta en uso."}, d.Vistos.ToArray())
+        End Using
+        Assert.Equal("301", ClaseFacturador.obtenerfolio(52))
+    End Sub
+
 End Class

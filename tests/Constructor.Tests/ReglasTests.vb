@@ -244,4 +244,32 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' "Documentos en Libro que no están en Obra" (the universal search's LCDO): the book documents of
+    ' the year to date that no purchase or sales document of the works points to. Three book
+    ' documents and the purchase document one of them was centralised from, as they are stored.
+    <Fact>
+    Public Sub LibroSinObra_LosDelLibroQueNingunDocumentoDeObraTiene()
+        Iniciar()
+        Abre_Coneccion(False)
+        For Each l In {New With {.Id = 9301, .Dias = 0}, New With {.Id = 9302, .Dias = 0}, New With {.Id = 9303, .Dias = -400}}
+            Dim cmd As New SqlClient.SqlCommand("insert into contlibrocabeza (Cliente, Empresa, IdLibroCabeza, TipoDoc, NroDoc, FechaDoc, Nombre) values (@c, @e, @id, 'FAC', @id, @f, 'Proveedor Libro')", Conn)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@id", l.Id)
+            cmd.Parameters.AddWithValue("@f", VELTEVIK_Fecha.Date.AddDays(l.Dias))
+            cmd.ExecuteNonQuery()
+        Next
+        Dim doc As New SqlClient.SqlCommand("insert into compdoccabeza (Cliente, Empresa, Obra, IdCabeza, IdLibroCabeza) values (@c, @e, @o, 9301, 9301)", Conn)
+        doc.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+        doc.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+        doc.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+        doc.ExecuteNonQuery()
+        Cierra_Coneccion()
+        Using b As New FormBuscadorUniversal
+            b.ztipo = "LCDO"
+            b.Show()
+            Assert.Equal({9302L}, Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdLibroCabeza").Value)).Where(Function(x) x > 9300).ToArray())
+        End Using
+    End Sub
+
 End Class

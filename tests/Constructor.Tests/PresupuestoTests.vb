@@ -1,0 +1,132 @@
+Imports System.Data.SqlClient
+Imports Constructor
+
+' A budget's totals on records made through its screens: an item's total from its analysis lines
+' (FormEPartidasSub), and an area's total from its item lines, then the budget's sum from its areas
+' (FormEPresupuesto).
+Public Class PresupuestoTests
+
+    ' A new budget saved on its screen, which stays open.
+    Private Shared Function NuevoPresupuesto(ByVal nombre As String) As FormEPresupuesto
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = ""
+        Dim p As New FormEPresupuesto
+        p.Show()
+        p.TxtNombrePpto.Text = nombre
+        p.TxtDescripcion.Text = nombre
+        p.ButtonGrabar.PerformClick()
+        Return p
+    End Function
+
+    ' An item of a budget with two analysis lines (2 x 100 and 1 x 50): SumaVU 250, and its unit
+    ' price that plus its contingencies (10) and profit (5).
+    <Fact>
+    Public Sub Partida_SumaSuAnalisis()
+        Iniciar()
+        Using d As New Dialogos
+            Dim idPpto As String
+            Using p = NuevoPresupuesto("Ppto partida")
+                idPpto = p.TxtIdPpto.Text
+            End Using
+            ' Two resources of the master (FormERecursos' save of a new code stops before it stores
+            ' one: RecursosTests), stored as that save would.
+            Using c As New SqlConnection(VELTEVIK_Coneccion)
+                c.Open()
+                For Each r In {({"RPD-1", "Ladrillo de PD1"}), ({"RPD-2", "Mortero de PD1"})}
+                    Dim cmd As New SqlCommand("INSERT INTO mrecursos (Cliente, Empresa, IdRec, Nombre, Unidad, TipoCosto, Vigente) VALUES (@Cliente, @Empresa, @IdRec, @Nombre, 'UN', @TipoCosto, 'Si')", c)
+                    cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+                    cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+                    cmd.Parameters.AddWithValue("@IdRec", r(0))
+                    cmd.Parameters.AddWithValue("@Nombre", r(1))
+                    cmd.Parameters.AddWithValue("@TipoCosto", aTipoCosto(0))
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            VELTEVIK_LlaveActual2 = idPpto
+            VELTEVIK_LlaveActual3 = 1
+            VELTEVIK_LlaveActual4 = ""
+            Using f As New FormEPartidasSub
+                f.Show()
+                f.TxtPartida.Text = "PD1"
+                f.TxtNombre.Text = "Muro de ladrillo"
+                f.TxtUnidad.Text = "m2"
+                f.TxtGrupo.Text = "G1"
+                f.TxtImprevistos.Text = "10"
+                f.TxtUtilidad.Text = "5"
+                f.ButtonGrabar.PerformClick()
+                ' Nuevo: the analysis lines, two resources of the master marked with their quantity and price.
+                d.AlVer = Sub(w)
+                              Dim r = TryCast(w, FormEPresupuestoRecursosEdit2)
+                              If r Is Nothing Then Return
+                              r.TxtNombreB.Text = "de PD1"
+                              r.ButtonBuscar.PerformClick()
+                              For Each fila In Filas(r.DGVRecursos)
+                                  Dim cual As Boolean = CStr(fila.Cells("IdRec").Value) = "RPD-1"
+                                  fila.Cells("Sel").Value = True
+                                  fila.Cells("Cantidad").Value = If(cual, 2, 1)
+                                  fila.Cells("PUnitario").Value = If(cual, 100, 50)
+                              Next
+                              r.ButtonGrabar.PerformClick()
+                          End Sub
+                f.ButtonNuevoMultiple.PerformClick()
+                Assert.Equal(250D, CDec(f.TxtSumaVU.Text))
+                Assert.Equal(265D, CDec(f.TxtPUnitario.Text))
+            End Using
+        End Using
+    End Sub
+
+    ' An area of quantity 2 with item lines of 3 x 265 and 1 x 70: its price is their sum (865), its
+    ' total 1730, and the budget's sum its areas' totals.
+    <Fact>
+    Public Sub Areas_SumanSusPartidasYElPresupuestoSusAreas()
+        Iniciar()
+        Using d As New Dialogos
+            Using p = NuevoPresupuesto("Ppto areas")
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                              If a Is Nothing Then Return
+                              a.TxtCodigoArea.Text = "A1"
+                              a.TxtNombreArea.Text = "Casa"
+                              a.TxtCantidad.Text = "2"
+                              a.ButtonGrabar.PerformClick()
+                          End Sub
+                p.ButtonAreaNueva.PerformClick()
+                p.DGVAreas.CurrentCell = Filas(p.DGVAreas)(0).Cells("CodigoArea")
+                ' Ver Partidas: the area's item lines, added one after the other (FormEPartida2).
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormEPresupuestoArea)
+                              If a Is Nothing Then Return
+                              Using d2 As New Dialogos
+                                  d2.AlVer = Sub(x)
+                                                 Dim l = TryCast(x, FormEPartida2)
+                                                 If l Is Nothing Then Return
+                                                 Using d3 As New Dialogos
+                                                     For Each linea In {({"P01", "3", "265"}), ({"P02", "1", "70"})}
+                                                         l.TxtPartida3.Text = linea(0)
+                                                         l.TxtDescripcion.Text = "Partida " & linea(0)
+                                                         l.TxtCantidad3.Text = linea(1)
+                                                         l.TxtPUnitario3.Text = linea(2)
+                                                         l.ButtonGrabar.PerformClick()
+                                                     Next
+                                                 End Using
+                                             End Sub
+                                  a.ButtonNuevoMultiple.PerformClick()
+                              End Using
+                          End Sub
+                p.ButtonVerPartidas.PerformClick()
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                              If a IsNot Nothing Then a.ButtonGrabar.PerformClick()
+                          End Sub
+                p.DGVAreas.CurrentCell = Filas(p.DGVAreas)(0).Cells("CodigoArea")
+                p.ButtonAreaEditar.PerformClick()
+                Assert.Equal(1730D, CDec(Filas(p.DGVAreas)(0).Cells("Total").Value))
+                Assert.Equal(1730D, CDec(p.TxtSuma.Text))
+            End Using
+        End Using
+    End Sub
+
+End Class
