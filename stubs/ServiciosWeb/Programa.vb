@@ -18,7 +18,8 @@
 ' FECHA_RESOLUCION and NRO_RESOLUCION are written there by hand), and recepciones\: suppliers'
 ' documents are the XML files put in recepciones\entrada\. TraerArchivos lists the files of
 ' ARCHIVOS\<version>\, where ARCHIVOS is the second argument (servidores.sh gives the folder
-' archivos\ beside this file), else datos\archivos.
+' archivos\ beside this file), else datos\archivos. A CAF loaded (ActualizaCAF) also has its folio
+' range recorded in the client's database (Folios.vb, through the setting "bdAdministracion").
 
 Imports System.IO
 Imports System.Net

@@ -1,7 +1,7 @@
 ' Stand-in for SQL Server (the statements): reads TORVEREX_<Table>_<Verb> procedure calls and plain
 ' SELECT (also joined by UNION)/INSERT/UPDATE/DELETE on one table with a WHERE of col = value
-' joined by AND, and acts on the in-memory tables. What it can't read answers an empty result with
-' the columns its select list names.
+' joined by AND (a SELECT over joined tables: Interprete.Junta.vb), and acts on the in-memory
+' tables. What it can't read answers an empty result with the columns its select list names.
 Imports System.Globalization
 Imports System.Text
 

@@ -97,8 +97,9 @@ Partial Public Class Interprete
     ' month with a formula is worked out from the others (their own formulas first, in the order they
     ' depend on each other) and saved as the file's value of the month (RemVariablesValor, with its
     ' CodVar, as Revisión Cálculo joins it); a variable without a formula is the file's saved value,
-    ' else the variable's own Valor. What a formula names that is no variable of the month and a
-    ' function count 0; so do a formula that can't be read and one that depends on itself. Then the
+    ' else the variable's own Valor; a name that is no variable, the month's constant of that alias
+    ' (Constantes del mes, RemVaraiable). What a formula names that is neither, and a function, count
+    ' 0; so do a formula that can't be read and one that depends on itself. Then the
     ' file's liquidación (RemLiquidacion) is rebuilt: the variables RemConfigLiquidacion sets up for the
     ' month (Seccion, Orden), else every variable of the month, each with the file's value.
     Private Sub Calcula(ByVal args As List(Of Argumento), ByVal resp As Respuesta)
@@ -115,9 +116,15 @@ Partial Public Class Interprete
         Dim config = Almacen.ObtenTabla(BaseDatos, "RemConfigLiquidacion").Filas.Where(Function(x) Valores.Iguales(Campo(x, "Cliente"), cliente, "nvarchar") AndAlso
             Valores.Iguales(Campo(x, "Empresa"), empresa, "nvarchar") AndAlso Valores.Iguales(Campo(x, "Ano"), ano, "int") AndAlso Valores.Iguales(Campo(x, "Mes"), mes, "int")).
             OrderBy(Function(x) ANumero(Campo(x, "Orden"))).ToList()
+        ' The month's constants (Parámetros del Mes > Constantes del mes), by alias.
+        Dim constantes As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+        For Each k In Almacen.ObtenTabla(BaseDatos, "RemVaraiable").Filas.Where(Function(x) Valores.Iguales(Campo(x, "Cliente"), cliente, "nvarchar") AndAlso
+            Valores.Iguales(Campo(x, "Empresa"), empresa, "nvarchar") AndAlso Valores.Iguales(Campo(x, "Ano"), ano, "int") AndAlso Valores.Iguales(Campo(x, "Mes"), mes, "int"))
+            If Convert.ToString(Campo(k, "NAlias")).Trim() <> "" Then constantes(Convert.ToString(Campo(k, "NAlias")).Trim()) = Campo(k, "Valor")
+        Next
         Dim fichas = FichasDelMes(cliente, empresa, ano, mes, dato("CResultado"), dato("IdFichaP"))
         For Each f In fichas
-            Dim resultado = ResuelveFicha(variables, ValoresDeFicha(f, ano, mes))
+            Dim resultado = ResuelveFicha(variables, ValoresDeFicha(f, ano, mes), constantes)
             For Each v In variables.Where(Function(x) Convert.ToString(Campo(x, "DetFormula")).Trim() <> "")
                 Dim nAlias As String = Convert.ToString(Campo(v, "NAlias")).Trim()
                 Dim guardado = valoresT.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "IdFicha"), Campo(f, "IdFicha"), "bigint") AndAlso
@@ -250,8 +257,9 @@ Partial Public Class Interprete
     End Function
 
     ' Every variable's value for one file, by alias: formulas worked out in the order they depend on
-    ' each other (a formula that reaches itself counts 0), the others the file's value, else their own.
-    Private Function ResuelveFicha(ByVal variables As List(Of Dictionary(Of String, Object)), ByVal guardados As Dictionary(Of String, Object)) As Dictionary(Of String, Decimal)
+    ' each other (a formula that reaches itself counts 0), the others the file's value, else their own;
+    ' a name that is no variable, the month's constant of that alias.
+    Private Function ResuelveFicha(ByVal variables As List(Of Dictionary(Of String, Object)), ByVal guardados As Dictionary(Of String, Object), ByVal constantes As Dictionary(Of String, Object)) As Dictionary(Of String, Decimal)
         Dim porAlias As New Dictionary(Of String, Dictionary(Of String, Object))(StringComparer.OrdinalIgnoreCase)
         For Each v In variables
             Dim n As String = Convert.ToString(Campo(v, "NAlias")).Trim()
@@ -273,6 +281,8 @@ Partial Public Class Interprete
                         r = ANumero(guardados(n))
                     ElseIf v IsNot Nothing Then
                         r = ANumero(Campo(v, "Valor"))
+                    ElseIf constantes.ContainsKey(n) Then
+                        r = ANumero(constantes(n))
                     End If
                     hechos(n) = r
                     Return r

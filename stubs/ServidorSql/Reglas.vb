@@ -299,6 +299,8 @@ Partial Public Class Interprete
                     t.Filas.Remove(f)
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
+            ' Budget totals, documents against other records and payroll (Reglas.Presupuesto.vb,
+            ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
