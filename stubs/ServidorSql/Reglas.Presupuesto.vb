@@ -6,7 +6,8 @@ Partial Public Class Interprete
     ' sumaareas <Budget> <Areas> <Lines>: each area of the selected budgets that has item lines (the
     ' lines of its IdPpto and CodigoArea) takes VUnitario = the lines' SubTotal summed and Total =
     ' Cantidad x VUnitario, as the area screen works out its Total; an area without lines keeps the
-    ' price typed for it. Then the budget's Suma is its areas' Total summed. Answers the budgets.
+    ' price typed for it. Then the budget's Suma is its areas' Total summed, and Neto, Iva, Ret65Iva
+    ' and Total follow from it. Answers the budgets.
     Private Sub SumaAreas(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim areas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
@@ -14,7 +15,9 @@ Partial Public Class Interprete
         For Each c In {"VUnitario", "Total"}
             areas.AgregaColumna(c, "decimal")
         Next
-        t.AgregaColumna("Suma", "decimal")
+        For Each c In {"Suma", "Neto", "Iva", "Ret65Iva", "Total"}
+            t.AgregaColumna(c, "decimal")
+        Next
         Dim filas = Selecciona(t, args, Nothing)
         For Each f In filas
             Dim propias = areas.Filas.Where(Function(a) Valores.Iguales(Campo(a, "IdPpto"), Campo(f, "IdPpto"), areas.TipoDe("IdPpto"))).ToList()
@@ -26,7 +29,19 @@ Partial Public Class Interprete
                 a("VUnitario") = Valores.Convierte(unitario, areas.TipoDe("VUnitario"))
                 a("Total") = Valores.Convierte(ANumero(Campo(a, "Cantidad")) * unitario, areas.TipoDe("Total"))
             Next
-            f("Suma") = Valores.Convierte(propias.Sum(Function(a) ANumero(Campo(a, "Total"))), t.TipoDe("Suma"))
+            Dim suma As Decimal = propias.Sum(Function(a) ANumero(Campo(a, "Total")))
+            ' The panel below Suma, as the screen works it out (Suma1, TxtPorcIva_LostFocus): the
+            ' percentages' amounts go on top unless they are inside the prices (ReparteNeto Si), Iva
+            ' is PorcIva of Neto, Ret65Iva PorcCredito of Iva, Total = Neto + Iva - Ret65Iva.
+            Dim porc As Decimal = {"PorcImprevisto", "PorcGastoGral", "PorcUtilidad"}.Sum(Function(c) ANumero(Campo(f, c)))
+            Dim dentro As Boolean = String.Equals(If(TryCast(Campo(f, "ReparteNeto"), String), "").Trim, "Si", StringComparison.OrdinalIgnoreCase)
+            Dim neto As Decimal = If(dentro, suma, suma * (1 + porc / 100))
+            Dim iva As Decimal = ANumero(Campo(f, "PorcIva")) * neto / 100
+            Dim ret As Decimal = ANumero(Campo(f, "PorcCredito")) * iva / 100
+            Dim panel As New Dictionary(Of String, Decimal) From {{"Suma", suma}, {"Neto", neto}, {"Iva", iva}, {"Ret65Iva", ret}, {"Total", neto + iva - ret}}
+            For Each par In panel
+                f(par.Key) = Valores.Convierte(par.Value, t.TipoDe(par.Key))
+            Next
         Next
         resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
     End Sub

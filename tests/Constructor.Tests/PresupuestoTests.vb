@@ -6,7 +6,7 @@ Imports Constructor
 ' (FormEPresupuesto).
 Public Class PresupuestoTests
 
-    ' A new budget saved on its screen, which stays open.
+    ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
     Private Shared Function NuevoPresupuesto(ByVal nombre As String) As FormEPresupuesto
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
@@ -15,6 +15,8 @@ Public Class PresupuestoTests
         p.Show()
         p.TxtNombrePpto.Text = nombre
         p.TxtDescripcion.Text = nombre
+        p.TxtPorcUtilidad.Text = "10"
+        p.TxtPorcIva.Text = "19"
         p.ButtonGrabar.PerformClick()
         Return p
     End Function
@@ -79,7 +81,8 @@ Public Class PresupuestoTests
     End Sub
 
     ' An area of quantity 2 with item lines of 3 x 265 and 1 x 70: its price is their sum (865), its
-    ' total 1730, and the budget's sum its areas' totals.
+    ' total 1730, the budget's sum its areas' totals, its net that plus 10% (1903) and its total the
+    ' net plus 19% IVA (2264.57).
     <Fact>
     Public Sub Areas_SumanSusPartidasYElPresupuestoSusAreas()
         Iniciar()
@@ -125,6 +128,8 @@ Public Class PresupuestoTests
                 p.ButtonAreaEditar.PerformClick()
                 Assert.Equal(1730D, CDec(Filas(p.DGVAreas)(0).Cells("Total").Value))
                 Assert.Equal(1730D, CDec(p.TxtSuma.Text))
+                Assert.Equal(1903D, CDec(p.TxtNeto.Text))
+                Assert.Equal(2264.57D, CDec(p.TxtTotal.Text))
             End Using
         End Using
     End Sub
