@@ -319,8 +319,10 @@ Public Module Valores
                 If TypeOf v Is DateTime Then
                     f = CDate(v)
                 ElseIf TypeOf v Is String Then
-                    If Not DateTime.TryParse(CStr(v), CultureInfo.InvariantCulture, DateTimeStyles.None, f) AndAlso
-                       Not DateTime.TryParse(CStr(v), CultureInfo.GetCultureInfo("es-CL"), DateTimeStyles.None, f) Then Return Nothing
+                    ' Dates written as text are the program's, day-first (es-CL: dd-MM-yyyy), or ISO
+                    ' (yyyy-MM-dd[ HH:mm:ss], which es-CL reads too, and SQL Server's yyyyMMdd).
+                    If Not DateTime.TryParse(CStr(v), CultureInfo.GetCultureInfo("es-CL"), DateTimeStyles.None, f) AndAlso
+                       Not DateTime.TryParseExact(CStr(v).Trim(), "yyyyMMdd", CultureInfo.InvariantCulture, DateTimeStyles.None, f) Then Return Nothing
                 Else
                     Return Nothing
                 End If

@@ -448,7 +448,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "grabar"
                 Dim clave As String = Nothing
-                Dim fila = Graba(t, args, clave)
+                Dim fila = Graba(t, args, clave, tabla)
                 ' A caller that asks for output parameters gets them alone, as from a procedure
                 ' that answers through them: a reader it has not closed has them then (FormEObras).
                 Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
@@ -565,15 +565,18 @@ Partial Public Class Interprete
     ' holds, else the first; of a stated key its single column or its Id... or number columns. A
     ' column the caller asks back as a number (<Column>Act / <Column>Out) and passes empty or not at
     ' all is numbered on a new row too. Otherwise the row whose key columns equal the given ones is
-    ' updated, only the columns passed changing; without such a row one is added.
-    Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String) As Dictionary(Of String, Object)
+    ' updated, only the columns passed changing; without such a row one is added. Another name of
+    ' the table (nombre, as the procedure calls it) may state a key of its own (TesoreriaVI); a key
+    ' that holds a code given as text besides the client, company and work finds the row by the
+    ' values given, 0 included (mpartidas: the master item of budget 0).
+    Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String, Optional ByVal nombre As String = Nothing) As Dictionary(Of String, Object)
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "" AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In nombrados
             t.AgregaColumna(a.Nombre, If(a.Valor IsNot Nothing, Valores.TipoDeValor(a.Valor), If(a.Par IsNot Nothing AndAlso a.Par.Tipo IsNot Nothing, a.Par.Tipo, "nvarchar")))
         Next
         ' Key column -> the parameter that carries its stored value.
         Dim declaradas As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        For Each c In Almacen.Claves(t.Nombre)
+        For Each c In Almacen.Claves(If(nombre IsNot Nothing AndAlso Almacen.ClaveTabla.ContainsKey(nombre), nombre, t.Nombre))
             Dim p() As String = c.Split("="c)
             declaradas(p(0).Trim()) = p(p.Length - 1).Trim()
         Next
@@ -585,6 +588,7 @@ Partial Public Class Interprete
             columnaDe = Function(a As Argumento) declaradas.First(Function(k) String.Equals(k.Value, a.Nombre, StringComparison.OrdinalIgnoreCase)).Key
             vacios = ids.Where(Function(a) declaradas.ContainsKey(a.Nombre) AndAlso (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso
                 (declaradas.Count = 1 OrElse Valores.EsId(a.Nombre) OrElse Valores.EsTipoNumero(t.TipoDe(a.Nombre)))).ToList()
+            If ids.Any(Function(a) Not EsAmbito(a.Nombre) AndAlso Not Valores.EsId(a.Nombre) AndAlso Not Valores.EsTipoNumero(t.TipoDe(a.Nombre)) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then vacios.Clear()
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
         Dim numeradas As New List(Of String)
@@ -600,11 +604,12 @@ Partial Public Class Interprete
         Dim nueva_fila As Boolean = fila Is Nothing
         If nueva_fila Then
             fila = t.NuevaFila()
-            ' A declared Id... key that the save does not pass is numbered, as an INSERT does
-            ' (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that Id;
-            ' madjuntos: IdAdjunto).
-            If ids.Count = 0 AndAlso declaradas.Count = 1 AndAlso Valores.EsId(declaradas.Keys.First()) Then
-                clave = declaradas.Keys.First()
+            ' A declared Id... key of the table that the save does not pass is numbered, as an INSERT
+            ' does (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that
+            ' Id; madjuntos: IdAdjunto; a PlanOK payment saved by its code: IdDetPago).
+            Dim propia = Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).ToList()
+            If propia.Count = 1 AndAlso Valores.EsId(propia(0)) AndAlso Not nombrados.Any(Function(a) String.Equals(a.Nombre, propia(0), StringComparison.OrdinalIgnoreCase)) Then
+                clave = propia(0)
                 numeradas.Add(clave)
             End If
             ' Numbers the caller asks back.

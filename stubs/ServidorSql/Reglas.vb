@@ -5,7 +5,7 @@
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       (Col!=value: other values; value @Arg: the argument's)
-'   por <Arg>: value = rule; ...        the rule the argument's value picks
+'   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value)
 '   cuenta <Table> <Name> [sin <Col>] [Col=value...]
 '                                       one row, Name = how many rows its arguments (and the values)
 '                                       select, not counting those whose Col equals its argument
@@ -54,14 +54,15 @@ Partial Public Class Interprete
         End If
         Dim texto As String = Nothing
         If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
-        ' por <Arg>: value = rule; value = rule; ...   the rule the argument's value picks (none: the
-        ' plain answer).
+        ' por <Arg>: value = rule; value = rule; ...   the rule the argument's value picks (* = rule:
+        ' any other value; none: the plain answer).
         If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then
             Dim dos1 As Integer = texto.IndexOf(":"c)
             Dim elegido As Argumento = Arg(args, texto.Substring(4, dos1 - 4).Trim())
             Dim valor As String = If(elegido Is Nothing, "", Convert.ToString(elegido.Valor, CultureInfo.InvariantCulture).Trim())
             Dim casos = texto.Substring(dos1 + 1).Split(";"c).Select(Function(x) x.Split(New Char() {"="c}, 2)).Where(Function(x) x.Length = 2)
             Dim caso = casos.FirstOrDefault(Function(x) String.Equals(x(0).Trim(), valor, StringComparison.OrdinalIgnoreCase))
+            If caso Is Nothing Then caso = casos.FirstOrDefault(Function(x) x(0).Trim() = "*")
             If caso Is Nothing Then Return False
             texto = caso(1).Trim()
         End If

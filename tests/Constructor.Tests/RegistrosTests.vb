@@ -205,4 +205,87 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Compras > Orden de Compra: an order saved, saved again (Editar > Grabar) and sent keeps one row,
+    ' and reopens with its supplier's name and its dates as typed (day first: the 1st of December).
+    <Fact>
+    Public Sub OrdenDeCompra_ReGrabadaQuedaUnaConProveedorYFechas()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Proveedor) VALUES ('DEMO', 'EMP1', 93501, '78.350.100-5', 'Aridos del Sur', 'Si')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormECompraOC
+                f.Show()
+                f.TxtIdPer.Text = "93501" : f.TxtRut.Text = "78.350.100-5" : f.TxtFormaPago.Text = "Contado"
+                f.TxtDescripcion.Text = "Aridos losa 35A"
+                f.DTPFEmision.Value = New Date(2026, 12, 1) : f.DTPFechaVence.Value = New Date(2026, 12, 31)
+                f.ButtonGrabar.PerformClick()
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                f.ButtonEnviar.PerformClick()
+                id = f.TxtIdOCabeza.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormECompraOC
+                f.Show()
+                Assert.Equal("Aridos del Sur", f.TxtNombre.Text)
+                Assert.Equal(New Date(2026, 12, 1), f.DTPFEmision.Value.Date)
+                Assert.Equal(New Date(2026, 12, 31), f.DTPFechaVence.Value.Date)
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBCompraOC
+                b.Show()
+                b.TxtDescripcion.Text = "Aridos losa 35A"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(New String() {id}, Textos(b.DGVBuscar, "IdOCabeza").ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Vouchers Masivos 2: the PlanOK payments, saved again on every listing, stay one row each with
+    ' their IdDetPago and date; "Marcar Trasladado" marks the ticked one without a voucher line (-1).
+    <Fact>
+    Public Sub PagosPlanOK_ConIdYFechaSeMarcanTrasladados()
+        Iniciar()
+        Dim id As Object
+        Using d As New Dialogos
+            ' "Está seguro de marcar como Trasladado...": Yes.
+            d.AlVer = Sub(w) w.DialogResult = DialogResult.Yes
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEContPagoM4
+                f.Show()
+                f.Tab.SelectedTab = f.TabPageVI
+                f.TxtCodProy.Text = "7"
+                f.BuscartesoreriaB.PerformClick()
+                f.BuscartesoreriaB.PerformClick()
+                Dim pagos = Filas(f.DGVTesoVI).Where(Function(r) CStr(r.Cells("NroMovtoT").Value) = "101").ToList()
+                Assert.Single(pagos)
+                Assert.Equal(New Date(2026, 12, 1), CDate(pagos(0).Cells("FechaT").Value))
+                id = pagos(0).Cells("IdDetPago").Value
+                Assert.True(CLng(id) > 0)
+                pagos(0).Cells("SelT").Value = True
+                ' The mark's button sits on the DTE tab.
+                f.Tab.SelectedTab = f.TabPageDTE
+                f.Button6.PerformClick()
+            End Using
+        End Using
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand("SELECT IdMovtoDet FROM VITesoreriaDetPago WHERE IdDetPago = @Id", c)
+            cmd.Parameters.AddWithValue("@Id", id)
+            Assert.Equal(-1L, CLng(cmd.ExecuteScalar()))
+        End Using
+    End Sub
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand(sql, c)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
 End Class
