@@ -566,9 +566,9 @@ Partial Public Class Interprete
     ' column the caller asks back as a number (<Column>Act / <Column>Out) and passes empty or not at
     ' all is numbered on a new row too. Otherwise the row whose key columns equal the given ones is
     ' updated, only the columns passed changing; without such a row one is added. Another name of
-    ' the table (nombre, as the procedure calls it) may state a key of its own (TesoreriaVI); a key
-    ' that holds a code given as text besides the client, company and work finds the row by the
-    ' values given, 0 included (mpartidas: the master item of budget 0).
+    ' the table (nombre, as the procedure calls it) may state a key of its own (TesoreriaVI). Of a
+    ' key of several columns, an Id... column that names another table is a value, 0 included
+    ' (mpartidas: the master items are those of budget 0).
     Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String, Optional ByVal nombre As String = Nothing) As Dictionary(Of String, Object)
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "" AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In nombrados
@@ -587,8 +587,7 @@ Partial Public Class Interprete
             ids = nombrados.Where(Function(a) declaradas.Values.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList()
             columnaDe = Function(a As Argumento) declaradas.First(Function(k) String.Equals(k.Value, a.Nombre, StringComparison.OrdinalIgnoreCase)).Key
             vacios = ids.Where(Function(a) declaradas.ContainsKey(a.Nombre) AndAlso (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso
-                (declaradas.Count = 1 OrElse Valores.EsId(a.Nombre) OrElse Valores.EsTipoNumero(t.TipoDe(a.Nombre)))).ToList()
-            If ids.Any(Function(a) Not EsAmbito(a.Nombre) AndAlso Not Valores.EsId(a.Nombre) AndAlso Not Valores.EsTipoNumero(t.TipoDe(a.Nombre)) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then vacios.Clear()
+                (declaradas.Count = 1 OrElse If(Valores.EsId(a.Nombre), t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0, Valores.EsTipoNumero(t.TipoDe(a.Nombre))))).ToList()
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
         Dim numeradas As New List(Of String)

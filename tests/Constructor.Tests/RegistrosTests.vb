@@ -280,6 +280,34 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Presupuestos > Partidas: a master item (budget 0) saved, then edited (Editar checks the user's
+    ' AccesoPpto) and saved again, stays one item of budget 0.
+    <Fact>
+    Public Sub PartidaMaestra_ReGrabadaQuedaEnElPresupuesto0()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            VELTEVIK_LlaveActual2 = 0
+            Using f As New FormEPartidas
+                f.Show()
+                f.TxtPartida.Text = "P35A" : f.TxtNombre.Text = "Radier 35A" : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "01"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonEditar.PerformClick()
+                f.TxtNombre.Text = "Radier 35A e=10"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = ""
+            Using b As New FormBPartidas
+                b.Show()
+                b.TxtPartida.Text = "P35A"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(New String() {"Radier 35A e=10"}, Textos(b.DGVBuscar, "Nombre").ToArray())
+            End Using
+        End Using
+    End Sub
+
     Private Shared Sub Ejecuta(ByVal sql As String)
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
