@@ -308,6 +308,50 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' A document's line and a code table's record saved again update their own row: an order line
+    ' edited (its request and quote lines are 0) stays one line; a resource's second packing unit
+    ' leaves the first as it was.
+    <Fact>
+    Public Sub LineaYUnidad_ReGrabadasActualizanSuFila()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual2 = 935001
+            For Each notas In {"Primera", "Segunda"}
+                VELTEVIK_LlaveActual = If(notas = "Primera", 0, Valor("SELECT IdODetalle FROM compocdetalle WHERE IdOCabeza = 935001"))
+                Using f As New FormECompraOCEdit
+                    f.Show()
+                    f.TxtIdRec.Text = "REC-L35" : f.TxtCantidad.Text = "2" : f.TxtPrecio.Text = "10" : f.TxtNotas.Text = notas
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Assert.Equal(1, Valor("SELECT count(*) FROM compocdetalle WHERE IdOCabeza = 935001"))
+            Assert.Equal("Segunda", Valor("SELECT Notas FROM compocdetalle WHERE IdOCabeza = 935001"))
+
+            VELTEVIK_LlaveActual2 = "REC-U35" : VELTEVIK_LlaveActual3 = "UN" : VELTEVIK_LlaveActual4 = "Cemento"
+            For Each unidad In {New String() {"CAJA", "10"}, New String() {"PALLET", "100"}}
+                VELTEVIK_LlaveActual = ""
+                Using f As New FormERecUnidades
+                    f.Show()
+                    f.TxtUniEmbalaje.Text = unidad(0) : f.TxtFactor.Text = unidad(1)
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_LlaveActual = "CAJA"
+            Using f As New FormERecUnidades
+                f.Show()
+                Assert.Equal(10D, CDec(f.TxtFactor.Text))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    Private Shared Function Valor(ByVal sql As String) As Object
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Return New SqlClient.SqlCommand(sql, c).ExecuteScalar()
+        End Using
+    End Function
+
     Private Shared Sub Ejecuta(ByVal sql As String)
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
