@@ -60,6 +60,11 @@ Public Class Almacen
     ' Per table, what a save copies from a row of another table, as the procedure's join would:
     ' {other table, "dest=src,...", "otherCol=col,..."} (copia lines, in order).
     Public CopiaTabla As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
+    ' The same for a read (une lines); per table, the columns a save works out (calcula lines); per
+    ' "table or procedure|column", the value a column answers where a row holds none.
+    Public UneTabla As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
+    Public CalculaTabla As New Dictionary(Of String, List(Of String()))(StringComparer.OrdinalIgnoreCase)
+    Public DefectoColumna As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     ' Per procedure, the parameters that are a mode or a flag, not a column (never matched), and
     ' the columns a search matches by containment besides names and descriptions; per kind of
@@ -125,6 +130,9 @@ Public Class Almacen
     '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
     '                copia <Table>: Col[=OtherCol], ... de <Other> por OtherCol[=Col], ...
     '                                                         (a save copies those columns from the last matching row of Other)
+    '                une <Table>: ... (as copia)              (a read takes those columns from the last matching row of Other)
+    '                calcula <Table>: Col = Col / Col         (a save that passes both works the column out)
+    '                tabla|proc <Name>: Col type=value        (the column answers value where a row holds none)
 
     '                modo <Procedure>: param, ...             (parameters that are a mode or a flag: not matched)
     '                contiene <Procedure>: Col, ...           (free-text filters matched by containment)
@@ -173,13 +181,14 @@ Public Class Almacen
                     ControlTipo(cabeza(1)) = resto.Trim().Split("."c).Select(Function(x) x.Trim()).ToArray()
                 Case "parametros"
                     ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
-                Case "copia"
+                Case "copia", "une"
                     Dim m = Text.RegularExpressions.Regex.Match(resto, "^(.*)\bde\s+(\w+)\s+por\s+(.*)$")
                     If Not m.Success Then Continue For
+                    Dim destino = If(cabeza(0).ToLowerInvariant() = "une", UneTabla, CopiaTabla)
                     Dim lista As List(Of String()) = Nothing
-                    If Not CopiaTabla.TryGetValue(cabeza(1), lista) Then
+                    If Not destino.TryGetValue(cabeza(1), lista) Then
                         lista = New List(Of String())
-                        CopiaTabla(cabeza(1)) = lista
+                        destino(cabeza(1)) = lista
                     End If
                     lista.Add(New String() {m.Groups(2).Value, m.Groups(1).Value, m.Groups(3).Value})
                 Case "siguiente"
@@ -188,6 +197,14 @@ Public Class Almacen
                     SiguienteProc(cabeza(1)) = New String() {p(0).Trim(), destino(0), destino(1)}
                 Case "regla"
                     ReglasProc(cabeza(1)) = resto.Trim()
+                Case "calcula"
+                    Dim lista As List(Of String()) = Nothing
+                    If Not CalculaTabla.TryGetValue(cabeza(1), lista) Then
+                        lista = New List(Of String())
+                        CalculaTabla(cabeza(1)) = lista
+                    End If
+                    Dim igual As Integer = resto.IndexOf("="c)
+                    If igual > 0 Then lista.Add(New String() {resto.Substring(0, igual).Trim(), resto.Substring(igual + 1).Trim()})
                 Case "tabla", "proc"
                     Dim destino = If(cabeza(0).ToLowerInvariant() = "tabla", ColumnasTabla, ColumnasProc)
                     Dim cols As List(Of String()) = Nothing
@@ -198,6 +215,10 @@ Public Class Almacen
                     For Each parte In resto.Split(","c)
                         Dim p() As String = parte.Trim().Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
                         If p.Length = 0 Then Continue For
+                        If p.Length > 1 AndAlso p(1).Contains("=") Then
+                            DefectoColumna(cabeza(1) & "|" & p(0)) = p(1).Substring(p(1).IndexOf("="c) + 1)
+                            p(1) = p(1).Substring(0, p(1).IndexOf("="c))
+                        End If
                         If cols.Exists(Function(c) String.Equals(c(0), p(0), StringComparison.OrdinalIgnoreCase)) Then Continue For
                         cols.Add(New String() {p(0), If(p.Length > 1, p(1).ToLowerInvariant(), "nvarchar")})
                     Next

@@ -438,7 +438,7 @@ Partial Public Class Interprete
         Renombra(t, args)
         Select Case clase
             Case "buscar"
-                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, verbo), Nothing))
+                resp.Conjuntos.Add(Resultado(nombre, t, Une(t, Filtra(t, args, nombre, verbo)), Nothing))
             Case "borrar"
                 Dim filas = Filtra(t, args)
                 If Not args.Any(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then filas.Clear()
@@ -632,24 +632,29 @@ Partial Public Class Interprete
             If dada IsNot Nothing Then dada.Valor = fila(col)
         Next
         If nueva_fila Then t.Filas.Add(fila)
-        Copia(t, fila)
+        Copia(t, fila, nombrados)
+        Calcula(t, fila, nombrados)
         Return fila
     End Function
 
     ' What the schema says a save of the table takes from another table (copia lines): the
     ' columns of the last saved row of the other table whose columns equal the saved row's (the
     ' approvers of a document's approval state from the work's approvers, then their names and
-    ' mails from the users).
-    Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object))
+    ' mails from the users). A column the save passes itself (not empty) keeps its value, and a row
+    ' that holds none of the values to match by (a resource code or person left empty) takes nothing;
+    ' `une` lines (lineas) are the same copies made on a read.
+    Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object), Optional ByVal dadas As List(Of Argumento) = Nothing, Optional ByVal lineas As Dictionary(Of String, List(Of String())) = Nothing)
         Dim lista As List(Of String()) = Nothing
-        If Not Almacen.CopiaTabla.TryGetValue(t.Nombre, lista) Then Return
+        If Not If(lineas, Almacen.CopiaTabla).TryGetValue(t.Nombre, lista) Then Return
         For Each c In lista
             Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, c(0))
             Dim pares = c(2).Split(","c).Select(Function(x) x.Split("="c).Select(Function(y) y.Trim()).ToArray()).ToList()
+            If pares.Any(Function(p) Valores.Vacio(p(p.Length - 1), Campo(fila, p(p.Length - 1)))) Then Continue For
             Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), Campo(fila, p(p.Length - 1)), otra.TipoDe(p(0)))))
             If fuente Is Nothing Then Continue For
             For Each parte In c(1).Split(","c)
                 Dim p() As String = parte.Split("="c).Select(Function(y) y.Trim()).ToArray()
+                If dadas IsNot Nothing AndAlso dadas.Any(Function(a) String.Equals(a.Nombre, p(0), StringComparison.OrdinalIgnoreCase) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then Continue For
                 t.AgregaColumna(p(0), otra.TipoDe(p(p.Length - 1)))
                 fila(p(0)) = Valores.Convierte(Campo(fuente, p(p.Length - 1)), t.TipoDe(p(0)))
             Next
@@ -699,7 +704,7 @@ Partial Public Class Interprete
         Dim nombres As Dictionary(Of String, String) = Nothing
         Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
         For Each f In filas
-            c.Filas.Add(c.Columnas.Select(Function(col) If(Not t.TieneColumna(col.Nombre) AndAlso nombres IsNot Nothing AndAlso nombres.ContainsKey(col.Nombre), Campo(f, nombres(col.Nombre)), Campo(f, col.Nombre))).ToArray())
+            c.Filas.Add(c.Columnas.Select(Function(col) Defecto(proc, t, col.Nombre, If(Not t.TieneColumna(col.Nombre) AndAlso nombres IsNot Nothing AndAlso nombres.ContainsKey(col.Nombre), Campo(f, nombres(col.Nombre)), Campo(f, col.Nombre)))).ToArray())
         Next
         Return c
     End Function

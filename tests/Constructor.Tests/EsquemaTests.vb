@@ -113,4 +113,186 @@ Public Class EsquemaTests
         Assert.Contains("jefe.obra@demo.cl", IO.File.ReadAllText(nuevos(0)))
     End Sub
 
+    ' Remuneraciones > Ficha: reopened, it shows the mail saved as @correo, the mobile of its contact and
+    ' the hire date as typed (1 March); a loan added to it lists its ID and reopens; the ficha saves
+    ' again.
+    <Fact>
+    Public Sub FichaReabierta_TraeCorreoCelularFechaYPrestamo()
+        Iniciar()
+        Ejecutar("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93502, '15.350.350-5', 'Rosa Paz Vera', 'Paz', 'Vera', 'Rosa', 'Si', 'Si')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim id As Object
+            Using f As New FormERemFicha
+                f.Show()
+                f.TxtRut.Text = "15.350.350-5" : f.TxtNficha.Text = "35A"
+                f.TxtApellido1.Text = "Paz" : f.TxtApellido2.Text = "Vera" : f.TxtNombres.Text = "Rosa"
+                f.ComboNacionalidad.Text = "Chilena" : f.ComboEcivil.Text = "Soltero" : f.ComboSexo.SelectedIndex = 0
+                f.TxtCresultado.Text = "OBRA1" : f.ComboFormapagorem.Text = "Efectivo"
+                f.TxtCelular.Text = "+56911112222" : f.TxtEmail.Text = "rosa.paz@localhost"
+                f.DTPFNacimiento.Value = New Date(1990, 5, 10)
+                f.DTPFIngreso.Value = New Date(2020, 3, 1) : f.DTPFInicioContra.Value = New Date(2020, 3, 1)
+                f.ButtonGrabar.PerformClick()
+                id = f.Xidficha
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormERemFicha
+                f.Show()
+                Assert.Equal({"+56911112222", "rosa.paz@localhost"}, {f.TxtCelular.Text, f.TxtEmail.Text})
+                Assert.Equal(New Date(2020, 3, 1), f.DTPFIngreso.Value.Date)
+                f.ButtonEditar.PerformClick()
+                f.TabControlFicha.SelectedTab = f.TabPage14
+                f.ButtonPrestamoNuevo.PerformClick()
+                f.TxtDetalle.Text = "Prestamo 35A" : f.TxtCodVar.Text = "PRE" : f.TxtNCuota.Text = "2" : f.TxtMontoTotal.Text = "200000"
+                f.ButtonGrabarPrestamo.PerformClick()
+                Dim prestamo = Filas(f.DGVPrestamos).Single()
+                Assert.True(CLng(prestamo.Cells("ID1").Value) > 0)
+                f.TxtDetalle.Text = ""
+                f.DGVPrestamos.CurrentCell = prestamo.Cells("ID1")
+                f.ButtonPrestamoEditar.PerformClick()
+                Assert.Equal("Prestamo 35A", f.TxtDetalle.Text)
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Se ha grabado prestamo exitosamente."}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Libros Auxiliares: a purchase document's type read from admin_TipoDoc (select *) has the
+    ' visibility flags and aliases SetATipoDoc reads.
+    <Fact>
+    Public Sub DocumentoDeCompra_ElTipoTraeSusAlias()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using f As New FormEContDoc2
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Elect."
+                f.ComboTipoDoc.Focus()
+                f.TxtNroDoc.Focus()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Cuentas Varias: an account is ticked and saved as a 'VentaInm' account; Vouchers Masivos 2's
+    ' account combos of that kind show it by name, those of 'VentaDTE' do not.
+    <Fact>
+    Public Sub CuentaVaria_SeMarcaYLlenaLosCombosDeSuTipo()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using f As New FormEPlanCuenta
+                f.Show()
+                f.ButtonNuevo.PerformClick()
+                f.TxtCuenta.Text = "1135"
+                f.TxtNombre.Text = "Promesas por cobrar"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "VentaInm"
+            Using f As New FormECuentaVarias
+                f.Show()
+                f.TxtCuenta.Text = "1135"
+                f.ButtonBuscar.PerformClick()
+                Filas(f.DGVBuscar).Single().Cells("Selecciona").Value = True
+                f.ButtonGrabarSeleccion.PerformClick()
+                Assert.Equal({"Promesas por cobrar"}, Filas(f.DataGridView1).Select(Function(r) CStr(r.Cells("Nombre1").Value)).ToArray())
+            End Using
+            Assert.Equal({"MessageBoxForm: Cuentas creadas."}, d.Vistos)
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEContPagoM4
+                f.Show()
+                Dim nombres = Function(c As ComboBox) c.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Nombre"))).ToList()
+                Assert.Contains("Promesas por cobrar", nombres(f.CbCuentaDebeVI))
+                Assert.DoesNotContain("Promesas por cobrar", nombres(f.CbCuentaDebeDTE))
+            End Using
+        End Using
+    End Sub
+
+    ' Notas de Venta: a resource saved as Recursos does, without a net rate, is picked for a line at
+    ' rate 0.
+    <Fact>
+    Public Sub RecursoSinTarifa_SeEligeEnUnaLinea()
+        Iniciar()
+        Ejecutar("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, TipoCosto, ConStock, Vigente) VALUES ('DEMO', 'EMP1', 9135, 'REC-T35', 'Arena gruesa', 'm3', 'MAT', '" & aTipoCosto(0) & "', 'Si', 'Si')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 0
+            VELTEVIK_LlaveActual3 = "desdeRecursos"
+            Using f As New FormVNotaVentaRECR
+                f.Show()
+                f.TxtIdRec2.Text = "REC-T35"
+                f.ButtonBuscar.PerformClick()
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single().Cells("IdRec")
+                f.ButtonSeleccionar.PerformClick()
+                Assert.Equal({"Arena gruesa", "0"}, {f.TxtNombre.Text, f.TxtPrecio.Text})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Clases de recursos: the search finds a class of the last level by its name, with the classes
+    ' above it, and picks its code.
+    <Fact>
+    Public Sub ClaseDelUltimoNivel_SeBuscaConSusPadres()
+        Iniciar()
+        For Each c In {New String() {"3500000", "Obra gruesa 35"}, New String() {"3501000", "Hormigones 35"}, New String() {"3501001", "Hormigon H35"}}
+            Ejecutar("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES ('DEMO', 'EMP1', '" & c(0) & "', '" & c(1) & "')")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Seleccionar"
+            Using f As New FormERecursosClase
+                f.Show()
+                f.TxtsubSubClase.Text = "h35"
+                f.ButtonBuscar.PerformClick()
+                Dim fila = Filas(f.DGVBuscar).Single()
+                Assert.Equal({"3500000", "Obra gruesa 35", "3501000", "Hormigones 35", "Hormigon H35"},
+                             {"Clase", "NombreClase", "SubClase", "NombreSubClase", "NombreSubSubClase"}.Select(Function(n) CStr(fila.Cells(n).Value)).ToArray())
+                f.DGVBuscar.CurrentCell = fila.Cells("NombreSubSubClase")
+                f.ButtonSeleccionar2.PerformClick()
+                Assert.Equal("3501001", VELTEVIK_varstr1)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Presupuestos: a budget line saved with a quantity and unit price (the screen sends the
+    ' subtotal) reopens with its unit price.
+    <Fact>
+    Public Sub LineaDePresupuesto_ReabreConSuPrecioUnitario()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "A35" : VELTEVIK_LlaveActual3 = 935200
+            Using f As New FormEPresupuestoPartidaEdit
+                f.Show()
+                f.ComboTipoLinea.Text = "Partida" : f.TxtPartida.Text = "P35B" : f.TxtDescripcion.Text = "Excavacion"
+                f.TxtCantidad.Text = "4" : f.TxtPUnitario.Text = "2500"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            Using c As New SqlConnection(VELTEVIK_Coneccion)
+                c.Open()
+                VELTEVIK_LlaveActual = New SqlCommand("SELECT IdDet FROM obrapresupdet WHERE idppto = 935200", c).ExecuteScalar()
+            End Using
+            Using f As New FormEPresupuestoPartidaEdit
+                f.Show()
+                Assert.Equal(2500.0, CDbl(f.TxtPUnitario.Text))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    Private Shared Sub Ejecutar(ByVal sql As String)
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Call New SqlCommand(sql, c).ExecuteNonQuery()
+        End Using
+    End Sub
+
 End Class

@@ -206,11 +206,13 @@ Public Class RegistrosTests
     End Sub
 
     ' Compras > Orden de Compra: an order saved, saved again (Editar > Grabar) and sent keeps one row,
-    ' and reopens with its supplier's name and its dates as typed (day first: the 1st of December).
+    ' and reopens with its supplier's name, its dates as typed (day first: the 1st of December) and
+    ' its line's resource name and unit.
     <Fact>
     Public Sub OrdenDeCompra_ReGrabadaQuedaUnaConProveedorYFechas()
         Iniciar()
         Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Proveedor) VALUES ('DEMO', 'EMP1', 93501, '78.350.100-5', 'Aridos del Sur', 'Si')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Vigente) VALUES ('DEMO', 'EMP1', 9136, 'REC-G35', 'Gravilla', 'm3', 'Si')")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
@@ -226,6 +228,12 @@ Public Class RegistrosTests
                 f.ButtonEnviar.PerformClick()
                 id = f.TxtIdOCabeza.Text
             End Using
+            VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+            Using l As New FormECompraOCEdit
+                l.Show()
+                l.TxtIdRec.Text = "REC-G35" : l.TxtCantidad.Text = "3" : l.TxtPrecio.Text = "9000"
+                l.ButtonGrabar.PerformClick()
+            End Using
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual = id
             Using f As New FormECompraOC
@@ -233,6 +241,8 @@ Public Class RegistrosTests
                 Assert.Equal("Aridos del Sur", f.TxtNombre.Text)
                 Assert.Equal(New Date(2026, 12, 1), f.DTPFEmision.Value.Date)
                 Assert.Equal(New Date(2026, 12, 31), f.DTPFechaVence.Value.Date)
+                Dim linea = Filas(f.DGVRecursos).Single()
+                Assert.Equal({"Gravilla", "m3"}, {CStr(linea.Cells("Nombre").Value), CStr(linea.Cells("Unidad").Value)})
             End Using
             VELTEVIK_AccionActual = "Buscar"
             Using b As New FormBCompraOC

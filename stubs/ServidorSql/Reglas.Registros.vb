@@ -1,0 +1,80 @@
+' Stand-in for SQL Server (re-saved records and the columns a reopen or a list reads, issue 35): what
+' the schema's `une` lines (columns a read takes from another table, as the procedure's join would)
+' and `calcula` lines (a column a save works out from the others it passes) do, the value a column
+' answers where a row holds none (`Col type=value`), and the `niveles` rule (a class with the codes
+' and names of the classes above it).
+Imports System.Globalization
+
+Partial Public Class Interprete
+
+    ' The rows as a read answers them: copies that take the table's `une` columns from the other
+    ' table's last matching row (RemFicha_Editar: the ficha's contact's Celular).
+    Private Function Une(ByVal t As Tabla, ByVal filas As List(Of Dictionary(Of String, Object))) As List(Of Dictionary(Of String, Object))
+        If Not Almacen.UneTabla.ContainsKey(t.Nombre) Then Return filas
+        Return filas.Select(Function(f)
+                                Dim leida = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                                Copia(t, leida, Nothing, Almacen.UneTabla)
+                                Return leida
+                            End Function).ToList()
+    End Function
+
+    ' calcula <Table>: Col = A / B   a save that passes A and B sets Col to A over B (0 when B is 0):
+    ' a budget line's unit price from the subtotal and quantity its screens send.
+    Private Sub Calcula(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object), ByVal dadas As List(Of Argumento))
+        Dim lista As List(Of String()) = Nothing
+        If Not Almacen.CalculaTabla.TryGetValue(t.Nombre, lista) Then Return
+        For Each c In lista
+            Dim p() As String = c(1).Split("/"c).Select(Function(x) x.Trim()).ToArray()
+            If p.Length <> 2 OrElse Not p.All(Function(x) dadas.Any(Function(a) String.Equals(a.Nombre, x, StringComparison.OrdinalIgnoreCase))) Then Continue For
+            Dim divisor As Decimal = ANumero(Campo(fila, p(1)))
+            t.AgregaColumna(c(0), "decimal")
+            fila(c(0)) = Valores.Convierte(If(divisor = 0D, 0D, ANumero(Campo(fila, p(0))) / divisor), t.TipoDe(c(0)))
+        Next
+    End Sub
+
+    ' The value a column of the procedure's result (else of the table) answers where the row holds
+    ' none (the schema's `Col type=value`: a selection box's False, a rate's 0).
+    Private Function Defecto(ByVal proc As String, ByVal t As Tabla, ByVal col As String, ByVal v As Object) As Object
+        If v IsNot Nothing Then Return v
+        Dim d As String = Nothing
+        If Almacen.DefectoColumna.TryGetValue(proc & "|" & col, d) OrElse Almacen.DefectoColumna.TryGetValue(t.Nombre & "|" & col, d) Then Return d
+        Return Nothing
+    End Function
+
+    ' niveles <Table> <CodeCol>: Name = level NameCol, ...   the selected rows (names by containment)
+    ' whose code is of the deepest level listed, each with its code cut to each listed level (the
+    ' rest zero-filled: the class above it) as Name, and that class's name as NameCol. The lengths of
+    ' the levels are the company's RecCantNivel1..5 (opciones), as FormERecursosClase builds its codes.
+    Private Sub Niveles(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal niveles As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Renombra(t, args)
+        Dim codigo As String = cabeza(2)
+        Dim cliente As Object = Arg(args, "Cliente")?.Valor, empresa As Object = Arg(args, "Empresa")?.Valor
+        Dim op = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.FirstOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), empresa, "nvarchar"))
+        Dim largos = Enumerable.Range(1, 5).Select(Function(k) If(op Is Nothing, 0, CInt(ANumero(Campo(op, "RecCantNivel" & k))))).ToArray()
+        Dim total As Integer = largos.Sum()
+        Dim hasta = Function(k As Integer) largos.Take(k).Sum()
+        Dim pedidos = niveles.Select(Function(x) New With {.Nombre = x(0), .Nivel = CInt(x(1).Split(" "c)(0)), .NombreCol = x(1).Split(" "c).Last()}).ToList()
+        Dim ultimo As Integer = pedidos.Max(Function(x) x.Nivel)
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        For Each x In pedidos
+            c.Columnas.Add(New Columna With {.Nombre = x.Nombre})
+            c.Columnas.Add(New Columna With {.Nombre = x.NombreCol})
+        Next
+        Dim nombreDe = Function(cod As String) Campo(t.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, codigo), cod, "nvarchar") AndAlso
+            (cliente Is Nothing OrElse Valores.Iguales(Campo(f, "Cliente"), cliente, "nvarchar")) AndAlso (empresa Is Nothing OrElse Valores.Iguales(Campo(f, "Empresa"), empresa, "nvarchar"))), "Nombre")
+        For Each f In Filtra(t, args, nombre, "buscar")
+            Dim cod As String = Convert.ToString(Campo(f, codigo), CultureInfo.InvariantCulture).Trim()
+            If total = 0 OrElse cod.Length <> total OrElse cod.Substring(hasta(ultimo - 1), largos(ultimo - 1)).Trim("0"c) = "" Then Continue For
+            If cod.Substring(hasta(ultimo)).Trim("0"c) <> "" Then Continue For
+            Dim fila As New List(Of Object)
+            For Each x In pedidos
+                Dim arriba As String = cod.Substring(0, hasta(x.Nivel)).PadRight(total, "0"c)
+                fila.Add(arriba)
+                fila.Add(If(arriba = cod, Campo(f, "Nombre"), nombreDe(arriba)))
+            Next
+            c.Filas.Add(fila.ToArray())
+        Next
+        resp.Conjuntos.Add(c)
+    End Sub
+
+End Class
