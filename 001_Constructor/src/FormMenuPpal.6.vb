@@ -278,6 +278,23 @@ Partial Public Class FormMenuPpal
             MsgBox("Debe Seleccionar " & VELTEVIK_NombreCR.Trim)
         End If
     End Sub
+    Private Sub ProductosToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProductosToolStripMenuItem2.Click
+        Dim formi As New FormVRecursosB
+        VELTEVIK_AccionActual = "Buscar"
+        VELTEVIK_LlaveActual6 = ""
+        formi.ShowDialog()
+    End Sub
+    Private Sub ClaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClaseToolStripMenuItem.Click
+        Dim formi As New FormVRecursosClaseE
+        VELTEVIK_AccionActual = "Buscar"
+        formi.ShowDialog()
+    End Sub
+    Private Sub UnidadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnidadToolStripMenuItem.Click
+        Dim formi As New FormBGlosas
+        VELTEVIK_AccionActual = "Buscar"
+        VELTEVIK_LlaveActual = 51 ' unidad de producto
+        formi.ShowDialog()
+    End Sub
     Private Sub InformesToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InformesToolStripMenuItem11.Click
         Dim formi As New FormBRemGrillas
         VELTEVIK_AccionActual = "Seleccionar"

@@ -60,4 +60,45 @@ Public Class RecursosTests
         End Using
     End Sub
 
+    ' Ventas > Productos: Productos opens the sales products list (FormVRecursosB), Clase the class
+    ' tree (FormVRecursosClaseE) and Unidad the product units (FormBGlosas, list 51). A product saved
+    ' with the list's edit screen (FormVRecursosE) is found by its code in a sales note line
+    ' (FormVNotaVentaRECR reads it when the code box loses focus).
+    <Fact>
+    Public Sub ProductoDeVenta_SeAbreDesdeElMenuYSeEncuentraEnLaNotaDeVenta()
+        Iniciar()
+        Using d As New Dialogos
+            Dim lista As Integer
+            d.AlVer = Sub(f) If TypeOf f Is FormBGlosas Then lista = CType(f, FormBGlosas).MOD_Tipo
+            Using m As New FormMenuPpal
+                m.Show()
+                m.ProductosToolStripMenuItem2.PerformClick()
+                m.ClaseToolStripMenuItem.PerformClick()
+                m.UnidadToolStripMenuItem.PerformClick()
+            End Using
+            Assert.Equal(New String() {"FormVRecursosB", "FormVRecursosClaseE", "FormBGlosas"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
+            Assert.Equal(51, lista)
+
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using e As New FormVRecursosE
+                e.Show()
+                e.TxtIdRec.Text = "PV-T37"
+                e.TxtNombre.Text = "Ventana aluminio"
+                e.TxtUnidad.Text = "UN"
+                e.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 0
+            Using l As New FormVNotaVentaRECR
+                l.Show()
+                l.TxtIdRec.Text = "PV-T37"
+                GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l.TxtIdRec, New Object() {EventArgs.Empty})
+                Assert.Equal("Ventana aluminio", l.TxtNombre.Text)
+                Assert.Equal("UN", l.TxtUnidad.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
