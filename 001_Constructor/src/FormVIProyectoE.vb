@@ -35,7 +35,8 @@ Partial Public Class FormVIProyectoE
     Public ClienteConCamposEspeciales As Boolean
 
     ''' <summary>
-    ''' The project's units (products) in the chosen order, as the project view screen lists them.
+    ''' The project's units (products) in the chosen order, as the project view screen lists them. The
+    ''' hidden Grilla1 takes the same table, as the detail export writes it.
     ''' </summary>
     Private Sub LlenaGrillaContactos()
         Abre_Coneccion(False)
@@ -52,6 +53,7 @@ Partial Public Class FormVIProyectoE
         Cierra_Coneccion()
         DGVContactos.AutoGenerateColumns = False
         DGVContactos.DataSource = DataTable1
+        Grilla1.DataSource = DataTable1
     End Sub
 
     Private Sub FormVIProyectoE_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -3,7 +3,7 @@ Imports Constructor
 Imports DocumentFormat.OpenXml.Packaging
 Imports DocumentFormat.OpenXml.Spreadsheet
 
-' An Excel export through a screen: the Kardex of a resource (FormGRecursosKardex, opened from the
+' Excel exports through a screen. The Kardex of a resource (FormGRecursosKardex, opened from the
 ' Kardex menu's stock screen) lists the movements TORVEREX_BodMovtosKardex_Ver returns, and its
 ' Imprimir button writes the hidden grid Grillak through the UltraGridExcelExporter to the file
 ' chosen in the save dialog: a header row with the shown columns, then one row per movement.
@@ -42,6 +42,37 @@ Public Class ExportarTests
             Assert.Equal("10", filas(1)(6))
             Assert.Equal(New String() {"0", "4", "Salida", "12", "Obra Norte"}, filas(2).Take(5).ToArray())
             Assert.Equal("6", filas(2)(6))
+        Finally
+            IO.File.Delete(archivo)
+        End Try
+    End Sub
+
+    ' Venta Inmob. > Proyectos, Detalle de Proyecto > Exportar: the hidden grid Grilla1 that the
+    ' export writes holds the project's units, the rows of the detail grid.
+    <Fact>
+    Public Sub DetalleProyecto_ExportaLasUnidades()
+        Iniciar()
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlCommand("INSERT INTO VIProyectoDet (IdProyDet, IdProy, CodProd, NombreProd, Ubicacion, UniProd, Precio) VALUES (3701, 1, 'U-T37', 'Depto 101', 'Torre A', 'UN', 2500)", c)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "proyecto-" & Guid.NewGuid().ToString("N") & ".xlsx")
+
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 1
+            VELTEVIK_LlaveActual2 = "Proyecto"
+            Using f As New FormVIProyectoE
+                f.Show()
+                d.Archivo = archivo
+                f.ButtonExportarDetalleProyecto.PerformClick()
+            End Using
+            Assert.Contains(d.Vistos, Function(v) v.Contains("Exportacion completa"))
+        End Using
+
+        Try
+            Assert.Contains(Leer(archivo), Function(fila) fila.Contains("U-T37") AndAlso fila.Contains("Depto 101"))
         Finally
             IO.File.Delete(archivo)
         End Try
