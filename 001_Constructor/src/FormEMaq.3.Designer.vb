@@ -388,6 +388,7 @@ Partial Class FormEMaq
         Me.TxtNumGuia.Location = New System.Drawing.Point(8, 37)
         Me.TxtNumGuia.Size = New System.Drawing.Size(130, 20)
         Me.DTPFIngreso.Name = "DTPFIngreso"
+        Me.DTPFIngreso.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTPFIngreso.Location = New System.Drawing.Point(146, 37)
         Me.DTPFIngreso.Size = New System.Drawing.Size(130, 20)
         Me.Label15.Name = "Label15"
@@ -533,6 +534,7 @@ Partial Class FormEMaq
         Me.TabPage4.Text = "TabPage4"
         Me.TabPage4.AutoScroll = True
         Me.DTPFechaDevol.Name = "DTPFechaDevol"
+        Me.DTPFechaDevol.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTPFechaDevol.Location = New System.Drawing.Point(8, 8)
         Me.DTPFechaDevol.Size = New System.Drawing.Size(130, 20)
         Me.TxtNotasDevol.Name = "TxtNotasDevol"

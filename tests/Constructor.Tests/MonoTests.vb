@@ -36,4 +36,35 @@ Public Class MonoTests
         End Using
     End Sub
 
+    ' Ingreso de Maquinaria (FormEMaq): the intake and return dates are saved as the pickers' text
+    ' (VarChar(10)) and set back as text when the machine is opened again, so the pickers show the
+    ' short date.
+    <Fact>
+    Public Sub Maquinaria_ReabreConSusFechas()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = ""
+            Dim id As String
+            Using f As New FormEMaq
+                f.Show()
+                f.DTPFIngreso.Value = New Date(2026, 9, 14)
+                ' The return date is on its own tab, which the user opens to give it.
+                f.TabControl1.SelectedTab = f.TabPage4
+                f.DTPFechaDevol.Value = New Date(2026, 10, 2)
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdMaq.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormEMaq
+                f.Show()
+                Assert.Equal(New Date(2026, 9, 14), f.DTPFIngreso.Value.Date)
+                Assert.Equal(New Date(2026, 10, 2), f.DTPFechaDevol.Value.Date)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
