@@ -29,7 +29,6 @@ Public Class FormBAFP
         ButtonSeleccionar.Visible = (MOD_AccionActual = "Seleccionar")
         ' The list is kept from the menu; a caller waiting for a choice only picks.
         DGVBuscar.ReadOnly = (MOD_AccionActual = "Seleccionar")
-        DGVBuscar.AllowUserToAddRows = Not (MOD_AccionActual = "Seleccionar")
         ButtonGrabar.Visible = Not (MOD_AccionActual = "Seleccionar")
         ButtonEliminar.Visible = Not (MOD_AccionActual = "Seleccionar")
     End Sub
@@ -49,6 +48,7 @@ Public Class FormBAFP
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = SBuscar
+        LineaEnBlanco(DGVBuscar)
         ' KeyBuscar brings the row last edited back into view.
         If KeyBuscar <> "" AndAlso DTBuscar.Columns.Contains("IdAFP") Then
             Dim i As Integer = SBuscar.Find("IdAFP", KeyBuscar)
@@ -72,8 +72,8 @@ Public Class FormBAFP
         VELTEVIK_varstr1 = Valor(DGVBuscar, "AFP")
         VELTEVIK_varstr2 = Valor(DGVBuscar, "CodAfp")
         VELTEVIK_varstr3 = Valor(DGVBuscar, "CodAfpPrevired")
-        VELTEVIK_varnum1 = Val(Valor(DGVBuscar, "PorcFondoAFP"))
-        VELTEVIK_varnum2 = Val(Valor(DGVBuscar, "PorcAdicAFP"))
+        VELTEVIK_varnum1 = CDbl(IIf(IsNumeric(Valor(DGVBuscar, "PorcFondoAFP")), Valor(DGVBuscar, "PorcFondoAFP"), 0))
+        VELTEVIK_varnum2 = CDbl(IIf(IsNumeric(Valor(DGVBuscar, "PorcAdicAFP")), Valor(DGVBuscar, "PorcAdicAFP"), 0))
         Me.Close()
     End Sub
 
@@ -93,7 +93,7 @@ Public Class FormBAFP
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.Rows
-                If Not Fila.IsNewRow Then
+                If Not FilaEnBlanco(Fila) Then
                     Dim CMD As New SqlCommand("TORVEREX_AFP_Grabar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -102,8 +102,8 @@ Public Class FormBAFP
                     CMD.Parameters.AddWithValue("@AFP", Celda(Fila, "AFP"))
                     CMD.Parameters.AddWithValue("@CodAfp", Celda(Fila, "CodAfp"))
                     CMD.Parameters.AddWithValue("@CodAfpPrevired", Celda(Fila, "CodAfpPrevired"))
-                    CMD.Parameters.AddWithValue("@PorcFondoAFP", Val(Celda(Fila, "PorcFondoAFP")))
-                    CMD.Parameters.AddWithValue("@PorcAdicAFP", Val(Celda(Fila, "PorcAdicAFP")))
+                    CMD.Parameters.AddWithValue("@PorcFondoAFP", CDbl(IIf(IsNumeric(Celda(Fila, "PorcFondoAFP")), Celda(Fila, "PorcFondoAFP"), 0)))
+                    CMD.Parameters.AddWithValue("@PorcAdicAFP", CDbl(IIf(IsNumeric(Celda(Fila, "PorcAdicAFP")), Celda(Fila, "PorcAdicAFP"), 0)))
                     CMD.ExecuteNonQuery()
                 End If
             Next
@@ -132,6 +132,10 @@ Public Class FormBAFP
         End Try
         Cierra_Coneccion()
         Buscar()
+    End Sub
+
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click

@@ -175,7 +175,7 @@ Partial Class FormBAprobadores
         Me.Hasta4.HeaderText = "Hasta 4"
         Me.Hasta4.Name = "Hasta4"
         Me.Hasta4.Width = 70
-        Me.DGVBuscar.AllowUserToAddRows = True
+        Me.DGVBuscar.AllowUserToAddRows = False
         '
         'FormBAprobadores
         '

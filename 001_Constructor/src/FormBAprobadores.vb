@@ -26,6 +26,10 @@ Public Class FormBAprobadores
         Buscar()
     End Sub
 
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
+    End Sub
+
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         Grabar()
     End Sub
@@ -56,6 +60,7 @@ Public Class FormBAprobadores
             Next
         End If
         DGVBuscar.DataSource = dt
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
     ''' <summary>

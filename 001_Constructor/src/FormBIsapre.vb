@@ -29,7 +29,6 @@ Public Class FormBIsapre
         ButtonSeleccionar.Visible = (MOD_AccionActual = "Seleccionar")
         ' The list is kept from the menu; a caller waiting for a choice only picks.
         DGVBuscar.ReadOnly = (MOD_AccionActual = "Seleccionar")
-        DGVBuscar.AllowUserToAddRows = Not (MOD_AccionActual = "Seleccionar")
         ButtonGrabar.Visible = Not (MOD_AccionActual = "Seleccionar")
         ButtonEliminar.Visible = Not (MOD_AccionActual = "Seleccionar")
     End Sub
@@ -49,6 +48,7 @@ Public Class FormBIsapre
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = SBuscar
+        LineaEnBlanco(DGVBuscar)
         ' KeyBuscar brings the row last edited back into view.
         If KeyBuscar <> "" AndAlso DTBuscar.Columns.Contains("IdIsapre") Then
             Dim i As Integer = SBuscar.Find("IdIsapre", KeyBuscar)
@@ -91,7 +91,7 @@ Public Class FormBIsapre
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.Rows
-                If Not Fila.IsNewRow Then
+                If Not FilaEnBlanco(Fila) Then
                     Dim CMD As New SqlCommand("TORVEREX_Isapre_Grabar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -128,6 +128,10 @@ Public Class FormBIsapre
         End Try
         Cierra_Coneccion()
         Buscar()
+    End Sub
+
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click

@@ -43,6 +43,7 @@ Public Class FormBRemUsuariosGrillas
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = SBuscar
+        LineaEnBlanco(DGVBuscar)
         ' KeyBuscar brings the row last edited back into view.
         If KeyBuscar <> "" AndAlso DTBuscar.Columns.Contains("IdGrillaUsuario") Then
             Dim i As Integer = SBuscar.Find("IdGrillaUsuario", KeyBuscar)
@@ -66,7 +67,7 @@ Public Class FormBRemUsuariosGrillas
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.Rows
-                If Not Fila.IsNewRow Then
+                If Not FilaEnBlanco(Fila) Then
                     Dim CMD As New SqlCommand("TORVEREX_Remgrillausuario_Grabar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -104,6 +105,10 @@ Public Class FormBRemUsuariosGrillas
         End Try
         Cierra_Coneccion()
         Buscar()
+    End Sub
+
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click

@@ -48,7 +48,6 @@ Public Class FormBRemVariables
         ComboMes.Text = xmes
         ' Variables are only edited from the menu, not while a caller waits for a choice.
         DGVBuscar.ReadOnly = (MOD_AccionActual = "Seleccionar")
-        DGVBuscar.AllowUserToAddRows = Not (MOD_AccionActual = "Seleccionar")
         ButtonGrabar.Visible = Not (MOD_AccionActual = "Seleccionar")
         ButtonEliminar.Visible = Not (MOD_AccionActual = "Seleccionar")
     End Sub
@@ -70,6 +69,7 @@ Public Class FormBRemVariables
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = SBuscar
+        LineaEnBlanco(DGVBuscar)
         ' KeyBuscar brings the row last edited back into view.
         If KeyBuscar <> "" AndAlso DTBuscar.Columns.Contains("IdVariable") Then
             Dim i As Integer = SBuscar.Find("IdVariable", KeyBuscar)
@@ -115,7 +115,7 @@ Public Class FormBRemVariables
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.Rows
-                If Not Fila.IsNewRow Then
+                If Not FilaEnBlanco(Fila) Then
                     Dim CMD As New SqlCommand("TORVEREX_RemVaraibles_Grabar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -128,7 +128,7 @@ Public Class FormBRemVariables
                     CMD.Parameters.AddWithValue("@NAlias", Celda(Fila, "NAlias"))
                     CMD.Parameters.AddWithValue("@Formula", Celda(Fila, "Formula"))
                     CMD.Parameters.AddWithValue("@Largo", Val(Celda(Fila, "Largo")))
-                    CMD.Parameters.AddWithValue("@Valor", Val(Celda(Fila, "Valor")))
+                    CMD.Parameters.AddWithValue("@Valor", CDbl(IIf(IsNumeric(Celda(Fila, "Valor")), Celda(Fila, "Valor"), 0)))
                     CMD.ExecuteNonQuery()
                 End If
             Next
@@ -157,6 +157,10 @@ Public Class FormBRemVariables
         End Try
         Cierra_Coneccion()
         Buscar()
+    End Sub
+
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
