@@ -423,8 +423,9 @@ Partial Public Class Interprete
         ' A procedure the schema gives a rule (Reglas.vb) follows it, whatever its verb.
         If Regla(nombre, args, resp) Then Return
         If clase = "" Then
-            ' Any other verb: an empty result, with the columns the schema lists for it.
-            Dim c As New Conjunto With {.Comando = CmdExec}
+            ' Any other verb: an empty result, with the columns the schema lists for it (none listed:
+            ' one unnamed column, as a result needs one for the caller to see a table).
+            Dim c As New Conjunto With {.Comando = CmdExec, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = ""}}}
             Dim cols As List(Of String()) = Nothing
             If Almacen.ColumnasProc.TryGetValue(nombre, cols) Then
                 c.Columnas = cols.Select(Function(x) New Columna With {.Nombre = x(0), .Tipo = x(1)}).ToList()
@@ -461,8 +462,8 @@ Partial Public Class Interprete
 
     ' Output parameters of a save come back with the saved row's value: <Column>Act or
     ' <Column>Out (the program's way of reading back a key or number) that column, else the
-    ' column of their own name; a result code (@Result...) 0, the callers' "done"; any other
-    ' number the saved key. None comes back NULL.
+    ' column of their own name; a result or error code (@Result..., @NroError) 0, the callers'
+    ' "done"; any other number the saved key. None comes back NULL.
     Private Sub SalidasDeGrabacion(ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal fila As Dictionary(Of String, Object), ByVal clave As String)
         Dim nombres As Dictionary(Of String, String) = Nothing
         Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
@@ -471,7 +472,7 @@ Partial Public Class Interprete
             Dim col As String = ColumnaDeSalida(a.Nombre, fila, nombres)
             Dim v As Object = Nothing
             If col IsNot Nothing Then v = Valores.Convierte(fila(col), If(a.Par.Tipo, "nvarchar"))
-            If v Is Nothing AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then v = 0
+            If v Is Nothing AndAlso (a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) OrElse a.Nombre.EndsWith("Error", StringComparison.OrdinalIgnoreCase)) Then v = 0
             If v Is Nothing AndAlso clave IsNot Nothing Then v = Valores.Convierte(Campo(fila, clave), If(a.Par.Tipo, "nvarchar"))
             If v Is Nothing Then v = If(Valores.EsTipoNumero(a.Par.Tipo), Valores.Convierte(0, a.Par.Tipo), CObj(""))
             a.Par.Valor = v

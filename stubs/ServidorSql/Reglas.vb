@@ -5,7 +5,8 @@
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       (Col!=value: other values; value @Arg: the argument's)
-'   por <Arg>: value = rule; ...        the rule the argument's value picks
+'   por <Arg>: value = rule; ...        the rule the argument's value picks (Arg: its name, or its
+'                                       position for a value the caller passes without one)
 '   cuenta <Table> <Name> [sin <Col>] [Col=value...]
 '                                       one row, Name = how many rows its arguments (and the values)
 '                                       select, not counting those whose Col equals its argument
@@ -36,6 +37,8 @@
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table>                       saves to <Table> as a save verb does
+'   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
+'                                       column never set, over a table or its lines (Reglas.Listas.vb)
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
@@ -58,7 +61,8 @@ Partial Public Class Interprete
         ' plain answer).
         If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then
             Dim dos1 As Integer = texto.IndexOf(":"c)
-            Dim elegido As Argumento = Arg(args, texto.Substring(4, dos1 - 4).Trim())
+            Dim cual As String = texto.Substring(4, dos1 - 4).Trim(), n As Integer
+            Dim elegido As Argumento = If(Integer.TryParse(cual, n), If(n >= 1 AndAlso n <= args.Count, args(n - 1), Nothing), Arg(args, cual))
             Dim valor As String = If(elegido Is Nothing, "", Convert.ToString(elegido.Valor, CultureInfo.InvariantCulture).Trim())
             Dim casos = texto.Substring(dos1 + 1).Split(";"c).Select(Function(x) x.Split(New Char() {"="c}, 2)).Where(Function(x) x.Length = 2)
             Dim caso = casos.FirstOrDefault(Function(x) String.Equals(x(0).Trim(), valor, StringComparison.OrdinalIgnoreCase))
@@ -289,6 +293,8 @@ Partial Public Class Interprete
                 Dim filas = Filtra(t, args.Where(Function(a) a IsNot limite).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 4), args) AndAlso dia IsNot Nothing AndAlso
                     Valores.Convierte(Campo(f, cabeza(2)), "datetime") IsNot Nothing AndAlso CDate(Valores.Convierte(Campo(f, cabeza(2)), "datetime")) < CDate(dia)).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+            Case "lista"
+                Lista(nombre, t, cabeza, cambios, args, resp)
             Case "borra"
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,

@@ -3,7 +3,8 @@ Imports Constructor
 
 ' The stand-in's schema (stubs/ServidorSql/esquema.txt) lists every column the program reads from a
 ' result: a screen that reopens a record finds the columns it names, a report that sizes its columns
-' by position finds as many as it indexes, and a table saved under one name is read under another.
+' by position finds as many as it indexes, and a table saved under one name is read under another; a
+' procedure the stand-in can't place answers a table of no rows.
 Public Class EsquemaTests
 
     ' Anticipos Proveedores: the advance saved is shown again on reopening (Llena_Campos reads some
@@ -111,6 +112,54 @@ Public Class EsquemaTests
         Dim nuevos = IO.Directory.GetFiles(carpeta).OrderBy(Function(f) f).Skip(antes).ToList()
         Assert.Single(nuevos)
         Assert.Contains("jefe.obra@demo.cl", IO.File.ReadAllText(nuevos(0)))
+    End Sub
+
+    ' Bloqueo de Facturas lists the purchase book's documents with the columns its grid binds (type,
+    ' number, RUT, supplier, dates, total), and a document blocked keeps them. The document is saved as
+    ' the purchase book's screen saves it.
+    <Fact>
+    Public Sub BloqueoDeFacturas_ListaElLibroDeCompras()
+        Iniciar()
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlCommand("TORVEREX_contlibrocabeza_Grabar", c) With {.CommandType = CommandType.StoredProcedure}
+            For Each p In {New Object() {"@IdLibroCabeza", 0}, New Object() {"@tipolibro", "Compras"}, New Object() {"@cliente", VELTEVIK_Cliente}, New Object() {"@empresa", VELTEVIK_Empresa},
+                           New Object() {"@tipodoc", "Fac.Elect."}, New Object() {"@NroDoc", 7101}, New Object() {"@FechaDoc", VELTEVIK_Fecha}, New Object() {"@fechavence", VELTEVIK_Fecha.AddDays(30)},
+                           New Object() {"@idper", 1}, New Object() {"@rut", "77000000-0"}, New Object() {"@total", 119000}}
+                cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+        Using d As New Dialogos
+            Using f As New FormEContBloqueoFactura
+                f.Show()
+                f.txtNroDoc.Text = "7101"
+                f.BtnBuscarDocumentos.PerformClick()
+                Dim fila As DataGridViewRow = Filas(f.DGVCompras).Single()
+                Assert.Equal({"Fac.Elect.", "77000000-0", "Proveedor Demo"}, {fila.Cells("TipoDocCompras").Value, fila.Cells("RutCompras").Value, fila.Cells("Proveedor").Value})
+                fila.Cells("checkBoxColumn").Value = True
+                f.BtnBloquearLote.PerformClick()
+                fila = Filas(f.DGVBloqueados).Single(Function(r) CStr(r.Cells("NroDoc").Value) = "7101")
+                Assert.Equal({"Fac.Elect.", "77000000-0"}, {fila.Cells("TipoDoc").Value, fila.Cells("Rut").Value})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Previred > Generar: the extra lines' procedure, which the stand-in can't place, answers an empty
+    ' result (a table of no rows), and no file is made.
+    <Fact>
+    Public Sub Previred_SinFichasNoGeneraArchivo()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = 0
+            Using f As New FormBRemObligadaPrevired
+                f.Show()
+                f.ComboBoxObra.Text = "CRP91"
+                f.Generar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: El proceso no genero ningún resultado, Proceso Finalizado"}, d.Vistos)
+        End Using
     End Sub
 
 End Class

@@ -2,7 +2,8 @@ Imports Constructor
 
 ' How saves, output parameters and searches answer the screens (the database stand-in's rules, issue
 ' 24): amounts of any size, a save of a stored record, the numbers and codes a save answers, keys of 0,
-' free-text searches, mode parameters and the "may delete" check.
+' free-text searches, mode parameters and the "may delete" check; and (issue 35) the filters searches
+' are given under another name, by position, or over a document's lines.
 Public Class RegistrosTests
 
     Private Shared Function Textos(ByVal g As DataGridView, ByVal col As String) As List(Of String)
@@ -200,6 +201,299 @@ Public Class RegistrosTests
                 b.Show()
                 b.ButtonBuscar.PerformClick()
                 Assert.Equal(New String() {"Fierro 12 mm"}, Textos(b.DGVBuscar, "Nombre").ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Boletas de Garantía: the search's number, RUT and name boxes (@boleta, @rut, @razonsocial) select by
+    ' the slip's own columns, the name by a part of it.
+    <Fact>
+    Public Sub BoletasDeGarantia_BuscaPorNumeroRutYNombre()
+        Iniciar()
+        Using d As New Dialogos
+            For Each b In {New String() {"BG-301", "11111111-1", "Constructora Norte"}, New String() {"BG-302", "22222222-2", "Inmobiliaria Sur"}}
+                VELTEVIK_LlaveActual = 0
+                Using f As New FormEBoletaGarantia
+                    f.Show()
+                    f.txtMonto.Text = "1000" : f.TxtUF.Text = "0" : f.txtFolioServiu.Text = "1"
+                    f.txtNBoleta.Text = b(0) : f.txtRutBeneficiario.Text = b(1) : f.txtRazonSocialBeneficiario.Text = b(2)
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Using l As New FormBBoletaGarantia
+                l.Show()
+                l.TxtNBoleta.Text = "BG-301"
+                l.ButtonBuscar.PerformClick()
+                Assert.Equal({"Constructora Norte"}, Textos(l.DGVBuscar, "RazonSocialBeneficiario"))
+                l.TxtNBoleta.Text = "" : l.txtRut.Text = "22222222-2"
+                l.ButtonBuscar.PerformClick()
+                Assert.Equal({"BG-302"}, Textos(l.DGVBuscar, "N_Boleta"))
+                l.txtRut.Text = "" : l.txtRazonSocial.Text = "norte"
+                l.ButtonBuscar.PerformClick()
+                Assert.Equal({"BG-301"}, Textos(l.DGVBuscar, "N_Boleta"))
+            End Using
+            Assert.Equal({"MessageBoxForm: Grabado Exitosamente", "MessageBoxForm: Grabado Exitosamente"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Novedades: the news listed are those of the version asked (@n), not every version's.
+    <Fact>
+    Public Sub Novedades_SoloLasDeLaVersion()
+        Iniciar()
+        Using c As New SqlClient.SqlConnection(VELTEVIK_ConexionSOPORTE)
+            c.Open()
+            For Each v In {"7.1.0", "7.2.0"}
+                Dim cmd As New SqlClient.SqlCommand("INSERT INTO AANovedades (Menu, Descripcion, Version, Tipo) VALUES ('Compras', @Descripcion, @Version, 'Mejora')", c)
+                cmd.Parameters.AddWithValue("@Descripcion", "Novedad " & v)
+                cmd.Parameters.AddWithValue("@Version", v)
+                cmd.ExecuteNonQuery()
+            Next
+        End Using
+        Using d As New Dialogos
+            Using f As New FormAdminENovedades With {.version = "7.2.0"}
+                f.Show()
+                Assert.Equal({"Novedad 7.2.0"}, Textos(f.DGVRecursos, "Descripcion"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' A quote's units (FormVIProductosEEdit, FormVICotizacionE): each line is saved for its module and
+    ' document, a new line opens empty, the save shows no "already in another Admin" notice, and the
+    ' quote lists its own lines alone.
+    <Fact>
+    Public Sub LineasDeCotizacion_SoloLasDelDocumento()
+        Iniciar()
+        Using d As New Dialogos
+            For Each l In {New Object() {"Cotizacion", 51, "Depto 101"}, New Object() {"Admin", 51, "Depto 102"}, New Object() {"Cotizacion", 52, "Depto 103"}}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = l(1) : VELTEVIK_LlaveActual3 = l(0)
+                Using f As New FormVIProductosEEdit
+                    f.Show()
+                    Assert.Equal("", f.TxtNombreProd.Text)
+                    f.TxtCodProd.Text = "U" & l(1) : f.TxtNombreProd.Text = l(2)
+                    f.TxtPrecio.Text = "1000" : f.txtDesc.Text = "0" : f.txtTotal.Text = "1000"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            ' The quote reads the seller's mail on opening, which the seeded ADMIN lacks.
+            Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+                c.Open()
+                Dim cmd As New SqlClient.SqlCommand("UPDATE admin_usuarios SET Email = 'jefe.obra@demo.cl' WHERE Cliente = @Cliente AND Usuario = 'ADMIN'", c)
+                cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+                cmd.ExecuteNonQuery()
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 51 : VELTEVIK_LlaveActual2 = "Cotizacion"
+            Using c As New FormVICotizacionE
+                c.Show()
+                Assert.Equal({"Depto 101"}, Textos(c.DGVProductos, "NombreProd"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' A quote line's unit picker (FormVIProductosProyectoB) lists the units a project saved
+    ' (FormVIProyectoE) for the session's project (@Proyecto, its code), none yet reserved, promised or
+    ' deeded ('No', never set on a unit).
+    <Fact>
+    Public Sub UnidadesDelProyecto_SeOfrecenAlCotizar()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Proyecto"
+            Using f As New FormVIProyectoE
+                f.Show()
+                f.TxtCodProyecto.Text = "PRY61" : f.TxtNombreProyecto.Text = "Edificio Los Robles"
+                f.ButtonGrabar.PerformClick()
+                f.Cod_ProyGrilla.Text = "D601" : f.TxtNombre.Text = "Depto 601"
+                f.Grabar_Producto.PerformClick()
+            End Using
+            Try
+                VELTEVIK_Proyecto = "PRY61"
+                VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual3 = "No"
+                Using b As New FormVIProductosProyectoB
+                    b.Show()
+                    Assert.Equal({"Depto 601"}, Textos(b.DGVBuscar, "NombreProd"))
+                End Using
+            Finally
+                VELTEVIK_Proyecto = proyecto
+            End Try
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Movimientos del Personal: a movement is listed under its ficha's result centre, the list's @Obra
+    ' (the session's, in a box the user can't change).
+    <Fact>
+    Public Sub MovimientoDelPersonal_SeListaEnElCentroDeSuFicha()
+        Iniciar()
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand("INSERT INTO RemFicha (Cliente, Empresa, Ano, Mes, IdFicha, Rut, Apellido1, Nombres, CResultado) VALUES (@Cliente, @Empresa, 2026, 1, 9171, '17171717-1', 'Fuentes', 'Rosa', 'CRM71')", c)
+            cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+            cmd.ExecuteNonQuery()
+        End Using
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9171
+            Using f As New FormERemMovPersonal
+                f.Show()
+                f.TxtIdMov.Text = "LIC" : f.TxtDescripcionMov.Text = "Licencia" : f.txtApellido1.Text = "Fuentes"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Dim centro As String = VELTEVIK_CResultado
+            Try
+                VELTEVIK_CResultado = "CRM71" : VELTEVIK_AccionActual = "Buscar"
+                Using b As New FormBRemMovPersonal
+                    b.Show()
+                    b.ButtonBuscar.PerformClick()
+                    Assert.Equal({"Licencia"}, Textos(b.DGVBuscar, "DescripcionMov"))
+                End Using
+            Finally
+                VELTEVIK_CResultado = centro
+            End Try
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Constantes del Mes lists the month's variables as Variables saves them (its RemVaraiable is
+    ' RemVaraibles misspelt).
+    <Fact>
+    Public Sub ConstantesDelMes_SonLasVariablesDelMes()
+        Iniciar()
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemVaraibles_Grabar", c) With {.CommandType = CommandType.StoredProcedure}
+            For Each p In {New Object() {"@Cliente", VELTEVIK_Cliente}, New Object() {"@Empresa", VELTEVIK_Empresa}, New Object() {"@Ano", 2031}, New Object() {"@Mes", 4},
+                           New Object() {"@IdVariable", 0}, New Object() {"@CodVar", "K901"}, New Object() {"@Nombre", "Tope colación"}, New Object() {"@Valor", 5000}}
+                cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 2031 : VELTEVIK_LlaveActual3 = 4
+            Using k As New FormERemValorConstantes
+                k.Show()
+                Assert.Equal({"K901"}, Textos(k.DGVBuscar, "CodVar"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Configuraciones > Finiquito opens the settlement's template saved in Configuración de Contratos
+    ' (remcontratouso is RemConfigContratos).
+    <Fact>
+    Public Sub Finiquito_AbreLaPlantillaGuardada()
+        Iniciar()
+        Using d As New Dialogos
+            Dim guardado As String = Nothing, abierto As String = Nothing
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "FiniquitoDesdeSistema" : VELTEVIK_LlaveActual2 = 0
+            Using f As New FormERemConfigContratos
+                f.Show()
+                f.ButtonGrabar.PerformClick()
+                guardado = f.TxtId.Text
+            End Using
+            d.AlVer = Sub(v) If TypeOf v Is FormERemConfigContratos Then abierto = CType(v, FormERemConfigContratos).TxtId.Text
+            Dim m As New FormMenuPpal
+            m.Show()
+            m.FiniquitoToolStripMenuItem.PerformClick()
+            m.Dispose()
+            Assert.NotEqual("0", guardado)
+            Assert.Equal(guardado, abierto)
+        End Using
+    End Sub
+
+    ' Ingreso Preficha: a preficha is saved with year and month 0 and listed whatever period the list
+    ' shows.
+    <Fact>
+    Public Sub Preficha_SeLista()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormERemPreFicha
+                f.Show()
+                f.TxtRut.Text = "18181818-1" : f.TxtNficha.Text = "818" : f.TxtApellido1.Text = "Morales" : f.TxtNombres.Text = "Pedro"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "Bloquea_Mes" : VELTEVIK_LlaveActual3 = "18181818-1" : VELTEVIK_LlaveActual4 = ""
+            Using b As New FormBRemPreFicha
+                b.Show()
+                Assert.Equal({"Morales"}, Textos(b.DGVBuscar, "Apellido1"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Remuneraciones > Informes (grids without user control) lists every grid of its use, a new one too;
+    ' the last argument, 0, is not the user's grids.
+    <Fact>
+    Public Sub GrillasDeInformes_ListaLasNuevas()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual4 = "ConfiguraInformes" : VELTEVIK_LlaveActual5 = "SinControUsuarios" : VELTEVIK_LlaveActual6 = "UsoEnInfor"
+            Using f As New FormERemGrillasEdit
+                f.Show()
+                f.TxtNombre.Text = "Libro de remuneraciones"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            Using b As New FormBRemGrillas
+                b.Show()
+                Assert.Contains("Libro de remuneraciones", Textos(b.DGVBuscar, "Nombre"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Presupuesto > Área: a code is checked within its own budget, which the check gets by position: A1
+    ' is taken on a second budget, not twice on one.
+    <Fact>
+    Public Sub CodigoDeArea_SeRevisaEnSuPresupuesto()
+        Iniciar()
+        Using d As New Dialogos
+            For Each ppto In {9301, 9302, 9301}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ppto
+                Using f As New FormEPresupuestoAreaEdit
+                    f.Show()
+                    f.TxtCodigoArea.Text = "A1" : f.TxtNombreArea.Text = "Obra gruesa"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: Codigo de Area No valido. No debe ser subcadena de otro codigo."}, d.Vistos)
+        End Using
+    End Sub
+
+    ' The follow-up agendas (Venta Inmob. and Ventas) list each activity saved, by its state, dates and
+    ' responsible (picked by the user's name) and the follow-up's contact and project.
+    <Fact>
+    Public Sub AgendasDeSeguimiento_ListanLasActividades()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0
+            Using f As New FormVISeguimientoE
+                f.Show()
+                f.TxtCodProy.Text = "PRY81" : f.TxtNombre.Text = "Carolina Díaz" : f.TxtActividad.Text = "Visita al piloto"
+                f.ButtonGrabarAct.PerformClick()
+            End Using
+            Using f As New FormVentaSeguimientoE
+                f.Show()
+                f.TxtNombre.Text = "Ferretería Central" : f.TxtContacto.Text = "Luis Rojas" : f.TxtActividad.Text = "Enviar cotización"
+                f.ButtonGrabarAct.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using a As New FormVISeguimientoBAct
+                a.Show()
+                a.ComboProyecto.Text = "PRY81" : a.ComboResponsable.SelectedValue = "Administrador"
+                a.ButtonBuscar.PerformClick()
+                Assert.Equal({"Visita al piloto"}, Textos(a.DGVBuscar, "Actividad"))
+            End Using
+            Using a As New FormVentaSeguimientoBAct
+                a.Show()
+                a.ComboResponsable.Text = "Administrador" : a.TxtContacto.Text = "luis"
+                a.ButtonBuscar.PerformClick()
+                Assert.Equal({"Enviar cotización"}, Textos(a.DGVBuscar, "Actividad"))
             End Using
             Assert.Empty(d.Vistos)
         End Using

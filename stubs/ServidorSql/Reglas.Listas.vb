@@ -1,0 +1,89 @@
+' Stand-in for SQL Server (the `lista` rule form, for searches whose filters the callers give under
+' other names, over a range of dates, or over a document's lines):
+'   lista <Table> [<Lines> <Key>] [Col=value...] [Col=@From..@To...] [Arg>Col...] [-Arg...]: Col = value, ...
+'       the rows of <Table> its arguments select as a search does (an empty value or 0 is "any";
+'       names and the schema's `contiene` columns by containment), that hold each Col=value, and
+'       whose date Col is within the dates of the two arguments (an empty one leaves that end open);
+'       after the colon, the value a column never set counts as. With <Lines> <Key>: one row per
+'       line of each selected row (the lines whose Key is the row's), the line's columns with the
+'       row's: an argument that names a column of the lines selects the lines, the others the rows,
+'       and the values and ranges apply to the joined row.
+Imports System.Text.RegularExpressions
+
+Partial Public Class Interprete
+
+    Private Sub Lista(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim lineas As Tabla = Nothing, clave As String = Nothing, desde As Integer = 2
+        If cabeza.Length > 3 AndAlso Regex.IsMatch(cabeza(2), "^\w+$") Then
+            lineas = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+            clave = cabeza(3)
+            desde = 4
+        End If
+        Renombra(t, args)
+        If lineas IsNot Nothing Then Renombra(lineas, args)
+        ' Col=@From..@To: the two arguments are the ends of the range, not columns.
+        Dim rangos As New List(Of Object())
+        For Each w In cabeza.Skip(desde)
+            Dim m As Match = Regex.Match(w, "^(\w+)=@(\w+)\.\.@(\w+)$")
+            If Not m.Success Then Continue For
+            Dim extremos = {m.Groups(2).Value, m.Groups(3).Value}.Select(Function(n) Arg(args, n)).ToArray()
+            For Each a In extremos.Where(Function(x) x IsNot Nothing)
+                a.Nombre = Nothing
+            Next
+            rangos.Add(New Object() {m.Groups(1).Value, extremos.Select(Function(a) If(a Is Nothing, Nothing, Valores.Convierte(a.Valor, "datetime"))).ToArray()})
+        Next
+        Dim fijas = Fijos(cabeza, desde).Where(Function(k) Not k(1).Contains("..")).ToList()
+        ' The arguments naming a column of the lines select the lines; the others the rows.
+        Dim deLineas = args.Where(Function(a) lineas IsNot Nothing AndAlso a.Nombre IsNot Nothing AndAlso lineas.TieneColumna(a.Nombre)).ToList()
+        Dim filas = Elige(nombre, t, args.Except(deLineas).ToList(), cambios)
+        Dim junta As Tabla = t
+        If lineas IsNot Nothing Then
+            ' One row per line: the line's columns, and the row's where the line has none.
+            junta = New Tabla With {.Nombre = t.Nombre}
+            For Each col In lineas.Columnas.Concat(t.Columnas)
+                junta.AgregaColumna(col, If(lineas.TieneColumna(col), lineas.TipoDe(col), t.TipoDe(col)))
+            Next
+            Dim propias = Elige(nombre, lineas, deLineas, cambios)
+            Dim juntas As New List(Of Dictionary(Of String, Object))
+            For Each f In filas
+                For Each l In propias.Where(Function(x) Valores.Iguales(Campo(x, clave), Campo(f, clave), lineas.TipoDe(clave)))
+                    Dim j = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                    For Each c In l.Where(Function(x) x.Value IsNot Nothing)
+                        j(c.Key) = c.Value
+                    Next
+                    juntas.Add(j)
+                Next
+            Next
+            filas = juntas
+        End If
+        resp.Conjuntos.Add(Resultado(nombre, junta, filas.Where(Function(f) Cumple(junta, f, fijas, args) AndAlso EnRango(f, rangos)).ToList(), Nothing))
+    End Sub
+
+    ' Each range's date column holds a date within its ends (none given: any; a row without the date
+    ' is outside a range given).
+    Private Function EnRango(ByVal f As Dictionary(Of String, Object), ByVal rangos As List(Of Object())) As Boolean
+        For Each r In rangos
+            Dim extremos() As Object = CType(r(1), Object())
+            If extremos.All(Function(x) x Is Nothing) Then Continue For
+            Dim v As Object = Valores.Convierte(Campo(f, CStr(r(0))), "datetime")
+            If v Is Nothing Then Return False
+            If extremos(0) IsNot Nothing AndAlso CDate(v).Date < CDate(extremos(0)).Date Then Return False
+            If extremos(1) IsNot Nothing AndAlso CDate(v).Date > CDate(extremos(1)).Date Then Return False
+        Next
+        Return True
+    End Function
+
+    ' The rows of the table the arguments select as a search does, each with the value its columns
+    ' never set count as (copies: the stored rows keep theirs).
+    Private Function Elige(ByVal nombre As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal cambios As List(Of String())) As List(Of Dictionary(Of String, Object))
+        Dim vista As New Tabla With {.Nombre = t.Nombre, .Columnas = t.Columnas, .Tipos = t.Tipos}
+        For Each f In t.Filas
+            Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+            For Each x In cambios.Where(Function(c) t.TieneColumna(c(0)) AndAlso Campo(f, c(0)) Is Nothing)
+                copia(x(0)) = Valores.Convierte(x(1), t.TipoDe(x(0)))
+            Next
+            vista.Filas.Add(copia)
+        Next
+        Return Filtra(vista, args, nombre, "buscar")
+    End Function
+End Class
