@@ -260,8 +260,8 @@ Public Class RegistrosTests
     End Sub
 
     ' A quote's units (FormVIProductosEEdit, FormVICotizacionE): each line is saved for its module and
-    ' document, a new line opens empty, the save shows no "already in another Admin" notice, and the
-    ' quote lists its own lines alone.
+    ' document, a new line opens empty, the save shows no "already in another Admin" notice, the quote
+    ' lists its own lines alone, and a line deleted there (by its key, @IdClave) is gone.
     <Fact>
     Public Sub LineasDeCotizacion_SoloLasDelDocumento()
         Iniciar()
@@ -288,8 +288,13 @@ Public Class RegistrosTests
             Using c As New FormVICotizacionE
                 c.Show()
                 Assert.Equal({"Depto 101"}, Textos(c.DGVProductos, "NombreProd"))
+                Dim fila As DataGridViewRow = Filas(c.DGVProductos)(0)
+                c.DGVProductos.CurrentCell = fila.Cells("NombreProd")
+                fila.Cells("NombreProd").Selected = True
+                c.ButtonProdBorrar.PerformClick()
+                Assert.Empty(Filas(c.DGVProductos))
             End Using
-            Assert.Empty(d.Vistos)
+            Assert.Equal({"MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
         End Using
     End Sub
 
