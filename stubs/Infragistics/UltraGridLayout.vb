@@ -214,7 +214,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property Columns As ColumnsCollection
         Public ReadOnly Property Override As UltraGridOverride
-        Public ReadOnly Property Summaries As New SummarySettingsCollection()
+        Public ReadOnly Property Summaries As New SummarySettingsCollection(Me)
         Public ReadOnly Property ColumnFilters As New ColumnFiltersCollection()
         Public Property SummaryFooterCaption As String = ""
         Public Property ColHeadersVisible As Boolean = True
@@ -589,6 +589,11 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class SummarySettingsCollection
         Implements IEnumerable
         Private ReadOnly _items As New List(Of SummarySettings)
+        Private ReadOnly _band As UltraGridBand
+
+        Friend Sub New(band As UltraGridBand)
+            _band = band
+        End Sub
 
         Public Function Add(key As String, type As SummaryType, column As UltraGridColumn) As SummarySettings
             Dim s As New SummarySettings(key, type, column)
@@ -606,12 +611,15 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
+        ''' <summary>The summary of that key; a key the band has none of gets a sum of its column
+        ''' of that key (FormGConBalanceCR clears the summaries, then sets each numeric column's format
+        ''' through its key).</summary>
         Default Public ReadOnly Property Item(key As String) As SummarySettings
             Get
                 For Each s In _items
                     If String.Equals(s.Key, key, StringComparison.OrdinalIgnoreCase) Then Return s
                 Next
-                Throw New ArgumentException("Key not found: " & key, NameOf(key))
+                Return Add(key, SummaryType.Sum, _band.Columns.Find(key))
             End Get
         End Property
 

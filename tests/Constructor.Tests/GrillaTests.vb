@@ -20,4 +20,21 @@ Public Class GrillaTests
         End Using
     End Sub
 
+    ' Balance por C.Resultado, Acercar (a button the designer hides): the balance bound to Grilla, whose
+    ' InitializeLayout clears the band's summaries and then formats each numeric column's summary
+    ' through its key.
+    <Fact>
+    Public Sub BalanceCR_AcercarFormateaElTotalDeCadaColumna()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormGConBalanceCR
+                f.Show()
+                f.ButtomAcercar.Visible = True
+                f.ButtomAcercar.PerformClick()
+                Assert.Equal("{0:#,##0}", f.Grilla.DisplayLayout.Bands(0).Summaries("Debe").DisplayFormat)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
