@@ -1126,6 +1126,11 @@ Partial Public Class Interprete
         Return nuevas.Count
     End Function
 
+    ' A SET of col = col + n or col - n: the row's own value moved by the number.
+    Private Class Desplazamiento
+        Public Valor As Decimal
+    End Class
+
     ' UPDATE table SET col = value, ... [WHERE conditions]
     Private Function Actualizacion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Long
         Dim i As Integer = 1
@@ -1138,7 +1143,12 @@ Partial Public Class Interprete
             Dim col As String = NombreCompuesto(s, i, bd)
             If Not s(i).Es("=") Then Throw New NoLegible
             i += 1
-            cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            If s(i).Es(col) AndAlso i + 2 < s.Count AndAlso (s(i + 1).Es("+") OrElse s(i + 1).Es("-")) AndAlso s(i + 2).Clase = "n"c Then
+                cambios.Add(New KeyValuePair(Of String, Object)(col, New Desplazamiento With {.Valor = If(s(i + 1).Es("-"), -1D, 1D) * CDec(Numero(s(i + 2).Texto))}))
+                i += 3
+            Else
+                cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            End If
             If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1 Else Exit Do
         Loop
         Dim conds As New List(Of KeyValuePair(Of String, Object))
@@ -1150,11 +1160,11 @@ Partial Public Class Interprete
         End If
         Dim filas = t.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t.TipoDe(k.Key)))).ToList()
         For Each k In cambios
-            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", Valores.TipoDeValor(k.Value)))
+            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", If(TypeOf k.Value Is Desplazamiento, "decimal", Valores.TipoDeValor(k.Value))))
         Next
         For Each f In filas
             For Each k In cambios
-                f(k.Key) = Valores.Convierte(k.Value, t.TipoDe(k.Key))
+                f(k.Key) = Valores.Convierte(If(TypeOf k.Value Is Desplazamiento, ANumero(Campo(f, k.Key)) + CType(k.Value, Desplazamiento).Valor, k.Value), t.TipoDe(k.Key))
             Next
         Next
         Return filas.Count

@@ -38,7 +38,9 @@
 '   graba <Table>                       saves to <Table> as a save verb does
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
-' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
+' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
+' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden) in
+' Reglas.Contabilidad.vb.
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -299,6 +301,8 @@ Partial Public Class Interprete
                     t.Filas.Remove(f)
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
+            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden"
+                ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case Else
                 Return False
         End Select

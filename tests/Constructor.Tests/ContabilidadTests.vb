@@ -1,0 +1,246 @@
+Imports Constructor
+Imports System.Data.SqlClient
+
+' The accounting reports worked out from the voucher lines (balance, ledger, account analysis, custom
+' statements) and the approvals of the documents that wait for them (advances, book documents), on
+' vouchers and documents made through the program's screens and routines. The seed's 2026 accounts
+' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
+' compares what its own voucher adds.
+Public Class ContabilidadTests
+
+    ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
+    ' Deudor/Activo and Acreedor/Pasivo, and the ledger of the account lists its line.
+    <Fact>
+    Public Sub Balance_YLibroMayor_SumanLasLineasDelVoucher()
+        Iniciar()
+        Using d As New Dialogos
+            Dim antes = Balance()
+            Dim id As String = Voucher(d, "1101001", "2101001", 700, "", 0)
+            Dim despues = Balance()
+            Assert.Equal(700D, despues("1101001")("Debe") - antes("1101001")("Debe"))
+            Assert.Equal(700D, despues("2101001")("Haber") - antes("2101001")("Haber"))
+            Assert.Equal(despues("1101001")("Deudor"), despues("1101001")("Activo"))
+            Assert.Equal(despues("2101001")("Acreedor"), despues("2101001")("Pasivo"))
+
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Year(VELTEVIK_Fecha)
+            VELTEVIK_LlaveActual2 = 1
+            VELTEVIK_LlaveActual3 = Month(VELTEVIK_Fecha)
+            VELTEVIK_LlaveActual4 = "1101001"
+            VELTEVIK_LlaveActual5 = ""
+            Using m As New FormInfContLMayorP
+                m.Show()
+                Dim linea = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdMovto").Value) = id)
+                Assert.Equal(700.0, CDbl(linea.Cells("Debe").Value))
+                Assert.All(Filas(m.DGVBuscar), Sub(r) Assert.Equal("1101001", CStr(r.Cells("Cuenta").Value)))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Vouchers Masivos: the account's documents that still owe, each with its balance; a paid one is
+    ' left out.
+    <Fact>
+    Public Sub VouchersMasivos_ListaLosDocumentosPendientes()
+        Iniciar()
+        Using d As New Dialogos
+            Voucher(d, "1101001", "2101001", 900, "FAC", 7001)
+            Voucher(d, "1101001", "2101001", 400, "FAC", 7002)
+            Voucher(d, "2101001", "1101001", 900, "FAC", 7001)
+            VELTEVIK_LlaveActual = 0
+            Using p As New FormEContPagoM
+                p.Show()
+                p.TxtCuenta.Text = "2101001"
+                p.ComboTipo.Text = "Solo pendientes"
+                p.ButtonBuscar.PerformClick()
+                Dim docs = Filas(p.DGVBuscar).Where(Function(r) CStr(r.Cells("TipoDoc1").Value) = "FAC" AndAlso CLng(r.Cells("NroDoc1").Value) > 7000).ToList()
+                Assert.Equal({7002L}, docs.Select(Function(r) CLng(r.Cells("NroDoc1").Value)).ToArray())
+                Assert.Equal(400.0, CDbl(docs(0).Cells("Haber1").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Balances Personalizados: lines saved with their layout are listed in order, a line moved up
+    ' passes the one before, and the report sums each line's account as the balance does; a Total line
+    ' adds the account lines above it.
+    <Fact>
+    Public Sub BalancePersonalizado_ListaSusLineasYSumaSusCuentas()
+        Iniciar()
+        Using d As New Dialogos
+            Voucher(d, "1101001", "2101001", 250, "", 0)
+            Const Layout As Integer = 9501
+            For Each l In {New With {.Tipo = "Cuenta", .Cuenta = "2101001", .Titulo = ""}, New With {.Tipo = "Cuenta", .Cuenta = "1101001", .Titulo = ""},
+                           New With {.Tipo = "Total", .Cuenta = "", .Titulo = "Total"}}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = Layout
+                VELTEVIK_LlaveActual3 = 0
+                Using e As New FormEContEResultado
+                    e.Show()
+                    e.ComboTipoLinea.Text = l.Tipo
+                    If l.Cuenta <> "" Then
+                        e.TxtCuentaContable.Text = l.Cuenta
+                        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(e.TxtCuentaContable, {EventArgs.Empty})
+                    Else
+                        e.TxtDescripcion.Text = l.Titulo
+                    End If
+                    e.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Layout
+            VELTEVIK_LlaveActual2 = "Balance de prueba"
+            Using b As New FormBContEResultado
+                b.Show()
+                Assert.Equal({"2101001", "1101001", ""}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("CuentaContable").Value & "")).ToArray())
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar)(1).Cells("CuentaContable")
+                b.ButtonUp.PerformClick()
+                Assert.Equal({"1101001", "2101001", ""}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("CuentaContable").Value & "")).ToArray())
+            End Using
+            Dim saldos = Balance()
+            Using g As New FormGContEResultado
+                g.Show()
+                g.TxtIdERCabeza.Text = Layout
+                g.ButtonBuscar.PerformClick()
+                Dim r = Filas(g.DGVBuscar)
+                Assert.Equal(saldos("1101001")("Debe") - saldos("1101001")("Haber"), CDec(r(0).Cells("Acumulado").Value))
+                Assert.Equal(saldos("2101001")("Debe") - saldos("2101001")("Haber"), CDec(r(1).Cells("Acumulado").Value))
+                Assert.Equal(CDec(r(0).Cells("Acumulado").Value) + CDec(r(1).Cells("Acumulado").Value), CDec(r(2).Cells("Acumulado").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Aprobaciones: an advance sent for approval while the work has no approvers for advances waits for
+    ' the work's master approver (mobras.Aprob1), who approves it and the notice is mailed; once the work
+    ' names ADMIN its approver (as FormEObras' approvers screen saves them; its grid takes no typing under
+    ' Mono), the next advance is his to approve.
+    <Fact>
+    Public Sub Anticipo_LoApruebanElMaestroYSuAprobador()
+        Iniciar()
+        Ejecuta("insert into mnotificaaprobaciones (Cliente, Empresa, Obra, TipoDoc, Usuario1, Nombre1, EMail1) values (@c, @e, @o, 'Anticipo Prov.', 'ADMIN', 'Administrador', 'anticipos@demo.cl')")
+        Ejecuta("insert into docanticipo (Cliente, Empresa, Obra, IdAnticipo, NroAnticipo, EstadoAprobado) values (@c, @e, @o, 9302, 9302, 'Por Aprobar')")
+        Graba_Aprobadores(VELTEVIK_Obra, aTipoDocAprobadores(14), 9302, 1000)
+        Dim carpeta As String = Environment.GetEnvironmentVariable("CARPETA_CORREO")
+        Dim antes = IO.Directory.GetFiles(carpeta).Length
+        Using d As New Dialogos
+            ' The master approver confirms that he replaces the approvers.
+            d.AlVer = Sub(f) f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Aprueba(9302, Function(a) a.ButtonAprobMaestro)
+        End Using
+        Assert.Equal("Aprobado", CStr(Consulta("select EstadoAprobado from docanticipo where IdAnticipo = 9302")))
+        Dim aviso = IO.Directory.GetFiles(carpeta).OrderBy(Function(f) f).Skip(antes).Select(Function(f) IO.File.ReadAllText(f)).Single()
+        Assert.Contains("anticipos@demo.cl", aviso)
+
+        Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Anticipo Prov.', @Usuario1 = 'ADMIN'")
+        Ejecuta("insert into docanticipo (Cliente, Empresa, Obra, IdAnticipo, NroAnticipo, EstadoAprobado) values (@c, @e, @o, 9301, 9301, 'Por Aprobar')")
+        Graba_Aprobadores(VELTEVIK_Obra, aTipoDocAprobadores(14), 9301, 1000)
+        Using d As New Dialogos
+            Aprueba(9301, Function(a) a.ButtonAprobar)
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal("Aprobado", CStr(Consulta("select EstadoAprobado from docanticipo where IdAnticipo = 9301")))
+        Assert.Equal("ADMIN", CStr(Consulta("select Usuario1 from mestadosaprob where TipoDoc = 'Anticipo Prov.' and numero = 9301")))
+    End Sub
+
+    ' Aprobación de Libros Auxiliares: a book document of the month waits for the approver its approval
+    ' row names (the company's approvers of book documents, which no screen offers: set as the approvers
+    ' screen saves them), and leaves the list once he approves it.
+    <Fact>
+    Public Sub LibroAuxiliar_LoApruebaSuAprobador()
+        Iniciar()
+        Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = '', @Llave = 3, @TipoDoc = 'Libros Contables', @Usuario1 = 'ADMIN'")
+        Ejecuta("insert into contlibrocabeza (Cliente, Empresa, IdLibroCabeza, TipoLibro, TipoDoc, NroDoc, Ano, Mes, EstadoAprobado) values (@c, @e, 9401, 'Compras', 'Fac.Elect.', 9401, " & Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 'Por Aprobar')")
+        Graba_Aprobadores("", "Libro Cont.", 9401, 0)
+        Using d As New Dialogos
+            VELTEVIK_varnum1 = Year(VELTEVIK_Fecha)
+            VELTEVIK_varnum2 = Month(VELTEVIK_Fecha)
+            Using a As New FormAContDoc
+                a.Show()
+                Dim fila = Filas(a.DGVBuscar).Single(Function(r) CLng(r.Cells("IdLibroCabeza").Value) = 9401)
+                Assert.Equal("ADMIN", CStr(fila.Cells("Usuario1").Value))
+                a.DGVBuscar.CurrentCell = fila.Cells("IdLibroCabeza")
+                a.ButtonAprobar.PerformClick()
+                Assert.DoesNotContain(Filas(a.DGVBuscar), Function(r) CLng(r.Cells("IdLibroCabeza").Value) = 9401)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal("Aprobado", CStr(Consulta("select EstadoAprobado from contlibrocabeza where IdLibroCabeza = 9401")))
+    End Sub
+
+    ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
+    ' line with the document given. Answers the voucher's id.
+    Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long) As String
+        Dim lineas As Integer = 0
+        d.AlVer = Sub(f)
+                      Dim l = TryCast(f, FormEContMovEdit)
+                      If l Is Nothing Then Return
+                      lineas += 1
+                      l.TxtCuenta.Text = If(lineas = 1, debe, haber)
+                      l.TxtTipoDoc.Text = tipoDoc
+                      l.TxtNroDoc.Text = nroDoc
+                      l.TxtDebe.Text = If(lineas = 1, monto, 0)
+                      l.TxtHaber.Text = If(lineas = 1, 0, monto)
+                      l.ButtonGrabar.PerformClick()
+                  End Sub
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = "Editable"
+        Using v As New FormEContMov
+            v.Show()
+            v.ComboTipoMovto.Text = aTipoMovto(0)
+            v.TxtGlosa.Text = "Prueba contable"
+            v.ButtonGrabar.PerformClick()
+            v.ButtonRecNueva.PerformClick()
+            d.AlVer = Nothing
+            d.Vistos.Clear()
+            Return v.TxtIdMovto.Text
+        End Using
+    End Function
+
+    ' Balance General of the session's month (accumulated): per account, its numeric columns.
+    Private Function Balance() As Dictionary(Of String, Dictionary(Of String, Decimal))
+        Dim r As New Dictionary(Of String, Dictionary(Of String, Decimal))
+        Using b As New FormGContBalance
+            b.Show()
+            For Each f In Filas(b.DGVBuscar)
+                r(CStr(f.Cells("Cuenta").Value)) = {"Debe", "Haber", "Deudor", "Acreedor", "Activo", "Pasivo"}.ToDictionary(Function(c) c, Function(c) CDec(f.Cells(c).Value))
+            Next
+        End Using
+        For Each c In {"1101001", "2101001"}
+            If Not r.ContainsKey(c) Then r(c) = {"Debe", "Haber", "Deudor", "Acreedor", "Activo", "Pasivo"}.ToDictionary(Function(x) x, Function(x) 0D)
+        Next
+        Return r
+    End Function
+
+    ' Aprobaciones (FormADocumentosTodos), advances: the advance chosen, approved with the button given.
+    Private Sub Aprueba(ByVal id As Long, ByVal boton As Func(Of FormADocumentosTodos, Button))
+        Using a As New FormADocumentosTodos
+            a.Show()
+            a.ListBTipo.SelectedItem = "Anticipo Prov."
+            Dim fila = Filas(a.DGVBuscar).Single(Function(r) CLng(r.Cells("IdNumero").Value) = id)
+            Assert.Equal("Anticipo Prov.", CStr(fila.Cells("TipoDocApro").Value))
+            a.DGVBuscar.CurrentCell = fila.Cells("IdNumero")
+            boton(a).PerformClick()
+        End Using
+    End Sub
+
+    Private Sub Ejecuta(ByVal sql As String)
+        Abre_Coneccion(False)
+        Dim c As New SqlCommand(sql, Conn)
+        c.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+        c.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+        c.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+        c.ExecuteNonQuery()
+        Cierra_Coneccion()
+    End Sub
+
+    Private Function Consulta(ByVal sql As String) As Object
+        Abre_Coneccion(False)
+        Dim v As Object = New SqlCommand(sql, Conn).ExecuteScalar()
+        Cierra_Coneccion()
+        Return v
+    End Function
+
+End Class
