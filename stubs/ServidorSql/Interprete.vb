@@ -642,7 +642,8 @@ Partial Public Class Interprete
     ' columns of the last saved row of the other table whose columns equal the saved row's (the
     ' approvers of a document's approval state from the work's approvers, then their names and
     ' mails from the users). A column the save passes itself (not empty) keeps its value, and a row
-    ' that holds none of the values to match by (a resource code or person left empty) takes nothing;
+    ' whose own record to match by, the last of the values, is left empty (a resource code or person)
+    ' takes nothing (a blank work does: the company's book approvers);
     ' `une` lines (lineas) are the same copies made on a read.
     Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object), Optional ByVal dadas As List(Of Argumento) = Nothing, Optional ByVal lineas As Dictionary(Of String, List(Of String())) = Nothing)
         Dim lista As List(Of String()) = Nothing
@@ -650,7 +651,7 @@ Partial Public Class Interprete
         For Each c In lista
             Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, c(0))
             Dim pares = c(2).Split(","c).Select(Function(x) x.Split("="c).Select(Function(y) y.Trim()).ToArray()).ToList()
-            If pares.Any(Function(p) Valores.Vacio(p(p.Length - 1), Campo(fila, p(p.Length - 1)))) Then Continue For
+            If Valores.Vacio(pares.Last().Last(), Campo(fila, pares.Last().Last())) Then Continue For
             Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), Campo(fila, p(p.Length - 1)), otra.TipoDe(p(0)))))
             If fuente Is Nothing Then Continue For
             For Each parte In c(1).Split(","c)
@@ -1136,6 +1137,11 @@ Partial Public Class Interprete
         Return nuevas.Count
     End Function
 
+    ' A SET of col = col + n or col - n: the row's own value moved by the number.
+    Private Class Desplazamiento
+        Public Valor As Decimal
+    End Class
+
     ' UPDATE table SET col = value, ... [WHERE conditions]
     Private Function Actualizacion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Long
         Dim i As Integer = 1
@@ -1148,7 +1154,12 @@ Partial Public Class Interprete
             Dim col As String = NombreCompuesto(s, i, bd)
             If Not s(i).Es("=") Then Throw New NoLegible
             i += 1
-            cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            If s(i).Es(col) AndAlso i + 2 < s.Count AndAlso (s(i + 1).Es("+") OrElse s(i + 1).Es("-")) AndAlso s(i + 2).Clase = "n"c Then
+                cambios.Add(New KeyValuePair(Of String, Object)(col, New Desplazamiento With {.Valor = If(s(i + 1).Es("-"), -1D, 1D) * CDec(Numero(s(i + 2).Texto))}))
+                i += 3
+            Else
+                cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            End If
             If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1 Else Exit Do
         Loop
         Dim conds As New List(Of KeyValuePair(Of String, Object))
@@ -1160,11 +1171,11 @@ Partial Public Class Interprete
         End If
         Dim filas = t.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t.TipoDe(k.Key)))).ToList()
         For Each k In cambios
-            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", Valores.TipoDeValor(k.Value)))
+            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", If(TypeOf k.Value Is Desplazamiento, "decimal", Valores.TipoDeValor(k.Value))))
         Next
         For Each f In filas
             For Each k In cambios
-                f(k.Key) = Valores.Convierte(k.Value, t.TipoDe(k.Key))
+                f(k.Key) = Valores.Convierte(If(TypeOf k.Value Is Desplazamiento, ANumero(Campo(f, k.Key)) + CType(k.Value, Desplazamiento).Valor, k.Value), t.TipoDe(k.Key))
             Next
         Next
         Return filas.Count

@@ -44,7 +44,9 @@
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
-' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
+' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
+' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden) in
+' Reglas.Contabilidad.vb.
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -311,6 +313,8 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
+            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden"
+                ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case Else
                 Return False
         End Select
