@@ -192,7 +192,7 @@ Public Class FormEEPDatosBasicos
 
             Dim parm1 As New SqlParameter("@idepadmin", SqlDbType.BigInt) : parm1.Value = Val(TxtIdEPAdmin.Text) : cmd.Parameters.Add(parm1)
             Dim parm2 As New SqlParameter("@cliente", SqlDbType.VarChar, 10) : parm2.Value = VELTEVIK_Cliente : cmd.Parameters.Add(parm2)
-            Dim parm3 As New SqlParameter("@empresa", SqlDbType.VarChar, 10) : parm3.Value = TxtIdEPAdmin.Text : cmd.Parameters.Add(parm3)
+            Dim parm3 As New SqlParameter("@empresa", SqlDbType.VarChar, 10) : parm3.Value = VELTEVIK_Empresa : cmd.Parameters.Add(parm3)
             Dim parm4 As New SqlParameter("@obra", SqlDbType.VarChar, 10) : parm4.Value = VELTEVIK_Obra : cmd.Parameters.Add(parm4)
 
             Dim parm5 As New SqlParameter("@nrocontrato", SqlDbType.BigInt) : parm5.Value = Val(TxtNroContrato.Text) : cmd.Parameters.Add(parm5)

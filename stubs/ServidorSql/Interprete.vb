@@ -898,6 +898,7 @@ Partial Public Class Interprete
             Return c
         End If
 
+        conds = ColumnasSql(t2, conds)
         Dim filas = t2.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t2.TipoDe(k.Key)))).ToList()
         For Each o In orden.AsEnumerable().Reverse()
             Dim col As String = o.Key

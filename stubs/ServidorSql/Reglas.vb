@@ -77,6 +77,8 @@ Partial Public Class Interprete
             If w.Contains(">"c) Then a.Nombre = w.Split(">"c)(1)
         Next
         Select Case cabeza(0).ToLowerInvariant()
+            Case "rango", "calendario", "consumos"
+                Return ReglaG(nombre, cabeza, cambios, t, args, resp)
             Case "busca"
                 Renombra(t, args)
                 Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()

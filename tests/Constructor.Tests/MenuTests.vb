@@ -44,4 +44,39 @@ Public Class MenuTests
         End Using
     End Sub
 
+    ' Cambio Centro Resultado: the centre chosen (added in its picker) takes the session to its work,
+    ' one the user may enter.
+    <Fact>
+    Public Sub CambioCentroResultado_LlevaASuObra()
+        Iniciar()
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            For Each orden In {"INSERT INTO mobras (Cliente, Empresa, Obra, NombreObra, CResultado, Activo) VALUES ('DEMO', 'EMP1', 'OBG19', 'Obra G', 'CRG19', 'Si')",
+                             "INSERT INTO admin_usuariosempobras (Cliente, Usuario, Empresa, Obra) VALUES ('DEMO', 'ADMIN', 'EMP1', 'OBG19')"}
+                Call New SqlClient.SqlCommand(orden, c).ExecuteNonQuery()
+            Next
+        End Using
+        Dim obra As String = VELTEVIK_Obra, centro As String = VELTEVIK_CResultado
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim g = TryCast(f, FormBGlosas2)
+                          If g Is Nothing Then Return
+                          g.TxtCResultado.Text = "CRG19"
+                          g.ButtonGrabar.PerformClick()
+                          g.DGVBuscar.CurrentCell = Filas(g.DGVBuscar).First(Function(r) CStr(r.Cells("CResultado").Value) = "CRG19").Cells("CResultado")
+                          g.ButtonSeleccionar.PerformClick()
+                      End Sub
+            Dim m As New FormMenuPpal
+            Try
+                m.Show()
+                m.CambioCentroResultadoToolStripMenuItem.PerformClick()
+                Assert.Equal("OBG19", VELTEVIK_Obra)
+            Finally
+                m.Dispose()
+                VELTEVIK_Obra = obra
+                VELTEVIK_CResultado = centro
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -1,0 +1,59 @@
+Imports Constructor
+
+' Bodega: returns to the store get their lines from the work's budget resources, each line with its own
+' id; Consumos por Ubicacion lists the lines charged to an area and item (a return counts negative).
+Public Class BodegaConsumosTests
+
+    <Fact>
+    Public Sub Devoluciones_GrabanLineasYConsumosLasLista()
+        Iniciar()
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Call New SqlClient.SqlCommand("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, IdRec, Nombre, Unidad) VALUES (9714, 'DEMO', 'EMP1', 0, 'REC-G14', 'Guantes G', 'PAR')", c).ExecuteNonQuery()
+        End Using
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim p = TryCast(f, FormBPersonas)
+                          If p IsNot Nothing Then
+                              p.ButtonBuscar.PerformClick()
+                              p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar).First(Function(r) CStr(r.Cells("IdPer").Value) = "1").Cells("Rut")
+                              p.ButtonSeleccionar.PerformClick()
+                          End If
+                          Dim m = TryCast(f, FormBRecursosMult)
+                          If m Is Nothing Then Return
+                          ' The warehouse and the area and item as their pickers leave them.
+                          m.TxtBodega.Text = "BOD-G"
+                          If m.TxtCodigoArea.Visible Then
+                              m.TxtCodigoArea.Text = "AG1"
+                              m.TxtPartida.Text = "PG1"
+                          End If
+                          Filas(m.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "REC-G14").Cells("CantidadSal").Value = 4
+                          m.ButtonGrabar.PerformClick()
+                      End Sub
+            For Each tipo In {aTipoBod(4), aTipoBod(6)}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = tipo
+                Using e As New FormEBodSalida
+                    e.Show()
+                    e.ButtonAyudaRecibe.PerformClick()
+                    e.ButtonGrabar.PerformClick()
+                    e.ButtonRecNueva.PerformClick()
+                    Dim linea = Filas(e.DGVRecursos).Single()
+                    Assert.Equal("REC-G14", CStr(linea.Cells("IdRec").Value))
+                    Assert.NotEqual(0L, CLng(linea.Cells("IdBDetalle").Value))
+                End Using
+            Next
+            d.AlVer = Nothing
+            Using g As New FormGObraConsumos
+                g.Show()
+                g.ButtonBuscar.PerformClick()
+                Dim fila = Filas(g.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "REC-G14")
+                Assert.Equal("AG1", CStr(fila.Cells("CodigoArea").Value))
+                Assert.Equal(-4D, CDec(fila.Cells("Cantidad").Value))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,106 @@
+Imports Constructor
+
+' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; the
+' product classes follow the seeded level lengths.
+Public Class VentaInmobiliariaTests
+
+    <Fact>
+    Public Sub Venta_GuardaRutYNombreDelCliente()
+        Iniciar()
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Vigente, Cliente) VALUES ('DEMO', 'EMP1', 9720, '12345678-5', 'Cliente G', 'Cliente G SpA', 'Si', 'Si')", c)
+            cmd.ExecuteNonQuery()
+        End Using
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim p = TryCast(f, FormBPersonas)
+                          If p Is Nothing Then Return
+                          p.ButtonBuscar.PerformClick()
+                          p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar).First(Function(r) CStr(r.Cells("IdPer").Value) = "9720").Cells("Rut")
+                          p.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormVIAdminE
+                f.Show()
+                f.TxtCodProy.Text = "PG1"
+                f.TxtRut.Text = "12345678-5"
+                f.ButtonAyudaPersona.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdAdmin.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVIAdminE
+                f.Show()
+                Assert.Equal("12345678-5", f.TxtRut.Text)
+                Assert.Equal("Cliente G", f.TxtNombre.Text)
+                Assert.Equal("PG1", f.TxtCodProy.Text)
+            End Using
+            d.AlVer = Nothing
+            VELTEVIK_AccionActual = "Seleccionar"
+            Using b As New FormVIAdminB
+                b.Show()
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("IdAdmin").Value) = id).Cells("Rut")
+                b.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal("12345678-5", VELTEVIK_varstr1)
+            Assert.Equal("Cliente G", VELTEVIK_varstr2)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Financiamiento > an installment, paid from Tesoreria: the payment screen shows its due date,
+    ' amount and form of payment.
+    <Fact>
+    Public Sub Cuota_SeTomaEnTesoreria()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual2 = "Financiamiento"
+            VELTEVIK_LlaveActual4 = 9721
+            VELTEVIK_LlaveActual8 = 0
+            Dim idDet As String
+            Using f As New FormVIFinanciamientoE
+                f.Show()
+                f.TxtNombreProy.Text = "PG1"
+                f.ButtonGrabar.PerformClick()
+                f.DTPFecha.Value = New Date(2027, 3, 20)
+                f.totalUF.Text = "25"
+                f.txttipodoc.Text = "Cheque"
+                f.Grabar_Producto.PerformClick()
+                idDet = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual3 = idDet
+            VELTEVIK_LlaveActual8 = 0
+            Using t As New FormVITesoreriaE
+                t.Show()
+                Assert.Equal(New Date(2027, 3, 20), t.DTPFecha.Value.Date)
+                Assert.Equal(25.0, CDbl(t.totalUF.Text))
+                Assert.Equal("Cheque", t.txtformapago.Text)
+            End Using
+        End Using
+    End Sub
+
+    ' Familias Productos: a first-level code of the seeded lengths (2, 2, 3) is accepted and listed.
+    <Fact>
+    Public Sub ClaseProducto_DelLargoDefinidoSeGraba()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using f As New FormVIRecclasesEn
+                f.Show()
+                f.ButtonNuevo.PerformClick()
+                f.TxtClase.Text = "7700000"
+                f.TxtNombre.Text = "Casas G"
+                f.ButtonGrabar.PerformClick()
+                Assert.Contains(f.TreeView1.Nodes.Cast(Of TreeNode)(), Function(n) n.Text.StartsWith("7700000/Casas G"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+End Class
