@@ -1,5 +1,6 @@
 ' Stand-in for SQL Server (part G's rule forms, issue 39): a search within a date range, the rooms'
-' calendar of the sales notes, and plain SQL's column names that the schema's aliases give another name.
+' calendar of the sales notes, the store exits charged to an area and item, and plain SQL's column names
+' that the schema's aliases give another name.
 '   rango <Table> <Col>[-<Col2>] <FromArg> <ToArg> [Col=value...]
 '                                       the rows the other arguments select (as a search does) whose
 '                                       date Col is on or after the FromArg's day and whose Col2 (else
