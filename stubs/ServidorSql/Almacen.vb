@@ -319,8 +319,8 @@ Public Module Valores
                 If TypeOf v Is DateTime Then
                     f = CDate(v)
                 ElseIf TypeOf v Is String Then
-                    If Not DateTime.TryParse(CStr(v), CultureInfo.InvariantCulture, DateTimeStyles.None, f) AndAlso
-                       Not DateTime.TryParse(CStr(v), CultureInfo.GetCultureInfo("es-CL"), DateTimeStyles.None, f) Then Return Nothing
+                    If Not DateTime.TryParse(CStr(v), CultureInfo.GetCultureInfo("es-CL"), DateTimeStyles.None, f) AndAlso
+                       Not DateTime.TryParse(CStr(v), CultureInfo.InvariantCulture, DateTimeStyles.None, f) Then Return Nothing
                 Else
                     Return Nothing
                 End If
@@ -341,6 +341,7 @@ Public Module Valores
     ' to the stored column's type; strings ignore case and trailing blanks.
     Public Function Iguales(ByVal guardado As Object, ByVal dado As Object, ByVal tipo As String) As Boolean
         If guardado Is Nothing Then Return False
+        If TypeOf dado Is Patron Then Return CType(dado, Patron).Coincide(guardado)
         Dim v As Object = Convierte(dado, tipo)
         If v Is Nothing Then Return False
         If TypeOf guardado Is String Then

@@ -482,7 +482,7 @@ Partial Public Class Interprete
     ' given): a number 0 is "any" as an empty value is; a name or description (Nombre...,
     ' Descripcion..., RazonSocial..., Glosa...) or a column the schema's `contiene` line lists
     ' matches by containment, except in an Editar; an Editar that selects its record by a key of 0
-    ' or empty and by nothing else besides the client and company answers no row.
+    ' or empty and by nothing else besides the client, company, work and year answers no row.
     Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento), Optional ByVal proc As String = Nothing, Optional ByVal verbo As String = Nothing) As List(Of Dictionary(Of String, Object))
         Dim lectura As Boolean = verbo IsNot Nothing
         Dim editar As Boolean = lectura AndAlso verbo.StartsWith("edita")
@@ -506,9 +506,10 @@ Partial Public Class Interprete
         Return Valores.EsNumero(v) AndAlso Convert.ToDecimal(v) = 0D OrElse TypeOf v Is String AndAlso CStr(v).Trim() = "0"
     End Function
 
-    ' The client and company (and the work) every row of a company carries.
+    ' The client and company (and the work) every row of a company carries, and the year of a
+    ' yearly record (the chart of accounts of each year).
     Private Shared Function EsAmbito(ByVal col As String) As Boolean
-        Return {"cliente", "cliente1", "codigocliente", "empresa", "obra"}.Contains(col.ToLowerInvariant())
+        Return {"cliente", "cliente1", "codigocliente", "empresa", "obra", "ano"}.Contains(col.ToLowerInvariant())
     End Function
 
     ' A name or description the search screens offer as free text.
@@ -1033,7 +1034,7 @@ Partial Public Class Interprete
         e.Valor = Valor(x, i, pars)
     End Sub
 
-    ' col = value [AND col = value]... up to the given word or the end.
+    ' col = value [AND col = value]... up to the given word or the end (col LIKE 'pattern' too).
     Private Function Condiciones(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro), ByVal hasta As String) As List(Of KeyValuePair(Of String, Object))
         Dim r As New List(Of KeyValuePair(Of String, Object))
         Do
@@ -1041,9 +1042,11 @@ Partial Public Class Interprete
             Dim bd As String = Nothing
             If s(i).Clase = "i"c AndAlso Not s(i).Es("null") Then
                 col = NombreCompuesto(s, i, bd)
-                If i >= s.Count OrElse Not s(i).Es("=") Then Throw New NoLegible
+                If i >= s.Count OrElse Not (s(i).Es("=") OrElse s(i).Es("like")) Then Throw New NoLegible
+                Dim como As Boolean = s(i).Es("like")
                 i += 1
                 v = Valor(s, i, pars)
+                If como Then v = New Patron(Convert.ToString(v, CultureInfo.InvariantCulture))
             Else
                 v = Valor(s, i, pars)
                 If i >= s.Count OrElse Not s(i).Es("=") Then Throw New NoLegible

@@ -36,6 +36,8 @@
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table>                       saves to <Table> as a save verb does
+'   rango, cabeza, concilia, rama       ranges, lines with their header, reconciliation, next code of a
+'                                       tree: Reglas.Rangos.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
@@ -299,6 +301,8 @@ Partial Public Class Interprete
                     t.Filas.Remove(f)
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
+            Case "rango", "cabeza", "concilia", "rama"
+                Return ReglaRangos(nombre, texto, cabeza, t, args, resp)
             Case Else
                 Return False
         End Select

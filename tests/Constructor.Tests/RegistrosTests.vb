@@ -205,4 +205,39 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Tipos de Documento: a type saved twice is one row, found by its name.
+    <Fact>
+    Public Sub TipoDocumento_SeGuardaUnaVezYSeBusca()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 1
+            Using f As New FormBTipoDocCont
+                f.Show()
+                f.TxtTipoDoc.Text = "Boleta Honorarios F"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                f.TxtTipoDocB.Text = "Boleta Honorarios F"
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal(New String() {"Boleta Honorarios F"}, Textos(f.DGVGlosa, "TipoDoc").ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Parametros Anuales with no accounts set shows no account names: an Editar by an empty account
+    ' code finds no account.
+    <Fact>
+    Public Sub ParametrosAnuales_SinCuentasNoMuestraNombres()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormEParametrosCont
+                f.Show()
+                Assert.Equal("", f.TxTCuentaClientes.Text)
+                Assert.Equal("", f.TxtNombreCuenta1.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class

@@ -244,4 +244,184 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' Runs a statement whose values are @p0, @p1... in order.
+    Private Shared Sub Ejecuta(ByVal sql As String, ByVal ParamArray valores() As Object)
+        Abre_Coneccion(False)
+        Dim cmd As New SqlClient.SqlCommand(sql, Conn)
+        For k As Integer = 0 To valores.Length - 1
+            cmd.Parameters.AddWithValue("@p" & k, valores(k))
+        Next
+        cmd.ExecuteNonQuery()
+        Cierra_Coneccion()
+    End Sub
+
+    ' A voucher of the session's company, its lines given as {IdMovtoDet, Cuenta, Debe, Haber}.
+    Private Shared Sub Voucher(ByVal id As Long, ByVal tipo As String, ByVal fecha As Date, ByVal ParamArray lineas()() As Object)
+        Ejecuta("INSERT INTO contmovtocabeza (Cliente, Empresa, IdMovto, NroMovto, TipoMovto, Fecha, Ano, Mes) VALUES (@p0, @p1, @p2, @p2, @p3, @p4, @p5, @p6)",
+                VELTEVIK_Cliente, VELTEVIK_Empresa, id, tipo, fecha, fecha.Year, fecha.Month)
+        For Each l In lineas
+            Ejecuta("INSERT INTO contmovtodetalle (IdMovtoDet, IdMovto, Cuenta, Glosa, Debe, Haber) VALUES (@p0, @p1, @p2, 'Banco', @p3, @p4)", l(0), id, l(1), l(2), l(3))
+        Next
+    End Sub
+
+    ' Conciliacion Bancaria: the account's lines up to the month's end; a reconciled line is "Si" in
+    ' its month and counts in the difference, Pendientes and Conciliados split the lines, and the
+    ' next month leaves it out and lists the others as pending.
+    <Fact>
+    Public Sub Conciliacion_MarcaLasLineasDelMes()
+        Iniciar()
+        Dim dia As Date = DateSerial(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha), 10)
+        Voucher(9611, "Egreso", dia, {9611L, "1190", 1000, 0}, {9612L, "1190", 0, 300})
+        Voucher(9613, "Egreso", dia.AddMonths(1), {9613L, "1190", 50, 0})
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = "1190"
+            VELTEVIK_LlaveActual2 = "Banco Prueba"
+            Using f As New FormEConciliacion
+                f.Show()
+                Dim lineas = Function() Filas(f.DGVBuscar).Select(Function(r) r.Cells("IdMovtoDet").Value & "=" & r.Cells("Conciliado").Value).ToArray()
+                Assert.Equal({"9611=No", "9612=No"}, lineas())
+                f.DGVBuscar.ClearSelection()
+                f.DGVBuscar.Rows(0).Selected = True
+                f.ButtonConciliar.PerformClick()
+                Assert.Equal({"9611=Si", "9612=No"}, lineas())
+                Assert.Equal((-1000.0).ToString("N0"), f.LblDiferencia.Text)
+                f.ComboVer.SelectedIndex = 0
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({"9612=No"}, lineas())
+                f.ComboVer.SelectedIndex = 1
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({"9611=Si"}, lineas())
+                f.ComboVer.SelectedIndex = 2
+                f.TxtAno.Text = dia.AddMonths(1).Year
+                f.TxtMes.Text = dia.AddMonths(1).Month
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({"9612=No", "9613=No"}, lineas())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Reasignacion C.Resultados: a voucher line is found by its voucher's month and opens with the
+    ' voucher's type; its amount split between two result centres keeps both parts.
+    <Fact>
+    Public Sub Reasignacion_ListaPorMesYGuardaCadaParte()
+        Iniciar()
+        Voucher(9621, "Egreso", VELTEVIK_Fecha, {9621L, "5190", 900, 0})
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = Year(VELTEVIK_Fecha)
+            VELTEVIK_LlaveActual2 = Month(VELTEVIK_Fecha)
+            Using b As New FormBContTraspasaCResultado
+                b.Show()
+                b.TxtCuenta.Text = "5190"
+                b.ButtonBuscar.PerformClick()
+                Dim r = Filas(b.DGVBuscar).Single()
+                Dim movto As String = Nothing, partes As Integer = 0, aviso As String = Nothing
+                d.AlVer = Sub(f)
+                              Dim e = TryCast(f, FormEContTraspasaCResultado)
+                              If e Is Nothing Then Return
+                              movto = e.TxtMovto.Text
+                              For Each p In {New String() {"CR2", "400"}, New String() {"CR3", "500"}}
+                                  e.TxtCResultadoNew.Text = p(0)
+                                  e.TxtDebe.Text = p(1)
+                                  e.ButtonGrabar.PerformClick()
+                              Next
+                              partes = Filas(e.DGVBuscar).Count
+                              aviso = e.LblAviso.Text
+                          End Sub
+                b.DGVBuscar.CurrentCell = r.Cells("Cuenta")
+                b.ButtonAlinea.PerformClick()
+                Assert.Equal("Egreso", movto)
+                Assert.Equal(2, partes)
+                Assert.Equal("", aviso)
+            End Using
+        End Using
+    End Sub
+
+    ' Vouchers de Apertura: the year's opening is made once; a January "Traspaso..." voucher numbered
+    ' 0 (the screen's own SQL reads it with LIKE) refuses another.
+    <Fact>
+    Public Sub Apertura_UnaVezPorAno()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormEContMovApertura
+                f.Show()
+                f.ButtonCrear.PerformClick()
+                Ejecuta("INSERT INTO contmovtocabeza (Cliente, Empresa, IdMovto, NroMovto, TipoMovto, Ano, Mes) VALUES (@p0, @p1, 9631, 0, 'Traspaso Apertura', @p2, 1)",
+                        VELTEVIK_Cliente, VELTEVIK_Empresa, Year(VELTEVIK_Fecha))
+                f.ButtonCrear.PerformClick()
+                Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = 9631")
+            End Using
+            Assert.Equal({"MessageBoxForm: Proceso Terminado.", "MessageBoxForm: Ya existe un asiento de Apertura. Debe eliminarlo para volver a crearlo."}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Date ranges and years: Calendario de Pagos lists the days of the year shown, Paridades the rates
+    ' of the chosen days, Resumen L.Sociales the summaries within the dates.
+    <Fact>
+    Public Sub Rangos_DeFechasYAnos()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        Ejecuta("INSERT INTO mconversionmoneda (cliente, empresa, moneda, fecha, valorpesos) VALUES (@p0, @p1, 'UFX', @p2, 100), (@p0, @p1, 'UFX', @p3, 200)",
+                VELTEVIK_Cliente, VELTEVIK_Empresa, DateSerial(ano, 2, 3), DateSerial(ano, 3, 4))
+        Ejecuta("INSERT INTO tratoresumen (Cliente, Empresa, IdRTratos, Obra, Desde, Hasta) VALUES (@p0, @p1, 9651, 'TRF1', @p2, @p3), (@p0, @p1, 9652, 'TRF1', @p4, @p5)",
+                VELTEVIK_Cliente, VELTEVIK_Empresa, DateSerial(ano, 3, 5), DateSerial(ano, 3, 11), DateSerial(ano, 4, 5), DateSerial(ano, 4, 11))
+        Using d As New Dialogos
+            Using c As New FormECalendarioP
+                c.Show()
+                c.DTPFecha.Value = DateSerial(ano, 3, 5)
+                c.ButtonGrabar.PerformClick()
+                Dim dias = Function() Filas(c.DGVBuscar).Select(Function(r) CDate(r.Cells("Fecha").Value)).ToList()
+                Assert.Contains(DateSerial(ano, 3, 5), dias())
+                c.NumAno.Value = ano - 1
+                Assert.DoesNotContain(DateSerial(ano, 3, 5), dias())
+            End Using
+            Using p As New FormEParidades
+                p.Show()
+                p.TxtMoneda.Text = "UFX"
+                p.DtpDesde.Value = DateSerial(ano, 3, 1)
+                p.DtpHasta.Value = DateSerial(ano, 3, 31)
+                p.ButtonBuscar.PerformClick()
+                Assert.Equal({200D}, Filas(p.DGVBuscar).Select(Function(r) CDec(r.Cells("ValorPesos").Value)).ToArray())
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBTratoResumen
+                b.Show()
+                b.TxtObra.Text = "TRF1"
+                b.DTPDesde.Value = DateSerial(ano, 3, 1)
+                b.DTPHasta.Value = DateSerial(ano, 3, 31)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({DateSerial(ano, 3, 5)}, Filas(b.DGVBuscar).Select(Function(r) CDate(r.Cells("Desde").Value)).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Ayuda's tree: each new root takes the next code and a branch its parent's code and "01";
+    ' renaming a folder keeps one folder of that code.
+    <Fact>
+    Public Sub Arbol_SiguienteCodigoYRenombre()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using f As New FormEAyuda
+                f.Show()
+                Dim nueva = Sub(boton As Button, nombre As String)
+                                boton.PerformClick()
+                                f.TxtNombre.Text = nombre
+                                f.ButtonGrabar.PerformClick()
+                            End Sub
+                nueva(f.ButtonNuevoRaiz, "Compras")
+                nueva(f.ButtonNuevoRaiz, "Ventas")
+                f.TreeView1.SelectedNode = f.TreeView1.Nodes("01")
+                nueva(f.ButtonNuevoRama, "Ordenes")
+                f.TreeView1.SelectedNode = f.TreeView1.Nodes("02")
+                f.TxtNombre.Text = "Ventas y Cobranza"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"01 Compras", "02 Ventas y Cobranza"}, f.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Name & " " & n.Text).ToArray())
+                Assert.Equal({"0101"}, f.TreeView1.Nodes("01").Nodes.Cast(Of TreeNode)().Select(Function(n) n.Name).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class

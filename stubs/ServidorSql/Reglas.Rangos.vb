@@ -1,0 +1,181 @@
+' Stand-in for SQL Server (rules of issue 39, part F): searches by date ranges and years, voucher
+' lines read with their header's columns, the bank reconciliation's lines, the next code of a tree,
+' and the LIKE patterns of plain SQL. Their `regla` lines are in esquema.txt:
+'   rango <Table>: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, ...
+'                                       a search of <Table> (as Buscar) whose rows also meet each
+'                                       comparison; a date compares by its day; an empty or 0
+'                                       argument compares nothing (the screen's "any")
+'   cabeza <Lines> <Header> <Key>: Name = HeaderCol, ..., comparisons
+'                                       a search of the lines, each with its header's columns (those
+'                                       the line lacks or leaves NULL, and each Name = HeaderCol), so
+'                                       that the arguments select by the header's month, year and date
+'   concilia <Lines> <Header> <Key> <Reconciliation>: comparisons
+'                                       as cabeza, for one account; Conciliado is Si when the line's
+'                                       IdCCabeza is @IdCCabeza (the month's reconciliation); @ver
+'                                       Pendientes leaves the reconciled lines out, Conciliados the
+'                                       others; a line reconciled in an earlier month is left out,
+'                                       one reconciled in a later month is pending
+'   rama <Table> <Col> <ParentArg> <OutArg>
+'                                       OutArg answers the highest Col among the rows the other
+'                                       arguments select that is ParentArg's code followed by two
+'                                       characters (a child of it; ParentArg empty: a root); NULL
+'                                       when it has none
+Imports System.Globalization
+Imports System.Text.RegularExpressions
+
+Partial Public Class Interprete
+
+    ' True when the rule is one of this file's forms and it answered.
+    Private Function ReglaRangos(ByVal nombre As String, ByVal texto As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+        Dim dos As Integer = texto.IndexOf(":"c)
+        Dim resto As String = If(dos >= 0, texto.Substring(dos + 1), "")
+        Select Case cabeza(0).ToLowerInvariant()
+            Case "rango"
+                Renombra(t, args)
+                Dim lista = Comparaciones(resto, args)
+                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, "buscar").Where(Function(f) Cumplen(f, lista)).ToList(), Nothing))
+            Case "cabeza"
+                Dim u As Tabla = ConCabeza(t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza(3), resto)
+                Dim lista = Comparaciones(resto, args)
+                resp.Conjuntos.Add(Resultado(nombre, u, Filtra(u, args, nombre, "buscar").Where(Function(f) Cumplen(f, lista)).ToList(), Nothing))
+            Case "concilia"
+                Concilia(nombre, t, cabeza, resto, args, resp)
+            Case "rama"
+                Renombra(t, args)
+                Dim padre As Argumento = Arg(args, cabeza(3)), salida As Argumento = Arg(args, cabeza(4))
+                Dim codigo As String = If(padre Is Nothing, "", Convert.ToString(padre.Valor, CultureInfo.InvariantCulture).Trim())
+                If padre IsNot Nothing Then padre.Nombre = Nothing
+                Dim hijos = Selecciona(t, args, Nothing).Select(Function(f) Convert.ToString(Campo(f, cabeza(2)), CultureInfo.InvariantCulture).Trim()).
+                    Where(Function(c) c.Length = codigo.Length + 2 AndAlso c.StartsWith(codigo, StringComparison.OrdinalIgnoreCase)).ToList()
+                If salida IsNot Nothing AndAlso salida.Par IsNot Nothing Then salida.Par.Valor = If(hijos.Count = 0, Nothing, hijos.OrderBy(Function(c) c, StringComparer.Ordinal).Last())
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+            Case Else
+                Return False
+        End Select
+        Return True
+    End Function
+
+    ' One comparison of a rule: the column (Anio: its year), the operator and the argument's value.
+    Private Class Comparacion
+        Public Columna As String
+        Public Anio As Boolean
+        Public Operador As String
+        Public Valor As Object
+    End Class
+
+    ' "Col op @Arg" and "year(Col) = @Arg" items of the rule; the arguments they name select no
+    ' column by equality then. An argument empty, 0 or not a date or number compares nothing.
+    Private Function Comparaciones(ByVal resto As String, ByVal args As List(Of Argumento)) As List(Of Comparacion)
+        Dim r As New List(Of Comparacion)
+        For Each parte In resto.Split(","c)
+            Dim m As Match = Regex.Match(parte.Trim(), "^(?:year\(\s*(\w+)\s*\)|(\w+))\s*(>=|<=|<|>|=)\s*@(\w+)$", RegexOptions.IgnoreCase)
+            If Not m.Success Then Continue For
+            Dim a As Argumento = Arg(args, m.Groups(4).Value)
+            If a Is Nothing Then Continue For
+            a.Nombre = Nothing
+            If Valores.Vacio("Id", a.Valor) Then Continue For
+            Dim anio As Boolean = m.Groups(1).Success
+            Dim v As Object = If(anio OrElse Valores.EsNumero(a.Valor), Valores.Convierte(a.Valor, "decimal"), Valores.Convierte(a.Valor, "datetime"))
+            If v Is Nothing Then Continue For
+            r.Add(New Comparacion With {.Columna = If(anio, m.Groups(1).Value, m.Groups(2).Value), .Anio = anio, .Operador = m.Groups(3).Value, .Valor = v})
+        Next
+        Return r
+    End Function
+
+    Private Function Cumplen(ByVal f As Dictionary(Of String, Object), ByVal comparaciones As List(Of Comparacion)) As Boolean
+        For Each k In comparaciones
+            Dim v As Object
+            If TypeOf k.Valor Is DateTime Then
+                v = Valores.Convierte(Campo(f, k.Columna), "datetime")
+                If v Is Nothing Then Return False
+                v = CDate(v).Date
+            Else
+                v = Valores.Convierte(Campo(f, k.Columna), If(k.Anio, "datetime", "decimal"))
+                If v Is Nothing Then Return False
+                If k.Anio Then v = CDec(CDate(v).Year)
+            End If
+            Dim dado As Object = If(TypeOf k.Valor Is DateTime, CObj(CDate(k.Valor).Date), k.Valor)
+            Dim c As Integer = Compara(v, dado)
+            Dim ok As Boolean = If(k.Operador = ">=", c >= 0, If(k.Operador = "<=", c <= 0, If(k.Operador = ">", c > 0, If(k.Operador = "<", c < 0, c = 0))))
+            If Not ok Then Return False
+        Next
+        Return True
+    End Function
+
+    ' The lines, each with its header's columns: those the line lacks or leaves NULL, and each
+    ' "Name = HeaderCol" of the rule, in a table of their own that a search reads.
+    Private Function ConCabeza(ByVal lineas As Tabla, ByVal cabezas As Tabla, ByVal clave As String, ByVal resto As String) As Tabla
+        Dim u As New Tabla With {.Nombre = lineas.Nombre}
+        For Each c In lineas.Columnas
+            u.AgregaColumna(c, lineas.TipoDe(c))
+        Next
+        For Each c In cabezas.Columnas
+            u.AgregaColumna(c, cabezas.TipoDe(c))
+        Next
+        Dim nombres = resto.Split(","c).Select(Function(x) Regex.Match(x.Trim(), "^(\w+)\s*=\s*(\w+)$")).Where(Function(m) m.Success).
+            Select(Function(m) New String() {m.Groups(1).Value, m.Groups(2).Value}).ToList()
+        For Each n In nombres
+            u.AgregaColumna(n(0), cabezas.TipoDe(n(1)))
+        Next
+        Dim porClave = cabezas.Filas.Where(Function(c) Campo(c, clave) IsNot Nothing).GroupBy(Function(c) Convert.ToString(Campo(c, clave), CultureInfo.InvariantCulture)).ToDictionary(Function(g) g.Key, Function(g) g.Last())
+        For Each l In lineas.Filas
+            Dim fila = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+            Dim c As Dictionary(Of String, Object) = Nothing
+            If Campo(l, clave) IsNot Nothing Then porClave.TryGetValue(Convert.ToString(Campo(l, clave), CultureInfo.InvariantCulture), c)
+            If c IsNot Nothing Then
+                For Each x In c
+                    If Campo(fila, x.Key) Is Nothing Then fila(x.Key) = x.Value
+                Next
+                For Each n In nombres
+                    fila(n(0)) = Campo(c, n(1))
+                Next
+            End If
+            u.Filas.Add(fila)
+        Next
+        Return u
+    End Function
+
+    ' TORVEREX_contmovtodetalle_BuscarConciliar @cliente, @empresa, @cuenta, @hasta, @IdCCabeza, @ver.
+    Private Sub Concilia(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal resto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim u As Tabla = ConCabeza(t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza(3), resto)
+        Dim conciliaciones As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(4))
+        Dim propia As Argumento = Arg(args, "IdCCabeza"), ver As Argumento = Arg(args, "ver")
+        Dim idPropia As Object = If(propia Is Nothing, Nothing, propia.Valor)
+        Dim modo As String = If(ver Is Nothing, "", Convert.ToString(ver.Valor).Trim())
+        For Each a In {propia, ver}.Where(Function(x) x IsNot Nothing)
+            a.Nombre = Nothing
+        Next
+        Dim lista = Comparaciones(resto, args)
+        Dim hasta As Comparacion = lista.FirstOrDefault(Function(k) TypeOf k.Valor Is DateTime)
+        u.AgregaColumna("Conciliado", "nvarchar")
+        Dim filas As New List(Of Dictionary(Of String, Object))
+        For Each f In Filtra(u, args, nombre, "buscar").Where(Function(x) Cumplen(x, lista))
+            Dim marca As Object = Campo(f, "IdCCabeza")
+            Dim si As Boolean = Not Valores.Vacio("Id", marca) AndAlso Not Valores.Vacio("Id", idPropia) AndAlso Valores.Iguales(marca, idPropia, "bigint")
+            If Not si AndAlso Not Valores.Vacio("Id", marca) Then
+                ' Reconciled in another month: left out when that month is this one's or earlier.
+                Dim otra = conciliaciones.Filas.FirstOrDefault(Function(c) Valores.Iguales(Campo(c, "IdCCabeza"), marca, "bigint"))
+                If otra Is Nothing OrElse hasta Is Nothing OrElse DateSerial(CInt(ANumero(Campo(otra, "ano"))), CInt(ANumero(Campo(otra, "mes"))) + 1, 0) <= CDate(hasta.Valor).Date Then Continue For
+            End If
+            If si AndAlso modo.StartsWith("Pend", StringComparison.OrdinalIgnoreCase) Then Continue For
+            If Not si AndAlso modo.StartsWith("Concil", StringComparison.OrdinalIgnoreCase) Then Continue For
+            f("Conciliado") = If(si, "Si", "No")
+            filas.Add(f)
+        Next
+        resp.Conjuntos.Add(Resultado(nombre, u, filas, Nothing))
+    End Sub
+End Class
+
+' A LIKE pattern of plain SQL (% any text, _ one character, case ignored), compared with a stored
+' value as Valores.Iguales compares an equality.
+Public Class Patron
+    Private Expresion As Regex
+
+    Public Sub New(ByVal patron As String)
+        Expresion = New Regex("^" & Regex.Escape(patron).Replace("%", ".*").Replace("_", ".") & "$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+    End Sub
+
+    Public Function Coincide(ByVal guardado As Object) As Boolean
+        Return guardado IsNot Nothing AndAlso Expresion.IsMatch(Convert.ToString(guardado, CultureInfo.InvariantCulture).TrimEnd())
+    End Function
+End Class
