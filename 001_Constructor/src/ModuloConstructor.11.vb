@@ -353,7 +353,7 @@ Partial Module ModuloConstructor
         Dim cmd As New SqlCommand
         ' wppto is a Long, so only digits and a minus sign go into the command text. The area code
         ' is passed as a parameter.
-        cmd.CommandText = String.Format("exec TORVEREX_obrapresuparea_Editar1 " & wppto & ",@Codigo", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_obrapresuparea_Editar1 " & wppto & ",@Codigo")
         cmd.Parameters.AddWithValue("@Codigo", If(wcodigo, ""))
         cmd.CommandTimeout = 15000
         cmd.Connection = Conn
@@ -378,7 +378,7 @@ Partial Module ModuloConstructor
         Dim cmd As New SqlCommand
         ' Both values are Long and concatenated as numbers. The result is "" when nothing matches
         ' or Partida is null.
-        cmd.CommandText = String.Format("exec TORVEREX_obrapresupDet_BuscaCodPar " & wppto & "," & wcodigo, Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_obrapresupDet_BuscaCodPar " & wppto & "," & wcodigo)
         cmd.CommandTimeout = 15000
         cmd.Connection = Conn
 
@@ -400,7 +400,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_obrapresupAnalisis_BuscaIdRec " & wppto & "," & wcodigo, Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_obrapresupAnalisis_BuscaIdRec " & wppto & "," & wcodigo)
         cmd.CommandTimeout = 15000
         cmd.Connection = Conn
 
@@ -425,11 +425,11 @@ Partial Module ModuloConstructor
         ' Any other type leaves CommandText empty, and ExecuteReader then throws, so callers must
         ' pass one of these two kinds. Option Compare Text makes both matches case-insensitive.
         If vtipodoc = aTipoDocAprobadores(17) Or vtipodoc = "S.Recursos" Then
-            cmd.CommandText = String.Format("Select Obra from compsrcabeza where IdSCabeza= " & vnrodoc, Nothing)
+            cmd.CommandText = String.Format("Select Obra from compsrcabeza where IdSCabeza= " & vnrodoc)
         ElseIf vtipodoc = aTipoDocAprobadores(11) Or vtipodoc = "Estado de Pago" Then
             ' Estado de Pago headers hold no site of their own, so the site is read from the
             ' linked admin header through IdEPAdmin.
-            cmd.CommandText = String.Format("Select Obra from EPCabeza a inner join EPAdminCabeza b on a.IdEPAdmin=b.IdEPAdmin where IdEPCabeza= " & vnrodoc, Nothing)
+            cmd.CommandText = String.Format("Select Obra from EPCabeza a inner join EPAdminCabeza b on a.IdEPAdmin=b.IdEPAdmin where IdEPCabeza= " & vnrodoc)
         End If
 
         cmd.CommandTimeout = 15000
@@ -453,7 +453,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_obrapresupdet_Editar " & widppto & "," & widdet, Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_obrapresupdet_Editar " & widppto & "," & widdet)
         cmd.CommandTimeout = 15000
         cmd.Connection = Conn
 
@@ -530,7 +530,7 @@ Partial Module ModuloConstructor
 
         Dim cmd As New SqlCommand
         ' The person id is concatenated as a Long. The last argument is always an empty string.
-        cmd.CommandText = String.Format("exec TORVEREX_mpersonas_Editar @Cliente,@Empresa," & widper & ",''", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_mpersonas_Editar @Cliente,@Empresa," & widper & ",''")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.CommandTimeout = 15000
@@ -554,7 +554,7 @@ Partial Module ModuloConstructor
         Abre_Coneccion(False)
 
         Dim cmd As New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_obrapresupanalisis_Editar1 @Cliente,@Empresa," & widppto & ",@Partida,@IdAnalisis", Nothing)
+        cmd.CommandText = String.Format("exec TORVEREX_obrapresupanalisis_Editar1 @Cliente,@Empresa," & widppto & ",@Partida,@IdAnalisis")
         cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         cmd.Parameters.AddWithValue("@Partida", If(wpartida, ""))
@@ -661,7 +661,7 @@ Partial Module ModuloConstructor
             Dim cmd As New SqlCommand
             ' The whole recalculation runs in one call under the long timeout. "Proceso
             ' Terminado." appears only if it finished without an exception.
-            cmd.CommandText = String.Format("exec TORVEREX_RecalculoPpto @Cliente,@Empresa," & wppto, Nothing)
+            cmd.CommandText = String.Format("exec TORVEREX_RecalculoPpto @Cliente,@Empresa," & wppto)
             cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
             cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
             cmd.CommandTimeout = 15000

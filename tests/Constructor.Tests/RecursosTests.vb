@@ -4,8 +4,7 @@ Imports Constructor
 
 ' Recursos, the menu entry that opens FormBRecursos: a stored resource is shown in its grid after
 ' Buscar, and a double click on its row opens FormERecursos (the edit screen FormBRecursos opens
-' for Chile), as a dialog, on that resource. The resource is stored by an INSERT: FormERecursos'
-' save of a new code stops in Nombre_de_Recurso (String.Format given a null argument list).
+' for Chile), as a dialog, on that resource. The resource is stored by an INSERT.
 Public Class RecursosTests
 
     <Fact>
