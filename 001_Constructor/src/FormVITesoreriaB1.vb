@@ -233,8 +233,8 @@ Public Class FormVITesoreriaB1
         Cmd.Parameters.AddWithValue("@Nombre", TxtNombre.Text & "")
         Cmd.Parameters.AddWithValue("@RazonSocial", TxtRazonSocial.Text & "")
         ' Dates are sent as text in the current culture's format, not as date parameters.
-        Cmd.Parameters.AddWithValue("@Desde", IIf(DTPDesde.Value <> "", CStr(DTPDesde.Value), ""))
-        Cmd.Parameters.AddWithValue("@Hasta", IIf(DTPHasta.Value <> "", CStr(DTPHasta.Value), ""))
+        Cmd.Parameters.AddWithValue("@Desde", IIf(DTPDesde.Text <> "", CStr(DTPDesde.Value), ""))
+        Cmd.Parameters.AddWithValue("@Hasta", IIf(DTPHasta.Text <> "", CStr(DTPHasta.Value), ""))
         Cmd.Parameters.AddWithValue("@CodProy", ComboProyecto.Text & "")
         Cmd.Parameters.AddWithValue("@Estado", ComboEstado.Text & "")
         Cmd.Parameters.AddWithValue("@EstadoAprob", ComboEstadoAprobado.Text & "")
