@@ -9,6 +9,7 @@
 '                                       a search of the lines, each with its header's columns (those
 '                                       the line lacks or leaves NULL, and each Name = HeaderCol), so
 '                                       that the arguments select by the header's month, year and date
+'                                       (a column every line leaves NULL has the header's type)
 '   concilia <Lines> <Header> <Key> <Reconciliation>: comparisons
 '                                       as cabeza, for one account; Conciliado is Si when the line's
 '                                       IdCCabeza is @IdCCabeza (the month's reconciliation); @ver
@@ -109,7 +110,9 @@ Partial Public Class Interprete
         For Each c In lineas.Columnas
             u.AgregaColumna(c, lineas.TipoDe(c))
         Next
+        ' A column every line leaves NULL takes the header's type (its values are the header's).
         For Each c In cabezas.Columnas
+            If Not lineas.Filas.Any(Function(l) Campo(l, c) IsNot Nothing) Then u.Tipos(c) = cabezas.TipoDe(c)
             u.AgregaColumna(c, cabezas.TipoDe(c))
         Next
         Dim nombres = resto.Split(","c).Select(Function(x) Regex.Match(x.Trim(), "^(\w+)\s*=\s*(\w+)$")).Where(Function(m) m.Success).

@@ -264,9 +264,9 @@ Public Class ReglasTests
         Next
     End Sub
 
-    ' Conciliacion Bancaria: the account's lines up to the month's end; a reconciled line is "Si" in
-    ' its month and counts in the difference, Pendientes and Conciliados split the lines, and the
-    ' next month leaves it out and lists the others as pending.
+    ' Conciliacion Bancaria: the account's lines up to the month's end, dated by their voucher; a
+    ' reconciled line is "Si" in its month and counts in the difference, Pendientes and Conciliados
+    ' split the lines, and the next month leaves it out and lists the others as pending.
     <Fact>
     Public Sub Conciliacion_MarcaLasLineasDelMes()
         Iniciar()
@@ -280,6 +280,7 @@ Public Class ReglasTests
                 f.Show()
                 Dim lineas = Function() Filas(f.DGVBuscar).Select(Function(r) r.Cells("IdMovtoDet").Value & "=" & r.Cells("Conciliado").Value).ToArray()
                 Assert.Equal({"9611=No", "9612=No"}, lineas())
+                Assert.Equal(dia, Filas(f.DGVBuscar)(0).Cells("Fecha").Value)
                 f.DGVBuscar.ClearSelection()
                 f.DGVBuscar.Rows(0).Selected = True
                 f.ButtonConciliar.PerformClick()
