@@ -364,6 +364,7 @@ Public Module Valores
     ' to the stored column's type; strings ignore case and trailing blanks.
     Public Function Iguales(ByVal guardado As Object, ByVal dado As Object, ByVal tipo As String) As Boolean
         If guardado Is Nothing Then Return False
+        If TypeOf dado Is Patron Then Return CType(dado, Patron).Coincide(guardado)
         Dim v As Object = Convierte(dado, tipo)
         If v Is Nothing Then Return False
         If TypeOf guardado Is String Then

@@ -1,10 +1,6 @@
-' Stand-in for SQL Server (part G's rule forms, issue 39): a search within a date range, the rooms'
-' calendar of the sales notes, the store exits charged to an area and item, and plain SQL's column names
-' that the schema's aliases give another name.
-'   rango <Table> <Col>[-<Col2>] <FromArg> <ToArg> [Col=value...]
-'                                       the rows the other arguments select (as a search does) whose
-'                                       date Col is on or after the FromArg's day and whose Col2 (else
-'                                       Col) is on or before the ToArg's day; an empty bound does not bound
+' Stand-in for SQL Server (part G's rule forms, issue 39): the rooms' calendar of the sales notes, the
+' store exits charged to an area and item, and plain SQL's column names that the schema's aliases give
+' another name.
 '   calendario <Lines> <RoomCol> <FromCol> <ToCol> <Header> <Key> [<Rooms> <RoomsCol>]
 '                                       one row per room (id, ubicacion), and a column per day from the
 '                                       FromCol argument's day to the ToCol argument's (named dd-MM-yyyy),
@@ -26,14 +22,6 @@ Partial Public Class Interprete
     ' True when the form is one of this file's and it answered.
     Private Function ReglaG(ByVal nombre As String, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
         Select Case cabeza(0).ToLowerInvariant()
-            Case "rango"
-                Renombra(t, args)
-                Dim cols() As String = cabeza(2).Split("-"c)
-                Dim desde As Argumento = Arg(args, cabeza(3)), hasta As Argumento = Arg(args, cabeza(4))
-                Dim otros = args.Where(Function(a) a IsNot desde AndAlso a IsNot hasta).ToList()
-                Dim filas = Filtra(t, otros, nombre, "buscar").Where(Function(f) Cumple(t, f, Fijos(cabeza, 5), args) AndAlso
-                    EnRango(Campo(f, cols(0)), desde, True) AndAlso EnRango(Campo(f, cols(cols.Length - 1)), hasta, False)).ToList()
-                resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
             Case "calendario"
                 resp.Conjuntos.Add(Calendario(cabeza, t, args))
             Case "consumos"
@@ -42,16 +30,6 @@ Partial Public Class Interprete
                 Return False
         End Select
         Return True
-    End Function
-
-    ' The row's date is within the bound: on or after its day (desde), on or before it (not desde).
-    ' An empty bound does not bound; a row without a date is outside a given bound.
-    Private Function EnRango(ByVal valor As Object, ByVal limite As Argumento, ByVal desde As Boolean) As Boolean
-        Dim dia As Object = If(limite Is Nothing, Nothing, Valores.Convierte(limite.Valor, "date"))
-        If dia Is Nothing Then Return True
-        Dim fecha As Object = Valores.Convierte(valor, "date")
-        If fecha Is Nothing Then Return False
-        Return If(desde, CDate(fecha) >= CDate(dia), CDate(fecha) <= CDate(dia))
     End Function
 
     Private Function Calendario(ByVal cabeza() As String, ByVal lineas As Tabla, ByVal args As List(Of Argumento)) As Conjunto
