@@ -423,8 +423,9 @@ Partial Public Class Interprete
         ' A procedure the schema gives a rule (Reglas.vb) follows it, whatever its verb.
         If Regla(nombre, args, resp) Then Return
         If clase = "" Then
-            ' Any other verb: an empty result, with the columns the schema lists for it.
-            Dim c As New Conjunto With {.Comando = CmdExec}
+            ' Any other verb: an empty result, with the columns the schema lists for it (none listed:
+            ' one unnamed column, as a result needs one for the caller to see a table).
+            Dim c As New Conjunto With {.Comando = CmdExec, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = ""}}}
             Dim cols As List(Of String()) = Nothing
             If Almacen.ColumnasProc.TryGetValue(nombre, cols) Then
                 c.Columnas = cols.Select(Function(x) New Columna With {.Nombre = x(0), .Tipo = x(1)}).ToList()
@@ -438,7 +439,7 @@ Partial Public Class Interprete
         Renombra(t, args)
         Select Case clase
             Case "buscar"
-                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, verbo), Nothing))
+                resp.Conjuntos.Add(Resultado(nombre, t, Une(t, Filtra(t, args, nombre, verbo)), Nothing))
             Case "borrar"
                 Dim filas = Filtra(t, args)
                 If Not args.Any(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then filas.Clear()
@@ -448,7 +449,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "grabar"
                 Dim clave As String = Nothing
-                Dim fila = Graba(t, args, clave)
+                Dim fila = Graba(t, args, clave, tabla)
                 ' A caller that asks for output parameters gets them alone, as from a procedure
                 ' that answers through them: a reader it has not closed has them then (FormEObras).
                 Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
@@ -461,8 +462,8 @@ Partial Public Class Interprete
 
     ' Output parameters of a save come back with the saved row's value: <Column>Act or
     ' <Column>Out (the program's way of reading back a key or number) that column, else the
-    ' column of their own name; a result code (@Result...) 0, the callers' "done"; any other
-    ' number the saved key. None comes back NULL.
+    ' column of their own name; a result or error code (@Result..., @NroError) 0, the callers'
+    ' "done"; any other number the saved key. None comes back NULL.
     Private Sub SalidasDeGrabacion(ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal fila As Dictionary(Of String, Object), ByVal clave As String)
         Dim nombres As Dictionary(Of String, String) = Nothing
         Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
@@ -471,7 +472,7 @@ Partial Public Class Interprete
             Dim col As String = ColumnaDeSalida(a.Nombre, fila, nombres)
             Dim v As Object = Nothing
             If col IsNot Nothing Then v = Valores.Convierte(fila(col), If(a.Par.Tipo, "nvarchar"))
-            If v Is Nothing AndAlso a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) Then v = 0
+            If v Is Nothing AndAlso (a.Nombre.StartsWith("Result", StringComparison.OrdinalIgnoreCase) OrElse a.Nombre.EndsWith("Error", StringComparison.OrdinalIgnoreCase)) Then v = 0
             If v Is Nothing AndAlso clave IsNot Nothing Then v = Valores.Convierte(Campo(fila, clave), If(a.Par.Tipo, "nvarchar"))
             If v Is Nothing Then v = If(Valores.EsTipoNumero(a.Par.Tipo), Valores.Convierte(0, a.Par.Tipo), CObj(""))
             a.Par.Valor = v
@@ -482,7 +483,7 @@ Partial Public Class Interprete
     ' given): a number 0 is "any" as an empty value is; a name or description (Nombre...,
     ' Descripcion..., RazonSocial..., Glosa...) or a column the schema's `contiene` line lists
     ' matches by containment, except in an Editar; an Editar that selects its record by a key of 0
-    ' or empty and by nothing else besides the client and company answers no row.
+    ' or empty and by nothing else besides the client, company, work and year answers no row.
     Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento), Optional ByVal proc As String = Nothing, Optional ByVal verbo As String = Nothing) As List(Of Dictionary(Of String, Object))
         Dim lectura As Boolean = verbo IsNot Nothing
         Dim editar As Boolean = lectura AndAlso verbo.StartsWith("edita")
@@ -506,9 +507,10 @@ Partial Public Class Interprete
         Return Valores.EsNumero(v) AndAlso Convert.ToDecimal(v) = 0D OrElse TypeOf v Is String AndAlso CStr(v).Trim() = "0"
     End Function
 
-    ' The client and company (and the work) every row of a company carries.
+    ' The client and company (and the work) every row of a company carries, and the year of a
+    ' yearly record (the chart of accounts of each year).
     Private Shared Function EsAmbito(ByVal col As String) As Boolean
-        Return {"cliente", "cliente1", "codigocliente", "empresa", "obra"}.Contains(col.ToLowerInvariant())
+        Return {"cliente", "cliente1", "codigocliente", "empresa", "obra", "ano"}.Contains(col.ToLowerInvariant())
     End Function
 
     ' A name or description the search screens offer as free text.
@@ -565,15 +567,18 @@ Partial Public Class Interprete
     ' holds, else the first; of a stated key its single column or its Id... or number columns. A
     ' column the caller asks back as a number (<Column>Act / <Column>Out) and passes empty or not at
     ' all is numbered on a new row too. Otherwise the row whose key columns equal the given ones is
-    ' updated, only the columns passed changing; without such a row one is added.
-    Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String) As Dictionary(Of String, Object)
+    ' updated, only the columns passed changing; without such a row one is added. Another name of
+    ' the table (nombre, as the procedure calls it) may state a key of its own (TesoreriaVI). Of a
+    ' key of several columns, an Id... column that names another table is a value, 0 included
+    ' (mpartidas: the master items are those of budget 0).
+    Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String, Optional ByVal nombre As String = Nothing) As Dictionary(Of String, Object)
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "" AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In nombrados
             t.AgregaColumna(a.Nombre, If(a.Valor IsNot Nothing, Valores.TipoDeValor(a.Valor), If(a.Par IsNot Nothing AndAlso a.Par.Tipo IsNot Nothing, a.Par.Tipo, "nvarchar")))
         Next
         ' Key column -> the parameter that carries its stored value.
         Dim declaradas As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        For Each c In Almacen.Claves(t.Nombre)
+        For Each c In Almacen.Claves(If(nombre IsNot Nothing AndAlso Almacen.ClaveTabla.ContainsKey(nombre), nombre, t.Nombre))
             Dim p() As String = c.Split("="c)
             declaradas(p(0).Trim()) = p(p.Length - 1).Trim()
         Next
@@ -584,7 +589,7 @@ Partial Public Class Interprete
             ids = nombrados.Where(Function(a) declaradas.Values.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList()
             columnaDe = Function(a As Argumento) declaradas.First(Function(k) String.Equals(k.Value, a.Nombre, StringComparison.OrdinalIgnoreCase)).Key
             vacios = ids.Where(Function(a) declaradas.ContainsKey(a.Nombre) AndAlso (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso
-                (declaradas.Count = 1 OrElse Valores.EsId(a.Nombre) OrElse Valores.EsTipoNumero(t.TipoDe(a.Nombre)))).ToList()
+                (declaradas.Count = 1 OrElse If(Valores.EsId(a.Nombre), t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0, Valores.EsTipoNumero(t.TipoDe(a.Nombre))))).ToList()
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
         Dim numeradas As New List(Of String)
@@ -600,11 +605,12 @@ Partial Public Class Interprete
         Dim nueva_fila As Boolean = fila Is Nothing
         If nueva_fila Then
             fila = t.NuevaFila()
-            ' A declared Id... key that the save does not pass is numbered, as an INSERT does
-            ' (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that Id;
-            ' madjuntos: IdAdjunto).
-            If ids.Count = 0 AndAlso declaradas.Count = 1 AndAlso Valores.EsId(declaradas.Keys.First()) Then
-                clave = declaradas.Keys.First()
+            ' A declared Id... key of the table that the save does not pass is numbered, as an INSERT
+            ' does (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that
+            ' Id; madjuntos: IdAdjunto; a PlanOK payment saved by its code: IdDetPago).
+            Dim propia = Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).ToList()
+            If propia.Count = 1 AndAlso Valores.EsId(propia(0)) AndAlso Not nombrados.Any(Function(a) String.Equals(a.Nombre, propia(0), StringComparison.OrdinalIgnoreCase)) Then
+                clave = propia(0)
                 numeradas.Add(clave)
             End If
             ' Numbers the caller asks back.
@@ -628,24 +634,30 @@ Partial Public Class Interprete
             If dada IsNot Nothing Then dada.Valor = fila(col)
         Next
         If nueva_fila Then t.Filas.Add(fila)
-        Copia(t, fila)
+        Copia(t, fila, nombrados)
+        Calcula(t, fila, nombrados)
         Return fila
     End Function
 
     ' What the schema says a save of the table takes from another table (copia lines): the
     ' columns of the last saved row of the other table whose columns equal the saved row's (the
     ' approvers of a document's approval state from the work's approvers, then their names and
-    ' mails from the users).
-    Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object))
+    ' mails from the users). A column the save passes itself (not empty) keeps its value, and a row
+    ' whose own record to match by, the last of the values, is left empty (a resource code or person)
+    ' takes nothing (a blank work does: the company's book approvers);
+    ' `une` lines (lineas) are the same copies made on a read.
+    Private Sub Copia(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object), Optional ByVal dadas As List(Of Argumento) = Nothing, Optional ByVal lineas As Dictionary(Of String, List(Of String())) = Nothing)
         Dim lista As List(Of String()) = Nothing
-        If Not Almacen.CopiaTabla.TryGetValue(t.Nombre, lista) Then Return
+        If Not If(lineas, Almacen.CopiaTabla).TryGetValue(t.Nombre, lista) Then Return
         For Each c In lista
             Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, c(0))
             Dim pares = c(2).Split(","c).Select(Function(x) x.Split("="c).Select(Function(y) y.Trim()).ToArray()).ToList()
+            If Valores.Vacio(pares.Last().Last(), Campo(fila, pares.Last().Last())) Then Continue For
             Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), Campo(fila, p(p.Length - 1)), otra.TipoDe(p(0)))))
             If fuente Is Nothing Then Continue For
             For Each parte In c(1).Split(","c)
                 Dim p() As String = parte.Split("="c).Select(Function(y) y.Trim()).ToArray()
+                If dadas IsNot Nothing AndAlso dadas.Any(Function(a) String.Equals(a.Nombre, p(0), StringComparison.OrdinalIgnoreCase) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then Continue For
                 t.AgregaColumna(p(0), otra.TipoDe(p(p.Length - 1)))
                 fila(p(0)) = Valores.Convierte(Campo(fuente, p(p.Length - 1)), t.TipoDe(p(0)))
             Next
@@ -695,7 +707,7 @@ Partial Public Class Interprete
         Dim nombres As Dictionary(Of String, String) = Nothing
         Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
         For Each f In filas
-            c.Filas.Add(c.Columnas.Select(Function(col) If(Not t.TieneColumna(col.Nombre) AndAlso nombres IsNot Nothing AndAlso nombres.ContainsKey(col.Nombre), Campo(f, nombres(col.Nombre)), Campo(f, col.Nombre))).ToArray())
+            c.Filas.Add(c.Columnas.Select(Function(col) Defecto(proc, t, col.Nombre, If(Not t.TieneColumna(col.Nombre) AndAlso nombres IsNot Nothing AndAlso nombres.ContainsKey(col.Nombre), Campo(f, nombres(col.Nombre)), Campo(f, col.Nombre)))).ToArray())
         Next
         Return c
     End Function
@@ -900,6 +912,7 @@ Partial Public Class Interprete
             Return c
         End If
 
+        conds = ColumnasSql(t2, conds)
         Dim filas = t2.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t2.TipoDe(k.Key)))).ToList()
         For Each o In orden.AsEnumerable().Reverse()
             Dim col As String = o.Key
@@ -1035,7 +1048,7 @@ Partial Public Class Interprete
         e.Valor = Valor(x, i, pars)
     End Sub
 
-    ' col = value [AND col = value]... up to the given word or the end.
+    ' col = value [AND col = value]... up to the given word or the end (col LIKE 'pattern' too).
     Private Function Condiciones(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro), ByVal hasta As String) As List(Of KeyValuePair(Of String, Object))
         Dim r As New List(Of KeyValuePair(Of String, Object))
         Do
@@ -1043,9 +1056,11 @@ Partial Public Class Interprete
             Dim bd As String = Nothing
             If s(i).Clase = "i"c AndAlso Not s(i).Es("null") Then
                 col = NombreCompuesto(s, i, bd)
-                If i >= s.Count OrElse Not s(i).Es("=") Then Throw New NoLegible
+                If i >= s.Count OrElse Not (s(i).Es("=") OrElse s(i).Es("like")) Then Throw New NoLegible
+                Dim como As Boolean = s(i).Es("like")
                 i += 1
                 v = Valor(s, i, pars)
+                If como Then v = New Patron(Convert.ToString(v, CultureInfo.InvariantCulture))
             Else
                 v = Valor(s, i, pars)
                 If i >= s.Count OrElse Not s(i).Es("=") Then Throw New NoLegible
@@ -1128,6 +1143,11 @@ Partial Public Class Interprete
         Return nuevas.Count
     End Function
 
+    ' A SET of col = col + n or col - n: the row's own value moved by the number.
+    Private Class Desplazamiento
+        Public Valor As Decimal
+    End Class
+
     ' UPDATE table SET col = value, ... [WHERE conditions]
     Private Function Actualizacion(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Long
         Dim i As Integer = 1
@@ -1140,7 +1160,12 @@ Partial Public Class Interprete
             Dim col As String = NombreCompuesto(s, i, bd)
             If Not s(i).Es("=") Then Throw New NoLegible
             i += 1
-            cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            If s(i).Es(col) AndAlso i + 2 < s.Count AndAlso (s(i + 1).Es("+") OrElse s(i + 1).Es("-")) AndAlso s(i + 2).Clase = "n"c Then
+                cambios.Add(New KeyValuePair(Of String, Object)(col, New Desplazamiento With {.Valor = If(s(i + 1).Es("-"), -1D, 1D) * CDec(Numero(s(i + 2).Texto))}))
+                i += 3
+            Else
+                cambios.Add(New KeyValuePair(Of String, Object)(col, Valor(s, i, pars)))
+            End If
             If Not Fin(s, i) AndAlso s(i).Es(",") Then i += 1 Else Exit Do
         Loop
         Dim conds As New List(Of KeyValuePair(Of String, Object))
@@ -1152,11 +1177,11 @@ Partial Public Class Interprete
         End If
         Dim filas = t.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t.TipoDe(k.Key)))).ToList()
         For Each k In cambios
-            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", Valores.TipoDeValor(k.Value)))
+            t.AgregaColumna(k.Key, If(k.Value Is Nothing, "nvarchar", If(TypeOf k.Value Is Desplazamiento, "decimal", Valores.TipoDeValor(k.Value))))
         Next
         For Each f In filas
             For Each k In cambios
-                f(k.Key) = Valores.Convierte(k.Value, t.TipoDe(k.Key))
+                f(k.Key) = Valores.Convierte(If(TypeOf k.Value Is Desplazamiento, ANumero(Campo(f, k.Key)) + CType(k.Value, Desplazamiento).Valor, k.Value), t.TipoDe(k.Key))
             Next
         Next
         Return filas.Count

@@ -80,24 +80,28 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
-    ' An area of quantity 2 with item lines of 3 x 265 and 1 x 70: its price is their sum (865), its
-    ' total 1730, the budget's sum its areas' totals, its net that plus 10% (1903) and its total the
-    ' net plus 19% IVA (2264.57).
+    ' Beside an area without lines, an area of quantity 2 with item lines of 3 x 265 and 1 x 70: its
+    ' price is their sum (865), its total 1730 (Editar reopens that area, not the first), the budget's
+    ' sum its areas' totals, its net that plus 10% (1903) and its total the net plus 19% IVA (2264.57).
     <Fact>
     Public Sub Areas_SumanSusPartidasYElPresupuestoSusAreas()
         Iniciar()
         Using d As New Dialogos
             Using p = NuevoPresupuesto("Ppto areas")
-                d.AlVer = Sub(w)
-                              Dim a = TryCast(w, FormEPresupuestoAreaEdit)
-                              If a Is Nothing Then Return
-                              a.TxtCodigoArea.Text = "A1"
-                              a.TxtNombreArea.Text = "Casa"
-                              a.TxtCantidad.Text = "2"
-                              a.ButtonGrabar.PerformClick()
-                          End Sub
-                p.ButtonAreaNueva.PerformClick()
-                p.DGVAreas.CurrentCell = Filas(p.DGVAreas)(0).Cells("CodigoArea")
+                ' Two areas: A0 without lines, then A1 of quantity 2.
+                For Each area In {({"A0", "Patio", "1"}), ({"A1", "Casa", "2"})}
+                    d.AlVer = Sub(w)
+                                  Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                                  If a Is Nothing Then Return
+                                  a.TxtCodigoArea.Text = area(0)
+                                  a.TxtNombreArea.Text = area(1)
+                                  a.TxtCantidad.Text = area(2)
+                                  a.ButtonGrabar.PerformClick()
+                              End Sub
+                    p.ButtonAreaNueva.PerformClick()
+                Next
+                Dim casa = Function() Filas(p.DGVAreas).Single(Function(r) CStr(r.Cells("CodigoArea").Value) = "A1")
+                p.DGVAreas.CurrentCell = casa().Cells("CodigoArea")
                 ' Ver Partidas: the area's item lines, added one after the other (FormEPartida2).
                 d.AlVer = Sub(w)
                               Dim a = TryCast(w, FormEPresupuestoArea)
@@ -124,9 +128,9 @@ Public Class PresupuestoTests
                               Dim a = TryCast(w, FormEPresupuestoAreaEdit)
                               If a IsNot Nothing Then a.ButtonGrabar.PerformClick()
                           End Sub
-                p.DGVAreas.CurrentCell = Filas(p.DGVAreas)(0).Cells("CodigoArea")
+                p.DGVAreas.CurrentCell = casa().Cells("CodigoArea")
                 p.ButtonAreaEditar.PerformClick()
-                Assert.Equal(1730D, CDec(Filas(p.DGVAreas)(0).Cells("Total").Value))
+                Assert.Equal(1730D, CDec(casa().Cells("Total").Value))
                 Assert.Equal(1730D, CDec(p.TxtSuma.Text))
                 Assert.Equal(1903D, CDec(p.TxtNeto.Text))
                 Assert.Equal(2264.57D, CDec(p.TxtTotal.Text))
