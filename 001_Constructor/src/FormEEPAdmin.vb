@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 ''' One subcontract (EPAdminCabeza) with its summary and the screens that keep its parts: basic data,
 ''' assignment, advances, retentions, retention invoices and payment statements. VELTEVIK_AccionActual is
 ''' "Nuevo" or "Editar" and VELTEVIK_LlaveActual the IdEPAdmin (0 for a new contract, which is created
-''' in the basic data screen).
+''' in the basic data screen and then given its contractor).
 ''' </summary>
 Public Class FormEEPAdmin
     Public MOD_AccionActual As String
@@ -26,8 +26,35 @@ Public Class FormEEPAdmin
     End Sub
 
     Private Sub FormEEPAdmin_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' A new contract starts with its basic data.
-        If Val(TxtIdEPAdmin.Text) = 0 Then Abre_Datos()
+        ' A new contract starts with its basic data, then its contractor.
+        If Val(TxtIdEPAdmin.Text) = 0 Then
+            Abre_Datos()
+            If Val(TxtIdEPAdmin.Text) <> 0 Then Elige_Contratista()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The contractor of a new contract, picked from Personas as the machinery contract picks its
+    ''' provider, is saved in the contract's header: the basic data screen shows the contractor it
+    ''' reads back from there and sends it again on save, and has no box to choose one.
+    ''' </summary>
+    Private Sub Elige_Contratista()
+        Dim f As New FormBPersonas
+        VELTEVIK_varnum1 = 0 : VELTEVIK_varstr1 = "" : VELTEVIK_varstr2 = ""
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = "Contratista"
+        VELTEVIK_LlaveActual3 = ""
+        f.ShowDialog()
+        If Val(VELTEVIK_varnum1 & "") = 0 Then Exit Sub
+        Abre_Coneccion(False)
+        Dim cmd As New SqlCommand("TORVEREX_epadmincabeza_Grabar", Conn)
+        cmd.CommandType = CommandType.StoredProcedure
+        cmd.Parameters.AddWithValue("@IdEPAdmin", Val(TxtIdEPAdmin.Text))
+        cmd.Parameters.AddWithValue("@IdPer", Val(VELTEVIK_varnum1 & ""))
+        cmd.Parameters.AddWithValue("@Rut", VELTEVIK_varstr1 & "")
+        cmd.ExecuteNonQuery()
+        Cierra_Coneccion()
+        Llena_Campos()
     End Sub
 
     Private Sub Llena_Campos()

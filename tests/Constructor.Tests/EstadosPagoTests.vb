@@ -1,7 +1,8 @@
 Imports Constructor
 
 ' Estados de Pago: the contract types are those of the formats Configura Contrato uploads, and a new
-' payment contract is saved under the company and listed by Administracion EP.
+' payment contract, with the contractor picked for it, is saved under the company and listed by
+' Administracion EP.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -25,23 +26,38 @@ Public Class EstadosPagoTests
                 Assert.Contains("SubcontratoG.docx", Filas(c.DGVBuscar).Select(Function(r) CStr(r.Cells("NombreArchivo").Value)))
             End Using
 
-            Dim id As Long
+            ' Adm. EP > Nuevo: the basic data, then the contractor picked from Personas.
+            Dim id As Long, tipo As String = ""
+            d.AlVer = Sub(f)
+                          Dim p = TryCast(f, FormBPersonas)
+                          If p IsNot Nothing Then
+                              p.ButtonBuscar.PerformClick()
+                              p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar).First(Function(r) CStr(r.Cells("Nombre").Value) = "Proveedor Demo").Cells("Nombre")
+                              p.ButtonSeleccionar.PerformClick()
+                          End If
+                          Dim e = TryCast(f, FormEEPDatosBasicos)
+                          If e IsNot Nothing Then
+                              tipo = e.ComboTipoContrato.Text
+                              e.ButtonEditar.PerformClick()
+                              e.TxtEspecialidad.Text = "Moldajes G"
+                              e.ButtonGrabar.PerformClick()
+                              id = Val(e.TxtIdEPAdmin.Text)
+                          End If
+                      End Sub
+            ' The contract screen as Administracion EP's Nuevo opens it (shown here without holding the test).
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
-            Using e As New FormEEPDatosBasicos
-                e.Show()
-                Assert.Equal("EPago", e.ComboTipoContrato.Text)
-                Assert.Contains("SubcontratoG.docx", e.ComboBoxFormato.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("NombreArchivo"))))
-                e.ButtonEditar.PerformClick()
-                e.TxtEspecialidad.Text = "Moldajes G"
-                e.ButtonGrabar.PerformClick()
-                id = Val(e.TxtIdEPAdmin.Text)
+            Using a As New FormEEPAdmin
+                a.Show()
+                Application.DoEvents()
+                Assert.Equal({"EPago", "Proveedor Demo"}, {tipo, a.TxtNombre.Text})
             End Using
-            Assert.NotEqual(0L, id)
+            VELTEVIK_AccionActual = "Buscar"
             Using b As New FormBEPAdmin
                 b.Show()
                 b.ButtonBuscar.PerformClick()
-                Assert.Contains(id, Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdEPAdmin").Value)))
+                Dim fila = Filas(b.DGVBuscar).Single(Function(r) CLng(r.Cells("IdEPAdmin").Value) = id)
+                Assert.Equal("Proveedor Demo", CStr(fila.Cells("Nombre").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
