@@ -35,7 +35,10 @@
 '                                       the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
-'   graba <Table>                       saves to <Table> as a save verb does
+'   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (Col?=value:
+'                                       where the row holds none)
+'   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq
+'                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below.
@@ -65,6 +68,9 @@ Partial Public Class Interprete
             If caso Is Nothing Then Return False
             texto = caso(1).Trim()
         End If
+        ' rehace <Table>; <rule>: the table is rebuilt first (Reglas.Abastecimiento.vb), then the rule.
+        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, resp)
+        If texto = "" Then Return True
         Dim dos As Integer = texto.IndexOf(":"c)
         Dim cabeza() As String = If(dos >= 0, texto.Substring(0, dos), texto).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
         Dim cambios As List(Of String()) = Asignaciones(If(dos >= 0, texto.Substring(dos + 1), ""))
@@ -217,9 +223,18 @@ Partial Public Class Interprete
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = filas.Count})
             Case "graba"
+                ' Col=value words of the head: values the save writes besides the arguments (Col?=value:
+                ' the column's value where the saved row holds none).
+                Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
+                For Each k In Fijos(cabeza, 2).Except(faltan)
+                    args.Add(New Argumento With {.Nombre = k(0), .Valor = k(1)})
+                Next
                 Renombra(t, args)
                 Dim clave As String = Nothing
                 Dim fila = Graba(t, args, clave)
+                For Each k In faltan.Where(Function(x) Campo(fila, x(0).TrimEnd("?"c)) Is Nothing)
+                    fila(k(0).TrimEnd("?"c)) = Valores.Convierte(k(1), t.TipoDe(k(0).TrimEnd("?"c)))
+                Next
                 Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
                 hecho.Comando = CmdInsert
                 resp.Conjuntos.Add(hecho)
@@ -300,7 +315,7 @@ Partial Public Class Interprete
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case Else
-                Return False
+                Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select
         Return True
     End Function

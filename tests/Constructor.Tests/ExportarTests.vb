@@ -4,7 +4,7 @@ Imports DocumentFormat.OpenXml.Packaging
 Imports DocumentFormat.OpenXml.Spreadsheet
 
 ' An Excel export through a screen: the Kardex of a resource (FormGRecursosKardex, opened from the
-' Kardex menu's stock screen) lists the movements TORVEREX_BodMovtosKardex_Ver returns, and its
+' Kardex menu's stock screen) lists the movements TORVEREX_BodMovtosKardex_Ver rebuilds, and its
 ' Imprimir button writes the hidden grid Grillak through the UltraGridExcelExporter to the file
 ' chosen in the save dialog: a header row with the shown columns, then one row per movement.
 Public Class ExportarTests
@@ -14,8 +14,11 @@ Public Class ExportarTests
         Iniciar()
         Using c As New SqlConnection(VELTEVIK_Coneccion)
             c.Open()
-            Movimiento(c, 501, "Ferreteria Sur", 10D, 0D, "Fac.Elect.", "4500", 10D, New Date(2026, 3, 2))
-            Movimiento(c, 502, "Obra Norte", 0D, 4D, "Salida", "12", 6D, New Date(2026, 3, 9))
+            ' Into BOD1 by a purchase invoice's line kept in stock, out of it by a store exit.
+            Movimiento(c, "INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc, Nombre) VALUES ('DEMO', 'EMP1', 'OBRA1', 501, 'Fac.Elect.', 4500, @Fecha, 'Ferreteria Sur')", New Date(2026, 3, 2))
+            Movimiento(c, "INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Nombre, Unidad, Cantidad, Factor, ConStock, Bodega) VALUES (501, 501, 'REC-K01', 'Fierro 12 mm', 'KG', 10, 1, 'Si', 'BOD1')", Nothing)
+            Movimiento(c, "INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, FEmision, Recibe) VALUES ('DEMO', 'EMP1', 'OBRA1', 502, 'Salida Bodega', 12, @Fecha, 'Obra Norte')", New Date(2026, 3, 9))
+            Movimiento(c, "INSERT INTO bodsalidadetalle (IdBDetalle, IdBCabeza, IdRec, Nombre, Unidad, Cantidad, Bodega) VALUES (502, 502, 'REC-K01', 'Fierro 12 mm', 'KG', 4, 'BOD1')", Nothing)
         End Using
         Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "kardex-" & Guid.NewGuid().ToString("N") & ".xlsx")
 
@@ -40,31 +43,16 @@ Public Class ExportarTests
             Assert.Equal(New String() {"10", "0", "Fac.Elect.", "4500", "Ferreteria Sur"}, filas(1).Take(5).ToArray())
             Assert.Contains("2026", filas(1)(5))
             Assert.Equal("10", filas(1)(6))
-            Assert.Equal(New String() {"0", "4", "Salida", "12", "Obra Norte"}, filas(2).Take(5).ToArray())
+            Assert.Equal(New String() {"0", "4", "Salida Bodega", "12", "Obra Norte"}, filas(2).Take(5).ToArray())
             Assert.Equal("6", filas(2)(6))
         Finally
             IO.File.Delete(archivo)
         End Try
     End Sub
 
-    Private Shared Sub Movimiento(ByVal c As SqlConnection, ByVal idDocto As Long, ByVal persona As String, ByVal entra As Decimal, ByVal sale As Decimal,
-                                  ByVal tipo As String, ByVal numero As String, ByVal cantidad As Decimal, ByVal fecha As Date)
-        Dim cmd As New SqlCommand("INSERT INTO BodMovtosKardex (Cliente, Empresa, Obra, Bodega, IdDocto, NombrePer, IdRec, NombreRec, Unidad, Entra, Sale, Tipo, Numero, Cantidad, FEmision) VALUES (@Cliente, @Empresa, @Obra, @Bodega, @IdDocto, @NombrePer, @IdRec, @NombreRec, @Unidad, @Entra, @Sale, @Tipo, @Numero, @Cantidad, @FEmision)", c)
-        cmd.Parameters.AddWithValue("@Cliente", "DEMO")
-        cmd.Parameters.AddWithValue("@Empresa", "EMP1")
-        cmd.Parameters.AddWithValue("@Obra", "OBRA1")
-        cmd.Parameters.AddWithValue("@Bodega", "BOD1")
-        cmd.Parameters.AddWithValue("@IdDocto", idDocto)
-        cmd.Parameters.AddWithValue("@NombrePer", persona)
-        cmd.Parameters.AddWithValue("@IdRec", "REC-K01")
-        cmd.Parameters.AddWithValue("@NombreRec", "Fierro 12 mm")
-        cmd.Parameters.AddWithValue("@Unidad", "KG")
-        cmd.Parameters.AddWithValue("@Entra", entra)
-        cmd.Parameters.AddWithValue("@Sale", sale)
-        cmd.Parameters.AddWithValue("@Tipo", tipo)
-        cmd.Parameters.AddWithValue("@Numero", numero)
-        cmd.Parameters.AddWithValue("@Cantidad", cantidad)
-        cmd.Parameters.AddWithValue("@FEmision", fecha)
+    Private Shared Sub Movimiento(ByVal c As SqlConnection, ByVal sql As String, ByVal fecha As Object)
+        Dim cmd As New SqlCommand(sql, c)
+        If fecha IsNot Nothing Then cmd.Parameters.AddWithValue("@Fecha", fecha)
         cmd.ExecuteNonQuery()
     End Sub
 

@@ -1,0 +1,263 @@
+' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
+' can't state, as their callers show them):
+'   saldooc compocdetalle [pendientes]
+'                     the purchase order lines of the work and supplier (TORVEREX_compocdetalle_seleccionar:
+'                     those of lines and orders not Terminado; _seleccionar1: all), with their order's
+'                     number, date and currency, their resource's name, unit and stock kind, and what is
+'                     left to invoice: CantSaldo (the line's quantity less what purchase documents of an
+'                     order class hold of it, a credit note giving back) and ValSaldo (the same of its amount)
+'   porfacturar compocdetalle
+'                     SaldoFactura: the amount of the order line @IdGuia left to invoice
+'   verificaoc compocdetalle
+'                     the order line @idguia against a document line being saved (@IdDetalle, 0 when new):
+'                     CantSaldo and TotSaldo, what would be left after it, PrecSaldo and PrecSaldo1, the
+'                     order's price less the line's (in the order's currency and in pesos)
+'   rehace BodMovtosKardex; <rule>
+'                     the Kardex rebuilt from the store movements, then the rule (none: no rows)
+'   saldomaq maqcontratotarifas
+'                     Saldo: the machine's tariffs' quantity less their consumption (as
+'                     maqcontratotarifas_Sumar), less the machine's other consumptions and @Cantidad
+Imports System.Globalization
+
+Partial Public Class Interprete
+
+    ' The classes of purchase documents that hold order lines (aClaseDoc 0 and 3).
+    Private Shared ReadOnly ClasesDeOrden() As String = {"Segun O.Compra", "Segun OC.x Valor"}
+    ' The store movement types that enter the store (aTipoBod 4, 6, 8, 10); the others leave it.
+    Private Shared ReadOnly TiposQueEntran() As String = {"Devolucion Bodega", "Devolucion Descuento", "Devolucion Prestamo", "Recepcion Obra"}
+
+    ' True when the form is one of this file's and it answered.
+    Private Function ReglaAbastecimiento(ByVal nombre As String, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+        Select Case cabeza(0).ToLowerInvariant()
+            Case "saldooc"
+                resp.Conjuntos.Add(LineasDeOrden(nombre, args, cabeza.Length > 2 AndAlso String.Equals(cabeza(2), "pendientes", StringComparison.OrdinalIgnoreCase)))
+            Case "porfacturar"
+                Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "SaldoFactura", .Tipo = "decimal"}}}
+                Dim linea = LineaDeOrden(Arg(args, "IdGuia"))
+                If linea IsNot Nothing Then c.Filas.Add(New Object() {ANumero(Campo(linea, "SubTot")) - Facturado(linea, Nothing).Valor})
+                resp.Conjuntos.Add(c)
+            Case "verificaoc"
+                resp.Conjuntos.Add(VerificaLinea(args))
+            Case "saldomaq"
+                resp.Conjuntos.Add(SaldoMaquina(args))
+            Case Else
+                Return False
+        End Select
+        Return True
+    End Function
+
+    ' The order line an argument names by its IdODetalle (Nothing when none).
+    Private Function LineaDeOrden(ByVal a As Argumento) As Dictionary(Of String, Object)
+        If a Is Nothing OrElse Valores.Vacio("Id", a.Valor) Then Return Nothing
+        Return Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas.LastOrDefault(Function(l) Valores.Iguales(Campo(l, "IdODetalle"), a.Valor, "bigint"))
+    End Function
+
+    Private Function CabezaDe(ByVal tabla As String, ByVal clave As String, ByVal valor As Object) As Dictionary(Of String, Object)
+        If valor Is Nothing Then Return Nothing
+        Return Almacen.ObtenTabla(BaseDatos, tabla).Filas.LastOrDefault(Function(f) Valores.Iguales(Campo(f, clave), valor, "bigint"))
+    End Function
+
+    ' A factor or exchange rate: 1 where none is stored.
+    Private Function FactorDe(ByVal v As Object) As Decimal
+        Dim d As Decimal = ANumero(v)
+        Return If(d = 0D, 1D, d)
+    End Function
+
+    ' What the purchase documents of an order class hold of an order line, but the document line
+    ' given: its quantity in base units (times each line's factor) and its amount in the documents'
+    ' currency (each line's local amount by its document's rate); a credit note (operation R) gives
+    ' back.
+    Private Function Facturado(ByVal linea As Dictionary(Of String, Object), ByVal salvo As Object) As (Cantidad As Decimal, Valor As Decimal, Local As Decimal)
+        Dim r As (Cantidad As Decimal, Valor As Decimal, Local As Decimal) = (0D, 0D, 0D)
+        Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
+        For Each l In Almacen.ObtenTabla(BaseDatos, "compdocdetalle").Filas
+            If Not Valores.Iguales(Campo(l, "IdGuia"), Campo(linea, "IdODetalle"), "bigint") Then Continue For
+            If salvo IsNot Nothing AndAlso Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then Continue For
+            Dim doc = CabezaDe("compdoccabeza", "IdCabeza", Campo(l, "IdCabeza"))
+            If doc Is Nothing OrElse Not ClasesDeOrden.Any(Function(k) Valores.Iguales(Campo(doc, "ClaseDoc"), k, "nvarchar")) Then Continue For
+            Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
+            Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
+            r.Cantidad += signo * ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor"))
+            r.Valor += signo * ANumero(Campo(l, "SubTot")) / FactorDe(Campo(doc, "Cambio"))
+            r.Local += signo * ANumero(Campo(l, "SubTot"))
+        Next
+        Return r
+    End Function
+
+    ' The work's order lines of the supplier (@IdPer; 0 any) with their order and resource, filtered
+    ' by resource code, name, class and order number as the pickers offer them.
+    Private Function LineasDeOrden(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal pendientes As Boolean) As Conjunto
+        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, "compocdetalle")
+        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
+        Dim dado = Function(n As String) As Object
+                       Dim a = Arg(args, n)
+                       Return If(a Is Nothing OrElse Valores.Vacio(n, a.Valor) OrElse EsCero(a.Valor), Nothing, a.Valor)
+                   End Function
+        Dim filas As New List(Of Dictionary(Of String, Object))
+        For Each l In lineas.Filas
+            Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(l, "IdOCabeza"))
+            If oc Is Nothing Then Continue For
+            For Each n In {"Cliente", "Empresa", "Obra", "IdPer", "NroOCObra"}
+                If dado(n) IsNot Nothing AndAlso Not Valores.Iguales(Campo(oc, n), dado(n), If(n.StartsWith("Id") OrElse n.StartsWith("Nro"), "bigint", "nvarchar")) Then oc = Nothing : Exit For
+            Next
+            If oc Is Nothing Then Continue For
+            If pendientes AndAlso (Valores.Iguales(Campo(l, "EstadoLinea"), "Terminado", "nvarchar") OrElse Valores.Iguales(Campo(oc, "EstadoOC"), "Terminado", "nvarchar")) Then Continue For
+            Dim rec = recursos.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), Campo(oc, "Cliente"), "nvarchar") AndAlso
+                                                   Valores.Iguales(Campo(x, "Empresa"), Campo(oc, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), Campo(l, "IdRec"), "nvarchar"))
+            Dim f = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+            For Each n In {"NroOCObra", "FEmision", "Moneda", "Cambio", "FormaPago", "ModoOC", "IdPer", "Obra"}
+                f(n) = Campo(oc, n)
+            Next
+            For Each n In {"Nombre", "Unidad", "Clase", "NombreClase", "ConStock", "BienServ"}
+                If Campo(f, n) Is Nothing AndAlso rec IsNot Nothing Then f(n) = Campo(rec, n)
+            Next
+            If dado("IdRec") IsNot Nothing AndAlso Not Valores.Iguales(Campo(f, "IdRec"), dado("IdRec"), "nvarchar") Then Continue For
+            If Not {"Nombre", "Clase", "NombreClase"}.All(Function(n) dado(n) Is Nothing OrElse Convert.ToString(Campo(f, n)).IndexOf(CStr(dado(n)).Trim(), StringComparison.OrdinalIgnoreCase) >= 0) Then Continue For
+            Dim hecho = Facturado(l, Nothing)
+            f("CantSaldo") = ANumero(Campo(l, "Cantidad")) - hecho.Cantidad / FactorDe(Campo(l, "Factor"))
+            f("ValSaldo") = ANumero(Campo(l, "SubTot")) - hecho.Valor
+            filas.Add(f)
+        Next
+        ' The procedure's columns keep the types the schema gives them (CantSaldo a number).
+        Dim t As New Tabla With {.Nombre = lineas.Nombre}
+        Dim cols As List(Of String()) = Nothing
+        If Almacen.ColumnasProc.TryGetValue(nombre, cols) Then
+            For Each x In cols
+                t.AgregaColumna(x(0), x(1))
+            Next
+        End If
+        For Each n In lineas.Columnas
+            t.AgregaColumna(n, lineas.TipoDe(n))
+        Next
+        Return Resultado(nombre, t, filas, Nothing)
+    End Function
+
+    ' TORVEREX_compdocdetalle_Verificar: the order line's balances after the document line given.
+    Private Function VerificaLinea(ByVal args As List(Of Argumento)) As Conjunto
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        For Each n In {"CantSaldo", "TotSaldo", "PrecSaldo", "PrecSaldo1"}
+            c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = "decimal"})
+        Next
+        Dim linea = LineaDeOrden(Arg(args, "idguia"))
+        If linea Is Nothing Then Return c
+        Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(linea, "IdOCabeza"))
+        Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, 0D, ANumero(Arg(args, n).Valor))
+        Dim hecho = Facturado(linea, If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor))
+        Dim factorLinea As Decimal = FactorDe(Campo(linea, "Factor"))
+        Dim cambio As Decimal = FactorDe(If(oc Is Nothing, Nothing, Campo(oc, "Cambio")))
+        Dim precioPesos As Decimal = If(Campo(linea, "PrecioPesos") Is Nothing, ANumero(Campo(linea, "Precio")) * cambio, ANumero(Campo(linea, "PrecioPesos")))
+        c.Filas.Add(New Object() {
+            ANumero(Campo(linea, "Cantidad")) - (hecho.Cantidad + valor("cantidad") * FactorDe(valor("factor"))) / factorLinea,
+            ANumero(Campo(linea, "SubTot")) * cambio - hecho.Local - valor("subtot"),
+            ANumero(Campo(linea, "Precio")) - valor("preciomoneda"),
+            precioPesos - valor("precio")})
+        Return c
+    End Function
+
+    ' rehace <Table>; <rule>: rebuilds the table, answers nothing more when no rule follows, and
+    ' gives back the rule that follows.
+    Private Function Rehace(ByVal texto As String, ByVal resp As Respuesta) As String
+        Dim punto As Integer = texto.IndexOf(";"c)
+        Dim tabla As String = If(punto < 0, texto.Substring(7), texto.Substring(7, punto - 7)).Trim()
+        If String.Equals(tabla, "BodMovtosKardex", StringComparison.OrdinalIgnoreCase) Then RehaceKardex()
+        Dim resto As String = If(punto < 0, "", texto.Substring(punto + 1).Trim())
+        If resto = "" Then resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+        Return resto
+    End Function
+
+    ' BodMovtosKardex from the store movements: the lines of bodsalidadetalle by their type (those
+    ' of TiposQueEntran enter, the others leave), the full-item and several-location exits, and
+    ' the purchase documents' lines kept in stock in a store (a credit note leaves). Each row has
+    ' the document (Tipo, Numero, IdDocto, FEmision), the person, the resource and what it moved
+    ' (Entra, Sale); Cantidad is the store's balance of the resource after it.
+    Private Sub RehaceKardex()
+        Dim k As Tabla = Almacen.ObtenTabla(BaseDatos, "BodMovtosKardex")
+        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
+        Dim personas As Tabla = Almacen.ObtenTabla(BaseDatos, "mpersonas")
+        Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
+        Dim nuevas As New List(Of Dictionary(Of String, Object))
+        Dim agrega = Sub(cab As Dictionary(Of String, Object), l As Dictionary(Of String, Object), tipo As Object, numero As Object, id As Object, fecha As Object, persona As Object, cantidad As Decimal, entra As Boolean)
+                         Dim f = k.NuevaFila()
+                         For Each n In {"Cliente", "Empresa", "Obra", "Bodega", "IdRec"}
+                             f(n) = If(Campo(l, n), Campo(cab, n))
+                         Next
+                         If f("Bodega") Is Nothing OrElse f("IdRec") Is Nothing Then Return
+                         Dim rec = recursos.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), f("Cliente"), "nvarchar") AndAlso
+                                                                Valores.Iguales(Campo(x, "Empresa"), f("Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), f("IdRec"), "nvarchar"))
+                         f("NombreRec") = If(If(rec Is Nothing, Nothing, Campo(rec, "Nombre")), If(Campo(l, "Nombre"), Campo(cab, "Nombre")))
+                         f("Unidad") = If(If(rec Is Nothing, Nothing, Campo(rec, "Unidad")), Campo(l, "Unidad"))
+                         f("Tipo") = tipo
+                         f("Numero") = numero
+                         f("IdDocto") = id
+                         f("FEmision") = fecha
+                         f("NombrePer") = persona
+                         f("Entra") = If(entra, cantidad, 0D)
+                         f("Sale") = If(entra, 0D, cantidad)
+                         nuevas.Add(f)
+                     End Sub
+        ' The person a document names (who receives an exit, the supplier of a purchase): its name, else
+        ' the name of the person its Id column holds.
+        Dim nombreDe = Function(cab As Dictionary(Of String, Object), nombre As String, col As String) As Object
+                           If Campo(cab, nombre) IsNot Nothing Then Return Campo(cab, nombre)
+                           Dim p = personas.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "IdPer"), Campo(cab, col), "bigint"))
+                           Return If(p Is Nothing, Nothing, Campo(p, "Nombre"))
+                       End Function
+        For Each par In {New String() {"bodsalidacabeza", "bodsalidadetalle", ""}, New String() {"bodsalidapcompcabeza", "bodsalidapcompdetalle", "Sal.P.Completa"},
+                         New String() {"bodsalidavubiccabeza", "bodsalidavubicdetalle", "Sal.V.Ubicaciones"}}
+            For Each l In Almacen.ObtenTabla(BaseDatos, par(1)).Filas
+                Dim cab = CabezaDe(par(0), "IdBCabeza", Campo(l, "IdBCabeza"))
+                If cab Is Nothing Then Continue For
+                Dim tipo As Object = If(par(2) <> "", par(2), If(Campo(cab, "TipoBod"), Campo(l, "TipoBod")))
+                Dim entra As Boolean = TiposQueEntran.Any(Function(x) Valores.Iguales(tipo, x, "nvarchar"))
+                agrega(cab, l, tipo, Campo(cab, "NroBodObra"), Campo(cab, "IdBCabeza"), Campo(cab, "FEmision"), nombreDe(cab, "Recibe", "IdRecibe"), ANumero(Campo(l, "Cantidad")), entra)
+            Next
+        Next
+        For Each l In Almacen.ObtenTabla(BaseDatos, "compdocdetalle").Filas
+            If Not Valores.Iguales(Campo(l, "ConStock"), "Si", "nvarchar") Then Continue For
+            Dim doc = CabezaDe("compdoccabeza", "IdCabeza", Campo(l, "IdCabeza"))
+            If doc Is Nothing Then Continue For
+            Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
+            Dim sale As Boolean = tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar")
+            Dim sinObra = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+            sinObra.Remove("Obra")
+            agrega(doc, sinObra, Campo(doc, "TipoDoc"), Campo(doc, "NroDoc"), Campo(doc, "IdCabeza"), If(Campo(doc, "FechaDoc"), Campo(doc, "FEmision")), nombreDe(doc, "Nombre", "IdPer"),
+                   ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor")), Not sale)
+        Next
+        ' In date order (undated last), each store's balance of the resource after each movement.
+        Dim orden = nuevas.Select(Function(f, i) New With {f, i}).OrderBy(Function(x) If(Valores.Convierte(x.f("FEmision"), "datetime"), DateTime.MaxValue)).ThenBy(Function(x) x.i).Select(Function(x) x.f).ToList()
+        Dim saldos As New Dictionary(Of String, Decimal)
+        For Each f In orden
+            Dim clave As String = String.Join(ChrW(1), {"Cliente", "Empresa", "Obra", "Bodega", "IdRec"}.Select(Function(n) Convert.ToString(f(n), CultureInfo.InvariantCulture).Trim().ToUpperInvariant()))
+            Dim s As Decimal = 0D
+            saldos.TryGetValue(clave, s)
+            s += CDec(f("Entra")) - CDec(f("Sale"))
+            saldos(clave) = s
+            f("Cantidad") = s
+            For Each n In f.Keys
+                k.AgregaColumna(n, Valores.TipoDeValor(f(n)))
+            Next
+        Next
+        k.Filas.Clear()
+        For Each f In orden
+            k.Filas.Add(f.Keys.ToDictionary(Function(n) n, Function(n) Valores.Convierte(f(n), k.TipoDe(n)), StringComparer.OrdinalIgnoreCase))
+        Next
+    End Sub
+
+    ' TORVEREX_maqconsumocab_Chequea @IdMaq, @IdMConsumoCab, @Cantidad: what the machine's tariffs
+    ' leave (their quantity less their consumption, as maqcontratotarifas_Sumar) after its other
+    ' consumptions and this one.
+    Private Function SaldoMaquina(ByVal args As List(Of Argumento)) As Conjunto
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Saldo", .Tipo = "decimal"}}}
+        Dim maq = Arg(args, "IdMaq"), propio = Arg(args, "IdMConsumoCab"), cantidad = Arg(args, "Cantidad")
+        If maq Is Nothing OrElse Valores.Vacio("Id", maq.Valor) Then Return c
+        Dim deLaMaquina = Function(f As Dictionary(Of String, Object)) Valores.Iguales(Campo(f, "IdMaq"), maq.Valor, "bigint")
+        Dim tarifas = Almacen.ObtenTabla(BaseDatos, "maqcontratotarifas").Filas.Where(deLaMaquina).ToList()
+        ' One row a consumption (its last save), this one aside.
+        Dim consumos = Almacen.ObtenTabla(BaseDatos, "MaqConsumocab").Filas.Where(deLaMaquina).
+            Where(Function(f) propio Is Nothing OrElse Valores.Vacio("Id", propio.Valor) OrElse Not Valores.Iguales(Campo(f, "IdMConsumoCab"), propio.Valor, "bigint")).
+            GroupBy(Function(f) Convert.ToString(Campo(f, "IdMConsumoCab"), CultureInfo.InvariantCulture)).Select(Function(g) g.Last())
+        c.Filas.Add(New Object() {tarifas.Sum(Function(f) ANumero(Campo(f, "CantidadOC")) - ANumero(Campo(f, "CantConsumo"))) -
+                                  consumos.Sum(Function(f) ANumero(Campo(f, "Cantidad"))) - If(cantidad Is Nothing, 0D, ANumero(cantidad.Valor))})
+        Return c
+    End Function
+End Class

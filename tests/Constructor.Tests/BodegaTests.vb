@@ -1,0 +1,70 @@
+Imports System.Data.SqlClient
+Imports Constructor
+
+' Stores: the stock and Kardex screens show what the store movements leave of each resource in each
+' store (Devolucion Bodega and the other returns enter, Salida Bodega and the other exits leave), and
+' an exit over the stock is checked as the company's StockNegativo says (No Permitir in the seed).
+Public Class BodegaTests
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlCommand(sql, c)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' 65 of E3810 returned to BOD1 and 10 taken out leave 55 in stock and two Kardex rows; a new exit
+    ' of 60 is refused, one of 50 is saved and leaves 5.
+    <Fact>
+    Public Sub StockYKardex_DeLosMovimientosDeLaBodega()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3810, 'E3810', 'Arena gruesa', 'M3', 'Si')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdRec, Nombre, Unidad) VALUES (@c, @e, 3810, 'E3810', 'Arena gruesa', 'M3')")
+        Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, FEmision, Recibe) VALUES (@c, @e, @o, 3810, 'Devolucion Bodega', 381, '2026-03-02', 'Bodeguero'), (@c, @e, @o, 3811, 'Salida Bodega', 382, '2026-03-09', 'Jefe de Obra')")
+        Ejecuta("INSERT INTO bodsalidadetalle (IdBDetalle, IdBCabeza, IdRec, Cantidad, Bodega) VALUES (3810, 3810, 'E3810', 65, 'BOD1'), (3811, 3811, 'E3810', 10, 'BOD1')")
+        Dim saldo = Function() As Double
+                        VELTEVIK_AccionActual = ""
+                        Using s As New FormGRecursosStock
+                            s.Show()
+                            Dim r = Filas(s.DGVBuscar).Single(Function(x) CStr(x.Cells("IdRec").Value) = "E3810")
+                            Assert.Equal("BOD1", CStr(r.Cells("Bodega").Value))
+                            Assert.Equal("Arena gruesa", CStr(r.Cells("NombreRec").Value))
+                            Return CDbl(r.Cells("Saldo").Value)
+                        End Using
+                    End Function
+        Using d As New Dialogos
+            Assert.Equal(55.0, saldo())
+            VELTEVIK_LlaveActual = "E3810"
+            VELTEVIK_LlaveActual2 = "BOD1"
+            Using k As New FormGRecursosKardex
+                k.Show()
+                Assert.Equal({"65 0 Devolucion Bodega 381 Bodeguero 65", "0 10 Salida Bodega 382 Jefe de Obra 55"},
+                             Filas(k.DGVBuscar).Select(Function(r) String.Join(" ", {CDbl(r.Cells("Entra").Value), CDbl(r.Cells("Sale").Value), r.Cells("Tipo").Value, r.Cells("Numero").Value, r.Cells("NombrePer").Value, CDbl(r.Cells("Cantidad").Value)})).ToArray())
+                Assert.Equal(55.0, CDbl(k.TxtSaldoCantidad.Text))
+            End Using
+
+            ' A new exit line of the Salida Bodega document, from the work's resources.
+            For Each cantidad In {60, 50}
+                VELTEVIK_AccionActual = "Seleccionar"
+                VELTEVIK_LlaveActual = 3811
+                VELTEVIK_LlaveActual2 = aTipoBod(3)
+                Using m As New FormBRecursosMult
+                    m.Show()
+                    Dim fila = CType(m.DGVBuscar.DataSource, DataTable).Select("IdRec = 'E3810'").Single()
+                    fila("CantidadSal") = cantidad
+                    m.TxtBodega.Text = "BOD1"
+                    m.TxtCodigoArea.Text = "A1"
+                    m.TxtPartida.Text = "P1"
+                    m.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: Atencion. Stock Negativo. Cantidad :-5  No puede continuar."}, d.Vistos.Where(Function(v) v.Contains("Stock")).ToArray())
+            Assert.Equal(5.0, saldo())
+        End Using
+    End Sub
+
+End Class

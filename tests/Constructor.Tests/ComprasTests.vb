@@ -1,0 +1,107 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports Constructor
+
+' Documentos de Compra from a purchase order: the invoice's lines are picked from the supplier's
+' order (FormBComprasOCRecursos) with their names and what is left to invoice, and are checked
+' against that balance.
+Public Class ComprasTests
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlCommand(sql, c)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' An order of E3801 100 x 6000 and E3802 50 x 8000 (neto 1,000,000) is invoiced from its lines:
+    ' neto 1,000,000, IVA 190,000, total 1,190,000, and the reopened invoice shows the supplier; a
+    ' second invoice of the same lines finds nothing left and is refused.
+    <Fact>
+    Public Sub Factura_TomaLasLineasDeLaOrdenYRechazaLoYaFacturado()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3801, 'E3801', 'Cemento especial', 'SACO', 'No'), (@c, @e, 3802, 'E3802', 'Fierro especial', 'UN', 'No')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3801, 3801, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3801, 3801, 'E3801', 'SACO', 1, 100, 6000, 6000, 0, 600000, ''), (3802, 3801, 'E3802', 'UN', 1, 50, 8000, 8000, 0, 400000, '')")
+        Ejecuta("UPDATE mobras SET CResultado = 'OBRA1' WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        Using d As New Dialogos
+            Dim elegidos As New List(Of String)
+            ' The order line picker: the next line of the supplier's order, with its name and balance.
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBComprasOCRecursos)
+                          If b Is Nothing Then Return
+                          Dim r = Filas(b.DGVBuscar).First(Function(x) CStr(x.Cells("IdRec").Value).StartsWith("E38") AndAlso Not elegidos.Any(Function(y) y.StartsWith(CStr(x.Cells("IdRec").Value))))
+                          elegidos.Add(CStr(r.Cells("IdRec").Value) & " " & CStr(r.Cells("Nombre").Value) & " " & CDbl(r.Cells("CantSaldo").Value))
+                          b.DGVBuscar.CurrentCell = r.Cells("IdRec")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            ' An invoice of the order's class, a line screen a line (quantity and price as picked, or
+            ' typed over them), then saved again (its sums).
+            Dim perderFoco = GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Dim factura = Function(nro As String, lineas As String()()) As FormECompraDoc
+                              VELTEVIK_AccionActual = "Nuevo"
+                              VELTEVIK_LlaveActual = 0
+                              VELTEVIK_LlaveActual2 = ""
+                              Dim f As New FormECompraDoc
+                              f.Show()
+                              f.ComboTipoDoc.Text = "Fac.Elect."
+                              f.TxtIdPer.Text = "1"
+                              f.TxtRut.Text = "77000000-9"
+                              f.TxtNroDoc.Text = nro
+                              f.TxtFormaPago.Text = "Contado"
+                              f.RadioButtonOC.Checked = True
+                              f.ButtonGrabar.PerformClick()
+                              For Each escrito In lineas
+                                  VELTEVIK_AccionActual = "Nuevo"
+                                  VELTEVIK_LlaveActual = 0
+                                  VELTEVIK_LlaveActual2 = f.TxtIdCabeza.Text
+                                  VELTEVIK_LlaveActual3 = aClaseDoc(0)
+                                  Using l As New FormECompraDocEdit1
+                                      l.Show()
+                                      l.ButtonAyudaRecurso1.PerformClick()
+                                      l.ComboConStock.Text = "No"
+                                      If escrito IsNot Nothing Then
+                                          l.TxtCantidad.Text = escrito(0)
+                                          l.TxtPrecioMoneda.Text = escrito(1)
+                                          perderFoco.Invoke(l.TxtPrecioMoneda, {EventArgs.Empty})
+                                          elegidos.Clear()
+                                      End If
+                                      l.ButtonGrabar.PerformClick()
+                                  End Using
+                              Next
+                              f.ButtonEditar.PerformClick()
+                              f.ButtonGrabar.PerformClick()
+                              Return f
+                          End Function
+            Dim id As String
+            Using f = factura("38001", {Nothing, Nothing})
+                Assert.Equal(1000000.0, CDbl(f.TxtNeto.Text))
+                Assert.Equal(190000.0, CDbl(f.TxtIva.Text))
+                Assert.Equal(1190000.0, CDbl(f.TxtTotal.Text))
+                id = f.TxtIdCabeza.Text
+            End Using
+            Assert.Equal({"E3801 Cemento especial 100", "E3802 Fierro especial 50"}, elegidos.ToArray())
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormECompraDoc
+                f.Show()
+                Assert.Equal("Proveedor Demo", f.TxtNombre.Text)
+            End Using
+
+            ' Nothing is left of the order: 100 more are refused by the amount left (Chequea_Saldo); 1 at
+            ' 0,50 fits the amount (within 0,90) but not the quantity (compdocdetalle_Verificar).
+            elegidos.Clear()
+            d.Vistos.Clear()
+            Using f = factura("38002", {New String() {"100", "6000"}, New String() {"1", "0,5"}})
+                Assert.Equal(0.0, CDbl(f.TxtNeto.Text))
+            End Using
+            Assert.Contains("MessageBoxForm: El valor ingresado excede el saldo por facturar.", d.Vistos)
+            Assert.Contains("MessageBoxForm: Cantidad supera a la ordenada en :-1", d.Vistos)
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,161 @@
+Imports System.Data.SqlClient
+Imports Constructor
+
+' Machinery: a machine of the seeded supplier (its RUT passes VERIF_CI) is saved again as one row; its
+' tariffs come from order lines and are listed by machine; a consumption is checked against what
+' the tariffs leave; a liquidation is invoiced and Facturar then opens that invoice.
+Public Class MaquinariaTests
+
+    Private Shared Function Ejecuta(ByVal sql As String) As Object
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlCommand(sql, c)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' A machine saved by Maquinaria (FormEMaqAdmin), with a tariff from an order line (FormEMaqTarifa).
+    Private Shared Function Maquina(ByVal d As Dialogos, ByVal linea As Long) As Long
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = ""
+        Dim id As Long
+        ' Saved with another supplier first, then with the seeded one (as the person picker fills them).
+        Using a As New FormEMaqAdmin
+            a.Show()
+            For Each p In {New String() {"3820", "76543210-3", "Maquinarias Sur"}, New String() {"1", "77000000-9", "Proveedor Demo"}}
+                a.ButtonEditar.PerformClick()
+                a.TxtIdPer.Text = p(0)
+                a.Txtrut.Text = p(1)
+                a.TxtrazonSocial.Text = p(2)
+                a.ButtonGrabar.PerformClick()
+            Next
+            id = CLng(a.TxtIdMaq.Text)
+        End Using
+        d.AlVer = Sub(f)
+                      Dim b = TryCast(f, FormBComprasOCRecursos)
+                      If b Is Nothing Then Return
+                      b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CLng(r.Cells("IdODetalle").Value) = linea).Cells("IdRec")
+                      b.ButtonSeleccionar.PerformClick()
+                  End Sub
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = id
+        VELTEVIK_LlaveActual3 = 1
+        VELTEVIK_LlaveActual4 = ""
+        Using t As New FormEMaqTarifa
+            t.Show()
+            t.ButtonAyudaOC.PerformClick()
+            t.DTPVigenciaHasta.Value = t.DTPVigenciaDesde.Value.AddYears(1)
+            t.ButtonGrabar.PerformClick()
+        End Using
+        Return id
+    End Function
+
+    ' Two machines with a tariff each (100 and 50 hours ordered): each stays one row when saved again
+    ' with another supplier and lists its own tariff, with the order line's quantity, price and
+    ' amount; 80 hours of the first machine are consumed, 30 more are refused.
+    <Fact>
+    Public Sub Maquinas_TarifasDeLaOrdenYConsumos()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Proveedor, Vigente) VALUES (@c, @e, 3820, '76543210-3', 'Maquinarias Sur', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3820, 'E3820', 'Arriendo excavadora', 'HR', 'No')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3820, 3820, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3820, 3820, 'E3820', 'HR', 1, 100, 25000, 25000, 0, 2500000, ''), (3821, 3820, 'E3820', 'HR', 1, 50, 20000, 20000, 0, 1000000, '')")
+        Using d As New Dialogos
+            Dim uno As Long = Maquina(d, 3820)
+            Dim dos As Long = Maquina(d, 3821)
+            Assert.Empty(d.Vistos.Where(Function(v) v.Contains("Rut")))
+
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = uno
+            VELTEVIK_LlaveActual2 = ""
+            Using m As New FormEMaq
+                m.Show()
+                Dim tarifa = Filas(m.DGVTarifas).Single()
+                Assert.Equal({3820.0, 100.0, 25000.0, 2500000.0}, {"IdODetalle", "CantidadOC", "PrecioOC", "SubTotOC"}.Select(Function(n) CDbl(tarifa.Cells(n).Value)).ToArray())
+                Assert.Equal(100.0, CDbl(m.TxtTotalDispo.Text))
+                m.ButtonEditar.PerformClick()
+                m.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Equal(1, CInt(Ejecuta("SELECT count(*) FROM MaqContrato WHERE IdMaq = " & uno)))
+            Assert.Equal(1L, CLng(Ejecuta("SELECT Idper FROM MaqContrato WHERE IdMaq = " & uno)))
+
+            d.Vistos.Clear()
+            Dim ids As New List(Of String)
+            For Each horas In {"80", "30"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = uno
+                VELTEVIK_LlaveActual2 = ""
+                VELTEVIK_LlaveActual3 = 0
+                Using c As New FormEMaqConsumo
+                    c.Show()
+                    c.TxtCantidad.Text = horas
+                    c.ButtonGrabar.PerformClick()
+                    ids.Add(c.TxtIdMConsumoCab.Text)
+                End Using
+            Next
+            Assert.NotEqual("0", ids(0))
+            Assert.Equal("0", ids(1))
+            Assert.Equal({"MessageBoxForm: Consumos acumulados superar lo disponible, solicite nueva orden de compra"}, d.Vistos.Where(Function(v) v.Contains("Consumos")).ToArray())
+        End Using
+    End Sub
+
+    ' A liquidation of a machine, approved, is invoiced from Facturar (FormEMaqFacturar); Facturar then
+    ' opens that invoice, not another purchase document (an EP invoice with the same number of origin).
+    <Fact>
+    Public Sub Liquidacion_FacturarAbreSuFactura()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3830, 3830, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3830, 3830, 'E3830', 'HR', 1, 10, 30000, 30000, 0, 300000, '')")
+        Using d As New Dialogos
+            ' The month's period is open, as the invoice's date needs (it may be open already).
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using p As New FormEPeriodos
+                p.Show()
+                p.ButtonGrabar.PerformClick()
+            End Using
+            Dim maq As Long = Maquina(d, 3830)
+            Dim liquidacion = Sub(id As Long, accion As Action(Of FormEMaqLiquidacion))
+                                  VELTEVIK_AccionActual = If(id = 0, "Nuevo", "Editar")
+                                  VELTEVIK_LlaveActual = maq
+                                  VELTEVIK_LlaveActual2 = ""
+                                  VELTEVIK_LlaveActual3 = id
+                                  VELTEVIK_LlaveActual4 = VELTEVIK_Obra
+                                  Using l As New FormEMaqLiquidacion
+                                      l.Show()
+                                      accion(l)
+                                  End Using
+                              End Sub
+            Dim idLiq As Long
+            liquidacion(0, Sub(l)
+                               l.ButtonGrabar.PerformClick()
+                               idLiq = CLng(l.TxtIdMLiq.Text)
+                           End Sub)
+            Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
+            Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, Origen, IdOrigen) VALUES (@c, @e, @o, 3830, 'Fac.Elect.', 38300, 'EPago', " & idLiq & ")")
+
+            Dim abierta As String = Nothing
+            d.AlVer = Sub(f)
+                          Dim fac = TryCast(f, FormEMaqFacturar)
+                          If fac IsNot Nothing Then
+                              fac.TxtNroDoc.Text = "38301"
+                              fac.ButtonGrabar.PerformClick()
+                          End If
+                          Dim doc = TryCast(f, FormECompraDoc)
+                          If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text
+                      End Sub
+            liquidacion(idLiq, Sub(l)
+                                   l.ButtonFacturar.PerformClick()
+                                   Assert.Null(abierta)
+                                   l.ButtonFacturar.PerformClick()
+                               End Sub)
+            Assert.Equal("38301", abierta)
+        End Using
+    End Sub
+
+End Class
