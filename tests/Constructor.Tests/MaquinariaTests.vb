@@ -104,8 +104,9 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
-    ' A liquidation of a machine, approved, is invoiced from Facturar (FormEMaqFacturar); Facturar then
-    ' opens that invoice, not another purchase document (an EP invoice with the same number of origin).
+    ' A liquidation of a machine, listed by the machine, approved, is invoiced from Facturar
+    ' (FormEMaqFacturar); Facturar then opens that invoice, not another purchase document (an EP
+    ' invoice with the same number of origin).
     <Fact>
     Public Sub Liquidacion_FacturarAbreSuFactura()
         Iniciar()
@@ -136,6 +137,13 @@ Public Class MaquinariaTests
                                l.ButtonGrabar.PerformClick()
                                idLiq = CLng(l.TxtIdMLiq.Text)
                            End Sub)
+            ' Listed among the machine's liquidations.
+            VELTEVIK_LlaveActual = maq
+            VELTEVIK_LlaveActual4 = VELTEVIK_Obra
+            Using b As New FormBMaqLiquidacion
+                b.Show()
+                Assert.Contains(Filas(b.DGVBuscar), Function(r) CLng(r.Cells("IdMLiq").Value) = idLiq)
+            End Using
             Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
             Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, Origen, IdOrigen) VALUES (@c, @e, @o, 3830, 'Fac.Elect.', 38300, 'EPago', " & idLiq & ")")
 
