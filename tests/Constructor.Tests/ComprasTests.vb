@@ -85,7 +85,6 @@ Public Class ComprasTests
         Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3801, 'E3801', 'Cemento especial', 'SACO', 'No'), (@c, @e, 3802, 'E3802', 'Fierro especial', 'UN', 'No')")
         Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3801, 3801, 1, 'Peso', 1)")
         Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3801, 3801, 'E3801', 'SACO', 1, 100, 6000, 6000, 0, 600000, ''), (3802, 3801, 'E3802', 'UN', 1, 50, 8000, 8000, 0, 400000, '')")
-        Ejecuta("UPDATE mobras SET CResultado = 'OBRA1' WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
         Using d As New Dialogos
             Dim elegidos As New List(Of String)
             ' The order line picker: the next line of the supplier's order, with its name and balance.
@@ -160,8 +159,6 @@ Public Class ComprasTests
             Assert.Contains("MessageBoxForm: El valor ingresado excede el saldo por facturar.", d.Vistos)
             Assert.Contains("MessageBoxForm: Cantidad supera a la ordenada en :-1", d.Vistos)
         End Using
-        ' The work is again no result centre of its own, which other screens (the ficha) then require.
-        Ejecuta("UPDATE mobras SET CResultado = '' WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
     End Sub
 
 End Class
