@@ -69,6 +69,8 @@ Partial Class FormECompraDocEdit1
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents TxtNotas As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PanelBodegaPartida As System.Windows.Forms.Panel
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -227,6 +229,8 @@ Partial Class FormECompraDocEdit1
         Me.PictureBox1 = New PictureBox
         Me.PnCCostos = New System.Windows.Forms.Panel
         Me.ComboLineaExenta = New System.Windows.Forms.ComboBox
+        Me.Panel5 = New System.Windows.Forms.Panel
+        Me.PanelBodegaPartida = New System.Windows.Forms.Panel
         Me.SuspendLayout()
         Me.PanelBodega.SuspendLayout()
         Me.PanelAreaPartida.SuspendLayout()
@@ -1242,39 +1246,63 @@ Partial Class FormECompraDocEdit1
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(8, 608)
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(150, 20)
         Me.Controls.Add(Me.FlowLayoutPanel1)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Location = New System.Drawing.Point(168, 608)
-        Me.Panel2.Size = New System.Drawing.Size(150, 20)
-        Me.Controls.Add(Me.Panel2)
+        ' Panel2 holds the line's fields as FormECompraDocEdit1M lays them out (quantities and prices,
+        ' store or area and item, goods or service, exempt line, specific tax, sales note). The code
+        ' places Panel1 over Panel2's top (both near y 76), so the fields start below it.
+        Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel5.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblImp3, Me.TxtPrecio, Me.Label49, Me.TxtFactor, Me.LblImp2, Me.Label2, Me.Label50, Me.ButtonAyudaUniEmbalaje, Me.TxtSubTotalImp, Me.Label27, Me.TxtPrecioMonedaImp, Me.TxtSubTot, Me.Label18, Me.Label7, Me.ComboConStock, Me.TxtDescDet, Me.Label11, Me.TxtCantidad, Me.LabelMoneda, Me.TxtPrecioMoneda, Me.Label13, Me.TxtNotas, Me.Label14, Me.Label8, Me.TxtCantMinima, Me.TxtUniEmbalaje, Me.Label28, Me.Label29, Me.TxtPrecMinimo, Me.Label30})
+        Me.Panel5.Location = New System.Drawing.Point(3, 95)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(614, 198)
+        Me.PanelBodegaPartida.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PanelBodegaPartida.Controls.Add(Me.PanelBodega)
+        Me.PanelBodegaPartida.Controls.Add(Me.PanelAreaPartida)
+        Me.PanelBodegaPartida.Location = New System.Drawing.Point(3, 299)
+        Me.PanelBodegaPartida.Name = "PanelBodegaPartida"
+        Me.PanelBodegaPartida.Size = New System.Drawing.Size(614, 75)
+        Me.PanelBienServicio.Location = New System.Drawing.Point(3, 380)
+        Me.Label20.Location = New System.Drawing.Point(14, 5)
+        Me.Label20.Text = "Linea Exenta"
+        Me.ComboLineaExenta.Location = New System.Drawing.Point(103, 2)
+        Me.ComboLineaExenta.Size = New System.Drawing.Size(64, 21)
+        Me.Panel3.Controls.Add(Me.Label20)
+        Me.Panel3.Controls.Add(Me.ComboLineaExenta)
+        Me.Panel3.Location = New System.Drawing.Point(3, 472)
+        Me.Panel4.Location = New System.Drawing.Point(3, 505)
+        Me.Label43.Location = New System.Drawing.Point(14, 8)
+        Me.Label43.Text = "Nota de Venta"
+        Me.TxtNumNV.Location = New System.Drawing.Point(102, 5)
+        Me.TxtNumNV.Size = New System.Drawing.Size(106, 20)
+        Me.ButtonAyudaNotaVenta.Location = New System.Drawing.Point(214, 5)
+        Me.ButtonAyudaNotaVenta.Size = New System.Drawing.Size(18, 19)
+        Me.ButtonAyudaNotaVenta.Text = "?"
+        Me.TxtDescripcionOC.Location = New System.Drawing.Point(238, 5)
+        Me.TxtDescripcionOC.Size = New System.Drawing.Size(300, 20)
         Me.txtIdNV.Name = "txtIdNV"
-        Me.txtIdNV.Location = New System.Drawing.Point(328, 608)
-        Me.txtIdNV.Size = New System.Drawing.Size(150, 20)
-        Me.Controls.Add(Me.txtIdNV)
-        Me.TxtDescripcionOC.Name = "TxtDescripcionOC"
-        Me.TxtDescripcionOC.Location = New System.Drawing.Point(488, 608)
-        Me.TxtDescripcionOC.Size = New System.Drawing.Size(150, 20)
-        Me.Controls.Add(Me.TxtDescripcionOC)
-        Me.ButtonAyudaNotaVenta.Name = "ButtonAyudaNotaVenta"
-        Me.ButtonAyudaNotaVenta.Location = New System.Drawing.Point(648, 608)
-        Me.ButtonAyudaNotaVenta.Size = New System.Drawing.Size(150, 20)
-        Me.ButtonAyudaNotaVenta.Text = "ButtonAyudaNotaVenta"
-        Me.Controls.Add(Me.ButtonAyudaNotaVenta)
+        Me.txtIdNV.Visible = False
         Me.TxtNumNV.Name = "TxtNumNV"
-        Me.TxtNumNV.Location = New System.Drawing.Point(808, 608)
-        Me.TxtNumNV.Size = New System.Drawing.Size(150, 20)
-        Me.Controls.Add(Me.TxtNumNV)
+        Me.TxtDescripcionOC.Name = "TxtDescripcionOC"
+        Me.ButtonAyudaNotaVenta.Name = "ButtonAyudaNotaVenta"
+        Me.ComboLineaExenta.Name = "ComboLineaExenta"
+        Me.Label44.Location = New System.Drawing.Point(14, 12)
+        Me.Label44.Text = "Con Imp.Especifico"
+        Me.Panel4.Controls.Add(Me.Label44)
+        Me.PnCCostos.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PnCCostos.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label43, Me.TxtNumNV, Me.ButtonAyudaNotaVenta, Me.TxtDescripcionOC, Me.txtIdNV})
+        Me.PnCCostos.Location = New System.Drawing.Point(3, 606)
+        Me.PnCCostos.Name = "PnCCostos"
+        Me.PnCCostos.Size = New System.Drawing.Size(614, 32)
+        Me.Panel2.Controls.Add(Me.Panel5)
+        Me.Panel2.Controls.Add(Me.PanelBodegaPartida)
+        Me.Panel2.Controls.Add(Me.PnCCostos)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Location = New System.Drawing.Point(9, 76)
+        Me.Panel2.Size = New System.Drawing.Size(617, 641)
+        Me.Controls.Add(Me.Panel2)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Location = New System.Drawing.Point(968, 608)
         Me.PictureBox1.Size = New System.Drawing.Size(150, 20)
         Me.Controls.Add(Me.PictureBox1)
-        Me.PnCCostos.Name = "PnCCostos"
-        Me.PnCCostos.Location = New System.Drawing.Point(8, 634)
-        Me.PnCCostos.Size = New System.Drawing.Size(150, 20)
-        Me.Controls.Add(Me.PnCCostos)
-        Me.ComboLineaExenta.Name = "ComboLineaExenta"
-        Me.ComboLineaExenta.Location = New System.Drawing.Point(168, 634)
-        Me.ComboLineaExenta.Size = New System.Drawing.Size(150, 20)
-        Me.Controls.Add(Me.ComboLineaExenta)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Name = "FormECompraDocEdit1"
         Me.Text = "Form5"
