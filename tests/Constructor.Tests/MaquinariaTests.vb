@@ -105,8 +105,8 @@ Public Class MaquinariaTests
     End Sub
 
     ' A liquidation of a machine, listed by the machine, approved, is invoiced from Facturar
-    ' (FormEMaqFacturar); Facturar then opens that invoice, not another purchase document (an EP
-    ' invoice with the same number of origin).
+    ' (FormEMaqFacturar) as its first type, Fac.Compra; Facturar then opens that invoice with its type,
+    ' not another purchase document (an EP invoice with the same number of origin).
     <Fact>
     Public Sub Liquidacion_FacturarAbreSuFactura()
         Iniciar()
@@ -155,14 +155,14 @@ Public Class MaquinariaTests
                               fac.ButtonGrabar.PerformClick()
                           End If
                           Dim doc = TryCast(f, FormECompraDoc)
-                          If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text
+                          If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text & " " & doc.ComboTipoDoc.Text
                       End Sub
             liquidacion(idLiq, Sub(l)
                                    l.ButtonFacturar.PerformClick()
                                    Assert.Null(abierta)
                                    l.ButtonFacturar.PerformClick()
                                End Sub)
-            Assert.Equal("38301", abierta)
+            Assert.Equal("38301 Fac.Compra", abierta)
         End Using
     End Sub
 
