@@ -18,7 +18,7 @@ Public Class BodegaTests
     End Sub
 
     ' 65 of E3810 returned to BOD1 and 10 taken out leave 55 in stock and two Kardex rows; a new exit
-    ' of 60 is refused, one of 50 is saved and leaves 5.
+    ' document has no lines; an exit line of 60 is refused, one of 50 is saved and leaves 5.
     <Fact>
     Public Sub StockYKardex_DeLosMovimientosDeLaBodega()
         Iniciar()
@@ -45,6 +45,16 @@ Public Class BodegaTests
                 Assert.Equal({"65 0 Devolucion Bodega 381 Bodeguero 65", "0 10 Salida Bodega 382 Jefe de Obra 55"},
                              Filas(k.DGVBuscar).Select(Function(r) String.Join(" ", {CDbl(r.Cells("Entra").Value), CDbl(r.Cells("Sale").Value), r.Cells("Tipo").Value, r.Cells("Numero").Value, r.Cells("NombrePer").Value, CDbl(r.Cells("Cantidad").Value)})).ToArray())
                 Assert.Equal(55.0, CDbl(k.TxtSaldoCantidad.Text))
+            End Using
+
+            ' A new exit (Stock > Salida de Bodega) starts with no lines, not those of the other exits.
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = aTipoBod(3)
+            VELTEVIK_LlaveActual3 = ""
+            Using n As New FormEBodSalida
+                n.Show()
+                Assert.Empty(Filas(n.DGVRecursos))
             End Using
 
             ' A new exit line of the Salida Bodega document, from the work's resources.
