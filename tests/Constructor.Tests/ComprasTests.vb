@@ -105,6 +105,9 @@ Public Class ComprasTests
                               VELTEVIK_LlaveActual2 = ""
                               Dim f As New FormECompraDoc
                               f.Show()
+                              ' A new document, activated, shows no lines, not those of the other documents.
+                              GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
+                              Assert.Empty(Filas(f.DGVRecursos))
                               f.ComboTipoDoc.Text = "Fac.Elect."
                               f.TxtIdPer.Text = "1"
                               f.TxtRut.Text = "77000000-9"
