@@ -57,7 +57,8 @@ Public Class MaquinariaTests
 
     ' Two machines with a tariff each (100 and 50 hours ordered): each stays one row when saved again
     ' with another supplier and lists its own tariff, with the order line's quantity, price and
-    ' amount; 80 hours of the first machine are consumed, 30 more are refused.
+    ' amount; a new consumption shows no other consumption's lines; 80 hours of the first machine are
+    ' consumed, 30 more are refused.
     <Fact>
     Public Sub Maquinas_TarifasDeLaOrdenYConsumos()
         Iniciar()
@@ -85,6 +86,8 @@ Public Class MaquinariaTests
             Assert.Equal(1L, CLng(Ejecuta("SELECT Idper FROM MaqContrato WHERE IdMaq = " & uno)))
 
             d.Vistos.Clear()
+            ' A line of another machine's consumption, which a new consumption does not show.
+            Ejecuta("INSERT INTO MaqConsumoDet (IdMConsumoDet, IdMConsumoCab, CodigoArea, Partida, Cantidad, TotalArea) VALUES (3820, 3899, 'A1', 'P1', 5, 5)")
             Dim ids As New List(Of String)
             For Each horas In {"80", "30"}
                 VELTEVIK_AccionActual = "Nuevo"
@@ -93,6 +96,7 @@ Public Class MaquinariaTests
                 VELTEVIK_LlaveActual3 = 0
                 Using c As New FormEMaqConsumo
                     c.Show()
+                    Assert.Empty(Filas(c.DGVBuscar))
                     c.TxtCantidad.Text = horas
                     c.ButtonGrabar.PerformClick()
                     ids.Add(c.TxtIdMConsumoCab.Text)
