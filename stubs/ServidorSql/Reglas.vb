@@ -47,6 +47,7 @@
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 '   rango, cabeza, concilia, rama       ranges, lines with their header, reconciliation, next code of a
 '                                       tree: Reglas.Rangos.vb
+'   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -345,6 +346,7 @@ Partial Public Class Interprete
             Case "valoresmes" : ValoresMes(nombre, args, resp)
             Case "calcula" : Calcula(args, resp)
             Case "nomina" : Nomina(nombre, cabeza, args, resp)
+            Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

@@ -17,6 +17,8 @@ Public Class AccesoTests
             Assert.Contains("OBRA1", p.ComboObra.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Obra"))))
             Assert.Equal(DialogResult.OK, p.DialogResult)
             Assert.Equal("OBRA1", VELTEVIK_Obra)
+            ' The user's project (Venta Inmob. > Tesoreria asks for one).
+            Assert.Equal("P1", VELTEVIK_Proyecto)
             Assert.Empty(d.Vistos)
             p.Dispose()
         End Using

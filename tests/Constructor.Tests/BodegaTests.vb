@@ -67,4 +67,42 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' With 10 of E3830 in BOD1, a loan of 8 of it to a person and a transfer of 6 from OBRA9 to the work are what Devolucion
+    ' Prestamos and Recepcion de otras obras list as pending; 5 given back leave 3 of the loan.
+    <Fact>
+    Public Sub PrestamoYTraslado_SeListanPendientes()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3830, 'E3830', 'Carretilla', 'UN', 'Si')")
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre) VALUES (@c, @e, 3830, '11111111-1', 'Juan Soto')")
+        Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, IdRecibe, ObraDestino) VALUES (@c, @e, @o, 3830, 'Prestamo Personas', 383, 3830, ''), (@c, @e, 'OBRA9', 3831, 'Transferencia Obra', 384, 0, @o), (@c, @e, @o, 3832, 'Devolucion Prestamo', 385, 3830, ''), (@c, @e, @o, 3833, 'Devolucion Bodega', 386, 0, '')")
+        Ejecuta("INSERT INTO bodsalidadetalle (Cliente, Empresa, Obra, IdBDetalle, IdBCabeza, IdRec, Cantidad, Precio, Bodega) VALUES (@c, @e, @o, 3830, 3830, 'E3830', 8, 1000, 'BOD1'), (@c, @e, 'OBRA9', 3831, 3831, 'E3830', 6, 1000, 'BOD9'), (@c, @e, @o, 3833, 3833, 'E3830', 10, 1000, 'BOD1')")
+        ' As FormEBodSalida's ButtonRecNueva opens the picker for the answering document.
+        Dim abre = Function(tipo As String, recibe As String, origen As String) As FormBRecursosBodega
+                       VELTEVIK_AccionActual = "Seleccionar"
+                       VELTEVIK_LlaveActual = 3832
+                       VELTEVIK_LlaveActual2 = recibe
+                       VELTEVIK_LlaveActual3 = tipo
+                       VELTEVIK_LlaveActual4 = origen
+                       Dim f As New FormBRecursosBodega
+                       f.Show()
+                       Return f
+                   End Function
+        Dim pendiente = Function(f As FormBRecursosBodega) Filas(f.DGVBuscar).Where(Function(r) CStr(r.Cells("IdRec").Value) = "E3830").Select(Function(r) r.Cells("IdBDetalle").Value & " " & CDbl(r.Cells("Saldo").Value)).ToArray()
+        Using d As New Dialogos
+            Using f = abre(aTipoBod(10), "0", "OBRA9")
+                Assert.Equal({"3831 6"}, pendiente(f))
+            End Using
+            Using f = abre(aTipoBod(8), "3830", "")
+                Assert.Equal("Juan Soto", f.TxtRecibe.Text)
+                Assert.Equal({"3830 8"}, pendiente(f))
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "E3830").Cells("IdRec")
+                f.ButtonSeleccionar.PerformClick()
+                f.TxtCantidad1.Text = "5"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"3830 3"}, pendiente(f))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
