@@ -21,6 +21,10 @@
 '                                       arguments select that is ParentArg's code followed by two
 '                                       characters (a child of it; ParentArg empty: a root); NULL
 '                                       when it has none
+'   apertura <Header>                   the opening voucher of year @Ano (Vouchers de Apertura): a
+'                                       contmovtocabeza of month 1, Traspaso Nº 0, whose lines carry each
+'                                       account's balance of the year before (Debe - Haber, as Debe or
+'                                       Haber; accounts whose lines cancel are left out)
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 
@@ -50,11 +54,37 @@ Partial Public Class Interprete
                     Where(Function(c) c.Length = codigo.Length + 2 AndAlso c.StartsWith(codigo, StringComparison.OrdinalIgnoreCase)).ToList()
                 If salida IsNot Nothing AndAlso salida.Par IsNot Nothing Then salida.Par.Valor = If(hijos.Count = 0, Nothing, hijos.OrderBy(Function(c) c, StringComparer.Ordinal).Last())
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+            Case "apertura"
+                Apertura(args)
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
             Case Else
                 Return False
         End Select
         Return True
     End Function
+
+    ' TORVEREX_contmovtocabeza_Apertura @cliente, @empresa, @Ano.
+    Private Sub Apertura(ByVal args As List(Of Argumento))
+        Dim ano As Integer = Entero(args, "Ano")
+        Dim previo = args.Select(Function(a) If(String.Equals(a.Nombre, "Ano", StringComparison.OrdinalIgnoreCase), New Argumento With {.Nombre = a.Nombre, .Valor = ano - 1}, a)).ToList()
+        Dim cabezas As Tabla = Almacen.ObtenTabla(BaseDatos, "contmovtocabeza"), lineas As Tabla = Almacen.ObtenTabla(BaseDatos, "contmovtodetalle")
+        Dim saldos = LineasContables(previo, 0, 0).GroupBy(Function(l) Convert.ToString(Campo(l, "Cuenta"), CultureInfo.InvariantCulture).Trim()).
+            Select(Function(g) New With {.Cuenta = g.Key, .Saldo = g.Sum(Function(l) ANumero(Campo(l, "Debe")) - ANumero(Campo(l, "Haber")))}).
+            Where(Function(x) x.Cuenta <> "" AndAlso x.Saldo <> 0D).OrderBy(Function(x) x.Cuenta, StringComparer.Ordinal).ToList()
+        Dim id As Long = cabezas.SiguienteNumero("IdMovto")
+        Dim cabeza As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+            {"IdMovto", id}, {"Cliente", Texto(args, "Cliente")}, {"Empresa", Texto(args, "Empresa")}, {"Ano", ano}, {"Mes", 1},
+            {"TipoMovto", "Traspaso"}, {"NroMovto", 0}, {"Fecha", New DateTime(ano, 1, 1)}, {"Glosa", "Apertura"}, {"EstadoCont", "Pendiente"},
+            {"TipoDigitacion", "Automatica"}, {"TotalDebe", saldos.Where(Function(x) x.Saldo > 0D).Sum(Function(x) x.Saldo)},
+            {"TotalHaber", saldos.Where(Function(x) x.Saldo < 0D).Sum(Function(x) -x.Saldo)}}
+        cabezas.Filas.Add(cabeza.ToDictionary(Function(kv) kv.Key, Function(kv) Valores.Convierte(kv.Value, cabezas.TipoDe(kv.Key)), StringComparer.OrdinalIgnoreCase))
+        For Each s In saldos
+            Dim linea As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+                {"IdMovtoDet", lineas.SiguienteNumero("IdMovtoDet")}, {"IdMovto", id}, {"Cliente", Texto(args, "Cliente")}, {"Empresa", Texto(args, "Empresa")},
+                {"Cuenta", s.Cuenta}, {"Glosa", "Apertura"}, {"Debe", Math.Max(s.Saldo, 0D)}, {"Haber", Math.Max(-s.Saldo, 0D)}}
+            lineas.Filas.Add(linea.ToDictionary(Function(kv) kv.Key, Function(kv) Valores.Convierte(kv.Value, lineas.TipoDe(kv.Key)), StringComparer.OrdinalIgnoreCase))
+        Next
+    End Sub
 
     ' One comparison of a rule: the column (Anio: its year), the operator and the argument's value.
     Private Class Comparacion

@@ -45,8 +45,9 @@
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
-'   rango, cabeza, concilia, rama       ranges, lines with their header, reconciliation, next code of a
-'                                       tree: Reglas.Rangos.vb
+'   rango, cabeza, concilia, rama, apertura
+'                                       ranges, lines with their header, reconciliation, next code of a
+'                                       tree, the year's opening voucher: Reglas.Rangos.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -334,7 +335,7 @@ Partial Public Class Interprete
                 Niveles(nombre, t, cabeza, cambios, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
-            Case "rango", "cabeza", "concilia", "rama"
+            Case "rango", "cabeza", "concilia", "rama", "apertura"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)
             ' Budget totals, documents against other records and payroll (Reglas.Presupuesto.vb,
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).

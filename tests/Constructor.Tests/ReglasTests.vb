@@ -366,22 +366,28 @@ Public Class ReglasTests
         End Using
     End Sub
 
-    ' Vouchers de Apertura: the year's opening is made once; a January "Traspaso..." voucher numbered
-    ' 0 (the screen's own SQL reads it with LIKE) refuses another.
+    ' Vouchers de Apertura: Crear makes the year's opening voucher (January, Traspaso Nº 0) with the
+    ' balances of the year before; a second one is refused (the screen's own SQL reads it with LIKE).
     <Fact>
     Public Sub Apertura_UnaVezPorAno()
         Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        Voucher(9631, "Ingreso", DateSerial(ano - 1, 6, 1), {9631L, "1-9631", 500, 0}, {9632L, "2-9631", 0, 500})
         Using d As New Dialogos
             Using f As New FormEContMovApertura
                 f.Show()
                 f.ButtonCrear.PerformClick()
-                Ejecuta("INSERT INTO contmovtocabeza (Cliente, Empresa, IdMovto, NroMovto, TipoMovto, Ano, Mes) VALUES (@p0, @p1, 9631, 0, 'Traspaso Apertura', @p2, 1)",
-                        VELTEVIK_Cliente, VELTEVIK_Empresa, Year(VELTEVIK_Fecha))
                 f.ButtonCrear.PerformClick()
-                Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = 9631")
             End Using
             Assert.Equal({"MessageBoxForm: Proceso Terminado.", "MessageBoxForm: Ya existe un asiento de Apertura. Debe eliminarlo para volver a crearlo."}, d.Vistos)
         End Using
+        Abre_Coneccion(False)
+        Dim cmd As New SqlClient.SqlCommand("SELECT Haber FROM contmovtodetalle WHERE Cuenta = '2-9631' AND Glosa = 'Apertura'", Conn)
+        Assert.Equal(500D, CDec(cmd.ExecuteScalar()))
+        Cierra_Coneccion()
+        ' The opening is this test's alone: the other tests' months start without it.
+        Ejecuta("DELETE FROM contmovtodetalle WHERE Glosa = 'Apertura'")
+        Ejecuta("DELETE FROM contmovtocabeza WHERE TipoMovto = 'Traspaso' AND NroMovto = 0 AND Ano = @p0", ano)
     End Sub
 
     ' Date ranges and years: Calendario de Pagos lists the days of the year shown, Paridades the rates
