@@ -564,7 +564,7 @@ Partial Public Class Interprete
     ' Inserts or updates one row from the arguments. The key is the schema's `clave` (one or
     ' several columns), else the Id... arguments. A key column given empty (0 or blank) is
     ' numbered and the row is new: of several Id... columns the one whose name the table's name
-    ' holds, else the first; of a stated key its single column or its Id... or number columns. A
+    ' holds, else the first; of a stated key its single column or its Id..., number or `numera` columns. A
     ' column the caller asks back as a number (<Column>Act / <Column>Out) and passes empty or not at
     ' all is numbered on a new row too. Otherwise the row whose key columns equal the given ones is
     ' updated, only the columns passed changing; without such a row one is added. Another name of
@@ -589,7 +589,8 @@ Partial Public Class Interprete
             ids = nombrados.Where(Function(a) declaradas.Values.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList()
             columnaDe = Function(a As Argumento) declaradas.First(Function(k) String.Equals(k.Value, a.Nombre, StringComparison.OrdinalIgnoreCase)).Key
             vacios = ids.Where(Function(a) declaradas.ContainsKey(a.Nombre) AndAlso (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso
-                (declaradas.Count = 1 OrElse If(Valores.EsId(a.Nombre), t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0, Valores.EsTipoNumero(t.TipoDe(a.Nombre))))).ToList()
+                (declaradas.Count = 1 OrElse If(Valores.EsId(a.Nombre), t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0, Valores.EsTipoNumero(t.TipoDe(a.Nombre)) OrElse
+                (Almacen.NumeraTabla.ContainsKey(t.Nombre) AndAlso Almacen.NumeraTabla(t.Nombre).ContainsKey(a.Nombre))))).ToList()
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
         Dim numeradas As New List(Of String)

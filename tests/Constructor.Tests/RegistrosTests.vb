@@ -319,6 +319,39 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Presupuestos > Partidas, Nuevo (FormEPartidasSub): the code box is disabled, so each new item
+    ' is given its code by the save (@PartidaAct) and a second one does not overwrite the first.
+    <Fact>
+    Public Sub PartidaNueva_RecibeSuCodigo()
+        Iniciar()
+        Using d As New Dialogos
+            Dim codigos As New List(Of String)
+            For Each nombre In {"Losa 39A", "Losa 39B"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                VELTEVIK_LlaveActual2 = 0
+                VELTEVIK_LlaveActual3 = 1
+                VELTEVIK_LlaveActual4 = ""
+                Using f As New FormEPartidasSub
+                    f.Show()
+                    f.TxtNombre.Text = nombre : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "01"
+                    f.ButtonGrabar.PerformClick()
+                    codigos.Add(f.TxtPartida.Text)
+                End Using
+            Next
+            Assert.DoesNotContain("", codigos)
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = ""
+            Using b As New FormBPartidas
+                b.Show()
+                b.TxtPartida.Text = codigos(0)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(New String() {"Losa 39A"}, Textos(b.DGVBuscar, "Nombre").ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' A document's line and a code table's record saved again update their own row: an order line
     ' edited (its request and quote lines are 0) stays one line; a resource's second packing unit
     ' leaves the first as it was.
