@@ -1,7 +1,8 @@
 Imports Constructor
 
 ' Ventas: a sales-note line rented for some days is listed to invoice when its days lie within the
-' dates chosen, and the rooms' calendar shows its room taken on those days.
+' dates chosen and its note is of the work chosen, and the rooms' calendar shows its room taken on
+' those days.
 Public Class VentasTests
 
     <Fact>
@@ -52,6 +53,11 @@ Public Class VentasTests
                     Dim lineas = CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)().Where(Function(r) Convert.ToString(r("IdRec")) = "HAB-G")
                     Assert.Equal(If(desde.Day = 13, 1, 0), lineas.Count())
                 Next
+                ' The work chosen is the sales note's (its header's), not a column of the line.
+                f.DTPDesde.Value = New Date(2027, 1, 13)
+                f.ComboObra.Text = "OBRA-X"
+                f.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)(), Function(r) Convert.ToString(r("IdRec")) = "HAB-G")
             End Using
 
             Using c As New FormVhabitacionCalend
