@@ -164,7 +164,7 @@ Partial Public Class FormERecursos
     ''' </summary>
     Private Sub Activa_Campos(ByVal n As Integer)
         PanelCabeza.Enabled = (n = 1 Or n = 2)
-        TxtIdRec.ReadOnly = (n <> 1)
+        TxtIdRec.Enabled = (n = 1)
         PanelRecursos.Enabled = (n = 3)
         ButtonGrabar.Enabled = (n = 1 Or n = 2)
         ButtonNuevo.Enabled = (n = 3)

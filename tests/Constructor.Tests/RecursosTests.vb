@@ -59,6 +59,45 @@ Public Class RecursosTests
         End Using
     End Sub
 
+    ' Recursos > Nuevo: a resource typed into FormERecursos (its code box open, name, unit, a class of
+    ' the last level) is stored by its Grabar, and Buscar of FormBRecursos finds it by its code.
+    <Fact>
+    Public Sub RecursoNuevo_SeGrabaYSeBuscaPorCodigo()
+        Iniciar()
+        Using d As New Dialogos
+            Using c As New SqlConnection(VELTEVIK_Coneccion)
+                c.Open()
+                Dim cmd As New SqlCommand("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre, Imputable) VALUES (@Cliente, @Empresa, '0902001', 'Aridos RN', 'Si')", c)
+                cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+                cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+                cmd.ExecuteNonQuery()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using r As New FormERecursos
+                r.Show()
+                Assert.True(r.TxtIdRec.Enabled)
+                r.TxtIdRec.Text = "RN-T01"
+                r.TxtNombre.Text = "Gravilla RN"
+                r.TxtUnidad.Text = "M3"
+                r.TxtClase.Text = "0902001"
+                r.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual6 = ""
+            VELTEVIK_LlaveActual8 = ""
+            Using b As New FormBRecursos
+                b.Show()
+                b.TxtIdRec.Text = "RN-T01"
+                b.ButtonBuscar.PerformClick()
+                Dim filas = Sesion.Filas(b.DGVBuscar)
+                Assert.Single(filas)
+                Assert.Equal("Gravilla RN", CStr(filas(0).Cells("Nombre").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' Ventas > Productos: Productos opens the sales products list (FormVRecursosB), Clase the class
     ' tree (FormVRecursosClaseE) and Unidad the product units (FormBGlosas, list 51). A product saved
     ' with the list's edit screen (FormVRecursosE) is found by its code in a sales note line
