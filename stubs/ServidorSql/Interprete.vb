@@ -565,12 +565,13 @@ Partial Public Class Interprete
     ' several columns), else the Id... arguments. A key column given empty (0 or blank) is
     ' numbered and the row is new: of several Id... columns the one whose name the table's name
     ' holds, else the first; of a stated key its single column or its Id... or number columns. A
-    ' column the caller asks back as a number (<Column>Act / <Column>Out) and passes empty or not at
-    ' all is numbered on a new row too. Otherwise the row whose key columns equal the given ones is
-    ' updated, only the columns passed changing; without such a row one is added. Another name of
-    ' the table (nombre, as the procedure calls it) may state a key of its own (TesoreriaVI). Of a
-    ' key of several columns, an Id... column that names another table is a value, 0 included
-    ' (mpartidas: the master items are those of budget 0).
+    ' column the caller asks back as a number (<Column>Act / <Column>Out; a text one the schema's
+    ' numera line lists) and passes empty or not at all is numbered on a new row too. Otherwise the
+    ' row whose key columns equal the given ones is updated, only the columns passed changing;
+    ' without such a row one is added. Another name of the table (nombre, as the procedure calls
+    ' it) may state a key of its own (TesoreriaVI). Of a key of several columns, an Id... column
+    ' that names another table is a value, 0 included (mpartidas: the master items are those of
+    ' budget 0).
     Private Function Graba(ByVal t As Tabla, ByVal args As List(Of Argumento), ByRef clave As String, Optional ByVal nombre As String = Nothing) As Dictionary(Of String, Object)
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso a.Nombre <> "" AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In nombrados
@@ -616,9 +617,11 @@ Partial Public Class Interprete
             ' Numbers the caller asks back.
             Dim nombres As Dictionary(Of String, String) = Nothing
             Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)
-            For Each a In args.Where(Function(x) x.Salida AndAlso x.Nombre IsNot Nothing AndAlso x.Par IsNot Nothing AndAlso Valores.EsTipoNumero(x.Par.Tipo))
+            For Each a In args.Where(Function(x) x.Salida AndAlso x.Nombre IsNot Nothing AndAlso x.Par IsNot Nothing)
                 Dim base As String = BaseDeSalida(a.Nombre, nombres)
                 If base Is Nothing OrElse numeradas.Contains(base, StringComparer.OrdinalIgnoreCase) Then Continue For
+                ' A text one is numbered where the schema's numera line lists it (@PartidaAct).
+                If Not Valores.EsTipoNumero(a.Par.Tipo) AndAlso Not (Almacen.NumeraTabla.ContainsKey(t.Nombre) AndAlso Almacen.NumeraTabla(t.Nombre).ContainsKey(base)) Then Continue For
                 Dim dada As Argumento = nombrados.FirstOrDefault(Function(x) String.Equals(x.Nombre, base, StringComparison.OrdinalIgnoreCase))
                 If dada IsNot Nothing AndAlso Not Valores.Vacio("Id", dada.Valor) Then Continue For
                 t.AgregaColumna(base, a.Par.Tipo)

@@ -21,6 +21,41 @@ Public Class PresupuestoTests
         Return p
     End Function
 
+    ' Presupuesto > Partidas > Nuevo: a master item (budget 0) gets its code from the save
+    ' (@PartidaAct; its code box is closed), each new one another, and reopens under it.
+    <Fact>
+    Public Sub PartidaMaestra_RecibeSuCodigoAlGrabar()
+        Iniciar()
+        Using d As New Dialogos
+            Dim codigos As New List(Of String)
+            For Each nombre In {"Excavacion PM", "Relleno PM"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                VELTEVIK_LlaveActual2 = 0
+                VELTEVIK_LlaveActual3 = 0
+                VELTEVIK_LlaveActual4 = ""
+                Using f As New FormEPartidasSub
+                    f.Show()
+                    f.TxtNombre.Text = nombre
+                    f.TxtUnidad.Text = "m3"
+                    f.TxtGrupo.Text = "G1"
+                    f.ButtonGrabar.PerformClick()
+                    codigos.Add(f.TxtPartida.Text)
+                End Using
+            Next
+            Assert.NotEqual("", codigos(0))
+            Assert.NotEqual(codigos(0), codigos(1))
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = codigos(1)
+            VELTEVIK_LlaveActual2 = 0
+            Using f As New FormEPartidasSub
+                f.Show()
+                Assert.Equal("Relleno PM", f.TxtNombre.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' An item of a budget with two analysis lines (2 x 100 and 1 x 50): SumaVU 250, and its unit
     ' price that plus its contingencies (10) and profit (5).
     <Fact>
@@ -31,8 +66,7 @@ Public Class PresupuestoTests
             Using p = NuevoPresupuesto("Ppto partida")
                 idPpto = p.TxtIdPpto.Text
             End Using
-            ' Two resources of the master (FormERecursos' save of a new code stops before it stores
-            ' one: RecursosTests), stored as that save would.
+            ' Two resources of the master, stored as FormERecursos' save stores them (RecursosTests).
             Using c As New SqlConnection(VELTEVIK_Coneccion)
                 c.Open()
                 For Each r In {({"RPD-1", "Ladrillo de PD1"}), ({"RPD-2", "Mortero de PD1"})}
