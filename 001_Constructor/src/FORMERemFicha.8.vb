@@ -4,7 +4,7 @@ Partial Public Class FormERemFicha
     Inherits System.Windows.Forms.Form
 
     Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
-        TxtNficha.Text = 0
+        Xidficha = 0
         Inicia_campos()
         Llena_Campos()
         Activa_Campos(1)

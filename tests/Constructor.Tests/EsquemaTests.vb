@@ -160,6 +160,46 @@ Public Class EsquemaTests
         End Using
     End Sub
 
+    ' Remuneraciones > Ficha > Nuevo: after a saved file the screen is blank again and the next file
+    ' typed is saved as another one, the first keeping its own.
+    <Fact>
+    Public Sub Ficha_NuevoGrabaOtraFicha()
+        Iniciar()
+        Ejecutar("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93701, '15.370.370-1', 'Luis Soto Paz', 'Soto', 'Paz', 'Luis', 'Si', 'Si')")
+        Ejecutar("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93801, '15.380.380-3', 'Ana Rios Paz', 'Rios', 'Paz', 'Ana', 'Si', 'Si')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim ids As New List(Of String)
+            Using f As New FormERemFicha
+                f.Show()
+                For Each x In {({"15.370.370-1", "37A", "Soto", "Luis"}), ({"15.380.380-3", "38A", "Rios", "Ana"})}
+                    If ids.Count > 0 Then
+                        f.ButtonNuevo.PerformClick()
+                        Assert.Equal("", f.TxtNficha.Text)
+                    End If
+                    f.TxtRut.Text = x(0) : f.TxtNficha.Text = x(1)
+                    f.TxtApellido1.Text = x(2) : f.TxtApellido2.Text = "Paz" : f.TxtNombres.Text = x(3)
+                    f.ComboNacionalidad.Text = "Chilena" : f.ComboEcivil.Text = "Soltero" : f.ComboSexo.SelectedIndex = 0
+                    f.TxtCresultado.Text = "OBRA1" : f.ComboFormapagorem.Text = "Efectivo"
+                    f.TxtCelular.Text = "+56911113333" : f.TxtEmail.Text = x(3) & "@localhost"
+                    f.DTPFNacimiento.Value = New Date(1991, 6, 11)
+                    f.DTPFIngreso.Value = New Date(2021, 4, 1) : f.DTPFInicioContra.Value = New Date(2021, 4, 1)
+                    f.ButtonGrabar.PerformClick()
+                    ids.Add(f.Xidficha)
+                Next
+            End Using
+            Assert.NotEqual(ids(0), ids(1))
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = ids(0)
+            Using f As New FormERemFicha
+                f.Show()
+                Assert.Equal("37A", f.TxtNficha.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' Libros Auxiliares: a purchase document's type read from admin_TipoDoc (select *) has the
     ' visibility flags and aliases SetATipoDoc reads.
     <Fact>
