@@ -109,7 +109,7 @@ Partial Public Class FormEPartidasSub
         fa.Show()
     End Sub
     Private Sub DGVRecursos_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVRecursos.CellFormatting
-        If e.ColumnIndex = 8 Then
+        If e.ColumnIndex = 5 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 ' "N" plus the setting gives fixed decimals with group separators: with 2, 1234.5
                 ' shows as "1,234.50" in an en-US culture.
@@ -118,36 +118,36 @@ Partial Public Class FormEPartidasSub
             End If
         End If
 
+        If e.ColumnIndex = 6 Then
+            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+                ' Columns 6 and 7 both use the unit-value decimals.
+                e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
+                e.FormattingApplied = True
+            End If
+        End If
+
+        If e.ColumnIndex = 7 Then
+            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+                e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
+                e.FormattingApplied = True
+            End If
+        End If
+
         If e.ColumnIndex = 9 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
-                ' Columns 9 and 10 both use the unit-value decimals.
-                e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
-                e.FormattingApplied = True
-            End If
-        End If
-
-        If e.ColumnIndex = 10 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
-                e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
-                e.FormattingApplied = True
-            End If
-        End If
-
-        If e.ColumnIndex = 12 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_Porcent", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
-        If e.ColumnIndex = 13 Then
+        If e.ColumnIndex = 10 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_PorcValor", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
-        If e.ColumnIndex = 14 Then
+        If e.ColumnIndex = 11 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisis_ValorTotal", dsN).ToString)
                 e.FormattingApplied = True
@@ -161,21 +161,21 @@ Partial Public Class FormEPartidasSub
 
     Private Sub DGVPartidas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVPartidas.CellFormatting
 
-        If e.ColumnIndex = 10 Then
+        If e.ColumnIndex = 7 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDetCant_Cantidad", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
-        If e.ColumnIndex = 11 Then
+        If e.ColumnIndex = 8 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
-        If e.ColumnIndex = 12 Then
+        If e.ColumnIndex = 9 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisis_ValorTotal", dsN).ToString)
                 e.FormattingApplied = True

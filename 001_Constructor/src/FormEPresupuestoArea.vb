@@ -970,26 +970,26 @@ Public Class FormEPresupuestoArea
 
 
     ''' <summary>
-    ''' Indexes 10, 11 and 12 are positions in the designer's AddRange order, so moving a column
+    ''' Indexes 8, 9 and 10 are positions in the designer's AddRange order, so moving a column
     ''' changes which cell gets each format. The digit count comes from dsN. For example, a value of
     ''' 3 builds "N3", and 1234.5 then shows as 1,234.500 in the current culture.
     ''' </summary>
     Private Sub DGVPartidas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVPartidas.CellFormatting
-        If e.ColumnIndex = 10 Then
+        If e.ColumnIndex = 8 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupDet_Cantidad", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
-        If e.ColumnIndex = 11 Then
+        If e.ColumnIndex = 9 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupDet_PUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
-        If e.ColumnIndex = 12 Then
+        If e.ColumnIndex = 10 Then
             If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupDet_SubTotal", dsN).ToString)
                 e.FormattingApplied = True

@@ -108,6 +108,8 @@ Public Class PresupuestoTests
                               r.ButtonGrabar.PerformClick()
                           End Sub
                 f.ButtonNuevoMultiple.PerformClick()
+                ' The grid formats the lines' numbers by their columns' positions and leaves their comment.
+                Assert.All(Filas(f.DGVRecursos), Sub(r) Assert.Equal("", CStr(r.Cells("Comentario").FormattedValue)))
                 Assert.Equal(250D, CDec(f.TxtSumaVU.Text))
                 Assert.Equal(265D, CDec(f.TxtPUnitario.Text))
             End Using
