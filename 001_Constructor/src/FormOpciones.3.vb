@@ -532,7 +532,7 @@ Partial Public Class FormOpciones
             If wControl = "PnCCostos" Then If wVisible Then ComboRefCC.SelectedIndex = 0 Else ComboRefCC.SelectedIndex = 1
             If wControl = "pnNroOC" Then If wVisible Then ComboRefOc.SelectedIndex = 0 Else ComboRefOc.SelectedIndex = 1
             If wControl = "pnTipoNV" Then If wVisible Then ComboRefOc.SelectedIndex = 0 Else ComboRefOc.SelectedIndex = 1
-            If wControl = "pnNombreDD" Then If wVisible Then ComboRefOc.SelectedIndex = 0 Else ComboRefOc.SelectedIndex = 1
+            If wControl = "pnNombreDD" Then If wVisible Then ComboDD.SelectedIndex = 0 Else ComboDD.SelectedIndex = 1
             If wControl = "pnflete" Then If wVisible Then ComboFlete.SelectedIndex = 0 Else ComboFlete.SelectedIndex = 1
         Next
     End Sub

@@ -85,6 +85,34 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Tipos de Financiamiento of a project: a kind saved twice is listed once, and the financing screen of
+    ' that project offers it.
+    <Fact>
+    Public Sub TipoFinanciamiento_SeListaYSeOfrece()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "PT9"
+            Using f As New FormVIFinanciminetoTipos
+                f.Show()
+                f.TxtGlosa.Text = "Credito Hipotecario E"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"Credito Hipotecario E"}, Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("NombreFinanciamiento").Value)))
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual4 = 0
+            VELTEVIK_LlaveActual8 = 0
+            Using f As New FormVIFinanciamientoE
+                f.Show()
+                Assert.Equal("Credito Hipotecario E", f.comboTipoFinanciamiento.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
     ' Familias Productos: a first-level code of the seeded lengths (2, 2, 3) is accepted and listed.
     <Fact>
     Public Sub ClaseProducto_DelLargoDefinidoSeGraba()

@@ -1,0 +1,53 @@
+Imports Constructor
+
+' Administracion: the company's settings saved by Decimales and Opciones are what the screens that use
+' them read back.
+Public Class AdministracionTests
+
+    ' Decimales: the decimals given to a budget field are those an area's total shows.
+    <Fact>
+    Public Sub Decimales_SeAplicanAlCampo()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormBDecimales
+                f.Show()
+                Dim fila = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Campo").Value) = "Can_ObraPresupArea_Total")
+                f.DGVBuscar.CurrentCell = fila.Cells("NombreVisible")
+                fila.Cells("Cantidad").Value = 3
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9303
+            Using f As New FormEPresupuestoAreaEdit
+                f.Show()
+                Assert.Equal("0,000", f.TxtTotal.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Opciones, Nota de Venta: a section hidden there shows so when the options reopen and is hidden on
+    ' a sales note; the other sections keep theirs (the order number's stays hidden).
+    <Fact>
+    Public Sub Opciones_SeccionDeNotaDeVentaSeOculta()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            Using f As New FormOpciones
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.comboPago.SelectedIndex = 1
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Using f As New FormOpciones
+                f.Show()
+                Assert.Equal({1, 1}, {f.comboPago.SelectedIndex, f.ComboRefOc.SelectedIndex})
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "" : VELTEVIK_LlaveActual3 = ""
+            Using n As New FormVNotaVentaE
+                n.Show()
+                Assert.Equal({False, False, True}, {n.pnpagowp.Visible, n.pnNroOC.Visible, n.pnflete.Visible})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+End Class
