@@ -47,6 +47,7 @@
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 '   rango, cabeza, concilia, rama       ranges, lines with their header, reconciliation, next code of a
 '                                       tree: Reglas.Rangos.vb
+'   traeoc <Lines>                      an order's lines brought into a purchase document: Reglas.ParteRE.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -336,6 +337,8 @@ Partial Public Class Interprete
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case "rango", "cabeza", "concilia", "rama"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)
+            Case "traeoc"
+                TraeOrden(nombre, t, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

@@ -1,0 +1,68 @@
+' Stand-in for SQL Server (round 2, part R-e): the rules its callers show that the forms of Reglas.vb
+' can't state:
+'   traeoc compdocdetalle
+'                     TORVEREX_compdocdetalle_GrabarOCComp (Documentos de Compra, lines from an order:
+'                     Traer OC of FormBCompraOCRecursosMultDoc): each line of the work's order @NroOCObra
+'                     with something left to invoice goes into the document @idcabeza as the line picker
+'                     fills one (Seleccionar): the order line (IdGuia), its resource, what is left of it,
+'                     the order's price (PrecioMoneda) and that price by @Cambio, its discount, notes and
+'                     the store @Bodega for a line kept in stock, else the order line's area and item (as the
+'                     line screen keeps one or the other, FormECompraDocEdit1.5.vb),
+'                     not exempt, without specific tax, in the work's result centre;
+'                     a line of the document already taken from that order line takes what is left on
+'                     top of its own instead of a new line.
+
+Partial Public Class Interprete
+
+    Private Sub TraeOrden(ByVal nombre As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
+        Dim cambio As Decimal = FactorDe(valor("Cambio"))
+        Dim hechas As New List(Of Dictionary(Of String, Object))
+        For Each l In Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas.ToList()
+            Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(l, "IdOCabeza"))
+            If oc Is Nothing OrElse Valores.Vacio("NroOCObra", valor("NroOCObra")) OrElse Not Valores.Iguales(Campo(oc, "NroOCObra"), valor("NroOCObra"), "bigint") Then Continue For
+            If Not {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(oc, n), valor(n), "nvarchar")) Then Continue For
+            If Valores.Iguales(Campo(l, "EstadoLinea"), "Terminado", "nvarchar") OrElse Valores.Iguales(Campo(oc, "EstadoOC"), "Terminado", "nvarchar") Then Continue For
+            Dim resta As Decimal = ANumero(Campo(l, "Cantidad")) - Facturado(l, Nothing).Cantidad / FactorDe(Campo(l, "Factor"))
+            If resta <= 0D Then Continue For
+            Dim fila = t.Filas.LastOrDefault(Function(f) Valores.Iguales(Campo(f, "IdCabeza"), valor("idcabeza"), "bigint") AndAlso Valores.Iguales(Campo(f, "IdGuia"), Campo(l, "IdODetalle"), "bigint"))
+            If fila Is Nothing Then
+                Dim rec = recursos.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), Campo(oc, "Cliente"), "nvarchar") AndAlso
+                                                       Valores.Iguales(Campo(x, "Empresa"), Campo(oc, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), Campo(l, "IdRec"), "nvarchar"))
+                fila = t.NuevaFila()
+                fila("IdDetalle") = t.SiguienteNumero("IdDetalle")
+                fila("IdCabeza") = valor("idcabeza")
+                fila("IdGuia") = Campo(l, "IdODetalle")
+                For Each n In {"IdRec", "UniEmbalaje", "Factor", "DescDet", "Notas", "Nombre", "Unidad", "ConStock"}
+                    fila(n) = If(Campo(l, n), If(rec Is Nothing, Nothing, Campo(rec, n)))
+                Next
+                fila("PrecioMoneda") = Campo(l, "Precio")
+                fila("Precio") = ANumero(Campo(l, "Precio")) * cambio
+                ' As the picker's own line (FormBCompraOCRecursosMultDoc.4.vb): not exempt, no specific tax, the work's
+                ' result centre.
+                fila("LineaExenta") = "No" : fila("ImpuestoRecupera") = "No" : fila("ImpuestoPorc") = 0D : fila("ImpuestoValor") = 0D
+                Dim obra = Almacen.ObtenTabla(BaseDatos, "mobras").Filas.LastOrDefault(Function(x) {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(x, n), Campo(oc, n), "nvarchar")))
+                fila("CResultado") = If(obra Is Nothing, Nothing, Campo(obra, "CResultado"))
+                If Valores.Iguales(fila("ConStock"), "Si", "nvarchar") Then
+                    fila("Bodega") = valor("Bodega")
+                Else
+                    fila("CodigoArea") = Campo(l, "CodArea")
+                    fila("Partida") = Campo(l, "CodPartida")
+                End If
+                fila("Cantidad") = 0D
+                t.Filas.Add(fila)
+            End If
+            fila("Cantidad") = ANumero(Campo(fila, "Cantidad")) + resta
+            fila("SubTot") = ANumero(fila("Cantidad")) * ANumero(Campo(fila, "Precio")) * (1D - ANumero(Campo(fila, "DescDet")) / 100D)
+            fila("TotalCosto") = fila("SubTot")
+            For Each n In fila.Keys.ToList()
+                t.AgregaColumna(n, Valores.TipoDeValor(fila(n)))
+                fila(n) = Valores.Convierte(fila(n), t.TipoDe(n))
+            Next
+            hechas.Add(fila)
+        Next
+        resp.Conjuntos.Add(Resultado(nombre, t, hechas, "IdDetalle"))
+    End Sub
+
+End Class
