@@ -244,6 +244,34 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' "Documentos en Libro que no están en Obra" (the universal search's LCDO): the book documents of
+    ' the year to date that no purchase or sales document of the works points to. Three book
+    ' documents and the purchase document one of them was centralised from, as they are stored.
+    <Fact>
+    Public Sub LibroSinObra_LosDelLibroQueNingunDocumentoDeObraTiene()
+        Iniciar()
+        Abre_Coneccion(False)
+        For Each l In {New With {.Id = 97301, .Dias = 0}, New With {.Id = 97302, .Dias = 0}, New With {.Id = 97303, .Dias = -400}}
+            Dim cmd As New SqlClient.SqlCommand("insert into contlibrocabeza (Cliente, Empresa, IdLibroCabeza, TipoDoc, NroDoc, FechaDoc, Nombre) values (@c, @e, @id, 'FAC', @id, @f, 'Proveedor Libro')", Conn)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@id", l.Id)
+            cmd.Parameters.AddWithValue("@f", VELTEVIK_Fecha.Date.AddDays(l.Dias))
+            cmd.ExecuteNonQuery()
+        Next
+        Dim doc As New SqlClient.SqlCommand("insert into compdoccabeza (Cliente, Empresa, Obra, IdCabeza, IdLibroCabeza) values (@c, @e, @o, 97301, 97301)", Conn)
+        doc.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+        doc.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+        doc.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+        doc.ExecuteNonQuery()
+        Cierra_Coneccion()
+        Using b As New FormBuscadorUniversal
+            b.ztipo = "LCDO"
+            b.Show()
+            Assert.Equal({97302L}, Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdLibroCabeza").Value)).Where(Function(x) x > 97300 AndAlso x < 97400).ToArray())
+        End Using
+    End Sub
+
     ' Runs a statement whose values are @p0, @p1... in order.
     Private Shared Sub Ejecuta(ByVal sql As String, ByVal ParamArray valores() As Object)
         Abre_Coneccion(False)
@@ -338,22 +366,28 @@ Public Class ReglasTests
         End Using
     End Sub
 
-    ' Vouchers de Apertura: the year's opening is made once; a January "Traspaso..." voucher numbered
-    ' 0 (the screen's own SQL reads it with LIKE) refuses another.
+    ' Vouchers de Apertura: Crear makes the year's opening voucher (January, Traspaso Nº 0) with the
+    ' balances of the year before; a second one is refused (the screen's own SQL reads it with LIKE).
     <Fact>
     Public Sub Apertura_UnaVezPorAno()
         Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        Voucher(9631, "Ingreso", DateSerial(ano - 1, 6, 1), {9631L, "1-9631", 500, 0}, {9632L, "2-9631", 0, 500})
         Using d As New Dialogos
             Using f As New FormEContMovApertura
                 f.Show()
                 f.ButtonCrear.PerformClick()
-                Ejecuta("INSERT INTO contmovtocabeza (Cliente, Empresa, IdMovto, NroMovto, TipoMovto, Ano, Mes) VALUES (@p0, @p1, 9631, 0, 'Traspaso Apertura', @p2, 1)",
-                        VELTEVIK_Cliente, VELTEVIK_Empresa, Year(VELTEVIK_Fecha))
                 f.ButtonCrear.PerformClick()
-                Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = 9631")
             End Using
             Assert.Equal({"MessageBoxForm: Proceso Terminado.", "MessageBoxForm: Ya existe un asiento de Apertura. Debe eliminarlo para volver a crearlo."}, d.Vistos)
         End Using
+        Abre_Coneccion(False)
+        Dim cmd As New SqlClient.SqlCommand("SELECT Haber FROM contmovtodetalle WHERE Cuenta = '2-9631' AND Glosa = 'Apertura'", Conn)
+        Assert.Equal(500D, CDec(cmd.ExecuteScalar()))
+        Cierra_Coneccion()
+        ' The opening is this test's alone: the other tests' months start without it.
+        Ejecuta("DELETE FROM contmovtodetalle WHERE Glosa = 'Apertura'")
+        Ejecuta("DELETE FROM contmovtocabeza WHERE TipoMovto = 'Traspaso' AND NroMovto = 0 AND Ano = @p0", ano)
     End Sub
 
     ' Date ranges and years: Calendario de Pagos lists the days of the year shown, Paridades the rates
