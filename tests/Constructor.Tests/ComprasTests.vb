@@ -161,22 +161,21 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Lines from an order (Traer OC): an order of E3821 100 x 6000 and E3822 50 x 8000 brought into an
-    ' invoice that holds 40 of E3821 leaves a line each, of 100 and 50, the stock one in the store
+    ' Lines from an order (Traer OC): an order of E3861 100 x 6000 and E3862 50 x 8000 brought into an
+    ' invoice that holds 40 of E3861 leaves a line each, of 100 and 50, the stock one in the store
     ' picked; brought again, nothing changes; a line re-saved from the invoice stays one line.
     <Fact>
     Public Sub TraerOC_CompletaLasLineasDeLaOrden()
         Iniciar()
-        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3821, 'E3821', 'Arena E', 'M3', 'No'), (@c, @e, 3822, 'E3822', 'Grava E', 'M3', 'Si')")
-        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3821, 3821, 1, 'Peso', 1)")
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3821, 3821, 'E3821', 'M3', 1, 100, 6000, 6000, 0, 600000, ''), (3822, 3821, 'E3822', 'M3', 1, 50, 8000, 8000, 0, 400000, '')")
-        Ejecuta("INSERT INTO mobrasbodega (Cliente, Empresa, Obra, Bodega, Activa) VALUES (@c, @e, @o, 'BOD21', 'Si')")
-        Ejecuta("UPDATE mobras SET CResultado = 'OBRA1' WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3861, 'E3861', 'Arena E', 'M3', 'No'), (@c, @e, 3862, 'E3862', 'Grava E', 'M3', 'Si')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3861, 3861, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3861, 3861, 'E3861', 'M3', 1, 100, 6000, 6000, 0, 600000, ''), (3862, 3861, 'E3862', 'M3', 1, 50, 8000, 8000, 0, 400000, '')")
+        Ejecuta("INSERT INTO mobrasbodega (Cliente, Empresa, Obra, Bodega, Activa) VALUES (@c, @e, @o, 'BOD61', 'Si')")
         Using d As New Dialogos
             d.AlVer = Sub(f)
                           Dim b = TryCast(f, FormBObraBodegas)
                           If b IsNot Nothing Then
-                              b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Bodega").Value) = "BOD21").Cells("Bodega")
+                              b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Bodega").Value) = "BOD61").Cells("Bodega")
                               b.ButtonSeleccionar.PerformClick()
                           End If
                           Dim l = TryCast(f, FormECompraDocEdit1)
@@ -187,17 +186,17 @@ Public Class ComprasTests
             Using f As New FormECompraDoc
                 f.Show()
                 f.ComboTipoDoc.Text = "Fac.Elect."
-                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "38021" : f.TxtFormaPago.Text = "Contado"
+                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "38061" : f.TxtFormaPago.Text = "Contado"
                 f.RadioButtonOC.Checked = True
                 f.ButtonGrabar.PerformClick()
                 id = f.TxtIdCabeza.Text
             End Using
-            Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, IdRec, Nombre, Factor, Cantidad, PrecioMoneda, Precio, DescDet, SubTot, ConStock) VALUES (3821, " & id & ", 3821, 'E3821', 'Arena E', 1, 40, 6000, 6000, 0, 240000, 'No')")
+            Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, IdRec, Nombre, Factor, Cantidad, PrecioMoneda, Precio, DescDet, SubTot, ConStock) VALUES (3861, " & id & ", 3861, 'E3861', 'Arena E', 1, 40, 6000, 6000, 0, 240000, 'No')")
             VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = 1 : VELTEVIK_LlaveActual3 = 1
             VELTEVIK_LlaveActual4 = "Pendientes" : VELTEVIK_LlaveActual5 = "Peso"
             Using m As New FormBCompraOCRecursosMultDoc
                 m.Show()
-                m.TxtOCTraer.Text = "3821"
+                m.TxtOCTraer.Text = "3861"
                 m.ButtonTraerOC.PerformClick()
                 m.ButtonTraerOC.PerformClick()
             End Using
@@ -205,14 +204,13 @@ Public Class ComprasTests
             Using f As New FormECompraDoc
                 f.Show()
                 Dim lineas = Function() Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("Cantidad").Value) & " " & CDbl(r.Cells("SubTot").Value) & " " & r.Cells("Bodega").Value).ToArray()
-                Assert.Equal({"E3821 100 600000 ", "E3822 50 400000 BOD21"}, lineas())
+                Assert.Equal({"E3861 100 600000 ", "E3862 50 400000 BOD61"}, lineas())
                 f.ButtonEditar.PerformClick()
                 f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos)(1).Cells("IdRec")
                 f.ButtonRecEditar.PerformClick()
-                Assert.Equal({"E3821 100 600000 ", "E3822 50 400000 BOD21"}, lineas())
+                Assert.Equal({"E3861 100 600000 ", "E3862 50 400000 BOD61"}, lineas())
             End Using
         End Using
-        Ejecuta("UPDATE mobras SET CResultado = '' WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
     End Sub
 
 End Class

@@ -138,4 +138,27 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' A new area renumbers its own budget's areas alone (obrapresuparea_Reordena, given the budget by
+    ' position): the first area of a second budget is 1, as the first budget's.
+    <Fact>
+    Public Sub Area_SeOrdenaEnSuPresupuesto()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                          If a Is Nothing Then Return
+                          a.TxtCodigoArea.Text = "R1"
+                          a.TxtNombreArea.Text = "Area R"
+                          a.TxtCantidad.Text = "1"
+                          a.ButtonGrabar.PerformClick()
+                      End Sub
+            For Each nombre In {"Ppto orden 1", "Ppto orden 2"}
+                Using p = NuevoPresupuesto(nombre)
+                    p.ButtonAreaNueva.PerformClick()
+                    Assert.Equal(1, CInt(Filas(p.DGVAreas).Single().Cells("Orden").Value))
+                End Using
+            Next
+        End Using
+    End Sub
+
 End Class
