@@ -49,7 +49,8 @@
 '                                       ranges, lines with their header, reconciliation, next code of a
 '                                       tree, the year's opening voucher: Reglas.Rangos.vb
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
-'   traeoc <Lines>                      an order's lines brought into a purchase document: Reglas.ParteRE.vb
+'   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
+'                                       liquidation's invoice: Reglas.ParteRE.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -350,6 +351,7 @@ Partial Public Class Interprete
             Case "nomina" : Nomina(nombre, cabeza, args, resp)
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
+            Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

@@ -105,8 +105,9 @@ Public Class MaquinariaTests
     End Sub
 
     ' A liquidation of a machine, listed by the machine, approved, is invoiced from Facturar
-    ' (FormEMaqFacturar) as its first type, Fac.Compra; Facturar then opens that invoice with its type,
-    ' not another purchase document (an EP invoice with the same number of origin).
+    ' (FormEMaqFacturar) as its first type, Fac.Compra, which the liquidation then holds (IdCabeza);
+    ' Facturar then opens that invoice with its type, not another purchase document (an EP invoice
+    ' with the same number of origin).
     <Fact>
     Public Sub Liquidacion_FacturarAbreSuFactura()
         Iniciar()
@@ -160,6 +161,7 @@ Public Class MaquinariaTests
             liquidacion(idLiq, Sub(l)
                                    l.ButtonFacturar.PerformClick()
                                    Assert.Null(abierta)
+                                   Assert.NotEqual(0, Val(l.TxtidCabeza.Text))
                                    l.ButtonFacturar.PerformClick()
                                End Sub)
             Assert.Equal("38301 Fac.Compra", abierta)
