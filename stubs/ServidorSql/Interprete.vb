@@ -502,6 +502,12 @@ Partial Public Class Interprete
                                                      End Function)).ToList()
     End Function
 
+    ' A column the schema's `numera` line numbers (a text code too: a new master item's Partida).
+    Private Function Numerada(ByVal t As Tabla, ByVal col As String) As Boolean
+        Dim cols As Dictionary(Of String, List(Of String)) = Nothing
+        Return Almacen.NumeraTabla.TryGetValue(t.Nombre, cols) AndAlso cols.ContainsKey(col)
+    End Function
+
     ' 0, as a number or as the text "0" (FormBContMov sends an empty voucher number as "0").
     Private Shared Function EsCero(ByVal v As Object) As Boolean
         Return Valores.EsNumero(v) AndAlso Convert.ToDecimal(v) = 0D OrElse TypeOf v Is String AndAlso CStr(v).Trim() = "0"
@@ -589,7 +595,7 @@ Partial Public Class Interprete
             ids = nombrados.Where(Function(a) declaradas.Values.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList()
             columnaDe = Function(a As Argumento) declaradas.First(Function(k) String.Equals(k.Value, a.Nombre, StringComparison.OrdinalIgnoreCase)).Key
             vacios = ids.Where(Function(a) declaradas.ContainsKey(a.Nombre) AndAlso (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso
-                (declaradas.Count = 1 OrElse If(Valores.EsId(a.Nombre), t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0, Valores.EsTipoNumero(t.TipoDe(a.Nombre))))).ToList()
+                (declaradas.Count = 1 OrElse If(Valores.EsId(a.Nombre), t.Nombre.IndexOf(a.Nombre.Substring(2), StringComparison.OrdinalIgnoreCase) >= 0, Valores.EsTipoNumero(t.TipoDe(a.Nombre)) OrElse Numerada(t, a.Nombre)))).ToList()
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
         Dim numeradas As New List(Of String)

@@ -33,11 +33,15 @@ Partial Public Class Interprete
     End Sub
 
     ' The value a column of the procedure's result (else of the table) answers where the row holds
-    ' none (the schema's `Col type=value`: a selection box's False, a rate's 0).
+    ' none (the schema's `Col type=value`: a selection box's False, a rate's 0; a binary column's
+    ' value written 0x..., a blank picture).
     Private Function Defecto(ByVal proc As String, ByVal t As Tabla, ByVal col As String, ByVal v As Object) As Object
         If v IsNot Nothing Then Return v
         Dim d As String = Nothing
-        If Almacen.DefectoColumna.TryGetValue(proc & "|" & col, d) OrElse Almacen.DefectoColumna.TryGetValue(t.Nombre & "|" & col, d) Then Return d
+        If Almacen.DefectoColumna.TryGetValue(proc & "|" & col, d) OrElse Almacen.DefectoColumna.TryGetValue(t.Nombre & "|" & col, d) Then
+            If t.TipoDe(col) = "varbinary" AndAlso d.StartsWith("0x") Then Return Enumerable.Range(0, (d.Length - 2) \ 2).Select(Function(k) Convert.ToByte(d.Substring(2 + 2 * k, 2), 16)).ToArray()
+            Return d
+        End If
         Return Nothing
     End Function
 

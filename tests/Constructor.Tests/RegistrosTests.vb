@@ -291,31 +291,58 @@ Public Class RegistrosTests
         End Using
     End Sub
 
-    ' Presupuestos > Partidas: a master item (budget 0) saved, then edited (Editar checks the user's
-    ' AccesoPpto) and saved again, stays one item of budget 0.
+    ' Presupuestos > Partidas: a master item (budget 0) saved without a code (its box is disabled) is
+    ' given one; edited (Editar checks the user's AccesoPpto) and saved again, it stays one item of
+    ' budget 0; a second new item is another.
     <Fact>
     Public Sub PartidaMaestra_ReGrabadaQuedaEnElPresupuesto0()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = ""
-            VELTEVIK_LlaveActual2 = 0
-            Using f As New FormEPartidas
-                f.Show()
-                f.TxtPartida.Text = "P35A" : f.TxtNombre.Text = "Radier 35A" : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "01"
-                f.ButtonGrabar.PerformClick()
-                f.ButtonEditar.PerformClick()
-                f.TxtNombre.Text = "Radier 35A e=10"
-                f.ButtonGrabar.PerformClick()
-            End Using
+            Dim codigos As New List(Of String)
+            For Each nombre In {"Radier 35A", "Radier 35B"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                VELTEVIK_LlaveActual2 = 0
+                Using f As New FormEPartidas
+                    f.Show()
+                    f.TxtNombre.Text = nombre : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "01"
+                    f.ButtonGrabar.PerformClick()
+                    f.ButtonEditar.PerformClick()
+                    f.TxtNombre.Text = nombre & " e=10"
+                    f.ButtonGrabar.PerformClick()
+                    codigos.Add(f.TxtPartida.Text)
+                End Using
+            Next
+            Assert.NotEqual(codigos(0), codigos(1))
             VELTEVIK_AccionActual = "Buscar"
             VELTEVIK_LlaveActual = ""
             Using b As New FormBPartidas
                 b.Show()
-                b.TxtPartida.Text = "P35A"
+                b.TxtPartida.Text = codigos(0)
                 b.ButtonBuscar.PerformClick()
                 Assert.Equal(New String() {"Radier 35A e=10"}, Textos(b.DGVBuscar, "Nombre").ToArray())
             End Using
+        End Using
+    End Sub
+
+    ' Presupuesto > Presupuestos: a budget saved is listed (the list passes the session's user, which
+    ' names no column of a budget, and a range of dates).
+    <Fact>
+    Public Sub Presupuesto_SeListaAlGrabarlo()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormEPresupuesto
+                f.Show()
+                f.TxtNombrePpto.Text = "Presupuesto 35 listado"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                Assert.Contains("Presupuesto 35 listado", Textos(b.DGVBuscar, "NombrePpto"))
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
