@@ -47,4 +47,29 @@ Public Class GlosasTests
         End Using
     End Sub
 
+    ' A budget's Categoría combo lists the categories (list 65, written in the exec), not a payment
+    ' term (list 13).
+    <Fact>
+    Public Sub Categorias_DelPresupuestoSonLasDeSuLista()
+        Iniciar()
+        Using d As New Dialogos
+            For Each g In {New With {.Lista = 65, .Nombre = "Edificacion 35"}, New With {.Lista = 13, .Nombre = "60 dias 35"}}
+                Using f = Abrir(g.Lista, "Buscar")
+                    f.ButtonNuevo.PerformClick()
+                    f.TxtCodigo.Text = g.Nombre.Substring(0, 3)
+                    f.TxtNombre.Text = g.Nombre
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using p As New FormEPresupuesto
+                p.Show()
+                Dim categorias = p.ComboCategoria.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Nombre"))).ToList()
+                Assert.Contains("Edificacion 35", categorias)
+                Assert.DoesNotContain("60 dias 35", categorias)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class

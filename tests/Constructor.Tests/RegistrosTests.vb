@@ -293,11 +293,17 @@ Public Class RegistrosTests
 
     ' Presupuestos > Partidas: a master item (budget 0) saved without a code (its box is disabled) is
     ' given one; edited (Editar checks the user's AccesoPpto) and saved again, it stays one item of
-    ' budget 0; a second new item is another.
+    ' budget 0, reopened with its group's name; a second new item is another.
     <Fact>
     Public Sub PartidaMaestra_ReGrabadaQuedaEnElPresupuesto0()
         Iniciar()
         Using d As New Dialogos
+            Using g As New FormEPartidasGrupo
+                g.Show()
+                g.ButtonNuevo.PerformClick()
+                g.TxtGrupo.Text = "35000" : g.TxtNombre.Text = "Radieres 35"
+                g.ButtonGrabar.PerformClick()
+            End Using
             Dim codigos As New List(Of String)
             For Each nombre In {"Radier 35A", "Radier 35B"}
                 VELTEVIK_AccionActual = "Nuevo"
@@ -305,7 +311,7 @@ Public Class RegistrosTests
                 VELTEVIK_LlaveActual2 = 0
                 Using f As New FormEPartidas
                     f.Show()
-                    f.TxtNombre.Text = nombre : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "01"
+                    f.TxtNombre.Text = nombre : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "35000"
                     f.ButtonGrabar.PerformClick()
                     f.ButtonEditar.PerformClick()
                     f.TxtNombre.Text = nombre & " e=10"
@@ -314,6 +320,11 @@ Public Class RegistrosTests
                 End Using
             Next
             Assert.NotEqual(codigos(0), codigos(1))
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = codigos(0) : VELTEVIK_LlaveActual2 = 0
+            Using f As New FormEPartidas
+                f.Show()
+                Assert.Equal("Radieres 35", f.TxtNombreGrupo.Text)
+            End Using
             VELTEVIK_AccionActual = "Buscar"
             VELTEVIK_LlaveActual = ""
             Using b As New FormBPartidas
