@@ -410,17 +410,19 @@ Public Class RegistrosTests
     End Sub
 
     ' Boletas de Garantía: the search's number, RUT and name boxes (@boleta, @rut, @razonsocial) select by
-    ' the slip's own columns, the name by a part of it.
+    ' the slip's own columns, the name by a part of it; a beneficiary's RUT left brings its name.
     <Fact>
     Public Sub BoletasDeGarantia_BuscaPorNumeroRutYNombre()
         Iniciar()
         Using d As New Dialogos
-            For Each b In {New String() {"BG-301", "11111111-1", "Constructora Norte"}, New String() {"BG-302", "22222222-2", "Inmobiliaria Sur"}}
+            For Each b In {New String() {"BG-301", "11111111-1", "Constructora Norte"}, New String() {"BG-302", "77000000-9", ""}}
                 VELTEVIK_LlaveActual = 0
                 Using f As New FormEBoletaGarantia
                     f.Show()
                     f.txtMonto.Text = "1000" : f.TxtUF.Text = "0" : f.txtFolioServiu.Text = "1"
                     f.txtNBoleta.Text = b(0) : f.txtRutBeneficiario.Text = b(1) : f.txtRazonSocialBeneficiario.Text = b(2)
+                    ' The seeded supplier's RUT, left: the screen looks its name up.
+                    If b(2) = "" Then GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.txtRutBeneficiario, {EventArgs.Empty})
                     f.ButtonGrabar.PerformClick()
                 End Using
             Next
@@ -429,9 +431,10 @@ Public Class RegistrosTests
                 l.TxtNBoleta.Text = "BG-301"
                 l.ButtonBuscar.PerformClick()
                 Assert.Equal({"Constructora Norte"}, Textos(l.DGVBuscar, "RazonSocialBeneficiario"))
-                l.TxtNBoleta.Text = "" : l.txtRut.Text = "22222222-2"
+                l.TxtNBoleta.Text = "" : l.txtRut.Text = "77000000-9"
                 l.ButtonBuscar.PerformClick()
                 Assert.Equal({"BG-302"}, Textos(l.DGVBuscar, "N_Boleta"))
+                Assert.Equal({"Proveedor Demo"}, Textos(l.DGVBuscar, "RazonSocialBeneficiario"))
                 l.txtRut.Text = "" : l.txtRazonSocial.Text = "norte"
                 l.ButtonBuscar.PerformClick()
                 Assert.Equal({"BG-301"}, Textos(l.DGVBuscar, "N_Boleta"))
