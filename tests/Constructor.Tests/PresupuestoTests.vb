@@ -22,14 +22,15 @@ Public Class PresupuestoTests
     End Function
 
     ' An item of a budget with two analysis lines (2 x 100 and 1 x 50): SumaVU 250, and its unit
-    ' price that plus its contingencies (10) and profit (5).
+    ' price that plus its contingencies (10) and profit (5); reopened, it shows its budget's number.
     <Fact>
     Public Sub Partida_SumaSuAnalisis()
         Iniciar()
         Using d As New Dialogos
-            Dim idPpto As String
+            Dim idPpto, nroPpto As String
             Using p = NuevoPresupuesto("Ppto partida")
                 idPpto = p.TxtIdPpto.Text
+                nroPpto = p.TxtNroPpto.Text
             End Using
             ' Two resources of the master (FormERecursos' save of a new code stops before it stores
             ' one: RecursosTests), stored as that save would.
@@ -76,6 +77,14 @@ Public Class PresupuestoTests
                 f.ButtonNuevoMultiple.PerformClick()
                 Assert.Equal(250D, CDec(f.TxtSumaVU.Text))
                 Assert.Equal(265D, CDec(f.TxtPUnitario.Text))
+            End Using
+            ' Reopened, the item shows its budget's number.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "PD1"
+            VELTEVIK_LlaveActual2 = idPpto
+            Using f As New FormEPartidasSub
+                f.Show()
+                Assert.Equal(nroPpto, f.TxtNroPpto.Text)
             End Using
         End Using
     End Sub
