@@ -45,8 +45,12 @@
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
-'   rango, cabeza, concilia, rama       ranges, lines with their header, reconciliation, next code of a
-'                                       tree: Reglas.Rangos.vb
+'   rango, cabeza, concilia, rama, apertura
+'                                       ranges, lines with their header, reconciliation, next code of a
+'                                       tree, the year's opening voucher: Reglas.Rangos.vb
+'   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
+'   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
+'                                       liquidation's invoice: Reglas.ParteRE.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -334,7 +338,7 @@ Partial Public Class Interprete
                 Niveles(nombre, t, cabeza, cambios, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
-            Case "rango", "cabeza", "concilia", "rama"
+            Case "rango", "cabeza", "concilia", "rama", "apertura"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)
             ' Budget totals, documents against other records and payroll (Reglas.Presupuesto.vb,
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
@@ -345,6 +349,9 @@ Partial Public Class Interprete
             Case "valoresmes" : ValoresMes(nombre, args, resp)
             Case "calcula" : Calcula(args, resp)
             Case "nomina" : Nomina(nombre, cabeza, args, resp)
+            Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
+            Case "traeoc" : TraeOrden(nombre, t, args, resp)
+            Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

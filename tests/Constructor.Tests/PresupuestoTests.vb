@@ -21,18 +21,53 @@ Public Class PresupuestoTests
         Return p
     End Function
 
+    ' Presupuesto > Partidas > Nuevo: a master item (budget 0) gets its code from the save
+    ' (@PartidaAct; its code box is closed), each new one another, and reopens under it.
+    <Fact>
+    Public Sub PartidaMaestra_RecibeSuCodigoAlGrabar()
+        Iniciar()
+        Using d As New Dialogos
+            Dim codigos As New List(Of String)
+            For Each nombre In {"Excavacion PM", "Relleno PM"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                VELTEVIK_LlaveActual2 = 0
+                VELTEVIK_LlaveActual3 = 0
+                VELTEVIK_LlaveActual4 = ""
+                Using f As New FormEPartidasSub
+                    f.Show()
+                    f.TxtNombre.Text = nombre
+                    f.TxtUnidad.Text = "m3"
+                    f.TxtGrupo.Text = "G1"
+                    f.ButtonGrabar.PerformClick()
+                    codigos.Add(f.TxtPartida.Text)
+                End Using
+            Next
+            Assert.NotEqual("", codigos(0))
+            Assert.NotEqual(codigos(0), codigos(1))
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = codigos(1)
+            VELTEVIK_LlaveActual2 = 0
+            Using f As New FormEPartidasSub
+                f.Show()
+                Assert.Equal("Relleno PM", f.TxtNombre.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' An item of a budget with two analysis lines (2 x 100 and 1 x 50): SumaVU 250, and its unit
-    ' price that plus its contingencies (10) and profit (5).
+    ' price that plus its contingencies (10) and profit (5); reopened, it shows its budget's number.
     <Fact>
     Public Sub Partida_SumaSuAnalisis()
         Iniciar()
         Using d As New Dialogos
-            Dim idPpto As String
+            Dim idPpto, nroPpto As String
             Using p = NuevoPresupuesto("Ppto partida")
                 idPpto = p.TxtIdPpto.Text
+                nroPpto = p.TxtNroPpto.Text
             End Using
-            ' Two resources of the master (FormERecursos' save of a new code stops before it stores
-            ' one: RecursosTests), stored as that save would.
+            ' Two resources of the master, stored as FormERecursos' save stores them (RecursosTests).
             Using c As New SqlConnection(VELTEVIK_Coneccion)
                 c.Open()
                 For Each r In {({"RPD-1", "Ladrillo de PD1"}), ({"RPD-2", "Mortero de PD1"})}
@@ -74,8 +109,18 @@ Public Class PresupuestoTests
                               r.ButtonGrabar.PerformClick()
                           End Sub
                 f.ButtonNuevoMultiple.PerformClick()
+                ' The grid formats the lines' numbers by their columns' positions and leaves their comment.
+                Assert.All(Filas(f.DGVRecursos), Sub(r) Assert.Equal("", CStr(r.Cells("Comentario").FormattedValue)))
                 Assert.Equal(250D, CDec(f.TxtSumaVU.Text))
                 Assert.Equal(265D, CDec(f.TxtPUnitario.Text))
+            End Using
+            ' Reopened, the item shows its budget's number.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "PD1"
+            VELTEVIK_LlaveActual2 = idPpto
+            Using f As New FormEPartidasSub
+                f.Show()
+                Assert.Equal(nroPpto, f.TxtNroPpto.Text)
             End Using
         End Using
     End Sub
@@ -135,6 +180,29 @@ Public Class PresupuestoTests
                 Assert.Equal(1903D, CDec(p.TxtNeto.Text))
                 Assert.Equal(2264.57D, CDec(p.TxtTotal.Text))
             End Using
+        End Using
+    End Sub
+
+    ' A new area renumbers its own budget's areas alone (obrapresuparea_Reordena, given the budget by
+    ' position): the first area of a second budget is 1, as the first budget's.
+    <Fact>
+    Public Sub Area_SeOrdenaEnSuPresupuesto()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                          If a Is Nothing Then Return
+                          a.TxtCodigoArea.Text = "R1"
+                          a.TxtNombreArea.Text = "Area R"
+                          a.TxtCantidad.Text = "1"
+                          a.ButtonGrabar.PerformClick()
+                      End Sub
+            For Each nombre In {"Ppto orden 1", "Ppto orden 2"}
+                Using p = NuevoPresupuesto(nombre)
+                    p.ButtonAreaNueva.PerformClick()
+                    Assert.Equal(1, CInt(Filas(p.DGVAreas).Single().Cells("Orden").Value))
+                End Using
+            Next
         End Using
     End Sub
 

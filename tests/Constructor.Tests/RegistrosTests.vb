@@ -291,31 +291,69 @@ Public Class RegistrosTests
         End Using
     End Sub
 
-    ' Presupuestos > Partidas: a master item (budget 0) saved, then edited (Editar checks the user's
-    ' AccesoPpto) and saved again, stays one item of budget 0.
+    ' Presupuestos > Partidas: a master item (budget 0) saved without a code (its box is disabled) is
+    ' given one; edited (Editar checks the user's AccesoPpto) and saved again, it stays one item of
+    ' budget 0, reopened with its group's name; a second new item is another.
     <Fact>
     Public Sub PartidaMaestra_ReGrabadaQuedaEnElPresupuesto0()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = ""
-            VELTEVIK_LlaveActual2 = 0
+            Using g As New FormEPartidasGrupo
+                g.Show()
+                g.ButtonNuevo.PerformClick()
+                g.TxtGrupo.Text = "35000" : g.TxtNombre.Text = "Radieres 35"
+                g.ButtonGrabar.PerformClick()
+            End Using
+            Dim codigos As New List(Of String)
+            For Each nombre In {"Radier 35A", "Radier 35B"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                VELTEVIK_LlaveActual2 = 0
+                Using f As New FormEPartidas
+                    f.Show()
+                    f.TxtNombre.Text = nombre : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "35000"
+                    f.ButtonGrabar.PerformClick()
+                    f.ButtonEditar.PerformClick()
+                    f.TxtNombre.Text = nombre & " e=10"
+                    f.ButtonGrabar.PerformClick()
+                    codigos.Add(f.TxtPartida.Text)
+                End Using
+            Next
+            Assert.NotEqual(codigos(0), codigos(1))
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = codigos(0) : VELTEVIK_LlaveActual2 = 0
             Using f As New FormEPartidas
                 f.Show()
-                f.TxtPartida.Text = "P35A" : f.TxtNombre.Text = "Radier 35A" : f.TxtUnidad.Text = "m2" : f.TxtGrupo.Text = "01"
-                f.ButtonGrabar.PerformClick()
-                f.ButtonEditar.PerformClick()
-                f.TxtNombre.Text = "Radier 35A e=10"
-                f.ButtonGrabar.PerformClick()
+                Assert.Equal("Radieres 35", f.TxtNombreGrupo.Text)
             End Using
             VELTEVIK_AccionActual = "Buscar"
             VELTEVIK_LlaveActual = ""
             Using b As New FormBPartidas
                 b.Show()
-                b.TxtPartida.Text = "P35A"
+                b.TxtPartida.Text = codigos(0)
                 b.ButtonBuscar.PerformClick()
                 Assert.Equal(New String() {"Radier 35A e=10"}, Textos(b.DGVBuscar, "Nombre").ToArray())
             End Using
+        End Using
+    End Sub
+
+    ' Presupuesto > Presupuestos: a budget saved is listed (the list passes the session's user, which
+    ' names no column of a budget, and a range of dates).
+    <Fact>
+    Public Sub Presupuesto_SeListaAlGrabarlo()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormEPresupuesto
+                f.Show()
+                f.TxtNombrePpto.Text = "Presupuesto 35 listado"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                Assert.Contains("Presupuesto 35 listado", Textos(b.DGVBuscar, "NombrePpto"))
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
@@ -372,17 +410,19 @@ Public Class RegistrosTests
     End Sub
 
     ' Boletas de Garantía: the search's number, RUT and name boxes (@boleta, @rut, @razonsocial) select by
-    ' the slip's own columns, the name by a part of it.
+    ' the slip's own columns, the name by a part of it; a beneficiary's RUT left brings its name.
     <Fact>
     Public Sub BoletasDeGarantia_BuscaPorNumeroRutYNombre()
         Iniciar()
         Using d As New Dialogos
-            For Each b In {New String() {"BG-301", "11111111-1", "Constructora Norte"}, New String() {"BG-302", "22222222-2", "Inmobiliaria Sur"}}
+            For Each b In {New String() {"BG-301", "11111111-1", "Constructora Norte"}, New String() {"BG-302", "77000000-9", ""}}
                 VELTEVIK_LlaveActual = 0
                 Using f As New FormEBoletaGarantia
                     f.Show()
                     f.txtMonto.Text = "1000" : f.TxtUF.Text = "0" : f.txtFolioServiu.Text = "1"
                     f.txtNBoleta.Text = b(0) : f.txtRutBeneficiario.Text = b(1) : f.txtRazonSocialBeneficiario.Text = b(2)
+                    ' The seeded supplier's RUT, left: the screen looks its name up.
+                    If b(2) = "" Then GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.txtRutBeneficiario, {EventArgs.Empty})
                     f.ButtonGrabar.PerformClick()
                 End Using
             Next
@@ -391,9 +431,10 @@ Public Class RegistrosTests
                 l.TxtNBoleta.Text = "BG-301"
                 l.ButtonBuscar.PerformClick()
                 Assert.Equal({"Constructora Norte"}, Textos(l.DGVBuscar, "RazonSocialBeneficiario"))
-                l.TxtNBoleta.Text = "" : l.txtRut.Text = "22222222-2"
+                l.TxtNBoleta.Text = "" : l.txtRut.Text = "77000000-9"
                 l.ButtonBuscar.PerformClick()
                 Assert.Equal({"BG-302"}, Textos(l.DGVBuscar, "N_Boleta"))
+                Assert.Equal({"Proveedor Demo"}, Textos(l.DGVBuscar, "RazonSocialBeneficiario"))
                 l.txtRut.Text = "" : l.txtRazonSocial.Text = "norte"
                 l.ButtonBuscar.PerformClick()
                 Assert.Equal({"BG-301"}, Textos(l.DGVBuscar, "N_Boleta"))
