@@ -6,17 +6,6 @@ Imports Constructor
 ' an exit over the stock is checked as the company's StockNegativo says (No Permitir in the seed).
 Public Class BodegaTests
 
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using c As New SqlConnection(VELTEVIK_Coneccion)
-            c.Open()
-            Dim cmd As New SqlCommand(sql, c)
-            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
-            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
-            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ' 65 of E3810 returned to BOD1 and 10 taken out leave 55 in stock and two Kardex rows; a new exit
     ' document has no lines; an exit line of 60 is refused, one of 50 is saved and leaves 5.
     <Fact>

@@ -65,17 +65,6 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using c As New SqlConnection(VELTEVIK_Coneccion)
-            c.Open()
-            Dim cmd As New SqlCommand(sql, c)
-            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
-            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
-            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ' An order of E3801 100 x 6000 and E3802 50 x 8000 (neto 1,000,000) is invoiced from its lines:
     ' neto 1,000,000, IVA 190,000, total 1,190,000, and the reopened invoice shows the supplier; a
     ' second invoice of the same lines finds nothing left and is refused.

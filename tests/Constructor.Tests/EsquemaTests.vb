@@ -120,7 +120,7 @@ Public Class EsquemaTests
     <Fact>
     Public Sub FichaReabierta_TraeCorreoCelularFechaYPrestamo()
         Iniciar()
-        Ejecutar("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93502, '15.350.350-5', 'Rosa Paz Vera', 'Paz', 'Vera', 'Rosa', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93502, '15.350.350-5', 'Rosa Paz Vera', 'Paz', 'Vera', 'Rosa', 'Si', 'Si')")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
@@ -165,8 +165,8 @@ Public Class EsquemaTests
     <Fact>
     Public Sub Ficha_NuevoGrabaOtraFicha()
         Iniciar()
-        Ejecutar("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93701, '15.370.370-1', 'Luis Soto Paz', 'Soto', 'Paz', 'Luis', 'Si', 'Si')")
-        Ejecutar("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93801, '15.380.380-3', 'Ana Rios Paz', 'Rios', 'Paz', 'Ana', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93701, '15.370.370-1', 'Luis Soto Paz', 'Soto', 'Paz', 'Luis', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Apellido1, Apellido2, Nombres, Vigente, Empleado) VALUES ('DEMO', 'EMP1', 93801, '15.380.380-3', 'Ana Rios Paz', 'Rios', 'Paz', 'Ana', 'Si', 'Si')")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
@@ -259,7 +259,7 @@ Public Class EsquemaTests
     <Fact>
     Public Sub RecursoSinTarifa_SeEligeEnUnaLinea()
         Iniciar()
-        Ejecutar("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, TipoCosto, ConStock, Vigente) VALUES ('DEMO', 'EMP1', 9135, 'REC-T35', 'Arena gruesa', 'm3', 'MAT', '" & aTipoCosto(0) & "', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, TipoCosto, ConStock, Vigente) VALUES ('DEMO', 'EMP1', 9135, 'REC-T35', 'Arena gruesa', 'm3', 'MAT', '" & aTipoCosto(0) & "', 'Si', 'Si')")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
@@ -283,7 +283,7 @@ Public Class EsquemaTests
     Public Sub ClaseDelUltimoNivel_SeBuscaConSusPadres()
         Iniciar()
         For Each c In {New String() {"3500000", "Obra gruesa 35"}, New String() {"3501000", "Hormigones 35"}, New String() {"3501001", "Hormigon H35"}}
-            Ejecutar("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES ('DEMO', 'EMP1', '" & c(0) & "', '" & c(1) & "')")
+            Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES ('DEMO', 'EMP1', '" & c(0) & "', '" & c(1) & "')")
         Next
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Seleccionar"
@@ -326,13 +326,6 @@ Public Class EsquemaTests
                 Assert.Equal(2500.0, CDbl(f.TxtPUnitario.Text))
             End Using
             Assert.Empty(d.Vistos)
-        End Using
-    End Sub
-
-    Private Shared Sub Ejecutar(ByVal sql As String)
-        Using c As New SqlConnection(VELTEVIK_Coneccion)
-            c.Open()
-            Call New SqlCommand(sql, c).ExecuteNonQuery()
         End Using
     End Sub
 

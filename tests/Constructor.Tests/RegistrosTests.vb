@@ -401,14 +401,6 @@ Public Class RegistrosTests
         End Using
     End Function
 
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
-            c.Open()
-            Dim cmd As New SqlClient.SqlCommand(sql, c)
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ' Boletas de Garantía: the search's number, RUT and name boxes (@boleta, @rut, @razonsocial) select by
     ' the slip's own columns, the name by a part of it; a beneficiary's RUT left brings its name.
     <Fact>

@@ -134,22 +134,7 @@ Public Class ReglasTests
     Public Sub NotaVenta_SumaNetoIvaYTotal()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            VELTEVIK_LlaveActual2 = ""
-            VELTEVIK_LlaveActual3 = ""
-            Dim id As String
-            Using n As New FormVNotaVentaE
-                n.Show()
-                n.TxtIdPer.Text = "1"
-                n.TxtRut.Text = "76.123.456-7"
-                n.TxtFormaPago.Text = "Contado"
-                n.TxtMoneda.Text = "Peso"
-                n.TxtCambio.Text = "1"
-                n.txtNombreDD.Text = "Obra Demo"
-                n.ButtonGrabar.PerformClick()
-                id = n.TxtIdOCabeza.Text
-            End Using
+            Dim id As String = NuevaNotaVenta()
             For Each precio In {"1000", "1500"}
                 VELTEVIK_AccionActual = "Nuevo"
                 VELTEVIK_LlaveActual = 0

@@ -39,4 +39,35 @@ Public Module Sesion
         End Using
     End Sub
 
+    ''' <summary>Runs a statement on the stand-in; @c, @e and @o stand for the session's client, company and work.</summary>
+    Public Sub Ejecuta(ByVal sql As String)
+        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand(sql, c)
+            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
+            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
+            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>A sales note of the seeded client saved from Notas de Venta > Nuevo; its number.</summary>
+    Public Function NuevaNotaVenta() As String
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = ""
+        VELTEVIK_LlaveActual3 = ""
+        Using n As New FormVNotaVentaE
+            n.Show()
+            n.TxtIdPer.Text = "1"
+            n.TxtRut.Text = "76.123.456-7"
+            n.TxtFormaPago.Text = "Contado"
+            n.TxtMoneda.Text = "Peso"
+            n.TxtCambio.Text = "1"
+            n.txtNombreDD.Text = "Obra Demo"
+            n.ButtonGrabar.PerformClick()
+            Return n.TxtIdOCabeza.Text
+        End Using
+    End Function
+
 End Module
