@@ -110,6 +110,7 @@ Public Class PresupuestoTests
                 f.ButtonNuevoMultiple.PerformClick()
                 ' The grid formats the lines' numbers by their columns' positions and leaves their comment.
                 Assert.All(Filas(f.DGVRecursos), Sub(r) Assert.Equal("", CStr(r.Cells("Comentario").FormattedValue)))
+                Assert.Contains(Filas(f.DGVRecursos), Function(r) r.Cells("Nombre").Value & "" = "Ladrillo de PD1")
                 Assert.Equal(250D, CDec(f.TxtSumaVU.Text))
                 Assert.Equal(265D, CDec(f.TxtPUnitario.Text))
             End Using
