@@ -16,5 +16,5 @@ for p in "$proj" $SERVIDORES; do
 done
 trap detener_servidores EXIT
 iniciar_servidores "$out"
-export MONO_IOMAP=all LANG=es_CL.UTF-8
+export MONO_IOMAP=all LANG=es_CL.UTF-8 FONTCONFIG_FILE="$top/stubs/fuentes/fonts.conf"
 cd "$out/art/bin/$exe/debug" && mono "$exe.exe"
