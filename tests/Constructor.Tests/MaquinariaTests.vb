@@ -108,6 +108,39 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
+    ' The machine's type, picked in Ingreso (FormEMaq) as text, reopens there and in a new consumption,
+    ' which then takes its hours from the hour meter (its panel shown).
+    <Fact>
+    Public Sub Maquina_TipoConHorometroEnElConsumo()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3840, 3840, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3840, 3840, 'E3840', 'HR', 1, 10, 30000, 30000, 0, 300000, '')")
+        Using d As New Dialogos
+            Dim maq As Long = Maquina(d, 3840)
+            For Each paso In {0, 1}
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = maq
+                VELTEVIK_LlaveActual2 = ""
+                Using m As New FormEMaq
+                    m.Show()
+                    If paso = 1 Then Assert.Equal("Con Horómetro", m.ComboTipoMaq.Text)
+                    m.ButtonEditar.PerformClick()
+                    m.ComboTipoMaq.SelectedIndex = 1
+                    m.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = maq
+            VELTEVIK_LlaveActual2 = ""
+            VELTEVIK_LlaveActual3 = 0
+            Using c As New FormEMaqConsumo
+                c.Show()
+                Assert.Equal("Con Horómetro", c.ComboTipoMaquina.Text)
+                Assert.True(c.PanelHorometro.Visible)
+            End Using
+        End Using
+    End Sub
+
     ' A liquidation of a machine, listed by the machine, approved, is invoiced from Facturar
     ' (FormEMaqFacturar) as its first type, Fac.Compra, which the liquidation then holds (IdCabeza);
     ' Facturar then opens that invoice with its type, not another purchase document (an EP invoice
