@@ -193,7 +193,7 @@ Public Class MaquinariaTests
                               fac.ButtonGrabar.PerformClick()
                           End If
                           Dim doc = TryCast(f, FormECompraDoc)
-                          If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text & " " & doc.ComboTipoDoc.Text
+                          If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text & " " & doc.ComboTipoDoc.Text & " " & doc.TxtRut.Text & " " & doc.TxtNombre.Text
                       End Sub
             liquidacion(idLiq, Sub(l)
                                    l.ButtonFacturar.PerformClick()
@@ -201,7 +201,7 @@ Public Class MaquinariaTests
                                    Assert.NotEqual(0, Val(l.TxtidCabeza.Text))
                                    l.ButtonFacturar.PerformClick()
                                End Sub)
-            Assert.Equal("38301 Fac.Compra", abierta)
+            Assert.Equal("38301 Fac.Compra 77000000-9 Proveedor Demo", abierta)
         End Using
     End Sub
 
