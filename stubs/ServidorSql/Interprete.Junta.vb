@@ -1,9 +1,11 @@
 ' Stand-in for SQL Server (the statements): a SELECT over several tables joined, as the given SQL of
 ' Revisión Cálculo (FormERemRevision) reads the variables, the employee files and their values:
-'   SELECT [alias.]col [AS name], ... FROM table [alias]
+'   SELECT [TOP n] [alias.]col | ISNULL([alias.]col, value) [AS name], ... FROM table [alias]
 '     {[INNER | LEFT [OUTER]] JOIN table [alias] ON ref = ref [AND ...]}...
-'     [WHERE ref = value | ref = ref | ref LIKE text [+ text]... [AND ...]] [ORDER BY ref [ASC|DESC], ...]
-' where a ref is [alias.]column and a text a literal or a @parameter. What it can't read answers an
+'     [WHERE ref = value | ref = ref | ref LIKE text [+ text]... | ref <=, >=, <, > value [AND ...]]
+'     [ORDER BY ref [ASC|DESC], ...]
+' where a ref is [alias.]column, a text a literal or a @parameter, and a value may be CONVERT(type, value
+' [, style]) (a machine consumption's tariff by its date, FormEMaqConsumo). What it can't read answers an
 ' empty result with the columns its select list names.
 Imports System.Text.RegularExpressions
 
@@ -13,6 +15,7 @@ Partial Public Class Interprete
     Private Class Referencia
         Public Alias_ As String
         Public Columna As String
+        Public Defecto As Object
     End Class
 
     Private Function Junta(ByVal s As List(Of Token), ByVal pars As List(Of Parametro)) As Conjunto
@@ -21,9 +24,20 @@ Partial Public Class Interprete
         ' Select list: [alias.]col [AS name].
         Dim elegidas As New List(Of KeyValuePair(Of Referencia, String))
         Dim tablas As New List(Of KeyValuePair(Of String, Tabla))
+        Dim tope As Integer = -1
         Try
+            If s(i).Es("top") Then i += 1 : tope = CInt(Valor(s, i, pars))
             Do
+                Dim conDefecto As Boolean = s(i).Es("isnull") AndAlso i + 1 < s.Count AndAlso s(i + 1).Es("(")
+                If conDefecto Then i += 2
                 Dim r As Referencia = LeeReferencia(s, i)
+                If conDefecto Then
+                    If Not s(i).Es(",") Then Throw New NoLegible
+                    i += 1
+                    r.Defecto = Valor(s, i, pars)
+                    If Not s(i).Es(")") Then Throw New NoLegible
+                    i += 1
+                End If
                 Dim nombre As String = r.Columna
                 If i < s.Count AndAlso s(i).Es("as") Then nombre = s(i + 1).Texto : i += 2
                 elegidas.Add(New KeyValuePair(Of Referencia, String)(r, nombre))
@@ -91,7 +105,7 @@ Partial Public Class Interprete
                 Next
             End If
             If i < s.Count Then Throw New NoLegible
-            For Each f In filas
+            For Each f In If(tope >= 0, filas.Take(tope), filas)
                 c.Filas.Add(elegidas.Select(Function(e) ValorDeReferencia(e.Key, f, tablas)).ToArray())
             Next
         Catch ex As Exception When TypeOf ex Is NoLegible OrElse TypeOf ex Is ArgumentOutOfRangeException
@@ -161,6 +175,18 @@ Partial Public Class Interprete
                           Dim otro As Object = If(b Is Nothing, dado, ValorDeReferencia(b, f, t))
                           Return tabla IsNot Nothing AndAlso Valores.Iguales(ValorDeReferencia(a, f, t), otro, tabla.TipoDe(a.Columna))
                       End Function)
+            ElseIf izq IsNot Nothing AndAlso {"<=", ">=", "<", ">"}.Contains(s(i).Texto) Then
+                Dim op As String = s(i).Texto
+                i += 1
+                Dim dado As Object = ValorJunta(s, i, pars)
+                Dim ref As Referencia = izq
+                r.Add(Function(f, t)
+                          Dim tabla As Tabla = TablaDeReferencia(ref, t)
+                          Dim v As Object = ValorDeReferencia(ref, f, t)
+                          If tabla Is Nothing OrElse v Is Nothing OrElse dado Is Nothing Then Return False
+                          Dim c As Integer = Compara(v, Valores.Convierte(dado, tabla.TipoDe(ref.Columna)))
+                          Return If(op = "<=", c <= 0, If(op = ">=", c >= 0, If(op = "<", c < 0, c > 0)))
+                      End Function)
             Else
                 Throw New NoLegible
             End If
@@ -186,7 +212,21 @@ Partial Public Class Interprete
             clave = tablas.FirstOrDefault(Function(x) x.Value Is t).Key
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
-        If clave Is Nothing OrElse Not f.TryGetValue(clave, fila) OrElse fila Is Nothing Then Return Nothing
-        Return Campo(fila, r.Columna)
+        If clave Is Nothing OrElse Not f.TryGetValue(clave, fila) OrElse fila Is Nothing Then Return r.Defecto
+        Return If(Campo(fila, r.Columna), r.Defecto)
+    End Function
+
+    ' A value, or CONVERT(type, value [, style]) of one (the program's dates are day-first text, as style 103).
+    Private Function ValorJunta(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro)) As Object
+        If Not (s(i).Es("convert") AndAlso i + 1 < s.Count AndAlso s(i + 1).Es("(")) Then Return Valor(s, i, pars)
+        Dim tipo As String = s(i + 2).Texto
+        i += 3
+        If Not s(i).Es(",") Then Throw New NoLegible
+        i += 1
+        Dim v As Object = Valor(s, i, pars)
+        If s(i).Es(",") Then i += 2
+        If Not s(i).Es(")") Then Throw New NoLegible
+        i += 1
+        Return Valores.Convierte(v, tipo)
     End Function
 End Class

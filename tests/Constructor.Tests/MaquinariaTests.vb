@@ -97,6 +97,7 @@ Public Class MaquinariaTests
                 Using c As New FormEMaqConsumo
                     c.Show()
                     Assert.Empty(Filas(c.DGVBuscar))
+                    Assert.Equal(25000.0, CDbl(c.txtPUnitarios.Text))
                     c.TxtCantidad.Text = horas
                     c.ButtonGrabar.PerformClick()
                     ids.Add(c.TxtIdMConsumoCab.Text)
