@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Reflection
 Imports Constructor
 
 ' A budget's totals on records made through its screens: an item's total from its analysis lines
@@ -51,6 +52,41 @@ Public Class PresupuestoTests
             Using f As New FormEPartidasSub
                 f.Show()
                 Assert.Equal("Relleno PM", f.TxtNombre.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' An area's Nuevo (FormEPartida2): a master item found by its code, its master version (budget 0)
+    ' clicked shows its analysis under budget number 0 (the version has no budget row).
+    <Fact>
+    Public Sub PartidaMaestra_SuVersionSeVeEnLineasDeArea()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            VELTEVIK_LlaveActual2 = 0
+            VELTEVIK_LlaveActual3 = 0
+            VELTEVIK_LlaveActual4 = ""
+            Dim codigo As String
+            Using f As New FormEPartidasSub
+                f.Show()
+                f.TxtNombre.Text = "Moldaje PM"
+                f.TxtUnidad.Text = "m2"
+                f.TxtGrupo.Text = "G1"
+                f.ButtonGrabar.PerformClick()
+                codigo = f.TxtPartida.Text
+            End Using
+            Dim clic = GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Using l As New FormEPartida2
+                l.Show()
+                l.TxtPartida.Text = codigo
+                l.ButtonBuscar.PerformClick()
+                l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single(Function(r) CStr(r.Cells("Partida").Value) = codigo).Cells("Partida")
+                clic.Invoke(l.DGVBuscar, {EventArgs.Empty})
+                l.DGVBuscar1.CurrentCell = Filas(l.DGVBuscar1).Single(Function(r) CDec(r.Cells("IdPpto").Value) = 0D).Cells("IdPpto")
+                clic.Invoke(l.DGVBuscar1, {EventArgs.Empty})
+                Assert.Equal("0", l.TxtNumPto.Text)
             End Using
             Assert.Empty(d.Vistos)
         End Using
