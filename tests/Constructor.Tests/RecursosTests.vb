@@ -2,33 +2,26 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Constructor
 
-' Recursos, the menu entry that opens FormBRecursos: a stored resource is shown in its grid after
-' Buscar, and a double click on its row opens FormERecursos (the edit screen FormBRecursos opens
-' for Chile), as a dialog, on that resource. The resource is stored by an INSERT.
+' Recursos, the menu entry that opens FormBRecursos: a resource saved by Nuevo (FormERecursos, its code
+' box open, a class of the last level) is shown in its grid after Buscar by its code, and a double click
+' on its row opens FormERecursos (the edit screen FormBRecursos opens for Chile), as a dialog, on it.
 Public Class RecursosTests
 
     <Fact>
     Public Sub RecursoGrabado_SeBuscaYSeAbreConDobleClick()
         Iniciar()
         Using d As New Dialogos
-            Using c As New SqlConnection(VELTEVIK_Coneccion)
-                c.Open()
-                Dim cmd As New SqlCommand("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, TipoCosto, ConStock, Vigente, BienServ, Comprable, Vendible, Receta) VALUES (@Cliente, @Empresa, @IdRecurso, @IdRec, @Nombre, @Unidad, @Clase, @TipoCosto, @ConStock, @Vigente, @BienServ, @Comprable, @Vendible, @Receta)", c)
-                cmd.Parameters.AddWithValue("@Cliente", "DEMO")
-                cmd.Parameters.AddWithValue("@Empresa", "EMP1")
-                cmd.Parameters.AddWithValue("@IdRecurso", 9101L)
-                cmd.Parameters.AddWithValue("@IdRec", "REC-T01")
-                cmd.Parameters.AddWithValue("@Nombre", "Cemento Especial 25 kg")
-                cmd.Parameters.AddWithValue("@Unidad", "SACO")
-                cmd.Parameters.AddWithValue("@Clase", "MAT")
-                cmd.Parameters.AddWithValue("@TipoCosto", aTipoCosto(0))
-                cmd.Parameters.AddWithValue("@ConStock", "Si")
-                cmd.Parameters.AddWithValue("@Vigente", "Si")
-                cmd.Parameters.AddWithValue("@BienServ", "Bien")
-                cmd.Parameters.AddWithValue("@Comprable", "Si")
-                cmd.Parameters.AddWithValue("@Vendible", "No")
-                cmd.Parameters.AddWithValue("@Receta", "No")
-                cmd.ExecuteNonQuery()
+            Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre, Imputable) VALUES (@c, @e, '0902001', 'Aridos RN', 'Si')")
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using r As New FormERecursos
+                r.Show()
+                Assert.True(r.TxtIdRec.Enabled)
+                r.TxtIdRec.Text = "REC-T01"
+                r.TxtNombre.Text = "Cemento Especial 25 kg"
+                r.TxtUnidad.Text = "SACO"
+                r.TxtClase.Text = "0902001"
+                r.ButtonGrabar.PerformClick()
             End Using
 
             VELTEVIK_AccionActual = "Buscar"
@@ -56,45 +49,6 @@ Public Class RecursosTests
                 Assert.Equal("Cemento Especial 25 kg", nombre)
                 Assert.Equal(New String() {"FormERecursos"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
             End Using
-        End Using
-    End Sub
-
-    ' Recursos > Nuevo: a resource typed into FormERecursos (its code box open, name, unit, a class of
-    ' the last level) is stored by its Grabar, and Buscar of FormBRecursos finds it by its code.
-    <Fact>
-    Public Sub RecursoNuevo_SeGrabaYSeBuscaPorCodigo()
-        Iniciar()
-        Using d As New Dialogos
-            Using c As New SqlConnection(VELTEVIK_Coneccion)
-                c.Open()
-                Dim cmd As New SqlCommand("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre, Imputable) VALUES (@Cliente, @Empresa, '0902001', 'Aridos RN', 'Si')", c)
-                cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
-                cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-                cmd.ExecuteNonQuery()
-            End Using
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = ""
-            Using r As New FormERecursos
-                r.Show()
-                Assert.True(r.TxtIdRec.Enabled)
-                r.TxtIdRec.Text = "RN-T01"
-                r.TxtNombre.Text = "Gravilla RN"
-                r.TxtUnidad.Text = "M3"
-                r.TxtClase.Text = "0902001"
-                r.ButtonGrabar.PerformClick()
-            End Using
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual6 = ""
-            VELTEVIK_LlaveActual8 = ""
-            Using b As New FormBRecursos
-                b.Show()
-                b.TxtIdRec.Text = "RN-T01"
-                b.ButtonBuscar.PerformClick()
-                Dim filas = Sesion.Filas(b.DGVBuscar)
-                Assert.Single(filas)
-                Assert.Equal("Gravilla RN", CStr(filas(0).Cells("Nombre").Value))
-            End Using
-            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
