@@ -11,7 +11,7 @@
 '                     not exempt, without specific tax, in the work's result centre;
 '                     a line of the document already taken from that order line takes what is left on
 '                     top of its own instead of a new line.
-'   facturaliq compdoccabeza [Col=value...]
+'   facturaliq compdoccabeza [Col=value|@Arg...]
 '                     TORVEREX_MaqLiquidacion_Facturar (FormEMaqFacturar): the document saved as graba
 '                     saves it, then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
 '                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar).
@@ -71,7 +71,7 @@ Partial Public Class Interprete
 
     Private Sub FacturaLiquidacion(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         For Each k In Fijos(cabeza, 2)
-            args.Add(New Argumento With {.Nombre = k(0), .Valor = k(1)})
+            args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
         Dim clave As String = Nothing

@@ -186,7 +186,7 @@ Public Class MaquinariaTests
             Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
             Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, Origen, IdOrigen) VALUES (@c, @e, @o, 3830, 'Fac.Elect.', 38300, 'EPago', " & idLiq & ")")
 
-            Dim abierta As String = Nothing
+            Dim abierta As String = Nothing, fechas As String = Nothing
             d.AlVer = Sub(f)
                           Dim fac = TryCast(f, FormEMaqFacturar)
                           If fac IsNot Nothing Then
@@ -195,6 +195,7 @@ Public Class MaquinariaTests
                           End If
                           Dim doc = TryCast(f, FormECompraDoc)
                           If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text & " " & doc.ComboTipoDoc.Text & " " & doc.TxtRut.Text & " " & doc.TxtNombre.Text
+                          If doc IsNot Nothing Then fechas = doc.DTPFEmision.Value.Date & " " & doc.DTPFechaVence.Value.Date & " " & Val(doc.TxtCambio.Text)
                       End Sub
             liquidacion(idLiq, Sub(l)
                                    l.ButtonFacturar.PerformClick()
@@ -203,6 +204,8 @@ Public Class MaquinariaTests
                                    l.ButtonFacturar.PerformClick()
                                End Sub)
             Assert.Equal("38301 Fac.Compra 77000000-9 Proveedor Demo", abierta)
+            ' Received and due on the date sent, at the currency's rate (the seed's Peso: 1).
+            Assert.Equal(VELTEVIK_Fecha.Date & " " & VELTEVIK_Fecha.Date & " 1", fechas)
         End Using
     End Sub
 
