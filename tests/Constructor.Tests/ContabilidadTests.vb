@@ -39,7 +39,7 @@ Public Class ContabilidadTests
     End Sub
 
     ' Vouchers Masivos: the account's documents that still owe, each with its balance; a paid one is
-    ' left out.
+    ' left out, and one paid from the screen's own new voucher too.
     <Fact>
     Public Sub VouchersMasivos_ListaLosDocumentosPendientes()
         Iniciar()
@@ -56,8 +56,30 @@ Public Class ContabilidadTests
                 Dim docs = Filas(p.DGVBuscar).Where(Function(r) CStr(r.Cells("TipoDoc1").Value) = "FAC" AndAlso CLng(r.Cells("NroDoc1").Value) > 7000).ToList()
                 Assert.Equal({7002L}, docs.Select(Function(r) CLng(r.Cells("NroDoc1").Value)).ToArray())
                 Assert.Equal(400.0, CDbl(docs(0).Cells("Haber1").Value))
+
+                ' Paid through it: a new voucher (its own header, not the last one read), the document
+                ' marked and inserted; it no longer owes.
+                p.ButtonNuevo.PerformClick()
+                p.TxtGlosa.Text = "Pago masivo"
+                p.ButtonGrabar.PerformClick()
+                docs(0).Cells("Sel").Value = True
+                p.ButtonInseSel.PerformClick()
+                Assert.Equal("Pago masivo", p.TxtGlosa.Text)
+                p.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(p.DGVBuscar), Function(r) CStr(r.Cells("TipoDoc1").Value) = "FAC" AndAlso CLng(r.Cells("NroDoc1").Value) = 7002)
+                Assert.Empty(d.Vistos)
+
+                ' The payment's Haber line (from the cash account), so the period stays balanced.
+                d.AlVer = Sub(w)
+                              Dim l = TryCast(w, FormEContMovEdit)
+                              If l Is Nothing Then Return
+                              l.TxtCuenta.Text = "1101001"
+                              l.TxtHaber.Text = 400
+                              l.ButtonGrabar.PerformClick()
+                          End Sub
+                p.ButtonRecNueva.PerformClick()
+                d.AlVer = Nothing
             End Using
-            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

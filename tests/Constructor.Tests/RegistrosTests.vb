@@ -291,6 +291,75 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Vouchers Masivos 2, insert: with the accounts of Venta Inm. > Cuentas Contables as the tab's Debe
+    ' and Haber, a marked payment of a customer registered in Personas (its IdPer found by its Rut)
+    ' becomes the new voucher's lines for its amount and keeps the line it went to.
+    <Fact>
+    Public Sub PagoPlanOK_InsertadoEnElVoucherQuedaConSuLinea()
+        Iniciar()
+        Using d As New Dialogos
+            ' The payment's customer, registered in Personas.
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = ""
+            Using e As New FormEPersonas
+                e.Show()
+                e.TxtRut.Text = "9876543-3"
+                e.TxtRazonSocial.Text = "Luis Perez Mora"
+                e.TxtNombre.Text = "Luis Perez"
+                e.CheckBCliente.Checked = True
+                e.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "VentaInm"
+            Using c As New FormECuentaVarias
+                c.Show()
+                For Each r In Filas(c.DGVBuscar).Where(Function(x) {"1101001", "2101001"}.Contains(CStr(x.Cells("Cuenta").Value)))
+                    r.Cells("Selecciona").Value = True
+                Next
+                c.ButtonGrabarSeleccion.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEContPagoM4
+                f.Show()
+                Assert.NotEqual("", f.CbCuentaDebeVI.Text)
+                f.ButtonNuevo.PerformClick()
+                f.ComboTipoMovto.Text = aTipoMovto(0)
+                f.TxtGlosa.Text = "Pagos PlanOK"
+                f.ButtonGrabar.PerformClick()
+                f.Tab.SelectedTab = f.TabPageVI
+                f.TxtCodProy.Text = "7"
+                f.BuscartesoreriaB.PerformClick()
+                Dim pago = Filas(f.DGVTesoVI).Single(Function(r) CStr(r.Cells("NroMovtoT").Value) = "102")
+                Dim id = pago.Cells("IdDetPago").Value
+                Dim monto = CDec(pago.Cells("Monto").Value)
+                pago.Cells("SelT").Value = True
+                f.ButtomInsertarSelVI.PerformClick()
+                Using cn As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+                    cn.Open()
+                    Dim cmd As New SqlClient.SqlCommand("SELECT SUM(Debe) FROM contmovtodetalle WHERE IdMovto = @Id", cn)
+                    cmd.Parameters.AddWithValue("@Id", Val(f.TxtIdMovto.Text))
+                    Assert.Equal(monto, CDec(cmd.ExecuteScalar()))
+                    cmd = New SqlClient.SqlCommand("SELECT IdMovtoDet FROM VITesoreriaDetPago WHERE IdDetPago = @Id", cn)
+                    cmd.Parameters.AddWithValue("@Id", id)
+                    Assert.True(CLng(cmd.ExecuteScalar()) > 0)
+                End Using
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Exception") OrElse v.Contains("Debe seleccionar"))
+
+            ' Venta Inm.'s accounts as they were, for the other tests that read them.
+            VELTEVIK_AccionActual = "VentaInm"
+            Using c As New FormECuentaVarias
+                c.Show()
+                For Each r In Filas(c.DataGridView1).Where(Function(x) {"1101001", "2101001"}.Contains(CStr(x.Cells("Cuenta1").Value)))
+                    r.Cells("Seleccion").Value = True
+                Next
+                c.ButtonEliminarSeleccion.PerformClick()
+                Assert.Empty(Filas(c.DataGridView1).Where(Function(x) {"1101001", "2101001"}.Contains(CStr(x.Cells("Cuenta1").Value))))
+            End Using
+        End Using
+    End Sub
+
     ' Presupuestos > Partidas: a master item (budget 0) saved without a code (its box is disabled) is
     ' given one; edited (Editar checks the user's AccesoPpto) and saved again, it stays one item of
     ' budget 0, reopened with its group's name; a second new item is another.
