@@ -1,5 +1,4 @@
 Imports Constructor
-Imports System.Data.SqlClient
 
 ' The accounting reports worked out from the voucher lines (balance, ledger, account analysis, custom
 ' statements) and the approvals of the documents that wait for them (advances, book documents), on
@@ -153,7 +152,7 @@ Public Class ContabilidadTests
             d.AlVer = Sub(f) f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
             Aprueba(9302, Function(a) a.ButtonAprobMaestro)
         End Using
-        Assert.Equal("Aprobado", CStr(Consulta("select EstadoAprobado from docanticipo where IdAnticipo = 9302")))
+        Assert.Equal("Aprobado", CStr(Ejecuta("select EstadoAprobado from docanticipo where IdAnticipo = 9302")))
         Dim aviso = IO.Directory.GetFiles(carpeta).OrderBy(Function(f) f).Skip(antes).Select(Function(f) IO.File.ReadAllText(f)).Single()
         Assert.Contains("anticipos@demo.cl", aviso)
 
@@ -164,8 +163,8 @@ Public Class ContabilidadTests
             Aprueba(9301, Function(a) a.ButtonAprobar)
             Assert.Empty(d.Vistos)
         End Using
-        Assert.Equal("Aprobado", CStr(Consulta("select EstadoAprobado from docanticipo where IdAnticipo = 9301")))
-        Assert.Equal("ADMIN", CStr(Consulta("select Usuario1 from mestadosaprob where TipoDoc = 'Anticipo Prov.' and numero = 9301")))
+        Assert.Equal("Aprobado", CStr(Ejecuta("select EstadoAprobado from docanticipo where IdAnticipo = 9301")))
+        Assert.Equal("ADMIN", CStr(Ejecuta("select Usuario1 from mestadosaprob where TipoDoc = 'Anticipo Prov.' and numero = 9301")))
     End Sub
 
     ' Aprobación de Libros Auxiliares: a book document of the month waits for the approver its approval
@@ -190,7 +189,7 @@ Public Class ContabilidadTests
             End Using
             Assert.Empty(d.Vistos)
         End Using
-        Assert.Equal("Aprobado", CStr(Consulta("select EstadoAprobado from contlibrocabeza where IdLibroCabeza = 9401")))
+        Assert.Equal("Aprobado", CStr(Ejecuta("select EstadoAprobado from contlibrocabeza where IdLibroCabeza = 9401")))
     End Sub
 
     ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
@@ -249,22 +248,5 @@ Public Class ContabilidadTests
             boton(a).PerformClick()
         End Using
     End Sub
-
-    Private Sub Ejecuta(ByVal sql As String)
-        Abre_Coneccion(False)
-        Dim c As New SqlCommand(sql, Conn)
-        c.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
-        c.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
-        c.Parameters.AddWithValue("@o", VELTEVIK_Obra)
-        c.ExecuteNonQuery()
-        Cierra_Coneccion()
-    End Sub
-
-    Private Function Consulta(ByVal sql As String) As Object
-        Abre_Coneccion(False)
-        Dim v As Object = New SqlCommand(sql, Conn).ExecuteScalar()
-        Cierra_Coneccion()
-        Return v
-    End Function
 
 End Class

@@ -1,21 +1,9 @@
-Imports System.Data.SqlClient
 Imports Constructor
 
 ' Machinery: a machine of the seeded supplier (its RUT passes VERIF_CI) is saved again as one row; its
 ' tariffs come from order lines and are listed by machine; a consumption is checked against what
 ' the tariffs leave; a liquidation is invoiced and Facturar then opens that invoice.
 Public Class MaquinariaTests
-
-    Private Shared Function Ejecuta(ByVal sql As String) As Object
-        Using c As New SqlConnection(VELTEVIK_Coneccion)
-            c.Open()
-            Dim cmd As New SqlCommand(sql, c)
-            cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
-            cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
-            cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     ' A machine saved by Maquinaria (FormEMaqAdmin), with a tariff from an order line (FormEMaqTarifa).
     Private Shared Function Maquina(ByVal d As Dialogos, ByVal linea As Long) As Long

@@ -435,15 +435,15 @@ Public Class RegistrosTests
         Using d As New Dialogos
             VELTEVIK_LlaveActual2 = 935001
             For Each notas In {"Primera", "Segunda"}
-                VELTEVIK_LlaveActual = If(notas = "Primera", 0, Valor("SELECT IdODetalle FROM compocdetalle WHERE IdOCabeza = 935001"))
+                VELTEVIK_LlaveActual = If(notas = "Primera", 0, Ejecuta("SELECT IdODetalle FROM compocdetalle WHERE IdOCabeza = 935001"))
                 Using f As New FormECompraOCEdit
                     f.Show()
                     f.TxtIdRec.Text = "REC-L35" : f.TxtCantidad.Text = "2" : f.TxtPrecio.Text = "10" : f.TxtNotas.Text = notas
                     f.ButtonGrabar.PerformClick()
                 End Using
             Next
-            Assert.Equal(1, Valor("SELECT count(*) FROM compocdetalle WHERE IdOCabeza = 935001"))
-            Assert.Equal("Segunda", Valor("SELECT Notas FROM compocdetalle WHERE IdOCabeza = 935001"))
+            Assert.Equal(1, Ejecuta("SELECT count(*) FROM compocdetalle WHERE IdOCabeza = 935001"))
+            Assert.Equal("Segunda", Ejecuta("SELECT Notas FROM compocdetalle WHERE IdOCabeza = 935001"))
 
             VELTEVIK_LlaveActual2 = "REC-U35" : VELTEVIK_LlaveActual3 = "UN" : VELTEVIK_LlaveActual4 = "Cemento"
             For Each unidad In {New String() {"CAJA", "10"}, New String() {"PALLET", "100"}}
@@ -462,13 +462,6 @@ Public Class RegistrosTests
             Assert.Empty(d.Vistos)
         End Using
     End Sub
-
-    Private Shared Function Valor(ByVal sql As String) As Object
-        Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
-            c.Open()
-            Return New SqlClient.SqlCommand(sql, c).ExecuteScalar()
-        End Using
-    End Function
 
     ' Boletas de Garantía: the search's number, RUT and name boxes (@boleta, @rut, @razonsocial) select by
     ' the slip's own columns, the name by a part of it; a beneficiary's RUT left brings its name.

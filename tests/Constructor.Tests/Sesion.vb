@@ -39,17 +39,18 @@ Public Module Sesion
         End Using
     End Sub
 
-    ''' <summary>Runs a statement on the stand-in; @c, @e and @o stand for the session's client, company and work.</summary>
-    Public Sub Ejecuta(ByVal sql As String)
+    ''' <summary>Runs a statement on the stand-in, its first value back; @c, @e and @o stand for the session's client,
+    ''' company and work.</summary>
+    Public Function Ejecuta(ByVal sql As String) As Object
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
             Dim cmd As New SqlClient.SqlCommand(sql, c)
             cmd.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
             cmd.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
             cmd.Parameters.AddWithValue("@o", VELTEVIK_Obra)
-            cmd.ExecuteNonQuery()
+            Return cmd.ExecuteScalar()
         End Using
-    End Sub
+    End Function
 
     ''' <summary>A sales note of the seeded client saved from Notas de Venta > Nuevo; its number.</summary>
     Public Function NuevaNotaVenta() As String
