@@ -7,7 +7,6 @@
 ' where a ref is [alias.]column, a text a literal or a @parameter, and a value may be CONVERT(type, value
 ' [, style]) (a machine consumption's tariff by its date, FormEMaqConsumo). What it can't read answers an
 ' empty result with the columns its select list names.
-Imports System.Text.RegularExpressions
 
 Partial Public Class Interprete
 
@@ -158,12 +157,9 @@ Partial Public Class Interprete
                     patron &= Convert.ToString(Valor(s, i, pars))
                     If i < s.Count AndAlso s(i).Es("+") Then i += 1 Else Exit Do
                 Loop
-                Dim expresion As New Regex("^" & Regex.Escape(patron).Replace("%", ".*").Replace("_", ".") & "$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                Dim expresion As New Patron(patron)
                 Dim ref As Referencia = izq
-                r.Add(Function(f, t)
-                          Dim v As Object = ValorDeReferencia(ref, f, t)
-                          Return v IsNot Nothing AndAlso expresion.IsMatch(Convert.ToString(v, Globalization.CultureInfo.InvariantCulture).TrimEnd())
-                      End Function)
+                r.Add(Function(f, t) expresion.Coincide(ValorDeReferencia(ref, f, t)))
             ElseIf s(i).Es("=") Then
                 i += 1
                 Dim der As Referencia = Nothing, valorDer As Object = Nothing
@@ -184,8 +180,7 @@ Partial Public Class Interprete
                           Dim tabla As Tabla = TablaDeReferencia(ref, t)
                           Dim v As Object = ValorDeReferencia(ref, f, t)
                           If tabla Is Nothing OrElse v Is Nothing OrElse dado Is Nothing Then Return False
-                          Dim c As Integer = Compara(v, Valores.Convierte(dado, tabla.TipoDe(ref.Columna)))
-                          Return If(op = "<=", c <= 0, If(op = ">=", c >= 0, If(op = "<", c < 0, c > 0)))
+                          Return CumpleOperador(op, Compara(v, Valores.Convierte(dado, tabla.TipoDe(ref.Columna))))
                       End Function)
             Else
                 Throw New NoLegible

@@ -57,6 +57,26 @@ Partial Public Class Interprete
         Return Almacen.ObtenTabla(BaseDatos, tabla).Filas.LastOrDefault(Function(f) Valores.Iguales(Campo(f, clave), valor, "bigint"))
     End Function
 
+    ' The resource of a client's company by its code (mrecursos), Nothing where none.
+    Private Function RecursoDe(ByVal cliente As Object, ByVal empresa As Object, ByVal idRec As Object) As Dictionary(Of String, Object)
+        Return Almacen.ObtenTabla(BaseDatos, "mrecursos").Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), cliente, "nvarchar") AndAlso
+                                                                              Valores.Iguales(Campo(x, "Empresa"), empresa, "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), idRec, "nvarchar"))
+    End Function
+
+    ' What a picker's box gives: the argument's value, Nothing where it is left empty or 0.
+    Private Function Dados(ByVal args As List(Of Argumento)) As Func(Of String, Object)
+        Return Function(n As String) As Object
+                   Dim a = Arg(args, n)
+                   Return If(a Is Nothing OrElse Valores.Vacio(n, a.Valor) OrElse EsCero(a.Valor), Nothing, a.Valor)
+               End Function
+    End Function
+
+    ' Whether a line is of the resource code and holds the parts of name and classes a picker's boxes give.
+    Private Function Elegida(ByVal f As Dictionary(Of String, Object), ByVal dado As Func(Of String, Object)) As Boolean
+        If dado("IdRec") IsNot Nothing AndAlso Not Valores.Iguales(Campo(f, "IdRec"), dado("IdRec"), "nvarchar") Then Return False
+        Return {"Nombre", "Clase", "NombreClase"}.All(Function(n) dado(n) Is Nothing OrElse Convert.ToString(Campo(f, n)).IndexOf(CStr(dado(n)).Trim(), StringComparison.OrdinalIgnoreCase) >= 0)
+    End Function
+
     ' A factor or exchange rate: 1 where none is stored.
     Private Function FactorDe(ByVal v As Object) As Decimal
         Dim d As Decimal = ANumero(v)
@@ -88,11 +108,7 @@ Partial Public Class Interprete
     ' by resource code, name, class and order number as the pickers offer them.
     Private Function LineasDeOrden(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal pendientes As Boolean) As Conjunto
         Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, "compocdetalle")
-        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
-        Dim dado = Function(n As String) As Object
-                       Dim a = Arg(args, n)
-                       Return If(a Is Nothing OrElse Valores.Vacio(n, a.Valor) OrElse EsCero(a.Valor), Nothing, a.Valor)
-                   End Function
+        Dim dado = Dados(args)
         Dim filas As New List(Of Dictionary(Of String, Object))
         For Each l In lineas.Filas
             Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(l, "IdOCabeza"))
@@ -102,8 +118,7 @@ Partial Public Class Interprete
             Next
             If oc Is Nothing Then Continue For
             If pendientes AndAlso (Valores.Iguales(Campo(l, "EstadoLinea"), "Terminado", "nvarchar") OrElse Valores.Iguales(Campo(oc, "EstadoOC"), "Terminado", "nvarchar")) Then Continue For
-            Dim rec = recursos.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), Campo(oc, "Cliente"), "nvarchar") AndAlso
-                                                   Valores.Iguales(Campo(x, "Empresa"), Campo(oc, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), Campo(l, "IdRec"), "nvarchar"))
+            Dim rec = RecursoDe(Campo(oc, "Cliente"), Campo(oc, "Empresa"), Campo(l, "IdRec"))
             Dim f = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
             For Each n In {"NroOCObra", "FEmision", "Moneda", "Cambio", "FormaPago", "ModoOC", "IdPer", "Obra"}
                 f(n) = Campo(oc, n)
@@ -111,8 +126,7 @@ Partial Public Class Interprete
             For Each n In {"Nombre", "Unidad", "Clase", "NombreClase", "ConStock", "BienServ"}
                 If Campo(f, n) Is Nothing AndAlso rec IsNot Nothing Then f(n) = Campo(rec, n)
             Next
-            If dado("IdRec") IsNot Nothing AndAlso Not Valores.Iguales(Campo(f, "IdRec"), dado("IdRec"), "nvarchar") Then Continue For
-            If Not {"Nombre", "Clase", "NombreClase"}.All(Function(n) dado(n) Is Nothing OrElse Convert.ToString(Campo(f, n)).IndexOf(CStr(dado(n)).Trim(), StringComparison.OrdinalIgnoreCase) >= 0) Then Continue For
+            If Not Elegida(f, dado) Then Continue For
             Dim hecho = Facturado(l, Nothing)
             f("CantSaldo") = ANumero(Campo(l, "Cantidad")) - hecho.Cantidad / FactorDe(Campo(l, "Factor"))
             f("ValSaldo") = ANumero(Campo(l, "SubTot")) - hecho.Valor
@@ -172,7 +186,6 @@ Partial Public Class Interprete
     ' (Entra, Sale); Cantidad is the store's balance of the resource after it.
     Private Sub RehaceKardex()
         Dim k As Tabla = Almacen.ObtenTabla(BaseDatos, "BodMovtosKardex")
-        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
         Dim personas As Tabla = Almacen.ObtenTabla(BaseDatos, "mpersonas")
         Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
         Dim nuevas As New List(Of Dictionary(Of String, Object))
@@ -182,8 +195,7 @@ Partial Public Class Interprete
                              f(n) = If(Campo(l, n), Campo(cab, n))
                          Next
                          If f("Bodega") Is Nothing OrElse f("IdRec") Is Nothing Then Return
-                         Dim rec = recursos.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), f("Cliente"), "nvarchar") AndAlso
-                                                                Valores.Iguales(Campo(x, "Empresa"), f("Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), f("IdRec"), "nvarchar"))
+                         Dim rec = RecursoDe(f("Cliente"), f("Empresa"), f("IdRec"))
                          f("NombreRec") = If(If(rec Is Nothing, Nothing, Campo(rec, "Nombre")), If(Campo(l, "Nombre"), Campo(cab, "Nombre")))
                          f("Unidad") = If(If(rec Is Nothing, Nothing, Campo(rec, "Unidad")), Campo(l, "Unidad"))
                          f("Tipo") = tipo

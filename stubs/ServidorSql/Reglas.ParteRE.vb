@@ -20,7 +20,6 @@ Partial Public Class Interprete
 
     Private Sub TraeOrden(ByVal nombre As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
-        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
         Dim cambio As Decimal = FactorDe(valor("Cambio"))
         Dim hechas As New List(Of Dictionary(Of String, Object))
         For Each l In Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas.ToList()
@@ -32,8 +31,7 @@ Partial Public Class Interprete
             If resta <= 0D Then Continue For
             Dim fila = t.Filas.LastOrDefault(Function(f) Valores.Iguales(Campo(f, "IdCabeza"), valor("idcabeza"), "bigint") AndAlso Valores.Iguales(Campo(f, "IdGuia"), Campo(l, "IdODetalle"), "bigint"))
             If fila Is Nothing Then
-                Dim rec = recursos.Filas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "Cliente"), Campo(oc, "Cliente"), "nvarchar") AndAlso
-                                                       Valores.Iguales(Campo(x, "Empresa"), Campo(oc, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(x, "IdRec"), Campo(l, "IdRec"), "nvarchar"))
+                Dim rec = RecursoDe(Campo(oc, "Cliente"), Campo(oc, "Empresa"), Campo(l, "IdRec"))
                 fila = t.NuevaFila()
                 fila("IdDetalle") = t.SiguienteNumero("IdDetalle")
                 fila("IdCabeza") = valor("idcabeza")

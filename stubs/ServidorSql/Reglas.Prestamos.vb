@@ -12,11 +12,7 @@ Partial Public Class Interprete
     ' quantity less that of the lines that answer it (their IdBDetPagado is its IdBDetalle), Total:
     ' Saldo by Precio, and Origen: the work it comes from; only lines with a Saldo left.
     Private Sub PorRecibir(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
-        Dim recursos As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecursos")
-        Dim dado = Function(n As String) As Object
-                       Dim a = Arg(args, n)
-                       Return If(a Is Nothing OrElse Valores.Vacio(n, a.Valor) OrElse EsCero(a.Valor), Nothing, a.Valor)
-                   End Function
+        Dim dado = Dados(args)
         Dim igual = Function(f As Dictionary(Of String, Object), col As String, v As Object) Valores.Iguales(Campo(f, col), v, "nvarchar")
         Dim origen As Object = If(dado("ObraDestino"), dado("Obra"))
         Dim filas As New List(Of Dictionary(Of String, Object))
@@ -26,13 +22,12 @@ Partial Public Class Interprete
             If Not Valores.Iguales(If(Campo(cab, "TipoBod"), Campo(l, "TipoBod")), dado("TipoBod"), "nvarchar") OrElse Not igual(cab, "Obra", origen) Then Continue For
             If dado("ObraDestino") IsNot Nothing AndAlso Not igual(cab, "ObraDestino", dado("Obra")) Then Continue For
             If dado("IdRecibe") IsNot Nothing AndAlso Not Valores.Iguales(Campo(cab, "IdRecibe"), dado("IdRecibe"), "bigint") Then Continue For
-            Dim rec = recursos.Filas.LastOrDefault(Function(x) igual(x, "Cliente", Campo(cab, "Cliente")) AndAlso igual(x, "Empresa", Campo(cab, "Empresa")) AndAlso igual(x, "IdRec", Campo(l, "IdRec")))
+            Dim rec = RecursoDe(Campo(cab, "Cliente"), Campo(cab, "Empresa"), Campo(l, "IdRec"))
             Dim f = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
             For Each n In {"Nombre", "Unidad", "Clase", "NombreClase"}
                 If Campo(f, n) Is Nothing AndAlso rec IsNot Nothing Then f(n) = Campo(rec, n)
             Next
-            If dado("IdRec") IsNot Nothing AndAlso Not igual(f, "IdRec", dado("IdRec")) Then Continue For
-            If Not {"Nombre", "Clase", "NombreClase"}.All(Function(n) dado(n) Is Nothing OrElse Convert.ToString(Campo(f, n)).IndexOf(CStr(dado(n)).Trim(), StringComparison.OrdinalIgnoreCase) >= 0) Then Continue For
+            If Not Elegida(f, dado) Then Continue For
             Dim tomado As Decimal = t.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdBDetPagado"), Campo(l, "IdBDetalle"), "bigint")).Sum(Function(x) ANumero(Campo(x, "Cantidad")))
             f("Saldo") = ANumero(Campo(l, "Cantidad")) - tomado
             If CDec(f("Saldo")) <= 0D Then Continue For

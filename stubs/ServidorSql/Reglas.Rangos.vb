@@ -113,6 +113,11 @@ Partial Public Class Interprete
         Return r
     End Function
 
+    ' Whether a comparison's result (c, as CompareTo) meets its operator: >=, <=, >, <, else =.
+    Private Shared Function CumpleOperador(ByVal operador As String, ByVal c As Integer) As Boolean
+        Return If(operador = ">=", c >= 0, If(operador = "<=", c <= 0, If(operador = ">", c > 0, If(operador = "<", c < 0, c = 0))))
+    End Function
+
     Private Function Cumplen(ByVal f As Dictionary(Of String, Object), ByVal comparaciones As List(Of Comparacion)) As Boolean
         For Each k In comparaciones
             Dim v As Object
@@ -127,8 +132,7 @@ Partial Public Class Interprete
             End If
             Dim dado As Object = If(TypeOf k.Valor Is DateTime, CObj(CDate(k.Valor).Date), k.Valor)
             Dim c As Integer = Compara(v, dado)
-            Dim ok As Boolean = If(k.Operador = ">=", c >= 0, If(k.Operador = "<=", c <= 0, If(k.Operador = ">", c > 0, If(k.Operador = "<", c < 0, c = 0))))
-            If Not ok Then Return False
+            If Not CumpleOperador(k.Operador, c) Then Return False
         Next
         Return True
     End Function
