@@ -11,9 +11,9 @@
 '                     not exempt, without specific tax, in the work's result centre;
 '                     a line of the document already taken from that order line takes what is left on
 '                     top of its own instead of a new line.
-'   facturaliq compdoccabeza [Col=value|@Arg...]
+'   facturaliq compdoccabeza [Col=value...]
 '                     TORVEREX_MaqLiquidacion_Facturar (FormEMaqFacturar): the document saved as graba
-'                     saves it, then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
+'                     saves it (GrabaRegla), then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
 '                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar).
 
 Partial Public Class Interprete
@@ -68,16 +68,7 @@ Partial Public Class Interprete
     End Sub
 
     Private Sub FacturaLiquidacion(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
-        For Each k In Fijos(cabeza, 2)
-            args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
-        Next
-        Renombra(t, args)
-        Dim clave As String = Nothing
-        Dim fila = Graba(t, args, clave)
-        Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
-        hecho.Comando = CmdInsert
-        resp.Conjuntos.Add(hecho)
-        SalidasDeGrabacion(t, args, fila, clave)
+        Dim fila = GrabaRegla(nombre, cabeza, t, args, resp)
         Dim liquidaciones As Tabla = Almacen.ObtenTabla(BaseDatos, "MaqLiquidacion")
         For Each l In liquidaciones.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdMLiq"), Campo(fila, "IdOrigen"), "bigint"))
             l("IdCabeza") = Valores.Convierte(Campo(fila, "IdCabeza"), liquidaciones.TipoDe("IdCabeza"))

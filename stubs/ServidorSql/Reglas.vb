@@ -37,8 +37,8 @@
 '                                       the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
-'   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (Col?=value:
-'                                       where the row holds none)
+'   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (@Arg: the
+'                                       argument's; Col?=value: where the row holds none)
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
@@ -241,22 +241,7 @@ Partial Public Class Interprete
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = filas.Count})
             Case "graba"
-                ' Col=value words of the head: values the save writes besides the arguments (Col?=value:
-                ' the column's value where the saved row holds none).
-                Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-                For Each k In Fijos(cabeza, 2).Except(faltan)
-                    args.Add(New Argumento With {.Nombre = k(0), .Valor = k(1)})
-                Next
-                Renombra(t, args)
-                Dim clave As String = Nothing
-                Dim fila = Graba(t, args, clave)
-                For Each k In faltan.Where(Function(x) Campo(fila, x(0).TrimEnd("?"c)) Is Nothing)
-                    fila(k(0).TrimEnd("?"c)) = Valores.Convierte(k(1), t.TipoDe(k(0).TrimEnd("?"c)))
-                Next
-                Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
-                hecho.Comando = CmdInsert
-                resp.Conjuntos.Add(hecho)
-                SalidasDeGrabacion(t, args, fila, clave)
+                GrabaRegla(nombre, cabeza, t, args, resp)
             Case "duplica"
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
                 ' NewArg argument gives (Key), with the next Number; none when that code is empty.
@@ -412,6 +397,27 @@ Partial Public Class Interprete
             If w.Length = 2 AndAlso Convert.ToString(a.Valor, CultureInfo.InvariantCulture).Trim() = w(0) Then Return w(1)
         Next
         Return Nothing
+    End Function
+
+    ' graba <Table> [Col=value...]: saves as a save verb does; the head's Col=value words are values the save
+    ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
+    ' row holds none). The row saved.
+    Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Dictionary(Of String, Object)
+        Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
+        For Each k In Fijos(cabeza, 2).Except(faltan)
+            args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
+        Next
+        Renombra(t, args)
+        Dim clave As String = Nothing
+        Dim fila = Graba(t, args, clave)
+        For Each k In faltan.Where(Function(x) Campo(fila, x(0).TrimEnd("?"c)) Is Nothing)
+            fila(k(0).TrimEnd("?"c)) = Valores.Convierte(k(1), t.TipoDe(k(0).TrimEnd("?"c)))
+        Next
+        Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
+        hecho.Comando = CmdInsert
+        resp.Conjuntos.Add(hecho)
+        SalidasDeGrabacion(t, args, fila, clave)
+        Return fila
     End Function
 
     Private Function ValorDe(ByVal lado As String, ByVal args As List(Of Argumento)) As Object
