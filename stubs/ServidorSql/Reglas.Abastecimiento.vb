@@ -74,7 +74,7 @@ Partial Public Class Interprete
     ' Whether a line is of the resource code and holds the parts of name and classes a picker's boxes give.
     Private Function Elegida(ByVal f As Dictionary(Of String, Object), ByVal dado As Func(Of String, Object)) As Boolean
         If dado("IdRec") IsNot Nothing AndAlso Not Valores.Iguales(Campo(f, "IdRec"), dado("IdRec"), "nvarchar") Then Return False
-        Return {"Nombre", "Clase", "NombreClase"}.All(Function(n) dado(n) Is Nothing OrElse Convert.ToString(Campo(f, n)).IndexOf(CStr(dado(n)).Trim(), StringComparison.OrdinalIgnoreCase) >= 0)
+        Return {"Nombre", "Clase", "NombreClase"}.All(Function(n) Contiene(Campo(f, n), dado(n)))
     End Function
 
     ' A factor or exchange rate: 1 where none is stored.
