@@ -55,7 +55,9 @@ Public Class FormECompraOCEditMult
         VELTEVIK_AccionActual = "Seleccionar"
         f1.ShowDialog()
         If VELTEVIK_varstr1 = "" Then Exit Sub
-        DGVLineas.Rows.Add(VELTEVIK_varstr1, VELTEVIK_varstr2, VELTEVIK_varstr3, "", 1, 0, 0, 0, "", "", "")
+        ' The packing unit starts as the resource's own unit with factor 1, as the request and agreement
+        ' line editors fill it.
+        DGVLineas.Rows.Add(VELTEVIK_varstr1, VELTEVIK_varstr2, VELTEVIK_varstr3, VELTEVIK_varstr3, 1, 0, 0, 0, "", "", "")
     End Sub
 
     Private Sub ButtonQuitar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonQuitar.Click

@@ -5,7 +5,8 @@ Imports Constructor
 ' Compras: a resource request saved twice stays one request found by its number, a purchase plan is
 ' listed by Gestion de Compras within its dates, and Documentos de Compra from a purchase order: the
 ' invoice's lines are picked from the supplier's order (FormBComprasOCRecursos) with their names and
-' what is left to invoice, and are checked against that balance.
+' what is left to invoice, and are checked against that balance; an order line added by the order's
+' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs.
 Public Class ComprasTests
 
     <Fact>
@@ -150,6 +151,62 @@ Public Class ComprasTests
             End Using
             Assert.Contains("MessageBoxForm: El valor ingresado excede el saldo por facturar.", d.Vistos)
             Assert.Contains("MessageBoxForm: Cantidad supera a la ordenada en :-1", d.Vistos)
+        End Using
+    End Sub
+
+    ' An order line added by Orden de Compra's Nuevo (FormECompraOCEditMult) takes the resource's unit as
+    ' its packing unit with factor 1, as the request and agreement line editors do, so an invoice line
+    ' taken from it is saved.
+    <Fact>
+    Public Sub OrdenNuevaLinea_TomaLaUnidadDelRecursoYSeFactura()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, TipoCosto, ConStock, Vigente, Comprable) VALUES (@c, @e, 4405, 'E4405', 'Cemento 44', 'SACO', 'Materiales', 'No', 'Si', 'Si')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 4405, 4405, 1, 'Peso', 1)")
+        Using d As New Dialogos
+            ' The pickers: the resource E4405, then the order line of E4405.
+            d.AlVer = Sub(f)
+                          Dim r = TryCast(f, FormBRecursos)
+                          If r IsNot Nothing Then
+                              r.TxtIdRec.Text = "E4405"
+                              r.ButtonBuscar.PerformClick()
+                              r.DGVBuscar.CurrentCell = Filas(r.DGVBuscar).Single().Cells("IdRec")
+                              r.ButtonSeleccionar.PerformClick()
+                          End If
+                          Dim b = TryCast(f, FormBComprasOCRecursos)
+                          If b IsNot Nothing Then
+                              b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(x) CStr(x.Cells("IdRec").Value) = "E4405").Cells("IdRec")
+                              b.ButtonSeleccionar.PerformClick()
+                          End If
+                      End Sub
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 4405 : VELTEVIK_LlaveActual5 = False
+            Using m As New FormECompraOCEditMult
+                m.Show()
+                m.ButtonAgregar.PerformClick()
+                Dim fila = Filas(m.DGVLineas).Single()
+                Assert.Equal("SACO 1", fila.Cells("UniEmbalaje").Value & " " & fila.Cells("Factor").Value)
+                fila.Cells("Cantidad").Value = 10
+                fila.Cells("Precio").Value = 5000
+                m.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormECompraDoc
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Elect."
+                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "44050" : f.TxtFormaPago.Text = "Contado"
+                f.RadioButtonOC.Checked = True
+                f.ButtonGrabar.PerformClick()
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = f.TxtIdCabeza.Text : VELTEVIK_LlaveActual3 = aClaseDoc(0)
+                Using l As New FormECompraDocEdit1
+                    l.Show()
+                    l.ButtonAyudaRecurso1.PerformClick()
+                    l.ComboConStock.Text = "No"
+                    l.ButtonGrabar.PerformClick()
+                End Using
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"E4405 10 SACO"}, Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("Cantidad").Value) & " " & r.Cells("UniEmbalaje").Value).ToArray())
+            End Using
+            Assert.DoesNotContain("MessageBoxForm: Debe agregar Unidad de embalaje Valida.", d.Vistos)
         End Using
     End Sub
 
