@@ -61,14 +61,14 @@ Public Class FormERemCentralizaPara
     End Sub
 
     ''' <summary>
-    ''' Saves every row of the grid; a row without IdCentralizaPara is a new one and gets its number on save.
+    ''' Saves every row of the grid typed into (blank rows are left out); a row without IdCentralizaPara is a new one and gets its number on save.
     ''' </summary>
     Private Sub Grabar()
         DGVBuscar.EndEdit()
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.Rows
-                If Not Fila.IsNewRow Then
+                If Not FilaEnBlanco(Fila) Then
                     Dim CMD As New SqlCommand("TORVEREX_RemCentralizaPara_Grabar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")

@@ -85,14 +85,14 @@ Public Class FormERemObligadas
     End Sub
 
     ''' <summary>
-    ''' Saves every row of the grid; a row without IdObligada is a new one and gets its number on save.
+    ''' Saves every row of the grid typed into (blank rows are left out); a row without IdObligada is a new one and gets its number on save.
     ''' </summary>
     Private Sub Grabar()
         DGVBuscar.EndEdit()
         Try
             Abre_Coneccion(False)
             For Each Fila As DataGridViewRow In DGVBuscar.Rows
-                If Not Fila.IsNewRow Then
+                If Not FilaEnBlanco(Fila) Then
                     Dim CMD As New SqlCommand("TORVEREX_RemObligadas_Grabar", Conn)
                     CMD.CommandType = CommandType.StoredProcedure
                     CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")

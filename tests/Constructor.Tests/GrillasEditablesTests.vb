@@ -2,9 +2,10 @@ Imports Constructor
 
 ' The written screens whose grid is a table of records typed in place (AFP, Isapres, Variables,
 ' Aprobadores, Atribuciones de Usuarios): the grid holds a blank row to type into and Grabar saves
-' the rows typed, with their decimal amounts read in the Chilean format. A cell is typed into as the
-' grid takes a user's edit: made current, put in edit mode, its editing control given the text, the
-' edit ended.
+' the rows typed, with their decimal amounts read in the Chilean format; Obligadas, Config. Liquidacion
+' and Centralizacion's Parametros keep the grid's new-row line and save only the rows typed. A cell is
+' typed into as the grid takes a user's edit: made current, put in edit mode, its editing control given
+' the text, the edit ended.
 Public Class GrillasEditablesTests
 
     Private Shared Sub Escribir(ByVal g As DataGridView, ByVal fila As Integer, ByVal columna As String, ByVal texto As String)
@@ -95,6 +96,37 @@ Public Class GrillasEditablesTests
                 Assert.Equal(0.25D, CDec(filas(0).Cells("Valor").Value))
                 Assert.Equal(1500D, CDec(filas(1).Cells("Valor").Value))
             End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Remuneraciones > Variables Obligadas, Configuraciones > Liquidacion and Centralizar > Parámetros,
+    ' whose grids keep the new-row line: a row typed into it reopens alone, no blank row saved beside it.
+    <Fact>
+    Public Sub ObligadasLiquidacionYCentralizacion_GuardanSoloLaFilaEscrita()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = 2044
+            VELTEVIK_LlaveActual3 = 6
+            Dim pantallas As New List(Of Func(Of Form)) From {Function() New FormERemObligadas, Function() New FormERemConfigLiquidacion, Function() New FormERemCentralizaPara}
+            For Each pantalla In pantallas
+                Using f = pantalla()
+                    f.Show()
+                    Dim g = CType(f.Controls.Find("DGVBuscar", True)(0), DataGridView)
+                    ' A click on the new-row line: Mono adds a blank record for it, and the row typed is the one after.
+                    g.CurrentCell = g.Rows(g.Rows.Count - 1).Cells("CodVar")
+                    Dim n As Integer = g.CurrentCell.RowIndex
+                    Escribir(g, n, "CodVar", "V44")
+                    Escribir(g, n, "Nombre", "Sueldo base 44")
+                    CType(f.Controls.Find("ButtonGrabar", True)(0), Button).PerformClick()
+                End Using
+                Using f = pantalla()
+                    f.Show()
+                    Dim g = CType(f.Controls.Find("DGVBuscar", True)(0), DataGridView)
+                    Assert.Equal({"V44 Sueldo base 44"}, Filas(g).Select(Function(r) r.Cells("CodVar").Value & " " & r.Cells("Nombre").Value).ToArray())
+                End Using
+            Next
             Assert.Empty(d.Vistos)
         End Using
     End Sub
