@@ -64,6 +64,15 @@ Public Class FormEConciliacion
             MsgBox("Mes no valido.")
             Return
         End If
+        DGVBuscar.DataSource = Lineas(ComboVer.Text)
+        DGVBuscar.Refresh()
+        Calcula_Diferencia(Lineas("Conciliados"))
+    End Sub
+
+    ''' <summary>
+    ''' The account's lines up to the month's end that the view Ver (Pendientes, Conciliados, Todos) lists.
+    ''' </summary>
+    Private Function Lineas(ByVal Ver As String) As DataTable
         Abre_Coneccion(False)
         Dim da As New SqlClient.SqlDataAdapter("exec TORVEREX_contmovtodetalle_BuscarConciliar @cliente,@empresa,@cuenta,@hasta,@IdCCabeza,@ver", Conn)
         da.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente & "")
@@ -71,7 +80,7 @@ Public Class FormEConciliacion
         da.SelectCommand.Parameters.AddWithValue("@cuenta", MOD_Cuenta)
         da.SelectCommand.Parameters.AddWithValue("@hasta", Fin_Mes())
         da.SelectCommand.Parameters.AddWithValue("@IdCCabeza", MOD_IdCCabeza)
-        da.SelectCommand.Parameters.AddWithValue("@ver", ComboVer.Text)
+        da.SelectCommand.Parameters.AddWithValue("@ver", Ver)
         Dim Tabla As New DataTable
         Try
             da.Fill(Tabla)
@@ -79,13 +88,12 @@ Public Class FormEConciliacion
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
-        DGVBuscar.DataSource = Tabla
-        DGVBuscar.Refresh()
-        Calcula_Diferencia(Tabla)
-    End Sub
+        Return Tabla
+    End Function
 
     ''' <summary>
-    ''' The statement balance less the book movements reconciled in this month.
+    ''' The statement balance less the book movements reconciled in this month (all of them, Tabla being the
+    ''' Conciliados view, whatever view the grid shows).
     ''' </summary>
     Private Sub Calcula_Diferencia(ByVal Tabla As DataTable)
         Dim Libro As Double = 0

@@ -278,8 +278,8 @@ Public Class ReglasTests
     End Sub
 
     ' Conciliacion Bancaria: the account's lines up to the month's end, dated by their voucher; a
-    ' reconciled line is "Si" in its month and counts in the difference, Pendientes and Conciliados
-    ' split the lines, and the next month leaves it out and lists the others as pending.
+    ' reconciled line is "Si" in its month and counts in the difference whatever the view, Pendientes and
+    ' Conciliados split the lines, and the next month leaves it out and lists the others as pending.
     <Fact>
     Public Sub Conciliacion_MarcaLasLineasDelMes()
         Iniciar()
@@ -302,6 +302,7 @@ Public Class ReglasTests
                 f.ComboVer.SelectedIndex = 0
                 f.ButtonBuscar.PerformClick()
                 Assert.Equal({"9612=No"}, lineas())
+                Assert.Equal((-1000.0).ToString("N0"), f.LblDiferencia.Text)
                 f.ComboVer.SelectedIndex = 1
                 f.ButtonBuscar.PerformClick()
                 Assert.Equal({"9611=Si"}, lineas())
