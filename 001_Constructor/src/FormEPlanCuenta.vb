@@ -108,6 +108,24 @@ Public Class FormEPlanCuenta
         Cierra_Coneccion()
     End Sub
 
+    ''' <summary>
+    ''' The id of the year's account of the code, 0 when the plan holds none.
+    ''' </summary>
+    Private Function Id_Cuenta(ByVal wCuenta As String) As Long
+        Abre_Coneccion(False)
+        Dim cmd As New SqlClient.SqlCommand("exec TORVEREX_mplancuenta_editar @Cliente, @Empresa, @Ano, @Cuenta", Conn)
+        cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        cmd.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
+        cmd.Parameters.AddWithValue("@Cuenta", wCuenta)
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
+        Dim Id As Long = 0
+        If dr.Read Then Id = dr.Item("IdCtaCont")
+        dr.Close()
+        Cierra_Coneccion()
+        Return Id
+    End Function
+
     Private Sub DGVBuscar_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.SelectionChanged
         If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
         Llena_Cuenta(DGVBuscar.Item("Cuenta", DGVBuscar.CurrentCell.RowIndex).Value.ToString)
@@ -128,6 +146,9 @@ Public Class FormEPlanCuenta
             Return
         End If
         Try
+            ' The year holds one account a code (the screen loads an account by its code): Nuevo of a code
+            ' the plan holds saves that account.
+            If Val(TxtIdCtaCont.Text) = 0 Then TxtIdCtaCont.Text = Id_Cuenta(TxtCuenta.Text.Trim)
             Abre_Coneccion(False)
             Dim comm As New SqlClient.SqlCommand("TORVEREX_mplancuenta_Grabar", Conn)
             comm.CommandType = CommandType.StoredProcedure

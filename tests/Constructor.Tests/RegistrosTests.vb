@@ -108,8 +108,8 @@ Public Class RegistrosTests
         End Using
     End Sub
 
-    ' Plan de Cuentas: the code box finds the accounts whose code holds what is typed, and an account
-    ' nothing else uses is deleted.
+    ' Plan de Cuentas: the code box finds the accounts whose code holds what is typed, Nuevo of a code the
+    ' year holds saves that account (one account a code), and an account nothing else uses is deleted.
     <Fact>
     Public Sub PlanDeCuentas_BuscaPorParteYEliminaUnaCuentaSinUso()
         Iniciar()
@@ -117,7 +117,7 @@ Public Class RegistrosTests
             VELTEVIK_AccionActual = "Buscar"
             Using f As New FormEPlanCuenta
                 f.Show()
-                For Each c In {New String() {"4101", "Ventas"}, New String() {"9901", "Cuenta sin uso"}}
+                For Each c In {New String() {"4101", "Ventas"}, New String() {"9901", "Cuenta sin uso"}, New String() {"9901", "Cuenta sin uso 44"}}
                     f.ButtonNuevo.PerformClick()
                     f.TxtCuenta.Text = c(0)
                     f.TxtNombre.Text = c(1)
@@ -129,6 +129,7 @@ Public Class RegistrosTests
 
                 f.TxtCuentaB.Text = ""
                 f.ButtonBuscar.PerformClick()
+                Assert.Equal({"Cuenta sin uso 44"}, Filas(f.DGVBuscar).Where(Function(r) CStr(r.Cells("Cuenta").Value) = "9901").Select(Function(r) CStr(r.Cells("Nombre").Value)).ToArray())
                 f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).First(Function(r) CStr(r.Cells("Cuenta").Value) = "9901").Cells("Cuenta")
                 f.ButtonEliminar.PerformClick()
                 Assert.DoesNotContain("9901", Textos(f.DGVBuscar, "Cuenta"))
