@@ -128,6 +128,9 @@ Partial Class FormAcceso
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel
+        ' The caption is given before the size: Mono takes a fixed dialog without control box or caption
+        ' for one without a title bar when it works out the window from ClientSize, and shrinks it by that bar.
+        Me.Text = "Acceso"
         Me.ClientSize = New System.Drawing.Size(401, 192)
         Me.ControlBox = False
         Me.Controls.Add(Me.TxtCliente)
@@ -145,7 +148,6 @@ Partial Class FormAcceso
         Me.Name = "FormAcceso"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Acceso"
         CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

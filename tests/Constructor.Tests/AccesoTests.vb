@@ -34,4 +34,15 @@ Public Class AccesoTests
         End Using
     End Sub
 
+    ' Under Mono the sign-in opened shorter by its title bar than its other forms (fixed dialog, no control box), with
+    ' Aceptar and Cancelar cut at the bottom edge: the user sees and clicks the whole buttons.
+    <Fact>
+    Public Sub Acceso_MuestraSusBotonesEnteros()
+        Using f As New FormAcceso
+            f.Show()
+            Assert.True(f.ClientRectangle.Contains(f.OK.Bounds), f.ClientSize.ToString() & " " & f.OK.Bounds.ToString())
+            Assert.True(f.ClientRectangle.Contains(f.Cancel.Bounds), f.ClientSize.ToString() & " " & f.Cancel.Bounds.ToString())
+        End Using
+    End Sub
+
 End Class
