@@ -30,7 +30,7 @@ Public Class FormBMaqConsumo
         TxtIdmaq.Text = VELTEVIK_LlaveActual
         TxtTodo.Text = VELTEVIK_LlaveActual2
 
-        DTPdesde.Text = VELTEVIK_LlaveActual3
+        DTPdesde.Value = VELTEVIK_LlaveActual3
         DtpHasta.Text = VELTEVIK_LlaveActual4
 
         Dim fecha As String

@@ -2,7 +2,8 @@ Imports Constructor
 
 ' Machinery: a machine of the seeded supplier (its RUT passes VERIF_CI) is saved again as one row; its
 ' tariffs come from order lines and are listed by machine; a consumption is checked against what
-' the tariffs leave; a liquidation is invoiced and Facturar then opens that invoice.
+' the tariffs leave and listed by Maquinaria > Consumos; a liquidation is invoiced and Facturar then
+' opens that invoice.
 Public Class MaquinariaTests
 
     ' A machine saved by Maquinaria (FormEMaqAdmin), with a tariff from an order line (FormEMaqTarifa).
@@ -46,7 +47,7 @@ Public Class MaquinariaTests
     ' Two machines with a tariff each (100 and 50 hours ordered): each stays one row when saved again
     ' with another supplier and lists its own tariff, with the order line's quantity, price and
     ' amount; a new consumption shows no other consumption's lines; 80 hours of the first machine are
-    ' consumed, 30 more are refused.
+    ' consumed, 30 more are refused; the machine's consumption list shows the 80 hours.
     <Fact>
     Public Sub Maquinas_TarifasDeLaOrdenYConsumos()
         Iniciar()
@@ -94,6 +95,23 @@ Public Class MaquinariaTests
             Assert.NotEqual("0", ids(0))
             Assert.Equal("0", ids(1))
             Assert.Equal({"MessageBoxForm: Consumos acumulados superar lo disponible, solicite nueva orden de compra"}, d.Vistos.Where(Function(v) v.Contains("Consumos")).ToArray())
+
+            ' Maquinaria > Consumos lists the machine's consumption: its list is given the first of the
+            ' year as text (01/01/yyyy), which Mono's short date picker refused, so the list opened empty.
+            Dim listada As Boolean = False
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBMaqConsumo)
+                          If b IsNot Nothing Then listada = Filas(b.DGVBuscar).Any(Function(r) CStr(r.Cells("IdMConsumoCab").Value) = ids(0))
+                      End Sub
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = uno
+            VELTEVIK_LlaveActual2 = ""
+            Using a As New FormEMaqAdmin
+                a.Show()
+                a.ButtonEditar.PerformClick()
+                a.ButtonConsumos.PerformClick()
+            End Using
+            Assert.True(listada, String.Join(" | ", d.Vistos))
         End Using
     End Sub
 
