@@ -54,7 +54,6 @@ Partial Class FFormERemIPC
         Me.ButtonEliminar.TabIndex = 514
         Me.ButtonEliminar.Text = "Eliminar"
         Me.ButtonEliminar.UseVisualStyleBackColor = True
-        Me.ButtonEliminar.Visible = False
         '
         'ButtonEditar
         '
@@ -105,7 +104,6 @@ Partial Class FFormERemIPC
         Me.ButtonNuevo.TabIndex = 501
         Me.ButtonNuevo.Text = "Nuevo"
         Me.ButtonNuevo.UseVisualStyleBackColor = True
-        Me.ButtonNuevo.Visible = False
         '
         'ButtonBuscar
         '

@@ -143,7 +143,6 @@ Partial Class FormMenuPpal
         Me.IPCToolStripMenuItem.Name = "IPCToolStripMenuItem"
         Me.IPCToolStripMenuItem.Size = New System.Drawing.Size(248, 22)
         Me.IPCToolStripMenuItem.Text = "I.P.C."
-        Me.IPCToolStripMenuItem.Visible = False
         '
         'CargosToolStripMenuItem
         '

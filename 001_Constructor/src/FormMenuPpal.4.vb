@@ -568,6 +568,11 @@ Partial Public Class FormMenuPpal
 
     End Sub
 
+    Private Sub IPCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IPCToolStripMenuItem.Click
+        Dim f As New FFormERemIPC
+        f.ShowDialog()
+    End Sub
+
     Private Sub CodINEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CodINEToolStripMenuItem.Click
         Dim f As New FormBGlosas
         VELTEVIK_AccionActual = "Buscar"

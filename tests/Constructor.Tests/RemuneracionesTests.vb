@@ -236,4 +236,37 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Tablas > Remuneraciones > I.P.C. opens its screen (FFormERemIPC): Nuevo adds the year's twelve months,
+    ' a value typed in the grid is kept, Eliminar takes a month away; the year opened again lists the
+    ' eleven months left with the value typed.
+    <Fact>
+    Public Sub IPC_MesesDelAnoSeAgreganEditanYEliminan()
+        Iniciar()
+        Using d As New Dialogos
+            Using m As New FormMenuPpal
+                m.Show()
+                m.IPCToolStripMenuItem.PerformClick()
+            End Using
+            Assert.Contains("FFormERemIPC: IPC", d.Vistos)
+            Using f As New FFormERemIPC
+                f.Show()
+                f.ComboAno.Text = "2044"
+                f.ButtonNuevo.PerformClick()
+                Escribe(f.DGVBuscar, 2, "Valor", "0,4")
+                f.DGVBuscar.CurrentCell = f.DGVBuscar.Rows(11).Cells("Mes")
+                f.ButtonEliminar.PerformClick()
+            End Using
+            Using f As New FFormERemIPC
+                f.Show()
+                f.ComboAno.Text = "2044"
+                f.ButtonBuscar.PerformClick()
+                Dim meses = Filas(f.DGVBuscar)
+                Assert.Equal(Enumerable.Range(1, 11).ToArray(), meses.Select(Function(r) CInt(r.Cells("Mes").Value)).ToArray())
+                Assert.All(meses, Sub(r) Assert.Equal(2044, CInt(r.Cells("Ano").Value)))
+                Assert.Equal(0.4D, CDec(meses(2).Cells("Valor").Value))
+                Assert.Equal(0D, CDec(meses(3).Cells("Valor").Value))
+            End Using
+        End Using
+    End Sub
+
 End Class
