@@ -50,4 +50,28 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' Opciones (layout written for this project): the title, tabs, buttons and captions the user reads name
+    ' what the fields hold, not the controls (FormOpciones, ButtonGrabar, TabPage1, Label58...).
+    <Fact>
+    Public Sub Opciones_MuestraSusRotulos()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            Using f As New FormOpciones
+                f.Show()
+                Dim propios As New List(Of String)
+                Dim recorre As Action(Of Control) = Sub(c)
+                                                        If c.Name <> "" AndAlso Not TypeOf c Is TextBoxBase AndAlso Not TypeOf c Is ComboBox AndAlso c.Text = c.Name Then propios.Add(c.Name)
+                                                        For Each h As Control In c.Controls
+                                                            recorre(h)
+                                                        Next
+                                                    End Sub
+                recorre(f)
+                Assert.Empty(propios)
+                Assert.Equal({"Grabar", "Editar", "Coneccion"}, {f.ButtonGrabar.Text, f.ButtonEditar.Text, f.ButtonConeccion.Text})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
