@@ -22,7 +22,7 @@ Partial Class FormEContDocLibroVentas
         Me.LblTxtIdLibroCabeza = New System.Windows.Forms.Label
         Me.TxtIdLibroCabeza = New System.Windows.Forms.TextBox
         Me.LblTxtTipoDoc = New System.Windows.Forms.Label
-        Me.TxtTipoDoc = New System.Windows.Forms.TextBox
+        Me.TxtTipoDoc = New System.Windows.Forms.ComboBox
         Me.LblDtpFechaEmision = New System.Windows.Forms.Label
         Me.DtpFechaEmision = New System.Windows.Forms.DateTimePicker
         Me.LblTxtNroDesde = New System.Windows.Forms.Label
@@ -70,6 +70,7 @@ Partial Class FormEContDocLibroVentas
         Me.TxtTipoDoc.Location = New System.Drawing.Point(142, 38)
         Me.TxtTipoDoc.Name = "TxtTipoDoc"
         Me.TxtTipoDoc.Size = New System.Drawing.Size(150, 20)
+        Me.TxtTipoDoc.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.LblDtpFechaEmision.AutoSize = True
         Me.LblDtpFechaEmision.Location = New System.Drawing.Point(12, 67)
         Me.LblDtpFechaEmision.Name = "LblDtpFechaEmision"
@@ -239,7 +240,7 @@ Partial Class FormEContDocLibroVentas
     Friend WithEvents LblTxtIdLibroCabeza As System.Windows.Forms.Label
     Friend WithEvents TxtIdLibroCabeza As System.Windows.Forms.TextBox
     Friend WithEvents LblTxtTipoDoc As System.Windows.Forms.Label
-    Friend WithEvents TxtTipoDoc As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTipoDoc As System.Windows.Forms.ComboBox
     Friend WithEvents LblDtpFechaEmision As System.Windows.Forms.Label
     Friend WithEvents DtpFechaEmision As System.Windows.Forms.DateTimePicker
     Friend WithEvents LblTxtNroDesde As System.Windows.Forms.Label

@@ -31,6 +31,8 @@ Public Class FormEContDocLibroVentas
 
     Private Sub Inicia_campos()
         TxtIdLibroCabeza.Enabled = False
+        ' The receipt types Boletas de Venta lists (its ComboTipoDoc).
+        TxtTipoDoc.Items.AddRange(New Object() {aTipoDoc(28), aTipoDoc(38), aTipoDoc(43)})
         TxtTipoDoc.Text = ""
         DtpFechaEmision.Value = VELTEVIK_Fecha
         For Each Caja As TextBox In New TextBox() {TxtNroDesde, TxtNroHasta, TxtNeto, TxtExento, TxtIva, TxtTotal}

@@ -192,6 +192,37 @@ Public Class ContabilidadTests
         Assert.Equal("Aprobado", CStr(Ejecuta("select EstadoAprobado from contlibrocabeza where IdLibroCabeza = 9401")))
     End Sub
 
+    ' Libros Auxiliares > Boletas de Venta: a receipt range saved from Nuevo, of the first type its screen offers,
+    ' is listed as the list opens (its first type, the month) with its year, numbers and state Pendiente.
+    <Fact>
+    Public Sub BoletasDeVenta_RangoGrabadoSeLista()
+        Iniciar()
+        Using d As New Dialogos
+            Dim tipos As New List(Of String)
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormEContDocLibroVentas)
+                          If e Is Nothing Then Return
+                          tipos.AddRange(e.TxtTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                          e.TxtTipoDoc.SelectedIndex = 0
+                          e.TxtNroDesde.Text = "4401"
+                          e.TxtNroHasta.Text = "4450"
+                          e.TxtNeto.Text = "84034"
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Ventas"
+            Using b As New FormBContDocLibroVentas
+                b.Show()
+                b.ButtonNuevo.PerformClick()
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(b.ComboTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)), tipos)
+                Dim fila = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("NeroDesde").Value) = "4401")
+                Assert.Equal({"4450", "Pendiente", CStr(Year(VELTEVIK_Fecha))}, {"NeroHasta", "Estado", "Año"}.Select(Function(c) CStr(fila.Cells(c).Value)))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
     ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
     ' line with the document given. Answers the voucher's id.
     Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long) As String
