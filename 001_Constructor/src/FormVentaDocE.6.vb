@@ -212,7 +212,7 @@ Partial Public Class FormVentaDocE
                 ' ignore case, so "empresa" and "obra" still match. A number found in another
                 ' branch is allowed only when the RepetirNroDoc option is "Si" and the user
                 ' confirms. A number found in the same branch is always refused.
-                If Busca_NroDocV(ComboTipoDoc.SelectedValue, Val(TxtNroDoc.Text)) = "empresa" Then
+                If Busca_NroDocV(ComboTipoDoc.Text, Val(TxtNroDoc.Text)) = "empresa" Then
                     If Lee_Opciones("RepetirNroDoc") = "Si" Then
                         If MsgBox("Nº de documento ya fue ingresado en otra Sucursal.¿ Desea continuar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                             bGrabar = False
@@ -221,7 +221,7 @@ Partial Public Class FormVentaDocE
                         MsgBox("Nº de documento ya fue ingresado en otra Sucursal.")
                         bGrabar = False
                     End If
-                ElseIf Busca_NroDocV(ComboTipoDoc.SelectedValue, Val(TxtNroDoc.Text)) = "obra" Then
+                ElseIf Busca_NroDocV(ComboTipoDoc.Text, Val(TxtNroDoc.Text)) = "obra" Then
                     MsgBox("Nº de documento ya fue ingresado en la misma Sucursal.")
                     bGrabar = False
                 End If

@@ -86,7 +86,7 @@ Partial Public Class FormVentaDocE
     ' must still not repeat another document's.
     Private Function Verifica_NroDoc_Duplicados() As Boolean
         If objTipoDoc.ZLibro = "LVO" And Val(TxtNroDoc.Text) <> 0 Then
-            If Busca_NroDocV(ComboTipoDoc.SelectedValue, Val(TxtNroDoc.Text)) <> "No" Then
+            If Busca_NroDocV(ComboTipoDoc.Text, Val(TxtNroDoc.Text)) <> "No" Then
                 MsgBox("Nº de documento ya fue ingresado.")
                 Return True
             End If

@@ -4,7 +4,8 @@
 '   busca <Table> [Col=value...] [Arg>Col...] [-Arg...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
-'                                       (Col!=value: other values; value @Arg: the argument's)
+'                                       (Col!=value: other values; value @Arg: the argument's; value
+'                                       with %: a LIKE pattern, in lista too)
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
 '                                       Arg: its name, or its position for a value the caller passes
 '                                       without one)
@@ -344,11 +345,11 @@ Partial Public Class Interprete
     End Function
 
     ' The row has each Col=value (Col!=value: has not).
-    ' A value @Arg is that argument's.
+    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
-            Dim v As Object = ValorDe(k(1), args)
+            Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
             If Valores.Iguales(Campo(f, col), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
         Next
         Return True

@@ -52,15 +52,15 @@ Public Module Sesion
         End Using
     End Function
 
-    ''' <summary>A sales note of the seeded client saved from Notas de Venta > Nuevo; its number.</summary>
-    Public Function NuevaNotaVenta() As String
+    ''' <summary>A sales note of the seeded client (or the one given) saved from Notas de Venta > Nuevo; its number.</summary>
+    Public Function NuevaNotaVenta(Optional ByVal idPer As String = "1") As String
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = ""
         VELTEVIK_LlaveActual3 = ""
         Using n As New FormVNotaVentaE
             n.Show()
-            n.TxtIdPer.Text = "1"
+            n.TxtIdPer.Text = idPer
             n.TxtRut.Text = "76.123.456-7"
             n.TxtFormaPago.Text = "Contado"
             n.TxtMoneda.Text = "Peso"

@@ -1,8 +1,10 @@
 Imports Constructor
+Imports System.Reflection
 
 ' Ventas: a sales-note line rented for some days is listed to invoice when its days lie within the
 ' dates chosen and its note is of the work chosen, and the rooms' calendar shows its room taken on
-' those days.
+' those days; Venta (FormVentaDocE) offers the sales books' types, refuses a number only when repeated,
+' warns of a client's pending guides and makes a factura from the client's sales note.
 Public Class VentasTests
 
     <Fact>
@@ -55,6 +57,121 @@ Public Class VentasTests
                              {"13-01-2027", "14-01-2027", "15-01-2027", "16-01-2027"}.Select(Function(dia) CStr(pieza.Cells(dia).Value)).ToArray())
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Venta: the type list holds the sales books' types alone; a number is refused only when a document of the
+    ' same type, number and client exists; the pending-guide warning comes for a client with a guide.
+    <Fact>
+    Public Sub Venta_NumeroRepetidoYGuiasPendientes()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Vigente, Cliente) VALUES (@c, @e, 4511, '45110000-1', 'Cliente Venta A', 'Cliente Venta A SpA', 'Si', 'Si'), (@c, @e, 4512, '45120000-2', 'Cliente Venta B', 'Cliente Venta B SpA', 'Si', 'Si')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                Dim tipos = f.ComboTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToList()
+                Assert.Contains("Fac.Vta.Elect.", tipos)
+                Assert.Contains("NCr.Vta.Elect.", tipos)
+                Assert.DoesNotContain("Fac.Elect.", tipos)
+                Assert.DoesNotContain("GDp.Compra", tipos)
+                ' Each document as Grabar saves it: the id it gets (0 when refused) and the messages shown.
+                Dim graba = Function(tipo As String, idPer As Integer, rut As String, nro As Integer) As String
+                                If f.ButtonNuevo.Enabled Then f.ButtonNuevo.PerformClick()
+                                d.Vistos.Clear()
+                                f.ComboTipoDoc.Text = tipo
+                                f.TxtIdPer.Text = idPer
+                                f.TxtRut.Text = rut
+                                f.TxtNroDoc.Text = nro
+                                f.TxtFormaPago.Text = "Contado"
+                                f.TxtUbicDocto.Text = "Oficina"
+                                f.ButtonGrabar.PerformClick()
+                                Return f.TxtIdCabeza.Text
+                            End Function
+                Assert.NotEqual("0", graba("Bol.Vta.Elect.", 4511, "45110000-1", 4511))
+                Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("guias pendientes"))
+                ' The same number of another type, or for another client, is another document.
+                Assert.NotEqual("0", graba("Fac.Vta.Elect.", 4511, "45110000-1", 4511))
+                Assert.NotEqual("0", graba("Bol.Vta.Elect.", 4512, "45120000-2", 4511))
+                Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("ya fue ingresado"))
+                Assert.Equal("0", graba("Bol.Vta.Elect.", 4511, "45110000-1", 4511))
+                Assert.Contains("MessageBoxForm: Nº de documento ya fue ingresado en la misma Sucursal.", d.Vistos)
+                Assert.NotEqual("0", graba("Guia Desp.Elect.", 4512, "45120000-2", 4512))
+                Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("guias pendientes"))
+                graba("Fac.Vta.Elect.", 4512, "45120000-2", 4513)
+                Assert.Contains(d.Vistos, Function(v) v.Contains("Cliente tiene guias pendientes"))
+                graba("Fac.Vta.Elect.", 4511, "45110000-1", 4513)
+                Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("guias pendientes"))
+            End Using
+        End Using
+    End Sub
+
+    ' Venta > Sel. Mult. Notas V.: a factura saved for a client takes the lines of that client's sales notes it
+    ' picks (another client's are not offered), reopens with the client's name, and a new document shows none.
+    <Fact>
+    Public Sub Venta_FacturaDesdeNotaDeVenta()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Vigente, Cliente) VALUES (@c, @e, 4521, '45210000-1', 'Cliente Venta C', 'Cliente Venta C SpA', 'Si', 'Si')")
+        Using d As New Dialogos
+            For Each nota In {New With {.IdPer = "1", .IdRec = "PV-4521"}, New With {.IdPer = "4521", .IdRec = "PV-4522"}}
+                Dim id As String = NuevaNotaVenta(nota.IdPer)
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = id
+                Using l As New FormVNotaVentaRECR
+                    l.Show()
+                    l.TxtIdRec.Text = nota.IdRec
+                    l.TxtNombre.Text = "Producto " & nota.IdRec
+                    l.TxtCantidad.Text = "2"
+                    l.TxtPrecio.Text = "1000"
+                    l.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            d.Vistos.Clear()
+            Dim ofrecidas As New List(Of String)
+            d.AlVer = Sub(v)
+                          Dim p = TryCast(v, FormVentaNVProductosDoc)
+                          If p Is Nothing Then Return
+                          ofrecidas.AddRange(Filas(p.DGVBuscar).Select(Function(r) CStr(r.Cells("IdRec").Value)))
+                          Filas(p.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "PV-4521").Cells("Sel").Value = True
+                          p.ButtonAgregar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim factura As String
+            Using f As New FormVentaDocE
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Vta.Elect."
+                f.TxtIdPer.Text = "1"
+                f.TxtRut.Text = "77000000-9"
+                f.TxtNroDoc.Text = "4521"
+                f.TxtFormaPago.Text = "Contado"
+                f.TxtUbicDocto.Text = "Oficina"
+                f.ButtonGrabar.PerformClick()
+                factura = f.TxtIdCabeza.Text
+                Assert.NotEqual("0", factura)
+                f.ButtonLlenarOCMult.PerformClick()
+                Assert.Contains("PV-4521", ofrecidas)
+                Assert.DoesNotContain("PV-4522", ofrecidas)
+                Assert.Equal({"PV-4521"}, Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)))
+            End Using
+            d.AlVer = Nothing
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = factura
+            Using f As New FormVentaDocE
+                f.Show()
+                Assert.Equal("Proveedor Demo", f.TxtNombre.Text)
+            End Using
+            ' A new document has no lines of its own yet (its lines are read when the form is activated).
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
+                Assert.Empty(Filas(f.DGVRecursos))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm: System"))
         End Using
     End Sub
 
