@@ -3,8 +3,9 @@ Imports System.Reflection
 
 ' Ventas: a sales-note line rented for some days is listed to invoice when its days lie within the
 ' dates chosen and its note is of the work chosen, and the rooms' calendar shows its room taken on
-' those days; Venta (FormVentaDocE) offers the sales books' types, refuses a number only when repeated,
-' warns of a client's pending guides and makes a factura from the client's sales note.
+' those days; a line typed by a sales product's code keeps its name; Venta (FormVentaDocE) offers the
+' sales books' types, refuses a number only when repeated, warns of a client's pending guides and
+' makes a factura from the client's sales note.
 Public Class VentasTests
 
     <Fact>
@@ -57,6 +58,40 @@ Public Class VentasTests
                              {"13-01-2027", "14-01-2027", "15-01-2027", "16-01-2027"}.Select(Function(dia) CStr(pieza.Cells(dia).Value)).ToArray())
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' A line typed by a Ventas product's code (Productos: Ventamrecursos) is saved with that product's name and
+    ' unit, which NV por Facturar lists as the item (not the client's name).
+    <Fact>
+    Public Sub NotaVenta_LineaDeProductoDeVentas()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Vigente) VALUES (@c, @e, 4601, 'PV-4601', 'Arriendo Grua V', 'DIA', 'Si')")
+        Using d As New Dialogos
+            Dim id As String = NuevaNotaVenta()
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = id
+            Using l As New FormVNotaVentaRECR
+                l.Show()
+                ' The code typed; leaving its box fills the name and unit from the product.
+                l.TxtIdRec.Text = "PV-4601"
+                GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l.TxtIdRec, {EventArgs.Empty})
+                Assert.Equal("Arriendo Grua V", l.TxtNombre.Text)
+                l.TxtCantidad.Text = "3"
+                l.TxtPrecio.Text = "50000"
+                l.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Recurso grabado exitósamente", d.Vistos)
+            Using f As New FormVentaNVporFacturar
+                f.xdesde = "porfacturar"
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                Dim linea = CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)().Single(Function(r) Convert.ToString(r("IdRec")) = "PV-4601")
+                Assert.Equal("Arriendo Grua V", Convert.ToString(linea("Nombre")))
+                Assert.Equal("DIA", Convert.ToString(linea("Unidad")))
+            End Using
         End Using
     End Sub
 
