@@ -1,7 +1,7 @@
 Imports Constructor
 
 ' Venta Inmob. > Tesoreria (FormVITesoreriaB1): the list opens and shows the movements dated within
-' the chosen dates.
+' the chosen dates, each with its sale's number and client.
 Public Class TesoreriaTests
 
     <Fact>
@@ -32,6 +32,55 @@ Public Class TesoreriaTests
                 Assert.Equal({9661L}, Filas(f.DGVBuscar).Select(Function(r) CLng(r.Cells("IdTesoreria").Value)).Where(Function(x) x > 9660).ToArray())
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' A movement made from Nuevo for a sale picked in its screen is listed with the sale's number, RUT and
+    ' client, found by the sale's number, and opens again from Editar with them.
+    <Fact>
+    Public Sub Tesoreria_MovimientoDeUnaVentaSeListaYSeEdita()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, RazonSocial) VALUES (@c, @e, 4701, 4701, 'P1', 1, '77000000-9', 'Proveedor Demo', 'Proveedor Demo')")
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            Dim editado As String = Nothing
+            d.AlVer = Sub(w)
+                          Dim t = TryCast(w, FormVITesoreriaE2)
+                          If t Is Nothing Then Return
+                          If Val(t.TxtIdTesoreria.Text) <> 0 Then editado = t.TxtNroAdmin.Text & " " & t.TxtRut.Text & " " & t.TxtNombre.Text : Return
+                          Using d2 As New Dialogos
+                              d2.AlVer = Sub(v)
+                                             Dim b = TryCast(v, FormVIAdminB)
+                                             If b Is Nothing Then Return
+                                             b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("IdAdmin").Value) = "4701").Cells("Rut")
+                                             b.ButtonEditar.PerformClick()
+                                         End Sub
+                              t.ButtonAyudaAdmin.PerformClick()
+                          End Using
+                          t.txtGlosa.Text = "Cuota venta 4701"
+                          t.DTPFecha.Value = DateSerial(ano, 11, 20)
+                          t.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 0
+            VELTEVIK_LlaveActual5 = ""
+            VELTEVIK_LlaveActual8 = ""
+            VELTEVIK_LlaveActual9 = ""
+            Using f As New FormVITesoreriaB1
+                f.Show()
+                f.DTPDesde.Value = DateSerial(ano, 1, 1)
+                f.DTPHasta.Value = DateSerial(ano, 12, 31)
+                f.ButtonNuevo.PerformClick()
+                f.TxtNroAdm.Text = "4701"
+                f.ButtonBuscar.PerformClick()
+                Dim fila = Filas(f.DGVBuscar).Single()
+                Assert.Equal({"4701", "77000000-9", "Proveedor Demo"}, {"NroAdmin", "Rut", "Nombre"}.Select(Function(c) CStr(fila.Cells(c).Value)))
+                f.DGVBuscar.CurrentCell = fila.Cells("Rut")
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal("4701 77000000-9 Proveedor Demo", editado)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
