@@ -223,6 +223,44 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Informes: Impresion de Folios prints the company's legal name, and Documentos por Cobrar, with Parametros
+    ' Anuales' clients account set, opens its server report (the client's Admin_Reportes) for that account.
+    <Fact>
+    Public Sub Informes_FoliosYDocumentosPorCobrar()
+        Iniciar()
+        Dim fecha As Date = VELTEVIK_Fecha
+        Dim folios As String = "", cobrar As String = ""
+        ' Parametros Anuales of a year of its own: the session's year keeps none (RegistrosTests).
+        Ejecuta("INSERT INTO contparametros (Cliente, Empresa, Ano, CuentaClientes) VALUES (@c, @e, 2031, '1101001')")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is Reporting Then cobrar = Textos(w)
+                          Dim f = TryCast(w, FormInfContFolios)
+                          If f Is Nothing Then Return
+                          Using d2 As New Dialogos
+                              d2.AlVer = Sub(v) folios = Textos(v)
+                              f.ButtonImprimir.PerformClick()
+                          End Using
+                      End Sub
+            Dim m As New FormMenuPpal
+            Try
+                m.Show()
+                m.ImpresiónDeFoliosToolStripMenuItem.PerformClick()
+                VELTEVIK_Fecha = New Date(2031, 3, 1)
+                m.DocumentosCobrarToolStripMenuItem.PerformClick()
+            Finally
+                VELTEVIK_Fecha = fecha
+                m.Dispose()
+            End Try
+        End Using
+        ' The company's legal name as stored (Empresas may have changed the seed's).
+        Dim razon As String = Convert.ToString(Ejecuta("select RazonSocial from mempresas where Cliente = @c and Empresa = @e"))
+        Assert.NotEqual("", razon)
+        Assert.Contains("@RazonSocial = " & razon, folios)
+        Assert.Contains("Informe: /ReportesConstructor/" & VELTEVIK_Pais & "/Inf_DocumentosPorCobrar_Mirotor", cobrar)
+        Assert.Contains("Cuenta = 1101001", cobrar)
+    End Sub
+
     ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
     ' line with the document given. Answers the voucher's id.
     Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long) As String

@@ -83,6 +83,74 @@ Public Class DteTests
         End Using
     End Sub
 
+    ' A sales credit note (61), saved with its reference to the invoice it cancels (FormDTEVentaDocERefM), is
+    ' stamped: the document the service generated is a 61 carrying that reference.
+    <Fact>
+    Public Sub NotaDeCredito_ConSuReferenciaSeTimbra()
+        Iniciar()
+        Dim id As Long
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.ComboTipoDoc.SelectedValue = "61"
+                Assert.Equal("NCr.Vta.Elect.", f.ComboTipoDoc.Text)
+                f.TxtIdPer.Text = 1
+                f.TxtRut.Text = "77000000-9"
+                f.TxtNombre.Text = "Proveedor Demo"
+                f.txtgiro.Text = "Ferreteria"
+                f.txtdireccion.Text = "Calle 1"
+                f.txtcomuna.Text = "Temuco"
+                f.txtciudad.Text = "Temuco"
+                f.TxtNeto.Text = 1000
+                f.TxtIva.Text = 190
+                f.TxtTotal.Text = 1190
+                f.ButtonGrabar.PerformClick()
+                id = Val(f.TxtIdDTECabeza.Text)
+            End Using
+            Assert.NotEqual(0L, id)
+            Using c As New SqlConnection(VELTEVIK_Coneccion)
+                c.Open()
+                Dim cmd As New SqlCommand("INSERT INTO FE_DocDetalle (IdDTECabeza, VlrCodigo, indexe, NmbItem, QtyItem, unmditem, PrcItem, montoitem) VALUES (@Id, 'CEM01', 0, 'Cemento', 1, 'UN', 1000, 1000)", c)
+                cmd.Parameters.AddWithValue("@Id", id)
+                cmd.ExecuteNonQuery()
+            End Using
+            d.AlVer = Sub(w)
+                          Dim r = TryCast(w, FormDTEVentaDocERefM)
+                          If r Is Nothing Then Return
+                          r.ComboTpoDocRef.SelectedValue = "33"
+                          r.TxtFolioRef.Text = "4801"
+                          r.TxtRazonRef.Text = "Anula factura 4801"
+                          r.ButtonGrabar.PerformClick()
+                      End Sub
+            Dim folio As String
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TabControl1.SelectedTab = f.NotaCredito
+                f.btnnuevoref.PerformClick()
+            End Using
+            d.AlVer = Nothing
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.btn_dtetimbrar.PerformClick()
+                folio = f.TxtNroDoc.Text
+            End Using
+            Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
+            Dim emitido As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1", "emitidos", "T61F" & folio & ".xml")
+            Assert.True(IO.File.Exists(emitido), "no document " & emitido)
+            Dim xml As New XmlDocument
+            xml.Load(emitido)
+            Dim referencia As XmlElement = xml.DocumentElement("Documento")("Referencia")
+            Assert.Equal({"33", "4801", "1"}, {referencia("TpoDocRef").InnerText, referencia("FolioRef").InnerText, referencia("CodRef").InnerText})
+        End Using
+    End Sub
+
     ' Administración de Folios: a CAF of guides (52, folios 301 to 400) loaded there reaches the
     ' document service, which records its range: the screen lists it, refuses it the second time,
     ' and the type's next folio is the range's first.

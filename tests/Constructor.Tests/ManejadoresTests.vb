@@ -82,13 +82,4 @@ Public Class ManejadoresTests
         Assert.Contains("@Desde = " & CDate("01-01-2000").ToString(), informe)
     End Sub
 
-    ' What the report viewer shows: the text of its boxes.
-    Private Shared Function Textos(ByVal c As Control) As String
-        Dim r As String = If(TypeOf c Is TextBox, c.Text, "")
-        For Each x As Control In c.Controls
-            r &= Textos(x)
-        Next
-        Return r
-    End Function
-
 End Class

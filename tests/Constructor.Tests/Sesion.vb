@@ -25,6 +25,15 @@ Public Module Sesion
         Return p
     End Function
 
+    ''' <summary>What a report viewer shows: the text of its boxes.</summary>
+    Public Function Textos(ByVal c As Control) As String
+        Dim r As String = If(TypeOf c Is TextBox, c.Text, "")
+        For Each x As Control In c.Controls
+            r &= Textos(x)
+        Next
+        Return r
+    End Function
+
     ''' <summary>The rows of a grid, without the line for a new row.</summary>
     Public Function Filas(ByVal g As DataGridView) As List(Of DataGridViewRow)
         Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
