@@ -192,6 +192,75 @@ Public Class ContabilidadTests
         Assert.Equal("Aprobado", CStr(Ejecuta("select EstadoAprobado from contlibrocabeza where IdLibroCabeza = 9401")))
     End Sub
 
+    ' Libros Auxiliares > Boletas de Venta: a receipt range saved from Nuevo, of the first type its screen offers,
+    ' is listed as the list opens (its first type, the month) with its year, numbers and state Pendiente.
+    <Fact>
+    Public Sub BoletasDeVenta_RangoGrabadoSeLista()
+        Iniciar()
+        Using d As New Dialogos
+            Dim tipos As New List(Of String)
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormEContDocLibroVentas)
+                          If e Is Nothing Then Return
+                          tipos.AddRange(e.TxtTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                          e.TxtTipoDoc.SelectedIndex = 0
+                          e.TxtNroDesde.Text = "4401"
+                          e.TxtNroHasta.Text = "4450"
+                          e.TxtNeto.Text = "84034"
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Ventas"
+            Using b As New FormBContDocLibroVentas
+                b.Show()
+                b.ButtonNuevo.PerformClick()
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(b.ComboTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)), tipos)
+                Dim fila = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("NeroDesde").Value) = "4401")
+                Assert.Equal({"4450", "Pendiente", CStr(Year(VELTEVIK_Fecha))}, {"NeroHasta", "Estado", "Año"}.Select(Function(c) CStr(fila.Cells(c).Value)))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Informes: Impresion de Folios prints the company's legal name, and Documentos por Cobrar, with Parametros
+    ' Anuales' clients account set, opens its server report (the client's Admin_Reportes) for that account.
+    <Fact>
+    Public Sub Informes_FoliosYDocumentosPorCobrar()
+        Iniciar()
+        Dim fecha As Date = VELTEVIK_Fecha
+        Dim folios As String = "", cobrar As String = ""
+        ' Parametros Anuales of a year of its own: the session's year keeps none (RegistrosTests).
+        Ejecuta("INSERT INTO contparametros (Cliente, Empresa, Ano, CuentaClientes) VALUES (@c, @e, 2031, '1101001')")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is Reporting Then cobrar = Textos(w)
+                          Dim f = TryCast(w, FormInfContFolios)
+                          If f Is Nothing Then Return
+                          Using d2 As New Dialogos
+                              d2.AlVer = Sub(v) folios = Textos(v)
+                              f.ButtonImprimir.PerformClick()
+                          End Using
+                      End Sub
+            Dim m As New FormMenuPpal
+            Try
+                m.Show()
+                m.ImpresiónDeFoliosToolStripMenuItem.PerformClick()
+                VELTEVIK_Fecha = New Date(2031, 3, 1)
+                m.DocumentosCobrarToolStripMenuItem.PerformClick()
+            Finally
+                VELTEVIK_Fecha = fecha
+                m.Dispose()
+            End Try
+        End Using
+        ' The company's legal name as stored (Empresas may have changed the seed's).
+        Dim razon As String = Convert.ToString(Ejecuta("select RazonSocial from mempresas where Cliente = @c and Empresa = @e"))
+        Assert.NotEqual("", razon)
+        Assert.Contains("@RazonSocial = " & razon, folios)
+        Assert.Contains("Informe: /ReportesConstructor/" & VELTEVIK_Pais & "/Inf_DocumentosPorCobrar_Mirotor", cobrar)
+        Assert.Contains("Cuenta = 1101001", cobrar)
+    End Sub
+
     ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
     ' line with the document given. Answers the voucher's id.
     Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long) As String

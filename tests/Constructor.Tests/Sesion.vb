@@ -25,6 +25,15 @@ Public Module Sesion
         Return p
     End Function
 
+    ''' <summary>What a report viewer shows: the text of its boxes.</summary>
+    Public Function Textos(ByVal c As Control) As String
+        Dim r As String = If(TypeOf c Is TextBox, c.Text, "")
+        For Each x As Control In c.Controls
+            r &= Textos(x)
+        Next
+        Return r
+    End Function
+
     ''' <summary>The rows of a grid, without the line for a new row.</summary>
     Public Function Filas(ByVal g As DataGridView) As List(Of DataGridViewRow)
         Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
@@ -52,15 +61,15 @@ Public Module Sesion
         End Using
     End Function
 
-    ''' <summary>A sales note of the seeded client saved from Notas de Venta > Nuevo; its number.</summary>
-    Public Function NuevaNotaVenta() As String
+    ''' <summary>A sales note of the seeded client (or the one given) saved from Notas de Venta > Nuevo; its number.</summary>
+    Public Function NuevaNotaVenta(Optional ByVal idPer As String = "1") As String
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = ""
         VELTEVIK_LlaveActual3 = ""
         Using n As New FormVNotaVentaE
             n.Show()
-            n.TxtIdPer.Text = "1"
+            n.TxtIdPer.Text = idPer
             n.TxtRut.Text = "76.123.456-7"
             n.TxtFormaPago.Text = "Contado"
             n.TxtMoneda.Text = "Peso"
