@@ -151,7 +151,7 @@ Partial Public Class FormVentaDocE
             ' earlier for the default currency.
             TxtMoneda.Text = "Peso"
             TxtUbicDocto.Text = "Oficina"
-            TxtNroDoc.Text = Propone_correlativo(ComboTipoDoc.SelectedValue)
+            TxtNroDoc.Text = Propone_correlativo(ComboTipoDoc.Text)
         End If
 
         ' contador is 0 while the defaults are being filled and becomes 1 only after every field

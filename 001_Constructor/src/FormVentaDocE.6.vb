@@ -252,7 +252,7 @@ Partial Public Class FormVentaDocE
         If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
             TxtEstadoAprobado.Text = aEstadoAprobado(0)
             ButtonAprobado.Enabled = False
-            Borra_Aprobadores(ComboTipoDoc.SelectedValue, Val(TxtIdCabeza.Text))
+            Borra_Aprobadores(ComboTipoDoc.Text, Val(TxtIdCabeza.Text))
         End If
         ' Grabar catches and shows its own exceptions, so a failed save does not stop the steps
         ' below. They then run with the TxtIdCabeza value from before the save.

@@ -103,7 +103,7 @@ Partial Public Class FormVentaDocE
             ' the save comes before the note.
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
-                Grabar(ComboTipoDoc.SelectedValue)
+                Grabar(ComboTipoDoc.Text)
                 Graba_Notas("Doc.venta", Val(TxtIdCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". " & ComboTipoDoc.Text & " Nº" & TxtNroDoc.Text & " Sucursal:" & TxtObra.Text)
             End If
         End If
@@ -272,7 +272,7 @@ Partial Public Class FormVentaDocE
                 ' When no cancelling document is found, state 2 goes back to state 1 and is saved.
                 If TxtEstadoDoc.Text = aEstadoDoc(2) Then
                     TxtEstadoDoc.Text = aEstadoDoc(1)
-                    Grabar(ComboTipoDoc.SelectedValue)
+                    Grabar(ComboTipoDoc.Text)
                 End If
             End If
             miComando.Close()
@@ -306,7 +306,7 @@ Partial Public Class FormVentaDocE
             Else
                 xIva = Lee_Opciones("IVA")
             End If
-            If InStr(ComboTipoDoc.SelectedValue, "Exent") = 0 Then
+            If InStr(ComboTipoDoc.Text, "Exent") = 0 Then
                 ' This takes the VAT out of a gross total. With Total 119000 and a rate of 19,
                 ' 119000 / 1.19 = 100000, so VAT is 19000. Types whose value contains "Exent" keep
                 ' the VAT already entered; under Option Compare Text this match ignores case.
@@ -405,11 +405,11 @@ Partial Public Class FormVentaDocE
         Inicia_campos2()
         Activa_Campos(11)
         ' When contador is 0 the type comes from wtdoc; otherwise it comes from the combo's
-        ' selected value.
+        ' text.
         If contador = 0 Then
             TxtNroDoc.Text = Propone_correlativo(wtdoc)
         Else
-            TxtNroDoc.Text = Propone_correlativo(ComboTipoDoc.SelectedValue)
+            TxtNroDoc.Text = Propone_correlativo(ComboTipoDoc.Text)
         End If
     End Sub
 
