@@ -5,7 +5,7 @@ Imports Constructor
 ' Cálculo (DSB, DBO and DLQ = DSB + DBO * 2), a grid of DSB and DBO (Vista Ingreso Variables), two
 ' persons with a branch and their employee files in result centre CRD, and the month's values typed
 ' in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with Revisión
-' Cálculo, and the payment list with its bank file.
+' Cálculo, the payment list with its bank file, and a preficha listed.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -233,6 +233,35 @@ Public Class RemuneracionesTests
             Assert.Contains("0000001150000", lineas(0))
             Assert.Contains("JUAN PEREZ SOTO", lineas(2))
             Assert.Contains("0000000700000", lineas(2))
+        End Using
+    End Sub
+
+    ' Preficha, opened as the menu opens it (the session's month and centre locked): a preficha saved
+    ' from its Nuevo holds no centre nor period, and is listed.
+    <Fact>
+    Public Sub Preficha_GrabadaSeLista()
+        Preparar()
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim e = TryCast(f, FormERemPreFicha)
+                          If e Is Nothing Then Return
+                          e.TxtRut.Text = "16.333.444-5"
+                          GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(e.TxtRut, New Object() {EventArgs.Empty})
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Bloquea_Mes"
+            VELTEVIK_LlaveActual2 = ""
+            VELTEVIK_LlaveActual3 = ""
+            VELTEVIK_LlaveActual4 = "Bloquea_CentroResultado"
+            Using b As New FormBRemPreFicha
+                b.Show()
+                b.ButtonNuevo.PerformClick()
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(Centro, b.TxtCResultado.Text)
+                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16.333.444-5")
+                Assert.Equal("Abarca", CStr(fila.Cells("Apellido1").Value))
+            End Using
         End Using
     End Sub
 
