@@ -1,10 +1,11 @@
-' Stand-in for SQL Server (the payroll rules): the `formula`, `valoresmes`, `calcula` and `nomina`
+' Stand-in for SQL Server (the payroll rules): the `formula`, `valoresmes`, `calcula`, `cuotas` and `nomina`
 ' forms of a regla line. A variable of Modelo de Cálculo > Variables (RemVaraibles, per month) carries
 ' its formula over other variables' aliases (DetFormula) and the aliases it names (CamposFormula); the
 ' month's values of each employee file (RemFicha) are RemVariablesValor rows by IdFicha and NAlias
 ' (Ingreso Valores del Mes); Proceso Cálculo works the formulas out per file and keeps each value and
 ' the file's liquidación (RemLiquidacion); the payment list and the bank file read the month's value of
-' the variable the user picks (the net pay) per file, with its bank.
+' the variable the user picks (the net pay) per file, with its bank; Cargar Préstamos puts the month's
+' instalment of each loan under its variable (`cuotas`).
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -90,11 +91,7 @@ Partial Public Class Interprete
         Dim cliente As Object = dato("Cliente"), empresa As Object = dato("Empresa")
         Dim ano As Object = dato("Ano"), mes As Object = dato("Mes")
         Dim variables = VariablesDelMes(cliente, empresa, ano, mes)
-        Dim valoresT As Tabla = Almacen.ObtenTabla(BaseDatos, "RemVariablesValor")
         Dim liquidacion As Tabla = Almacen.ObtenTabla(BaseDatos, "RemLiquidacion")
-        For Each n In {"IdFicha", "Ano", "Mes", "Valor", "NAlias", "CodVar", "Cliente", "Empresa"}
-            valoresT.AgregaColumna(n, If(n = "IdFicha", "bigint", If(n = "Ano" OrElse n = "Mes", "int", If(n = "Valor", "money", "nvarchar"))))
-        Next
         liquidacion.AgregaColumna("IdFicha", "bigint")
         Dim config = Almacen.ObtenTabla(BaseDatos, "RemConfigLiquidacion").Filas.Where(Function(x) Valores.Iguales(Campo(x, "Cliente"), cliente, "nvarchar") AndAlso
             Valores.Iguales(Campo(x, "Empresa"), empresa, "nvarchar") AndAlso Valores.Iguales(Campo(x, "Ano"), ano, "int") AndAlso Valores.Iguales(Campo(x, "Mes"), mes, "int")).
@@ -110,20 +107,7 @@ Partial Public Class Interprete
             Dim resultado = ResuelveFicha(variables, ValoresDeFicha(f, ano, mes), constantes)
             For Each v In variables.Where(Function(x) Convert.ToString(Campo(x, "DetFormula")).Trim() <> "")
                 Dim nAlias As String = Convert.ToString(Campo(v, "NAlias")).Trim()
-                Dim guardado = valoresT.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "IdFicha"), Campo(f, "IdFicha"), "bigint") AndAlso
-                    Valores.Iguales(Campo(x, "NAlias"), nAlias, "nvarchar") AndAlso Valores.Iguales(Campo(x, "Ano"), ano, "int") AndAlso Valores.Iguales(Campo(x, "Mes"), mes, "int"))
-                If guardado Is Nothing Then
-                    guardado = valoresT.NuevaFila()
-                    valoresT.Filas.Add(guardado)
-                End If
-                guardado("IdFicha") = Valores.Convierte(Campo(f, "IdFicha"), "bigint")
-                guardado("NAlias") = nAlias
-                guardado("Ano") = Valores.Convierte(ano, "int")
-                guardado("Mes") = Valores.Convierte(mes, "int")
-                guardado("CodVar") = Campo(v, "CodVar")
-                guardado("Cliente") = Campo(f, "Cliente")
-                guardado("Empresa") = Campo(f, "Empresa")
-                guardado("Valor") = Valores.Convierte(resultado(nAlias), valoresT.TipoDe("Valor"))
+                GuardaValor(f, nAlias, Campo(v, "CodVar"), ano, mes, resultado(nAlias))
             Next
             liquidacion.Filas.RemoveAll(Function(x) Valores.Iguales(Campo(x, "IdFicha"), Campo(f, "IdFicha"), "bigint") AndAlso
                 Valores.Iguales(Campo(x, "Ano"), ano, "int") AndAlso Valores.Iguales(Campo(x, "Mes"), mes, "int"))
@@ -150,6 +134,59 @@ Partial Public Class Interprete
             Next
         Next
         resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec, .Cuenta = fichas.Count})
+    End Sub
+
+    ' The file's value of the month of a variable (RemVariablesValor by IdFicha, alias and month, with
+    ' the variable's CodVar and the file's company), as Ingreso Valores del Mes saves it.
+    Private Sub GuardaValor(ByVal f As Dictionary(Of String, Object), ByVal nAlias As String, ByVal codVar As Object, ByVal ano As Object, ByVal mes As Object, ByVal valor As Decimal)
+        Dim valoresT As Tabla = Almacen.ObtenTabla(BaseDatos, "RemVariablesValor")
+        For Each n In {"IdFicha", "Ano", "Mes", "Valor", "NAlias", "CodVar", "Cliente", "Empresa"}
+            valoresT.AgregaColumna(n, If(n = "IdFicha", "bigint", If(n = "Ano" OrElse n = "Mes", "int", If(n = "Valor", "money", "nvarchar"))))
+        Next
+        Dim guardado = valoresT.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "IdFicha"), Campo(f, "IdFicha"), "bigint") AndAlso
+            Valores.Iguales(Campo(x, "NAlias"), nAlias, "nvarchar") AndAlso Valores.Iguales(Campo(x, "Ano"), ano, "int") AndAlso Valores.Iguales(Campo(x, "Mes"), mes, "int"))
+        If guardado Is Nothing Then
+            guardado = valoresT.NuevaFila()
+            valoresT.Filas.Add(guardado)
+        End If
+        guardado("IdFicha") = Valores.Convierte(Campo(f, "IdFicha"), "bigint")
+        guardado("NAlias") = nAlias
+        guardado("Ano") = Valores.Convierte(ano, "int")
+        guardado("Mes") = Valores.Convierte(mes, "int")
+        guardado("CodVar") = codVar
+        guardado("Cliente") = Campo(f, "Cliente")
+        guardado("Empresa") = Campo(f, "Empresa")
+        guardado("Valor") = Valores.Convierte(valor, valoresT.TipoDe("Valor"))
+    End Sub
+
+    ' cuotas <Loans>: TORVEREX_remPrestamos_CargarCuota @Cliente, @Empresa, @mes, @ano (Ingreso Valores del
+    ' Mes > Cargar Préstamos). A loan of the company (RemPrestamos, saved by the file's Préstamos: its
+    ' NFicha and centre, first month Mes/Ano, NCuota instalments, MontoTotal and the variable CODVAR) that
+    ' covers the month gives MontoTotal / NCuota as the month's value of its variable (by the variable's
+    ' alias, else its code) for the file of that number and centre in the month; the loans of one file
+    ' and variable add up, and the value is set, so loading twice loads the same.
+    Private Sub CargaCuotas(ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim dato = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim cliente As Object = dato("Cliente"), empresa As Object = dato("Empresa")
+        Dim ano As Object = dato("Ano"), mes As Object = dato("Mes")
+        Dim actual As Decimal = ANumero(ano) * 12D + ANumero(mes)
+        Dim variables = VariablesDelMes(cliente, empresa, ano, mes)
+        Dim cuotas As New Dictionary(Of Tuple(Of Object, String), Decimal)
+        Dim fichaDe As New Dictionary(Of Object, Dictionary(Of String, Object))
+        For Each p In t.Filas.Where(Function(x) Valores.Iguales(Campo(x, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(x, "Empresa"), empresa, "nvarchar"))
+            Dim n As Decimal = ANumero(Campo(p, "NCuota")), cuota As Decimal = actual - (ANumero(Campo(p, "Ano")) * 12D + ANumero(Campo(p, "Mes")))
+            If n <= 0D OrElse cuota < 0D OrElse cuota >= n Then Continue For
+            Dim f = FichasDelMes(cliente, empresa, ano, mes, Campo(p, "CResultado"), 0).FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "NFicha"), Campo(p, "NFicha"), "nvarchar"))
+            If f Is Nothing Then Continue For
+            fichaDe(Campo(f, "IdFicha")) = f
+            Dim k = Tuple.Create(Campo(f, "IdFicha"), Convert.ToString(Campo(p, "CodVar")).Trim())
+            cuotas(k) = If(cuotas.ContainsKey(k), cuotas(k), 0D) + ANumero(Campo(p, "MontoTotal")) / n
+        Next
+        For Each c In cuotas
+            Dim v = variables.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "CodVar"), c.Key.Item2, "nvarchar"))
+            GuardaValor(fichaDe(c.Key.Item1), If(v Is Nothing, c.Key.Item2, Convert.ToString(Campo(v, "NAlias")).Trim()), c.Key.Item2, ano, mes, c.Value)
+        Next
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec, .Cuenta = cuotas.Count})
     End Sub
 
     ' nomina <Files> [archivo]: the month's payment list (Rpt_Informe_RemNominaBBVA_NomBanco @Cliente, @Empresa,

@@ -333,6 +333,7 @@ Partial Public Class Interprete
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
             Case "valoresmes" : ValoresMes(nombre, args, resp)
             Case "calcula" : Calcula(args, resp)
+            Case "cuotas" : CargaCuotas(t, args, resp)
             Case "nomina" : Nomina(nombre, cabeza, args, resp)
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)

@@ -2,10 +2,11 @@ Imports System.Reflection
 Imports Constructor
 
 ' Remuneraciones on records made through its screens: the month's period, variables of Modelo de
-' Cálculo (DSB, DBO and DLQ = DSB + DBO * 2), a grid of DSB and DBO (Vista Ingreso Variables), two
-' persons with a branch and their employee files in result centre CRD, and the month's values typed
-' in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with Revisión
-' Cálculo, the payment list with its bank file, and a preficha listed.
+' Cálculo (DSB, DBO, DLQ = DSB + DBO * 2 and the loans' DPR), a grid of DSB, DBO and DPR (Vista Ingreso
+' Variables), two persons with a branch and their employee files in result centre CRD, and the month's
+' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
+' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month and a
+' preficha listed.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -53,7 +54,7 @@ Public Class RemuneracionesTests
                 ' The grid's rows, entered in its table. Mono's grid shows a row added to its table once
                 ' the next one is added, so a last blank row brings the formula's in and is not saved.
                 Dim tabla = CType(CType(v.DGVBuscar.DataSource, BindingSource).DataSource, DataTable)
-                For Each x In {({"DSB", "Sueldo base", ""}), ({"DBO", "Bono", ""}), ({"DLQ", "Liquido", "DSB + DBO * 2"}), ({"", "", ""})}
+                For Each x In {({"DSB", "Sueldo base", ""}), ({"DBO", "Bono", ""}), ({"DLQ", "Liquido", "DSB + DBO * 2"}), ({"DPR", "Prestamo", ""}), ({"", "", ""})}
                     Dim r As DataRow = tabla.NewRow()
                     r("CodVar") = x(0) : r("Nombre") = x(1) : r("NAlias") = x(0) : r("Formula") = x(2)
                     tabla.Rows.Add(r)
@@ -77,7 +78,7 @@ Public Class RemuneracionesTests
             VELTEVIK_LlaveActual3 = mes
             Using c As New FormERemVariablesConfig
                 c.Show()
-                For Each codigo In {"DSB", "DBO"}
+                For Each codigo In {"DSB", "DBO", "DPR"}
                     d.AlVer = Sub(f)
                                   Dim b = TryCast(f, FormBRemVariables)
                                   If b Is Nothing Then Return
@@ -233,6 +234,47 @@ Public Class RemuneracionesTests
             Assert.Contains("0000001150000", lineas(0))
             Assert.Contains("JUAN PEREZ SOTO", lineas(2))
             Assert.Contains("0000000700000", lineas(2))
+        End Using
+    End Sub
+
+    ' Cargar Préstamos: file 2's loans saved in its Préstamos, 600.000 in 6 instalments from the month
+    ' before and 600.000 in 6 ended the month before; the month's instalment of the first, 100.000, is
+    ' its DPR in Ingreso Valores del Mes.
+    <Fact>
+    Public Sub CargarPrestamos_PoneLaCuotaDelMesEnSuVariable()
+        Preparar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '2' AND Ano = " & ano & " AND Mes = " & mes)
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TabControlFicha.SelectedTab = f.TabPage14
+                For Each x In {({"4411", -1}), ({"4412", -6})}
+                    Dim inicio As Date = DateAdd(DateInterval.Month, CInt(x(1)), VELTEVIK_Fecha)
+                    f.ButtonPrestamoNuevo.PerformClick()
+                    f.TxtDetalle.Text = "Prestamo " & CStr(x(0))
+                    f.TxtCodVar.Text = "DPR"
+                    f.TxtNCuota.Text = "6"
+                    f.TxtMontoTotal.Text = "600000"
+                    f.Combo1mes.Text = CStr(Month(inicio))
+                    f.Combo1ano.Text = CStr(Year(inicio))
+                    f.ButtonGrabarPrestamo.PerformClick()
+                Next
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = grilla
+            VELTEVIK_LlaveActual2 = ano
+            VELTEVIK_LlaveActual3 = mes
+            Using v As New FormEVariablesValor
+                v.Show()
+                v.ButtonCargarPrestamos.PerformClick()
+                Dim lista = Sesion.Filas(v.DGVBuscar)
+                Assert.Equal(100000D, CDec(lista.Single(Function(r) CStr(r.Cells("Nficha").Value) = "2").Cells("DPR").Value))
+                Assert.Equal(0D, CDec(lista.Single(Function(r) CStr(r.Cells("Nficha").Value) = "1").Cells("DPR").Value))
+            End Using
+            Assert.Equal("MessageBoxForm: Proceso terminado", d.Vistos.Last())
         End Using
     End Sub
 
