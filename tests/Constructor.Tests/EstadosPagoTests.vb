@@ -2,11 +2,12 @@ Imports Constructor
 
 ' Estados de Pago: the contract types are those of the formats Configura Contrato uploads, and a new
 ' payment contract, with the contractor picked for it, is saved under the company and listed by
-' Administracion EP.
+' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
+' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent).
 Public Class EstadosPagoTests
 
     <Fact>
-    Public Sub Contrato_TomaElTipoDelFormatoYSeLista()
+    Public Sub Contrato_TomaElTipoDelFormatoSeListaYSeEnvia()
         Iniciar()
         Dim plantilla As String = IO.Path.Combine(IO.Path.GetTempPath(), "SubcontratoG.docx")
         IO.File.WriteAllText(plantilla, "plantilla")
@@ -60,6 +61,15 @@ Public Class EstadosPagoTests
                 Assert.Equal("Proveedor Demo", CStr(fila.Cells("Nombre").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+
+            ' Adm. EP > Asignación > Enviar.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using a As New FormEEPAsignacion
+                a.Show()
+                a.ButtonEnviar.PerformClick()
+            End Using
+            Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
         End Using
     End Sub
 
