@@ -14,7 +14,8 @@
 '   suma <Header> <Lines> <Key>[=<LineKey>][,<Key>...]: Col = term [+|- term]..., ...
 '                                       sets the columns of the selected header rows, in order, from
 '                                       its lines (those with the header's Keys); a term is sum(Col) of
-'                                       the lines, iva(Col): Col by the company's IVA (opciones) / 100
+'                                       the lines (sum(Other.Col): of another table's lines, by the same
+'                                       Keys), iva(Col): Col by the company's IVA (opciones) / 100
 '                                       to the unit, a header column, or a number
 '   estado <Table> [crea]: Col = value, ...
 '                                       sets the columns of the rows the other arguments select (crea:
@@ -121,10 +122,10 @@ Partial Public Class Interprete
                 Dim filas = Selecciona(t, args, Nothing)
                 For Each f In filas
                     Dim claves = cabeza(3).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
-                    Dim propias = lineas.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lineas.TipoDe(c(1))))).ToList()
+                    Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
                     For Each x In cambios
                         t.AgregaColumna(x(0), "money")
-                        f(x(0)) = Valores.Convierte(Expresion(x(1), f, propias), t.TipoDe(x(0)))
+                        f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
                     Next
                 Next
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
@@ -458,8 +459,10 @@ Partial Public Class Interprete
         Next
     End Sub
 
-    ' term [+|- term]...: sum(Col) of the lines, iva(Col), a column of the row, a number.
-    Private Function Expresion(ByVal texto As String, ByVal fila As Dictionary(Of String, Object), ByVal lineas As List(Of Dictionary(Of String, Object))) As Decimal
+    ' term [+|- term]...: sum(Col) of the lines (sum(Table.Col): of that table's lines, which otras
+    ' gives), iva(Col), a column of the row, a number.
+    Private Function Expresion(ByVal texto As String, ByVal fila As Dictionary(Of String, Object), ByVal lineas As List(Of Dictionary(Of String, Object)),
+                               Optional ByVal otras As Func(Of String, List(Of Dictionary(Of String, Object))) = Nothing) As Decimal
         Dim total As Decimal = 0D
         Dim signo As Decimal = 1D
         For Each parte In System.Text.RegularExpressions.Regex.Split(texto, "([+-])")
@@ -470,7 +473,9 @@ Partial Public Class Interprete
             Dim v As Decimal
             If w.StartsWith("sum(", StringComparison.OrdinalIgnoreCase) Then
                 Dim col As String = w.Substring(4).TrimEnd(")"c).Trim()
-                v = lineas.Sum(Function(l) ANumero(Campo(l, col)))
+                Dim de = If(col.Contains("."c) AndAlso otras IsNot Nothing, otras(col.Split("."c)(0)), lineas)
+                col = col.Split("."c).Last()
+                v = de.Sum(Function(l) ANumero(Campo(l, col)))
             ElseIf w.StartsWith("iva(", StringComparison.OrdinalIgnoreCase) Then
                 v = Decimal.Round(ANumero(Campo(fila, w.Substring(4).TrimEnd(")"c).Trim())) * PorcentajeIva(fila) / 100D, 0, MidpointRounding.AwayFromZero)
             ElseIf Not Decimal.TryParse(w, NumberStyles.Float, CultureInfo.InvariantCulture, v) Then

@@ -1,8 +1,29 @@
 Imports Constructor
 
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
-' and the same ficha is refused a second time that day.
+' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines'.
 Public Class TratosTests
+
+    ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
+    ' side's quantity and total and their difference, and Enviar refuses it.
+    <Fact>
+    Public Sub Trato_SumaUbicacionesYTraterosYNoEnviaSiDifieren()
+        Iniciar()
+        Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, NroTratoObra, Estado, EstadoAprobado, Modo, Factor, Precio, TotalLlss) VALUES (4601, @c, @e, @o, 4601, 'Ingresado', 'No Enviado', 'SP', 1, 1500, 0)")
+        Ejecuta("INSERT INTO tratodetalle (IdTDetalle, idtcabeza, Ubicacion, Cantidad, Precio, Total, Factor) VALUES (4602, 4601, 'U4602', 10, 1500, 15000, 1)")
+        Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4603, 4601, 1, '77000000-9', 20, 1400, 28000, 1)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 4601
+            Using t As New FormETrato
+                t.Show()
+                Assert.Equal({10D, 20D, -10D, 15000D, 28000D}, {t.TxtSumaCantDet, t.TxtSumaCantDetPer, t.TxtSaldoCant, t.TxtTotalUbic, t.TxtTotalPer}.Select(Function(x) CDec(x.Text)).ToArray())
+                Assert.Equal("ERROR. Totales no son iguales.", t.LblAvisoSaldo.Text)
+                t.ButtonEnviar.PerformClick()
+            End Using
+            Assert.Equal("MessageBoxForm: Cantidad de ubicaciones y de trateros no son iguales. No se puede enviar.", d.Vistos.Last())
+        End Using
+    End Sub
 
     <Fact>
     Public Sub Cuadrilla_ListaAlTrabajadorYNoRepiteLaFicha()
