@@ -17,6 +17,17 @@
 '   saldomaq maqcontratotarifas
 '                     Saldo: the machine's tariffs' quantity less their consumption (as
 '                     maqcontratotarifas_Sumar), less the machine's other consumptions and @Cantidad
+'   liquida MaqConsumocab
+'                     TORVEREX_MaqConsumoCab_Calcula (FormEMaqLiquidacion): the machine's consumptions dated
+'                     @Desde to @Hasta that no other liquidation (still saved) holds: Cantidad (their
+'                     quantities), PUnitarios (their amounts, Cantidad by PUnitarios, over Cantidad), minimo
+'                     (their Minimo) and CanHorometro (their hour-meter hours, NSale less NEntra); with @IdMLiq
+'                     they then belong to that liquidation (IdMLiq), and those it held outside the dates no
+'                     longer do
+'   horometro MaqConsumocab
+'                     TORVEREX_maqconsumocab_Nuevo (a new consumption): NBitacora, one more than the machine's
+'                     largest logbook number, and NEntra, the exit reading (NSale) of its last consumption
+'                     dated up to @Fecha; nothing is saved
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -40,6 +51,10 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(VerificaLinea(args))
             Case "saldomaq"
                 resp.Conjuntos.Add(SaldoMaquina(args))
+            Case "liquida"
+                resp.Conjuntos.Add(LiquidaMaquina(args))
+            Case "horometro"
+                resp.Conjuntos.Add(Horometro(args))
             Case Else
                 Return False
         End Select
@@ -264,12 +279,71 @@ Partial Public Class Interprete
         If maq Is Nothing OrElse Valores.Vacio("Id", maq.Valor) Then Return c
         Dim deLaMaquina = Function(f As Dictionary(Of String, Object)) Valores.Iguales(Campo(f, "IdMaq"), maq.Valor, "bigint")
         Dim tarifas = Almacen.ObtenTabla(BaseDatos, "maqcontratotarifas").Filas.Where(deLaMaquina).ToList()
-        ' One row a consumption (its last save), this one aside.
-        Dim consumos = Almacen.ObtenTabla(BaseDatos, "MaqConsumocab").Filas.Where(deLaMaquina).
-            Where(Function(f) propio Is Nothing OrElse Valores.Vacio("Id", propio.Valor) OrElse Not Valores.Iguales(Campo(f, "IdMConsumoCab"), propio.Valor, "bigint")).
-            GroupBy(Function(f) Convert.ToString(Campo(f, "IdMConsumoCab"), CultureInfo.InvariantCulture)).Select(Function(g) g.Last())
+        ' This one aside.
+        Dim consumos = ConsumosDe(maq).
+            Where(Function(f) propio Is Nothing OrElse Valores.Vacio("Id", propio.Valor) OrElse Not Valores.Iguales(Campo(f, "IdMConsumoCab"), propio.Valor, "bigint"))
         c.Filas.Add(New Object() {tarifas.Sum(Function(f) ANumero(Campo(f, "CantidadOC")) - ANumero(Campo(f, "CantConsumo"))) -
                                   consumos.Sum(Function(f) ANumero(Campo(f, "Cantidad"))) - If(cantidad Is Nothing, 0D, ANumero(cantidad.Valor))})
         Return c
     End Function
+
+    ' The consumptions of the machine an argument names, one row a consumption (its last save).
+    Private Function ConsumosDe(ByVal maq As Argumento) As List(Of Dictionary(Of String, Object))
+        If maq Is Nothing OrElse Valores.Vacio("Id", maq.Valor) Then Return New List(Of Dictionary(Of String, Object))
+        Return Almacen.ObtenTabla(BaseDatos, "MaqConsumocab").Filas.Where(Function(f) Valores.Iguales(Campo(f, "IdMaq"), maq.Valor, "bigint")).
+            GroupBy(Function(f) Convert.ToString(Campo(f, "IdMConsumoCab"), CultureInfo.InvariantCulture)).Select(Function(g) g.Last()).ToList()
+    End Function
+
+    ' The date of a value (a row's column or an argument's), Nothing where there is none.
+    Private Function DiaDe(ByVal v As Object) As Date?
+        Dim d As Object = Valores.Convierte(v, "datetime")
+        Return If(d Is Nothing, CType(Nothing, Date?), CDate(d).Date)
+    End Function
+
+    ' TORVEREX_MaqConsumoCab_Calcula @IdMaq, @Desde, @Hasta, @IdMLiq: what the liquidation pays, from the
+    ' machine's consumptions of those dates that are free or already its own, which then are its own.
+    Private Function LiquidaMaquina(ByVal args As List(Of Argumento)) As Conjunto
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        For Each n In {"Cantidad", "PUnitarios", "minimo", "CanHorometro"}
+            c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = "decimal"})
+        Next
+        Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim desde = DiaDe(valor("Desde")), hasta = DiaDe(valor("Hasta")), liq As Object = valor("IdMLiq")
+        Dim propia = Function(f As Dictionary(Of String, Object)) Not Valores.Vacio("Id", liq) AndAlso Valores.Iguales(Campo(f, "IdMLiq"), liq, "bigint")
+        Dim consumos = ConsumosDe(Arg(args, "IdMaq"))
+        ' Free: held by no liquidation, or by one deleted since.
+        Dim liquidaciones = Almacen.ObtenTabla(BaseDatos, "MaqLiquidacion").Filas
+        Dim libre = Function(f As Dictionary(Of String, Object)) Valores.Vacio("Id", Campo(f, "IdMLiq")) OrElse Not liquidaciones.Any(Function(x) Valores.Iguales(Campo(x, "IdMLiq"), Campo(f, "IdMLiq"), "bigint"))
+        Dim elegidos = consumos.Where(Function(f)
+                                          Dim dia = DiaDe(Campo(f, "Fecha"))
+                                          Return (libre(f) OrElse propia(f)) AndAlso dia.HasValue AndAlso
+                                              (Not desde.HasValue OrElse dia.Value >= desde.Value) AndAlso (Not hasta.HasValue OrElse dia.Value <= hasta.Value)
+                                      End Function).ToList()
+        If Not Valores.Vacio("Id", liq) Then
+            Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, "MaqConsumocab")
+            For Each f In consumos
+                If propia(f) OrElse elegidos.Contains(f) Then f("IdMLiq") = Valores.Convierte(If(elegidos.Contains(f), liq, 0), t.TipoDe("IdMLiq"))
+            Next
+        End If
+        Dim cantidad As Decimal = elegidos.Sum(Function(f) ANumero(Campo(f, "Cantidad")))
+        Dim monto As Decimal = elegidos.Sum(Function(f) ANumero(Campo(f, "Cantidad")) * ANumero(Campo(f, "PUnitarios")))
+        c.Filas.Add(New Object() {cantidad, If(cantidad = 0D, 0D, monto / cantidad), elegidos.Sum(Function(f) ANumero(Campo(f, "Minimo"))),
+                                  elegidos.Sum(Function(f) ANumero(Campo(f, "NSale")) - ANumero(Campo(f, "NEntra")))})
+        Return c
+    End Function
+
+    ' TORVEREX_maqconsumocab_Nuevo @IdMaq, @Fecha: the next logbook number of the machine and the reading
+    ' its last consumption up to that date left on the hour meter.
+    Private Function Horometro(ByVal args As List(Of Argumento)) As Conjunto
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {
+            New Columna With {.Nombre = "NBitacora", .Tipo = "decimal"}, New Columna With {.Nombre = "NEntra", .Tipo = "decimal"}}}
+        Dim consumos = ConsumosDe(Arg(args, "IdMaq"))
+        Dim fecha = DiaDe(If(Arg(args, "Fecha") Is Nothing, Nothing, Arg(args, "Fecha").Valor))
+        Dim ultimo = consumos.Where(Function(f) DiaDe(Campo(f, "Fecha")).HasValue AndAlso (Not fecha.HasValue OrElse DiaDe(Campo(f, "Fecha")).Value <= fecha.Value)).
+            OrderBy(Function(f) DiaDe(Campo(f, "Fecha")).Value).ThenBy(Function(f) ANumero(Campo(f, "NBitacora"))).ThenBy(Function(f) ANumero(Campo(f, "IdMConsumoCab"))).LastOrDefault()
+        c.Filas.Add(New Object() {If(consumos.Count = 0, 0D, consumos.Max(Function(f) ANumero(Campo(f, "NBitacora")))) + 1D,
+                                  If(ultimo Is Nothing, 0D, ANumero(Campo(ultimo, "NSale")))})
+        Return c
+    End Function
 End Class
+

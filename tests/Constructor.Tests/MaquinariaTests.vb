@@ -130,6 +130,89 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
+    ' A new consumption (FormEMaqConsumo > Nuevo) takes the machine's next logbook number and starts the
+    ' hour meter where its last consumption left it (40 after one from 0 to 40); opening one saves nothing.
+    <Fact>
+    Public Sub Consumo_NuevoSigueLaBitacoraYElHorometro()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 4601, 4601, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (4601, 4601, 'E4601', 'HR', 1, 100, 25000, 25000, 0, 2500000, '')")
+        Using d As New Dialogos
+            Dim maq As Long = Maquina(d, 4601)
+            Dim vistos As New List(Of String)
+            For Each sale In {"40", "55"}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = maq
+                VELTEVIK_LlaveActual2 = ""
+                VELTEVIK_LlaveActual3 = 0
+                Using c As New FormEMaqConsumo
+                    c.Show()
+                    vistos.Add(c.TxtNBitacora.Text & " " & CDbl(c.TxtNEntra.Text))
+                    c.TxtNSale.Text = sale
+                    c.TxtCantidad.Text = CStr(CDbl(sale) - CDbl(c.TxtNEntra.Text))
+                    c.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"1 0", "2 40"}, vistos.ToArray())
+            Assert.Equal(2, CInt(Ejecuta("SELECT count(*) FROM MaqConsumocab WHERE IdMaq = " & maq)))
+        End Using
+    End Sub
+
+    ' A liquidation (FormEMaqLiquidacion) pays the machine's consumptions of its dates: 70 hours at 25.000
+    ' today, not 10 more five days later; saved again, they are its own, listed in it and no other
+    ' liquidation of the same dates pays them.
+    <Fact>
+    Public Sub Liquidacion_PagaLosConsumosDeSusFechas()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 4602, 4602, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (4602, 4602, 'E4602', 'HR', 1, 100, 25000, 25000, 0, 2500000, '')")
+        Using d As New Dialogos
+            Dim maq As Long = Maquina(d, 4602)
+            For Each consumo In {New Object() {0, "70"}, New Object() {5, "10"}}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = maq
+                VELTEVIK_LlaveActual2 = ""
+                VELTEVIK_LlaveActual3 = 0
+                Using c As New FormEMaqConsumo
+                    c.Show()
+                    c.DTPFecha.Value = VELTEVIK_Fecha.AddDays(CInt(consumo(0)))
+                    c.TxtCantidad.Text = CStr(consumo(1))
+                    c.TxtTotal.Text = CStr(CDbl(consumo(1)) * CDbl(c.txtPUnitarios.Text))
+                    c.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim liquidacion = Function(id As Long, accion As Action(Of FormEMaqLiquidacion)) As Long
+                                  VELTEVIK_AccionActual = If(id = 0, "Nuevo", "Editar")
+                                  VELTEVIK_LlaveActual = maq
+                                  VELTEVIK_LlaveActual2 = ""
+                                  VELTEVIK_LlaveActual3 = id
+                                  VELTEVIK_LlaveActual4 = VELTEVIK_Obra
+                                  Using l As New FormEMaqLiquidacion
+                                      l.Show()
+                                      accion(l)
+                                      Return CLng(l.TxtIdMLiq.Text)
+                                  End Using
+                              End Function
+            Dim pagado = Function(l As FormEMaqLiquidacion) CDbl(l.TxtCantAPagar.Text) & " " & CDbl(l.txtPUnitarios.Text) & " " & CDbl(l.txtNeto.Text)
+            Dim idLiq = liquidacion(0, Sub(l)
+                                           l.ButtonGrabar.PerformClick()
+                                           Assert.Equal("70 25000 1750000", pagado(l))
+                                       End Sub)
+            liquidacion(idLiq, Sub(l)
+                                   l.ButtonEditar.PerformClick()
+                                   l.ButtonGrabar.PerformClick()
+                                   Assert.Equal("70 25000 1750000", pagado(l))
+                                   Assert.Equal({70.0}, Filas(l.DGVTarifas).Select(Function(r) CDbl(r.Cells("Cantidad").Value)).ToArray())
+                               End Sub)
+            Assert.Equal(1750000.0, CDbl(Ejecuta("SELECT Neto FROM MaqLiquidacion WHERE IdMLiq = " & idLiq)))
+            liquidacion(0, Sub(l)
+                               l.ButtonGrabar.PerformClick()
+                               Assert.Equal("0 0 0", pagado(l))
+                           End Sub)
+            Assert.Empty(d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+        End Using
+    End Sub
+
     ' A liquidation of a machine, listed by the machine, approved, is invoiced from Facturar
     ' (FormEMaqFacturar) as its first type, Fac.Compra, which the liquidation then holds (IdCabeza);
     ' Facturar then opens that invoice with its type, not another purchase document (an EP invoice
