@@ -28,6 +28,11 @@
 '                     TORVEREX_maqconsumocab_Nuevo (a new consumption): NBitacora, one more than the machine's
 '                     largest logbook number, and NEntra, the exit reading (NSale) of its last consumption
 '                     dated up to @Fecha; nothing is saved
+'   preciobod compdocdetalle
+'                     TORVEREX_Documentos_ListaPrecioRecurso: Precio, the resource's price in the work from the
+'                     purchase document lines kept in stock there (a credit note giving back): their amount over
+'                     their quantity in base units, or the last one's where the company's TipoPrecioBodega is
+'                     Ultima Compra; no row where none came in
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -55,6 +60,8 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(LiquidaMaquina(args))
             Case "horometro"
                 resp.Conjuntos.Add(Horometro(args))
+            Case "preciobod"
+                resp.Conjuntos.Add(PrecioEnObra(args))
             Case Else
                 Return False
         End Select
@@ -345,5 +352,34 @@ Partial Public Class Interprete
                                   If(ultimo Is Nothing, 0D, ANumero(Campo(ultimo, "NSale")))})
         Return c
     End Function
-End Class
 
+    ' TORVEREX_Documentos_ListaPrecioRecurso @Cliente, @Empresa, @Obra, @IdRec: the price of what came into
+    ' the work's stores of the resource, the purchase document lines kept in stock (as the Kardex takes them),
+    ' in pesos a base unit: their amount over their quantity (by each line's factor), or the last one's
+    ' (by the document's date) where the company's TipoPrecioBodega is Ultima Compra.
+    Private Function PrecioEnObra(ByVal args As List(Of Argumento)) As Conjunto
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Precio", .Tipo = "decimal"}}}
+        Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
+        Dim entradas As New List(Of (Fecha As Date, Cantidad As Decimal, Monto As Decimal))
+        For Each l In Almacen.ObtenTabla(BaseDatos, "compdocdetalle").Filas
+            If Not Valores.Iguales(Campo(l, "ConStock"), "Si", "nvarchar") OrElse Valores.Vacio("Bodega", Campo(l, "Bodega")) OrElse
+               Valores.Vacio("IdRec", valor("IdRec")) OrElse Not Valores.Iguales(Campo(l, "IdRec"), valor("IdRec"), "nvarchar") Then Continue For
+            Dim doc = CabezaDe("compdoccabeza", "IdCabeza", Campo(l, "IdCabeza"))
+            If doc Is Nothing OrElse Not {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(doc, n), valor(n), "nvarchar")) Then Continue For
+            Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
+            Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
+            Dim cantidad As Decimal = ANumero(Campo(l, "Cantidad"))
+            Dim monto As Decimal = If(Campo(l, "SubTot") Is Nothing, cantidad * ANumero(Campo(l, "Precio")), ANumero(Campo(l, "SubTot")))
+            entradas.Add((If(DiaDe(If(Campo(doc, "FechaDoc"), Campo(doc, "FEmision"))), Date.MinValue), signo * cantidad * FactorDe(Campo(l, "Factor")), signo * monto))
+        Next
+        Dim opcion = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.LastOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), valor("Cliente"), "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), valor("Empresa"), "nvarchar"))
+        If Valores.Iguales(If(opcion Is Nothing, Nothing, Campo(opcion, "TipoPrecioBodega")), "Ultima Compra", "nvarchar") Then
+            ' OrderBy keeps the saved order of lines of the same date.
+            entradas = entradas.Where(Function(x) x.Cantidad > 0D).OrderBy(Function(x) x.Fecha).Reverse().Take(1).ToList()
+        End If
+        Dim total As Decimal = entradas.Sum(Function(x) x.Cantidad)
+        If total > 0D Then c.Filas.Add(New Object() {entradas.Sum(Function(x) x.Monto) / total})
+        Return c
+    End Function
+End Class

@@ -66,6 +66,103 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' Exit lines (FormBRecursosMult) are valued at what the resource came in at in the work: 10 bought at
+    ' 6.000 and 10 at 8.000 (not those of another work at 1.000) give 7.000; where the company's
+    ' TipoPrecioBodega is Ultima Compra, the last purchase's 8.000.
+    <Fact>
+    Public Sub SalidaValorizada_ConLoQueEntroEnLaObra()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 4603, 'E4603', 'Cemento 46', 'SACO', 'Si')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdRec, Nombre, Unidad) VALUES (@c, @e, 4603, 'E4603', 'Cemento 46', 'SACO')")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 4603, 'Fac.Elect.', 46030, '2026-03-02'), (@c, @e, @o, 4604, 'Fac.Elect.', 46040, '2026-03-05'), (@c, @e, 'OBRA9', 4605, 'Fac.Elect.', 46050, '2026-03-09')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Cantidad, Factor, Precio, SubTot, ConStock, Bodega) VALUES (4604, 4604, 'E4603', 10, 1, 8000, 80000, 'Si', 'BOD46'), (4603, 4603, 'E4603', 10, 1, 6000, 60000, 'Si', 'BOD46'), (4605, 4605, 'E4603', 10, 1, 1000, 10000, 'Si', 'BOD9')")
+        Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, FEmision) VALUES (@c, @e, @o, 4603, 'Salida Bodega', 4603, '2026-03-10')")
+        Dim salida = Function(cantidad As Integer) As String
+                         VELTEVIK_AccionActual = "Seleccionar"
+                         VELTEVIK_LlaveActual = 4603
+                         VELTEVIK_LlaveActual2 = aTipoBod(3)
+                         Using m As New FormBRecursosMult
+                             m.Show()
+                             CType(m.DGVBuscar.DataSource, DataTable).Select("IdRec = 'E4603'").Single()("CantidadSal") = cantidad
+                             m.TxtBodega.Text = "BOD46"
+                             m.TxtCodigoArea.Text = "A1"
+                             m.TxtPartida.Text = "P1"
+                             m.ButtonGrabar.PerformClick()
+                         End Using
+                         Return CDbl(Ejecuta("SELECT Precio FROM bodsalidadetalle WHERE IdBCabeza = 4603 AND Cantidad = " & cantidad)) & " " &
+                                CDbl(Ejecuta("SELECT Total FROM bodsalidadetalle WHERE IdBCabeza = 4603 AND Cantidad = " & cantidad))
+                     End Function
+        Using d As New Dialogos
+            Assert.Equal("7000 35000", salida(5))
+            Try
+                Ejecuta("UPDATE opciones SET TipoPrecioBodega = 'Ultima Compra' WHERE Cliente = @c AND Empresa = @e")
+                Assert.Equal("8000 16000", salida(2))
+            Finally
+                Ejecuta("UPDATE opciones SET TipoPrecioBodega = '' WHERE Cliente = @c AND Empresa = @e")
+            End Try
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' The pickers of the work budget's areas, items and resources: an exit line's (FormBAreaPartidaRec3,
+    ' FormBRecursosMult) lists the budget's areas, an area's items (the box finds them by description)
+    ' and gives back the area and item picked; Salida en Partida Completa's (FormBAreaPartidaRec2) lists
+    ' the item's resources too.
+    <Fact>
+    Public Sub Salida_AreaPartidaYRecursoDelPresupuesto()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4610, 4610, 'A4610', 'Fundaciones'), (@c, @e, 4611, 4611, 'A4611', 'Otro presupuesto'), (@c, @e, 4612, 4610, 'B4610', 'Terminaciones')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4610, 4610, 'A4610', 'T', '', 'Obra gruesa'), (4611, 4610, 'A4610', 'P', 'P4610', 'Hormigon H25'), (4612, 4610, 'B4610', 'P', 'P4612', 'Pintura')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre) VALUES (@c, @e, 4610, 4610, 'P4610', 'R4610', 'Cemento especial'), (@c, @e, 4611, 4610, 'P4612', 'R4612', 'Latex')")
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, AsignaCosto) VALUES (@c, @e, 4610, 'P4610', 'Hormigon H25', 'Abierta')")
+        Dim listados As New List(Of String)
+        Dim lista = Sub(l As ListBox, col As String) listados.Add(String.Join(", ", l.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r(col)))))
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim r3 = TryCast(f, FormBAreaPartidaRec3)
+                          If r3 IsNot Nothing Then
+                              lista(r3.ListBArea, "NombreArea")
+                              r3.ListBArea.SelectedValue = "A4610"
+                              lista(r3.ListBpartida, "Descripcion")
+                              r3.TxtBPartida.Text = "horm"
+                              r3.Buscar.PerformClick()
+                              lista(r3.ListBpartida, "Descripcion")
+                              r3.ButtonSeleccionar2.PerformClick()
+                          End If
+                          Dim r2 = TryCast(f, FormBAreaPartidaRec2)
+                          If r2 IsNot Nothing Then
+                              r2.ListBArea.SelectedValue = "A4610"
+                              r2.ListBpartida.SelectedValue = 4611L
+                              r2.ButtonConsultarRec2.PerformClick()
+                              lista(r2.ListBRecurso, "Nombre")
+                              r2.ButtonSeleccionar2.PerformClick()
+                          End If
+                      End Sub
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 4610 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Seleccionar"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = aTipoBod(3)
+                Using m As New FormBRecursosMult
+                    m.Show()
+                    m.ButtonAyudaAreaPartida.PerformClick()
+                    Assert.Equal("A4610 P4610 4611", m.TxtCodigoArea.Text & " " & m.TxtPartida.Text & " " & m.TxtIdDet.Text)
+                End Using
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = "Sal.P.Completa"
+                Using p As New FormEBodSalidaPComp
+                    p.Show()
+                    p.ButtonAyudaAreaPartida.PerformClick()
+                    Assert.Equal("A4610 P4610 4611", p.TxtCodigoArea.Text & " " & p.TxtPartida.Text & " " & p.TxtIdDet.Text)
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.Equal({"Fundaciones, Terminaciones", "Obra gruesa, Hormigon H25", "Hormigon H25", "Cemento especial"}, listados.ToArray())
+        End Using
+    End Sub
+
     ' With 10 of E3830 in BOD1, a loan of 8 of it to a person and a transfer of 6 from OBRA9 to the work are what Devolucion
     ' Prestamos and Recepcion de otras obras list as pending; 5 given back leave 3 of the loan.
     <Fact>
