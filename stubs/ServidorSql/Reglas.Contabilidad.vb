@@ -24,6 +24,13 @@
 '                                       argument's value), with its approvers and dates (Usuario1..4,
 '                                       Fecha1..4) and the columns the assignments give
 '   enorden <Table> <Col>               the rows the arguments select, as a search, in Col order
+'   balancecr <Lines>                   the balance by result centre (FormGConBalanceCR): one row per account
+'                                       of the balance (Cuenta, Nombre, TipoBalance, as balance gives them),
+'                                       its Saldo (Debe - Haber), then a column per result centre of the
+'                                       period's lines, by code, with the account's Debe - Haber in it
+'   chequeaapertura <Plan>              contmovtocabeza_ChequeaApertura @cliente, @empresa, @Ano: Respuesta,
+'                                       the accounts with a balance that apertura carries into year @Ano and
+'                                       that the year's plan of accounts lacks (no row when none)
 ' A voucher line is a contmovtodetalle row with its header contmovtocabeza (IdMovto), whose client,
 ' company, year (Ano) and month (Mes) it belongs to; a non-empty @CResultado selects the lines of that
 ' result centre. Reglas.vb's Regla hands these forms here.
@@ -51,8 +58,44 @@ Partial Public Class Interprete
             Case "enorden"
                 Renombra(t, args)
                 resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, "busca").OrderBy(Function(f) ANumero(Campo(f, cabeza(2)))).ToList(), Nothing))
+            Case "balancecr"
+                resp.Conjuntos.Add(BalancePorCentro(args))
+            Case "chequeaapertura"
+                Dim faltan = SaldosAnteriores(args).Select(Function(x) x.Key).Where(Function(x) Not t.Filas.Any(Function(p) Valores.Iguales(Campo(p, "Cuenta"), x, "nvarchar") AndAlso
+                    Valores.Iguales(Campo(p, "Empresa"), Texto(args, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(p, "Ano"), Entero(args, "Ano"), "int"))).ToList()
+                Dim r As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Respuesta"}}}
+                If faltan.Count > 0 Then r.Filas.Add(New Object() {" " & String.Join(", ", faltan) & "."})
+                resp.Conjuntos.Add(r)
         End Select
     End Sub
+
+    ' Balance General by result centre: the balance's accounts, each with its Saldo and its balance in
+    ' each result centre of the period's lines.
+    Private Function BalancePorCentro(ByVal args As List(Of Argumento)) As Conjunto
+        Dim mes As Integer = Entero(args, "Mes")
+        Dim soloMes As Boolean = String.Equals(Texto(args, "Tipo"), "Mes de Proceso", StringComparison.OrdinalIgnoreCase)
+        Dim lineas = LineasContables(args, If(soloMes, mes, 0), mes)
+        Dim centro = Function(l As Dictionary(Of String, Object)) Convert.ToString(Campo(l, "CResultado"), CultureInfo.InvariantCulture).Trim()
+        Dim centros = lineas.Select(centro).Where(Function(x) x <> "").Distinct(StringComparer.OrdinalIgnoreCase).OrderBy(Function(x) x, StringComparer.Ordinal).ToList()
+        Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
+        For Each n In {"Cuenta", "Nombre", "TipoBalance"}
+            c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = "nvarchar"})
+        Next
+        For Each n In {"Saldo"}.Concat(centros)
+            c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = "money"})
+        Next
+        Dim saldo = Function(ls As IEnumerable(Of Dictionary(Of String, Object))) ls.Sum(Function(l) ANumero(Campo(l, "Debe")) - ANumero(Campo(l, "Haber")))
+        For Each f In Balance(args)
+            Dim cuenta As String = CStr(f("Cuenta"))
+            Dim propias = lineas.Where(Function(l) CStr(If(Campo(l, "Cuenta"), "")).Trim() = cuenta).ToList()
+            Dim fila As New List(Of Object) From {cuenta, f("Nombre"), f("TipoBalance"), saldo(propias)}
+            For Each k In centros
+                fila.Add(saldo(propias.Where(Function(l) String.Equals(centro(l), k, StringComparison.OrdinalIgnoreCase))))
+            Next
+            c.Filas.Add(fila.ToArray())
+        Next
+        Return c
+    End Function
 
     ' The voucher lines of the client and company in year @Ano (0: any), from month desde to month
     ' hasta (0: open), of the result centre @CResultado when given: each line's columns with its

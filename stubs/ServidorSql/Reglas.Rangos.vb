@@ -66,25 +66,21 @@ Partial Public Class Interprete
     ' TORVEREX_contmovtocabeza_Apertura @cliente, @empresa, @Ano.
     Private Sub Apertura(ByVal args As List(Of Argumento))
         Dim ano As Integer = Entero(args, "Ano")
-        Dim previo = args.Select(Function(a) If(String.Equals(a.Nombre, "Ano", StringComparison.OrdinalIgnoreCase), New Argumento With {.Nombre = a.Nombre, .Valor = ano - 1}, a)).ToList()
-        Dim cabezas As Tabla = Almacen.ObtenTabla(BaseDatos, "contmovtocabeza"), lineas As Tabla = Almacen.ObtenTabla(BaseDatos, "contmovtodetalle")
-        Dim saldos = LineasContables(previo, 0, 0).GroupBy(Function(l) Convert.ToString(Campo(l, "Cuenta"), CultureInfo.InvariantCulture).Trim()).
-            Select(Function(g) New With {.Cuenta = g.Key, .Saldo = g.Sum(Function(l) ANumero(Campo(l, "Debe")) - ANumero(Campo(l, "Haber")))}).
-            Where(Function(x) x.Cuenta <> "" AndAlso x.Saldo <> 0D).OrderBy(Function(x) x.Cuenta, StringComparer.Ordinal).ToList()
-        Dim id As Long = cabezas.SiguienteNumero("IdMovto")
-        Dim cabeza As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
-            {"IdMovto", id}, {"Cliente", Texto(args, "Cliente")}, {"Empresa", Texto(args, "Empresa")}, {"Ano", ano}, {"Mes", 1},
-            {"TipoMovto", "Traspaso"}, {"NroMovto", 0}, {"Fecha", New DateTime(ano, 1, 1)}, {"Glosa", "Apertura"}, {"EstadoCont", "Pendiente"},
-            {"TipoDigitacion", "Automatica"}, {"TotalDebe", saldos.Where(Function(x) x.Saldo > 0D).Sum(Function(x) x.Saldo)},
-            {"TotalHaber", saldos.Where(Function(x) x.Saldo < 0D).Sum(Function(x) -x.Saldo)}}
-        cabezas.Filas.Add(cabeza.ToDictionary(Function(kv) kv.Key, Function(kv) Valores.Convierte(kv.Value, cabezas.TipoDe(kv.Key)), StringComparer.OrdinalIgnoreCase))
-        For Each s In saldos
-            Dim linea As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
-                {"IdMovtoDet", lineas.SiguienteNumero("IdMovtoDet")}, {"IdMovto", id}, {"Cliente", Texto(args, "Cliente")}, {"Empresa", Texto(args, "Empresa")},
-                {"Cuenta", s.Cuenta}, {"Glosa", "Apertura"}, {"Debe", Math.Max(s.Saldo, 0D)}, {"Haber", Math.Max(-s.Saldo, 0D)}}
-            lineas.Filas.Add(linea.ToDictionary(Function(kv) kv.Key, Function(kv) Valores.Convierte(kv.Value, lineas.TipoDe(kv.Key)), StringComparer.OrdinalIgnoreCase))
-        Next
+        Dim saldos = SaldosAnteriores(args)
+        NuevoVoucher(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+            {"Cliente", Texto(args, "Cliente")}, {"Empresa", Texto(args, "Empresa")}, {"Ano", ano}, {"Mes", 1},
+            {"NroMovto", 0}, {"Fecha", New DateTime(ano, 1, 1)}, {"Glosa", "Apertura"}},
+            saldos.Select(Function(x) LineaDeVoucher(x.Key, Math.Abs(x.Value), x.Value > 0D, "Apertura", Nothing)).ToList())
     End Sub
+
+    ' The balance (Debe - Haber) of each account whose lines of the year before @Ano leave one, by account.
+    Private Function SaldosAnteriores(ByVal args As List(Of Argumento)) As List(Of KeyValuePair(Of String, Decimal))
+        Dim ano As Integer = Entero(args, "Ano")
+        Dim previo = args.Select(Function(a) If(String.Equals(a.Nombre, "Ano", StringComparison.OrdinalIgnoreCase), New Argumento With {.Nombre = a.Nombre, .Valor = ano - 1}, a)).ToList()
+        Return LineasContables(previo, 0, 0).GroupBy(Function(l) Convert.ToString(Campo(l, "Cuenta"), CultureInfo.InvariantCulture).Trim()).
+            Select(Function(g) New KeyValuePair(Of String, Decimal)(g.Key, g.Sum(Function(l) ANumero(Campo(l, "Debe")) - ANumero(Campo(l, "Haber"))))).
+            Where(Function(x) x.Key <> "" AndAlso x.Value <> 0D).OrderBy(Function(x) x.Key, StringComparer.Ordinal).ToList()
+    End Function
 
     ' One comparison of a rule: the column (Anio: its year), the operator and the argument's value.
     Private Class Comparacion

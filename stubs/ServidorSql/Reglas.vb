@@ -51,11 +51,15 @@
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
+'   centraliza, centralizames, remcentraliza, traslada, lineaslibro
+'                                       a book document's or a month's vouchers, the payroll's voucher, a
+'                                       work's document into a book, a book document's line and amounts:
+'                                       Reglas.Centraliza.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
-' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden) in
-' Reglas.Contabilidad.vb.
+' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden, balancecr,
+' chequeaapertura) in Reglas.Contabilidad.vb.
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -321,8 +325,10 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
-            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden"
+            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
+            Case "centraliza", "centralizames", "remcentraliza", "traslada", "lineaslibro"
+                ReglaCentraliza(nombre, cabeza, t, args, resp)
             Case "rango", "cabeza", "concilia", "rama", "apertura"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)
             ' Budget totals, documents against other records and payroll (Reglas.Presupuesto.vb,
