@@ -192,9 +192,168 @@ Public Class ContabilidadTests
         Assert.Equal("Aprobado", CStr(Ejecuta("select EstadoAprobado from contlibrocabeza where IdLibroCabeza = 9401")))
     End Sub
 
+    ' Libros Auxiliares > Compras: Centralizar makes the document's voucher, its line on its account and
+    ' the Total against the year's parameter accounts (VAT credit, suppliers), which Ver Centralizacion
+    ' opens; a second Centralizar is refused and makes none. The book's month (Centralizar of the list)
+    ' posts the month's other pending document the same way.
+    <Fact>
+    Public Sub LibroAuxiliar_CentralizarHaceElVoucherDelDocumentoYDelMes()
+        Iniciar()
+        ' Without the company's approvers of book documents (another test sets them), a document is
+        ' centralised without waiting for an approval.
+        Ejecuta("delete from maprobaciones where Cliente = @c and Empresa = @e and TipoDoc = 'Libros Contables'")
+        Using d As New Dialogos
+            ParametrosAnuales()
+            ' The year's parameters are this test's alone: Parámetros Anuales opens empty for the others.
+            Try
+                Dim uno As String = DocumentoDeCompra(d, 4401, 1000, 190)
+                Dim otro As String = DocumentoDeCompra(d, 4402, 500, 95)
+                Dim lineas As String() = Nothing, totales As String = Nothing
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = uno
+                VELTEVIK_LlaveActual2 = "Compras"
+                Using f As New FormEContDoc2
+                    f.Show()
+                    f.ButtonCentralizar.PerformClick()
+                    Assert.Equal("Centralizado", f.TxtEstadoCont.Text)
+                    d.AlVer = Sub(w)
+                                  Dim v = TryCast(w, FormEContMov)
+                                  If v Is Nothing Then Return
+                                  lineas = Filas(v.DGVCuentas).Select(Function(r) CStr(r.Cells("Cuenta").Value & " " & CDbl(r.Cells("Debe").Value) & " " & CDbl(r.Cells("Haber").Value))).ToArray()
+                                  totales = v.TxtTotalDebe.Text & " " & v.TxtTotalHaber.Text & " " & v.TxtTipoDigitacion.Text
+                              End Sub
+                    f.ButtonVerCentralizacion.PerformClick()
+                    d.AlVer = Nothing
+                    Assert.Equal({"5104401 1000 0", "1104401 190 0", "2104401 0 1190"}, lineas)
+                    Assert.Equal("1.190,00 1.190,00 Automatica", totales)
+                    d.Vistos.Clear()
+                    f.ButtonCentralizar.PerformClick()
+                    Assert.Contains("MessageBoxForm: Existe Centralizacion anterior. Debe eliminar primero.", d.Vistos)
+                End Using
+                Assert.Equal(1, CInt(Ejecuta("select count(*) from contmovtocabeza where IdLibroCabeza = " & uno)))
+
+                VELTEVIK_AccionActual = "Buscar"
+                VELTEVIK_LlaveActual = "Compras"
+                Using b As New FormBContDoc
+                    b.Show()
+                    d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes)?.PerformClick()
+                    b.ButtonCentralizar.PerformClick()
+                    d.AlVer = Nothing
+                    Assert.Equal("Centralizado", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdLibroCabeza").Value) = otro).Cells("EstadoCont").Value))
+                End Using
+                Dim voucher As Object = Ejecuta("select IdMovto from contlibrocabeza where IdLibroCabeza = " & otro)
+                Assert.Equal(95D, CDec(Ejecuta("select Debe from contmovtodetalle where Cuenta = '1104401' and IdMovto = " & voucher)))
+                Assert.Equal(595D, CDec(Ejecuta("select Haber from contmovtodetalle where Cuenta = '2104401' and IdMovto = " & voucher)))
+                Assert.Equal(1, CInt(Ejecuta("select count(*) from contmovtocabeza where IdLibroCabeza = " & uno)))
+            Finally
+                Ejecuta("delete from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))
+            End Try
+        End Using
+    End Sub
+
+    ' Despacho > Importación de Obra: the work's purchase document not yet in accounting is listed, and
+    ' once brought into the month's Compras book it leaves the list; the book document has its amounts
+    ' and a line per line of it.
+    <Fact>
+    Public Sub ImportacionDeObra_LlevaElDocumentoAlLibro()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        If Ejecuta("select EstadoPeriodo from mperiodos where Cliente = @c and Empresa = @e and Ano = " & ano & " and Mes = " & mes) Is Nothing Then
+            Ejecuta("insert into mperiodos (Cliente, Empresa, IdPeriodo, Ano, Mes, EstadoPeriodo) values (@c, @e, 4431, " & ano & ", " & mes & ", 'Abierto')")
+        End If
+        Ejecuta("insert into compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc, IdPer, Rut, Ano, Mes, Neto, Exento, Iva, Total) values (@c, @e, @o, 4431, 'Fac.Elect.', 4431, '" & VELTEVIK_Fecha.ToString("yyyy-MM-dd") & "', 1, '77000000-9', " & ano & ", " & mes & ", 2000, 0, 380, 2380)")
+        Ejecuta("insert into compdocdetalle (IdDetalle, IdCabeza, Nombre, CuentaContable, CResultado, SubTot) values (4431, 4431, 'Cemento', '5104401', 'CR1', 1500), (4432, 4431, 'Arena', '5104401', 'CR1', 500)")
+        Using d As New Dialogos
+            Using t As New FormEContTraslado
+                t.Show()
+                t.ButtonBuscar.PerformClick()
+                Filas(t.DGVBuscar).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 4431).Cells("Sel").Value = True
+                t.ButtonTrasladar.PerformClick()
+                Assert.Contains("MessageBoxForm: Documentos trasladados: 1", d.Vistos)
+                Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CLng(r.Cells("IdCabeza").Value) = 4431)
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("select IdLibroCabeza from compdoccabeza where IdCabeza = 4431")
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using f As New FormEContDoc2
+                f.Show()
+                Assert.Equal({"Fac.Elect.", "4431", "2.380", "Pendiente"}, {f.ComboTipoDoc.Text, f.TxtNroDoc.Text, f.TxtTotal.Text, f.TxtEstadoCont.Text})
+                Assert.Equal({"Afecto 5104401 1500", "Afecto 5104401 500"}, Filas(f.DGVClases).Select(Function(r) r.Cells("TipoTotal").Value & " " & r.Cells("CuentaContable").Value & " " & CDbl(r.Cells("Valor").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Balance por C.Resultado: the accounts of Balance General, each with its balance and its balance in
+    ' the column of each result centre of its lines.
+    <Fact>
+    Public Sub BalancePorCentro_LasCuentasDelBalanceConSuSaldoPorCentro()
+        Iniciar()
+        Using d As New Dialogos
+            Voucher(d, "1101001", "2101001", 300, "", 0, "CR4451")
+            Voucher(d, "1101001", "2101001", 200, "", 0, "CR4452")
+            Dim saldos = Balance()
+            Using b As New FormGConBalanceCR
+                b.Show()
+                Assert.Equal(saldos.Keys.OrderBy(Function(k) k).ToArray(), Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Cuenta").Value)).OrderBy(Function(k) k).ToArray())
+                Dim caja = b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CStr(r.Cells("Cuenta").Value) = "1101001")
+                Assert.Equal({saldos("1101001")("Debe") - saldos("1101001")("Haber"), 300D, 200D}, {CDec(caja.Cells("Saldo").Value), CDec(caja.Cells("CR4451").Value), CDec(caja.Cells("CR4452").Value)})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Contabilidad > Parámetros Anuales of the session's year, every account the screen asks for, as a
+    ' user types them (the book's accounts the centralisation posts to: VAT credit, suppliers...).
+    Private Sub ParametrosAnuales()
+        VELTEVIK_AccionActual = "Editar"
+        Using p As New FormEParametrosCont
+            p.Show()
+            p.ButtonEditar.PerformClick()
+            For Each x In {New With {.Caja = p.TxTCuentaClientes, .Cuenta = "1104402"}, New With {.Caja = p.TxtCuentaProveedores, .Cuenta = "2104401"},
+                           New With {.Caja = p.TxtCuentaBoletasCom, .Cuenta = "2104402"}, New With {.Caja = p.TxtCuentaIvaCredito, .Cuenta = "1104401"},
+                           New With {.Caja = p.TxtCuentaIvaCreditoNR, .Cuenta = "5104402"}, New With {.Caja = p.TxtCuentaIvaRetCompras, .Cuenta = "2104403"},
+                           New With {.Caja = p.TxtCuentaIvaDebito, .Cuenta = "2104404"}, New With {.Caja = p.TxtCuentaRemxPagar, .Cuenta = "2104405"},
+                           New With {.Caja = p.TxtCuentaHonorxPagar, .Cuenta = "2104406"}, New With {.Caja = p.TxtCuentaRetHonorarios, .Cuenta = "2104407"},
+                           New With {.Caja = p.TxtCuentaOtrasComxPagar, .Cuenta = "2104408"}, New With {.Caja = p.TxtCuentaResAcumulado, .Cuenta = "3104401"}}
+                x.Caja.Text = x.Cuenta
+            Next
+            p.ButtonGrabar.PerformClick()
+        End Using
+    End Sub
+
+    ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT),
+    ' with one Afecto line of its net on account 5104401, which the document's Neto then shows. Answers its
+    ' IdLibroCabeza.
+    Private Function DocumentoDeCompra(ByVal d As Dialogos, ByVal nro As Long, ByVal neto As Decimal, ByVal iva As Decimal) As String
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = "Compras"
+        Using f As New FormEContDoc2
+            f.Show()
+            f.ComboTipoDoc.Text = "Fac.Elect."
+            f.TxtNroDoc.Text = nro
+            f.TxtIdPer.Text = "1"
+            f.TxtRut.Text = "77000000-9"
+            f.TxtIva.Text = iva
+            f.ButtonGrabar.PerformClick()
+            d.AlVer = Sub(w)
+                          Dim l = TryCast(w, FormEContDocEdit)
+                          If l Is Nothing Then Return
+                          l.ComboTipoTotal.Text = "Afecto"
+                          l.TxtCuentaContable.Text = "5104401"
+                          l.TxtValor.Text = neto
+                          l.ButtonGrabar.PerformClick()
+                      End Sub
+            f.ButtonRecNueva.PerformClick()
+            d.AlVer = Nothing
+            Assert.Equal(neto.ToString("N0"), f.TxtNeto.Text)
+            Return f.TxtIdLibroCabeza.Text
+        End Using
+    End Function
+
     ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
-    ' line with the document given. Answers the voucher's id.
-    Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long) As String
+    ' line with the document given, both of the result centre given. Answers the voucher's id.
+    Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long, Optional ByVal centro As String = "") As String
         Dim lineas As Integer = 0
         d.AlVer = Sub(f)
                       Dim l = TryCast(f, FormEContMovEdit)
@@ -203,6 +362,7 @@ Public Class ContabilidadTests
                       l.TxtCuenta.Text = If(lineas = 1, debe, haber)
                       l.TxtTipoDoc.Text = tipoDoc
                       l.TxtNroDoc.Text = nroDoc
+                      l.TxtCResultado.Text = centro
                       l.TxtDebe.Text = If(lineas = 1, monto, 0)
                       l.TxtHaber.Text = If(lineas = 1, 0, monto)
                       l.ButtonGrabar.PerformClick()

@@ -351,8 +351,9 @@ Public Class ReglasTests
         End Using
     End Sub
 
-    ' Vouchers de Apertura: Crear makes the year's opening voucher (January, Traspaso Nº 0) with the
-    ' balances of the year before; a second one is refused (the screen's own SQL reads it with LIKE).
+    ' Vouchers de Apertura: Crear is refused while the year's plan of accounts lacks accounts with a balance
+    ' of the year before, which the message lists; then it makes the year's opening voucher (January,
+    ' Traspaso Nº 0) with those balances; a second one is refused (the screen's own SQL reads it with LIKE).
     <Fact>
     Public Sub Apertura_UnaVezPorAno()
         Iniciar()
@@ -361,6 +362,10 @@ Public Class ReglasTests
         Using d As New Dialogos
             Using f As New FormEContMovApertura
                 f.Show()
+                f.ButtonCrear.PerformClick()
+                Assert.Equal({"MessageBoxForm: Existen cuentas con saldo que no estan presentes en el plan de cuentas del año de apertura. 1-9631, 2-9631. No se puede continuar."}, d.Vistos)
+                d.Vistos.Clear()
+                Ejecuta("INSERT INTO mplancuenta (Cliente, Empresa, Ano, IdCtaCont, Cuenta, Nombre) VALUES (@p0, @p1, @p2, 9631, '1-9631', 'Banco'), (@p0, @p1, @p2, 9632, '2-9631', 'Socios')", VELTEVIK_Cliente, VELTEVIK_Empresa, ano)
                 f.ButtonCrear.PerformClick()
                 f.ButtonCrear.PerformClick()
             End Using

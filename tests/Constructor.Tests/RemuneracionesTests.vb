@@ -203,6 +203,43 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Centralización: Parámetros saves each variable's account and side (DSB and DBO each to Debe on its
+    ' account and to Haber on the payable one, of centre CRD), and Centralizar makes the month's voucher:
+    ' each variable's values in the centre's files summed on its account.
+    <Fact>
+    Public Sub Centralizacion_HaceElVoucherDelMes()
+        Preparar()
+        Using d As New Dialogos
+            Using p As New FormERemCentralizaPara
+                p.Show()
+                ' The grid's rows, entered in its table (Mono's grid shows a row added to its table once the next
+                ' one is added: a last blank row brings the second in and is not saved).
+                Dim tabla = CType(CType(p.DGVBuscar.DataSource, BindingSource).DataSource, DataTable)
+                For Each x In {({"DSB", "Sueldo base", "6104401", "Debe"}), ({"DBO", "Bono", "6104402", "Debe"}), ({"DSB", "Sueldo base", "2104409", "Haber"}),
+                               ({"DBO", "Bono", "2104409", "Haber"}), Nothing}
+                    Dim r As DataRow = tabla.NewRow()
+                    If x IsNot Nothing Then
+                        r("CodVar") = x(0) : r("Nombre") = x(1) : r("Cuenta") = x(2) : r("DebeHaber") = x(3) : r("CResultado") = Centro
+                    End If
+                    tabla.Rows.Add(r)
+                Next
+                p.ButtonGrabar.PerformClick()
+            End Using
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Using c As New FormERemCentralizar
+                c.Show()
+                c.TxtGlosa.Text = "Centralizacion prueba 4402"
+                c.ButtonCentralizar.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Proceso Terminado.", d.Vistos)
+        End Using
+        Dim voucher As Object = Ejecuta("select IdMovto from contmovtocabeza where Glosa = 'Centralizacion prueba 4402'")
+        Assert.Equal(1050000D, CDec(Ejecuta("select Debe from contmovtodetalle where Cuenta = '6104401' and IdMovto = " & voucher)))
+        Assert.Equal(50000D, CDec(Ejecuta("select Debe from contmovtodetalle where Cuenta = '6104402' and IdMovto = " & voucher)))
+        Assert.Equal(1100000D, CDec(Ejecuta("select TotalHaber from contmovtocabeza where IdMovto = " & voucher)))
+        Assert.Equal(Centro, CStr(Ejecuta("select CResultado from contmovtodetalle where Cuenta = '6104401' and IdMovto = " & voucher)))
+    End Sub
+
     ' Nómina de Pago: each file's net pay (DLQ) with its bank, and the bank file written with both.
     <Fact>
     Public Sub NominaDePago_ListaElLiquidoYEscribeElArchivo()
