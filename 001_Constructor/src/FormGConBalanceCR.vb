@@ -374,7 +374,7 @@ Public Class FormGConBalanceCR
                 ' The first four columns keep their own format and width, and only later columns
                 ' get the thousands format.
                 If Col.Index > 3 Then
-                    Col.Format = "{0:#,##0}"
+                    Col.Format = "#,##0"
                 End If
                 Col.CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
             End If

@@ -284,7 +284,7 @@ Public Class ContabilidadTests
     End Sub
 
     ' Balance por C.Resultado: the accounts of Balance General, each with its balance and its balance in
-    ' the column of each result centre of its lines.
+    ' the column of each result centre of its lines, shown in whole units.
     <Fact>
     Public Sub BalancePorCentro_LasCuentasDelBalanceConSuSaldoPorCentro()
         Iniciar()
@@ -297,6 +297,9 @@ Public Class ContabilidadTests
                 Assert.Equal(saldos.Keys.OrderBy(Function(k) k).ToArray(), Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Cuenta").Value)).OrderBy(Function(k) k).ToArray())
                 Dim caja = b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CStr(r.Cells("Cuenta").Value) = "1101001")
                 Assert.Equal({saldos("1101001")("Debe") - saldos("1101001")("Haber"), 300D, 200D}, {CDec(caja.Cells("Saldo").Value), CDec(caja.Cells("CR4451").Value), CDec(caja.Cells("CR4452").Value)})
+                ' A centre's column shows its amount in whole units.
+                Dim vista = b.Grilla.Controls.OfType(Of DataGridView)().Single()
+                Assert.Equal("300", CStr(Filas(vista).Single(Function(r) CStr(r.Cells("Cuenta").Value) = "1101001").Cells("CR4451").FormattedValue))
             End Using
             Assert.Empty(d.Vistos)
         End Using
