@@ -105,6 +105,8 @@ Public Class GrillasEditablesTests
     <Fact>
     Public Sub ObligadasLiquidacionYCentralizacion_GuardanSoloLaFilaEscrita()
         Iniciar()
+        ' Centralización's parameters are the company's, whatever the month: those another test saved are taken away.
+        Ejecuta("DELETE FROM RemCentralizaPara WHERE Cliente = @c AND Empresa = @e")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Buscar"
             VELTEVIK_LlaveActual2 = 2044
