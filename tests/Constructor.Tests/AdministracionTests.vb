@@ -51,7 +51,8 @@ Public Class AdministracionTests
     End Sub
 
     ' Opciones (layout written for this project): the title, tabs, buttons and captions the user reads name
-    ' what the fields hold, not the controls (FormOpciones, ButtonGrabar, TabPage1, Label58...).
+    ' what the fields hold, not the controls (FormOpciones, ButtonGrabar, TabPage1, Label58...), each beside
+    ' the field it names.
     <Fact>
     Public Sub Opciones_MuestraSusRotulos()
         Iniciar()
@@ -69,6 +70,10 @@ Public Class AdministracionTests
                 recorre(f)
                 Assert.Empty(propios)
                 Assert.Equal({"Grabar", "Editar", "Coneccion"}, {f.ButtonGrabar.Text, f.ButtonEditar.Text, f.ButtonConeccion.Text})
+                ' Each caption stands just left of the field it names: the first control to its right on its row.
+                Dim alLado As Func(Of Control, String) = Function(r) r.Parent.Controls.Cast(Of Control)().Where(Function(c) c.Left > r.Left AndAlso c.Top <= r.Top + 10 AndAlso c.Bottom >= r.Top + 10).OrderBy(Function(c) c.Left).Select(Function(c) c.Name).FirstOrDefault()
+                Assert.Equal({"ComboConNiv", "TxtConNiv3", "TxtDefNombrePartida", "ButtonConeccion", "TxtUbicDoctoPredet", "TxtBodCentral", "ComboExigeObraInfBodega", "ComboStockNegativo"},
+                             {f.Label21, f.Label18, f.Label64, f.Label63, f.Label71, f.Label57, f.LabelExigeObra, f.Label56}.Select(alLado))
             End Using
             Assert.Empty(d.Vistos)
         End Using
