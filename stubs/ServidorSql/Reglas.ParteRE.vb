@@ -14,7 +14,9 @@
 '   facturaliq compdoccabeza [Col=value...]
 '                     TORVEREX_MaqLiquidacion_Facturar (FormEMaqFacturar): the document saved as graba
 '                     saves it (GrabaRegla), then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
-'                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar).
+'                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar). The document
+'                     takes the rates TORVEREX_calculacambiomoneda_seleccionar answers for its currency on its date
+'                     (Cambio = parDoc, CambioAMonedaEmp), where that currency has one.
 
 Partial Public Class Interprete
 
@@ -69,6 +71,13 @@ Partial Public Class Interprete
 
     Private Sub FacturaLiquidacion(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim fila = GrabaRegla(nombre, cabeza, t, args, resp)
+        Dim tasas As New Respuesta
+        Regla("TORVEREX_calculacambiomoneda_seleccionar", {"Cliente", "Empresa", "Moneda", "Fecha=FEmision"}.Select(Function(n) New Argumento With {.Nombre = n.Split("="c)(0), .Valor = Campo(fila, n.Split("="c).Last())}).ToList(), tasas)
+        Dim tasa() As Object = tasas.Conjuntos(0).Filas(0)
+        If CDec(tasa(0)) >= 0D Then
+            fila("Cambio") = Valores.Convierte(tasa(1), t.TipoDe("Cambio"))
+            fila("CambioAMonedaEmp") = Valores.Convierte(tasa(0), t.TipoDe("CambioAMonedaEmp"))
+        End If
         Dim liquidaciones As Tabla = Almacen.ObtenTabla(BaseDatos, "MaqLiquidacion")
         For Each l In liquidaciones.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdMLiq"), Campo(fila, "IdOrigen"), "bigint"))
             l("IdCabeza") = Valores.Convierte(Campo(fila, "IdCabeza"), liquidaciones.TipoDe("IdCabeza"))

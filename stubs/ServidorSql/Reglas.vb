@@ -51,6 +51,7 @@
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
+'   paridad <Days> <Months>             a currency's rate on a date: Reglas.Monedas.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -337,6 +338,7 @@ Partial Public Class Interprete
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
+            Case "paridad" : Paridad(cabeza, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

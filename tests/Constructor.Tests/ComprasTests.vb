@@ -5,7 +5,8 @@ Imports Constructor
 ' Compras: a resource request saved twice stays one request found by its number, a purchase plan is
 ' listed by Gestion de Compras within its dates, and Documentos de Compra from a purchase order: the
 ' invoice's lines are picked from the supplier's order (FormBComprasOCRecursos) with their names and
-' what is left to invoice, and are checked against that balance.
+' what is left to invoice, and are checked against that balance. An order in another currency takes its
+' rate of the day or month.
 Public Class ComprasTests
 
     <Fact>
@@ -62,6 +63,49 @@ Public Class ComprasTests
                 End Using
             Next
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Exchange rates: an order in dollars of 1 December 2026 takes the dollar's December value Paridades stores
+    ' (950) and keeps it reopened; on 2 December, the value stored for that day (960, as a sales document saves
+    ' its day's rate); on 30 November, with none, the screen asks for the rate by hand.
+    <Fact>
+    Public Sub OrdenEnOtraMoneda_TomaLaParidadGuardada()
+        Iniciar()
+        Ejecuta("INSERT INTO MGlosas (Cliente, Empresa, Tipo, Codigo, Nombre) VALUES (@c, @e, 12, 'D46', 'Dolar G46')")
+        Ejecuta("INSERT INTO mconversionmoneda (cliente, empresa, moneda, fecha, valorpesos) VALUES (@c, @e, 'Dolar G46', '2026-12-02', 960)")
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim mes = TryCast(f, FormEConversionesTorverexDet)
+                          If mes Is Nothing Then Return
+                          mes.TxtAno.Text = "2026" : mes.TxtMes.Text = "12" : mes.TxtCambio.Text = "950"
+                          mes.ButtonGrabar.PerformClick()
+                      End Sub
+            Using p As New FormEConvercionesTorverex
+                p.Show()
+                p.ComboMoneda.SelectedValue = "Dolar G46"
+                p.ButtonNuevo.PerformClick()
+            End Using
+            d.AlVer = Nothing
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormECompraOC
+                f.Show()
+                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtFormaPago.Text = "Contado"
+                f.TxtMoneda.Text = "Dolar G46"
+                f.DTPFEmision.Value = New Date(2026, 12, 1)
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdOCabeza.Text
+                f.DTPFEmision.Value = New Date(2026, 12, 2)
+                Assert.Equal(960.0, CDbl(f.TxtCambio.Text))
+                f.DTPFEmision.Value = New Date(2026, 11, 30)
+                Assert.Equal({"", "True"}, {f.TxtCambio.Text, CStr(f.PanelParidadDoc.Visible)})
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraOC
+                f.Show()
+                Assert.Equal({950.0, 950.0}, {CDbl(f.TxtCambio.Text), CDbl(f.TxtCambioAMonedaEmp.Text)})
+            End Using
         End Using
     End Sub
 
