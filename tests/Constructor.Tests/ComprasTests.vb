@@ -6,7 +6,7 @@ Imports Constructor
 ' listed by Gestion de Compras within its dates, and Documentos de Compra from a purchase order: the
 ' invoice's lines are picked from the supplier's order (FormBComprasOCRecursos) with their names and
 ' what is left to invoice, and are checked against that balance. An order in another currency takes its
-' rate of the day or month.
+' rate of the day or month, and a purchase agreement shows and finds its supplier.
 Public Class ComprasTests
 
     <Fact>
@@ -106,6 +106,46 @@ Public Class ComprasTests
                 f.Show()
                 Assert.Equal({950.0, 950.0}, {CDbl(f.TxtCambio.Text), CDbl(f.TxtCambioAMonedaEmp.Text)})
             End Using
+        End Using
+    End Sub
+
+    ' Convenio de Compra: an agreement saved with its supplier picked from Personas (FormECompraCC sends its
+    ' IdPer and Rut) reopens with the supplier's name, and Convenios lists it under that name, found by a
+    ' part of it.
+    <Fact>
+    Public Sub ConvenioDeCompra_MuestraYBuscaSuProveedor()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim p = TryCast(f, FormBPersonas)
+                          If p Is Nothing Then Return
+                          p.ButtonBuscar.PerformClick()
+                          p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar).First(Function(r) CStr(r.Cells("Nombre").Value) = "Proveedor Demo").Cells("Nombre")
+                          p.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormECompraCC
+                f.Show()
+                f.ButtonAyudaPersona.PerformClick()
+                f.TxtDescripcion.Text = "Convenio G46"
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdCCCabeza.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraCC
+                f.Show()
+                Assert.Equal("Proveedor Demo", f.TxtNombre.Text)
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBCompraCC
+                b.Show()
+                b.ComboEstadoCC.SelectedIndex = 0
+                b.TxtNombre.Text = "Demo"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal("Proveedor Demo", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCCCabeza").Value) = id).Cells("Nombre").Value))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
