@@ -1,6 +1,7 @@
 ' Stand-in for SQL Server (the rules of a budget's totals): the `sumaareas` form of a regla line,
 ' TORVEREX_obrapresup_SumaAreas (FormEPresupuesto.Suma after an area is saved or deleted). An item's
-' own total from its analysis lines is a plain `suma` (TORVEREX_mpartidas_Suma).
+' own total from its analysis lines is a plain `suma` (TORVEREX_mpartidas_Suma). The `traepartida` form: a budget
+' line that names an item its budget does not hold brings the item in (TORVEREX_obrapresupdet_Grabar).
 Partial Public Class Interprete
 
     ' sumaareas <Budget> <Areas> <Lines>: each area of the selected budgets that has item lines (the
@@ -44,5 +45,37 @@ Partial Public Class Interprete
             Next
         Next
         resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+    End Sub
+
+    ' traepartida <Lines> <Items> <Analysis> <FromArg>: the line saved as graba saves it; an item line whose
+    ' budget holds no item of its code (an <Items> row of the budget's client, company, IdPpto and Partida)
+    ' takes that item and its analysis lines (<Analysis>, new IdAnalisis) from the budget the FromArg names, the
+    ' one the item was picked from (FormEPartida2's versions, the area's paste), or from the master items
+    ' (budget 0) where that budget holds none either: FormEPartida2 and FormEPresupuestoPartidaEdit send the
+    ' line's own budget for an item picked from the master ones. The budget's analysis (FormEPartidasSub) then
+    ' opens with the item's name, unit and resources.
+    Private Sub TraePartida(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim desde As Argumento = Arg(args, cabeza(4))
+        Dim origen As Object = If(desde Is Nothing, Nothing, desde.Valor)
+        If desde IsNot Nothing Then desde.Nombre = Nothing
+        Dim fila = GrabaRegla(nombre, cabeza, t, args, resp)
+        Dim partida As Object = Campo(fila, "Partida"), ppto As Object = Campo(fila, "IdPpto")
+        If Valores.Vacio("Partida", partida) Then Return
+        Dim presupuesto = CabezaDe("obrapresup", "IdPpto", ppto)
+        Dim items As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2)), analisis As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3))
+        Dim de = Function(tabla As Tabla, idppto As Object) tabla.Filas.Where(Function(f) Valores.Iguales(Campo(f, "IdPpto"), idppto, "bigint") AndAlso
+            Valores.Iguales(Campo(f, "Partida"), partida, "nvarchar") AndAlso (presupuesto Is Nothing OrElse
+            {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(Campo(f, n), Campo(presupuesto, n), "nvarchar")))).ToList()
+        If de(items, ppto).Count > 0 Then Return
+        Dim fuente As Object = If(origen IsNot Nothing AndAlso de(items, origen).Count > 0, origen, 0)
+        For Each par In {items, analisis}
+            For Each f In de(par, fuente)
+                Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                copia("IdPpto") = Valores.Convierte(ppto, par.TipoDe("IdPpto"))
+                If par Is analisis Then copia("IdAnalisis") = Valores.Convierte(par.SiguienteNumero("IdAnalisis"), par.TipoDe("IdAnalisis"))
+                par.Filas.Add(copia)
+                If par Is items Then Exit For
+            Next
+        Next
     End Sub
 End Class

@@ -329,6 +329,7 @@ Partial Public Class Interprete
             ' Budget totals, documents against other records and payroll (Reglas.Presupuesto.vb,
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
+            Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)

@@ -4,7 +4,7 @@ Imports Constructor
 
 ' A budget's totals on records made through its screens: an item's total from its analysis lines
 ' (FormEPartidasSub), and an area's total from its item lines, then the budget's sum from its areas
-' (FormEPresupuesto).
+' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -216,6 +216,74 @@ Public Class PresupuestoTests
                 Assert.Equal(1730D, CDec(p.TxtSuma.Text))
                 Assert.Equal(1903D, CDec(p.TxtNeto.Text))
                 Assert.Equal(2264.57D, CDec(p.TxtTotal.Text))
+            End Using
+        End Using
+    End Sub
+
+    ' An area's line picked from a master item (FormEPartida2: the item, its master version double-clicked,
+    ' a quantity) brings the item into the budget: the line's analysis (Ver Partida) opens with the master's
+    ' name, unit and resource line, not the master's own line nor another budget's of that code, and saves;
+    ' the master item's analysis keeps its own line alone.
+    <Fact>
+    Public Sub LineaDeItemMaestro_TraeElItemYSuAnalisis()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Unidad, Grupo, Vigente, SumaVU, SumaPorc, Imprevistos, GastosGenerales, Utilidad, PUnitario) VALUES (@c, @e, 0, 'PG46', 'Radier G46', 'm2', 'G1', 'Si', 5000, 0, 0, 0, 0, 5000)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad, PUnitario, ValorTotal) VALUES (4601, @c, @e, 0, 'PG46', 'RPG-1', 'Hormigon G46', 'm3', 0.1, 50000, 5000), (4602, @c, @e, 4699, 'PG46', 'RPG-2', 'Malla G46', 'm2', 1, 900, 900)")
+        Dim clic = GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim dobleClic = GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Using d As New Dialogos
+            Using p = NuevoPresupuesto("Ppto G46")
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                              If a Is Nothing Then Return
+                              a.TxtCodigoArea.Text = "A46" : a.TxtNombreArea.Text = "Losa G46" : a.TxtCantidad.Text = "1"
+                              a.ButtonGrabar.PerformClick()
+                          End Sub
+                p.ButtonAreaNueva.PerformClick()
+                p.DGVAreas.CurrentCell = Filas(p.DGVAreas).Single().Cells("CodigoArea")
+                Dim analisis As String = Nothing, vistos As New List(Of String)
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormEPresupuestoArea)
+                              If a Is Nothing Then Return
+                              Using d2 As New Dialogos
+                                  d2.AlVer = Sub(x)
+                                                 Dim l = TryCast(x, FormEPartida2)
+                                                 If l Is Nothing Then Return
+                                                 Using d3 As New Dialogos
+                                                     l.TxtPartida.Text = "PG46"
+                                                     l.ButtonBuscar.PerformClick()
+                                                     l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single(Function(r) CStr(r.Cells("Partida").Value) = "PG46").Cells("Partida")
+                                                     clic.Invoke(l.DGVBuscar, {EventArgs.Empty})
+                                                     l.DGVBuscar1.CurrentCell = Filas(l.DGVBuscar1).Single(Function(r) CDec(r.Cells("IdPpto").Value) = 0D).Cells("IdPpto")
+                                                     dobleClic.Invoke(l.DGVBuscar1, {EventArgs.Empty})
+                                                     l.TxtCantidad3.Text = "3"
+                                                     l.ButtonGrabar.PerformClick()
+                                                 End Using
+                                             End Sub
+                                  a.ButtonNuevoMultiple.PerformClick()
+                                  d2.AlVer = Sub(x)
+                                                 Dim s = TryCast(x, FormEPartidasSub)
+                                                 If s Is Nothing Then Return
+                                                 analisis = s.TxtNombre.Text & " " & s.TxtUnidad.Text & " " & String.Join(",", Filas(s.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)))
+                                                 Using d3 As New Dialogos
+                                                     s.ButtonEditar.PerformClick()
+                                                     s.ButtonGrabar.PerformClick()
+                                                     vistos.AddRange(d3.Vistos)
+                                                 End Using
+                                             End Sub
+                                  a.DGVPartidas.CurrentCell = Filas(a.DGVPartidas).Single(Function(r) CStr(r.Cells("Partida").Value) = "PG46").Cells("Partida")
+                                  a.ButtonVerPartida.PerformClick()
+                              End Using
+                          End Sub
+                p.ButtonVerPartidas.PerformClick()
+                Assert.Equal("Radier G46 m2 RPG-1", analisis)
+                Assert.DoesNotContain(vistos, Function(v) v.StartsWith("MessageBoxForm"))
+            End Using
+            ' The master item's own analysis (budget 0) lists its line alone, not the budgets' lines of its code.
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = "PG46" : VELTEVIK_LlaveActual2 = 0
+            Using s As New FormEPartidasSub
+                s.Show()
+                Assert.Equal({"4601"}, Filas(s.DGVRecursos).Select(Function(r) CStr(r.Cells("IdAnalisis").Value)).ToArray())
             End Using
         End Using
     End Sub
