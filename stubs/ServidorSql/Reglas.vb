@@ -52,6 +52,8 @@
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
 '   paridad <Days> <Months>             a currency's rate on a date: Reglas.Monedas.vb
+'   lineasep <Header> <Assignment> <Lines> <Locations>
+'                                       a payment state's lines from its contract: Reglas.EstadosPago.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -340,6 +342,7 @@ Partial Public Class Interprete
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case "paridad" : Paridad(cabeza, args, resp)
+            Case "lineasep" : LineasEP(nombre, cabeza, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

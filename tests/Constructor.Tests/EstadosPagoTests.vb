@@ -1,8 +1,9 @@
 Imports Constructor
+Imports Infragistics.Win.UltraWinGrid
 
 ' Estados de Pago: the contract types are those of the formats Configura Contrato uploads, and a new
 ' payment contract, with the contractor picked for it, is saved under the company and listed by
-' Administracion EP.
+' Administracion EP; a payment state takes its lines from its contract's assignment (Actualizar).
 Public Class EstadosPagoTests
 
     <Fact>
@@ -60,6 +61,56 @@ Public Class EstadosPagoTests
                 Assert.Equal("Proveedor Demo", CStr(fila.Cells("Nombre").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Actualizar: a payment state of a contract whose assignment is approved takes the two assigned resources
+    ' as its lines, once however often it is pressed; 40 of the first accumulated on its line screen are its
+    ' Suma (40,000 at 1000). The contract's next state takes the lines with those 40 as their previous amounts;
+    ' 70 accumulated there pay 30: Suma and Neto 30,000, Total EP 35,700.
+    <Fact>
+    Public Sub Actualizar_TraeLaAsignacionConLoAnterior()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 4681, 4681, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epadmindetalle (IdEPAdminDet, IdEPAdmin, TipoUbicacion, Descripcion, UnidadEP, CantAsig, Precio, TotAsig, Factor, Orden) VALUES (4681, 4681, 'Otro', 'Moldaje G46', 'm2', 100, 1000, 100000, 1, 1), (4682, 4681, 'Otro', 'Aseo G46', 'gl', 1, 5000, 5000, 1, 2)")
+        Using d As New Dialogos
+            Dim estado = Function() As FormEEPago
+                             VELTEVIK_AccionActual = "Nuevo"
+                             VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 4681 : VELTEVIK_LlaveActual3 = 4681
+                             Dim f As New FormEEPago
+                             f.Show()
+                             f.ButtonGrabar.PerformClick()
+                             f.ButtonActualizar.PerformClick()
+                             Return f
+                         End Function
+            Dim lineas = Function(f As FormEEPago) f.Grilla.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("Nombre").Value & " " & CDbl(r.Cells("CantAnterior").Value) & " " & CDbl(r.Cells("TotAnterior").Value)).ToArray()
+            ' The first line's Editar: its accumulated quantity typed (FormEEPagoEdit works out its total and what it pays).
+            Dim avance = Sub(f As FormEEPago, cantidad As String)
+                             d.AlVer = Sub(w)
+                                           Dim l = TryCast(w, FormEEPagoEdit)
+                                           If l Is Nothing Then Return
+                                           Using d2 As New Dialogos
+                                               l.TxtCantAvance.Text = cantidad
+                                               GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l.TxtCantAvance, {EventArgs.Empty})
+                                               l.ButtonGrabar.PerformClick()
+                                           End Using
+                                       End Sub
+                             f.Grilla.ActiveRow = f.Grilla.Rows(0)
+                             f.ButtonRecEditar.PerformClick()
+                             d.AlVer = Nothing
+                         End Sub
+            Dim totales = Function(f As FormEEPago) {CDbl(f.TxtSuma.Text), CDbl(f.TxtNeto.Text), CDbl(f.TxtTotalEP.Text)}
+            Using f = estado()
+                f.ButtonActualizar.PerformClick()
+                Assert.Equal({"Moldaje G46 0 0", "Aseo G46 0 0"}, lineas(f))
+                avance(f, "40")
+                Assert.Equal({40000.0, 40000.0, 47600.0}, totales(f))
+            End Using
+            Using f = estado()
+                Assert.Equal({"Moldaje G46 40 40000", "Aseo G46 0 0"}, lineas(f))
+                avance(f, "70")
+                Assert.Equal({30000.0, 30000.0, 35700.0}, totales(f))
+            End Using
         End Using
     End Sub
 
