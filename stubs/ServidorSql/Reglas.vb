@@ -57,6 +57,9 @@
 '                                       a book document's or a month's vouchers, the payroll's voucher, a
 '                                       work's document into a book, a book document's line and amounts:
 '                                       Reglas.Centraliza.vb
+'   paridad <Days> <Months>             a currency's rate on a date: Reglas.Monedas.vb
+'   lineasep <Header> <Assignment> <Lines> <Locations>
+'                                       a payment state's lines from its contract: Reglas.EstadosPago.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
@@ -336,6 +339,7 @@ Partial Public Class Interprete
             ' Budget totals, documents against other records and payroll (Reglas.Presupuesto.vb,
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
+            Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
@@ -346,6 +350,8 @@ Partial Public Class Interprete
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
+            Case "paridad" : Paridad(cabeza, args, resp)
+            Case "lineasep" : LineasEP(nombre, cabeza, args, resp)
             Case Else
                 Return ReglaAbastecimiento(nombre, cabeza, args, resp)
         End Select

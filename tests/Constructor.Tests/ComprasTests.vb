@@ -6,7 +6,8 @@ Imports Constructor
 ' listed by Gestion de Compras within its dates, and Documentos de Compra from a purchase order: the
 ' invoice's lines are picked from the supplier's order (FormBComprasOCRecursos) with their names and
 ' what is left to invoice, and are checked against that balance; an order line added by the order's
-' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs.
+' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs. An order in
+' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier.
 Public Class ComprasTests
 
     <Fact>
@@ -63,6 +64,89 @@ Public Class ComprasTests
                 End Using
             Next
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Exchange rates: an order in dollars of 1 December 2026 takes the dollar's December value Paridades stores
+    ' (950) and keeps it reopened; on 2 December, the value stored for that day (960, as a sales document saves
+    ' its day's rate); on 30 November, with none, the screen asks for the rate by hand.
+    <Fact>
+    Public Sub OrdenEnOtraMoneda_TomaLaParidadGuardada()
+        Iniciar()
+        Ejecuta("INSERT INTO MGlosas (Cliente, Empresa, Tipo, Codigo, Nombre) VALUES (@c, @e, 12, 'D46', 'Dolar G46')")
+        Ejecuta("INSERT INTO mconversionmoneda (cliente, empresa, moneda, fecha, valorpesos) VALUES (@c, @e, 'Dolar G46', '2026-12-02', 960)")
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim mes = TryCast(f, FormEConversionesTorverexDet)
+                          If mes Is Nothing Then Return
+                          mes.TxtAno.Text = "2026" : mes.TxtMes.Text = "12" : mes.TxtCambio.Text = "950"
+                          mes.ButtonGrabar.PerformClick()
+                      End Sub
+            Using p As New FormEConvercionesTorverex
+                p.Show()
+                p.ComboMoneda.SelectedValue = "Dolar G46"
+                p.ButtonNuevo.PerformClick()
+            End Using
+            d.AlVer = Nothing
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormECompraOC
+                f.Show()
+                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtFormaPago.Text = "Contado"
+                f.TxtMoneda.Text = "Dolar G46"
+                f.DTPFEmision.Value = New Date(2026, 12, 1)
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdOCabeza.Text
+                f.DTPFEmision.Value = New Date(2026, 12, 2)
+                Assert.Equal(960.0, CDbl(f.TxtCambio.Text))
+                f.DTPFEmision.Value = New Date(2026, 11, 30)
+                Assert.Equal({"", "True"}, {f.TxtCambio.Text, CStr(f.PanelParidadDoc.Visible)})
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraOC
+                f.Show()
+                Assert.Equal({950.0, 950.0}, {CDbl(f.TxtCambio.Text), CDbl(f.TxtCambioAMonedaEmp.Text)})
+            End Using
+        End Using
+    End Sub
+
+    ' Convenio de Compra: an agreement saved with its supplier picked from Personas (FormECompraCC sends its
+    ' IdPer and Rut) reopens with the supplier's name, and Convenios lists it under that name, found by a
+    ' part of it.
+    <Fact>
+    Public Sub ConvenioDeCompra_MuestraYBuscaSuProveedor()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim p = TryCast(f, FormBPersonas)
+                          If p Is Nothing Then Return
+                          p.ButtonBuscar.PerformClick()
+                          p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar).First(Function(r) CStr(r.Cells("Nombre").Value) = "Proveedor Demo").Cells("Nombre")
+                          p.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormECompraCC
+                f.Show()
+                f.ButtonAyudaPersona.PerformClick()
+                f.TxtDescripcion.Text = "Convenio G46"
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdCCCabeza.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraCC
+                f.Show()
+                Assert.Equal("Proveedor Demo", f.TxtNombre.Text)
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBCompraCC
+                b.Show()
+                b.ComboEstadoCC.SelectedIndex = 0
+                b.TxtNombre.Text = "Demo"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal("Proveedor Demo", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCCCabeza").Value) = id).Cells("Nombre").Value))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
