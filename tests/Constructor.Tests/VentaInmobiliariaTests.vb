@@ -85,6 +85,47 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Financiamiento of a sale, opened as the sale's Financia button opens it: the financing is saved with its
+    ' date and notes, a line is added and changed, and the financing reopens with them.
+    <Fact>
+    Public Sub Financiamiento_DeUnaVentaSeGrabaYSeReabre()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre) VALUES (@c, @e, 4501, 4501, 'P1', 1, '77000000-9', 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIFinanciamiento (Cliente, Empresa, Tipo, CodProy, NombreFinanciamiento) VALUES (@c, @e, 'P1', 'P1', 'Credito 4501')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual2 = "Financiamiento"
+            VELTEVIK_LlaveActual3 = "Proveedor Demo"
+            VELTEVIK_LlaveActual4 = 1
+            VELTEVIK_LlaveActual5 = "77000000-9"
+            VELTEVIK_LlaveActual8 = 4501
+            VELTEVIK_LlaveActual9 = 4501
+            VELTEVIK_varnum1 = "100"
+            Using f As New FormVIFinanciamientoE
+                f.Show()
+                f.DTPFEmision.Value = New Date(2026, 4, 15)
+                f.txtNotas.Text = "Credito 4501"
+                f.ButtonGrabar.PerformClick()
+                f.DTPFecha.Value = New Date(2026, 5, 20)
+                f.totalUF.Text = "40"
+                f.txttipodoc.Text = "Cheque"
+                f.Grabar_Producto.PerformClick()
+                f.DGVParametros.CurrentCell = Filas(f.DGVParametros).Single().Cells("Valor")
+                f.ButtonConEditar.PerformClick()
+                f.totalUF.Text = "45"
+                f.Grabar_Producto.PerformClick()
+            End Using
+            Using f As New FormVIFinanciamientoE
+                f.Show()
+                Assert.Equal(New Date(2026, 4, 15), f.DTPFEmision.Value.Date)
+                Assert.Equal("Credito 4501", f.txtNotas.Text)
+                Assert.Equal("P1", f.TxtNombreProy.Text)
+                Assert.Equal({"45 20-05-2026 Cheque"}, Filas(f.DGVParametros).Select(Function(r) CDbl(r.Cells("Valor").Value) & " " & CDate(r.Cells("FechaVcto").Value).ToString("dd-MM-yyyy") & " " & CStr(r.Cells("FormaPago").Value)))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
     ' Tipos de Financiamiento of a project: a kind saved twice is listed once, and the financing screen of
     ' that project offers it.
     <Fact>
