@@ -147,6 +147,12 @@ Partial Public Class FormMenuPpal
             VELTEVIK_LlaveActual = 0
             VELTEVIK_LlaveActual2 = 0
             VELTEVIK_LlaveActual3 = 0
+            ' The sale's name, RUT, id and number that another Venta Inmob. screen left are cleared, so the
+            ' list opens with no filter of theirs and its Nuevo presets no sale.
+            VELTEVIK_LlaveActual5 = ""
+            VELTEVIK_LlaveActual6 = ""
+            VELTEVIK_LlaveActual8 = ""
+            VELTEVIK_LlaveActual9 = ""
             Dim formi As New FormVITesoreriaB1
             formi.ShowDialog()
             ' VELTEVIK_LlaveActual is cleared again after the treasury window closes, so the key it

@@ -84,4 +84,60 @@ Public Class TesoreriaTests
         End Using
     End Sub
 
+    ' Tesoreria from the menu after a sale's Financiamiento: nothing of that sale is left preset in the list or in
+    ' Nuevo, and a movement for a sale picked in its screen is saved and listed with the sale's client.
+    <Fact>
+    Public Sub Tesoreria_DelMenuTrasUnaVentaNoTraeSusValores()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, RazonSocial) VALUES (@c, @e, 4702, 4702, 'P1', 1, '77000000-9', 'Proveedor Demo', 'Proveedor Demo')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 4702
+            Using v As New FormVIAdminE
+                v.Show()
+                v.ButtonFinancia.PerformClick()
+            End Using
+            Dim filtros As String = Nothing, nuevo As String = Nothing, listado As String = Nothing
+            Dim vistos As New List(Of String)
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormVITesoreriaB1)
+                          If b Is Nothing Then Return
+                          filtros = b.TxtNombre.Text & "|" & b.TxtNroAdm.Text
+                          Using d2 As New Dialogos
+                              d2.AlVer = Sub(w2)
+                                             Dim t = TryCast(w2, FormVITesoreriaE2)
+                                             If t Is Nothing Then Return
+                                             nuevo = Val(t.TxtIdAdmin.Text) & "|" & t.ButtonAyudaAdmin.Enabled
+                                             Using d3 As New Dialogos
+                                                 d3.AlVer = Sub(w3)
+                                                                Dim a = TryCast(w3, FormVIAdminB)
+                                                                If a Is Nothing Then Return
+                                                                a.DGVBuscar.CurrentCell = Filas(a.DGVBuscar).First(Function(r) CStr(r.Cells("IdAdmin").Value) = "4702").Cells("Rut")
+                                                                a.ButtonEditar.PerformClick()
+                                                            End Sub
+                                                 t.ButtonAyudaAdmin.PerformClick()
+                                                 t.txtGlosa.Text = "Cuota 4702"
+                                                 t.ButtonGrabar.PerformClick()
+                                                 vistos.AddRange(d3.Vistos)
+                                             End Using
+                                         End Sub
+                              b.ButtonNuevo.PerformClick()
+                              vistos.AddRange(d2.Vistos)
+                          End Using
+                          listado = String.Join(";", Filas(b.DGVBuscar).Where(Function(r) CStr(r.Cells("Glosa").Value) = "Cuota 4702").Select(Function(r) r.Cells("NroAdmin").Value & " " & r.Cells("Rut").Value & " " & r.Cells("Nombre").Value))
+                      End Sub
+            Dim m As New FormMenuPpal
+            Try
+                m.Show()
+                m.TesoreríaToolStripMenuItem.PerformClick()
+            Finally
+                m.Dispose()
+            End Try
+            Assert.Equal("|", filtros)
+            Assert.Equal("0|True", nuevo)
+            Assert.Equal("4702 77000000-9 Proveedor Demo", listado)
+            Assert.DoesNotContain(d.Vistos.Concat(vistos), Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
 End Class
