@@ -13,6 +13,13 @@ Imports System.Text.RegularExpressions
 Partial Public Class Interprete
 
     Private Sub Lista(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim junta As Tabla = Nothing
+        Dim filas = ListaFilas(nombre, t, cabeza, cambios, args, junta)
+        resp.Conjuntos.Add(Resultado(nombre, junta, filas, Nothing))
+    End Sub
+
+    ' The rows a lista answers (copies), and in junta the table they are read as.
+    Private Function ListaFilas(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByRef junta As Tabla) As List(Of Dictionary(Of String, Object))
         Dim lineas As Tabla = Nothing, clave As String = Nothing, desde As Integer = 2
         If cabeza.Length > 3 AndAlso Regex.IsMatch(cabeza(2), "^\w+$") Then
             lineas = Almacen.ObtenTabla(BaseDatos, cabeza(2))
@@ -36,7 +43,7 @@ Partial Public Class Interprete
         ' The arguments naming a column of the lines select the lines; the others the rows.
         Dim deLineas = args.Where(Function(a) lineas IsNot Nothing AndAlso a.Nombre IsNot Nothing AndAlso lineas.TieneColumna(a.Nombre)).ToList()
         Dim filas = Elige(nombre, t, args.Except(deLineas).ToList(), cambios)
-        Dim junta As Tabla = t
+        junta = t
         If lineas IsNot Nothing Then
             ' One row per line: the line's columns, and the row's where the line has none.
             junta = New Tabla With {.Nombre = t.Nombre}
@@ -56,8 +63,9 @@ Partial Public Class Interprete
             Next
             filas = juntas
         End If
-        resp.Conjuntos.Add(Resultado(nombre, junta, filas.Where(Function(f) Cumple(junta, f, fijas, args) AndAlso EnRango(f, rangos)).ToList(), Nothing))
-    End Sub
+        Dim vista As Tabla = junta
+        Return filas.Where(Function(f) Cumple(vista, f, fijas, args) AndAlso EnRango(f, rangos)).ToList()
+    End Function
 
     ' Each range's date column holds a date within its ends (none given: any; a row without the date
     ' is outside a range given).

@@ -50,6 +50,7 @@
 '                                       ranges, lines with their header, reconciliation, next code of a
 '                                       tree, the year's opening voucher: Reglas.Rangos.vb
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
+'   porcobrar <Docs> <Payments> ...     sales documents left to collect: Reglas.Ventas.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
 ' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
@@ -336,6 +337,7 @@ Partial Public Class Interprete
             Case "calcula" : Calcula(args, resp)
             Case "nomina" : Nomina(nombre, cabeza, args, resp)
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
+            Case "porcobrar" : PorCobrar(nombre, t, cabeza, cambios, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case Else

@@ -5,7 +5,7 @@ Imports System.Reflection
 ' dates chosen and its note is of the work chosen, and the rooms' calendar shows its room taken on
 ' those days; a line typed by a sales product's code keeps its name; Venta (FormVentaDocE) offers the
 ' sales books' types, refuses a number only when repeated, warns of a client's pending guides and
-' makes a factura from the client's sales note.
+' makes a factura from the client's sales note; Documentos por Cobrar lists the documents left unpaid.
 Public Class VentasTests
 
     <Fact>
@@ -207,6 +207,53 @@ Public Class VentasTests
                 Assert.Empty(Filas(f.DGVRecursos))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm: System"))
+        End Using
+    End Sub
+
+    ' Ventas > Documentos por Cobrar: its Buscar lists the work's electronic sales documents that their payments
+    ' (saved from the document's Pago) leave unpaid, with what was paid and what is left; one paid in full or
+    ' annulled is not listed.
+    <Fact>
+    Public Sub DocumentosPorCobrar_ListaLosNoPagados()
+        Iniciar()
+        Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, Folio, FchEmis, RUTRecep, RznSocRecep, MntTotal, EstadoDoc) VALUES " &
+                "(@c, @e, @o, 4531, 33, 4531, '2026-03-10', '77000000-9', 'Proveedor Demo', 1000, 'Pendiente'), " &
+                "(@c, @e, @o, 4532, 33, 4532, '2026-03-11', '77000000-9', 'Proveedor Demo', 500, 'Pendiente'), " &
+                "(@c, @e, @o, 4533, 33, 4533, '2026-03-12', '77000000-9', 'Proveedor Demo', 700, 'Anulada')")
+        Using d As New Dialogos
+            For Each pago In {New With {.Id = 4531, .Monto = "400"}, New With {.Id = 4532, .Monto = ""}}
+                d.AlVer = Sub(w)
+                              Dim p = TryCast(w, FormDTEVentaPagoE)
+                              If p Is Nothing Then Return
+                              p.TxtFormaPago.Text = "Transferencia"
+                              If pago.Monto <> "" Then p.TxtMonto.Text = pago.Monto
+                              p.ButtonGrabar.PerformClick()
+                          End Sub
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = pago.Id
+                Using b As New FormDteVentaPagoB
+                    b.Show()
+                    b.ButtonNuevoPago.PerformClick()
+                End Using
+            Next
+            Dim listados As List(Of String) = Nothing
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormVentaNVporFacturar)
+                          If f Is Nothing Then Return
+                          f.ButtonBuscarC.PerformClick()
+                          Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                          listados = CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)().Where(Function(r) Val(r("IdOcabeza") & "") > 4530 AndAlso Val(r("IdOcabeza") & "") < 4540).
+                              Select(Function(r) CStr(r("Folio")) & " " & CInt(r("Pagado")) & " " & CInt(r("Saldo"))).ToList()
+                      End Sub
+            Dim m As New FormMenuPpal
+            Try
+                m.Show()
+                m.PorFacturarToolStripMenuItem.PerformClick()
+            Finally
+                m.Dispose()
+            End Try
+            Assert.Equal({"4531 400 600"}, listados)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
