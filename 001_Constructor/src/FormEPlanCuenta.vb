@@ -87,13 +87,7 @@ Public Class FormEPlanCuenta
     End Sub
 
     Private Sub Llena_Cuenta(ByVal wCuenta As String)
-        Abre_Coneccion(False)
-        Dim cmd As New SqlClient.SqlCommand("exec TORVEREX_mplancuenta_editar @Cliente, @Empresa, @Ano, @Cuenta", Conn)
-        cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
-        cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        cmd.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
-        cmd.Parameters.AddWithValue("@Cuenta", wCuenta)
-        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
+        Dim dr As SqlClient.SqlDataReader = Lee_Cuenta(wCuenta)
         Limpia_Cuenta()
         If dr.Read Then
             TxtIdCtaCont.Text = dr.Item("IdCtaCont")
@@ -109,16 +103,23 @@ Public Class FormEPlanCuenta
     End Sub
 
     ''' <summary>
-    ''' The id of the year's account of the code, 0 when the plan holds none.
+    ''' The year's account of the code (no row when the plan holds none), on the connection it opens.
     ''' </summary>
-    Private Function Id_Cuenta(ByVal wCuenta As String) As Long
+    Private Function Lee_Cuenta(ByVal wCuenta As String) As SqlClient.SqlDataReader
         Abre_Coneccion(False)
         Dim cmd As New SqlClient.SqlCommand("exec TORVEREX_mplancuenta_editar @Cliente, @Empresa, @Ano, @Cuenta", Conn)
         cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
         cmd.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
         cmd.Parameters.AddWithValue("@Cuenta", wCuenta)
-        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
+        Return cmd.ExecuteReader()
+    End Function
+
+    ''' <summary>
+    ''' The id of the year's account of the code, 0 when the plan holds none.
+    ''' </summary>
+    Private Function Id_Cuenta(ByVal wCuenta As String) As Long
+        Dim dr As SqlClient.SqlDataReader = Lee_Cuenta(wCuenta)
         Dim Id As Long = 0
         If dr.Read Then Id = dr.Item("IdCtaCont")
         dr.Close()
