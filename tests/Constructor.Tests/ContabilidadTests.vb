@@ -352,6 +352,24 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers > Nuevo lists no line until the voucher is saved; a saved voucher reopened lists its own.
+    <Fact>
+    Public Sub Vouchers_ElNuevoNoListaLineasAjenas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String = Voucher(d, "1101001", "2101001", 250, "", 0)
+            VELTEVIK_LlaveActual2 = "Editable"
+            For Each x In {New With {.Accion = "Nuevo", .Id = "0", .Cuentas = New String() {}}, New With {.Accion = "Editar", .Id = id, .Cuentas = {"1101001", "2101001"}}}
+                VELTEVIK_AccionActual = x.Accion
+                VELTEVIK_LlaveActual = x.Id
+                Using v As New FormEContMov
+                    v.Show()
+                    Assert.Equal(x.Cuentas, Filas(v.DGVCuentas).Select(Function(r) CStr(r.Cells("Cuenta").Value)).ToArray())
+                End Using
+            Next
+        End Using
+    End Sub
+
     ' Balance por C.Resultado: the accounts of Balance General, each with its balance and its balance in
     ' the column of each result centre of its lines, shown in whole units.
     <Fact>
