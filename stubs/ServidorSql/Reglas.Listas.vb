@@ -2,8 +2,9 @@
 ' other names, over a range of dates, or over a document's lines):
 '   lista <Table> [<Lines> <Key>] [Col=value...] [Col=@From..@To...] [Arg>Col...] [-Arg...]: Col = value, ...
 '       the rows of <Table> its arguments select as a search does (an empty value or 0 is "any";
-'       names and the schema's `contiene` columns by containment), that hold each Col=value, and
-'       whose date Col is within the dates of the two arguments (an empty one leaves that end open);
+'       names and the schema's `contiene` columns by containment; the table's `une` columns taken),
+'       that hold each Col=value, and whose date Col is within the dates of the two arguments (an
+'       empty one leaves that end open);
 '       after the colon, the value a column never set counts as. With <Lines> <Key>: one row per
 '       line of each selected row (the lines whose Key is the row's), the line's columns with the
 '       row's: an argument that names a column of the lines selects the lines, the others the rows,
@@ -35,7 +36,7 @@ Partial Public Class Interprete
         Dim fijas = Fijos(cabeza, desde).Where(Function(k) Not k(1).Contains("..")).ToList()
         ' The arguments naming a column of the lines select the lines; the others the rows.
         Dim deLineas = args.Where(Function(a) lineas IsNot Nothing AndAlso a.Nombre IsNot Nothing AndAlso lineas.TieneColumna(a.Nombre)).ToList()
-        Dim filas = Elige(nombre, t, args.Except(deLineas).ToList(), cambios)
+        Dim filas = Une(t, Elige(nombre, t, args.Except(deLineas).ToList(), cambios))
         Dim junta As Tabla = t
         If lineas IsNot Nothing Then
             ' One row per line: the line's columns, and the row's where the line has none.

@@ -320,9 +320,9 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' Despacho > Importación de Obra: the work's purchase document not yet in accounting is listed, and
-    ' once brought into the month's Compras book it leaves the list; the book document has its amounts
-    ' and a line per line of it.
+    ' Despacho > Importación de Obra: the work's purchase document not yet in accounting is listed with its
+    ' supplier's name, and once brought into the month's Compras book it leaves the list; the book document
+    ' has its amounts and a line per line of it, and the book's list names its supplier.
     <Fact>
     Public Sub ImportacionDeObra_LlevaElDocumentoAlLibro()
         Iniciar()
@@ -336,7 +336,9 @@ Public Class ContabilidadTests
             Using t As New FormEContTraslado
                 t.Show()
                 t.ButtonBuscar.PerformClick()
-                Filas(t.DGVBuscar).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 4431).Cells("Sel").Value = True
+                Dim fila = Filas(t.DGVBuscar).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 4431)
+                Assert.Equal("Proveedor Demo", CStr(fila.Cells("RazonSocial").Value))
+                fila.Cells("Sel").Value = True
                 t.ButtonTrasladar.PerformClick()
                 Assert.Contains("MessageBoxForm: Documentos trasladados: 1", d.Vistos)
                 Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CLng(r.Cells("IdCabeza").Value) = 4431)
@@ -348,6 +350,12 @@ Public Class ContabilidadTests
                 f.Show()
                 Assert.Equal({"Fac.Elect.", "4431", "2.380", "Pendiente"}, {f.ComboTipoDoc.Text, f.TxtNroDoc.Text, f.TxtTotal.Text, f.TxtEstadoCont.Text})
                 Assert.Equal({"Afecto 5104401 1500", "Afecto 5104401 500"}, Filas(f.DGVClases).Select(Function(r) r.Cells("TipoTotal").Value & " " & r.Cells("CuentaContable").Value & " " & CDbl(r.Cells("Valor").Value)).ToArray())
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Compras"
+            Using b As New FormBContDoc
+                b.Show()
+                Assert.Equal("Proveedor Demo", CStr(Filas(b.DGVBuscar).Single(Function(r) CLng(r.Cells("NroDoc").Value) = 4431).Cells("Nombre").Value))
             End Using
         End Using
     End Sub
