@@ -31,6 +31,12 @@
 '   chequeaapertura <Plan>              contmovtocabeza_ChequeaApertura @cliente, @empresa, @Ano: Respuesta,
 '                                       the accounts with a balance that apertura carries into year @Ano and
 '                                       that the year's plan of accounts lacks (no row when none)
+'   cuadratura <Header> <Lines> <Key> <Arg> [Col=value...]: Kind = term [+|- term]..., ...
+'                                       the rows the other arguments select, as a search; <Arg>
+'                                       "Cuadrado" keeps those that square, "Descuadrado" those that
+'                                       don't (else all). A row holding the values squares when for each
+'                                       Kind the Valor of its lines (<Key> the row's) of that TipoTotal
+'                                       adds up to the terms of the row; the other rows square
 ' A voucher line is a contmovtodetalle row with its header contmovtocabeza (IdMovto), whose client,
 ' company, year (Ano) and month (Mes) it belongs to; a non-empty @CResultado selects the lines of that
 ' result centre. Reglas.vb's Regla hands these forms here.
@@ -60,6 +66,17 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, "busca").OrderBy(Function(f) ANumero(Campo(f, cabeza(2)))).ToList(), Nothing))
             Case "balancecr"
                 resp.Conjuntos.Add(BalancePorCentro(args))
+            Case "cuadratura"
+                Renombra(t, args)
+                Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2)), clave As String = cabeza(3)
+                Dim pedido As String = Texto(args, cabeza(4))
+                If Arg(args, cabeza(4)) IsNot Nothing Then Arg(args, cabeza(4)).Nombre = Nothing
+                Dim cuadra = Function(f As Dictionary(Of String, Object)) Not Cumple(t, f, Fijos(cabeza, 5), args) OrElse cambios.All(Function(x) lineas.Filas.
+                    Where(Function(l) Valores.Iguales(Campo(l, clave), Campo(f, clave), lineas.TipoDe(clave)) AndAlso Valores.Iguales(Campo(l, "TipoTotal"), x(0), "nvarchar")).
+                    Sum(Function(l) ANumero(Campo(l, "Valor"))) = Expresion(x(1), f, New List(Of Dictionary(Of String, Object))))
+                Dim filas = Filtra(t, args, nombre, "busca").Where(Function(f) Not {"Cuadrado", "Descuadrado"}.Contains(pedido, StringComparer.OrdinalIgnoreCase) OrElse
+                    cuadra(f) = pedido.Equals("Cuadrado", StringComparison.OrdinalIgnoreCase)).ToList()
+                resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
             Case "chequeaapertura"
                 Dim faltan = SaldosAnteriores(args).Select(Function(x) x.Key).Where(Function(x) Not t.Filas.Any(Function(p) Valores.Iguales(Campo(p, "Cuenta"), x, "nvarchar") AndAlso
                     Valores.Iguales(Campo(p, "Empresa"), Texto(args, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(p, "Ano"), Entero(args, "Ano"), "int"))).ToList()

@@ -378,6 +378,37 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
+    ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
+    ' filter lists those alone.
+    <Fact>
+    Public Sub LibroAuxiliar_AvisaSoloLosDocumentosDescuadrados()
+        Iniciar()
+        Using d As New Dialogos
+            Dim cuadrado As String = DocumentoDeCompra(d, 4461, 1000, 190)
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Compras"
+            d.Vistos.Clear()
+            Using b As New FormBContDoc
+                b.Show()
+                Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("descuadrados"))
+            End Using
+            Dim descuadrado As String = DocumentoDeCompra(d, 4462, 500, 95, 30)
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Compras"
+            d.Vistos.Clear()
+            Using b As New FormBContDoc
+                b.Show()
+                Assert.Contains(d.Vistos, Function(x) x.Contains("Existen documentos descuadrados en este periodo."))
+                b.ComboCuadratura.Text = "Descuadrado"
+                b.ButtonBuscar.PerformClick()
+                Dim ids = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdLibroCabeza").Value)).ToList()
+                Assert.Contains(descuadrado, ids)
+                Assert.DoesNotContain(cuadrado, ids)
+            End Using
+        End Using
+    End Sub
+
     ' Balance por C.Resultado: the accounts of Balance General, each with its balance and its balance in
     ' the column of each result centre of its lines, shown in whole units.
     <Fact>
@@ -419,10 +450,10 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT),
-    ' with one Afecto line of its net on account 5104401, which the document's Neto then shows. Answers its
-    ' IdLibroCabeza.
-    Private Function DocumentoDeCompra(ByVal d As Dialogos, ByVal nro As Long, ByVal neto As Decimal, ByVal iva As Decimal) As String
+    ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT and
+    ' the specific tax given), with one Afecto line of its net on account 5104401, which the document's Neto
+    ' then shows. Answers its IdLibroCabeza.
+    Private Function DocumentoDeCompra(ByVal d As Dialogos, ByVal nro As Long, ByVal neto As Decimal, ByVal iva As Decimal, Optional ByVal especifico As Decimal = 0) As String
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = "Compras"
@@ -433,6 +464,7 @@ Public Class ContabilidadTests
             f.TxtIdPer.Text = "1"
             f.TxtRut.Text = "77000000-9"
             f.TxtIva.Text = iva
+            f.TxtEspecifico.Text = especifico
             f.ButtonGrabar.PerformClick()
             d.AlVer = Sub(w)
                           Dim l = TryCast(w, FormEContDocEdit)
