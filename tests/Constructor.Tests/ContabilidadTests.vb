@@ -320,9 +320,9 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' Despacho > Importación de Obra: the work's purchase document not yet in accounting is listed, and
-    ' once brought into the month's Compras book it leaves the list; the book document has its amounts
-    ' and a line per line of it.
+    ' Despacho > Importación de Obra: the work's purchase document not yet in accounting is listed with its
+    ' supplier's name, and once brought into the month's Compras book it leaves the list; the book document
+    ' has its amounts and a line per line of it, and the book's list names its supplier.
     <Fact>
     Public Sub ImportacionDeObra_LlevaElDocumentoAlLibro()
         Iniciar()
@@ -336,7 +336,9 @@ Public Class ContabilidadTests
             Using t As New FormEContTraslado
                 t.Show()
                 t.ButtonBuscar.PerformClick()
-                Filas(t.DGVBuscar).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 4431).Cells("Sel").Value = True
+                Dim fila = Filas(t.DGVBuscar).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 4431)
+                Assert.Equal("Proveedor Demo", CStr(fila.Cells("RazonSocial").Value))
+                fila.Cells("Sel").Value = True
                 t.ButtonTrasladar.PerformClick()
                 Assert.Contains("MessageBoxForm: Documentos trasladados: 1", d.Vistos)
                 Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CLng(r.Cells("IdCabeza").Value) = 4431)
@@ -348,6 +350,61 @@ Public Class ContabilidadTests
                 f.Show()
                 Assert.Equal({"Fac.Elect.", "4431", "2.380", "Pendiente"}, {f.ComboTipoDoc.Text, f.TxtNroDoc.Text, f.TxtTotal.Text, f.TxtEstadoCont.Text})
                 Assert.Equal({"Afecto 5104401 1500", "Afecto 5104401 500"}, Filas(f.DGVClases).Select(Function(r) r.Cells("TipoTotal").Value & " " & r.Cells("CuentaContable").Value & " " & CDbl(r.Cells("Valor").Value)).ToArray())
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Compras"
+            Using b As New FormBContDoc
+                b.Show()
+                Assert.Equal("Proveedor Demo", CStr(Filas(b.DGVBuscar).Single(Function(r) CLng(r.Cells("NroDoc").Value) = 4431).Cells("Nombre").Value))
+            End Using
+        End Using
+    End Sub
+
+    ' Vouchers > Nuevo lists no line until the voucher is saved; a saved voucher reopened lists its own.
+    <Fact>
+    Public Sub Vouchers_ElNuevoNoListaLineasAjenas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String = Voucher(d, "1101001", "2101001", 250, "", 0)
+            VELTEVIK_LlaveActual2 = "Editable"
+            For Each x In {New With {.Accion = "Nuevo", .Id = "0", .Cuentas = New String() {}}, New With {.Accion = "Editar", .Id = id, .Cuentas = {"1101001", "2101001"}}}
+                VELTEVIK_AccionActual = x.Accion
+                VELTEVIK_LlaveActual = x.Id
+                Using v As New FormEContMov
+                    v.Show()
+                    Assert.Equal(x.Cuentas, Filas(v.DGVCuentas).Select(Function(r) CStr(r.Cells("Cuenta").Value)).ToArray())
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
+    ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
+    ' filter lists those alone.
+    <Fact>
+    Public Sub LibroAuxiliar_AvisaSoloLosDocumentosDescuadrados()
+        Iniciar()
+        Using d As New Dialogos
+            Dim cuadrado As String = DocumentoDeCompra(d, 4461, 1000, 190)
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Compras"
+            d.Vistos.Clear()
+            Using b As New FormBContDoc
+                b.Show()
+                Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("descuadrados"))
+            End Using
+            Dim descuadrado As String = DocumentoDeCompra(d, 4462, 500, 95, 30)
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Compras"
+            d.Vistos.Clear()
+            Using b As New FormBContDoc
+                b.Show()
+                Assert.Contains(d.Vistos, Function(x) x.Contains("Existen documentos descuadrados en este periodo."))
+                b.ComboCuadratura.Text = "Descuadrado"
+                b.ButtonBuscar.PerformClick()
+                Dim ids = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdLibroCabeza").Value)).ToList()
+                Assert.Contains(descuadrado, ids)
+                Assert.DoesNotContain(cuadrado, ids)
             End Using
         End Using
     End Sub
@@ -393,10 +450,10 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT),
-    ' with one Afecto line of its net on account 5104401, which the document's Neto then shows. Answers its
-    ' IdLibroCabeza.
-    Private Function DocumentoDeCompra(ByVal d As Dialogos, ByVal nro As Long, ByVal neto As Decimal, ByVal iva As Decimal) As String
+    ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT and
+    ' the specific tax given), with one Afecto line of its net on account 5104401, which the document's Neto
+    ' then shows. Answers its IdLibroCabeza.
+    Private Function DocumentoDeCompra(ByVal d As Dialogos, ByVal nro As Long, ByVal neto As Decimal, ByVal iva As Decimal, Optional ByVal especifico As Decimal = 0) As String
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = "Compras"
@@ -407,6 +464,7 @@ Public Class ContabilidadTests
             f.TxtIdPer.Text = "1"
             f.TxtRut.Text = "77000000-9"
             f.TxtIva.Text = iva
+            f.TxtEspecifico.Text = especifico
             f.ButtonGrabar.PerformClick()
             d.AlVer = Sub(w)
                           Dim l = TryCast(w, FormEContDocEdit)
