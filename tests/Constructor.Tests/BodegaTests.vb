@@ -163,6 +163,84 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' Salida en Partida Completa of an item of the work budget: the item is opened for costs on Abrir/Cerrar
+    ' I.Partida (FormBPresupuestoAreaPartida, which shows the state set and then offers to close it), its start
+    ' is sent (FormEInicioPartida) and approved (FormAInicioPartida); the exit then keeps the item picked, shows
+    ' its name beside its code (not the budget's first line's) and is saved.
+    <Fact>
+    Public Sub SalidaPartidaCompleta_ConLaPartidaAbiertaYAprobada()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4620, 4620, 'A4620', 'Losas')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4620, 4620, 'A4620', 'T', '', 'Obra gruesa'), (4621, 4620, 'A4620', 'P', 'P46201', 'Hormigon H30')")
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre) VALUES (@c, @e, 4620, 'P46201', 'Hormigon H30')")
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          If d.Vistos.Last().Contains("REABRIR") Then f.DialogResult = DialogResult.Yes
+                          Dim r2 = TryCast(f, FormBAreaPartidaRec2)
+                          If r2 Is Nothing Then Return
+                          r2.ListBArea.SelectedValue = "A4620"
+                          r2.ListBpartida.SelectedValue = 4621L
+                          r2.ButtonSeleccionar2.PerformClick()
+                      End Sub
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 4620 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Inic.Partida', @Usuario1 = 'ADMIN'")
+                VELTEVIK_AccionActual = "Seleccionar"
+                VELTEVIK_LlaveActual = 4620
+                Using a As New FormBPresupuestoAreaPartida With {.MOD_desde = "Cerrar_Ini"}
+                    a.Show()
+                    a.TreeView1.SelectedNode = a.TreeView1.Nodes(0).Nodes(0)
+                    a.ButtonSeleccionar.PerformClick()
+                    a.ButtonSeleccionar.PerformClick()
+                End Using
+                Assert.Equal({"MessageBoxForm: Partida Cerrada. ¿ Desea REABRIR la partida para asignar consumos ?", "MessageBoxForm: Abierta",
+                              "MessageBoxForm: Partida Abierta. ¿ Desea CERRAR la partida para asignar consumos ?"}, d.Vistos.ToArray())
+                d.Vistos.Clear()
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 4620
+                VELTEVIK_LlaveActual2 = "P46201"
+                VELTEVIK_LlaveActual3 = "A4620"
+                VELTEVIK_LlaveActual4 = 4621
+                Using i As New FormEInicioPartida
+                    i.Show()
+                    i.ButtonEditar.PerformClick()
+                    i.ButtonGrabar.PerformClick()
+                    i.ButtonEnviar.PerformClick()
+                End Using
+                Using l As New FormAInicioPartida
+                    l.Show()
+                    l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single(Function(r) CStr(r.Cells("Partida").Value) = "P46201").Cells("Partida")
+                    l.ButtonAprobar.PerformClick()
+                    Assert.Empty(Filas(l.DGVBuscar).Where(Function(r) CStr(r.Cells("Partida").Value) = "P46201"))
+                End Using
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = "Sal.P.Completa"
+                Using p As New FormEBodSalidaPComp
+                    p.Show()
+                    p.ButtonAyudaAreaPartida.PerformClick()
+                    Assert.Equal("P46201 Hormigon H30", p.TxtPartida.Text & " " & p.TxtNombrePartida.Text)
+                    p.TxtDigita.Text = "ADMIN"
+                    p.TxtIdRecibe.Text = "1"
+                    p.TxtBodega.Text = "BOD46"
+                    p.ButtonGrabar.PerformClick()
+                    Assert.NotEqual(0L, CLng(Val(p.TxtIdBCabeza.Text)))
+                End Using
+                Assert.Contains("MessageBoxForm: Atencion. Solo trae recursos previamente aprobados en inicio de partida.", d.Vistos)
+                ' The budget line's own screen asks for it by the line alone.
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 4621
+                Using e As New FormEPresupuestoPartidaEdit
+                    e.Show()
+                    Assert.Equal("Hormigon H30", e.TxtDescripcion.Text)
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Inic.Partida'")
+            End Try
+        End Using
+    End Sub
+
     ' With 10 of E3830 in BOD1, a loan of 8 of it to a person and a transfer of 6 from OBRA9 to the work are what Devolucion
     ' Prestamos and Recepcion de otras obras list as pending; 5 given back leave 3 of the loan.
     <Fact>
