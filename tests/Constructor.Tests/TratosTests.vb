@@ -25,6 +25,31 @@ Public Class TratosTests
         End Using
     End Sub
 
+    ' Tratos Cuadrilla's trato (FormEtrato2), whose header is saved as tratocabeza2, with a location line of
+    ' 6 x 2.000 and a worker line of 6 x 2.000: the list of Tratos Cuadrilla shows it and its screen its totals.
+    <Fact>
+    Public Sub TratoCuadrilla_SeListaYSumaSusLineas()
+        Iniciar()
+        Ejecuta("INSERT INTO tratocabeza2 (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, Estado, EstadoAprobado, Factor, Precio, TotalLlss, cuadrilla, folio) VALUES (4631, @c, @e, @o, 'Trato', 4631, 'En digitacion', 'No Enviado', 1, 2000, 0, 1, 4631)")
+        Ejecuta("INSERT INTO tratodetalle (IdTDetalle, idtcabeza, Ubicacion, Cantidad, Precio, Total, Factor) VALUES (4632, 4631, 'U4632', 6, 2000, 12000, 1)")
+        Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4633, 4631, 1, '77000000-9', 6, 2000, 12000, 1)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "TratoCuadrilla"
+            Using b As New FormBTrato
+                b.Show()
+                b.ButtonBuscar.PerformClick()
+                Assert.Contains(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdTCabeza").Value) = "4631")
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 4631
+            Using t As New FormEtrato2
+                t.Show()
+                Assert.Equal({6D, 6D, 0D, 12000D, 12000D}, {t.TxtSumaCantDet, t.TxtSumaCantDetPer, t.TxtSaldoCant, t.TxtTotalUbic, t.TxtTotalPer}.Select(Function(x) CDec(x.Text)).ToArray())
+            End Using
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Cuadrilla_ListaAlTrabajadorYNoRepiteLaFicha()
         Iniciar()
