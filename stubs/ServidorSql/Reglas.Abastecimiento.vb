@@ -33,6 +33,14 @@
 '                     purchase document lines kept in stock there (a credit note giving back): their amount over
 '                     their quantity in base units, or the last one's where the company's TipoPrecioBodega is
 '                     Ultima Compra; no row where none came in
+'   partidacompleta <Lines>
+'                     TORVEREX_bodsalidacabeza_GrabarDetalle (Salida en Partida Completa): the exit @IdBCabeza's
+'                     lines, in place of those it held: the resources of the budget line @iddet's item that its
+'                     Inicio de Partida approved (the item's analysis lines in the line's budget, EstadoAprobado
+'                     Aprobado), each with CantPpto its quantity by the line's, CantEntregado what the work's
+'                     other full-item exits of the line gave of it, CantSaldo the rest, Cantidad that rest or,
+'                     with @incluircstock No, what @bodega holds of it (the Kardex) where that is less, Precio
+'                     as preciobod, Total = Cantidad by Precio, Bodega @bodega; @Resp empty
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -62,6 +70,9 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(Horometro(args))
             Case "preciobod"
                 resp.Conjuntos.Add(PrecioEnObra(args))
+            Case "partidacompleta"
+                LineasPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args)
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
             Case Else
                 Return False
         End Select
@@ -382,4 +393,57 @@ Partial Public Class Interprete
         If total > 0D Then c.Filas.Add(New Object() {entradas.Sum(Function(x) x.Monto) / total})
         Return c
     End Function
+
+    ' TORVEREX_bodsalidacabeza_GrabarDetalle @cliente, @empresa, @IdBCabeza, @obra, @codigoarea, @partida, @iddet, @grupoubic,
+    ' @ubicacion, @bodega, @incluircstock, @Resp OUTPUT: FormEBodSalidaPComp builds a new exit's lines so, then lists them
+    ' (bodsalidapcompdetalle_buscar) and sums them. "Solo trae recursos previamente aprobados en inicio de partida": the
+    ' analysis lines approved on FormEInicioPartida. With @incluircstock No (StockNegativo No Permitir, or Avisar answered
+    ' No) a line gives no more than the store holds of its resource, less what the exit's lines before it took; the rest
+    ' stays in its Saldo.
+    Private Sub LineasPartidaCompleta(ByVal lineas As Tabla, ByVal args As List(Of Argumento))
+        Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim resp = Arg(args, "Resp")
+        If resp IsNot Nothing AndAlso resp.Par IsNot Nothing Then resp.Par.Valor = ""
+        Dim id As Object = valor("IdBCabeza")
+        Dim linea = CabezaDe("obrapresupdet", "IdDet", valor("iddet"))
+        If Valores.Vacio("IdBCabeza", id) OrElse linea Is Nothing Then Return
+        Dim iguales = Function(f As Dictionary(Of String, Object), cols() As String) cols.All(Function(n) Valores.Iguales(Campo(f, n), valor(n), "nvarchar"))
+        lineas.Filas.RemoveAll(Function(l) Valores.Iguales(Campo(l, "IdBCabeza"), id, "bigint"))
+        ' The lines of the work's other full-item exits of the same budget line.
+        Dim otras = Almacen.ObtenTabla(BaseDatos, "bodsalidapcompcabeza").Filas.Where(Function(c) iguales(c, {"Cliente", "Empresa", "Obra"}) AndAlso
+            Valores.Iguales(Campo(c, "IdDet"), valor("iddet"), "bigint") AndAlso Not Valores.Iguales(Campo(c, "IdBCabeza"), id, "bigint")).Select(Function(c) Campo(c, "IdBCabeza")).ToList()
+        Dim dadas = lineas.Filas.Where(Function(l) otras.Any(Function(o) Valores.Iguales(Campo(l, "IdBCabeza"), o, "bigint"))).ToList()
+        RehaceKardex()
+        Dim kardex = Almacen.ObtenTabla(BaseDatos, "BodMovtosKardex").Filas
+        Dim stock As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
+        For Each a In Almacen.ObtenTabla(BaseDatos, "obrapresupanalisis").Filas.ToList()
+            If Not iguales(a, {"Cliente", "Empresa", "Partida"}) OrElse Not Valores.Iguales(Campo(a, "IdPpto"), Campo(linea, "IdPpto"), "bigint") OrElse
+               Not Valores.Iguales(Campo(a, "EstadoAprobado"), "Aprobado", "nvarchar") Then Continue For
+            Dim idRec As String = Convert.ToString(Campo(a, "IdRec"), CultureInfo.InvariantCulture).Trim()
+            If Not stock.ContainsKey(idRec) Then
+                stock(idRec) = kardex.Where(Function(k) iguales(k, {"Cliente", "Empresa", "Obra", "Bodega"}) AndAlso Valores.Iguales(Campo(k, "IdRec"), idRec, "nvarchar")).
+                    Sum(Function(k) ANumero(Campo(k, "Entra")) - ANumero(Campo(k, "Sale")))
+            End If
+            Dim ppto As Decimal = ANumero(Campo(a, "Cantidad")) * ANumero(Campo(linea, "Cantidad"))
+            Dim entregado As Decimal = dadas.Where(Function(l) Valores.Iguales(Campo(l, "IdAnalisis"), Campo(a, "IdAnalisis"), "bigint")).Sum(Function(l) ANumero(Campo(l, "Cantidad")))
+            Dim cantidad As Decimal = ppto - entregado
+            If Valores.Iguales(valor("incluircstock"), "No", "nvarchar") Then cantidad = Math.Max(0D, Math.Min(cantidad, stock(idRec)))
+            stock(idRec) -= cantidad
+            Dim rec = RecursoDe(valor("Cliente"), valor("Empresa"), idRec)
+            Dim precios = PrecioEnObra(New List(Of Argumento) From {New Argumento With {.Nombre = "Cliente", .Valor = valor("Cliente")},
+                New Argumento With {.Nombre = "Empresa", .Valor = valor("Empresa")}, New Argumento With {.Nombre = "Obra", .Valor = valor("Obra")},
+                New Argumento With {.Nombre = "IdRec", .Valor = idRec}})
+            Dim precio As Decimal = If(precios.Filas.Count = 0, 0D, ANumero(precios.Filas(0)(0)))
+            Dim f = lineas.NuevaFila()
+            For Each par In New Dictionary(Of String, Object) From {
+                {"IdBDetalle", lineas.SiguienteNumero("IdBDetalle")}, {"IdBCabeza", id}, {"IdRec", idRec}, {"IdAnalisis", Campo(a, "IdAnalisis")},
+                {"Nombre", If(Campo(a, "Nombre"), If(rec Is Nothing, Nothing, Campo(rec, "Nombre")))}, {"Unidad", If(Campo(a, "Unidad"), If(rec Is Nothing, Nothing, Campo(rec, "Unidad")))},
+                {"CantPpto", ppto}, {"CantEntregado", entregado}, {"CantSaldo", ppto - entregado}, {"Cantidad", cantidad},
+                {"Precio", precio}, {"Total", cantidad * precio}, {"Bodega", valor("Bodega")}}
+                lineas.AgregaColumna(par.Key, If(par.Key.StartsWith("Id") AndAlso par.Key <> "IdRec", "bigint", Valores.TipoDeValor(par.Value)))
+                f(par.Key) = Valores.Convierte(par.Value, lineas.TipoDe(par.Key))
+            Next
+            lineas.Filas.Add(f)
+        Next
+    End Sub
 End Class

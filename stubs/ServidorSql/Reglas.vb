@@ -41,7 +41,8 @@
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (@Arg: the
 '                                       argument's; Col?=value: where the row holds none)
-'   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod
+'   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
+'   partidacompleta
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)

@@ -166,13 +166,20 @@ Public Class BodegaTests
     ' Salida en Partida Completa of an item of the work budget: the item is opened for costs on Abrir/Cerrar
     ' I.Partida (FormBPresupuestoAreaPartida, which shows the state set and then offers to close it), its start
     ' is sent (FormEInicioPartida) and approved (FormAInicioPartida); the exit then keeps the item picked, shows
-    ' its name beside its code (not the budget's first line's) and is saved.
+    ' its name beside its code (not the budget's first line's) and is saved. Its lines are the resources its start
+    ' approved, by the line's 10: 20 of E4620 (50 in BOD46) and 12 of the 30 of E4621 (12 in BOD46, StockNegativo No
+    ' Permitir), valued at what came in; no Salida Bodega header is written.
     <Fact>
     Public Sub SalidaPartidaCompleta_ConLaPartidaAbiertaYAprobada()
         Iniciar()
         Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4620, 4620, 'A4620', 'Losas')")
-        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4620, 4620, 'A4620', 'T', '', 'Obra gruesa'), (4621, 4620, 'A4620', 'P', 'P46201', 'Hormigon H30')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (4620, 4620, 'A4620', 'T', '', 'Obra gruesa', 0), (4621, 4620, 'A4620', 'P', 'P46201', 'Hormigon H30', 10)")
         Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre) VALUES (@c, @e, 4620, 'P46201', 'Hormigon H30')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 4620, 'E4620', 'Cemento 4620', 'SACO', 'Si'), (@c, @e, 4621, 'E4621', 'Grava 4621', 'M3', 'Si'), (@c, @e, 4622, 'E4622', 'Aditivo 4622', 'LT', 'Si')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad) VALUES (@c, @e, 4620, 4620, 'P46201', 'E4620', 'Cemento 4620', 'SACO', 2), (@c, @e, 4621, 4620, 'P46201', 'E4621', 'Grava 4621', 'M3', 3), (@c, @e, 4622, 4620, 'P46201', 'E4622', 'Aditivo 4622', 'LT', 1)")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 4620, 'Fac.Elect.', 46200, '2026-03-02')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Cantidad, Factor, Precio, SubTot, ConStock, Bodega) VALUES (4620, 4620, 'E4620', 50, 1, 5000, 250000, 'Si', 'BOD46'), (4621, 4620, 'E4621', 12, 1, 20000, 240000, 'Si', 'BOD46'), (4622, 4620, 'E4622', 9, 1, 1000, 9000, 'Si', 'BOD46')")
+        Dim cabezas As Integer = CInt(Ejecuta("SELECT count(*) FROM bodsalidacabeza"))
         Using d As New Dialogos
             d.AlVer = Sub(f)
                           If d.Vistos.Last().Contains("REABRIR") Then f.DialogResult = DialogResult.Yes
@@ -204,6 +211,10 @@ Public Class BodegaTests
                 Using i As New FormEInicioPartida
                     i.Show()
                     i.ButtonEditar.PerformClick()
+                    For Each idRec In {"E4620", "E4621"}
+                        i.DGVRecursos.CurrentCell = Filas(i.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = idRec).Cells("IdRec")
+                        i.ButtonAprobar.PerformClick()
+                    Next
                     i.ButtonGrabar.PerformClick()
                     i.ButtonEnviar.PerformClick()
                 End Using
@@ -225,7 +236,12 @@ Public Class BodegaTests
                     p.TxtBodega.Text = "BOD46"
                     p.ButtonGrabar.PerformClick()
                     Assert.NotEqual(0L, CLng(Val(p.TxtIdBCabeza.Text)))
+                    Assert.Equal({"E4620 20 20 5000 100000 BOD46", "E4621 30 12 20000 240000 BOD46"},
+                                 Filas(p.DGVRecursos).Select(Function(r) String.Join(" ", {r.Cells("IdRec").Value, CDbl(r.Cells("CantSaldo").Value), CDbl(r.Cells("Cantidad").Value),
+                                                                                        CDbl(r.Cells("Precio").Value), CDbl(r.Cells("Total").Value), r.Cells("Bodega").Value})).ToArray())
+                    Assert.Equal(340000.0, CDbl(p.TxtValorTotal.Text))
                 End Using
+                Assert.Equal(cabezas, CInt(Ejecuta("SELECT count(*) FROM bodsalidacabeza")))
                 Assert.Contains("MessageBoxForm: Atencion. Solo trae recursos previamente aprobados en inicio de partida.", d.Vistos)
                 ' The budget line's own screen asks for it by the line alone.
                 VELTEVIK_AccionActual = "Editar"
