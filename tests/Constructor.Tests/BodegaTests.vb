@@ -168,7 +168,8 @@ Public Class BodegaTests
     ' is sent (FormEInicioPartida) and approved (FormAInicioPartida); the exit then keeps the item picked, shows
     ' its name beside its code (not the budget's first line's) and is saved. Its lines are the resources its start
     ' approved, by the line's 10: 20 of E4620 (50 in BOD46) and 12 of the 30 of E4621 (12 in BOD46, StockNegativo No
-    ' Permitir), valued at what came in; no Salida Bodega header is written.
+    ' Permitir), valued at what came in; no Salida Bodega header is written. The header reloaded names its recipient,
+    ' area and item.
     <Fact>
     Public Sub SalidaPartidaCompleta_ConLaPartidaAbiertaYAprobada()
         Iniciar()
@@ -240,6 +241,7 @@ Public Class BodegaTests
                                  Filas(p.DGVRecursos).Select(Function(r) String.Join(" ", {r.Cells("IdRec").Value, CDbl(r.Cells("CantSaldo").Value), CDbl(r.Cells("Cantidad").Value),
                                                                                         CDbl(r.Cells("Precio").Value), CDbl(r.Cells("Total").Value), r.Cells("Bodega").Value})).ToArray())
                     Assert.Equal(340000.0, CDbl(p.TxtValorTotal.Text))
+                    Assert.Equal({"Proveedor Demo", "Losas", "Hormigon H30"}, {p.TxtRecibe.Text, p.TxtNombreArea.Text, p.TxtNombrePartida.Text})
                 End Using
                 Assert.Equal(cabezas, CInt(Ejecuta("SELECT count(*) FROM bodsalidacabeza")))
                 Assert.Contains("MessageBoxForm: Atencion. Solo trae recursos previamente aprobados en inicio de partida.", d.Vistos)

@@ -26,11 +26,15 @@ Public Class TratosTests
     End Sub
 
     ' Tratos Cuadrilla's trato (FormEtrato2), whose header is saved as tratocabeza2, with a location line of
-    ' 6 x 2.000 and a worker line of 6 x 2.000: the list of Tratos Cuadrilla shows it and its screen its totals.
+    ' 6 x 2.000 and a worker line of 6 x 2.000: the list of Tratos Cuadrilla shows it and its screen its totals and the
+    ' names of its Solicita, area, item and resource, which it is saved with by their ids and codes.
     <Fact>
     Public Sub TratoCuadrilla_SeListaYSumaSusLineas()
         Iniciar()
-        Ejecuta("INSERT INTO tratocabeza2 (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, Estado, EstadoAprobado, Factor, Precio, TotalLlss, cuadrilla, folio) VALUES (4631, @c, @e, @o, 'Trato', 4631, 'En digitacion', 'No Enviado', 1, 2000, 0, 1, 4631)")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4634, 4634, 'A4634', 'Muros')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4634, 4634, 'A4634', 'P', 'P4634', 'Estuco')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre) VALUES (@c, @e, 4634, 'M4634', 'Jornal estuco')")
+        Ejecuta("INSERT INTO tratocabeza2 (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, Estado, EstadoAprobado, Factor, Precio, TotalLlss, cuadrilla, folio, IdRecibe, CodigoArea, Partida, IdDet, IdRec) VALUES (4631, @c, @e, @o, 'Trato', 4631, 'En digitacion', 'No Enviado', 1, 2000, 0, 1, 4631, 1, 'A4634', 'P4634', 4634, 'M4634')")
         Ejecuta("INSERT INTO tratodetalle (IdTDetalle, idtcabeza, Ubicacion, Cantidad, Precio, Total, Factor) VALUES (4632, 4631, 'U4632', 6, 2000, 12000, 1)")
         Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4633, 4631, 1, '77000000-9', 6, 2000, 12000, 1)")
         Using d As New Dialogos
@@ -46,6 +50,7 @@ Public Class TratosTests
             Using t As New FormEtrato2
                 t.Show()
                 Assert.Equal({6D, 6D, 0D, 12000D, 12000D}, {t.TxtSumaCantDet, t.TxtSumaCantDetPer, t.TxtSaldoCant, t.TxtTotalUbic, t.TxtTotalPer}.Select(Function(x) CDec(x.Text)).ToArray())
+                Assert.Equal({"Proveedor Demo", "Muros", "Estuco", "Jornal estuco"}, {t.TxtRecibe.Text, t.TxtNombreArea.Text, t.TxtNombrePartida.Text, t.TxtNombre.Text})
             End Using
         End Using
     End Sub
