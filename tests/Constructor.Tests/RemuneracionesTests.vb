@@ -348,17 +348,20 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' Preficha, opened as the menu opens it (the session's month and centre locked): a preficha saved
-    ' from its Nuevo holds no centre nor period, and is listed.
+    ' Preficha, opened as the menu opens it (the session's month and centre locked): the RUT typed of a person
+    ' saved in Personas brings in the person's names; a preficha saved from its Nuevo holds no centre nor period,
+    ' and is listed.
     <Fact>
     Public Sub Preficha_GrabadaSeLista()
         Preparar()
+        Dim nombre As String = ""
         Using d As New Dialogos
             d.AlVer = Sub(f)
                           Dim e = TryCast(f, FormERemPreFicha)
                           If e Is Nothing Then Return
                           e.TxtRut.Text = "16.333.444-5"
                           GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(e.TxtRut, New Object() {EventArgs.Empty})
+                          nombre = e.TxtNombre.Text
                           e.ButtonGrabar.PerformClick()
                       End Sub
             VELTEVIK_AccionActual = "Buscar"
@@ -373,6 +376,7 @@ Public Class RemuneracionesTests
                 Assert.Equal(Centro, b.TxtCResultado.Text)
                 Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16.333.444-5")
                 Assert.Equal("Abarca", CStr(fila.Cells("Apellido1").Value))
+                Assert.Equal("Ana Abarca Diaz", nombre)
             End Using
         End Using
     End Sub
