@@ -57,7 +57,7 @@ Public Class AprobacionTests
         Assert.Equal("ADMIN", aprobador)
         Assert.Equal(aEstadoAprobado(2), VELTEVIK_varstr1)
         Abre_Coneccion(False)
-        Dim fecha As Object = New SqlCommand("SELECT Fecha1 FROM mestadosaprob WHERE numero = 9641", Conn).ExecuteScalar()
+        Dim fecha As Object = New SqlCommand("SELECT Fecha1 FROM mestadosaprob WHERE TipoDoc = 'S.Recursos' AND numero = 9641", Conn).ExecuteScalar()
         Cierra_Coneccion()
         Assert.NotEqual("", Convert.ToString(fecha))
     End Sub
