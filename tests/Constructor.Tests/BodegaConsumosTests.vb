@@ -34,6 +34,8 @@ Public Class BodegaConsumosTests
                 VELTEVIK_AccionActual = "Nuevo"
                 VELTEVIK_LlaveActual = 0
                 VELTEVIK_LlaveActual2 = tipo
+                ' Key 3 is read on opening too; a list's row another screen leaves there (a null total) fails the opening.
+                VELTEVIK_LlaveActual3 = ""
                 Using e As New FormEBodSalida
                     e.Show()
                     e.ButtonAyudaRecibe.PerformClick()
