@@ -6,6 +6,17 @@ Imports Constructor
 ' an exit over the stock is checked as the company's StockNegativo says (No Permitir in the seed).
 Public Class BodegaTests
 
+    ' A new Salida en Partida Completa, its area and item picked (FormBAreaPartidaRec2).
+    Private Shared Function NuevaSalidaPartidaCompleta() As FormEBodSalidaPComp
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = "Sal.P.Completa"
+        Dim p As New FormEBodSalidaPComp
+        p.Show()
+        p.ButtonAyudaAreaPartida.PerformClick()
+        Return p
+    End Function
+
     ' 65 of E3810 returned to BOD1 and 10 taken out leave 55 in stock and two Kardex rows; a new exit
     ' document has no lines; an exit line of 60 is refused, one of 50 is saved and leaves 5.
     <Fact>
@@ -148,12 +159,7 @@ Public Class BodegaTests
                     m.ButtonAyudaAreaPartida.PerformClick()
                     Assert.Equal("A4610 P4610 4611", m.TxtCodigoArea.Text & " " & m.TxtPartida.Text & " " & m.TxtIdDet.Text)
                 End Using
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = 0
-                VELTEVIK_LlaveActual2 = "Sal.P.Completa"
-                Using p As New FormEBodSalidaPComp
-                    p.Show()
-                    p.ButtonAyudaAreaPartida.PerformClick()
+                Using p = NuevaSalidaPartidaCompleta()
                     Assert.Equal("A4610 P4610 4611", p.TxtCodigoArea.Text & " " & p.TxtPartida.Text & " " & p.TxtIdDet.Text)
                 End Using
             Finally
@@ -225,12 +231,7 @@ Public Class BodegaTests
                     l.ButtonAprobar.PerformClick()
                     Assert.Empty(Filas(l.DGVBuscar).Where(Function(r) CStr(r.Cells("Partida").Value) = "P46201"))
                 End Using
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = 0
-                VELTEVIK_LlaveActual2 = "Sal.P.Completa"
-                Using p As New FormEBodSalidaPComp
-                    p.Show()
-                    p.ButtonAyudaAreaPartida.PerformClick()
+                Using p = NuevaSalidaPartidaCompleta()
                     Assert.Equal("P46201 Hormigon H30", p.TxtPartida.Text & " " & p.TxtNombrePartida.Text)
                     p.TxtDigita.Text = "ADMIN"
                     p.TxtIdRecibe.Text = "1"

@@ -10,6 +10,41 @@ Imports Constructor
 ' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier.
 Public Class ComprasTests
 
+    ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
+    ' Nuevo; alAbrir works the new screen before it is typed. It stays open.
+    Private Shared Function NuevaFactura(ByVal nro As String, Optional ByVal alAbrir As Action(Of FormECompraDoc) = Nothing) As FormECompraDoc
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = ""
+        Dim f As New FormECompraDoc
+        f.Show()
+        If alAbrir IsNot Nothing Then alAbrir(f)
+        f.ComboTipoDoc.Text = "Fac.Elect."
+        f.TxtIdPer.Text = "1"
+        f.TxtRut.Text = "77000000-9"
+        f.TxtNroDoc.Text = nro
+        f.TxtFormaPago.Text = "Contado"
+        f.RadioButtonOC.Checked = True
+        f.ButtonGrabar.PerformClick()
+        Return f
+    End Function
+
+    ' A line of the invoice (FormECompraDocEdit1), its resource picked from the supplier's order, kept out of
+    ' stock; escribe types over what was picked. Saved.
+    Private Shared Sub LineaDeLaOrden(ByVal f As FormECompraDoc, Optional ByVal escribe As Action(Of FormECompraDocEdit1) = Nothing)
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = f.TxtIdCabeza.Text
+        VELTEVIK_LlaveActual3 = aClaseDoc(0)
+        Using l As New FormECompraDocEdit1
+            l.Show()
+            l.ButtonAyudaRecurso1.PerformClick()
+            l.ComboConStock.Text = "No"
+            If escribe IsNot Nothing Then escribe(l)
+            l.ButtonGrabar.PerformClick()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SolicitudRecursos_ReGrabadaSeBuscaPorNumero()
         Iniciar()
@@ -174,38 +209,19 @@ Public Class ComprasTests
             ' typed over them), then saved again (its sums).
             Dim perderFoco = GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic)
             Dim factura = Function(nro As String, lineas As String()()) As FormECompraDoc
-                              VELTEVIK_AccionActual = "Nuevo"
-                              VELTEVIK_LlaveActual = 0
-                              VELTEVIK_LlaveActual2 = ""
-                              Dim f As New FormECompraDoc
-                              f.Show()
                               ' A new document, activated, shows no lines, not those of the other documents.
-                              GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
-                              Assert.Empty(Filas(f.DGVRecursos))
-                              f.ComboTipoDoc.Text = "Fac.Elect."
-                              f.TxtIdPer.Text = "1"
-                              f.TxtRut.Text = "77000000-9"
-                              f.TxtNroDoc.Text = nro
-                              f.TxtFormaPago.Text = "Contado"
-                              f.RadioButtonOC.Checked = True
-                              f.ButtonGrabar.PerformClick()
+                              Dim f = NuevaFactura(nro, Sub(n)
+                                                            GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(n, {EventArgs.Empty})
+                                                            Assert.Empty(Filas(n.DGVRecursos))
+                                                        End Sub)
                               For Each escrito In lineas
-                                  VELTEVIK_AccionActual = "Nuevo"
-                                  VELTEVIK_LlaveActual = 0
-                                  VELTEVIK_LlaveActual2 = f.TxtIdCabeza.Text
-                                  VELTEVIK_LlaveActual3 = aClaseDoc(0)
-                                  Using l As New FormECompraDocEdit1
-                                      l.Show()
-                                      l.ButtonAyudaRecurso1.PerformClick()
-                                      l.ComboConStock.Text = "No"
-                                      If escrito IsNot Nothing Then
-                                          l.TxtCantidad.Text = escrito(0)
-                                          l.TxtPrecioMoneda.Text = escrito(1)
-                                          perderFoco.Invoke(l.TxtPrecioMoneda, {EventArgs.Empty})
-                                          elegidos.Clear()
-                                      End If
-                                      l.ButtonGrabar.PerformClick()
-                                  End Using
+                                  LineaDeLaOrden(f, Sub(l)
+                                                        If escrito Is Nothing Then Return
+                                                        l.TxtCantidad.Text = escrito(0)
+                                                        l.TxtPrecioMoneda.Text = escrito(1)
+                                                        perderFoco.Invoke(l.TxtPrecioMoneda, {EventArgs.Empty})
+                                                        elegidos.Clear()
+                                                    End Sub)
                               Next
                               f.ButtonEditar.PerformClick()
                               f.ButtonGrabar.PerformClick()
@@ -272,20 +288,8 @@ Public Class ComprasTests
                 fila.Cells("Precio").Value = 5000
                 m.ButtonGrabar.PerformClick()
             End Using
-            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
-            Using f As New FormECompraDoc
-                f.Show()
-                f.ComboTipoDoc.Text = "Fac.Elect."
-                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "44050" : f.TxtFormaPago.Text = "Contado"
-                f.RadioButtonOC.Checked = True
-                f.ButtonGrabar.PerformClick()
-                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = f.TxtIdCabeza.Text : VELTEVIK_LlaveActual3 = aClaseDoc(0)
-                Using l As New FormECompraDocEdit1
-                    l.Show()
-                    l.ButtonAyudaRecurso1.PerformClick()
-                    l.ComboConStock.Text = "No"
-                    l.ButtonGrabar.PerformClick()
-                End Using
+            Using f = NuevaFactura("44050")
+                LineaDeLaOrden(f)
                 f.ButtonEditar.PerformClick()
                 f.ButtonGrabar.PerformClick()
                 Assert.Equal({"E4405 10 SACO"}, Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("Cantidad").Value) & " " & r.Cells("UniEmbalaje").Value).ToArray())
@@ -314,14 +318,8 @@ Public Class ComprasTests
                           Dim l = TryCast(f, FormECompraDocEdit1)
                           If l IsNot Nothing Then l.ButtonGrabar.PerformClick()
                       End Sub
-            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
             Dim id As String
-            Using f As New FormECompraDoc
-                f.Show()
-                f.ComboTipoDoc.Text = "Fac.Elect."
-                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "38061" : f.TxtFormaPago.Text = "Contado"
-                f.RadioButtonOC.Checked = True
-                f.ButtonGrabar.PerformClick()
+            Using f = NuevaFactura("38061")
                 id = f.TxtIdCabeza.Text
             End Using
             Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, IdRec, Nombre, Factor, Cantidad, PrecioMoneda, Precio, DescDet, SubTot, ConStock) VALUES (3861, " & id & ", 3861, 'E3861', 'Arena E', 1, 40, 6000, 6000, 0, 240000, 'No')")

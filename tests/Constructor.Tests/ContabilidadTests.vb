@@ -386,19 +386,11 @@ Public Class ContabilidadTests
         Iniciar()
         Using d As New Dialogos
             Dim cuadrado As String = DocumentoDeCompra(d, 4461, 1000, 190)
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = "Compras"
-            d.Vistos.Clear()
-            Using b As New FormBContDoc
-                b.Show()
+            Using b = LibroDeCompras(d)
                 Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("descuadrados"))
             End Using
             Dim descuadrado As String = DocumentoDeCompra(d, 4462, 500, 95, 30)
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = "Compras"
-            d.Vistos.Clear()
-            Using b As New FormBContDoc
-                b.Show()
+            Using b = LibroDeCompras(d)
                 Assert.Contains(d.Vistos, Function(x) x.Contains("Existen documentos descuadrados en este periodo."))
                 b.ComboCuadratura.Text = "Descuadrado"
                 b.ButtonBuscar.PerformClick()
@@ -408,6 +400,16 @@ Public Class ContabilidadTests
             End Using
         End Using
     End Sub
+
+    ' Libros Auxiliares > Compras as it opens, with only what it shows then in d.Vistos.
+    Private Shared Function LibroDeCompras(ByVal d As Dialogos) As FormBContDoc
+        VELTEVIK_AccionActual = "Buscar"
+        VELTEVIK_LlaveActual = "Compras"
+        d.Vistos.Clear()
+        Dim b As New FormBContDoc
+        b.Show()
+        Return b
+    End Function
 
     ' Balance por C.Resultado: the accounts of Balance General, each with its balance and its balance in
     ' the column of each result centre of its lines, shown in whole units.

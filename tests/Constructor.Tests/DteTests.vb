@@ -8,56 +8,76 @@ Imports Constructor
 ' data, and the screen stores the service's answer (state and track id).
 Public Class DteTests
 
+    ' A sales document of the seeded client saved in FormDTEVentaDocE (the type chosen from the list, which
+    ' resets the header as it does for a user; the type's name it then shows in nombreTipo), with one line of
+    ' cement as FormDTEVentaDocEEditM's save writes it (TORVEREX_FEventadocdetalle_Grabar). Answers its id.
+    Private Shared Function Documento(ByVal tipo As String, ByVal rut As String, ByVal nombre As String, ByVal neto As Long, ByVal iva As Long, ByVal total As Long,
+                                      ByVal cantidad As Long, ByVal precio As Long, Optional ByRef nombreTipo As String = Nothing) As Long
+        Dim id As Long
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        Using f As New FormDTEVentaDocE
+            f.Show()
+            f.ComboTipoDoc.SelectedValue = tipo
+            nombreTipo = f.ComboTipoDoc.Text
+            f.TxtIdPer.Text = 1
+            f.TxtRut.Text = rut
+            f.TxtNombre.Text = nombre
+            f.txtgiro.Text = "Ferreteria"
+            f.txtdireccion.Text = "Calle 1"
+            f.txtcomuna.Text = "Temuco"
+            f.txtciudad.Text = "Temuco"
+            f.TxtNeto.Text = neto
+            f.TxtIva.Text = iva
+            f.TxtTotal.Text = total
+            f.ButtonGrabar.PerformClick()
+            id = Val(f.TxtIdDTECabeza.Text)
+        End Using
+        Assert.NotEqual(0L, id)
+        Using c As New SqlConnection(VELTEVIK_Coneccion)
+            c.Open()
+            Dim cmd As New SqlCommand("INSERT INTO FE_DocDetalle (IdDTECabeza, VlrCodigo, indexe, NmbItem, QtyItem, unmditem, PrcItem, montoitem) VALUES (@Id, 'CEM01', 0, 'Cemento', @Cantidad, 'UN', @Precio, @Monto)", c)
+            cmd.Parameters.AddWithValue("@Id", id)
+            cmd.Parameters.AddWithValue("@Cantidad", cantidad)
+            cmd.Parameters.AddWithValue("@Precio", precio)
+            cmd.Parameters.AddWithValue("@Monto", cantidad * precio)
+            cmd.ExecuteNonQuery()
+        End Using
+        Return id
+    End Function
+
+    ' The document stamped from its screen (btn_dtetimbrar); answers the folio it then shows.
+    Private Shared Function Timbra(ByVal id As Long) As String
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = id
+        Using f As New FormDTEVentaDocE
+            f.Show()
+            f.btn_dtetimbrar.PerformClick()
+            Return f.TxtNroDoc.Text
+        End Using
+    End Function
+
+    ' The document of that type and folio the service generated (kept under the company's folder), which exists.
+    Private Shared Function Emitido(ByVal tipo As String, ByVal folio As String) As XmlDocument
+        Dim archivo As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1", "emitidos", "T" & tipo & "F" & folio & ".xml")
+        Assert.True(IO.File.Exists(archivo), "no document " & archivo)
+        Dim xml As New XmlDocument
+        xml.Load(archivo)
+        Return xml
+    End Function
+
     <Fact>
     Public Sub Timbrar_EnviaLaFacturaAlServicioYGuardaLaRespuesta()
         Iniciar()
         Dim rut As String = "77" & (DateTime.Now.Ticks \ 10000000) Mod 1000000 & "-5"
-        Dim id As Long
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using f As New FormDTEVentaDocE
-                f.Show()
-                ' Choosing the type from the list (the receipt comes first) resets the header as it does for a user.
-                f.ComboTipoDoc.SelectedValue = "33"
-                f.TxtIdPer.Text = 1
-                f.TxtRut.Text = rut
-                f.TxtNombre.Text = "Ferreteria Sur"
-                f.txtgiro.Text = "Ferreteria"
-                f.txtdireccion.Text = "Calle 1"
-                f.txtcomuna.Text = "Temuco"
-                f.txtciudad.Text = "Temuco"
-                f.TxtNeto.Text = 10000
-                f.TxtIva.Text = 1900
-                f.TxtTotal.Text = 11900
-                f.ButtonGrabar.PerformClick()
-                id = Val(f.TxtIdDTECabeza.Text)
-            End Using
-            Assert.NotEqual(0L, id)
-            ' The line as FormDTEVentaDocEEditM's save writes it (TORVEREX_FEventadocdetalle_Grabar).
-            Using c As New SqlConnection(VELTEVIK_Coneccion)
-                c.Open()
-                Dim cmd As New SqlCommand("INSERT INTO FE_DocDetalle (IdDTECabeza, VlrCodigo, indexe, NmbItem, QtyItem, unmditem, PrcItem, montoitem) VALUES (@Id, 'CEM01', 0, 'Cemento', 2, 'UN', 5000, 10000)", c)
-                cmd.Parameters.AddWithValue("@Id", id)
-                cmd.ExecuteNonQuery()
-            End Using
+            Dim id As Long = Documento("33", rut, "Ferreteria Sur", 10000, 1900, 11900, 2, 5000)
 
-            Dim folio As String
-            VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = id
-            Using f As New FormDTEVentaDocE
-                f.Show()
-                f.btn_dtetimbrar.PerformClick()
-                folio = f.TxtNroDoc.Text
-            End Using
+            Dim folio As String = Timbra(id)
             Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
 
             ' What the service generated: the document of that folio, with its receiver and lines.
-            Dim carpeta As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1")
-            Dim emitido As String = IO.Path.Combine(carpeta, "emitidos", "T33F" & folio & ".xml")
-            Assert.True(IO.File.Exists(emitido), "no document " & emitido)
-            Dim xml As New XmlDocument
-            xml.Load(emitido)
+            Dim xml As XmlDocument = Emitido("33", folio)
             Dim encabezado As XmlElement = xml.DocumentElement("Documento")("Encabezado")
             Assert.Equal(folio, encabezado("IdDoc")("Folio").InnerText)
             Assert.Equal(rut.ToUpper(), encabezado("Receptor")("RUTRecep").InnerText)
@@ -78,6 +98,7 @@ Public Class DteTests
                 a.Fill(cabeza)
             End Using
             Dim track As String = cabeza.Rows(0)("trackid").ToString()
+            Dim carpeta As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1")
             Assert.True(IO.File.Exists(IO.Path.Combine(carpeta, "envios", track & ".txt")), "no send " & track)
             Assert.EndsWith("T33F" & folio & ".xml", IO.File.ReadAllText(IO.Path.Combine(carpeta, "envios", track & ".txt")))
         End Using
@@ -88,34 +109,10 @@ Public Class DteTests
     <Fact>
     Public Sub NotaDeCredito_ConSuReferenciaSeTimbra()
         Iniciar()
-        Dim id As Long
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using f As New FormDTEVentaDocE
-                f.Show()
-                f.ComboTipoDoc.SelectedValue = "61"
-                Assert.Equal("NCr.Vta.Elect.", f.ComboTipoDoc.Text)
-                f.TxtIdPer.Text = 1
-                f.TxtRut.Text = "77000000-9"
-                f.TxtNombre.Text = "Proveedor Demo"
-                f.txtgiro.Text = "Ferreteria"
-                f.txtdireccion.Text = "Calle 1"
-                f.txtcomuna.Text = "Temuco"
-                f.txtciudad.Text = "Temuco"
-                f.TxtNeto.Text = 1000
-                f.TxtIva.Text = 190
-                f.TxtTotal.Text = 1190
-                f.ButtonGrabar.PerformClick()
-                id = Val(f.TxtIdDTECabeza.Text)
-            End Using
-            Assert.NotEqual(0L, id)
-            Using c As New SqlConnection(VELTEVIK_Coneccion)
-                c.Open()
-                Dim cmd As New SqlCommand("INSERT INTO FE_DocDetalle (IdDTECabeza, VlrCodigo, indexe, NmbItem, QtyItem, unmditem, PrcItem, montoitem) VALUES (@Id, 'CEM01', 0, 'Cemento', 1, 'UN', 1000, 1000)", c)
-                cmd.Parameters.AddWithValue("@Id", id)
-                cmd.ExecuteNonQuery()
-            End Using
+            Dim nombreTipo As String = Nothing
+            Dim id As Long = Documento("61", "77000000-9", "Proveedor Demo", 1000, 190, 1190, 1, 1000, nombreTipo)
+            Assert.Equal("NCr.Vta.Elect.", nombreTipo)
             d.AlVer = Sub(w)
                           Dim r = TryCast(w, FormDTEVentaDocERefM)
                           If r Is Nothing Then Return
@@ -124,7 +121,6 @@ Public Class DteTests
                           r.TxtRazonRef.Text = "Anula factura 4801"
                           r.ButtonGrabar.PerformClick()
                       End Sub
-            Dim folio As String
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual = id
             Using f As New FormDTEVentaDocE
@@ -134,18 +130,9 @@ Public Class DteTests
                 f.btnnuevoref.PerformClick()
             End Using
             d.AlVer = Nothing
-            VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = id
-            Using f As New FormDTEVentaDocE
-                f.Show()
-                f.btn_dtetimbrar.PerformClick()
-                folio = f.TxtNroDoc.Text
-            End Using
+            Dim folio As String = Timbra(id)
             Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
-            Dim emitido As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1", "emitidos", "T61F" & folio & ".xml")
-            Assert.True(IO.File.Exists(emitido), "no document " & emitido)
-            Dim xml As New XmlDocument
-            xml.Load(emitido)
+            Dim xml As XmlDocument = Emitido("61", folio)
             Dim referencia As XmlElement = xml.DocumentElement("Documento")("Referencia")
             Assert.Equal({"33", "4801", "1"}, {referencia("TpoDocRef").InnerText, referencia("FolioRef").InnerText, referencia("CodRef").InnerText})
         End Using

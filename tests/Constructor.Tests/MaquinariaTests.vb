@@ -44,6 +44,37 @@ Public Class MaquinariaTests
         Return id
     End Function
 
+    ' A purchase order of the work for the seeded supplier with one line of hours of resource E<id>.
+    Private Shared Sub OrdenDeHoras(ByVal id As Long, ByVal horas As Long, ByVal precio As Long)
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, " & id & ", " & id & ", 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (" & id & ", " & id & ", 'E" & id & "', 'HR', 1, " & horas & ", " & precio & ", " & precio & ", 0, " & horas * precio & ", '')")
+    End Sub
+
+    ' A new consumption of the machine, as FormEMaqConsumo's Nuevo opens it.
+    Private Shared Function NuevoConsumo(ByVal maq As Long) As FormEMaqConsumo
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = maq
+        VELTEVIK_LlaveActual2 = ""
+        VELTEVIK_LlaveActual3 = 0
+        Dim c As New FormEMaqConsumo
+        c.Show()
+        Return c
+    End Function
+
+    ' A liquidation of the machine opened (new where id is 0) and worked by accion; answers its id.
+    Private Shared Function Liquidacion(ByVal maq As Long, ByVal id As Long, ByVal accion As Action(Of FormEMaqLiquidacion)) As Long
+        VELTEVIK_AccionActual = If(id = 0, "Nuevo", "Editar")
+        VELTEVIK_LlaveActual = maq
+        VELTEVIK_LlaveActual2 = ""
+        VELTEVIK_LlaveActual3 = id
+        VELTEVIK_LlaveActual4 = VELTEVIK_Obra
+        Using l As New FormEMaqLiquidacion
+            l.Show()
+            accion(l)
+            Return CLng(l.TxtIdMLiq.Text)
+        End Using
+    End Function
+
     ' Two machines with a tariff each (100 and 50 hours ordered): each stays one row when saved again
     ' with another supplier and lists its own tariff, with the order line's quantity, price and
     ' amount; a new consumption shows no other consumption's lines; 80 hours of the first machine are
@@ -79,12 +110,7 @@ Public Class MaquinariaTests
             Ejecuta("INSERT INTO MaqConsumoDet (IdMConsumoDet, IdMConsumoCab, CodigoArea, Partida, Cantidad, TotalArea) VALUES (3820, 3899, 'A1', 'P1', 5, 5)")
             Dim ids As New List(Of String)
             For Each horas In {"80", "30"}
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = uno
-                VELTEVIK_LlaveActual2 = ""
-                VELTEVIK_LlaveActual3 = 0
-                Using c As New FormEMaqConsumo
-                    c.Show()
+                Using c = NuevoConsumo(uno)
                     Assert.Empty(Filas(c.DGVBuscar))
                     Assert.Equal(25000.0, CDbl(c.txtPUnitarios.Text))
                     c.TxtCantidad.Text = horas
@@ -120,8 +146,7 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub Maquina_TipoConHorometroEnElConsumo()
         Iniciar()
-        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3840, 3840, 1, 'Peso', 1)")
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3840, 3840, 'E3840', 'HR', 1, 10, 30000, 30000, 0, 300000, '')")
+        OrdenDeHoras(3840, 10, 30000)
         Using d As New Dialogos
             Dim maq As Long = Maquina(d, 3840)
             For Each paso In {0, 1}
@@ -136,12 +161,7 @@ Public Class MaquinariaTests
                     m.ButtonGrabar.PerformClick()
                 End Using
             Next
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = maq
-            VELTEVIK_LlaveActual2 = ""
-            VELTEVIK_LlaveActual3 = 0
-            Using c As New FormEMaqConsumo
-                c.Show()
+            Using c = NuevoConsumo(maq)
                 Assert.Equal("Con Horómetro", c.ComboTipoMaquina.Text)
                 Assert.True(c.PanelHorometro.Visible)
             End Using
@@ -153,18 +173,12 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub Consumo_NuevoSigueLaBitacoraYElHorometro()
         Iniciar()
-        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 4601, 4601, 1, 'Peso', 1)")
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (4601, 4601, 'E4601', 'HR', 1, 100, 25000, 25000, 0, 2500000, '')")
+        OrdenDeHoras(4601, 100, 25000)
         Using d As New Dialogos
             Dim maq As Long = Maquina(d, 4601)
             Dim vistos As New List(Of String)
             For Each sale In {"40", "55"}
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = maq
-                VELTEVIK_LlaveActual2 = ""
-                VELTEVIK_LlaveActual3 = 0
-                Using c As New FormEMaqConsumo
-                    c.Show()
+                Using c = NuevoConsumo(maq)
                     vistos.Add(c.TxtNBitacora.Text & " " & CDbl(c.TxtNEntra.Text))
                     c.TxtNSale.Text = sale
                     c.TxtCantidad.Text = CStr(CDbl(sale) - CDbl(c.TxtNEntra.Text))
@@ -182,51 +196,33 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub Liquidacion_PagaLosConsumosDeSusFechas()
         Iniciar()
-        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 4602, 4602, 1, 'Peso', 1)")
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (4602, 4602, 'E4602', 'HR', 1, 100, 25000, 25000, 0, 2500000, '')")
+        OrdenDeHoras(4602, 100, 25000)
         Using d As New Dialogos
             Dim maq As Long = Maquina(d, 4602)
             For Each consumo In {New Object() {0, "70"}, New Object() {5, "10"}}
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = maq
-                VELTEVIK_LlaveActual2 = ""
-                VELTEVIK_LlaveActual3 = 0
-                Using c As New FormEMaqConsumo
-                    c.Show()
+                Using c = NuevoConsumo(maq)
                     c.DTPFecha.Value = VELTEVIK_Fecha.AddDays(CInt(consumo(0)))
                     c.TxtCantidad.Text = CStr(consumo(1))
                     c.TxtTotal.Text = CStr(CDbl(consumo(1)) * CDbl(c.txtPUnitarios.Text))
                     c.ButtonGrabar.PerformClick()
                 End Using
             Next
-            Dim liquidacion = Function(id As Long, accion As Action(Of FormEMaqLiquidacion)) As Long
-                                  VELTEVIK_AccionActual = If(id = 0, "Nuevo", "Editar")
-                                  VELTEVIK_LlaveActual = maq
-                                  VELTEVIK_LlaveActual2 = ""
-                                  VELTEVIK_LlaveActual3 = id
-                                  VELTEVIK_LlaveActual4 = VELTEVIK_Obra
-                                  Using l As New FormEMaqLiquidacion
-                                      l.Show()
-                                      accion(l)
-                                      Return CLng(l.TxtIdMLiq.Text)
-                                  End Using
-                              End Function
             Dim pagado = Function(l As FormEMaqLiquidacion) CDbl(l.TxtCantAPagar.Text) & " " & CDbl(l.txtPUnitarios.Text) & " " & CDbl(l.txtNeto.Text)
-            Dim idLiq = liquidacion(0, Sub(l)
-                                           l.ButtonGrabar.PerformClick()
-                                           Assert.Equal("70 25000 1750000", pagado(l))
-                                       End Sub)
-            liquidacion(idLiq, Sub(l)
-                                   l.ButtonEditar.PerformClick()
-                                   l.ButtonGrabar.PerformClick()
-                                   Assert.Equal("70 25000 1750000", pagado(l))
-                                   Assert.Equal({70.0}, Filas(l.DGVTarifas).Select(Function(r) CDbl(r.Cells("Cantidad").Value)).ToArray())
-                               End Sub)
+            Dim idLiq = Liquidacion(maq, 0, Sub(l)
+                                                l.ButtonGrabar.PerformClick()
+                                                Assert.Equal("70 25000 1750000", pagado(l))
+                                            End Sub)
+            Liquidacion(maq, idLiq, Sub(l)
+                                        l.ButtonEditar.PerformClick()
+                                        l.ButtonGrabar.PerformClick()
+                                        Assert.Equal("70 25000 1750000", pagado(l))
+                                        Assert.Equal({70.0}, Filas(l.DGVTarifas).Select(Function(r) CDbl(r.Cells("Cantidad").Value)).ToArray())
+                                    End Sub)
             Assert.Equal(1750000.0, CDbl(Ejecuta("SELECT Neto FROM MaqLiquidacion WHERE IdMLiq = " & idLiq)))
-            liquidacion(0, Sub(l)
-                               l.ButtonGrabar.PerformClick()
-                               Assert.Equal("0 0 0", pagado(l))
-                           End Sub)
+            Liquidacion(maq, 0, Sub(l)
+                                    l.ButtonGrabar.PerformClick()
+                                    Assert.Equal("0 0 0", pagado(l))
+                                End Sub)
             Assert.Empty(d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
         End Using
     End Sub
@@ -238,8 +234,7 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub Liquidacion_FacturarAbreSuFactura()
         Iniciar()
-        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 3830, 3830, 1, 'Peso', 1)")
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (3830, 3830, 'E3830', 'HR', 1, 10, 30000, 30000, 0, 300000, '')")
+        OrdenDeHoras(3830, 10, 30000)
         Using d As New Dialogos
             ' The month's period is open, as the invoice's date needs (it may be open already).
             VELTEVIK_AccionActual = "Nuevo"
@@ -249,22 +244,7 @@ Public Class MaquinariaTests
                 p.ButtonGrabar.PerformClick()
             End Using
             Dim maq As Long = Maquina(d, 3830)
-            Dim liquidacion = Sub(id As Long, accion As Action(Of FormEMaqLiquidacion))
-                                  VELTEVIK_AccionActual = If(id = 0, "Nuevo", "Editar")
-                                  VELTEVIK_LlaveActual = maq
-                                  VELTEVIK_LlaveActual2 = ""
-                                  VELTEVIK_LlaveActual3 = id
-                                  VELTEVIK_LlaveActual4 = VELTEVIK_Obra
-                                  Using l As New FormEMaqLiquidacion
-                                      l.Show()
-                                      accion(l)
-                                  End Using
-                              End Sub
-            Dim idLiq As Long
-            liquidacion(0, Sub(l)
-                               l.ButtonGrabar.PerformClick()
-                               idLiq = CLng(l.TxtIdMLiq.Text)
-                           End Sub)
+            Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
             ' Listed among the machine's liquidations.
             VELTEVIK_LlaveActual = maq
             VELTEVIK_LlaveActual4 = VELTEVIK_Obra
@@ -286,12 +266,12 @@ Public Class MaquinariaTests
                           If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text & " " & doc.ComboTipoDoc.Text & " " & doc.TxtRut.Text & " " & doc.TxtNombre.Text
                           If doc IsNot Nothing Then fechas = doc.DTPFEmision.Value.Date & " " & doc.DTPFechaVence.Value.Date & " " & Val(doc.TxtCambio.Text)
                       End Sub
-            liquidacion(idLiq, Sub(l)
-                                   l.ButtonFacturar.PerformClick()
-                                   Assert.Null(abierta)
-                                   Assert.NotEqual(0, Val(l.TxtidCabeza.Text))
-                                   l.ButtonFacturar.PerformClick()
-                               End Sub)
+            Liquidacion(maq, idLiq, Sub(l)
+                                        l.ButtonFacturar.PerformClick()
+                                        Assert.Null(abierta)
+                                        Assert.NotEqual(0, Val(l.TxtidCabeza.Text))
+                                        l.ButtonFacturar.PerformClick()
+                                    End Sub)
             Assert.Equal("38301 Fac.Compra 77000000-9 Proveedor Demo", abierta)
             ' Received and due on the date sent, at the currency's rate (the seed's Peso: 1).
             Assert.Equal(VELTEVIK_Fecha.Date & " " & VELTEVIK_Fecha.Date & " 1", fechas)

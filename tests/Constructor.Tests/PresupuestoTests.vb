@@ -22,6 +22,41 @@ Public Class PresupuestoTests
         Return p
     End Function
 
+    ' Área Nueva of the budget: the area saved with its code, name and quantity (FormEPresupuestoAreaEdit).
+    Private Shared Sub AreaNueva(ByVal d As Dialogos, ByVal p As FormEPresupuesto, ByVal codigo As String, ByVal nombre As String, ByVal cantidad As String)
+        d.AlVer = Sub(w)
+                      Dim a = TryCast(w, FormEPresupuestoAreaEdit)
+                      If a Is Nothing Then Return
+                      a.TxtCodigoArea.Text = codigo
+                      a.TxtNombreArea.Text = nombre
+                      a.TxtCantidad.Text = cantidad
+                      a.ButtonGrabar.PerformClick()
+                  End Sub
+        p.ButtonAreaNueva.PerformClick()
+    End Sub
+
+    ' Ver Partidas of the budget's current area (FormEPresupuestoArea): its Nuevo (FormEPartida2) worked by
+    ' linea, then, where given, the area's screen worked by luego (with the windows it opens closed by d2).
+    Private Shared Sub LineasDelArea(ByVal d As Dialogos, ByVal p As FormEPresupuesto, ByVal linea As Action(Of FormEPartida2),
+                                     Optional ByVal luego As Action(Of FormEPresupuestoArea, Dialogos) = Nothing)
+        d.AlVer = Sub(w)
+                      Dim a = TryCast(w, FormEPresupuestoArea)
+                      If a Is Nothing Then Return
+                      Using d2 As New Dialogos
+                          d2.AlVer = Sub(x)
+                                         Dim l = TryCast(x, FormEPartida2)
+                                         If l Is Nothing Then Return
+                                         Using d3 As New Dialogos
+                                             linea(l)
+                                         End Using
+                                     End Sub
+                          a.ButtonNuevoMultiple.PerformClick()
+                          If luego IsNot Nothing Then luego(a, d2)
+                      End Using
+                  End Sub
+        p.ButtonVerPartidas.PerformClick()
+    End Sub
+
     ' Presupuesto > Partidas > Nuevo: a master item (budget 0) gets its code from the save
     ' (@PartidaAct; its code box is closed), each new one another, and reopens under it.
     <Fact>
@@ -172,40 +207,20 @@ Public Class PresupuestoTests
             Using p = NuevoPresupuesto("Ppto areas")
                 ' Two areas: A0 without lines, then A1 of quantity 2.
                 For Each area In {({"A0", "Patio", "1"}), ({"A1", "Casa", "2"})}
-                    d.AlVer = Sub(w)
-                                  Dim a = TryCast(w, FormEPresupuestoAreaEdit)
-                                  If a Is Nothing Then Return
-                                  a.TxtCodigoArea.Text = area(0)
-                                  a.TxtNombreArea.Text = area(1)
-                                  a.TxtCantidad.Text = area(2)
-                                  a.ButtonGrabar.PerformClick()
-                              End Sub
-                    p.ButtonAreaNueva.PerformClick()
+                    AreaNueva(d, p, area(0), area(1), area(2))
                 Next
                 Dim casa = Function() Filas(p.DGVAreas).Single(Function(r) CStr(r.Cells("CodigoArea").Value) = "A1")
                 p.DGVAreas.CurrentCell = casa().Cells("CodigoArea")
                 ' Ver Partidas: the area's item lines, added one after the other (FormEPartida2).
-                d.AlVer = Sub(w)
-                              Dim a = TryCast(w, FormEPresupuestoArea)
-                              If a Is Nothing Then Return
-                              Using d2 As New Dialogos
-                                  d2.AlVer = Sub(x)
-                                                 Dim l = TryCast(x, FormEPartida2)
-                                                 If l Is Nothing Then Return
-                                                 Using d3 As New Dialogos
-                                                     For Each linea In {({"P01", "3", "265"}), ({"P02", "1", "70"})}
-                                                         l.TxtPartida3.Text = linea(0)
-                                                         l.TxtDescripcion.Text = "Partida " & linea(0)
-                                                         l.TxtCantidad3.Text = linea(1)
-                                                         l.TxtPUnitario3.Text = linea(2)
-                                                         l.ButtonGrabar.PerformClick()
-                                                     Next
-                                                 End Using
-                                             End Sub
-                                  a.ButtonNuevoMultiple.PerformClick()
-                              End Using
-                          End Sub
-                p.ButtonVerPartidas.PerformClick()
+                LineasDelArea(d, p, Sub(l)
+                                        For Each linea In {({"P01", "3", "265"}), ({"P02", "1", "70"})}
+                                            l.TxtPartida3.Text = linea(0)
+                                            l.TxtDescripcion.Text = "Partida " & linea(0)
+                                            l.TxtCantidad3.Text = linea(1)
+                                            l.TxtPUnitario3.Text = linea(2)
+                                            l.ButtonGrabar.PerformClick()
+                                        Next
+                                    End Sub)
                 d.AlVer = Sub(w)
                               Dim a = TryCast(w, FormEPresupuestoAreaEdit)
                               If a IsNot Nothing Then a.ButtonGrabar.PerformClick()
@@ -233,34 +248,20 @@ Public Class PresupuestoTests
         Dim dobleClic = GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
         Using d As New Dialogos
             Using p = NuevoPresupuesto("Ppto G46")
-                d.AlVer = Sub(w)
-                              Dim a = TryCast(w, FormEPresupuestoAreaEdit)
-                              If a Is Nothing Then Return
-                              a.TxtCodigoArea.Text = "A46" : a.TxtNombreArea.Text = "Losa G46" : a.TxtCantidad.Text = "1"
-                              a.ButtonGrabar.PerformClick()
-                          End Sub
-                p.ButtonAreaNueva.PerformClick()
+                AreaNueva(d, p, "A46", "Losa G46", "1")
                 p.DGVAreas.CurrentCell = Filas(p.DGVAreas).Single().Cells("CodigoArea")
                 Dim analisis As String = Nothing, vistos As New List(Of String)
-                d.AlVer = Sub(w)
-                              Dim a = TryCast(w, FormEPresupuestoArea)
-                              If a Is Nothing Then Return
-                              Using d2 As New Dialogos
-                                  d2.AlVer = Sub(x)
-                                                 Dim l = TryCast(x, FormEPartida2)
-                                                 If l Is Nothing Then Return
-                                                 Using d3 As New Dialogos
-                                                     l.TxtPartida.Text = "PG46"
-                                                     l.ButtonBuscar.PerformClick()
-                                                     l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single(Function(r) CStr(r.Cells("Partida").Value) = "PG46").Cells("Partida")
-                                                     clic.Invoke(l.DGVBuscar, {EventArgs.Empty})
-                                                     l.DGVBuscar1.CurrentCell = Filas(l.DGVBuscar1).Single(Function(r) CDec(r.Cells("IdPpto").Value) = 0D).Cells("IdPpto")
-                                                     dobleClic.Invoke(l.DGVBuscar1, {EventArgs.Empty})
-                                                     l.TxtCantidad3.Text = "3"
-                                                     l.ButtonGrabar.PerformClick()
-                                                 End Using
-                                             End Sub
-                                  a.ButtonNuevoMultiple.PerformClick()
+                LineasDelArea(d, p, Sub(l)
+                                        l.TxtPartida.Text = "PG46"
+                                        l.ButtonBuscar.PerformClick()
+                                        l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single(Function(r) CStr(r.Cells("Partida").Value) = "PG46").Cells("Partida")
+                                        clic.Invoke(l.DGVBuscar, {EventArgs.Empty})
+                                        l.DGVBuscar1.CurrentCell = Filas(l.DGVBuscar1).Single(Function(r) CDec(r.Cells("IdPpto").Value) = 0D).Cells("IdPpto")
+                                        dobleClic.Invoke(l.DGVBuscar1, {EventArgs.Empty})
+                                        l.TxtCantidad3.Text = "3"
+                                        l.ButtonGrabar.PerformClick()
+                                    End Sub,
+                              Sub(a, d2)
                                   d2.AlVer = Sub(x)
                                                  Dim s = TryCast(x, FormEPartidasSub)
                                                  If s Is Nothing Then Return
@@ -273,9 +274,7 @@ Public Class PresupuestoTests
                                              End Sub
                                   a.DGVPartidas.CurrentCell = Filas(a.DGVPartidas).Single(Function(r) CStr(r.Cells("Partida").Value) = "PG46").Cells("Partida")
                                   a.ButtonVerPartida.PerformClick()
-                              End Using
-                          End Sub
-                p.ButtonVerPartidas.PerformClick()
+                              End Sub)
                 Assert.Equal("Radier G46 m2 RPG-1", analisis)
                 Assert.DoesNotContain(vistos, Function(v) v.StartsWith("MessageBoxForm"))
             End Using
@@ -294,17 +293,9 @@ Public Class PresupuestoTests
     Public Sub Area_SeOrdenaEnSuPresupuesto()
         Iniciar()
         Using d As New Dialogos
-            d.AlVer = Sub(w)
-                          Dim a = TryCast(w, FormEPresupuestoAreaEdit)
-                          If a Is Nothing Then Return
-                          a.TxtCodigoArea.Text = "R1"
-                          a.TxtNombreArea.Text = "Area R"
-                          a.TxtCantidad.Text = "1"
-                          a.ButtonGrabar.PerformClick()
-                      End Sub
             For Each nombre In {"Ppto orden 1", "Ppto orden 2"}
                 Using p = NuevoPresupuesto(nombre)
-                    p.ButtonAreaNueva.PerformClick()
+                    AreaNueva(d, p, "R1", "Area R", "1")
                     Assert.Equal(1, CInt(Filas(p.DGVAreas).Single().Cells("Orden").Value))
                 End Using
             Next

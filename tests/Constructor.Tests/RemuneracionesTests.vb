@@ -20,6 +20,25 @@ Public Class RemuneracionesTests
         g.EndEdit()
     End Sub
 
+    ' Ingreso Valores del Mes of the grid, for the session's month.
+    Private Shared Function ValoresDelMes() As FormEVariablesValor
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = grilla
+        VELTEVIK_LlaveActual2 = Year(VELTEVIK_Fecha)
+        VELTEVIK_LlaveActual3 = Month(VELTEVIK_Fecha)
+        Dim v As New FormEVariablesValor
+        v.Show()
+        Return v
+    End Function
+
+    ' Proceso Cálculo of the month.
+    Private Shared Sub Calcular()
+        Using c As New FormERemCalculo
+            c.Show()
+            c.ButtonCalcular.PerformClick()
+        End Using
+    End Sub
+
     ' Once for the class (the database is shared by the run).
     Private Shared Sub Preparar()
         Iniciar()
@@ -145,12 +164,7 @@ Public Class RemuneracionesTests
             Next
 
             ' Ingreso Valores del Mes: each file's base pay and bonus, typed in the grid's cells.
-            VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = grilla
-            VELTEVIK_LlaveActual2 = ano
-            VELTEVIK_LlaveActual3 = mes
-            Using v As New FormEVariablesValor
-                v.Show()
+            Using v = ValoresDelMes()
                 For Each x In {({"1", "DSB", "600000"}), ({"1", "DBO", "50000"}), ({"2", "DSB", "450000"})}
                     Escribe(v.DGVBuscar, Filas(v.DGVBuscar).First(Function(r) CStr(r.Cells("Nficha").Value) = x(0)).Index, x(1), x(2))
                 Next
@@ -164,12 +178,7 @@ Public Class RemuneracionesTests
     Public Sub ValoresDelMes_UnaFilaPorFichaYUnaColumnaPorVariable()
         Preparar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = grilla
-            VELTEVIK_LlaveActual2 = Year(VELTEVIK_Fecha)
-            VELTEVIK_LlaveActual3 = Month(VELTEVIK_Fecha)
-            Using v As New FormEVariablesValor
-                v.Show()
+            Using v = ValoresDelMes()
                 Dim lista = Sesion.Filas(v.DGVBuscar)
                 Assert.Equal({"2", "1"}, lista.Select(Function(r) CStr(r.Cells("Nficha").Value)).ToArray())
                 Assert.Equal({"DSB", "DBO"}, v.DGVBuscar.Columns.Cast(Of DataGridViewColumn)().Skip(10).Take(2).Select(Function(c) c.Name).ToArray())
@@ -186,10 +195,7 @@ Public Class RemuneracionesTests
     Public Sub Calculo_RevisionMuestraLaFormulaYElValorPorFicha()
         Preparar()
         Using d As New Dialogos
-            Using c As New FormERemCalculo
-                c.Show()
-                c.ButtonCalcular.PerformClick()
-            End Using
+            Calcular()
             Assert.Contains("MessageBoxForm: Proceso Terminado.", d.Vistos)
             Using r As New FormERemRevision
                 r.Show()
@@ -246,10 +252,7 @@ Public Class RemuneracionesTests
     Public Sub NominaDePago_ListaElLiquidoYEscribeElArchivo()
         Preparar()
         Using d As New Dialogos
-            Using c As New FormERemCalculo
-                c.Show()
-                c.ButtonCalcular.PerformClick()
-            End Using
+            Calcular()
             VELTEVIK_LlaveActual = 1
             Using n As New FormERemListadoPago
                 n.Show()
@@ -333,12 +336,7 @@ Public Class RemuneracionesTests
                     f.ButtonGrabarPrestamo.PerformClick()
                 Next
             End Using
-            VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = grilla
-            VELTEVIK_LlaveActual2 = ano
-            VELTEVIK_LlaveActual3 = mes
-            Using v As New FormEVariablesValor
-                v.Show()
+            Using v = ValoresDelMes()
                 v.ButtonCargarPrestamos.PerformClick()
                 Dim lista = Sesion.Filas(v.DGVBuscar)
                 Assert.Equal(100000D, CDec(lista.Single(Function(r) CStr(r.Cells("Nficha").Value) = "2").Cells("DPR").Value))

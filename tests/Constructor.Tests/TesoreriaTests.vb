@@ -4,6 +4,32 @@ Imports Constructor
 ' the chosen dates, each with its sale's number and client.
 Public Class TesoreriaTests
 
+    ' The list as the menu opens it, with no sale or client chosen before, between the dates given.
+    Private Shared Function Tesoreria(ByVal desde As Date, ByVal hasta As Date) As FormVITesoreriaB1
+        VELTEVIK_AccionActual = "Buscar"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = 0
+        VELTEVIK_LlaveActual5 = ""
+        VELTEVIK_LlaveActual8 = ""
+        VELTEVIK_LlaveActual9 = ""
+        Dim f As New FormVITesoreriaB1
+        f.Show()
+        f.DTPDesde.Value = desde
+        f.DTPHasta.Value = hasta
+        Return f
+    End Function
+
+    ' A movement's sale picked in its screen: the sale of that IdAdmin chosen in the sales picker (FormVIAdminB).
+    Private Shared Sub EligeVenta(ByVal d As Dialogos, ByVal t As FormVITesoreriaE2, ByVal idAdmin As String)
+        d.AlVer = Sub(v)
+                      Dim b = TryCast(v, FormVIAdminB)
+                      If b Is Nothing Then Return
+                      b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("IdAdmin").Value) = idAdmin).Cells("Rut")
+                      b.ButtonEditar.PerformClick()
+                  End Sub
+        t.ButtonAyudaAdmin.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Tesoreria_ListaLosMovimientosDeLasFechas()
         Iniciar()
@@ -17,17 +43,7 @@ Public Class TesoreriaTests
         cmd.ExecuteNonQuery()
         Cierra_Coneccion()
         Using d As New Dialogos
-            ' As the menu opens it, with no sale or client chosen before.
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = 0
-            VELTEVIK_LlaveActual2 = 0
-            VELTEVIK_LlaveActual5 = ""
-            VELTEVIK_LlaveActual8 = ""
-            VELTEVIK_LlaveActual9 = ""
-            Using f As New FormVITesoreriaB1
-                f.Show()
-                f.DTPDesde.Value = DateSerial(ano, 1, 1)
-                f.DTPHasta.Value = DateSerial(ano, 6, 30)
+            Using f = Tesoreria(DateSerial(ano, 1, 1), DateSerial(ano, 6, 30))
                 f.ButtonBuscar.PerformClick()
                 Assert.Equal({9661L}, Filas(f.DGVBuscar).Select(Function(r) CLng(r.Cells("IdTesoreria").Value)).Where(Function(x) x > 9660).ToArray())
             End Using
@@ -49,28 +65,13 @@ Public Class TesoreriaTests
                           If t Is Nothing Then Return
                           If Val(t.TxtIdTesoreria.Text) <> 0 Then editado = t.TxtNroAdmin.Text & " " & t.TxtRut.Text & " " & t.TxtNombre.Text : Return
                           Using d2 As New Dialogos
-                              d2.AlVer = Sub(v)
-                                             Dim b = TryCast(v, FormVIAdminB)
-                                             If b Is Nothing Then Return
-                                             b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("IdAdmin").Value) = "4701").Cells("Rut")
-                                             b.ButtonEditar.PerformClick()
-                                         End Sub
-                              t.ButtonAyudaAdmin.PerformClick()
+                              EligeVenta(d2, t, "4701")
                           End Using
                           t.txtGlosa.Text = "Cuota venta 4701"
                           t.DTPFecha.Value = DateSerial(ano, 11, 20)
                           t.ButtonGrabar.PerformClick()
                       End Sub
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = 0
-            VELTEVIK_LlaveActual2 = 0
-            VELTEVIK_LlaveActual5 = ""
-            VELTEVIK_LlaveActual8 = ""
-            VELTEVIK_LlaveActual9 = ""
-            Using f As New FormVITesoreriaB1
-                f.Show()
-                f.DTPDesde.Value = DateSerial(ano, 1, 1)
-                f.DTPHasta.Value = DateSerial(ano, 12, 31)
+            Using f = Tesoreria(DateSerial(ano, 1, 1), DateSerial(ano, 12, 31))
                 f.ButtonNuevo.PerformClick()
                 f.TxtNroAdm.Text = "4701"
                 f.ButtonBuscar.PerformClick()
@@ -109,13 +110,7 @@ Public Class TesoreriaTests
                                              If t Is Nothing Then Return
                                              nuevo = Val(t.TxtIdAdmin.Text) & "|" & t.ButtonAyudaAdmin.Enabled
                                              Using d3 As New Dialogos
-                                                 d3.AlVer = Sub(w3)
-                                                                Dim a = TryCast(w3, FormVIAdminB)
-                                                                If a Is Nothing Then Return
-                                                                a.DGVBuscar.CurrentCell = Filas(a.DGVBuscar).First(Function(r) CStr(r.Cells("IdAdmin").Value) = "4702").Cells("Rut")
-                                                                a.ButtonEditar.PerformClick()
-                                                            End Sub
-                                                 t.ButtonAyudaAdmin.PerformClick()
+                                                 EligeVenta(d3, t, "4702")
                                                  t.txtGlosa.Text = "Cuota 4702"
                                                  t.ButtonGrabar.PerformClick()
                                                  vistos.AddRange(d3.Vistos)

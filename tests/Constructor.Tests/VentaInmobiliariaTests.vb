@@ -4,6 +4,14 @@ Imports Constructor
 ' product classes follow the seeded level lengths.
 Public Class VentaInmobiliariaTests
 
+    ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
+    Private Shared Sub AgregaCuota(ByVal f As FormVIFinanciamientoE, ByVal vence As Date, ByVal uf As String)
+        f.DTPFecha.Value = vence
+        f.totalUF.Text = uf
+        f.txttipodoc.Text = "Cheque"
+        f.Grabar_Producto.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Venta_GuardaRutYNombreDelCliente()
         Iniciar()
@@ -67,10 +75,7 @@ Public Class VentaInmobiliariaTests
                 f.Show()
                 f.TxtNombreProy.Text = "PG1"
                 f.ButtonGrabar.PerformClick()
-                f.DTPFecha.Value = New Date(2027, 3, 20)
-                f.totalUF.Text = "25"
-                f.txttipodoc.Text = "Cheque"
-                f.Grabar_Producto.PerformClick()
+                AgregaCuota(f, New Date(2027, 3, 20), "25")
                 idDet = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
             End Using
             VELTEVIK_AccionActual = "Nuevo"
@@ -106,10 +111,7 @@ Public Class VentaInmobiliariaTests
                 f.DTPFEmision.Value = New Date(2026, 4, 15)
                 f.txtNotas.Text = "Credito 4501"
                 f.ButtonGrabar.PerformClick()
-                f.DTPFecha.Value = New Date(2026, 5, 20)
-                f.totalUF.Text = "40"
-                f.txttipodoc.Text = "Cheque"
-                f.Grabar_Producto.PerformClick()
+                AgregaCuota(f, New Date(2026, 5, 20), "40")
                 f.DGVParametros.CurrentCell = Filas(f.DGVParametros).Single().Cells("Valor")
                 f.ButtonConEditar.PerformClick()
                 f.totalUF.Text = "45"

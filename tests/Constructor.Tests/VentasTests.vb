@@ -8,16 +8,40 @@ Imports System.Reflection
 ' makes a factura from the client's sales note; Documentos por Cobrar lists the documents left unpaid.
 Public Class VentasTests
 
+    ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
+    Private Shared Function NuevaLinea(ByVal nota As String) As FormVNotaVentaRECR
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = nota
+        Dim l As New FormVNotaVentaRECR
+        l.Show()
+        Return l
+    End Function
+
+    ' The lines NV por Facturar's grid shows.
+    Private Shared Function Listadas(ByVal f As FormVentaNVporFacturar) As IEnumerable(Of DataRow)
+        Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+        Return CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)()
+    End Function
+
+    ' A sales document typed in Venta (FormVentaDocE) for the client and saved, paid cash at the office; the id it gets
+    ' (0 when refused).
+    Private Shared Function GrabaDocumento(ByVal f As FormVentaDocE, ByVal tipo As String, ByVal idPer As Integer, ByVal rut As String, ByVal nro As Integer) As String
+        f.ComboTipoDoc.Text = tipo
+        f.TxtIdPer.Text = idPer
+        f.TxtRut.Text = rut
+        f.TxtNroDoc.Text = nro
+        f.TxtFormaPago.Text = "Contado"
+        f.TxtUbicDocto.Text = "Oficina"
+        f.ButtonGrabar.PerformClick()
+        Return f.TxtIdCabeza.Text
+    End Function
+
     <Fact>
     Public Sub LineaDeArriendo_PorFacturarYEnCalendario()
         Iniciar()
         Using d As New Dialogos
-            Dim id As String = NuevaNotaVenta()
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            VELTEVIK_LlaveActual2 = id
-            Using l As New FormVNotaVentaRECR
-                l.Show()
+            Using l = NuevaLinea(NuevaNotaVenta())
                 l.DTPDesde.Value = New Date(2027, 1, 14)
                 l.DTPHasta.Value = New Date(2027, 1, 15)
                 l.ComboBoxHabitacion.Text = "H-G1"
@@ -33,19 +57,18 @@ Public Class VentasTests
             Using f As New FormVentaNVporFacturar
                 f.xdesde = "porfacturar"
                 f.Show()
-                Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
                 For Each desde In {New Date(2027, 1, 13), New Date(2027, 1, 15)}
                     f.DTPDesde.Value = desde
                     f.DTPHasta.Value = New Date(2027, 1, 20)
                     f.ButtonBuscar.PerformClick()
-                    Dim lineas = CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)().Where(Function(r) Convert.ToString(r("IdRec")) = "HAB-G")
+                    Dim lineas = Listadas(f).Where(Function(r) Convert.ToString(r("IdRec")) = "HAB-G")
                     Assert.Equal(If(desde.Day = 13, 1, 0), lineas.Count())
                 Next
                 ' The work chosen is the sales note's (its header's), not a column of the line.
                 f.DTPDesde.Value = New Date(2027, 1, 13)
                 f.ComboObra.Text = "OBRA-X"
                 f.ButtonBuscar.PerformClick()
-                Assert.DoesNotContain(CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)(), Function(r) Convert.ToString(r("IdRec")) = "HAB-G")
+                Assert.DoesNotContain(Listadas(f), Function(r) Convert.ToString(r("IdRec")) = "HAB-G")
             End Using
 
             Using c As New FormVhabitacionCalend
@@ -68,12 +91,7 @@ Public Class VentasTests
         Iniciar()
         Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Vigente) VALUES (@c, @e, 4601, 'PV-4601', 'Arriendo Grua V', 'DIA', 'Si')")
         Using d As New Dialogos
-            Dim id As String = NuevaNotaVenta()
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            VELTEVIK_LlaveActual2 = id
-            Using l As New FormVNotaVentaRECR
-                l.Show()
+            Using l = NuevaLinea(NuevaNotaVenta())
                 ' The code typed; leaving its box fills the name and unit from the product.
                 l.TxtIdRec.Text = "PV-4601"
                 GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l.TxtIdRec, {EventArgs.Empty})
@@ -87,8 +105,7 @@ Public Class VentasTests
                 f.xdesde = "porfacturar"
                 f.Show()
                 f.ButtonBuscar.PerformClick()
-                Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
-                Dim linea = CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)().Single(Function(r) Convert.ToString(r("IdRec")) = "PV-4601")
+                Dim linea = Listadas(f).Single(Function(r) Convert.ToString(r("IdRec")) = "PV-4601")
                 Assert.Equal("Arriendo Grua V", Convert.ToString(linea("Nombre")))
                 Assert.Equal("DIA", Convert.ToString(linea("Unidad")))
             End Using
@@ -115,14 +132,7 @@ Public Class VentasTests
                 Dim graba = Function(tipo As String, idPer As Integer, rut As String, nro As Integer) As String
                                 If f.ButtonNuevo.Enabled Then f.ButtonNuevo.PerformClick()
                                 d.Vistos.Clear()
-                                f.ComboTipoDoc.Text = tipo
-                                f.TxtIdPer.Text = idPer
-                                f.TxtRut.Text = rut
-                                f.TxtNroDoc.Text = nro
-                                f.TxtFormaPago.Text = "Contado"
-                                f.TxtUbicDocto.Text = "Oficina"
-                                f.ButtonGrabar.PerformClick()
-                                Return f.TxtIdCabeza.Text
+                                Return GrabaDocumento(f, tipo, idPer, rut, nro)
                             End Function
                 Assert.NotEqual("0", graba("Bol.Vta.Elect.", 4511, "45110000-1", 4511))
                 Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("guias pendientes"))
@@ -150,12 +160,7 @@ Public Class VentasTests
         Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Vigente, Cliente) VALUES (@c, @e, 4521, '45210000-1', 'Cliente Venta C', 'Cliente Venta C SpA', 'Si', 'Si')")
         Using d As New Dialogos
             For Each nota In {New With {.IdPer = "1", .IdRec = "PV-4521"}, New With {.IdPer = "4521", .IdRec = "PV-4522"}}
-                Dim id As String = NuevaNotaVenta(nota.IdPer)
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = 0
-                VELTEVIK_LlaveActual2 = id
-                Using l As New FormVNotaVentaRECR
-                    l.Show()
+                Using l = NuevaLinea(NuevaNotaVenta(nota.IdPer))
                     l.TxtIdRec.Text = nota.IdRec
                     l.TxtNombre.Text = "Producto " & nota.IdRec
                     l.TxtCantidad.Text = "2"
@@ -177,14 +182,7 @@ Public Class VentasTests
             Dim factura As String
             Using f As New FormVentaDocE
                 f.Show()
-                f.ComboTipoDoc.Text = "Fac.Vta.Elect."
-                f.TxtIdPer.Text = "1"
-                f.TxtRut.Text = "77000000-9"
-                f.TxtNroDoc.Text = "4521"
-                f.TxtFormaPago.Text = "Contado"
-                f.TxtUbicDocto.Text = "Oficina"
-                f.ButtonGrabar.PerformClick()
-                factura = f.TxtIdCabeza.Text
+                factura = GrabaDocumento(f, "Fac.Vta.Elect.", 1, "77000000-9", 4521)
                 Assert.NotEqual("0", factura)
                 f.ButtonLlenarOCMult.PerformClick()
                 Assert.Contains("PV-4521", ofrecidas)
@@ -241,8 +239,7 @@ Public Class VentasTests
                           Dim f = TryCast(w, FormVentaNVporFacturar)
                           If f Is Nothing Then Return
                           f.ButtonBuscarC.PerformClick()
-                          Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
-                          listados = CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow)().Where(Function(r) Val(r("IdOcabeza") & "") > 4530 AndAlso Val(r("IdOcabeza") & "") < 4540).
+                          listados = Listadas(f).Where(Function(r) Val(r("IdOcabeza") & "") > 4530 AndAlso Val(r("IdOcabeza") & "") < 4540).
                               Select(Function(r) CStr(r("Folio")) & " " & CInt(r("Pagado")) & " " & CInt(r("Saldo"))).ToList()
                       End Sub
             Dim m As New FormMenuPpal
