@@ -28,6 +28,12 @@
 '                                       the line is exempt, else Afecto); the document then holds the book
 '                                       document's IdLibroCabeza, which @IdLibroCabezaAct answers (one
 '                                       brought before keeps its book document).
+'   trasladadte <Lines>                 TORVEREX_contlibrodetalle_GrabarTrasladoE @IdLibroCabeza, @IdDTECabeza
+'                                       (an electronic document sent to accounting, FormDTEVentaDocE's
+'                                       "Graba Detalle"): a line of the book document per line of the DTE
+'                                       (FE_DocDetalle: its name, result centre and montoitem; Exento when
+'                                       indexe marks it exempt, else Afecto). The DTE's lines name no
+'                                       account, so the lines carry none.
 '   lineaslibro <Lines> <Books>         TORVEREX_contlibrodetalle_Grabar / _Eliminar (a book document's line,
 '                                       FormEContDocEdit, and its Eliminar): saves or deletes the line as a
 '                                       save or delete verb does, then the document's Neto and Exento, which
@@ -66,6 +72,14 @@ Partial Public Class Interprete
                 Next
             Case "remcentraliza"
                 CentralizaRemuneraciones(t, args)
+            Case "trasladadte"
+                Dim id As Object = If(Arg(args, "IdLibroCabeza") Is Nothing, Nothing, Arg(args, "IdLibroCabeza").Valor)
+                For Each l In Almacen.ObtenTabla(BaseDatos, "FE_DocDetalle").Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdDTECabeza"), If(Arg(args, "IdDTECabeza") Is Nothing, Nothing, Arg(args, "IdDTECabeza").Valor), "bigint")).
+                    OrderBy(Function(x) ANumero(Campo(x, "IdDTEDetalle"))).ToList()
+                    t.Filas.Add(Convertida(t, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+                        {"IdLibroDetalle", t.SiguienteNumero("IdLibroDetalle")}, {"IdLibroCabeza", id}, {"TipoTotal", If(ANumero(Campo(l, "indexe")) <> 0D, "Exento", "Afecto")},
+                        {"CResultado", Campo(l, "CResultado")}, {"Descripcion", Campo(l, "NmbItem")}, {"Valor", Campo(l, "montoitem")}}))
+                Next
             Case "lineaslibro"
                 LineasLibro(nombre, t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza, args, resp)
                 Return

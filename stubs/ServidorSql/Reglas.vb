@@ -129,9 +129,12 @@ Partial Public Class Interprete
             Case "suma"
                 Renombra(t, args)
                 Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
-                Dim filas = Selecciona(t, args, Nothing)
+                Dim claves = cabeza(3).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
+                ' A key given as 0 selects the rows whose key is 0 (none for a voucher not saved yet), not every row.
+                Dim ceros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso claves.Any(Function(c) String.Equals(c(0), a.Nombre, StringComparison.OrdinalIgnoreCase)) AndAlso
+                                           Valores.EsNumero(a.Valor) AndAlso Convert.ToDecimal(a.Valor) = 0D).ToList()
+                Dim filas = Selecciona(t, args, Nothing).Where(Function(f) ceros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
                 For Each f In filas
-                    Dim claves = cabeza(3).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
                     Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
                     For Each x In cambios
                         t.AgregaColumna(x(0), "money")
@@ -334,7 +337,7 @@ Partial Public Class Interprete
                 Niveles(nombre, t, cabeza, cambios, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
-            Case "centraliza", "centralizames", "remcentraliza", "traslada", "lineaslibro"
+            Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro"
                 ReglaCentraliza(nombre, cabeza, t, args, resp)
             Case "rango", "cabeza", "concilia", "rama", "apertura"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)

@@ -72,9 +72,24 @@ Public Class DteTests
         Dim rut As String = "77" & (DateTime.Now.Ticks \ 10000000) Mod 1000000 & "-5"
         Using d As New Dialogos
             Dim id As Long = Documento("33", rut, "Ferreteria Sur", 10000, 1900, 11900, 2, 5000)
+            ' The month's period and Parámetros Anuales of its year, which the stamped document's transfer to the books asks for.
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using p As New FormEPeriodos
+                p.Show()
+                p.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
+            Dim parametros As Boolean = CInt(Ejecuta("select count(*) from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))) = 0
+            If parametros Then Ejecuta("INSERT INTO contparametros (Cliente, Empresa, Ano, CuentaClientes, CuentaIvaDebito) VALUES (@c, @e, " & Year(VELTEVIK_Fecha) & ", '1104901', '2104901')")
 
             Dim folio As String = Timbra(id)
+            If parametros Then Ejecuta("delete from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))
             Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
+            ' Sent to the books and centralised: its voucher carries the line's 10.000, so it squares.
+            Dim movto As Object = Ejecuta("select IdMovto from contlibrocabeza where Cliente = @c and Empresa = @e and tipolibro = 'Ventas' and NroDoc = " & Val(folio))
+            Assert.Equal(11900D, CDec(Ejecuta("select TotalHaber from contmovtocabeza where IdMovto = " & CLng(movto))))
+            Assert.Equal(11900D, CDec(Ejecuta("select TotalDebe from contmovtocabeza where IdMovto = " & CLng(movto))))
 
             ' What the service generated: the document of that folio, with its receiver and lines.
             Dim xml As XmlDocument = Emitido("33", folio)
