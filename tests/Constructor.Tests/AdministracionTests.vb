@@ -61,14 +61,18 @@ Public Class AdministracionTests
             Using f As New FormOpciones
                 f.Show()
                 Dim propios As New List(Of String)
+                Dim sinRotulo As New List(Of String)
                 Dim recorre As Action(Of Control) = Sub(c)
                                                         If c.Name <> "" AndAlso Not TypeOf c Is TextBoxBase AndAlso Not TypeOf c Is ComboBox AndAlso c.Text = c.Name Then propios.Add(c.Name)
+                                                        ' A list of choices has its caption just left of it on its row.
+                                                        If TypeOf c Is ComboBox AndAlso Not TypeOf c.Parent.Controls.Cast(Of Control)().Where(Function(l) l.Right <= c.Left AndAlso l.Top <= c.Top + 10 AndAlso l.Bottom >= c.Top + 10).OrderBy(Function(l) l.Right).LastOrDefault() Is Label Then sinRotulo.Add(c.Name)
                                                         For Each h As Control In c.Controls
                                                             recorre(h)
                                                         Next
                                                     End Sub
                 recorre(f)
                 Assert.Empty(propios)
+                Assert.Empty(sinRotulo)
                 Assert.Equal({"Grabar", "Editar", "Coneccion"}, {f.ButtonGrabar.Text, f.ButtonEditar.Text, f.ButtonConeccion.Text})
                 ' Each caption stands just left of the field it names: the first control to its right on its row.
                 Dim alLado As Func(Of Control, String) = Function(r) r.Parent.Controls.Cast(Of Control)().Where(Function(c) c.Left > r.Left AndAlso c.Top <= r.Top + 10 AndAlso c.Bottom >= r.Top + 10).OrderBy(Function(c) c.Left).Select(Function(c) c.Name).FirstOrDefault()
