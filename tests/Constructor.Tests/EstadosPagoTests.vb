@@ -4,8 +4,9 @@ Imports Infragistics.Win.UltraWinGrid
 ' Estados de Pago: the contract types are those of the formats Configura Contrato uploads, and a new
 ' payment contract, with the contractor picked for it, is saved under the company and listed by
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
-' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent); a payment state takes its lines
-' from its contract's assignment (Actualizar).
+' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
+' only where the work has approvers of assignments; a payment state takes its lines from its contract's
+' assignment (Actualizar).
 Public Class EstadosPagoTests
 
     <Fact>
@@ -73,6 +74,36 @@ Public Class EstadosPagoTests
             End Using
             Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
         End Using
+    End Sub
+
+    ' Asignación > Enviar: the assignment waits for approval only where the work has approvers of assignments
+    ' (Llena_EstadoAprobado asks for those of its kind): with an approver of Tratos alone it is approved at once,
+    ' with one of Asignacion EP it is Por Aprobar.
+    <Fact>
+    Public Sub Asignacion_EsperaSoloAAprobadoresDeSuTipo()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, Estado, EstadoAprobado) VALUES (@c, @e, @o, 4731, 4731, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'En digitacion', 'En digitacion'), (@c, @e, @o, 4732, 4732, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'En digitacion', 'En digitacion')")
+        Dim enviar = Function(id As Long) As String
+                         VELTEVIK_AccionActual = "Editar"
+                         VELTEVIK_LlaveActual = id
+                         Using a As New FormEEPAsignacion
+                             a.Show()
+                             a.ButtonEnviar.PerformClick()
+                             Return a.TxtEstadoAprobado.Text
+                         End Using
+                     End Function
+        Using d As New Dialogos
+            Try
+                Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Tratos', @Usuario1 = 'ADMIN'")
+                Assert.Equal("Aprobado", enviar(4731))
+                Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Asignacion EP', @Usuario1 = 'ADMIN'")
+                Assert.Equal("Por Aprobar", enviar(4732))
+            Finally
+                Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Tratos'")
+                Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Asignacion EP'")
+            End Try
+        End Using
+        Assert.Equal("Aprobado", CStr(Ejecuta("SELECT EstadoAprobado FROM epadmincabeza WHERE IdEPAdmin = 4731")))
     End Sub
 
     ' Actualizar: a payment state of a contract whose assignment is approved takes the two assigned resources
