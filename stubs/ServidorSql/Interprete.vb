@@ -1,7 +1,8 @@
 ' Stand-in for SQL Server (the statements): reads TORVEREX_<Table>_<Verb> procedure calls and plain
 ' SELECT (also joined by UNION)/INSERT/UPDATE/DELETE on one table with a WHERE of col = value
-' joined by AND (a SELECT over joined tables: Interprete.Junta.vb), and acts on the in-memory
-' tables. What it can't read answers an empty result with the columns its select list names.
+' joined by AND (a SELECT's, also a group (col = value OR col = value...) in parentheses; a SELECT
+' over joined tables: Interprete.Junta.vb), and acts on the in-memory tables. What it can't read
+' answers an empty result with the columns its select list names.
 Imports System.Globalization
 Imports System.Text
 
@@ -914,7 +915,7 @@ Partial Public Class Interprete
         End If
 
         conds = ColumnasSql(t2, conds)
-        Dim filas = t2.Filas.Where(Function(f) conds.All(Function(k) Valores.Iguales(Campo(f, k.Key), k.Value, t2.TipoDe(k.Key)))).ToList()
+        Dim filas = t2.Filas.Where(Function(f) conds.All(Function(k) Satisface(t2, f, k))).ToList()
         For Each o In orden.AsEnumerable().Reverse()
             Dim col As String = o.Key
             Dim ordenadas = filas.OrderBy(Function(f) Campo(f, col), Comparer(Of Object).Create(AddressOf Compara))
@@ -932,6 +933,12 @@ Partial Public Class Interprete
         Next
         If tope >= 0 AndAlso c.Filas.Count > tope Then c.Filas.RemoveRange(tope, c.Filas.Count - tope)
         Return c
+    End Function
+
+    ' The row meets the condition: its column equals the value; an OR group (key ""), one of its conditions.
+    Private Function Satisface(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal k As KeyValuePair(Of String, Object)) As Boolean
+        If k.Key = "" Then Return CType(k.Value, List(Of KeyValuePair(Of String, Object))).Any(Function(g) Satisface(t, f, g))
+        Return Valores.Iguales(Campo(f, k.Key), k.Value, t.TipoDe(k.Key))
     End Function
 
     Private Function Compara(ByVal a As Object, ByVal b As Object) As Integer
@@ -1049,13 +1056,19 @@ Partial Public Class Interprete
         e.Valor = Valor(x, i, pars)
     End Sub
 
-    ' col = value [AND col = value]... up to the given word or the end (col LIKE 'pattern' too).
-    Private Function Condiciones(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro), ByVal hasta As String) As List(Of KeyValuePair(Of String, Object))
+    ' col = value [AND col = value]... up to the given word or the end (col LIKE 'pattern' too); a
+    ' group in parentheses of conditions joined by OR is one condition (key "", the group its value).
+    Private Function Condiciones(ByVal s As List(Of Token), ByRef i As Integer, ByVal pars As List(Of Parametro), ByVal hasta As String, Optional ByVal junta As String = "and") As List(Of KeyValuePair(Of String, Object))
         Dim r As New List(Of KeyValuePair(Of String, Object))
         Do
             Dim col As String, v As Object
             Dim bd As String = Nothing
-            If s(i).Clase = "i"c AndAlso Not s(i).Es("null") Then
+            If s(i).Es("(") Then
+                i += 1
+                col = ""
+                v = Condiciones(s, i, pars, ")", "or")
+                i += 1
+            ElseIf s(i).Clase = "i"c AndAlso Not s(i).Es("null") Then
                 col = NombreCompuesto(s, i, bd)
                 If i >= s.Count OrElse Not (s(i).Es("=") OrElse s(i).Es("like")) Then Throw New NoLegible
                 Dim como As Boolean = s(i).Es("like")
@@ -1069,7 +1082,7 @@ Partial Public Class Interprete
                 col = NombreCompuesto(s, i, bd)
             End If
             r.Add(New KeyValuePair(Of String, Object)(col, v))
-            If i < s.Count AndAlso s(i).Es("and") Then
+            If i < s.Count AndAlso s(i).Es(junta) Then
                 i += 1
             Else
                 Exit Do

@@ -62,4 +62,40 @@ Public Class AprobacionTests
         Assert.NotEqual("", Convert.ToString(fecha))
     End Sub
 
+    ' Aprobaciones > Inic.Partida: an item start of the work budget (the work's budgets 4740 and 4741), sent from
+    ' another work (its approval row names OB4741), approved by ADMIN, the first of the works' approvers of starts;
+    ' the notice to the next one names the work whose budget holds the start (BUSCA_OBRA: the start's row of
+    ' obrapresuppar, then the work of that budget).
+    <Fact>
+    Public Sub InicioPartida_ElAvisoNombraLaObraDeSuPresupuesto()
+        Iniciar()
+        Ejecuta("INSERT INTO InicioPartida (Cliente, Empresa, IdPar, IdPpto, CodigoArea, Partida, IdDet, EstadoAprobado) VALUES (@c, @e, 4741, 4741, 'A4741', 'P4741', 4741, 'Por Aprobar')")
+        Dim aviso As String = Nothing
+        Dim correo As Object = Ejecuta("SELECT MailAprobador FROM opciones WHERE Cliente = @c AND Empresa = @e")
+        Try
+            Ejecuta("UPDATE mobras SET IdPpto = 4740, IdPptoTrabajo = 4741 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Ejecuta("UPDATE opciones SET MailAprobador = 'Si' WHERE Cliente = @c AND Empresa = @e")
+            Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = 'OB4741', @Llave = 1, @TipoDoc = 'Inic.Partida', @Usuario1 = 'ADMIN', @Usuario2 = 'ADMIN'")
+            Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Inic.Partida', @Usuario1 = 'ADMIN', @Usuario2 = 'ADMIN'")
+            Graba_Aprobadores("OB4741", "Inic.Partida", 4741, 0)
+            Dim carpeta As String = Environment.GetEnvironmentVariable("CARPETA_CORREO")
+            Dim antes = IO.Directory.GetFiles(carpeta).Length
+            Using d As New Dialogos
+                Using a As New FormADocumentosTodos
+                    a.Show()
+                    a.ListBTipo.SelectedItem = "Inic.Partida"
+                    a.DGVBuscar.CurrentCell = Filas(a.DGVBuscar).Single(Function(r) CLng(r.Cells("IdPar").Value) = 4741).Cells("IdPar")
+                    a.ButtonAprobar.PerformClick()
+                End Using
+            End Using
+            aviso = IO.Directory.GetFiles(carpeta).OrderBy(Function(f) f).Skip(antes).Select(Function(f) IO.File.ReadAllText(f)).Single(Function(t) t.Contains("Inic.Partida por aprobar"))
+        Finally
+            Ejecuta("UPDATE mobras SET IdPpto = 0, IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            If Convert.ToString(correo) <> "Si" Then Ejecuta("UPDATE opciones SET MailAprobador = 'No' WHERE Cliente = @c AND Empresa = @e")
+            Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = 'OB4741'")
+            Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Inic.Partida'")
+        End Try
+        Assert.Contains("Inic.Partida NºP4741 de " & VELTEVIK_NombreCR.Trim() & " OBRA1, empresa", CorreoTests.Decodificado(aviso))
+    End Sub
+
 End Class

@@ -37,7 +37,7 @@ Public Class CorreoTests
     End Sub
 
     ' The body travels in base64 (UTF-8): the lines after the blank line that ends the part's headers.
-    Private Shared Function Decodificado(ByVal eml As String) As String
+    Friend Shared Function Decodificado(ByVal eml As String) As String
         Dim partes = eml.Replace(vbCrLf, vbLf).Split(New String() {vbLf & vbLf}, StringSplitOptions.None)
         Dim salida As New Text.StringBuilder
         For Each p In partes
