@@ -51,6 +51,34 @@ Public Class RecursosTests
         End Using
     End Sub
 
+    ' The resources picker of the line editors (FormBRecursos, the "?" of a Solicitud de Recursos line, FormECompraSREdit)
+    ' hands the line the resource picked with its code, name, unit and cost type; a resource stored without a cost type
+    ' is picked too, its cost type empty.
+    <Fact>
+    Public Sub RecursoSinTipoCosto_SeEligeEnLaLineaDeSolicitud()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock, Vigente, Comprable) VALUES (@c, @e, 4731, 'E4731', 'Yeso 4731', 'SACO', 'No', 'Si', 'Si')")
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim r = TryCast(f, FormBRecursos)
+                          If r Is Nothing Then Return
+                          r.TxtIdRec.Text = "E4731"
+                          r.ButtonBuscar.PerformClick()
+                          r.DGVBuscar.CurrentCell = Sesion.Filas(r.DGVBuscar).Single().Cells("IdRec")
+                          r.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "FP-Fuera de Ppto."
+            VELTEVIK_varstr4 = Nothing
+            Using l As New FormECompraSREdit
+                l.Show()
+                l.ButtonAyudaRecurso.PerformClick()
+                Assert.Equal("E4731 Yeso 4731 SACO", l.TxtIdRec.Text & " " & l.TxtNombre.Text & " " & l.TxtUnidad.Text)
+            End Using
+            Assert.Equal("", VELTEVIK_varstr4)
+            Assert.Equal(New String() {"FormBRecursos"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
+        End Using
+    End Sub
+
     ' Ventas > Productos: Productos opens the sales products list (FormVRecursosB), Clase the class
     ' tree (FormVRecursosClaseE) and Unidad the product units (FormBGlosas, list 51). A product saved
     ' with the list's edit screen (FormVRecursosE) is found by its code in a sales note line
