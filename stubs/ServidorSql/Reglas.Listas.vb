@@ -5,7 +5,8 @@
 '       names and the schema's `contiene` columns by containment; the table's `une` columns taken),
 '       that hold each Col=value, and whose date Col is within the dates of the two arguments (an
 '       empty one leaves that end open);
-'       after the colon, the value a column never set counts as. With <Lines> <Key>: one row per
+'       after the colon, the value a column never set counts as (year(Col), month(Col): those of the
+'       row's date Col). With <Lines> <Key>: one row per
 '       line of each selected row (the lines whose Key is the row's), the line's columns with the
 '       row's: an argument that names a column of the lines selects the lines, the others the rows,
 '       and the values and ranges apply to the joined row.
@@ -89,10 +90,20 @@ Partial Public Class Interprete
         For Each f In t.Filas
             Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
             For Each x In cambios.Where(Function(c) t.TieneColumna(c(0)) AndAlso Campo(f, c(0)) Is Nothing)
-                copia(x(0)) = Valores.Convierte(x(1), t.TipoDe(x(0)))
+                copia(x(0)) = Valores.Convierte(SinValor(f, x(1)), t.TipoDe(x(0)))
             Next
             vista.Filas.Add(copia)
         Next
         Return Filtra(vista, args, nombre, "buscar")
+    End Function
+
+    ' The value a column never set counts as: the one written, or year(Col) / month(Col) of the row's date
+    ' Col (none when the row has no date).
+    Private Function SinValor(ByVal f As Dictionary(Of String, Object), ByVal valor As String) As Object
+        Dim m As Match = Regex.Match(valor, "^(year|month)\(\s*(\w+)\s*\)$", RegexOptions.IgnoreCase)
+        If Not m.Success Then Return valor
+        Dim dia As Object = Valores.Convierte(Campo(f, m.Groups(2).Value), "datetime")
+        If dia Is Nothing Then Return Nothing
+        Return If(String.Equals(m.Groups(1).Value, "year", StringComparison.OrdinalIgnoreCase), CDate(dia).Year, CDate(dia).Month)
     End Function
 End Class

@@ -344,4 +344,26 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' An invoice saved from Documentos de Compra and not yet sent holds no book year and month (its Enviar gives
+    ' them); Despacho > Importación de Obra lists it in the month of its date, the session's, and not in another.
+    <Fact>
+    Public Sub FacturaGuardada_SeImportaEnElMesDeSuFecha()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using f = NuevaFactura("47410")
+                id = f.TxtIdCabeza.Text
+                Assert.Equal("", f.TxtAno.Text & f.TxtMes.Text)
+            End Using
+            Using t As New FormEContTraslado
+                t.Show()
+                t.ButtonBuscar.PerformClick()
+                Assert.Contains(Filas(t.DGVBuscar), Function(r) CStr(r.Cells("IdCabeza").Value) = id)
+                t.TxtMes.Text = Month(VELTEVIK_Fecha) Mod 12 + 1
+                t.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CStr(r.Cells("IdCabeza").Value) = id)
+            End Using
+        End Using
+    End Sub
+
 End Class
