@@ -326,11 +326,17 @@ Partial Public Class Interprete
             Case "borra"
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
-                ' TORVEREX_mobrasCalendarioEliminar).
+                ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
                 Renombra(t, args)
                 Dim filas = Selecciona(t, args, Nothing)
                 For Each f In filas
                     t.Filas.Remove(f)
+                    If cabeza.Length < 4 Then Continue For
+                    Dim h As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+                    For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
+                        x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
+                    Next
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"

@@ -192,7 +192,8 @@ Public Class MaquinariaTests
 
     ' A liquidation (FormEMaqLiquidacion) pays the machine's consumptions of its dates: 70 hours at 25.000
     ' today, not 10 more five days later; saved again, they are its own, listed in it and no other
-    ' liquidation of the same dates pays them.
+    ' liquidation of the same dates pays them. Deleted, it gives them back unliquidated (IdMLiq 0, which
+    ' the consumption screen edits), and a new liquidation of the same dates pays them again.
     <Fact>
     Public Sub Liquidacion_PagaLosConsumosDeSusFechas()
         Iniciar()
@@ -223,7 +224,13 @@ Public Class MaquinariaTests
                                     l.ButtonGrabar.PerformClick()
                                     Assert.Equal("0 0 0", pagado(l))
                                 End Sub)
-            Assert.Empty(d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+            Liquidacion(maq, idLiq, Sub(l) l.ButtonEliminar.PerformClick())
+            Assert.Equal(0L, CLng(Ejecuta("SELECT max(IdMLiq) FROM MaqConsumocab WHERE IdMaq = " & maq)))
+            Liquidacion(maq, 0, Sub(l)
+                                    l.ButtonGrabar.PerformClick()
+                                    Assert.Equal("70 25000 1750000", pagado(l))
+                                End Sub)
+            Assert.Equal({"MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).ToArray())
         End Using
     End Sub
 
