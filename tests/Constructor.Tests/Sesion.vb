@@ -41,6 +41,10 @@ Public Module Sesion
 
     ''' <summary>Signs in and chooses the company and work once for the tests that need a session.</summary>
     Public Sub Iniciar()
+        ' The fonts of the forms earlier tests left are finalized now, while no form is drawing: under Mono,
+        ' libgdiplus 6.1 has aborted a run freeing a font's family in the finalizer as the test made another.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If VELTEVIK_Obra <> "" Then Return
         Using d As New Dialogos
             Ingresar("demo123").Dispose()
