@@ -73,12 +73,7 @@ Public Class DteTests
         Using d As New Dialogos
             Dim id As Long = Documento("33", rut, "Ferreteria Sur", 10000, 1900, 11900, 2, 5000)
             ' The month's period and Parámetros Anuales of its year, which the stamped document's transfer to the books asks for.
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using p As New FormEPeriodos
-                p.Show()
-                p.ButtonGrabar.PerformClick()
-            End Using
+            AbrePeriodo()
             VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
             Dim parametros As Boolean = CInt(Ejecuta("select count(*) from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))) = 0
             If parametros Then Ejecuta("INSERT INTO contparametros (Cliente, Empresa, Ano, CuentaClientes, CuentaIvaDebito) VALUES (@c, @e, " & Year(VELTEVIK_Fecha) & ", '1104901', '2104901')")

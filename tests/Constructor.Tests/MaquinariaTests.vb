@@ -244,12 +244,7 @@ Public Class MaquinariaTests
         OrdenDeHoras(3830, 10, 30000)
         Using d As New Dialogos
             ' The month's period is open, as the invoice's date needs (it may be open already).
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using p As New FormEPeriodos
-                p.Show()
-                p.ButtonGrabar.PerformClick()
-            End Using
+            AbrePeriodo()
             Dim maq As Long = Maquina(d, 3830)
             Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
             ' Listed among the machine's liquidations.

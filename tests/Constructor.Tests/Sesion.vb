@@ -39,6 +39,16 @@ Public Module Sesion
         Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
     End Function
 
+    ''' <summary>The session's month opened from Periodos Contables > Nuevo (it may be open already).</summary>
+    Public Sub AbrePeriodo()
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        Using p As New FormEPeriodos
+            p.Show()
+            p.ButtonGrabar.PerformClick()
+        End Using
+    End Sub
+
     ''' <summary>Signs in and chooses the company and work once for the tests that need a session.</summary>
     Public Sub Iniciar()
         ' The fonts of the forms earlier tests left are finalized now, while no form is drawing: under Mono,
