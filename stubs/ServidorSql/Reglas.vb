@@ -330,10 +330,10 @@ Partial Public Class Interprete
                 ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
                 Renombra(t, args)
                 Dim filas = Selecciona(t, args, Nothing)
+                Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
-                    If cabeza.Length < 4 Then Continue For
-                    Dim h As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+                    If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
                     Next
