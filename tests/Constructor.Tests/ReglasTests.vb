@@ -12,14 +12,8 @@ Public Class ReglasTests
         Using d As New Dialogos
             ' A seed may hold the month's period already; then both saves are refused.
             Dim yaHabia As Boolean = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha)) <> ""
-            For vez As Integer = 1 To 2
-                VELTEVIK_AccionActual = "Nuevo"
-                VELTEVIK_LlaveActual = 0
-                Using p As New FormEPeriodos
-                    p.Show()
-                    p.ButtonGrabar.PerformClick()
-                End Using
-            Next
+            AbrePeriodo()
+            AbrePeriodo()
             Assert.Equal(Enumerable.Repeat("MessageBoxForm: Periodo ya existe.", If(yaHabia, 2, 1)), d.Vistos)
             Assert.Equal("Abierto", Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha)))
 
