@@ -16,7 +16,8 @@ done
 trap detener_servidores EXIT
 iniciar_servidores "$out"
 
-export MONO_IOMAP=all LANG=es_CL.UTF-8 CARPETA_CORREO="$out/correo" FONTCONFIG_FILE="$top/stubs/fuentes/fonts.conf"
+# The settings the tests save (user.config) are kept under out/tests, cleared above, not in the home folder.
+export XDG_DATA_HOME="$out/tests" MONO_IOMAP=all LANG=es_CL.UTF-8 CARPETA_CORREO="$out/correo" FONTCONFIG_FILE="$top/stubs/fuentes/fonts.conf"
 export CARPETA_DTE="$out/art/bin/ServiciosWeb/debug/datos"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 status=0

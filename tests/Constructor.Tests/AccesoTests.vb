@@ -45,4 +45,24 @@ Public Class AccesoTests
         End Using
     End Sub
 
+    ' Opciones' Grabar saves the settings: under Mono it wrote the stored connection empty, and the next start, reading
+    ' them again, asked for it (Coneccion a Datos) instead of the sign-in.
+    <Fact>
+    Public Sub Opciones_Grabar_GuardaLaConeccion()
+        Iniciar()
+        Dim s = Constructor.My.MySettings.Default
+        Dim coneccion = Function() {s.TORVEREX_DireccionBD, s.TORVEREX_NombreBD, s.TORVEREX_UsuarioBD, s.TORVEREX_ClaveBD}
+        Dim antes = coneccion()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            Using f As New FormOpciones
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+            End Using
+        End Using
+        s.Reload()
+        Assert.Equal(antes, coneccion())
+    End Sub
+
 End Class

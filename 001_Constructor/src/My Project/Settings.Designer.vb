@@ -14,6 +14,14 @@ Namespace My
             End Get
         End Property
 
+        ' Mono saves a setting still at its shipped value empty (its serialized value is never made), which the next
+        ' start reads as no connection stored: each value is set again before saving, so it is written as it reads.
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each v As Global.System.Configuration.SettingsPropertyValue In PropertyValues
+                v.PropertyValue = v.PropertyValue
+            Next
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("PPP57-52-PPP48-53-PPP53-53-PPP54-52-PPP56-52-PPP54-52-PPP56-52-PPP54-52-PPP57-52-PPP52-52-PPP57-52-PPP50-53-PPP49-53-PPP49-53-PPP")>
         Public Property TORVEREX_DireccionBD() As String
             Get
