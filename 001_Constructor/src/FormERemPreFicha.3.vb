@@ -142,7 +142,7 @@ Partial Public Class FormERemPreFicha
                 TxtTipoMO.Text = IIf(System.DBNull.Value.Equals(DR("TipoMO")), "", DR("TipoMO"))
                 TxtNumTarjeta.Text = IIf(System.DBNull.Value.Equals(DR("NumTarjeta")), "", DR("NumTarjeta"))
                 ComboFichaPrivada.Text = IIf(System.DBNull.Value.Equals(DR("FichaPrivada")), "", DR("FichaPrivada"))
-                DtpFIVaca.Text = IIf(System.DBNull.Value.Equals(DR("FIVaca")), "", DR("FIVaca"))
+                DtpFIVaca.Value = IIf(System.DBNull.Value.Equals(DR("FIVaca")), Now, DR("FIVaca")) ' NULL: today, as an empty Text gives
                 TxtAnoOEmp.Text = IIf(System.DBNull.Value.Equals(DR("AnoOEmp")), "", DR("AnoOEmp"))
                 ' Assigning Text to a DateTimePicker parses the string with the current culture.
                 ' The NULL default 01/01/1900 is unaffected by day and month order.

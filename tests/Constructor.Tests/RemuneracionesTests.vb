@@ -379,4 +379,37 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Preficha > Editar of a saved preficha opens with its dates: its vacation start (FIVaca) threw a FormatException.
+    <Fact>
+    Public Sub Preficha_EditarMuestraSusFechas()
+        Preparar()
+        Dim fecha As Date = DateSerial(Year(VELTEVIK_Fecha), 3, 2), vista As Date
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim e = TryCast(f, FormERemPreFicha)
+                          If e Is Nothing Then Return
+                          If e.TxtRut.Text <> "" Then
+                              vista = e.DtpFIVaca.Value
+                              Return
+                          End If
+                          e.TxtRut.Text = "15.111.222-3"
+                          e.DtpFIVaca.Value = fecha
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Bloquea_Mes"
+            VELTEVIK_LlaveActual2 = ""
+            VELTEVIK_LlaveActual3 = ""
+            VELTEVIK_LlaveActual4 = "Bloquea_CentroResultado"
+            Using b As New FormBRemPreFicha
+                b.Show()
+                b.ButtonNuevo.PerformClick()
+                b.ButtonBuscar.PerformClick()
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15.111.222-3").Cells("Rut")
+                b.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal(fecha, vista)
+        End Using
+    End Sub
+
 End Class
