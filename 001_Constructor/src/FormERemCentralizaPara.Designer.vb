@@ -73,7 +73,7 @@ Partial Class FormERemCentralizaPara
         Me.DGVBuscar.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DGVBuscar.AllowUserToAddRows = True
+        Me.DGVBuscar.AllowUserToAddRows = False
         Me.DGVBuscar.AllowUserToDeleteRows = False
         Me.DGVBuscar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGVBuscar.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColIdCentralizaPara, Me.ColCodVar, Me.ColNombre, Me.ColCuenta, Me.ColDebeHaber, Me.ColCResultado})

@@ -45,6 +45,7 @@ Public Class FormERemCentralizaPara
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = SBuscar
+        LineaEnBlanco(DGVBuscar)
         ' KeyBuscar brings the row last edited back into view.
         If KeyBuscar <> "" AndAlso DTBuscar.Columns.Contains("IdCentralizaPara") Then
             Dim i As Integer = SBuscar.Find("IdCentralizaPara", KeyBuscar)
@@ -109,6 +110,10 @@ Public Class FormERemCentralizaPara
         Buscar()
     End Sub
 
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
+    End Sub
+
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         Grabar()
     End Sub
@@ -134,12 +139,10 @@ Public Class FormERemCentralizaPara
         VELTEVIK_varstr2 = ""
         f.ShowDialog()
         If VELTEVIK_varstr2 = "" Then Exit Sub
-        If DGVBuscar.Rows(Fila).IsNewRow Then
-            CType(DGVBuscar.DataSource, BindingSource).AddNew()
-        End If
         DGVBuscar.Item("CodVar", Fila).Value = VELTEVIK_varstr2
         DGVBuscar.Item("Nombre", Fila).Value = VELTEVIK_varstr1
         DGVBuscar.EndEdit()
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
 End Class

@@ -69,6 +69,7 @@ Public Class FormERemObligadas
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = SBuscar
+        LineaEnBlanco(DGVBuscar)
         ' KeyBuscar brings the row last edited back into view.
         If KeyBuscar <> "" AndAlso DTBuscar.Columns.Contains("IdObligada") Then
             Dim i As Integer = SBuscar.Find("IdObligada", KeyBuscar)
@@ -134,6 +135,10 @@ Public Class FormERemObligadas
         Buscar()
     End Sub
 
+    Private Sub DGVBuscar_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellEndEdit
+        LineaEnBlanco(DGVBuscar)
+    End Sub
+
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         Grabar()
     End Sub
@@ -159,12 +164,10 @@ Public Class FormERemObligadas
         VELTEVIK_varstr2 = ""
         f.ShowDialog()
         If VELTEVIK_varstr2 = "" Then Exit Sub
-        If DGVBuscar.Rows(Fila).IsNewRow Then
-            CType(DGVBuscar.DataSource, BindingSource).AddNew()
-        End If
         DGVBuscar.Item("CodVar", Fila).Value = VELTEVIK_varstr2
         DGVBuscar.Item("Nombre", Fila).Value = VELTEVIK_varstr1
         DGVBuscar.EndEdit()
+        LineaEnBlanco(DGVBuscar)
     End Sub
 
 End Class

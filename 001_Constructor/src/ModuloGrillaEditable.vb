@@ -1,9 +1,10 @@
 ''' <summary>
 ''' The written screens whose grid is a table the user types records into (AFP, Isapres, Variables,
-''' Aprobadores, Atribuciones de Usuarios). Under Mono a grid bound to a table keeps nothing typed into
-''' its own new-row line: it adds a blank record of the table for it and moves on, so the typed values
-''' land elsewhere and blank records are saved. As in the first commit's grid-edit screens the grid
-''' adds no rows itself (AllowUserToAddRows False): the table holds a blank row to type into, and
+''' Aprobadores, Atribuciones de Usuarios, Variables Obligadas, Config. Liquidacion, Centralizacion's
+''' Parametros). Under Mono a grid bound to a table keeps nothing typed into its own new-row line: it
+''' adds a blank record of the table for it and moves on, so the typed values land elsewhere and blank
+''' records are saved. As in the first commit's grid-edit screens the grid adds no rows itself
+''' (AllowUserToAddRows False): the table holds a blank row to type into, and
 ''' another one is added once that one holds something.
 ''' </summary>
 Module ModuloGrillaEditable

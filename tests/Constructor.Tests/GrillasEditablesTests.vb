@@ -2,8 +2,8 @@ Imports Constructor
 
 ' The written screens whose grid is a table of records typed in place (AFP, Isapres, Variables,
 ' Aprobadores, Atribuciones de Usuarios): the grid holds a blank row to type into and Grabar saves
-' the rows typed, with their decimal amounts read in the Chilean format; Obligadas, Config. Liquidacion
-' and Centralizacion's Parametros keep the grid's new-row line and save only the rows typed. A cell is
+' the rows typed, with their decimal amounts read in the Chilean format; Obligadas, Config. Liquidacion and
+' Centralizacion's Parametros too, whose Variable button fills the row in. A cell is
 ' typed into as the grid takes a user's edit: made current, put in edit mode, its editing control given
 ' the text, the edit ended.
 Public Class GrillasEditablesTests
@@ -100,36 +100,37 @@ Public Class GrillasEditablesTests
         End Using
     End Sub
 
-    ' Remuneraciones > Variables Obligadas, Configuraciones > Liquidacion and Centralizar > Parámetros,
-    ' whose grids keep the new-row line: a row typed into it reopens alone, no blank row saved beside it.
+    ' Remuneraciones > Variables Obligadas, Configuraciones > Liquidacion and Centralizar > Parámetros: a row
+    ' typed into the grid's last line, its variable put in by the Variable button, reopens as one record.
     <Fact>
-    Public Sub ObligadasLiquidacionYCentralizacion_GuardanSoloLaFilaEscrita()
+    Public Sub ObligadasLiquidacionYCentralizacion_GuardanLaFilaEscritaConSuVariable()
         Iniciar()
         ' Centralización's parameters are the company's, whatever the month: those another test saved are taken away.
         Ejecuta("DELETE FROM RemCentralizaPara WHERE Cliente = @c AND Empresa = @e")
+        Ejecuta("INSERT INTO RemVaraibles (IdVariable, Cliente, Empresa, Ano, Mes, CodVar, Nombre) VALUES (9744, @c, @e, 2044, 6, 'V44', 'Sueldo base 44')")
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual2 = 2044
-            VELTEVIK_LlaveActual3 = 6
-            Dim pantallas As New List(Of Func(Of Form)) From {Function() New FormERemObligadas, Function() New FormERemConfigLiquidacion, Function() New FormERemCentralizaPara}
-            For Each pantalla In pantallas
-                Using f = pantalla()
+            d.AlVer = Sub(v)
+                          Dim b = TryCast(v, FormBRemVariables)
+                          If b Is Nothing Then Return
+                          b.TxtAno.Text = "2044" : b.ComboMes.Text = "6" : b.ButtonBuscar.PerformClick()
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            For Each pantalla In New Dictionary(Of String, Func(Of Form)) From {{"Descripcion", Function() New FormERemObligadas}, {"Seccion", Function() New FormERemConfigLiquidacion}, {"Cuenta", Function() New FormERemCentralizaPara}}
+                VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 2044 : VELTEVIK_LlaveActual3 = 6
+                Using f = pantalla.Value.Invoke()
                     f.Show()
                     Dim g = CType(f.Controls.Find("DGVBuscar", True)(0), DataGridView)
-                    ' A click on the new-row line: Mono adds a blank record for it, and the row typed is the one after.
-                    g.CurrentCell = g.Rows(g.Rows.Count - 1).Cells("CodVar")
-                    Dim n As Integer = g.CurrentCell.RowIndex
-                    Escribir(g, n, "CodVar", "V44")
-                    Escribir(g, n, "Nombre", "Sueldo base 44")
+                    Escribir(g, g.Rows.Count - 1, pantalla.Key, "T44")
+                    CType(f.Controls.Find("ButtonVariable", True)(0), Button).PerformClick()
                     CType(f.Controls.Find("ButtonGrabar", True)(0), Button).PerformClick()
                 End Using
-                Using f = pantalla()
+                Using f = pantalla.Value.Invoke()
                     f.Show()
                     Dim g = CType(f.Controls.Find("DGVBuscar", True)(0), DataGridView)
-                    Assert.Equal({"V44 Sueldo base 44"}, Filas(g).Select(Function(r) r.Cells("CodVar").Value & " " & r.Cells("Nombre").Value).ToArray())
+                    Assert.Equal({"T44 V44 Sueldo base 44", "  "}, Filas(g).Select(Function(r) r.Cells(pantalla.Key).Value & " " & r.Cells("CodVar").Value & " " & r.Cells("Nombre").Value).ToArray())
                 End Using
             Next
-            Assert.Empty(d.Vistos)
+            Assert.Equal(Enumerable.Repeat("FormBRemVariables: Variables", 3), d.Vistos)
         End Using
     End Sub
 
