@@ -1788,17 +1788,14 @@ Partial Class FormOpciones
         Me.IDCC.HeaderText = "IDCC"
         Me.IDCC.DataPropertyName = "IDCC"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
-        Me.DataGridViewTextBoxColumn2.DataPropertyName = "DataGridViewTextBoxColumn2"
-        Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
-        Me.DataGridViewTextBoxColumn3.DataPropertyName = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "Empresa"
+        Me.DataGridViewTextBoxColumn2.DataPropertyName = "Empresa"
         Me.NCuenta.Name = "NCuenta"
         Me.NCuenta.HeaderText = "NCuenta"
         Me.NCuenta.DataPropertyName = "NCuenta"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
-        Me.DataGridViewTextBoxColumn5.DataPropertyName = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = "Nombre"
+        Me.DataGridViewTextBoxColumn5.DataPropertyName = "Nombre"
         Me.Label153.Name = "Label153"
         Me.Label153.Text = "Muestra Flete"
         Me.Label153.Location = New System.Drawing.Point(8, 146)
@@ -2284,7 +2281,7 @@ Partial Class FormOpciones
         Me.Panel14.Controls.Add(Me.ComboValidaVoucherDesc)
         Me.Panel14.Controls.Add(Me.Label159)
         Me.DGVCuentas.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.Empresa, Me.Cuenta, Me.NombreCuenta, Me.Signo})
-        Me.DGVCCIntegrales.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cliente, Me.IDCC, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.NCuenta, Me.DataGridViewTextBoxColumn5})
+        Me.DGVCCIntegrales.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cliente, Me.IDCC, Me.DataGridViewTextBoxColumn2, Me.NCuenta, Me.DataGridViewTextBoxColumn5})
         Me.ClientSize = New System.Drawing.Size(1000, 674)
         Me.Name = "FormOpciones"
         Me.Text = "Opciones"

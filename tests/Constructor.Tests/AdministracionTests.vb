@@ -83,4 +83,26 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' Opciones, Nota de Venta, Ctas.Ctes. Integrales (layout written for this project): an account saved there
+    ' shows under captions naming what the list answers for it, its company and name among them.
+    <Fact>
+    Public Sub Opciones_CtaCteIntegralMuestraLoGrabado()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            Using f As New FormOpciones
+                f.Show()
+                f.TabControlOpc.SelectedTab = f.TabNotaDeVenta
+                f.ButtonEditar.PerformClick()
+                f.ButtonCCINuevo.PerformClick()
+                f.txtCC.Text = "1101001" : f.txtNombreCC.Text = "Caja Pesos"
+                f.ButtonCCIgrabar.PerformClick()
+                Dim fila = Filas(f.DGVCCIntegrales).Last()
+                Assert.Equal({"Cliente DEMO", "IDCC " & fila.Cells("IDCC").Value, "Empresa EMP1", "NCuenta 1101001", "Nombre Caja Pesos"},
+                             f.DGVCCIntegrales.Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.HeaderText & " " & fila.Cells(c.Index).Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
