@@ -136,7 +136,8 @@ Public Class Almacen
 
     '                modo <Procedure>: param, ...             (parameters that are a mode or a flag: not matched)
     '                contiene <Procedure>: Col, ...           (free-text filters matched by containment)
-    '                control <Kind>: <Table>.Col              (what TORVEREX_CONTROL_ELIMINA's @Tipo names)
+    '                control <Kind>: <Table>.Col [en <Holder>.Col Col=value...]
+    '                                                         (what TORVEREX_CONTROL_ELIMINA's @Tipo names; en: its only holder)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
     ' Rules:         regla <Procedure>: <rule> ...            (the rule of a procedure: see Reglas.vb)
@@ -178,7 +179,8 @@ Public Class Almacen
                     End If
                     cols(p(0).Trim()) = If(p.Length > 1, p(1).Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToList(), New List(Of String))
                 Case "control"
-                    ControlTipo(cabeza(1)) = resto.Trim().Split("."c).Select(Function(x) x.Trim()).ToArray()
+                    Dim w() As String = resto.Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+                    ControlTipo(cabeza(1)) = w(0).Split("."c).Concat(w.Skip(1)).ToArray()
                 Case "parametros"
                     ParametrosProc(cabeza(1)) = resto.Split(","c).Select(Function(x) x.Trim()).ToList()
                 Case "copia", "une"

@@ -670,7 +670,8 @@ Partial Public Class Interprete
     ' callers refuse the delete when @Resultado is "No" and go on otherwise. The record of kind
     ' @Tipo (the schema's `control` line: its table and key column; else a column of the kind's
     ' name outside the tables whose name holds it) is used when a row of another table of the
-    ' company holds @Clave in that column: then "No", else "Si".
+    ' company holds @Clave in that column (with `en <Holder>.<Col> Col=value...`: a row of that table with
+    ' those values, in its column): then "No", else "Si".
     Private Sub ControlElimina(ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim dato = Function(n As String) args.FirstOrDefault(Function(a) String.Equals(a.Nombre, n, StringComparison.OrdinalIgnoreCase))
         Dim tipo As String = Convert.ToString(If(dato("Tipo")?.Valor, "")).Trim()
@@ -679,10 +680,12 @@ Partial Public Class Interprete
         Dim destino() As String = Nothing
         If Not Almacen.ControlTipo.TryGetValue(tipo, destino) Then destino = New String() {Nothing, tipo}
         Dim usado As Boolean = False
+        Dim en() As String = If(destino.Length > 3, destino(3).Split("."c), Nothing), col As String = If(en Is Nothing, destino(1), en(1))
         For Each t In Almacen.Tablas(BaseDatos)
-            If String.Equals(t.Nombre, destino(0), StringComparison.OrdinalIgnoreCase) OrElse Not t.TieneColumna(destino(1)) Then Continue For
+            If String.Equals(t.Nombre, destino(0), StringComparison.OrdinalIgnoreCase) OrElse Not t.TieneColumna(col) Then Continue For
             If destino(0) Is Nothing AndAlso t.Nombre.IndexOf(tipo, StringComparison.OrdinalIgnoreCase) >= 0 Then Continue For
-            If t.Filas.Any(Function(f) Valores.Iguales(Campo(f, destino(1)), valorClave, t.TipoDe(destino(1))) AndAlso
+            If en IsNot Nothing AndAlso Not String.Equals(t.Nombre, en(0), StringComparison.OrdinalIgnoreCase) Then Continue For
+            If t.Filas.Any(Function(f) Valores.Iguales(Campo(f, col), valorClave, t.TipoDe(col)) AndAlso Cumple(t, f, Fijos(destino, 4), args) AndAlso
                                (empresa Is Nothing OrElse Not f.ContainsKey("Empresa") OrElse Valores.Iguales(Campo(f, "Empresa"), empresa, t.TipoDe("Empresa")))) Then usado = True
         Next
         Dim r As Argumento = dato("Resultado")

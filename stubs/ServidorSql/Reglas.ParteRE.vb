@@ -14,7 +14,9 @@
 '   facturaliq compdoccabeza [Col=value...]
 '                     TORVEREX_MaqLiquidacion_Facturar (FormEMaqFacturar): the document saved as graba
 '                     saves it (GrabaRegla), then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
-'                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar). The document
+'                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar), and the document its one
+'                     line, as the line screen fills one of a liquidation (FormECompraDocEdit1.7.vb): quantity 1
+'                     at the liquidation's Neto, by the document's rate, and the totals of compdoccabeza_Suma. The document
 '                     takes the rates TORVEREX_calculacambiomoneda_seleccionar answers for its currency on its date
 '                     (Cambio = parDoc, CambioAMonedaEmp), where that currency has one.
 
@@ -82,6 +84,18 @@ Partial Public Class Interprete
         For Each l In liquidaciones.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdMLiq"), Campo(fila, "IdOrigen"), "bigint"))
             l("IdCabeza") = Valores.Convierte(Campo(fila, "IdCabeza"), liquidaciones.TipoDe("IdCabeza"))
             l("NroDoc") = Valores.Convierte(Campo(fila, "NroDoc"), liquidaciones.TipoDe("NroDoc"))
+            Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, "compdocdetalle"), linea = lineas.NuevaFila()
+            linea("IdDetalle") = lineas.SiguienteNumero("IdDetalle")
+            linea("IdCabeza") = Campo(fila, "IdCabeza") : linea("IdGuia") = Campo(l, "IdMLiq") : linea("NroGuia") = Campo(l, "NumLiq")
+            linea("Nombre") = "Facturacion Liquidacion Maquinaria Nro." & Campo(l, "NumLiq") & " Obra:" & Campo(l, "Obra")
+            linea("Cantidad") = 1D : linea("Factor") = 1D : linea("PrecioMoneda") = ANumero(Campo(l, "Neto"))
+            linea("Precio") = ANumero(Campo(l, "Neto")) * FactorDe(Campo(fila, "Cambio")) : linea("SubTot") = linea("Precio")
+            For Each n In linea.Keys.ToList()
+                lineas.AgregaColumna(n, Valores.TipoDeValor(linea(n)))
+                linea(n) = Valores.Convierte(linea(n), lineas.TipoDe(n))
+            Next
+            lineas.Filas.Add(linea)
+            Regla("TORVEREX_compdoccabeza_Suma", {"Cliente", "Empresa", "IdCabeza"}.Select(Function(n) New Argumento With {.Nombre = n, .Valor = Campo(fila, n)}).ToList(), New Respuesta)
         Next
     End Sub
 

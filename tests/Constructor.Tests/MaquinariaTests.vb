@@ -2,8 +2,8 @@ Imports Constructor
 
 ' Machinery: a machine of the seeded supplier (its RUT passes VERIF_CI) is saved again as one row; its
 ' tariffs come from order lines and are listed by machine; a consumption is checked against what
-' the tariffs leave and listed by Maquinaria > Consumos; a liquidation is invoiced and Facturar then
-' opens that invoice.
+' the tariffs leave and listed by Maquinaria > Consumos; a liquidation is invoiced for its amount and
+' Facturar then opens that invoice; an invoiced liquidation is not deleted.
 Public Class MaquinariaTests
 
     ' A machine saved by Maquinaria (FormEMaqAdmin), with a tariff from an order line (FormEMaqTarifa).
@@ -236,8 +236,8 @@ Public Class MaquinariaTests
 
     ' A liquidation of a machine, listed by the machine, approved, is invoiced from Facturar
     ' (FormEMaqFacturar) as its first type, Fac.Compra, which the liquidation then holds (IdCabeza);
-    ' Facturar then opens that invoice with its type, not another purchase document (an EP invoice
-    ' with the same number of origin).
+    ' Facturar then opens that invoice with its type and the liquidation's amount, not another purchase
+    ' document (an EP invoice with the same number of origin).
     <Fact>
     Public Sub Liquidacion_FacturarAbreSuFactura()
         Iniciar()
@@ -246,6 +246,10 @@ Public Class MaquinariaTests
             ' The month's period is open, as the invoice's date needs (it may be open already).
             AbrePeriodo()
             Dim maq As Long = Maquina(d, 3830)
+            Using c = NuevoConsumo(maq)
+                c.TxtCantidad.Text = "10"
+                c.ButtonGrabar.PerformClick()
+            End Using
             Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
             ' Listed among the machine's liquidations.
             VELTEVIK_LlaveActual = maq
@@ -257,7 +261,7 @@ Public Class MaquinariaTests
             Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
             Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, Origen, IdOrigen) VALUES (@c, @e, @o, 3830, 'Fac.Elect.', 38300, 'EPago', " & idLiq & ")")
 
-            Dim abierta As String = Nothing, fechas As String = Nothing
+            Dim abierta As String = Nothing, fechas As String = Nothing, montos() As Double = Nothing
             d.AlVer = Sub(f)
                           Dim fac = TryCast(f, FormEMaqFacturar)
                           If fac IsNot Nothing Then
@@ -267,6 +271,7 @@ Public Class MaquinariaTests
                           Dim doc = TryCast(f, FormECompraDoc)
                           If doc IsNot Nothing Then abierta = doc.TxtNroDoc.Text & " " & doc.ComboTipoDoc.Text & " " & doc.TxtRut.Text & " " & doc.TxtNombre.Text
                           If doc IsNot Nothing Then fechas = doc.DTPFEmision.Value.Date & " " & doc.DTPFechaVence.Value.Date & " " & Val(doc.TxtCambio.Text)
+                          If doc IsNot Nothing Then montos = {doc.TxtNeto, doc.TxtIva, doc.TxtTotal}.Select(Function(x) CDbl(x.Text)).Concat(Filas(doc.DGVRecursos).Select(Function(r) CDbl(r.Cells("SubTot").Value))).ToArray()
                       End Sub
             Liquidacion(maq, idLiq, Sub(l)
                                         l.ButtonFacturar.PerformClick()
@@ -277,6 +282,35 @@ Public Class MaquinariaTests
             Assert.Equal("38301 Fac.Compra 77000000-9 Proveedor Demo", abierta)
             ' Received and due on the date sent, at the currency's rate (the seed's Peso: 1).
             Assert.Equal(VELTEVIK_Fecha.Date & " " & VELTEVIK_Fecha.Date & " 1", fechas)
+            ' It carries the liquidation's 10 hours at 30.000: Neto, IVA and Total, and one line of that amount.
+            Assert.Equal({300000.0, 57000.0, 357000.0, 300000.0}, montos)
+        End Using
+    End Sub
+
+    ' An invoiced liquidation is in use: Eliminar refuses it, and its consumption stays its own.
+    <Fact>
+    Public Sub Liquidacion_FacturadaNoSeElimina()
+        Iniciar()
+        OrdenDeHoras(4603, 10, 30000)
+        Using d As New Dialogos
+            AbrePeriodo()
+            Dim maq As Long = Maquina(d, 4603)
+            Using c = NuevoConsumo(maq)
+                c.TxtCantidad.Text = "10"
+                c.ButtonGrabar.PerformClick()
+            End Using
+            Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
+            Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
+            d.AlVer = Sub(f)
+                          Dim fac = TryCast(f, FormEMaqFacturar)
+                          If fac Is Nothing Then Return
+                          fac.TxtNroDoc.Text = "46031"
+                          fac.ButtonGrabar.PerformClick()
+                      End Sub
+            Liquidacion(maq, idLiq, Sub(l) l.ButtonFacturar.PerformClick())
+            Liquidacion(maq, idLiq, Sub(l) l.ButtonEliminar.PerformClick())
+            Assert.Contains("MessageBoxForm: El registro esta en uso. No se puede eliminar.", d.Vistos)
+            Assert.Equal(idLiq, CLng(Ejecuta("SELECT max(IdMLiq) FROM MaqConsumocab WHERE IdMaq = " & maq)))
         End Using
     End Sub
 
