@@ -431,7 +431,7 @@ Partial Public Class Interprete
     ' row holds none). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Dictionary(Of String, Object)
         Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Except(faltan)
+        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?"))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
