@@ -37,6 +37,9 @@
 '                                       don't (else all). A row holding the values squares when for each
 '                                       Kind the Valor of its lines (<Key> the row's) of that TipoTotal
 '                                       adds up to the terms of the row; the other rows square
+'   faltan <Table> <Col>,<Col>...       contparametros_ChequeaCuentas @Cliente, @Empresa, @Ano: one row, Respuesta
+'                                       the columns the row the arguments select leaves empty (all of them
+'                                       when none is selected); no row when it holds them all
 ' A voucher line is a contmovtodetalle row with its header contmovtocabeza (IdMovto), whose client,
 ' company, year (Ano) and month (Mes) it belongs to; a non-empty @CResultado selects the lines of that
 ' result centre. Reglas.vb's Regla hands these forms here.
@@ -82,6 +85,12 @@ Partial Public Class Interprete
                     Valores.Iguales(Campo(p, "Empresa"), Texto(args, "Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(p, "Ano"), Entero(args, "Ano"), "int"))).ToList()
                 Dim r As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Respuesta"}}}
                 If faltan.Count > 0 Then r.Filas.Add(New Object() {" " & String.Join(", ", faltan) & "."})
+                resp.Conjuntos.Add(r)
+            Case "faltan"
+                Dim fila = Filtra(t, args).FirstOrDefault()
+                Dim vacias = cabeza(2).Split(","c).Where(Function(c) fila Is Nothing OrElse Valores.Vacio(c, Campo(fila, c))).ToList()
+                Dim r As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Respuesta"}}}
+                If vacias.Count > 0 Then r.Filas.Add(New Object() {String.Join(", ", vacias)})
                 resp.Conjuntos.Add(r)
         End Select
     End Sub

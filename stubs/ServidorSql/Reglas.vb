@@ -66,7 +66,7 @@
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
 ' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden, balancecr,
-' chequeaapertura, cuadratura) in Reglas.Contabilidad.vb.
+' chequeaapertura, cuadratura, faltan) in Reglas.Contabilidad.vb.
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -341,7 +341,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
-            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura"
+            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro"
                 ReglaCentraliza(nombre, cabeza, t, args, resp)

@@ -320,6 +320,42 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Libros Auxiliares > Compras: Centralizar in a year without Parámetros Anuales is refused, and makes no voucher
+    ' whose VAT and supplier lines would carry no account.
+    <Fact>
+    Public Sub LibroAuxiliar_SinParametrosAnualesNoCentraliza()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String = DocumentoDeCompra(d, 9201, 10000, 1900)
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using f As New FormEContDoc2
+                f.Show()
+                f.ButtonCentralizar.PerformClick()
+                Assert.Contains("MessageBoxForm: Debe especificar todas las Cuentas Contables. No se puede Centralizar.", d.Vistos)
+                Assert.Equal("Pendiente", f.TxtEstadoCont.Text)
+            End Using
+            Assert.Equal(0, CInt(Ejecuta("select count(*) from contmovtocabeza where IdLibroCabeza = " & id)))
+        End Using
+    End Sub
+
+    ' Libros Auxiliares > Compras: Ver Centralizacion of a document not centralised says so.
+    <Fact>
+    Public Sub LibroAuxiliar_VerCentralizacionSinVoucher()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = DocumentoDeCompra(d, 9202, 500, 95)
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using f As New FormEContDoc2
+                f.Show()
+                f.ButtonVerCentralizacion.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Documento sin centralizacion", d.Vistos)
+        End Using
+    End Sub
+
     ' Despacho > Importación de Obra: the work's purchase document not yet in accounting is listed with its
     ' supplier's name, and once brought into the month's Compras book it leaves the list; the book document
     ' has its amounts and a line per line of it, and the book's list names its supplier.
@@ -430,25 +466,6 @@ Public Class ContabilidadTests
                 Assert.Equal("300", CStr(Filas(vista).Single(Function(r) CStr(r.Cells("Cuenta").Value) = "1101001").Cells("CR4451").FormattedValue))
             End Using
             Assert.Empty(d.Vistos)
-        End Using
-    End Sub
-
-    ' Contabilidad > Parámetros Anuales of the session's year, every account the screen asks for, as a
-    ' user types them (the book's accounts the centralisation posts to: VAT credit, suppliers...).
-    Private Sub ParametrosAnuales()
-        VELTEVIK_AccionActual = "Editar"
-        Using p As New FormEParametrosCont
-            p.Show()
-            p.ButtonEditar.PerformClick()
-            For Each x In {New With {.Caja = p.TxTCuentaClientes, .Cuenta = "1104402"}, New With {.Caja = p.TxtCuentaProveedores, .Cuenta = "2104401"},
-                           New With {.Caja = p.TxtCuentaBoletasCom, .Cuenta = "2104402"}, New With {.Caja = p.TxtCuentaIvaCredito, .Cuenta = "1104401"},
-                           New With {.Caja = p.TxtCuentaIvaCreditoNR, .Cuenta = "5104402"}, New With {.Caja = p.TxtCuentaIvaRetCompras, .Cuenta = "2104403"},
-                           New With {.Caja = p.TxtCuentaIvaDebito, .Cuenta = "2104404"}, New With {.Caja = p.TxtCuentaRemxPagar, .Cuenta = "2104405"},
-                           New With {.Caja = p.TxtCuentaHonorxPagar, .Cuenta = "2104406"}, New With {.Caja = p.TxtCuentaRetHonorarios, .Cuenta = "2104407"},
-                           New With {.Caja = p.TxtCuentaOtrasComxPagar, .Cuenta = "2104408"}, New With {.Caja = p.TxtCuentaResAcumulado, .Cuenta = "3104401"}}
-                x.Caja.Text = x.Cuenta
-            Next
-            p.ButtonGrabar.PerformClick()
         End Using
     End Sub
 

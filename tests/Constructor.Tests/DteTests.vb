@@ -75,11 +75,10 @@ Public Class DteTests
             ' The month's period and Parámetros Anuales of its year, which the stamped document's transfer to the books asks for.
             AbrePeriodo()
             VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
-            Dim parametros As Boolean = CInt(Ejecuta("select count(*) from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))) = 0
-            If parametros Then Ejecuta("INSERT INTO contparametros (Cliente, Empresa, Ano, CuentaClientes, CuentaIvaDebito) VALUES (@c, @e, " & Year(VELTEVIK_Fecha) & ", '1104901', '2104901')")
+            ParametrosAnuales()
 
             Dim folio As String = Timbra(id)
-            If parametros Then Ejecuta("delete from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))
+            Ejecuta("delete from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))
             Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
             ' Sent to the books and centralised: its voucher carries the line's 10.000, so it squares.
             Dim movto As Object = Ejecuta("select IdMovto from contlibrocabeza where Cliente = @c and Empresa = @e and tipolibro = 'Ventas' and NroDoc = " & Val(folio))

@@ -49,6 +49,25 @@ Public Module Sesion
         End Using
     End Sub
 
+    ''' <summary>Contabilidad > Parámetros Anuales of the session's year, every account the screen asks for, as a
+    ''' user types them (the book's accounts the centralisation posts to: VAT credit, suppliers...).</summary>
+    Public Sub ParametrosAnuales()
+        VELTEVIK_AccionActual = "Editar"
+        Using p As New FormEParametrosCont
+            p.Show()
+            p.ButtonEditar.PerformClick()
+            For Each x In {New With {.Caja = p.TxTCuentaClientes, .Cuenta = "1104402"}, New With {.Caja = p.TxtCuentaProveedores, .Cuenta = "2104401"},
+                           New With {.Caja = p.TxtCuentaBoletasCom, .Cuenta = "2104402"}, New With {.Caja = p.TxtCuentaIvaCredito, .Cuenta = "1104401"},
+                           New With {.Caja = p.TxtCuentaIvaCreditoNR, .Cuenta = "5104402"}, New With {.Caja = p.TxtCuentaIvaRetCompras, .Cuenta = "2104403"},
+                           New With {.Caja = p.TxtCuentaIvaDebito, .Cuenta = "2104404"}, New With {.Caja = p.TxtCuentaRemxPagar, .Cuenta = "2104405"},
+                           New With {.Caja = p.TxtCuentaHonorxPagar, .Cuenta = "2104406"}, New With {.Caja = p.TxtCuentaRetHonorarios, .Cuenta = "2104407"},
+                           New With {.Caja = p.TxtCuentaOtrasComxPagar, .Cuenta = "2104408"}, New With {.Caja = p.TxtCuentaResAcumulado, .Cuenta = "3104401"}}
+                x.Caja.Text = x.Cuenta
+            Next
+            p.ButtonGrabar.PerformClick()
+        End Using
+    End Sub
+
     ''' <summary>Signs in and chooses the company and work once for the tests that need a session.</summary>
     Public Sub Iniciar()
         ' The fonts of the forms earlier tests left are finalized now, while no form is drawing: under Mono,
