@@ -66,7 +66,7 @@
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
 ' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden, balancecr,
-' chequeaapertura, cuadratura) in Reglas.Contabilidad.vb.
+' chequeaapertura, cuadratura, faltan) in Reglas.Contabilidad.vb.
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -341,7 +341,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
-            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura"
+            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro"
                 ReglaCentraliza(nombre, cabeza, t, args, resp)
@@ -431,7 +431,7 @@ Partial Public Class Interprete
     ' row holds none). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Dictionary(Of String, Object)
         Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Except(faltan)
+        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?"))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
