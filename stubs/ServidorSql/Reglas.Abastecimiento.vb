@@ -1,19 +1,24 @@
 ' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
 ' can't state, as their callers show them):
+'   (an order line is a purchase order's, compocdetalle, or a sales note's, Ventaocdetalle: Facturan says
+'   which document lines hold it)
 '   saldooc compocdetalle [pendientes]
 '                     the purchase order lines of the work and supplier (TORVEREX_compocdetalle_seleccionar:
 '                     those of lines and orders not Terminado; _seleccionar1: all), with their order's
 '                     number, date and currency, their resource's name, unit and stock kind, and what is
 '                     left to invoice: CantSaldo (the line's quantity less what purchase documents of an
 '                     order class hold of it, a credit note giving back) and ValSaldo (the same of its amount)
-'   porfacturar compocdetalle
+'   porfacturar <Lines>
 '                     SaldoFactura: the amount of the order line @IdGuia left to invoice
-'   verificaoc compocdetalle
+'   verificaoc <Lines>
 '                     the order line @idguia against a document line being saved (@IdDetalle, 0 when new):
 '                     CantSaldo and TotSaldo, what would be left after it, PrecSaldo and PrecSaldo1, the
 '                     order's price less the line's (in the order's currency and in pesos)
 '   rehace BodMovtosKardex; <rule>
 '                     the Kardex rebuilt from the store movements, then the rule (none: no rows)
+'   rehace Ventaocdetalle; <rule>
+'                     each sales-note line's CantCompra and TotalCompra (what the sales documents hold of it)
+'                     and Saldo (its amount less that; ValSaldo too) and CantSaldo, then the rule
 '   saldomaq maqcontratotarifas
 '                     Saldo: the machine's tariffs' quantity less their consumption (as
 '                     maqcontratotarifas_Sumar), less the machine's other consumptions and @Cantidad
@@ -47,6 +52,12 @@ Partial Public Class Interprete
 
     ' The classes of purchase documents that hold order lines (aClaseDoc 0 and 3).
     Private Shared ReadOnly ClasesDeOrden() As String = {"Segun O.Compra", "Segun OC.x Valor"}
+    ' What holds an order line of each table: its header table, the document lines and their column naming
+    ' the line, their header table and whether only the ClasesDeOrden count (a sales document line names a
+    ' note line only in IdODetalle, whatever its class).
+    Private Shared ReadOnly Facturan As New Dictionary(Of String, (Cabezas As String, Lineas As String, Enlace As String, Docs As String, PorClase As Boolean))(StringComparer.OrdinalIgnoreCase) From {
+        {"compocdetalle", ("compoccabeza", "compdocdetalle", "IdGuia", "compdoccabeza", True)},
+        {"Ventaocdetalle", ("Ventaoccabeza", "ventadocdetalle", "IdODetalle", "ventadoccabeza", False)}}
     ' The store movement types that enter the store (aTipoBod 4, 6, 8, 10); the others leave it.
     Private Shared ReadOnly TiposQueEntran() As String = {"Devolucion Bodega", "Devolucion Descuento", "Devolucion Prestamo", "Recepcion Obra"}
 
@@ -57,11 +68,11 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(LineasDeOrden(nombre, args, cabeza.Length > 2 AndAlso String.Equals(cabeza(2), "pendientes", StringComparison.OrdinalIgnoreCase)))
             Case "porfacturar"
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "SaldoFactura", .Tipo = "decimal"}}}
-                Dim linea = LineaDeOrden(Arg(args, "IdGuia"))
-                If linea IsNot Nothing Then c.Filas.Add(New Object() {ANumero(Campo(linea, "SubTot")) - Facturado(linea, Nothing).Valor})
+                Dim linea = LineaDeOrden(Arg(args, "IdGuia"), cabeza(1))
+                If linea IsNot Nothing Then c.Filas.Add(New Object() {ANumero(Campo(linea, "SubTot")) - Facturado(linea, Nothing, cabeza(1)).Valor})
                 resp.Conjuntos.Add(c)
             Case "verificaoc"
-                resp.Conjuntos.Add(VerificaLinea(args))
+                resp.Conjuntos.Add(VerificaLinea(args, cabeza(1)))
             Case "saldomaq"
                 resp.Conjuntos.Add(SaldoMaquina(args))
             Case "liquida"
@@ -79,10 +90,10 @@ Partial Public Class Interprete
         Return True
     End Function
 
-    ' The order line an argument names by its IdODetalle (Nothing when none).
-    Private Function LineaDeOrden(ByVal a As Argumento) As Dictionary(Of String, Object)
+    ' The order line (of the table given) an argument names by its IdODetalle (Nothing when none).
+    Private Function LineaDeOrden(ByVal a As Argumento, Optional ByVal origen As String = "compocdetalle") As Dictionary(Of String, Object)
         If a Is Nothing OrElse Valores.Vacio("Id", a.Valor) Then Return Nothing
-        Return Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas.LastOrDefault(Function(l) Valores.Iguales(Campo(l, "IdODetalle"), a.Valor, "bigint"))
+        Return Almacen.ObtenTabla(BaseDatos, origen).Filas.LastOrDefault(Function(l) Valores.Iguales(Campo(l, "IdODetalle"), a.Valor, "bigint"))
     End Function
 
     Private Function CabezaDe(ByVal tabla As String, ByVal clave As String, ByVal valor As Object) As Dictionary(Of String, Object)
@@ -116,18 +127,19 @@ Partial Public Class Interprete
         Return If(d = 0D, 1D, d)
     End Function
 
-    ' What the purchase documents of an order class hold of an order line, but the document line
-    ' given: its quantity in base units (times each line's factor) and its amount in the documents'
-    ' currency (each line's local amount by its document's rate); a credit note (operation R) gives
-    ' back.
-    Private Function Facturado(ByVal linea As Dictionary(Of String, Object), ByVal salvo As Object) As (Cantidad As Decimal, Valor As Decimal, Local As Decimal)
+    ' What the documents (purchase documents of an order class, or sales documents) hold of an order
+    ' line of the table given, but the document line given: its quantity in base units (times each
+    ' line's factor) and its amount in the documents' currency (each line's local amount by its
+    ' document's rate); a credit note (operation R) gives back.
+    Private Function Facturado(ByVal linea As Dictionary(Of String, Object), ByVal salvo As Object, Optional ByVal origen As String = "compocdetalle") As (Cantidad As Decimal, Valor As Decimal, Local As Decimal)
         Dim r As (Cantidad As Decimal, Valor As Decimal, Local As Decimal) = (0D, 0D, 0D)
         Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
-        For Each l In Almacen.ObtenTabla(BaseDatos, "compdocdetalle").Filas
-            If Not Valores.Iguales(Campo(l, "IdGuia"), Campo(linea, "IdODetalle"), "bigint") Then Continue For
+        Dim de = Facturan(origen)
+        For Each l In Almacen.ObtenTabla(BaseDatos, de.Lineas).Filas
+            If Not Valores.Iguales(Campo(l, de.Enlace), Campo(linea, "IdODetalle"), "bigint") Then Continue For
             If salvo IsNot Nothing AndAlso Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then Continue For
-            Dim doc = CabezaDe("compdoccabeza", "IdCabeza", Campo(l, "IdCabeza"))
-            If doc Is Nothing OrElse Not ClasesDeOrden.Any(Function(k) Valores.Iguales(Campo(doc, "ClaseDoc"), k, "nvarchar")) Then Continue For
+            Dim doc = CabezaDe(de.Docs, "IdCabeza", Campo(l, "IdCabeza"))
+            If doc Is Nothing OrElse de.PorClase AndAlso Not ClasesDeOrden.Any(Function(k) Valores.Iguales(Campo(doc, "ClaseDoc"), k, "nvarchar")) Then Continue For
             Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
             Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
             r.Cantidad += signo * ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor"))
@@ -179,17 +191,18 @@ Partial Public Class Interprete
         Return Resultado(nombre, t, filas, Nothing)
     End Function
 
-    ' TORVEREX_compdocdetalle_Verificar: the order line's balances after the document line given.
-    Private Function VerificaLinea(ByVal args As List(Of Argumento)) As Conjunto
+    ' TORVEREX_compdocdetalle_Verificar (ventadocdetalle_Verificar: a sales note's line): the order
+    ' line's balances after the document line given.
+    Private Function VerificaLinea(ByVal args As List(Of Argumento), ByVal origen As String) As Conjunto
         Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
         For Each n In {"CantSaldo", "TotSaldo", "PrecSaldo", "PrecSaldo1"}
             c.Columnas.Add(New Columna With {.Nombre = n, .Tipo = "decimal"})
         Next
-        Dim linea = LineaDeOrden(Arg(args, "idguia"))
+        Dim linea = LineaDeOrden(Arg(args, "idguia"), origen)
         If linea Is Nothing Then Return c
-        Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(linea, "IdOCabeza"))
+        Dim oc = CabezaDe(Facturan(origen).Cabezas, "IdOCabeza", Campo(linea, "IdOCabeza"))
         Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, 0D, ANumero(Arg(args, n).Valor))
-        Dim hecho = Facturado(linea, If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor))
+        Dim hecho = Facturado(linea, If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor), origen)
         Dim factorLinea As Decimal = FactorDe(Campo(linea, "Factor"))
         Dim cambio As Decimal = FactorDe(If(oc Is Nothing, Nothing, Campo(oc, "Cambio")))
         Dim precioPesos As Decimal = If(Campo(linea, "PrecioPesos") Is Nothing, ANumero(Campo(linea, "Precio")) * cambio, ANumero(Campo(linea, "PrecioPesos")))
@@ -207,10 +220,29 @@ Partial Public Class Interprete
         Dim punto As Integer = texto.IndexOf(";"c)
         Dim tabla As String = If(punto < 0, texto.Substring(7), texto.Substring(7, punto - 7)).Trim()
         If String.Equals(tabla, "BodMovtosKardex", StringComparison.OrdinalIgnoreCase) Then RehaceKardex()
+        If String.Equals(tabla, "Ventaocdetalle", StringComparison.OrdinalIgnoreCase) Then RehaceFacturado(tabla)
         Dim resto As String = If(punto < 0, "", texto.Substring(punto + 1).Trim())
         If resto = "" Then resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
         Return resto
     End Function
+
+    ' Each order line's CantCompra and TotalCompra, what the documents hold of it, and what is left:
+    ' CantSaldo, and Saldo (ValSaldo) of its amount.
+    Private Sub RehaceFacturado(ByVal origen As String)
+        Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, origen)
+        For Each n In {"CantCompra", "TotalCompra", "Saldo", "CantSaldo", "ValSaldo"}
+            t.AgregaColumna(n, "money")
+        Next
+        For Each l In t.Filas
+            Dim hecho = Facturado(l, Nothing, origen)
+            Dim cantidad As Decimal = hecho.Cantidad / FactorDe(Campo(l, "Factor"))
+            l("CantCompra") = cantidad
+            l("TotalCompra") = hecho.Valor
+            l("CantSaldo") = ANumero(Campo(l, "Cantidad")) - cantidad
+            l("Saldo") = ANumero(Campo(l, "SubTot")) - hecho.Valor
+            l("ValSaldo") = l("Saldo")
+        Next
+    End Sub
 
     ' BodMovtosKardex from the store movements: the lines of bodsalidadetalle by their type (those
     ' of TiposQueEntran enter, the others leave), the full-item and several-location exits, and

@@ -1,7 +1,7 @@
 ' Stand-in for SQL Server (rules of issue 39, part F): searches by date ranges and years, voucher
 ' lines read with their header's columns, the bank reconciliation's lines, the next code of a tree,
 ' and the LIKE patterns of plain SQL. Their `regla` lines are in esquema.txt:
-'   rango <Table>: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, ...
+'   rango <Table>: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, Col > 0, ...
 '                                       a search of <Table> (as Buscar) whose rows also meet each
 '                                       comparison; a date compares by its day; an empty or 0
 '                                       argument compares nothing (the screen's "any")
@@ -95,8 +95,10 @@ Partial Public Class Interprete
     Private Function Comparaciones(ByVal resto As String, ByVal args As List(Of Argumento)) As List(Of Comparacion)
         Dim r As New List(Of Comparacion)
         For Each parte In resto.Split(","c)
-            Dim m As Match = Regex.Match(parte.Trim(), "^(?:year\(\s*(\w+)\s*\)|(\w+))\s*(>=|<=|<|>|=)\s*@(\w+)$", RegexOptions.IgnoreCase)
+            Dim m As Match = Regex.Match(parte.Trim(), "^(?:year\(\s*(\w+)\s*\)|(\w+))\s*(>=|<=|<|>|=)\s*(?:@(\w+)|(-?\d+))$", RegexOptions.IgnoreCase)
             If Not m.Success Then Continue For
+            ' A number: the column against it (Saldo > 0).
+            If m.Groups(5).Success Then r.Add(New Comparacion With {.Columna = m.Groups(2).Value, .Operador = m.Groups(3).Value, .Valor = CDec(m.Groups(5).Value)}) : Continue For
             Dim a As Argumento = Arg(args, m.Groups(4).Value)
             If a Is Nothing Then Continue For
             a.Nombre = Nothing

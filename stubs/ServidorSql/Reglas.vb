@@ -82,6 +82,9 @@ Partial Public Class Interprete
         End If
         Dim texto As String = Nothing
         If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
+        ' rehace <Table>; <rule>: the table is rebuilt first (Reglas.Abastecimiento.vb), then the rule (a por
+        ' too).
+        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, resp)
         ' por <Arg>: value = rule; value = rule; ...   the rule the argument's value picks (* = rule:
         ' any other value; none: the plain answer).
         If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then
@@ -95,8 +98,6 @@ Partial Public Class Interprete
             If caso Is Nothing Then Return False
             texto = caso(1).Trim()
         End If
-        ' rehace <Table>; <rule>: the table is rebuilt first (Reglas.Abastecimiento.vb), then the rule.
-        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, resp)
         If texto = "" Then Return True
         Dim dos As Integer = texto.IndexOf(":"c)
         Dim cabeza() As String = If(dos >= 0, texto.Substring(0, dos), texto).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)

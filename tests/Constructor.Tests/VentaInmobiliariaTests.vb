@@ -1,7 +1,8 @@
 Imports Constructor
+Imports System.Reflection
 
-' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; the
-' product classes follow the seeded level lengths.
+' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
+' in Tesoreria shows as paid; the product classes follow the seeded level lengths.
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -87,6 +88,58 @@ Public Class VentaInmobiliariaTests
                 Assert.Equal(25.0, CDbl(t.totalUF.Text))
                 Assert.Equal("Cheque", t.txtformapago.Text)
             End Using
+        End Using
+    End Sub
+
+    ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
+    ' installment list, and picking it again leaves nothing to pay.
+    <Fact>
+    Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual2 = "Financiamiento"
+            VELTEVIK_LlaveActual4 = 9723
+            VELTEVIK_LlaveActual8 = 0
+            Dim financiamiento As String
+            Using f As New FormVIFinanciamientoE
+                f.Show()
+                f.TxtNombreProy.Text = "PG1"
+                f.ButtonGrabar.PerformClick()
+                AgregaCuota(f, New Date(2027, 4, 20), "100")
+                financiamiento = f.TxtIdFinanciamiento.Text
+            End Using
+            d.Vistos.Clear()
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = financiamiento
+            VELTEVIK_LlaveActual4 = 1
+            VELTEVIK_LlaveActual8 = 0
+            Dim movimiento As String
+            Using t As New FormVITesoreriaE2
+                t.Show()
+                t.ButtonGrabar.PerformClick()
+                movimiento = t.TxtIdTesoreria.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = movimiento
+            Using t As New FormVITesoreriaE2
+                t.Show()
+                t.ButtonEditar.PerformClick()
+                ' The installment picked in its grid, as a click on it picks it.
+                Dim elige = Sub()
+                                t.DGVParametros.CurrentCell = Filas(t.DGVParametros).Single().Cells("Valor")
+                                GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t.DGVParametros, {New DataGridViewCellEventArgs(t.DGVParametros.CurrentCell.ColumnIndex, 0)})
+                            End Sub
+                elige()
+                Assert.Equal(100.0, CDbl(t.txtSaldoPagar.Text))
+                t.ButtonPagoNuevo.PerformClick()
+                Dim cuota = Filas(t.DGVParametros).Single()
+                Assert.Equal("100 0", CDbl(cuota.Cells("valorpagado").Value) & " " & CDbl(cuota.Cells("Saldo").Value))
+                elige()
+                Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 

@@ -5,7 +5,8 @@ Imports System.Reflection
 ' dates chosen and its note is of the work chosen, and the rooms' calendar shows its room taken on
 ' those days; a line typed by a sales product's code keeps its name; Venta (FormVentaDocE) offers the
 ' sales books' types, refuses a number only when repeated, warns of a client's pending guides and
-' makes a factura from the client's sales note; Documentos por Cobrar lists the documents left unpaid.
+' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
+' line against what its note line has left; Documentos por Cobrar lists the documents left unpaid.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -205,6 +206,91 @@ Public Class VentasTests
                 Assert.Empty(Filas(f.DGVRecursos))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm: System"))
+        End Using
+    End Sub
+
+    ' A sales note's lines invoiced through Venta's Sel. Mult. Notas V. (the factura's lines keep the note line they
+    ' came from): NV por Facturar no longer lists the line invoiced in full and shows what the other has left, and the
+    ' note's own grid shows each line's invoiced quantity and amount and its balance.
+    <Fact>
+    Public Sub NotaVenta_LineasFacturadasYSusSaldos()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nota As String = NuevaNotaVenta()
+            For Each codigo In {"PV-4541", "PV-4542"}
+                Using l = NuevaLinea(nota)
+                    l.TxtIdRec.Text = codigo
+                    l.TxtNombre.Text = "Producto " & codigo
+                    l.TxtCantidad.Text = "2"
+                    l.TxtPrecio.Text = "1000"
+                    l.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            d.AlVer = Sub(v)
+                          Dim p = TryCast(v, FormVentaNVProductosDoc)
+                          If p Is Nothing Then Return
+                          For Each r In Filas(p.DGVBuscar).Where(Function(x) {"PV-4541", "PV-4542"}.Contains(CStr(x.Cells("IdRec").Value)))
+                              r.Cells("Sel").Value = True
+                              If CStr(r.Cells("IdRec").Value) = "PV-4542" Then r.Cells("Cantidad").Value = 1
+                          Next
+                          p.ButtonAgregar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                GrabaDocumento(f, "Fac.Vta.Elect.", 1, "77000000-9", 4541)
+                f.ButtonLlenarOCMult.PerformClick()
+            End Using
+            d.AlVer = Nothing
+            Using f As New FormVentaNVporFacturar
+                f.xdesde = "porfacturar"
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({"PV-4542 1 1000"}, Listadas(f).Where(Function(r) {"PV-4541", "PV-4542"}.Contains(CStr(r("IdRec")))).
+                             Select(Function(r) r("IdRec") & " " & Val(r("CantCompra") & "") & " " & Val(r("Saldo") & "")))
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = nota
+            Using n As New FormVNotaVentaE
+                n.Show()
+                Assert.Equal({"PV-4541 2 2000 0", "PV-4542 1 1000 1000"}, Filas(n.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " &
+                             Val(r.Cells("CantCompra").Value & "") & " " & Val(r.Cells("TotalCompra").Value & "") & " " & Val(r.Cells("Saldo").Value & "")))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm: System"))
+        End Using
+    End Sub
+
+    ' Venta, a line of a sales-note line (FormVentaDocEdit1 on a document of class Segun N.Venta, which no Venta screen
+    ' saves: its header is written here): a second line over what the first left of the note line is refused.
+    <Fact>
+    Public Sub VentaDocLinea_NoSuperaLaLineaDeNotaDeVenta()
+        Iniciar()
+        Ejecuta("INSERT INTO ventadoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, ClaseDoc, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 4543, 'Fac.Vta.Elect.', 'Segun N.Venta', 1, 'Peso', 1)")
+        Using d As New Dialogos
+            Using l = NuevaLinea(NuevaNotaVenta())
+                l.TxtIdRec.Text = "PV-4543"
+                l.TxtNombre.Text = "Producto PV-4543"
+                l.TxtCantidad.Text = "2"
+                l.TxtPrecio.Text = "1000"
+                l.ButtonGrabar.PerformClick()
+            End Using
+            Dim linea = Ejecuta("SELECT IdODetalle FROM Ventaocdetalle WHERE IdRec = 'PV-4543'")
+            d.Vistos.Clear()
+            For Each cantidad In {1, 2}
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = 4543
+                Using f As New FormVentaDocEdit1
+                    f.Show()
+                    f.TxtIdGuia.Text = linea
+                    f.TxtCantidad.Text = cantidad
+                    f.TxtPrecioMoneda.Text = "400"
+                    f.TxtPrecio.Text = "400"
+                    f.TxtSubTot.Text = 400 * cantidad
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: Grabado Exitosamente", "MessageBoxForm: Cantidad supera a la ordenada en :-1"}, d.Vistos)
         End Using
     End Sub
 
