@@ -193,7 +193,8 @@ Public Class ContabilidadTests
     End Sub
 
     ' Libros Auxiliares > Boletas de Venta: a receipt range saved from Nuevo, of the first type its screen offers,
-    ' is listed as the list opens (its first type, the month) with its year, numbers and state Pendiente.
+    ' is listed as the list opens (its first type, the month) with its year, numbers and state Pendiente (its save
+    ' rule's EstadoCont?=Pendiente, the value of a column left empty), and the list shows no column of that name.
     <Fact>
     Public Sub BoletasDeVenta_RangoGrabadoSeLista()
         Iniciar()
@@ -218,6 +219,7 @@ Public Class ContabilidadTests
                 Assert.Equal(b.ComboTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)), tipos)
                 Dim fila = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("NeroDesde").Value) = "4401")
                 Assert.Equal({"4450", "Pendiente", CStr(Year(VELTEVIK_Fecha))}, {"NeroHasta", "Estado", "Año"}.Select(Function(c) CStr(fila.Cells(c).Value)))
+                Assert.DoesNotContain(b.DGVBuscar.Columns.Cast(Of DataGridViewColumn)(), Function(c) c.DataPropertyName.EndsWith("?"))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using

@@ -444,30 +444,4 @@ Public Class ReglasTests
         End Using
     End Sub
 
-    ' Libros Auxiliares > Boletas de Venta: a range saved is Pendiente (its save rule's EstadoCont?=Pendiente, the
-    ' value of a column left empty), and the list shows no column of that name.
-    <Fact>
-    Public Sub BoletasDeVenta_ElValorDeUnaColumnaVaciaNoEsColumna()
-        Iniciar()
-        Using d As New Dialogos
-            d.AlVer = Sub(w)
-                          Dim e = TryCast(w, FormEContDocLibroVentas)
-                          If e Is Nothing Then Return
-                          e.TxtTipoDoc.SelectedIndex = 0
-                          e.TxtNroDesde.Text = "4501"
-                          e.TxtNroHasta.Text = "4550"
-                          e.ButtonGrabar.PerformClick()
-                      End Sub
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = "Ventas"
-            Using b As New FormBContDocLibroVentas
-                b.Show()
-                b.ButtonNuevo.PerformClick()
-                b.ButtonBuscar.PerformClick()
-                Assert.Equal("Pendiente", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("NeroDesde").Value) = "4501").Cells("Estado").Value))
-                Assert.DoesNotContain(b.DGVBuscar.Columns.Cast(Of DataGridViewColumn)(), Function(c) c.DataPropertyName.EndsWith("?"))
-            End Using
-        End Using
-    End Sub
-
 End Class
