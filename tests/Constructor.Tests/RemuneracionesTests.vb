@@ -40,6 +40,21 @@ Public Class RemuneracionesTests
     End Sub
 
     ' Once for the class (the database is shared by the run).
+    ' Remuneraciones > Preficha (its menu entry's keys): Nuevo, whose editor the test's dialog hook fills and saves,
+    ' then Buscar.
+    Private Shared Function NuevaPreficha() As FormBRemPreFicha
+        VELTEVIK_AccionActual = "Buscar"
+        VELTEVIK_LlaveActual = "Bloquea_Mes"
+        VELTEVIK_LlaveActual2 = ""
+        VELTEVIK_LlaveActual3 = ""
+        VELTEVIK_LlaveActual4 = "Bloquea_CentroResultado"
+        Dim b As New FormBRemPreFicha
+        b.Show()
+        b.ButtonNuevo.PerformClick()
+        b.ButtonBuscar.PerformClick()
+        Return b
+    End Function
+
     Private Shared Sub Preparar()
         Iniciar()
         VELTEVIK_CResultado = Centro
@@ -362,15 +377,7 @@ Public Class RemuneracionesTests
                           nombre = e.TxtNombre.Text
                           e.ButtonGrabar.PerformClick()
                       End Sub
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = "Bloquea_Mes"
-            VELTEVIK_LlaveActual2 = ""
-            VELTEVIK_LlaveActual3 = ""
-            VELTEVIK_LlaveActual4 = "Bloquea_CentroResultado"
-            Using b As New FormBRemPreFicha
-                b.Show()
-                b.ButtonNuevo.PerformClick()
-                b.ButtonBuscar.PerformClick()
+            Using b = NuevaPreficha()
                 Assert.Equal(Centro, b.TxtCResultado.Text)
                 Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16.333.444-5")
                 Assert.Equal("Abarca", CStr(fila.Cells("Apellido1").Value))
@@ -396,15 +403,7 @@ Public Class RemuneracionesTests
                           e.DtpFIVaca.Value = fecha
                           e.ButtonGrabar.PerformClick()
                       End Sub
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual = "Bloquea_Mes"
-            VELTEVIK_LlaveActual2 = ""
-            VELTEVIK_LlaveActual3 = ""
-            VELTEVIK_LlaveActual4 = "Bloquea_CentroResultado"
-            Using b As New FormBRemPreFicha
-                b.Show()
-                b.ButtonNuevo.PerformClick()
-                b.ButtonBuscar.PerformClick()
+            Using b = NuevaPreficha()
                 b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15.111.222-3").Cells("Rut")
                 b.ButtonEditar.PerformClick()
             End Using

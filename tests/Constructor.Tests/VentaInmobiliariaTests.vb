@@ -13,6 +13,20 @@ Public Class VentaInmobiliariaTests
         f.Grabar_Producto.PerformClick()
     End Sub
 
+    ' A financing of the sale (admin) saved from Nuevo with one installment; its screen, open.
+    Private Shared Function NuevoFinanciamiento(ByVal admin As Integer, ByVal vence As Date, ByVal uf As String) As FormVIFinanciamientoE
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual2 = "Financiamiento"
+        VELTEVIK_LlaveActual4 = admin
+        VELTEVIK_LlaveActual8 = 0
+        Dim f As New FormVIFinanciamientoE
+        f.Show()
+        f.TxtNombreProy.Text = "PG1"
+        f.ButtonGrabar.PerformClick()
+        AgregaCuota(f, vence, uf)
+        Return f
+    End Function
+
     <Fact>
     Public Sub Venta_GuardaRutYNombreDelCliente()
         Iniciar()
@@ -67,16 +81,8 @@ Public Class VentaInmobiliariaTests
     Public Sub Cuota_SeTomaEnTesoreria()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual2 = "Financiamiento"
-            VELTEVIK_LlaveActual4 = 9721
-            VELTEVIK_LlaveActual8 = 0
             Dim idDet As String
-            Using f As New FormVIFinanciamientoE
-                f.Show()
-                f.TxtNombreProy.Text = "PG1"
-                f.ButtonGrabar.PerformClick()
-                AgregaCuota(f, New Date(2027, 3, 20), "25")
+            Using f = NuevoFinanciamiento(9721, New Date(2027, 3, 20), "25")
                 idDet = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
             End Using
             VELTEVIK_AccionActual = "Nuevo"
@@ -97,16 +103,8 @@ Public Class VentaInmobiliariaTests
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual2 = "Financiamiento"
-            VELTEVIK_LlaveActual4 = 9723
-            VELTEVIK_LlaveActual8 = 0
             Dim financiamiento As String
-            Using f As New FormVIFinanciamientoE
-                f.Show()
-                f.TxtNombreProy.Text = "PG1"
-                f.ButtonGrabar.PerformClick()
-                AgregaCuota(f, New Date(2027, 4, 20), "100")
+            Using f = NuevoFinanciamiento(9723, New Date(2027, 4, 20), "100")
                 financiamiento = f.TxtIdFinanciamiento.Text
             End Using
             d.Vistos.Clear()
