@@ -19,6 +19,14 @@ Public Class Tabla
         Tipos(col) = tipo
     End Sub
 
+    ' The row's values in the table's column types; a column the table lacks is added with its value's type.
+    Public Sub Tipifica(ByVal fila As Dictionary(Of String, Object))
+        For Each n In fila.Keys.ToList()
+            AgregaColumna(n, Valores.TipoDeValor(fila(n)))
+            fila(n) = Valores.Convierte(fila(n), TipoDe(n))
+        Next
+    End Sub
+
     Public Function TipoDe(ByVal col As String) As String
         Dim t As String = Nothing
         If Tipos.TryGetValue(col, t) Then Return t

@@ -62,10 +62,7 @@ Partial Public Class Interprete
             fila("Cantidad") = ANumero(Campo(fila, "Cantidad")) + resta
             fila("SubTot") = ANumero(fila("Cantidad")) * ANumero(Campo(fila, "Precio")) * (1D - ANumero(Campo(fila, "DescDet")) / 100D)
             fila("TotalCosto") = fila("SubTot")
-            For Each n In fila.Keys.ToList()
-                t.AgregaColumna(n, Valores.TipoDeValor(fila(n)))
-                fila(n) = Valores.Convierte(fila(n), t.TipoDe(n))
-            Next
+            t.Tipifica(fila)
             hechas.Add(fila)
         Next
         resp.Conjuntos.Add(Resultado(nombre, t, hechas, "IdDetalle"))
@@ -90,10 +87,7 @@ Partial Public Class Interprete
             linea("Nombre") = "Facturacion Liquidacion Maquinaria Nro." & Campo(l, "NumLiq") & " Obra:" & Campo(l, "Obra")
             linea("Cantidad") = 1D : linea("Factor") = 1D : linea("PrecioMoneda") = ANumero(Campo(l, "Neto"))
             linea("Precio") = ANumero(Campo(l, "Neto")) * FactorDe(Campo(fila, "Cambio")) : linea("SubTot") = linea("Precio")
-            For Each n In linea.Keys.ToList()
-                lineas.AgregaColumna(n, Valores.TipoDeValor(linea(n)))
-                linea(n) = Valores.Convierte(linea(n), lineas.TipoDe(n))
-            Next
+            lineas.Tipifica(linea)
             lineas.Filas.Add(linea)
             Regla("TORVEREX_compdoccabeza_Suma", {"Cliente", "Empresa", "IdCabeza"}.Select(Function(n) New Argumento With {.Nombre = n, .Valor = Campo(fila, n)}).ToList(), New Respuesta)
         Next
