@@ -27,10 +27,11 @@ Module ModuloLectura
     End Function
 
     ''' <summary>
-    ''' Whether the grid has a current row that is a record; if not, says so.
+    ''' Whether the grid has a current row that is a record, not its new row nor the blank line kept to
+    ''' type into (LineaEnBlanco); if not, says so.
     ''' </summary>
     Public Function HayFila(ByVal Grilla As DataGridView) As Boolean
-        If IsNothing(Grilla.CurrentCell) OrElse Grilla.Rows(Grilla.CurrentCell.RowIndex).IsNewRow Then
+        If IsNothing(Grilla.CurrentCell) OrElse Grilla.Rows(Grilla.CurrentCell.RowIndex).IsNewRow OrElse FilaEnBlanco(Grilla.Rows(Grilla.CurrentCell.RowIndex)) Then
             MsgBox("Debe seleccionar un registro.")
             Return False
         End If

@@ -442,7 +442,7 @@ Partial Public Class Interprete
             Case "buscar"
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, Filtra(t, args, nombre, verbo)), Nothing))
             Case "borrar"
-                Dim filas = Filtra(t, args)
+                Dim filas = Filtra(t, args, Nothing, verbo)
                 If Not args.Any(Function(a) a.Nombre IsNot Nothing AndAlso t.TieneColumna(a.Nombre) AndAlso Not Valores.Vacio(a.Nombre, a.Valor)) Then filas.Clear()
                 For Each f In filas
                     t.Filas.Remove(f)
@@ -484,13 +484,15 @@ Partial Public Class Interprete
     ' given): a number 0 is "any" as an empty value is; a name or description (Nombre...,
     ' Descripcion..., RazonSocial..., Glosa...) or a column the schema's `contiene` line lists
     ' matches by containment, except in an Editar; an Editar that selects its record by a key of 0
-    ' or empty and by nothing else besides the client, company, work and year answers no row.
+    ' or empty and by nothing else besides the client, company, work and year answers no row, and
+    ' an Eliminar/Borrar (verb given, not a read) that names its record so deletes none.
     Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento), Optional ByVal proc As String = Nothing, Optional ByVal verbo As String = Nothing) As List(Of Dictionary(Of String, Object))
-        Dim lectura As Boolean = verbo IsNot Nothing
+        Dim borrar As Boolean = verbo IsNot Nothing AndAlso VerbosBorrar.Any(Function(v) verbo.StartsWith(v))
+        Dim lectura As Boolean = verbo IsNot Nothing AndAlso Not borrar
         Dim editar As Boolean = lectura AndAlso verbo.StartsWith("edita")
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso t.TieneColumna(a.Nombre)).ToList()
         Dim filtros = nombrados.Where(Function(a) Not Valores.Vacio(a.Nombre, a.Valor) AndAlso Not (lectura AndAlso EsCero(a.Valor))).ToList()
-        If editar AndAlso nombrados.Count > filtros.Count AndAlso Not filtros.Any(Function(a) Not EsAmbito(a.Nombre)) Then Return New List(Of Dictionary(Of String, Object))
+        If (editar OrElse borrar) AndAlso nombrados.Count > filtros.Count AndAlso Not filtros.Any(Function(a) Not EsAmbito(a.Nombre)) Then Return New List(Of Dictionary(Of String, Object))
         Dim contiene As List(Of String) = Nothing
         If proc Is Nothing OrElse Not Almacen.ContieneProc.TryGetValue(proc, contiene) Then contiene = New List(Of String)
         Return t.Filas.Where(Function(f) filtros.All(Function(a)

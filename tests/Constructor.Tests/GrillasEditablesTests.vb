@@ -134,4 +134,26 @@ Public Class GrillasEditablesTests
         End Using
     End Sub
 
+    ' Configuraciones > Liquidacion: Eliminar with the blank line to type into current says "Debe
+    ' seleccionar un registro." and deletes nothing; Eliminar of a saved row deletes that row alone.
+    <Fact>
+    Public Sub ConfigLiquidacion_EliminarEnLaLineaEnBlancoNoBorraNada()
+        Iniciar()
+        For Each n In {1, 2}
+            Ejecuta("INSERT INTO RemConfigLiquidacion (IdConfigLiquidacion, Cliente, Empresa, Ano, Mes, Seccion) VALUES (974" & n & ", @c, @e, 2046, 6, 'S" & n & "')")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 2046 : VELTEVIK_LlaveActual3 = 6
+            Using f As New FormERemConfigLiquidacion
+                f.Show()
+                For Each n In {2, 0}
+                    f.DGVBuscar.CurrentCell = f.DGVBuscar.Rows(n).Cells("Seccion")
+                    f.ButtonEliminar.PerformClick()
+                Next
+                Assert.Equal({"S2", ""}, Filas(f.DGVBuscar).Select(Function(r) Convert.ToString(r.Cells("Seccion").Value)).ToArray())
+            End Using
+            Assert.Equal({"MessageBoxForm: Debe seleccionar un registro.", "MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
+    End Sub
+
 End Class

@@ -325,6 +325,24 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Modelo de Cálculo > Variables Obligadas: Eliminar of a row typed but not saved (its IdObligada 0)
+    ' deletes none of the records saved; the month's record stays.
+    <Fact>
+    Public Sub Obligadas_EliminarDeUnaFilaSinGrabarNoBorraLasGrabadas()
+        Iniciar()
+        Ejecuta("INSERT INTO RemObligadas (IdObligada, Cliente, Empresa, Ano, Mes, Descripcion) VALUES (9745, @c, @e, 2045, 6, 'Grabada 45')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 2045 : VELTEVIK_LlaveActual3 = 6
+            Using f As New FormERemObligadas
+                f.Show()
+                Escribe(f.DGVBuscar, 1, "Descripcion", "Sin grabar 45")
+                f.ButtonEliminar.PerformClick()
+                Assert.Equal({"Grabada 45", ""}, Filas(f.DGVBuscar).Select(Function(r) Convert.ToString(r.Cells("Descripcion").Value)).ToArray())
+            End Using
+            Assert.Equal({"MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
+    End Sub
+
     ' Cargar Préstamos: file 2's loans saved in its Préstamos, 600.000 in 6 instalments from the month
     ' before and 600.000 in 6 ended the month before; the month's instalment of the first, 100.000, is
     ' its DPR in Ingreso Valores del Mes.
