@@ -17,8 +17,9 @@
 '   rehace BodMovtosKardex; <rule>
 '                     the Kardex rebuilt from the store movements, then the rule (none: no rows)
 '   rehace Ventaocdetalle; <rule>
-'                     each sales-note line's CantCompra and TotalCompra (what the sales documents hold of it)
-'                     and Saldo (its amount less that; ValSaldo too) and CantSaldo, then the rule
+'                     each sales-note line's CantCompra and TotalCompra (what the sales documents, and the
+'                     electronic ones of class Segun N.Venta, hold of it) and Saldo (its amount less that;
+'                     ValSaldo too) and CantSaldo, then the rule
 '   saldomaq maqcontratotarifas
 '                     Saldo: the machine's tariffs' quantity less their consumption (as
 '                     maqcontratotarifas_Sumar), less the machine's other consumptions and @Cantidad
@@ -52,12 +53,15 @@ Partial Public Class Interprete
 
     ' The classes of purchase documents that hold order lines (aClaseDoc 0 and 3).
     Private Shared ReadOnly ClasesDeOrden() As String = {"Segun O.Compra", "Segun OC.x Valor"}
-    ' What holds an order line of each table: its header table, the document lines and their column naming
-    ' the line, their header table and whether only the ClasesDeOrden count (a sales document line names a
-    ' note line only in IdODetalle, whatever its class).
-    Private Shared ReadOnly Facturan As New Dictionary(Of String, (Cabezas As String, Lineas As String, Enlace As String, Docs As String, PorClase As Boolean))(StringComparer.OrdinalIgnoreCase) From {
-        {"compocdetalle", ("compoccabeza", "compdocdetalle", "IdGuia", "compdoccabeza", True)},
-        {"Ventaocdetalle", ("Ventaoccabeza", "ventadocdetalle", "IdODetalle", "ventadoccabeza", False)}}
+    ' What holds an order line of each table: its header table, and each kind of document line naming it: the
+    ' lines, their column naming the line and their quantity, their header table, its key, rate and type (the
+    ' Admin_TipoDoc column the type is) and the classes that count (Nothing: any). A sales document line names a
+    ' note line only in IdODetalle, whatever its class; an electronic one's idguia does in a document of class
+    ' Segun N.Venta (NV por Facturar's Facturar), a guide in the others.
+    Private Shared ReadOnly Facturan As New Dictionary(Of String, (Cabezas As String, Lineas As String, Enlace As String, Cantidad As String, Docs As String, Clave As String, Cambio As String, Tipo As String, TipoEn As String, Clases As String())())(StringComparer.OrdinalIgnoreCase) From {
+        {"compocdetalle", {("compoccabeza", "compdocdetalle", "IdGuia", "Cantidad", "compdoccabeza", "IdCabeza", "Cambio", "TipoDoc", "TipoDoc", ClasesDeOrden)}},
+        {"Ventaocdetalle", {("Ventaoccabeza", "ventadocdetalle", "IdODetalle", "Cantidad", "ventadoccabeza", "IdCabeza", "Cambio", "TipoDoc", "TipoDoc", Nothing),
+                            ("Ventaoccabeza", "FE_DocDetalle", "idguia", "QtyItem", "FE_DocCabeza", "IdDTECabeza", "TpoCambio", "TipoDTE", "CodigoDoc", {"Segun N.Venta"})}}}
     ' The store movement types that enter the store (aTipoBod 4, 6, 8, 10); the others leave it.
     Private Shared ReadOnly TiposQueEntran() As String = {"Devolucion Bodega", "Devolucion Descuento", "Devolucion Prestamo", "Recepcion Obra"}
 
@@ -127,24 +131,25 @@ Partial Public Class Interprete
         Return If(d = 0D, 1D, d)
     End Function
 
-    ' What the documents (purchase documents of an order class, or sales documents) hold of an order
-    ' line of the table given, but the document line given: its quantity in base units (times each
-    ' line's factor) and its amount in the documents' currency (each line's local amount by its
-    ' document's rate); a credit note (operation R) gives back.
+    ' What the documents (purchase documents of an order class, or sales documents, electronic ones
+    ' too) hold of an order line of the table given, but the document line given: its quantity in base
+    ' units (times each line's factor) and its amount in the documents' currency (each line's local
+    ' amount by its document's rate); a credit note (operation R) gives back.
     Private Function Facturado(ByVal linea As Dictionary(Of String, Object), ByVal salvo As Object, Optional ByVal origen As String = "compocdetalle") As (Cantidad As Decimal, Valor As Decimal, Local As Decimal)
         Dim r As (Cantidad As Decimal, Valor As Decimal, Local As Decimal) = (0D, 0D, 0D)
         Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
-        Dim de = Facturan(origen)
-        For Each l In Almacen.ObtenTabla(BaseDatos, de.Lineas).Filas
-            If Not Valores.Iguales(Campo(l, de.Enlace), Campo(linea, "IdODetalle"), "bigint") Then Continue For
-            If salvo IsNot Nothing AndAlso Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then Continue For
-            Dim doc = CabezaDe(de.Docs, "IdCabeza", Campo(l, "IdCabeza"))
-            If doc Is Nothing OrElse de.PorClase AndAlso Not ClasesDeOrden.Any(Function(k) Valores.Iguales(Campo(doc, "ClaseDoc"), k, "nvarchar")) Then Continue For
-            Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
-            Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
-            r.Cantidad += signo * ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor"))
-            r.Valor += signo * ANumero(Campo(l, "SubTot")) / FactorDe(Campo(doc, "Cambio"))
-            r.Local += signo * ANumero(Campo(l, "SubTot"))
+        For Each de In Facturan(origen)
+            For Each l In Almacen.ObtenTabla(BaseDatos, de.Lineas).Filas
+                If Not Valores.Iguales(Campo(l, de.Enlace), Campo(linea, "IdODetalle"), "bigint") Then Continue For
+                If salvo IsNot Nothing AndAlso Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then Continue For
+                Dim doc = CabezaDe(de.Docs, de.Clave, Campo(l, de.Clave))
+                If doc Is Nothing OrElse de.Clases IsNot Nothing AndAlso Not de.Clases.Any(Function(k) Valores.Iguales(Campo(doc, "ClaseDoc"), k, "nvarchar")) Then Continue For
+                Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, de.TipoEn), Campo(doc, de.Tipo), "nvarchar"))
+                Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
+                r.Cantidad += signo * ANumero(Campo(l, de.Cantidad)) * FactorDe(Campo(l, "Factor"))
+                r.Valor += signo * ANumero(Campo(l, "SubTot")) / FactorDe(Campo(doc, de.Cambio))
+                r.Local += signo * ANumero(Campo(l, "SubTot"))
+            Next
         Next
         Return r
     End Function
@@ -200,7 +205,7 @@ Partial Public Class Interprete
         Next
         Dim linea = LineaDeOrden(Arg(args, "idguia"), origen)
         If linea Is Nothing Then Return c
-        Dim oc = CabezaDe(Facturan(origen).Cabezas, "IdOCabeza", Campo(linea, "IdOCabeza"))
+        Dim oc = CabezaDe(Facturan(origen)(0).Cabezas, "IdOCabeza", Campo(linea, "IdOCabeza"))
         Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, 0D, ANumero(Arg(args, n).Valor))
         Dim hecho = Facturado(linea, If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor), origen)
         Dim factorLinea As Decimal = FactorDe(Campo(linea, "Factor"))

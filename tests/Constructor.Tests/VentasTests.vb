@@ -6,7 +6,8 @@ Imports System.Reflection
 ' those days; a line typed by a sales product's code keeps its name; Venta (FormVentaDocE) offers the
 ' sales books' types, refuses a number only when repeated, warns of a client's pending guides and
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
-' line against what its note line has left; Documentos por Cobrar lists the documents left unpaid.
+' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
+' Cobrar lists the documents left unpaid.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -258,6 +259,40 @@ Public Class VentasTests
                              Val(r.Cells("CantCompra").Value & "") & " " & Val(r.Cells("TotalCompra").Value & "") & " " & Val(r.Cells("Saldo").Value & "")))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm: System"))
+        End Using
+    End Sub
+
+    ' NV por Facturar > Facturar (Peso, rate 1), which reads its grid by position: each line marked becomes an electronic
+    ' document of what is left of it, whose line keeps the note line (idguia), and leaves the list; the other stays.
+    <Fact>
+    Public Sub NVporFacturar_FacturarHaceElDocumentoDeLaLinea()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nota As String = NuevaNotaVenta()
+            For Each codigo In {"PV-4551", "PV-4552"}
+                Using l = NuevaLinea(nota)
+                    l.TxtIdRec.Text = codigo
+                    l.TxtNombre.Text = "Producto " & codigo
+                    l.TxtCantidad.Text = "2"
+                    l.TxtPrecio.Text = "1000"
+                    l.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim linea = Ejecuta("SELECT IdODetalle FROM Ventaocdetalle WHERE IdRec = 'PV-4551'")
+            d.Vistos.Clear()
+            Using f As New FormVentaNVporFacturar
+                f.xdesde = "porfacturar"
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CStr(r.Cells("IdRec").Value) = "PV-4551").Cells("Sel").Value = True
+                f.ButtonSeleccionar.PerformClick()
+                Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+                Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE idguia = " & linea)
+                Assert.Equal({2000D, 2D, 2000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)),
+                             CDec(Ejecuta("SELECT QtyItem FROM FE_DocDetalle WHERE idguia = " & linea)), CDec(Ejecuta("SELECT SubTot FROM FE_DocDetalle WHERE idguia = " & linea))})
+                Assert.Equal({"PV-4552"}, Listadas(f).Select(Function(r) CStr(r("IdRec"))).Where(Function(c) {"PV-4551", "PV-4552"}.Contains(c)))
+            End Using
         End Using
     End Sub
 
