@@ -693,15 +693,15 @@ Partial Public Class Interprete
         resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
     End Sub
 
-    ' The rows as a result: the procedure's columns from the schema first (those the table
-    ' lacks come NULL, or from the column they are another name of), else the key first (so that
-    ' ExecuteScalar reads it); then the table's other columns.
+    ' The rows as a result: the procedure's columns from the schema first, in the type its line
+    ' gives them (an untyped one in the table's), those the table lacks NULL or from the column they
+    ' are another name of; else the key first (so that ExecuteScalar reads it); then the table's other columns.
     Private Function Resultado(ByVal proc As String, ByVal t As Tabla, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal clave As String) As Conjunto
         Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
         Dim cols As List(Of String()) = Nothing
         If Almacen.ColumnasProc.TryGetValue(proc, cols) Then
             For Each x In cols
-                c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(t.TieneColumna(x(0)), t.TipoDe(x(0)), x(1))})
+                c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(t.TieneColumna(x(0)) AndAlso x(1) = "nvarchar", t.TipoDe(x(0)), x(1))})
             Next
         ElseIf clave IsNot Nothing Then
             c.Columnas.Add(New Columna With {.Nombre = t.Columnas.First(Function(n) String.Equals(n, clave, StringComparison.OrdinalIgnoreCase)), .Tipo = t.TipoDe(clave)})

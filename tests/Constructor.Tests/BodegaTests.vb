@@ -298,4 +298,35 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' A loan of 5 of E3840 at 8.423,0769 and a transfer of 2 at 6.134,6154 are taken back by Devolucion Prestamos and
+    ' Recepcion de otras obras at their price (the picker shows it in whole units) and the Total of what was pending.
+    <Fact>
+    Public Sub PrestamoYTraslado_SeRecibenASuPrecio()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3840, 'E3840', 'Andamio', 'UN', 'Si')")
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre) VALUES (@c, @e, 3840, '22222222-2', 'Ana Rojas')")
+        Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, IdRecibe, ObraDestino) VALUES (@c, @e, @o, 3840, 'Prestamo Personas', 387, 3840, ''), (@c, @e, 'OBRA9', 3841, 'Transferencia Obra', 388, 0, @o), (@c, @e, @o, 3842, 'Devolucion Prestamo', 389, 3840, ''), (@c, @e, @o, 3843, 'Recepcion Obra', 390, 0, '')")
+        Ejecuta("INSERT INTO bodsalidadetalle (Cliente, Empresa, Obra, IdBDetalle, IdBCabeza, IdRec, Cantidad, Precio, Total, Bodega) VALUES (@c, @e, @o, 3840, 3840, 'E3840', 5, 8423.0769, 42115.3845, 'BOD1'), (@c, @e, 'OBRA9', 3841, 3841, 'E3840', 2, 6134.6154, 12269.2308, 'BOD9')")
+        Dim recibe = Function(id As Integer, tipo As String, persona As String, origen As String) As String
+                         VELTEVIK_AccionActual = "Seleccionar"
+                         VELTEVIK_LlaveActual = id
+                         VELTEVIK_LlaveActual2 = persona
+                         VELTEVIK_LlaveActual3 = tipo
+                         VELTEVIK_LlaveActual4 = origen
+                         Using f As New FormBRecursosBodega
+                             f.Show()
+                             f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "E3840").Cells("IdRec")
+                             f.ButtonSeleccionar.PerformClick()
+                             f.TxtBodega1.Text = "BOD1"
+                             f.ButtonGrabar.PerformClick()
+                         End Using
+                         Return CDbl(Ejecuta("SELECT Precio FROM bodsalidadetalle WHERE IdBCabeza = " & id)) & " " & CDbl(Ejecuta("SELECT Total FROM bodsalidadetalle WHERE IdBCabeza = " & id))
+                     End Function
+        Using d As New Dialogos
+            Assert.Equal("8423 42115,38", recibe(3842, aTipoBod(8), "3840", ""))
+            Assert.Equal("6135 12269,23", recibe(3843, aTipoBod(10), "0", "OBRA9"))
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class

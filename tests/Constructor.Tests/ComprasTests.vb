@@ -102,6 +102,24 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' The orders of a class that Gestion de Compras opens (FormGClasesDoc, as its Button1 fills it) show an order
+    ' line's SubTot of 3.751,25 as the money the procedure's schema line types it.
+    <Fact>
+    Public Sub GestionCompras_ClaseMuestraElSubtotalDeLaOrden()
+        Iniciar()
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot, Clase) VALUES (3871, 3871, 'E3871', 2.5, 1500.5, 3751.25, '0101871')")
+        Using d As New Dialogos
+            Using f As New FormGClasesDoc
+                f.KeyBuscar = "0101871"
+                f.Obra = VELTEVIK_Obra
+                f.wtipo = "OC-EP"
+                f.Show()
+                Assert.Equal({3751.25}, Filas(f.DGVBuscar).Select(Function(r) CDbl(r.Cells("SubTot").Value)).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' Exchange rates: an order in dollars of 1 December 2026 takes the dollar's December value Paridades stores
     ' (950) and keeps it reopened; on 2 December, the value stored for that day (960, as a sales document saves
     ' its day's rate); on 30 November, with none, the screen asks for the rate by hand.
