@@ -2962,7 +2962,7 @@ Partial Public Class FormDTEVentaDocE
                 .Add("@CredEC", SqlDbType.BigInt).Value = Val(txtcredconst.Text.Replace(",", "").Replace(".", ""))
                 .Add("@MntTotal", SqlDbType.BigInt).Value = Val(TxtTotal.Text.Replace(",", "").Replace(".", ""))
                 .Add("@TpoMoneda2", SqlDbType.VarChar, 15).Value = TxtMoneda.Text
-                .Add("@TpoCambio", SqlDbType.Money).Value = Val(TxtCambio.Text.Replace(",", ""))
+                .Add("@TpoCambio", SqlDbType.Money).Value = CDbl(TxtCambio.Text)
                 .Add("@EstadoDoc", SqlDbType.VarChar, 20).Value = aEstadoDoc(1)
                 .Add("@EstadoAprobado", SqlDbType.VarChar, 20).Value = TxtEstadoAprobado.Text
                 .Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
@@ -3009,7 +3009,7 @@ Partial Public Class FormDTEVentaDocE
 
     ' VAT or retained VAT typed by hand gives the total with the other amounts.
     Private Sub TxtIva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIva.LostFocus, TxtIvaRet.LostFocus
-        Dim Monto As Double = Val(TxtNeto.Text.Replace(",", "")) + Val(TxtExento.Text.Replace(",", "")) + Val(TxtIva.Text.Replace(",", "")) + Val(TxtEspecifico.Text.Replace(",", "")) - Val(TxtIvaRet.Text.Replace(",", "")) - Val(txtcredconst.Text.Replace(",", ""))
+        Dim Monto As Double = CDbl(TxtNeto.Text) + CDbl(TxtExento.Text) + CDbl(TxtIva.Text) + CDbl(TxtEspecifico.Text) - CDbl(TxtIvaRet.Text) - CDbl(txtcredconst.Text)
         TxtTotal.Text = Monto.ToString("N0")
     End Sub
 

@@ -299,25 +299,25 @@ Partial Public Class FormDTEVentaDocEM
                 .Add("@DirDest", SqlDbType.VarChar, 70).Value = txtdirecciondestino.Text
                 .Add("@CmnaDest", SqlDbType.VarChar, 20).Value = txtcomunadestino.Text
                 .Add("@CiudadDest", SqlDbType.VarChar, 20).Value = txtciudaddestino.Text
-                .Add("@MntNeto", SqlDbType.BigInt).Value = Val(TxtNeto.Text.Replace(",", ""))
-                .Add("@MntExe", SqlDbType.BigInt).Value = Val(TxtExento.Text.Replace(",", ""))
+                .Add("@MntNeto", SqlDbType.BigInt).Value = CDbl(TxtNeto.Text)
+                .Add("@MntExe", SqlDbType.BigInt).Value = CDbl(TxtExento.Text)
                 .Add("@TasaIVA", SqlDbType.Decimal).Value = CDbl(Lee_Opciones("IVA"))
-                .Add("@IVA", SqlDbType.BigInt).Value = Val(TxtIva.Text.Replace(",", ""))
+                .Add("@IVA", SqlDbType.BigInt).Value = CDbl(TxtIva.Text)
                 .Add("@IVAProp", SqlDbType.BigInt).Value = DBNull.Value
                 .Add("@IVATerc", SqlDbType.BigInt).Value = DBNull.Value
                 .Add("@IVANoRet", SqlDbType.BigInt).Value = DBNull.Value
-                .Add("@CredEC", SqlDbType.BigInt).Value = Val(txtcredconst.Text.Replace(",", ""))
-                .Add("@MntTotal", SqlDbType.BigInt).Value = Val(TxtTotal.Text.Replace(",", ""))
+                .Add("@CredEC", SqlDbType.BigInt).Value = CDbl(txtcredconst.Text)
+                .Add("@MntTotal", SqlDbType.BigInt).Value = CDbl(TxtTotal.Text)
                 .Add("@TpoMoneda2", SqlDbType.VarChar, 15).Value = TxtMoneda.Text
-                .Add("@TpoCambio", SqlDbType.Money).Value = Val(TxtCambio.Text.Replace(",", ""))
+                .Add("@TpoCambio", SqlDbType.Money).Value = CDbl(TxtCambio.Text)
                 .Add("@EstadoDoc", SqlDbType.VarChar, 20).Value = aEstadoDoc(1)
                 .Add("@EstadoAprobado", SqlDbType.VarChar, 20).Value = TxtEstadoAprobado.Text
                 .Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
                 .Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
                 .Add("@obra", SqlDbType.VarChar, 10).Value = TxtObra.Text
-                .Add("@suma", SqlDbType.Money).Value = Val(TxtSuma.Text.Replace(",", ""))
-                .Add("@especifico", SqlDbType.Money).Value = Val(TxtEspecifico.Text.Replace(",", ""))
-                .Add("@ivaret", SqlDbType.Money).Value = Val(TxtIvaRet.Text.Replace(",", ""))
+                .Add("@suma", SqlDbType.Money).Value = CDbl(TxtSuma.Text)
+                .Add("@especifico", SqlDbType.Money).Value = CDbl(TxtEspecifico.Text)
+                .Add("@ivaret", SqlDbType.Money).Value = CDbl(TxtIvaRet.Text)
                 .Add("@Descripcion", SqlDbType.VarChar, 100).Value = TxtDescripcion.Text
                 .Add("@ClaseDoc", SqlDbType.VarChar, 20).Value = IIf(xClaseDoc = "", aClaseDocVta(2), xClaseDoc)
                 .Add("@TipoDocAdq", SqlDbType.VarChar, 20).Value = txtTipoDocAdq.Text
@@ -325,11 +325,11 @@ Partial Public Class FormDTEVentaDocEM
                 .Add("@Ubigeo", SqlDbType.VarChar, 10).Value = txtUbigeo.Text
                 .Add("@Region", SqlDbType.VarChar, 200).Value = txtRegion.Text
                 .Add("@Pais", SqlDbType.VarChar, 200).Value = txtPais.Text
-                .Add("@Anticipo", SqlDbType.Decimal).Value = Val(txtAnticipo.Text.Replace(",", ""))
-                .Add("@Especifico2", SqlDbType.Decimal).Value = Val(txtEspecifico2.Text.Replace(",", ""))
-                .Add("@Otrostributos", SqlDbType.Decimal).Value = Val(txtOtrostributos.Text.Replace(",", ""))
-                .Add("@Otrostributos2", SqlDbType.Decimal).Value = Val(txtOtrostributos2.Text.Replace(",", ""))
-                .Add("@Exento1", SqlDbType.Decimal).Value = Val(txtExento1.Text.Replace(",", ""))
+                .Add("@Anticipo", SqlDbType.Decimal).Value = CDbl(txtAnticipo.Text)
+                .Add("@Especifico2", SqlDbType.Decimal).Value = CDbl(txtEspecifico2.Text)
+                .Add("@Otrostributos", SqlDbType.Decimal).Value = CDbl(txtOtrostributos.Text)
+                .Add("@Otrostributos2", SqlDbType.Decimal).Value = CDbl(txtOtrostributos2.Text)
+                .Add("@Exento1", SqlDbType.Decimal).Value = CDbl(txtExento1.Text)
             End With
             Dim Act As New SqlParameter("@IdDTECabezaAct", SqlDbType.BigInt)
             Act.Direction = ParameterDirection.Output

@@ -179,7 +179,7 @@ Partial Public Class FormVCotizacionaE
                     Case "nombresucursal" : TxtNombreSucursal.Text = Valor & ""
                     Case "formapago" : TxtFormaPago.Text = Valor & ""
                     Case "moneda" : TxtMoneda.Text = Valor & ""
-                    Case "cambio" : TxtCambio.Text = Val(Valor & "")
+                    Case "cambio" : TxtCambio.Text = CDbl(Valor)
                     Case "femision" : If Not IsNothing(Valor) Then DTPFEmision.Value = Valor
                     Case "fechavence" : If Not IsNothing(Valor) Then DTPFechaVence.Value = Valor
                     Case "estadocotizacion" : TxtEstadoCotizacion.Text = Valor & ""
@@ -294,7 +294,7 @@ Partial Public Class FormVCotizacionaE
                 .Add("@Sucursal", SqlDbType.BigInt).Value = Val(TxtSucursal.Text)
                 .Add("@FormaPago", SqlDbType.VarChar, 40).Value = TxtFormaPago.Text
                 .Add("@Moneda", SqlDbType.VarChar, 20).Value = TxtMoneda.Text
-                .Add("@Cambio", SqlDbType.Decimal).Value = Val(TxtCambio.Text.Replace(",", ""))
+                .Add("@Cambio", SqlDbType.Decimal).Value = CDbl(TxtCambio.Text)
                 .Add("@EstadoCotizacion", SqlDbType.VarChar, 20).Value = TxtEstadoCotizacion.Text
                 .Add("@EstadoAprobado", SqlDbType.VarChar, 20).Value = TxtEstadoAprobado.Text
                 .Add("@Notas", SqlDbType.Text).Value = TxtNotasCot.Text
@@ -626,7 +626,7 @@ Partial Public Class FormVCotizacionaE
             MsgBox("Documento Aprobado. Debe desaprobar para volver a enviar.")
             Exit Sub
         End If
-        Graba_Aprobadores(TxtObra.Text, "Cotizacion", Val(TxtIdCotizacion.Text), Val(TxtTotal.Text.Replace(",", "")) * Val(TxtCambio.Text))
+        Graba_Aprobadores(TxtObra.Text, "Cotizacion", Val(TxtIdCotizacion.Text), CDbl(TxtTotal.Text) * CDbl(TxtCambio.Text))
         Envia_Email_Aprobadores(TxtObra.Text, "Cotizacion", "Cotizacion", TxtNroCotObra.Text, Val(TxtIdCotizacion.Text))
         TxtEstadoAprobado.Text = CHEQUEA_ESTADOAPROBADO(VELTEVIK_Cliente, VELTEVIK_Empresa, "Cotizacion", Val(TxtIdCotizacion.Text))
         ButtonAprobado.Enabled = True
@@ -805,7 +805,7 @@ Partial Public Class FormVCotizacionaE
 
     ' The VAT typed by hand gives the total with the net and exempt amounts.
     Private Sub TxtIva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIva.LostFocus
-        TxtTotal.Text = (Val(TxtNeto.Text.Replace(",", "")) + Val(TxtExento.Text.Replace(",", "")) + Val(TxtIva.Text.Replace(",", ""))).ToString("N" & VELTEVIK_DecimalesMoneda)
+        TxtTotal.Text = (CDbl(TxtNeto.Text) + CDbl(TxtExento.Text) + CDbl(TxtIva.Text)).ToString("N" & VELTEVIK_DecimalesMoneda)
     End Sub
 
 End Class

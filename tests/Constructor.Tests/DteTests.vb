@@ -5,7 +5,8 @@ Imports Constructor
 ' Electronic invoice: a sales document saved in FormDTEVentaDocE and stamped with btn_dtetimbrar
 ' reaches the document service stand-in (which test.sh starts and which keeps what it generates
 ' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
-' data, and the screen stores the service's answer (state and track id).
+' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
+' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows.
 Public Class DteTests
 
     ' A sales document of the seeded client saved in FormDTEVentaDocE (the type chosen from the list, which
@@ -144,6 +145,61 @@ Public Class DteTests
             Dim xml As XmlDocument = Emitido("61", folio)
             Dim referencia As XmlElement = xml.DocumentElement("Documento")("Referencia")
             Assert.Equal({"33", "4801", "1"}, {referencia("TpoDocRef").InnerText, referencia("FolioRef").InnerText, referencia("CodRef").InnerText})
+        End Using
+    End Sub
+
+    ' A credit note (61) of 20.000 + 3.800 edited and saved again: leaving the VAT adds up the amounts as the
+    ' screen shows them, so the total stays 23.800, and the rate shown 1,00 is saved as 1; both reopen so.
+    <Fact>
+    Public Sub NotaDeCredito_GrabarDeNuevoConservaTotalYCambio()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As Long = Documento("61", "77000000-9", "Proveedor Demo", 20000, 3800, 23800, 1, 20000)
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TxtIva.Focus()
+                f.TxtIvaRet.Focus()
+                Assert.Equal("23.800", f.TxtTotal.Text)
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                Assert.Equal({"23.800", "1,00"}, {f.TxtTotal.Text, f.TxtCambio.Text})
+            End Using
+        End Using
+    End Sub
+
+    ' The same note in the other countries' screen (FormDTEVentaDocEM), saved and saved again as it then shows
+    ' its amounts and rate (20.000, 3.800, 23.800, 1,00): it reopens with them.
+    <Fact>
+    Public Sub NotaDeCreditoOtrosPaises_GrabarDeNuevoConservaMontosYCambio()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As Long
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocEM
+                f.Show()
+                f.ComboTipoDoc.SelectedValue = "61"
+                f.TxtIdPer.Text = 1
+                f.TxtRut.Text = "77000000-9"
+                f.TxtNombre.Text = "Proveedor Demo"
+                f.TxtNeto.Text = 20000
+                f.TxtIva.Text = 3800
+                f.TxtTotal.Text = 23800
+                f.ButtonGrabar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                id = Val(f.TxtIdDTECabeza.Text)
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormDTEVentaDocEM
+                f.Show()
+                Assert.Equal({"20.000", "3.800", "23.800", "1,00"}, {f.TxtNeto.Text, f.TxtIva.Text, f.TxtTotal.Text, f.TxtCambio.Text})
+            End Using
         End Using
     End Sub
 

@@ -6,7 +6,8 @@ Imports System.Reflection
 ' those days; a line typed by a sales product's code keeps its name; Venta (FormVentaDocE) offers the
 ' sales books' types, refuses a number only when repeated, warns of a client's pending guides and
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
-' line against what its note line has left; Documentos por Cobrar lists the documents left unpaid.
+' line against what its note line has left; Documentos por Cobrar lists the documents left unpaid; a quotation's line
+' reopens with the cost and margins typed.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -337,6 +338,41 @@ Public Class VentasTests
             End Try
             Assert.Equal({"4531 400 600"}, listados)
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' A quotation line (FormCotizacionVentaRECR, opened as Cotización's Nuevo line opens it, on a quotation header
+    ' written as Cotización saves it) of cost 1.500 and margin 12,5% (1.688): reopened as Cotización's Editar opens
+    ' it, it shows its cost and margins as they were typed.
+    <Fact>
+    Public Sub CotizacionLinea_CostoYMargenesReabrenComoSeEscribieron()
+        Iniciar()
+        Using d As New Dialogos
+            Ejecuta("INSERT INTO VentaCotizacioncabeza (Cliente, Empresa, Obra, IdCotizacion, IdPer, RUT, Moneda, Cambio) VALUES (@c, @e, @o, 9551, 1, '77000000-9', 'Peso', 1)")
+            Dim linea As String
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 9551
+            VELTEVIK_LlaveActual8 = ""
+            Using l As New FormCotizacionVentaRECR
+                l.Show()
+                l.TxtIdRec.Text = "101"
+                l.TxtNombre.Text = "Cemento"
+                l.TxtCantidad.Text = 1
+                l.TxtCosto.Focus()
+                l.TxtCosto.Text = "1.500"
+                l.TxtPorcMargen1.Focus()
+                l.TxtPorcMargen1.Text = "12,5"
+                l.TxtPorcMargen2.Focus()
+                l.ButtonGrabar.PerformClick()
+                linea = l.txtCotDetalle.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = linea
+            Using l As New FormCotizacionVentaRECR
+                l.Show()
+                Assert.Equal({"1.500", "12,50", "1.688"}, {l.TxtCosto.Text, l.TxtPorcMargen1.Text, l.TxtMargen1.Text})
+            End Using
         End Using
     End Sub
 
