@@ -14,7 +14,8 @@
 '   facturaliq compdoccabeza [Col=value...]
 '                     TORVEREX_MaqLiquidacion_Facturar (FormEMaqFacturar): the document saved as graba
 '                     saves it (GrabaRegla), then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
-'                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar), and the document its one
+'                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar), and the document its work,
+'                     the states of a document saved new from Documento de Compra (En digitacion) and its one
 '                     line, as the line screen fills one of a liquidation (FormECompraDocEdit1.7.vb): quantity 1
 '                     at the liquidation's Neto, by the document's rate, and the totals of compdoccabeza_Suma. The document
 '                     takes the rates TORVEREX_calculacambiomoneda_seleccionar answers for its currency on its date
@@ -81,6 +82,9 @@ Partial Public Class Interprete
         For Each l In liquidaciones.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdMLiq"), Campo(fila, "IdOrigen"), "bigint"))
             l("IdCabeza") = Valores.Convierte(Campo(fila, "IdCabeza"), liquidaciones.TipoDe("IdCabeza"))
             l("NroDoc") = Valores.Convierte(Campo(fila, "NroDoc"), liquidaciones.TipoDe("NroDoc"))
+            ' The liquidation's work, and the states FormECompraDoc's Grabar sends for a new document (aEstadoDoc(0),
+            ' aEstadoAprobado(0)), which Documentos de Compra lists by.
+            fila("Obra") = Campo(l, "Obra") : fila("EstadoDoc") = "En digitacion" : fila("EstadoAprobado") = "En digitacion"
             Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, "compdocdetalle"), linea = lineas.NuevaFila()
             linea("IdDetalle") = lineas.SiguienteNumero("IdDetalle")
             linea("IdCabeza") = Campo(fila, "IdCabeza") : linea("IdGuia") = Campo(l, "IdMLiq") : linea("NroGuia") = Campo(l, "NumLiq")

@@ -3,7 +3,8 @@ Imports Constructor
 ' Machinery: a machine of the seeded supplier (its RUT passes VERIF_CI) is saved again as one row; its
 ' tariffs come from order lines and are listed by machine; a consumption is checked against what
 ' the tariffs leave and listed by Maquinaria > Consumos; a liquidation is invoiced for its amount and
-' Facturar then opens that invoice; an invoiced liquidation is not deleted.
+' Facturar then opens that invoice, which Documentos de Compra lists under the work; an invoiced liquidation is not
+' deleted.
 Public Class MaquinariaTests
 
     ' A machine saved by Maquinaria (FormEMaqAdmin), with a tariff from an order line (FormEMaqTarifa).
@@ -287,30 +288,60 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
+    ' A liquidation of 10 hours of the machine of order line orden, approved and invoiced from Facturar
+    ' (FormEMaqFacturar) with number orden & 1; answers its id.
+    Private Shared Function LiquidacionFacturada(ByVal d As Dialogos, ByVal orden As Long) As Long
+        OrdenDeHoras(orden, 10, 30000)
+        AbrePeriodo()
+        Dim maq As Long = Maquina(d, orden)
+        Using c = NuevoConsumo(maq)
+            c.TxtCantidad.Text = "10"
+            c.ButtonGrabar.PerformClick()
+        End Using
+        Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
+        Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
+        d.AlVer = Sub(f)
+                      Dim fac = TryCast(f, FormEMaqFacturar)
+                      If fac Is Nothing Then Return
+                      fac.TxtNroDoc.Text = orden & "1"
+                      fac.ButtonGrabar.PerformClick()
+                  End Sub
+        Liquidacion(maq, idLiq, Sub(l) l.ButtonFacturar.PerformClick())
+        Return idLiq
+    End Function
+
     ' An invoiced liquidation is in use: Eliminar refuses it, and its consumption stays its own.
     <Fact>
     Public Sub Liquidacion_FacturadaNoSeElimina()
         Iniciar()
-        OrdenDeHoras(4603, 10, 30000)
         Using d As New Dialogos
-            AbrePeriodo()
-            Dim maq As Long = Maquina(d, 4603)
-            Using c = NuevoConsumo(maq)
-                c.TxtCantidad.Text = "10"
-                c.ButtonGrabar.PerformClick()
-            End Using
-            Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
-            Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
-            d.AlVer = Sub(f)
-                          Dim fac = TryCast(f, FormEMaqFacturar)
-                          If fac Is Nothing Then Return
-                          fac.TxtNroDoc.Text = "46031"
-                          fac.ButtonGrabar.PerformClick()
-                      End Sub
-            Liquidacion(maq, idLiq, Sub(l) l.ButtonFacturar.PerformClick())
+            Dim idLiq = LiquidacionFacturada(d, 4603)
+            Dim maq As Long = CLng(Ejecuta("SELECT IdMaq FROM MaqLiquidacion WHERE IdMLiq = " & idLiq))
             Liquidacion(maq, idLiq, Sub(l) l.ButtonEliminar.PerformClick())
             Assert.Contains("MessageBoxForm: El registro esta en uso. No se puede eliminar.", d.Vistos)
             Assert.Equal(idLiq, CLng(Ejecuta("SELECT max(IdMLiq) FROM MaqConsumocab WHERE IdMaq = " & maq)))
+        End Using
+    End Sub
+
+    ' The invoice of a liquidation is of the liquidation's work and in digitation, as a document saved new
+    ' from Documento de Compra: Documentos > Documentos de Compra, which lists the current work's documents
+    ' in digitation, lists it.
+    <Fact>
+    Public Sub Liquidacion_FacturaSeListaEnDocumentosDeCompra()
+        Iniciar()
+        Using d As New Dialogos
+            LiquidacionFacturada(d, 4604)
+            Dim listada As String = Nothing
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBCompraDoc)
+                          If b Is Nothing Then Return
+                          listada = String.Join(";", Filas(b.DGVBuscar1).Where(Function(r) CStr(r.Cells("NroDoc").Value) = "46041").Select(Function(r) r.Cells("Obra").Value & " " & r.Cells("EstadoDoc").Value & " " & r.Cells("EstadoAprobado").Value & " " & CDbl(r.Cells("Total").Value)))
+                      End Sub
+            Using m As New FormMenuPpal
+                m.Show()
+                m.DocumentosDeCompraToolStripMenuItem.PerformClick()
+            End Using
+            Assert.Equal(VELTEVIK_Obra & " " & aEstadoDoc(0) & " " & aEstadoAprobado(0) & " 357000", listada)
         End Using
     End Sub
 
