@@ -7,7 +7,8 @@ Imports System.Reflection
 ' sales books' types, refuses a number only when repeated, warns of a client's pending guides and
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
-' Cobrar lists the documents left unpaid; a quotation's line reopens with the cost and margins typed.
+' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
+' and margins typed.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -372,6 +373,41 @@ Public Class VentasTests
             End Try
             Assert.Equal({"4531 400 600"}, listados)
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Cotización (FormVCotizacionaE): a quotation saved from Nuevo, then saved again with one of its conditions ticked
+    ' and the rate typed as 950,5, reopens as its search's Editar opens it with that rate, its client's name and that
+    ' condition alone ticked.
+    <Fact>
+    Public Sub Cotizacion_ReabreConCambioClienteYCondiciones()
+        Iniciar()
+        Ejecuta("INSERT INTO VentaCotizacionCond (Cliente, Empresa, IdCondicion, Orden, Nombre) VALUES (@c, @e, 9561, 1, 'Plazo de entrega'), (@c, @e, 9562, 2, 'Validez')")
+        Dim marcadas = Function(f As FormVCotizacionaE) Filas(f.DGVCondiciones).Where(Function(r) CBool(r.Cells("Sel").Value)).Select(Function(r) CStr(r.Cells("idCondicion").Value)).ToList()
+        Using d As New Dialogos
+            Dim id As String
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.TxtRut.Text = "77000000-9"
+                f.ButtonGrabar.PerformClick()
+                f.TxtCambio.Text = "950,5"
+                f.TabDetalle.SelectedTab = f.TabPage3
+                Filas(f.DGVCondiciones).Single(Function(r) CStr(r.Cells("idCondicion").Value) = "9561").Cells("Sel").Value = True
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdCotizacion.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.TabDetalle.SelectedTab = f.TabPage3
+                Assert.Equal({"950,5", "Proveedor Demo"}, {f.TxtCambio.Text, f.TxtNombre.Text})
+                Assert.Equal({"9561"}, marcadas(f))
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
