@@ -211,6 +211,21 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' A new sales note with a line of 2 at 1000 for each product code given.
+    Private Shared Function NotaConLineas(ByVal ParamArray codigos() As String) As String
+        Dim nota As String = NuevaNotaVenta()
+        For Each codigo In codigos
+            Using l = NuevaLinea(nota)
+                l.TxtIdRec.Text = codigo
+                l.TxtNombre.Text = "Producto " & codigo
+                l.TxtCantidad.Text = "2"
+                l.TxtPrecio.Text = "1000"
+                l.ButtonGrabar.PerformClick()
+            End Using
+        Next
+        Return nota
+    End Function
+
     ' A sales note's lines invoiced through Venta's Sel. Mult. Notas V. (the factura's lines keep the note line they
     ' came from): NV por Facturar no longer lists the line invoiced in full and shows what the other has left, and the
     ' note's own grid shows each line's invoiced quantity and amount and its balance.
@@ -218,16 +233,7 @@ Public Class VentasTests
     Public Sub NotaVenta_LineasFacturadasYSusSaldos()
         Iniciar()
         Using d As New Dialogos
-            Dim nota As String = NuevaNotaVenta()
-            For Each codigo In {"PV-4541", "PV-4542"}
-                Using l = NuevaLinea(nota)
-                    l.TxtIdRec.Text = codigo
-                    l.TxtNombre.Text = "Producto " & codigo
-                    l.TxtCantidad.Text = "2"
-                    l.TxtPrecio.Text = "1000"
-                    l.ButtonGrabar.PerformClick()
-                End Using
-            Next
+            Dim nota As String = NotaConLineas("PV-4541", "PV-4542")
             d.AlVer = Sub(v)
                           Dim p = TryCast(v, FormVentaNVProductosDoc)
                           If p Is Nothing Then Return
@@ -269,16 +275,7 @@ Public Class VentasTests
     Public Sub NVporFacturar_FacturarHaceElDocumentoDeLaLinea()
         Iniciar()
         Using d As New Dialogos
-            Dim nota As String = NuevaNotaVenta()
-            For Each codigo In {"PV-4551", "PV-4552"}
-                Using l = NuevaLinea(nota)
-                    l.TxtIdRec.Text = codigo
-                    l.TxtNombre.Text = "Producto " & codigo
-                    l.TxtCantidad.Text = "2"
-                    l.TxtPrecio.Text = "1000"
-                    l.ButtonGrabar.PerformClick()
-                End Using
-            Next
+            NotaConLineas("PV-4551", "PV-4552")
             Dim linea = Ejecuta("SELECT IdODetalle FROM Ventaocdetalle WHERE IdRec = 'PV-4551'")
             d.Vistos.Clear()
             Using f As New FormVentaNVporFacturar
