@@ -182,18 +182,7 @@ Partial Public Class Interprete
             f("ValSaldo") = ANumero(Campo(l, "SubTot")) - hecho.Valor
             filas.Add(f)
         Next
-        ' The procedure's columns keep the types the schema gives them (CantSaldo a number).
-        Dim t As New Tabla With {.Nombre = lineas.Nombre}
-        Dim cols As List(Of String()) = Nothing
-        If Almacen.ColumnasProc.TryGetValue(nombre, cols) Then
-            For Each x In cols
-                t.AgregaColumna(x(0), x(1))
-            Next
-        End If
-        For Each n In lineas.Columnas
-            t.AgregaColumna(n, lineas.TipoDe(n))
-        Next
-        Return Resultado(nombre, t, filas, Nothing)
+        Return Resultado(nombre, lineas, filas, Nothing)
     End Function
 
     ' TORVEREX_compdocdetalle_Verificar (ventadocdetalle_Verificar: a sales note's line): the order
