@@ -82,6 +82,8 @@ Public Class Almacen
     Public ControlTipo As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
     ' Per table, per column a save numbers, the columns whose rows it numbers among.
     Public NumeraTabla As New Dictionary(Of String, Dictionary(Of String, List(Of String)))(StringComparer.OrdinalIgnoreCase)
+    ' Per "Table|Col" a `numera` line writes Col(n): the width its numbers are zero-filled to.
+    Public AnchoNumera As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
 
     Public Const BaseAdministracion As String = "Administracion"
     ' Per procedure, the rule it follows (Reglas.vb).
@@ -131,7 +133,8 @@ Public Class Almacen
     '                proc <Procedure>: Col [type], ...
     '                clave <Table>: Col, Col=param, ...       (the key a save finds its row by; Col=param: the
     '                                                          column's stored value comes in param, as a rename's old name)
-    '                numera <Table>: Col por Col, ...         (a save numbers Col among the rows sharing those columns)
+    '                numera <Table>: Col[(n)] por Col, ...    (a save numbers Col among the rows sharing those columns;
+    '                                                          (n): as text of n digits, zero-filled)
     '                alias <Name>: <Table>                    (another name of the table)
     '                alias <Table>: param=Col, ...            (a procedure parameter that stands for a column)
     '                parametros <Procedure>: Col, Col, ...    (what each argument of an exec stands for, in order; blank: none)
@@ -180,6 +183,11 @@ Public Class Almacen
                     If cabeza(0).ToLowerInvariant() = "modo" Then ModoProc(cabeza(1)) = lista Else ContieneProc(cabeza(1)) = lista
                 Case "numera"
                     Dim p() As String = resto.Split(New String() {" por "}, StringSplitOptions.None)
+                    Dim ancho = Text.RegularExpressions.Regex.Match(p(0), "^\s*(\w+)\s*\((\d+)\)\s*$")
+                    If ancho.Success Then
+                        p(0) = ancho.Groups(1).Value
+                        AnchoNumera(cabeza(1) & "|" & p(0)) = CInt(ancho.Groups(2).Value)
+                    End If
                     Dim cols As Dictionary(Of String, List(Of String)) = Nothing
                     If Not NumeraTabla.TryGetValue(cabeza(1), cols) Then
                         cols = New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)

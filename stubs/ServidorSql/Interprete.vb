@@ -545,8 +545,9 @@ Partial Public Class Interprete
 
     ' Next number of a column: one more than the largest number it holds (numbers kept as text
     ' count) among the rows sharing the given values of the columns the schema's `numera` line
-    ' lists; without one, an Id... column across the table, any other (NroAvance...) among the
-    ' rows of the same client and company.
+    ' lists (Graba writes a Col(n) of that line as text of n digits, zero-filled); without one, an
+    ' Id... column across the table, any other (NroAvance...) among the rows of the same client
+    ' and company.
     Private Function Siguiente(ByVal t As Tabla, ByVal col As String, ByVal args As List(Of Argumento)) As Long
         Dim por As List(Of String) = Nothing
         Dim cols As Dictionary(Of String, List(Of String)) = Nothing
@@ -633,7 +634,9 @@ Partial Public Class Interprete
             fila(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
         Next
         For Each col In numeradas
-            fila(col) = Valores.Convierte(Siguiente(t, col, args), t.TipoDe(col))
+            Dim ancho As Integer
+            fila(col) = If(Almacen.AnchoNumera.TryGetValue(t.Nombre & "|" & col, ancho), CObj(Siguiente(t, col, args).ToString(CultureInfo.InvariantCulture).PadLeft(ancho, "0"c)),
+                           Valores.Convierte(Siguiente(t, col, args), t.TipoDe(col)))
             Dim dada As Argumento = nombrados.FirstOrDefault(Function(x) String.Equals(x.Nombre, col, StringComparison.OrdinalIgnoreCase))
             If dada IsNot Nothing Then dada.Valor = fila(col)
         Next

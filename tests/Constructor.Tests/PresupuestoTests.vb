@@ -4,7 +4,8 @@ Imports Constructor
 
 ' A budget's totals on records made through its screens: an item's total from its analysis lines
 ' (FormEPartidasSub), and an area's total from its item lines, then the budget's sum from its areas
-' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget.
+' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget. A new
+' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -299,6 +300,50 @@ Public Class PresupuestoTests
                     Assert.Equal(1, CInt(Filas(p.DGVAreas).Single().Cells("Orden").Value))
                 End Using
             Next
+        End Using
+    End Sub
+
+    ' A budget's new item gets a code of 6 characters (000001, its code box is closed) and, on an area's line,
+    ' opens for costs from Abrir/Cerrar I.Partida (FormBPresupuestoAreaPartida reads the code as the first 6
+    ' characters of the item's node): reopened, then offered to close.
+    <Fact>
+    Public Sub PartidaNueva_SeAbreYCierraPorSuCodigo()
+        Iniciar()
+        Using d As New Dialogos
+            Using p = NuevoPresupuesto("Ppto 61")
+                AreaNueva(d, p, "A61", "Muros 61", "1")
+                p.DGVAreas.CurrentCell = Filas(p.DGVAreas).Single().Cells("CodigoArea")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual2 = p.TxtIdPpto.Text : VELTEVIK_LlaveActual3 = 1 : VELTEVIK_LlaveActual4 = ""
+                Dim codigo As String
+                Using f As New FormEPartidasSub
+                    f.Show()
+                    f.TxtNombre.Text = "Hormigon 61"
+                    f.TxtUnidad.Text = "m3"
+                    f.TxtGrupo.Text = "G1"
+                    f.ButtonGrabar.PerformClick()
+                    codigo = f.TxtPartida.Text
+                End Using
+                Assert.Equal("000001", codigo)
+                LineasDelArea(d, p, Sub(l)
+                                        l.TxtPartida3.Text = codigo
+                                        l.TxtDescripcion.Text = "Hormigon 61"
+                                        l.TxtCantidad3.Text = "2"
+                                        l.TxtPUnitario3.Text = "100"
+                                        l.ButtonGrabar.PerformClick()
+                                    End Sub)
+                d.Vistos.Clear()
+                d.AlVer = Sub(f) If d.Vistos.Last().Contains("REABRIR") Then f.DialogResult = DialogResult.Yes
+                VELTEVIK_AccionActual = "Seleccionar"
+                VELTEVIK_LlaveActual = p.TxtIdPpto.Text
+                Using a As New FormBPresupuestoAreaPartida With {.MOD_desde = "Cerrar_Ini"}
+                    a.Show()
+                    a.TreeView1.SelectedNode = a.TreeView1.Nodes(0).Nodes(0)
+                    a.ButtonSeleccionar.PerformClick()
+                    a.ButtonSeleccionar.PerformClick()
+                End Using
+                Assert.Equal({"MessageBoxForm: Partida Cerrada. ¿ Desea REABRIR la partida para asignar consumos ?", "MessageBoxForm: Abierta",
+                              "MessageBoxForm: Partida Abierta. ¿ Desea CERRAR la partida para asignar consumos ?"}, d.Vistos.ToArray())
+            End Using
         End Using
     End Sub
 
