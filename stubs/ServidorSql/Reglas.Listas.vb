@@ -6,10 +6,12 @@
 '       that hold each Col=value, and whose date Col is within the dates of the two arguments (an
 '       empty one leaves that end open);
 '       after the colon, the value a column never set counts as (year(Col), month(Col): those of the
-'       row's date Col). With <Lines> <Key>: one row per
+'       row's date Col; count(Other.Col), also for a column of the procedure's alone: how many different
+'       values of Col the rows of Other sharing the row's key, the table's `clave`, hold). With <Lines> <Key>: one row per
 '       line of each selected row (the lines whose Key is the row's), the line's columns with the
 '       row's: an argument that names a column of the lines selects the lines, the others the rows,
 '       and the values and ranges apply to the joined row.
+Imports System.Globalization
 Imports System.Text.RegularExpressions
 
 Partial Public Class Interprete
@@ -89,17 +91,26 @@ Partial Public Class Interprete
         Dim vista As New Tabla With {.Nombre = t.Nombre, .Columnas = t.Columnas, .Tipos = t.Tipos}
         For Each f In t.Filas
             Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
-            For Each x In cambios.Where(Function(c) t.TieneColumna(c(0)) AndAlso Campo(f, c(0)) Is Nothing)
-                copia(x(0)) = Valores.Convierte(SinValor(f, x(1)), t.TipoDe(x(0)))
+            For Each x In cambios.Where(Function(c) (t.TieneColumna(c(0)) OrElse c(1).StartsWith("count(", StringComparison.OrdinalIgnoreCase)) AndAlso Campo(f, c(0)) Is Nothing)
+                copia(x(0)) = If(t.TieneColumna(x(0)), Valores.Convierte(SinValor(f, x(1), t), t.TipoDe(x(0))), SinValor(f, x(1), t))
             Next
             vista.Filas.Add(copia)
         Next
         Return Filtra(vista, args, nombre, "buscar")
     End Function
 
-    ' The value a column never set counts as: the one written, or year(Col) / month(Col) of the row's date
-    ' Col (none when the row has no date).
-    Private Function SinValor(ByVal f As Dictionary(Of String, Object), ByVal valor As String) As Object
+    ' The value a column never set counts as: the one written, year(Col) / month(Col) of the row's date
+    ' Col (none when the row has no date), or count(Other.Col): how many different values, not empty, Col
+    ' holds among the rows of Other whose columns of t's key equal the row's (a budget's areas, items and
+    ' resources by its IdPpto).
+    Private Function SinValor(ByVal f As Dictionary(Of String, Object), ByVal valor As String, ByVal t As Tabla) As Object
+        Dim cuenta As Match = Regex.Match(valor, "^count\(\s*(\w+)\.(\w+)\s*\)$", RegexOptions.IgnoreCase)
+        If cuenta.Success Then
+            Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, cuenta.Groups(1).Value), col As String = cuenta.Groups(2).Value
+            Dim claves = Almacen.Claves(t.Nombre)
+            Return otra.Filas.Where(Function(o) claves.All(Function(k) Valores.Iguales(Campo(o, k), Campo(f, k), otra.TipoDe(k)))).
+                Select(Function(o) Convert.ToString(Campo(o, col), CultureInfo.InvariantCulture).Trim().ToUpperInvariant()).Where(Function(v) v <> "").Distinct().Count()
+        End If
         Dim m As Match = Regex.Match(valor, "^(year|month)\(\s*(\w+)\s*\)$", RegexOptions.IgnoreCase)
         If Not m.Success Then Return valor
         Dim dia As Object = Valores.Convierte(Campo(f, m.Groups(2).Value), "datetime")

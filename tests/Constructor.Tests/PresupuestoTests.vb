@@ -5,7 +5,8 @@ Imports Constructor
 ' A budget's totals on records made through its screens: an item's total from its analysis lines
 ' (FormEPartidasSub), and an area's total from its item lines, then the budget's sum from its areas
 ' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget. A new
-' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida.
+' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida. Estadísticas de Presupuestos counts a budget's
+' areas, items and resources within its dates, and Ppto Pedido-Comprado-Recibido lists the work's budget alone.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -344,6 +345,66 @@ Public Class PresupuestoTests
                 Assert.Equal({"MessageBoxForm: Partida Cerrada. ¿ Desea REABRIR la partida para asignar consumos ?", "MessageBoxForm: Abierta",
                               "MessageBoxForm: Partida Abierta. ¿ Desea CERRAR la partida para asignar consumos ?"}, d.Vistos.ToArray())
             End Using
+        End Using
+    End Sub
+
+    ' Estadísticas de Presupuestos lists a budget dated within its range with its number, its work and how many
+    ' areas (2), items (2 codes on its lines) and resources (2, on 3 analysis lines) it holds; from the day after
+    ' its date, not.
+    <Fact>
+    Public Sub Estadistica_CuentaAreasPartidasYRecursosEnSusFechas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id, nro As String
+            Using p = NuevoPresupuesto("Ppto est 61")
+                id = p.TxtIdPpto.Text
+                nro = p.TxtNroPpto.Text
+                AreaNueva(d, p, "E1", "Area E1", "1")
+                AreaNueva(d, p, "E2", "Area E2", "1")
+                p.DGVAreas.CurrentCell = Filas(p.DGVAreas).First().Cells("CodigoArea")
+                LineasDelArea(d, p, Sub(l)
+                                        For Each partida In {"PE61A", "PE61B"}
+                                            l.TxtPartida3.Text = partida
+                                            l.TxtDescripcion.Text = "Partida " & partida
+                                            l.TxtCantidad3.Text = "1"
+                                            l.TxtPUnitario3.Text = "10"
+                                            l.ButtonGrabar.PerformClick()
+                                        Next
+                                    End Sub)
+            End Using
+            Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre) VALUES (6121, @c, @e, " & id & ", 'PE61A', 'R6121', 'Arena'), (6122, @c, @e, " & id & ", 'PE61A', 'R6122', 'Grava'), (6123, @c, @e, " & id & ", 'PE61B', 'R6121', 'Arena')")
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = " & id & " WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Using f As New FormBPresupuestoEstadistica
+                    f.Show()
+                    f.TxtDescripcion.Text = "Ppto est 61"
+                    f.ButtonBuscar.PerformClick()
+                    Assert.Equal({nro & " " & VELTEVIK_Obra & " 2 2 2"}, Filas(f.DGVBuscar).Select(Function(r) String.Join(" ", {"NroPto", "Obra", "CantAreas", "CantPartidas", "CantRecursos"}.Select(Function(c) CStr(r.Cells(c).Value)))).ToArray())
+                    f.DTPDesde.Value = VELTEVIK_Fecha.AddDays(1)
+                    f.ButtonBuscar.PerformClick()
+                    Assert.Empty(Filas(f.DGVBuscar))
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+        End Using
+    End Sub
+
+    ' Ppto Pedido-Comprado-Recibido (FormGRecursosPpto) lists the analysis of the work's budget, not another's.
+    <Fact>
+    Public Sub RecursosPpto_SonLosDelPresupuestoDeLaObra()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad, PUnitario, ValorTotal) VALUES (6131, @c, @e, 6131, 'P6131', 'R6131', 'Arena 6131', 'm3', 2, 100, 200), (6132, @c, @e, 6132, 'P6132', 'R6132', 'Grava 6132', 'm3', 1, 50, 50)")
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 6131 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Using f As New FormGRecursosPpto
+                    f.Show()
+                    Assert.Equal({"R6131"}, Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("idrec").Value)).ToArray())
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
         End Using
     End Sub
 
