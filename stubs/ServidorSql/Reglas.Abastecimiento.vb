@@ -39,6 +39,10 @@
 '                     purchase document lines kept in stock there (a credit note giving back): their amount over
 '                     their quantity in base units, or the last one's where the company's TipoPrecioBodega is
 '                     Ultima Compra; no row where none came in
+'   dashclases <Header> <Detail>
+'                     AADash_GestiondeCostosTodasLasObras_Crea (Dash Gestión Compras): the header saved as `graba`
+'                     saves it, and its Detail rows, in place of those it held: a row per work and class of level 3
+'                     of the resources the company's order lines bought (obra, clase1..Clase3 and their names)
 '   partidacompleta <Lines>
 '                     TORVEREX_bodsalidacabeza_GrabarDetalle (Salida en Partida Completa): the exit @IdBCabeza's
 '                     lines, in place of those it held: the resources of the budget line @iddet's item that its
@@ -88,6 +92,9 @@ Partial Public Class Interprete
             Case "partidacompleta"
                 LineasPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args)
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+            Case "dashclases"
+                Dim cabezaDash = GrabaRegla(nombre, cabeza.Take(2).ToArray(), Almacen.ObtenTabla(BaseDatos, cabeza(1)), args, resp)
+                ClasesCompradas(cabezaDash, Almacen.ObtenTabla(BaseDatos, cabeza(2)), args)
             Case Else
                 Return False
         End Select
@@ -177,6 +184,9 @@ Partial Public Class Interprete
                 If Campo(f, n) Is Nothing AndAlso rec IsNot Nothing Then f(n) = Campo(rec, n)
             Next
             If Not Elegida(f, dado) Then Continue For
+            ' As a document of its order (FormGClasesDoc's Ver documento opens the order by IdCabeza).
+            f("IdDetalle") = Campo(l, "IdODetalle") : f("IdCabeza") = Campo(l, "IdOCabeza") : f("TipoDoc") = "O.Compra"
+            f("NroDoc") = Campo(oc, "NroOCObra") : f("FechaDoc") = Campo(oc, "FEmision")
             Dim hecho = Facturado(l, Nothing)
             f("CantSaldo") = ANumero(Campo(l, "Cantidad")) - hecho.Cantidad / FactorDe(Campo(l, "Factor"))
             f("ValSaldo") = ANumero(Campo(l, "SubTot")) - hecho.Valor
@@ -184,6 +194,33 @@ Partial Public Class Interprete
         Next
         Return Resultado(nombre, lineas, filas, Nothing)
     End Function
+
+    ' The dashboard's rows (Dash Gestión Compras), in place of those it held: one per work and class of level 3 of
+    ' the resources the company's order lines bought (the line's class, else its resource's), with the work, the
+    ' class cut to levels 1, 2 and 3 and their names.
+    Private Sub ClasesCompradas(ByVal dash As Dictionary(Of String, Object), ByVal detalle As Tabla, ByVal args As List(Of Argumento))
+        Dim id As Object = Campo(dash, "IdAvance")
+        detalle.AgregaColumna("IdAvance", "bigint")
+        detalle.Filas.RemoveAll(Function(f) Valores.Iguales(Campo(f, "IdAvance"), id, "bigint"))
+        Dim cliente As Object = Arg(args, "Cliente")?.Valor, empresa As Object = Arg(args, "Empresa")?.Valor
+        For Each l In Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas
+            Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(l, "IdOCabeza"))
+            If oc Is Nothing OrElse Not Valores.Iguales(Campo(oc, "Cliente"), cliente, "nvarchar") OrElse Not Valores.Iguales(Campo(oc, "Empresa"), empresa, "nvarchar") Then Continue For
+            Dim rec = RecursoDe(cliente, empresa, Campo(l, "IdRec"))
+            Dim niveles = ClasesArriba(cliente, empresa, If(Campo(l, "Clase"), If(rec Is Nothing, Nothing, Campo(rec, "Clase"))), 3)
+            If niveles.Count = 0 OrElse detalle.Filas.Any(Function(f) Valores.Iguales(Campo(f, "IdAvance"), id, "bigint") AndAlso
+                Valores.Iguales(Campo(f, "obra"), Campo(oc, "Obra"), "nvarchar") AndAlso Valores.Iguales(Campo(f, "Clase3"), niveles(2)(0), "nvarchar")) Then Continue For
+            Dim fila = detalle.NuevaFila()
+            fila("IdAvance") = Valores.Convierte(id, "bigint")
+            fila("obra") = Campo(oc, "Obra")
+            For k As Integer = 1 To 3
+                detalle.AgregaColumna("NombreClase" & k, "nvarchar")
+                fila("clase" & k) = niveles(k - 1)(0)
+                fila("NombreClase" & k) = niveles(k - 1)(1)
+            Next
+            detalle.Filas.Add(fila)
+        Next
+    End Sub
 
     ' TORVEREX_compdocdetalle_Verificar (ventadocdetalle_Verificar: a sales note's line): the order
     ' line's balances after the document line given.

@@ -81,4 +81,23 @@ Partial Public Class Interprete
         resp.Conjuntos.Add(c)
     End Sub
 
+    ' A resource class's code cut to each of the company's first levels (the rest zero-filled, as `niveles`
+    ' gives them) and that class's name (mrecclases): {code, name} a level; none where the class is empty.
+    Private Function ClasesArriba(ByVal cliente As Object, ByVal empresa As Object, ByVal clase As Object, ByVal niveles As Integer) As List(Of String())
+        Dim r As New List(Of String())
+        Dim cod As String = Convert.ToString(clase, CultureInfo.InvariantCulture).Trim()
+        If cod = "" Then Return r
+        Dim op = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.FirstOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), empresa, "nvarchar"))
+        Dim clases As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecclases")
+        Dim hasta As Integer = 0
+        For k As Integer = 1 To niveles
+            hasta = Math.Min(cod.Length, hasta + If(op Is Nothing, 0, CInt(ANumero(Campo(op, "RecCantNivel" & k)))))
+            Dim arriba As String = cod.Substring(0, hasta).PadRight(cod.Length, "0"c)
+            Dim fila = clases.Filas.LastOrDefault(Function(f) Valores.Iguales(Campo(f, "Clase"), arriba, "nvarchar") AndAlso
+                Valores.Iguales(Campo(f, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(f, "Empresa"), empresa, "nvarchar"))
+            r.Add(New String() {arriba, If(fila Is Nothing, Nothing, Convert.ToString(Campo(fila, "Nombre")))})
+        Next
+        Return r
+    End Function
+
 End Class

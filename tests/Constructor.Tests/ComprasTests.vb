@@ -7,7 +7,8 @@ Imports Constructor
 ' invoice's lines are picked from the supplier's order (FormBComprasOCRecursos) with their names and
 ' what is left to invoice, and are checked against that balance; an order line added by the order's
 ' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs. An order in
-' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier.
+' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier. Dash
+' Gestión Compras shows the classes the orders bought and, by class, their orders.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -102,21 +103,52 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' The orders of a class that Gestion de Compras opens (FormGClasesDoc, as its Button1 fills it) show an order
-    ' line's SubTot of 3.751,25 as the money the procedure's schema line types it.
+    ' Dash Gestión Compras saved: its levels are the works and the classes, 1 to 3 with their names, of the resources
+    ' their order lines bought (E3871's 6101871); its button on that class of level 3 lists the work's order lines of
+    ' the class (FormGClasesDoc), an order line's SubTot of 3.751,25 as the money the procedure's schema line types
+    ' it, each as an order (O.Compra and its number), and Ver documento opens the order.
     <Fact>
     Public Sub GestionCompras_ClaseMuestraElSubtotalDeLaOrden()
         Iniciar()
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot, Clase) VALUES (3871, 3871, 'E3871', 2.5, 1500.5, 3751.25, '0101871')")
+        Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES (@c, @e, '6100000', 'Obra gruesa 61'), (@c, @e, '6101000', 'Hormigones 61'), (@c, @e, '6101871', 'Cementos 61')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase) VALUES (@c, @e, 3871, 'E3871', 'Cemento 3871', 'SACO', '6101871')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, FEmision) VALUES (@c, @e, @o, 3871, 3871, '2026-03-02')")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot) VALUES (3871, 3871, 'E3871', 2.5, 1500.5, 3751.25)")
+        ' The rows under a row of the dashboard's grid (its DataSet's relations), as the grid expands it.
+        Dim hijos = Function(r As Infragistics.Win.UltraWinGrid.UltraGridRow) CType(r.GetType().GetMethod("ChildRowCollections", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r, Nothing), IEnumerable).
+            Cast(Of IEnumerable)().SelectMany(Function(c) c.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)()).ToList()
         Using d As New Dialogos
-            Using f As New FormGClasesDoc
-                f.KeyBuscar = "0101871"
-                f.Obra = VELTEVIK_Obra
-                f.wtipo = "OC-EP"
+            Dim vistos As New List(Of String), subtot As New List(Of Double)
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormGClasesDoc)
+                          If g Is Nothing Then Return
+                          Dim r = Filas(g.DGVBuscar).Single()
+                          vistos.Add(r.Cells("TipoDoc").Value & " " & r.Cells("NroDoc").Value)
+                          subtot.Add(CDbl(r.Cells("SubTot").Value))
+                          g.DGVBuscar.CurrentCell = r.Cells("TipoDoc")
+                          r.Selected = True
+                          Using d2 As New Dialogos
+                              d2.AlVer = Sub(x) If TypeOf x Is FormECompraOC Then vistos.Add(CType(x, FormECompraOC).TxtNroOCObra.Text)
+                              g.ButtonDoc.PerformClick()
+                          End Using
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEComprasGestionTodas With {.xtipo = "Compras"}
                 f.Show()
-                Assert.Equal({3751.25}, Filas(f.DGVBuscar).Select(Function(r) CDbl(r.Cells("SubTot").Value)).ToArray())
+                f.TxtDesc.Text = "Dash 61"
+                f.ButtonGrabar.PerformClick()
+                Dim obra = f.Grilla1.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) r.Cells("obra").Value & "" = VELTEVIK_Obra)
+                Dim c1 = hijos(obra).Single(Function(r) r.Cells("clase1").Value & "" = "6100000")
+                Dim c2 = hijos(c1).Single()
+                Dim c3 = hijos(c2).Single()
+                Assert.Equal("Obra gruesa 61 6101000 Hormigones 61 6101871 Cementos 61", String.Join(" ", c1.Cells("NombreClase1").Value, c2.Cells("clase2").Value, c2.Cells("NombreClase2").Value, c3.Cells("Clase3").Value, c3.Cells("NombreClase3").Value))
+                c3.Cells("NombreClase3").Activate()
+                f.Button1.PerformClick()
             End Using
-            Assert.Empty(d.Vistos)
+            Assert.Equal({"O.Compra 3871", "3871"}, vistos.ToArray())
+            Assert.Equal({3751.25}, subtot.ToArray())
+            Assert.Equal("MessageBoxForm: Grabado Exitosamente.", d.Vistos.First())
         End Using
     End Sub
 
