@@ -16,6 +16,9 @@
 '                     order's price less the line's (in the order's currency and in pesos)
 '   rehace BodMovtosKardex; <rule>
 '                     the Kardex rebuilt from the store movements, then the rule (none: no rows)
+'   rehace ComprasGestionDet; <rule>
+'                     the lines of the purchase plan @IdAvance from its work's budget of @TipoPto and the work's
+'                     orders (RehacePlan), then the rule
 '   rehace Ventaocdetalle; <rule>
 '                     each sales-note line's CantCompra and TotalCompra (what the sales documents, and the
 '                     electronic ones of class Segun N.Venta, hold of it) and Saldo (its amount less that;
@@ -247,15 +250,82 @@ Partial Public Class Interprete
 
     ' rehace <Table>; <rule>: rebuilds the table, answers nothing more when no rule follows, and
     ' gives back the rule that follows.
-    Private Function Rehace(ByVal texto As String, ByVal resp As Respuesta) As String
+    Private Function Rehace(ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As String
         Dim punto As Integer = texto.IndexOf(";"c)
         Dim tabla As String = If(punto < 0, texto.Substring(7), texto.Substring(7, punto - 7)).Trim()
         If String.Equals(tabla, "BodMovtosKardex", StringComparison.OrdinalIgnoreCase) Then RehaceKardex()
         If String.Equals(tabla, "Ventaocdetalle", StringComparison.OrdinalIgnoreCase) Then RehaceFacturado(tabla)
+        If String.Equals(tabla, "ComprasGestionDet", StringComparison.OrdinalIgnoreCase) Then RehacePlan(Almacen.ObtenTabla(BaseDatos, tabla), args)
         Dim resto As String = If(punto < 0, "", texto.Substring(punto + 1).Trim())
         If resto = "" Then resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
         Return resto
     End Function
+
+    ' A purchase plan's lines (Gestión de Compras: @IdAvance, of its work's budget of @TipoPto, Original the work's
+    ' IdPpto, else its IdPptoTrabajo): one per resource of the budget's analysis, with PptoCant, what the budget's
+    ' lines take of it (each item line's quantity by its area's and by the item's analysis quantity), PptoValor that
+    ' by the analysis price and PptoPrecio their quotient; CompradoCant and CompradoValor, what the work's order
+    ' lines bought of it (quantity by factor, SubTot), and CompradoPrecio; its name, unit, kind and classes (levels
+    ' 1 to 3 and the name of its class). The quantity and price to buy that _GrabaPorCompar saved stay (0 on a new
+    ' line), PorComprarValor is their product, Proyectado CompradoValor plus it and Diferencia PptoValor less that,
+    ' as Grabar_PorComprar works them out; a resource no longer in the budget leaves the plan.
+    Private Sub RehacePlan(ByVal t As Tabla, ByVal args As List(Of Argumento))
+        Dim id As Argumento = Arg(args, "IdAvance"), tipo As String = Convert.ToString(Arg(args, "TipoPto")?.Valor).Trim()
+        Dim plan = If(id Is Nothing, Nothing, CabezaDe("obraavance", "IdAvance", id.Valor))
+        If plan Is Nothing Then Return
+        Dim cliente As Object = Campo(plan, "Cliente"), empresa As Object = Campo(plan, "Empresa"), obra As Object = Campo(plan, "Obra")
+        Dim deLaObra = Function(f As Dictionary(Of String, Object)) Valores.Iguales(Campo(f, "Cliente"), cliente, "nvarchar") AndAlso
+                           Valores.Iguales(Campo(f, "Empresa"), empresa, "nvarchar") AndAlso Valores.Iguales(Campo(f, "Obra"), obra, "nvarchar")
+        Dim o = Almacen.ObtenTabla(BaseDatos, "mobras").Filas.LastOrDefault(deLaObra)
+        Dim ppto As Object = If(o Is Nothing, Nothing, Campo(o, If(String.Equals(tipo, "Original", StringComparison.OrdinalIgnoreCase), "IdPpto", "IdPptoTrabajo")))
+        Dim delPpto = Function(f As Dictionary(Of String, Object)) ppto IsNot Nothing AndAlso Not EsCero(ppto) AndAlso Valores.Iguales(Campo(f, "IdPpto"), ppto, "bigint")
+        Dim areas = Almacen.ObtenTabla(BaseDatos, "obrapresuparea").Filas.Where(delPpto).ToList()
+        Dim lineas = Almacen.ObtenTabla(BaseDatos, "obrapresupdet").Filas.Where(delPpto).ToList()
+        Dim recursos As New Dictionary(Of String, (Fila As Dictionary(Of String, Object), Cant As Decimal, Valor As Decimal))(StringComparer.OrdinalIgnoreCase)
+        For Each a In Almacen.ObtenTabla(BaseDatos, "obrapresupanalisis").Filas.Where(delPpto)
+            Dim veces As Decimal = lineas.Where(Function(l) Valores.Iguales(Campo(l, "partida"), Campo(a, "Partida"), "nvarchar")).
+                Sum(Function(l) ANumero(Campo(l, "cantidad")) * FactorDe(areas.Where(Function(x) Valores.Iguales(Campo(x, "CodigoArea"), Campo(l, "codigoarea"), "nvarchar")).Select(Function(x) Campo(x, "Cantidad")).LastOrDefault()))
+            Dim idRec As String = Convert.ToString(Campo(a, "IdRec")).Trim(), cant As Decimal = ANumero(Campo(a, "Cantidad")) * veces
+            Dim ya As (Fila As Dictionary(Of String, Object), Cant As Decimal, Valor As Decimal) = Nothing
+            If Not recursos.TryGetValue(idRec, ya) Then ya = (a, 0D, 0D)
+            recursos(idRec) = (ya.Fila, ya.Cant + cant, ya.Valor + cant * ANumero(Campo(a, "PUnitario")))
+        Next
+        Dim compradas = Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas.Where(Function(l)
+                                                                                       Dim oc = CabezaDe("compoccabeza", "IdOCabeza", Campo(l, "IdOCabeza"))
+                                                                                       Return oc IsNot Nothing AndAlso deLaObra(oc)
+                                                                                   End Function).ToList()
+        Dim delPlan = Function(f As Dictionary(Of String, Object)) Valores.Iguales(Campo(f, "IdAvance"), id.Valor, "bigint") AndAlso Valores.Iguales(Campo(f, "TipoPto"), tipo, "nvarchar")
+        t.AgregaColumna("TipoPto", "nvarchar")
+        t.Filas.RemoveAll(Function(f) delPlan(f) AndAlso Not recursos.ContainsKey(Convert.ToString(Campo(f, "IdRec")).Trim()))
+        For Each r In recursos
+            Dim f = t.Filas.FirstOrDefault(Function(x) delPlan(x) AndAlso Valores.Iguales(Campo(x, "IdRec"), r.Key, "nvarchar"))
+            If f Is Nothing Then
+                f = t.NuevaFila()
+                f("IdAvanceDet") = Valores.Convierte(t.SiguienteNumero("IdAvanceDet"), t.TipoDe("IdAvanceDet"))
+                f("IdAvance") = Valores.Convierte(id.Valor, t.TipoDe("IdAvance"))
+                f("TipoPto") = tipo
+                f("IdRec") = r.Key
+                t.Filas.Add(f)
+            End If
+            Dim rec = RecursoDe(cliente, empresa, r.Key)
+            Dim dato = Function(n As String) If(If(rec Is Nothing, Nothing, Campo(rec, n)), Campo(r.Value.Fila, n))
+            Dim suyas = compradas.Where(Function(l) Valores.Iguales(Campo(l, "IdRec"), r.Key, "nvarchar")).ToList()
+            Dim cant As Decimal = suyas.Sum(Function(l) ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor"))), valor As Decimal = suyas.Sum(Function(l) ANumero(Campo(l, "SubTot")))
+            Dim clases = ClasesArriba(cliente, empresa, dato("Clase"), 3)
+            Dim porComprar As Decimal = ANumero(Campo(f, "PorComprarCant")) * ANumero(Campo(f, "PorComprarPrecio"))
+            Dim columnas As New Dictionary(Of String, Object) From {
+                {"Nombre", dato("Nombre")}, {"Unidad", dato("Unidad")}, {"TipoCosto", dato("TipoCosto")}, {"ConStock", dato("ConStock")},
+                {"PptoCant", r.Value.Cant}, {"PptoPrecio", If(r.Value.Cant = 0D, 0D, r.Value.Valor / r.Value.Cant)}, {"PptoValor", r.Value.Valor},
+                {"CompradoCant", cant}, {"CompradoPrecio", If(cant = 0D, 0D, valor / cant)}, {"CompradoValor", valor},
+                {"PorComprarCant", ANumero(Campo(f, "PorComprarCant"))}, {"PorComprarPrecio", ANumero(Campo(f, "PorComprarPrecio"))}, {"PorComprarValor", porComprar},
+                {"Proyectado", valor + porComprar}, {"Diferencia", r.Value.Valor - valor - porComprar},
+                {"Clase1", If(clases.Count = 3, clases(0)(0), Nothing)}, {"Clase2", If(clases.Count = 3, clases(1)(0), Nothing)}, {"Clase3", If(clases.Count = 3, clases(2)(0), Nothing)},
+                {"NombreClase", If(If(clases.Count = 3, clases(2)(1), Nothing), dato("NombreClase"))}}
+            For Each v In columnas
+                f(v.Key) = Valores.Convierte(v.Value, t.TipoDe(v.Key))
+            Next
+        Next
+    End Sub
 
     ' Each order line's CantCompra and TotalCompra, what the documents hold of it, and what is left:
     ' CantSaldo, and Saldo (ValSaldo) of its amount.

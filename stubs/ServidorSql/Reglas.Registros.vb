@@ -49,9 +49,12 @@ Partial Public Class Interprete
     ' whose code is of the deepest level listed, each with its code cut to each listed level (the
     ' rest zero-filled: the class above it) as Name, and that class's name as NameCol. The lengths of
     ' the levels are the company's RecCantNivel1..5 (opciones), as FormERecursosClase builds its codes.
+    ' An argument named Bajo (Arg>Bajo) keeps the classes under that class alone (its code cut to the
+    ' level above: the class lists of Gestión de Compras and the resources' search, by the class picked above).
     Private Sub Niveles(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal niveles As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim codigo As String = cabeza(2)
+        Dim bajo As String = Convert.ToString(Arg(args, "Bajo")?.Valor, CultureInfo.InvariantCulture).Trim()
         Dim cliente As Object = Arg(args, "Cliente")?.Valor, empresa As Object = Arg(args, "Empresa")?.Valor
         Dim op = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.FirstOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), empresa, "nvarchar"))
         Dim largos = Enumerable.Range(1, 5).Select(Function(k) If(op Is Nothing, 0, CInt(ANumero(Campo(op, "RecCantNivel" & k))))).ToArray()
@@ -70,6 +73,7 @@ Partial Public Class Interprete
             Dim cod As String = Convert.ToString(Campo(f, codigo), CultureInfo.InvariantCulture).Trim()
             If total = 0 OrElse cod.Length <> total OrElse cod.Substring(hasta(ultimo - 1), largos(ultimo - 1)).Trim("0"c) = "" Then Continue For
             If cod.Substring(hasta(ultimo)).Trim("0"c) <> "" Then Continue For
+            If bajo <> "" AndAlso Not bajo.StartsWith(cod.Substring(0, hasta(ultimo - 1))) Then Continue For
             Dim fila As New List(Of Object)
             For Each x In pedidos
                 Dim arriba As String = cod.Substring(0, hasta(x.Nivel)).PadRight(total, "0"c)

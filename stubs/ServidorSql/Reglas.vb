@@ -84,7 +84,7 @@ Partial Public Class Interprete
         If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
         ' rehace <Table>; <rule>: the table is rebuilt first (Reglas.Abastecimiento.vb), then the rule (a por
         ' too).
-        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, resp)
+        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, args, resp)
         ' por <Arg>: value = rule; value = rule; ...   the rule the argument's value picks (* = rule:
         ' any other value; none: the plain answer).
         If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then

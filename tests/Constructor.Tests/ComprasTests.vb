@@ -8,7 +8,8 @@ Imports Constructor
 ' what is left to invoice, and are checked against that balance; an order line added by the order's
 ' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs. An order in
 ' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier. Dash
-' Gestión Compras shows the classes the orders bought and, by class, their orders.
+' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
+' budget's resources with what the orders bought and keeps what is typed to buy.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -413,6 +414,61 @@ Public Class ComprasTests
                 t.ButtonBuscar.PerformClick()
                 Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CStr(r.Cells("IdCabeza").Value) = id)
             End Using
+        End Using
+    End Sub
+
+    ' Gestión de Compras: a plan of OBRA1's work budget lists the budget's resources, each with what the budget takes
+    ' of it (area 2 x line 5 x analysis 12 = 120 of E6151 at 6.000; 60 of E6152 at 8.000), what the work's orders
+    ' bought (100 x 6.000, 50 x 8.000) and its class, of the classes picked; 20 of E6151 at 6.000 typed to buy are kept
+    ' reopened, projecting 720.000, no difference. The original budget, which the work has not, lists none.
+    <Fact>
+    Public Sub GestionCompras_PlanConLosRecursosDelPresupuesto()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES (@c, @e, '6200000', 'Obra gruesa 62'), (@c, @e, '6201000', 'Aridos 62'), (@c, @e, '6201001', 'Arenas 62'), (@c, @e, '6201002', 'Piedras 62')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase) VALUES (@c, @e, 6151, 'E6151', 'Arena 6151', 'M3', '6201001'), (@c, @e, 6152, 'E6152', 'Grava 6152', 'M3', '6201001')")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 6151, 6151, 'A6151', 'Losas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6151, 6151, 'A6151', 'P', 'P6151', 'Radier', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (6151, @c, @e, 6151, 'P6151', 'E6151', 'Arena 6151', 12, 6000), (6152, @c, @e, 6151, 'P6151', 'E6152', 'Grava 6152', 6, 8000)")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra) VALUES (@c, @e, @o, 6151, 6151)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Factor, Cantidad, Precio, SubTot) VALUES (6151, 6151, 'E6151', 1, 100, 6000, 600000), (6152, 6151, 'E6152', 1, 50, 8000, 400000)")
+        Dim lineas = Function(f As FormEComprasgestion) Filas(f.DGVRecursos).Select(Function(r) String.Join(" ", {"IdRec", "PptoCant", "PptoPrecio", "PptoValor", "CompradoCant", "CompradoValor", "PorComprarCant", "Proyectado", "Diferencia", "Clase3"}.
+                                                             Select(Function(c) If(TypeOf r.Cells(c).Value Is String, CStr(r.Cells(c).Value), CDbl(r.Cells(c).Value).ToString(Globalization.CultureInfo.InvariantCulture))))).ToArray()
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 6151 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra : VELTEVIK_LlaveActual3 = "Compras"
+                Using f As New FormEComprasgestion
+                    f.Show()
+                    f.TxtDescripcion.Text = "Plan 61"
+                    f.ButtonGrabar.PerformClick()
+                    VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                End Using
+                VELTEVIK_AccionActual = "Editar"
+                For Each vez In {1, 2}
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        Assert.Equal({"E6151 120 6000 720000 100 600000 " & If(vez = 1, "0 600000 120000", "20 720000 0") & " 6201001", "E6152 60 8000 480000 50 400000 0 400000 80000 6201001"}, lineas(f))
+                        ' The class lists: level 1, then 2 and 3 under the class picked; a class of level 3 without them lists none.
+                        f.ButtonEditar.PerformClick()
+                        f.ListBClaseN1.SelectedValue = "6200000"
+                        f.ListBClaseN2.SelectedValue = "6201000"
+                        For Each clase In {"6201002", "6201001"}
+                            f.ListBClaseN3.SelectedValue = clase
+                            f.ButtonActulizar.PerformClick()
+                            Assert.Equal(If(clase = "6201001", 2, 0), Filas(f.DGVRecursos).Count)
+                        Next
+                        Dim fila = Filas(f.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6151")
+                        f.DGVRecursos.CurrentCell = fila.Cells("PorComprarCant")
+                        fila.Cells("PorComprarPrecio").Value = 6000
+                        fila.Cells("PorComprarCant").Value = 20
+                        f.ComboTipoPto.SelectedIndex = 1
+                        Assert.Empty(Filas(f.DGVRecursos))
+                    End Using
+                Next
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
