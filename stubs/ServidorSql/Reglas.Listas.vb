@@ -7,8 +7,8 @@
 '       empty one leaves that end open);
 '       after the colon, the value a column never set counts as (year(Col), month(Col): those of the
 '       row's date Col; count(Other.Col), also for a column of the procedure's alone: how many different
-'       values of Col the rows of Other sharing the row's key, the table's `clave`, hold). With <Lines> <Key>: one row per
-'       line of each selected row (the lines whose Key is the row's), the line's columns with the
+'       values of Col the rows of Other sharing the row's key, the table's `clave`, hold). With <Lines>
+'       <Key>: one row per line of each selected row (the lines whose Key is the row's), the line's columns with the
 '       row's: an argument that names a column of the lines selects the lines, the others the rows,
 '       and the values and ranges apply to the joined row.
 Imports System.Globalization

@@ -42,7 +42,7 @@
 '   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (@Arg: the
 '                                       argument's; Col?=value: where the row holds none)
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
-'   partidacompleta
+'   partidacompleta, dashclases
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
