@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar).
+' assignment (Actualizar); an advance reopens in its currency.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -153,6 +153,30 @@ Public Class EstadosPagoTests
                 avance(f, "70")
                 Assert.Equal({30000.0, 30000.0, 35700.0}, totales(f))
             End Using
+        End Using
+    End Sub
+
+    ' Adelantos: an advance saved in Peso reopens in Peso (epadelantos.Moneda keeps the currency's name the screen sends).
+    <Fact>
+    Public Sub Adelanto_ReabreConSuMoneda()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, Neto, EstadoAprobado) VALUES (@c, @e, @o, 4691, 4691, 1, '77000000-9', 'Proveedor Demo', 'Peso', 100000, 'Aprobado')")
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual2 = 4691 : VELTEVIK_LlaveActual3 = "Peso"
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormEEPAdelantoEdit
+                f.Show()
+                f.TxtDescripcion.Text = "Adelanto G69"
+                f.TxtNeto.Text = "10000"
+                f.ButtonGrabar.PerformClick()
+                VELTEVIK_LlaveActual = f.TxtIdEPAdelanto.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            Using f As New FormEEPAdelantoEdit
+                f.Show()
+                Assert.Equal({"Adelanto G69", "Peso"}, {f.TxtDescripcion.Text, f.TxtMoneda.Text})
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
