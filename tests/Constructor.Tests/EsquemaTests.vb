@@ -53,7 +53,7 @@ Public Class EsquemaTests
     End Sub
 
     ' Remun. MX > Tabla ISR: a bracket saved as TopeMIN/TopeMax/CuotaFija is read back as
-    ' Limite_inferior/Limite_superior/Cuota_fija.
+    ' Limite_inferior/Limite_superior/Cuota_fija; Tabla ISR Subsidio's, saved as TopeMIN/TopeMax, as Desde/Hasta.
     <Fact>
     Public Sub TramoIsrMX_SeLeeConLosNombresDeLaPantalla()
         Iniciar()
@@ -71,6 +71,20 @@ Public Class EsquemaTests
             Using f As New FormERemImpUnicoMX
                 f.Show()
                 Assert.Equal({100D, 200D, 5D}, {CDec(f.TxtTopeMin.Text), CDec(f.TxtTopeMax.Text), CDec(f.TxtRebaja.Text)})
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using f As New FormERemImpSubsidioMX
+                f.Show()
+                f.Txtano.Text = "2026" : f.ComboMes.Text = "3" : f.TxtTramo.Text = "2"
+                f.TxtTopeMin.Text = "0,01" : f.TxtTopeMax.Text = "1768,96" : f.TxtRebaja.Text = "407,02"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "2"
+            Using f As New FormERemImpSubsidioMX
+                f.Show()
+                Assert.Equal({0.01D, 1768.96D, 407.02D}, {CDec(f.TxtTopeMin.Text), CDec(f.TxtTopeMax.Text), CDec(f.TxtRebaja.Text)})
             End Using
             Assert.Empty(d.Vistos)
         End Using
