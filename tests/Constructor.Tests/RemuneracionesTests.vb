@@ -5,8 +5,8 @@ Imports Constructor
 ' Cálculo (DSB, DBO, DLQ = DSB + DBO * 2 and the loans' DPR), a grid of DSB, DBO and DPR (Vista Ingreso
 ' Variables), two persons with a branch and their employee files in result centre CRD, and the month's
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
-' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month and a
-' preficha listed.
+' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
+' preficha listed and a file's finiquito reopened.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -427,6 +427,28 @@ Public Class RemuneracionesTests
             End Using
             Assert.Equal(fecha, vista)
         End Using
+    End Sub
+
+    ' Fichas > a file's finiquito: the ficha's Grabar saves it (RemContratoCabeza, FiniquitoDesdeSistema); reopened, the
+    ' ficha shows its contract and Causal, and saving again keeps the one finiquito.
+    <Fact>
+    Public Sub Finiquito_ReabreConSuCausalYNoSeRepite()
+        Preparar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '1' AND Ano = " & ano & " AND Mes = " & mes)
+            For vez As Integer = 1 To 2
+                Using f As New FormERemFicha
+                    f.Show()
+                    If vez = 2 Then Assert.Equal("Renuncia G63", f.TxtCausal.Text)
+                    f.ButtonEditar.PerformClick()
+                    f.TxtCausal.Text = "Renuncia G63"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+        End Using
+        Assert.Equal(1, CInt(Ejecuta("SELECT count(*) FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '1' AND tipoContrato = 'FiniquitoDesdeSistema'")))
     End Sub
 
 End Class
