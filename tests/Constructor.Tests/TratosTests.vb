@@ -1,17 +1,21 @@
 Imports Constructor
 
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
-' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines'.
+' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
+' worker lines show the worker's name and ficha.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
-    ' side's quantity and total and their difference, and Enviar refuses it.
+    ' side's quantity and total and their difference, and Enviar refuses it; its worker grid shows the
+    ' worker's name and his ficha number in the work.
     <Fact>
     Public Sub Trato_SumaUbicacionesYTraterosYNoEnviaSiDifieren()
         Iniciar()
         Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, NroTratoObra, Estado, EstadoAprobado, Modo, Factor, Precio, TotalLlss) VALUES (4601, @c, @e, @o, 4601, 'Ingresado', 'No Enviado', 'SP', 1, 1500, 0)")
         Ejecuta("INSERT INTO tratodetalle (IdTDetalle, idtcabeza, Ubicacion, Cantidad, Precio, Total, Factor) VALUES (4602, 4601, 'U4602', 10, 1500, 15000, 1)")
-        Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4603, 4601, 1, '77000000-9', 20, 1400, 28000, 1)")
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Vigente, Empleado) VALUES (@c, @e, 94601, '46.010.100-1', 'Tratero G46', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mperempleados (cliente, empresa, IdEmpleado, IdPer, Obra, NroFichaObra, TipoContrato, Activo) VALUES (@c, @e, 94601, 94601, @o, 46, 'Tratos', 'Si')")
+        Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4603, 4601, 94601, '46.010.100-1', 20, 1400, 28000, 1)")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual = 4601
@@ -19,6 +23,7 @@ Public Class TratosTests
                 t.Show()
                 Assert.Equal({10D, 20D, -10D, 15000D, 28000D}, {t.TxtSumaCantDet, t.TxtSumaCantDetPer, t.TxtSaldoCant, t.TxtTotalUbic, t.TxtTotalPer}.Select(Function(x) CDec(x.Text)).ToArray())
                 Assert.Equal("ERROR. Totales no son iguales.", t.LblAvisoSaldo.Text)
+                Assert.Equal({"Tratero G46", "46"}, {CStr(t.DGVTrateros.Rows(0).Cells("Nombre").Value), CStr(t.DGVTrateros.Rows(0).Cells("NroFichaObra").Value)})
                 t.ButtonEnviar.PerformClick()
             End Using
             Assert.Equal("MessageBoxForm: Cantidad de ubicaciones y de trateros no son iguales. No se puede enviar.", d.Vistos.Last())
