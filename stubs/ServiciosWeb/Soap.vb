@@ -630,11 +630,16 @@ Module Soap
         Resultado(ctx, p, "0", "Acuse enviado", r.Estado("recepcion"))
     End Sub
 
-    ''' <summary>generaRespuestaAprobComercial(rutRecibe, DTEs, idreg, usuario): records the commercial approval.</summary>
+    ''' <summary>
+    ''' generaRespuestaAprobComercial(rutRecibe, DTEs, idreg, usuario): records the commercial approval; the state in
+    ''' DTEs (its seventh field: 0 accepted, 1 accepted with repairs, 2 rejected) is the reception's.
+    ''' </summary>
     Private Sub AprobComercial(ByVal ctx As HttpListenerContext, ByVal p As Peticion)
         Dim r As Recepciones.Recepcion = Recepciones.PorId(p.Carpeta(""), p.Param("idreg"))
         If NoExiste(ctx, p, r, "01", p.Param("idreg")) Then Return
         Registrar(p, p.Param("DTEs"))
+        Dim campos As String() = p.Param("DTEs").Split(","c)
+        If campos.Length > 6 AndAlso campos(6).Trim() <> "" Then r.Estado("estadocliente") = If(campos(6).Trim() = "2", "Rechazado", "Aceptado")
         r.Estado("aprobcomercial") = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & p.Param("usuario")
         Recepciones.Guardar(p.Carpeta(""), r)
         Resultado(ctx, p, "00", "Respuesta registrada", r.Id.ToString())

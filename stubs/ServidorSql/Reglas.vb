@@ -1,11 +1,12 @@
 ﻿' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
 ' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
 ' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
-'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...]
+'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [: Col = A si Col=value sino B, ...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       (Col!=value: other values; value @Arg: the argument's; value
-'                                       with %: a LIKE pattern, in lista too)
+'                                       with %: a LIKE pattern, in lista too); after the colon, columns
+'                                       answered on each row found
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
 '                                       Arg: its name, or its position for a value the caller passes
 '                                       without one)
@@ -39,7 +40,8 @@
 '                                       the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
-'   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (@Arg: the
+'   graba <Table> [Col=value...] [: Col = value, ...]
+'                                       saves to <Table> as a save verb does, and those values (@Arg: the
 '                                       argument's; Col?=value: where the row holds none)
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta
@@ -62,7 +64,8 @@
 '   paridad <Days> <Months>             a currency's rate on a date: Reglas.Monedas.vb
 '   lineasep <Header> <Assignment> <Lines> <Locations>
 '                                       a payment state's lines from its contract: Reglas.EstadosPago.vb
-' In any rule's head, Arg>Col makes the argument stand for Col, and -Arg makes it select nothing.
+' In any rule's head, Arg>Col makes the argument stand for Col, -Arg makes it select nothing, and
+' Arg~Table.Col turns a value given as Table's Col into that row's Arg (a document type's SII code).
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
 ' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden, balancecr,
@@ -105,6 +108,10 @@ Partial Public Class Interprete
         Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1))
         ' Arg>Col: the argument stands for that column here; -Arg: the argument selects nothing.
         For Each w In cabeza.Skip(2)
+            If w.Contains("~"c) Then
+                Traduce(w, args)
+                Continue For
+            End If
             Dim a As Argumento = Arg(args, w.TrimStart("-"c).Split(">"c)(0))
             If a Is Nothing Then Continue For
             If w.StartsWith("-") Then a.Nombre = Nothing
@@ -116,6 +123,7 @@ Partial Public Class Interprete
             Case "busca"
                 Renombra(t, args)
                 Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
+                If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
@@ -256,7 +264,7 @@ Partial Public Class Interprete
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = filas.Count})
             Case "graba"
-                GrabaRegla(nombre, cabeza, t, args, resp)
+                GrabaRegla(nombre, cabeza, t, args, resp, cambios)
             Case "duplica"
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
                 ' NewArg argument gives (Key), with the next Number; none when that code is empty.
@@ -429,10 +437,10 @@ Partial Public Class Interprete
 
     ' graba <Table> [Col=value...]: saves as a save verb does; the head's Col=value words are values the save
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
-    ' row holds none). The row saved.
-    Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Dictionary(Of String, Object)
+    ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
+    Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
         Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?"))
+        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
@@ -446,6 +454,30 @@ Partial Public Class Interprete
         resp.Conjuntos.Add(hecho)
         SalidasDeGrabacion(t, args, fila, clave)
         Return fila
+    End Function
+
+    ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the
+    ' arguments' Cliente and Empresa); a value no row holds stays (a document type by its SII code, mtipodoccont.CodSII).
+    Private Sub Traduce(ByVal w As String, ByVal args As List(Of Argumento))
+        Dim p() As String = w.Split("~"c), destino() As String = p(1).Split("."c)
+        Dim a As Argumento = Arg(args, p(0))
+        If a Is Nothing OrElse Valores.Vacio(p(0), a.Valor) Then Return
+        Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, destino(0))
+        Dim fila = t.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, destino(1)), a.Valor, t.TipoDe(destino(1))) AndAlso
+                                              {"Cliente", "Empresa"}.All(Function(n) Arg(args, n) Is Nothing OrElse Valores.Iguales(Campo(f, n), Arg(args, n).Valor, t.TipoDe(n))))
+        If fila IsNot Nothing Then a.Valor = Campo(fila, p(0))
+    End Sub
+
+    ' busca's answer after the colon: Col = value, or Col = A si Col2=value sino B (A where the row found has
+    ' Col2=value), on a copy of each row found (compdoccabeza_BuscarNroDoc's Resultado: Obra where the number is
+    ' taken in the work asked about, else Empresa).
+    Private Function Responde(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal cambios As List(Of String()), ByVal args As List(Of Argumento)) As Dictionary(Of String, Object)
+        Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+        For Each x In cambios
+            Dim m = Text.RegularExpressions.Regex.Match(x(1), "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
+            copia(x(0)) = If(Not m.Success, ValorDe(x(1), args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
+        Next
+        Return copia
     End Function
 
     Private Function ValorDe(ByVal lado As String, ByVal args As List(Of Argumento)) As Object

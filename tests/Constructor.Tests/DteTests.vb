@@ -6,7 +6,8 @@ Imports Constructor
 ' reaches the document service stand-in (which test.sh starts and which keeps what it generates
 ' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
 ' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
-' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows.
+' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows. A supplier's guide received
+' there is accepted into the work once, as the company's guide type.
 Public Class DteTests
 
     ' A sales document of the seeded client saved in FormDTEVentaDocE (the type chosen from the list, which
@@ -225,6 +226,55 @@ Public Class DteTests
             Assert.Equal({"MessageBoxForm: Datos Actualizados Correctamente", "MessageBoxForm: El rango de folios 301 - 400 ya esta en uso."}, d.Vistos.ToArray())
         End Using
         Assert.Equal("301", ClaseFacturador.obtenerfolio(52))
+    End Sub
+
+    ' Recepción de Guías: a supplier's guide 52 (30.000 + 5.700) the document service received, twice (re-sent), beside
+    ' an invoice 33: the screen lists the guides alone and offers their type; ACD to OBRA1 takes the first to the work as
+    ' EMP1's guide type of the supplier, Pendiente and dated as issued (Ver Guías lists it), and leaves it Aceptado; ACD
+    ' of the copy finds it already entered, offering no credit note.
+    <Fact>
+    Public Sub GuiaRecibida_SeAceptaUnaVezALaObra()
+        Iniciar()
+        Dim folio As String = CStr(9052000 + (DateTime.Now.Ticks \ 10000000) Mod 1000000)
+        Dim fecha As String = VELTEVIK_Fecha.ToString("yyyy-MM-dd")
+        Dim dte = Function(tipo As String) "<DTE><Documento><Encabezado><IdDoc><TipoDTE>" & tipo & "</TipoDTE><Folio>" & folio & "</Folio><FchEmis>" & fecha &
+            "</FchEmis></IdDoc><Emisor><RUTEmisor>77000000-9</RUTEmisor><RznSoc>Proveedor Demo</RznSoc><GiroEmis>Aridos</GiroEmis></Emisor><Receptor><RUTRecep>76000000-0</RUTRecep></Receptor>" &
+            "<Totales><MntNeto>30000</MntNeto><IVA>5700</IVA><MntTotal>35700</MntTotal></Totales></Encabezado></Documento></DTE>"
+        Dim entrada As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1", "recepciones", "entrada")
+        IO.Directory.CreateDirectory(entrada)
+        For Each x In {({"a", dte("52") & dte("33")}), ({"b", dte("52")})}
+            IO.File.WriteAllText(IO.Path.Combine(entrada, "G" & folio & x(0) & ".xml"), "<EnvioDTE xmlns=""http://www.sii.cl/SiiDte""><SetDTE ID=""S" & folio & x(0) & """>" & x(1) & "</SetDTE></EnvioDTE>")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = 2
+            Using f As New FormBDTEContDoc
+                f.Show()
+                Dim guias = Function() Filas(f.DGVBuscar).Where(Function(r) CStr(r.Cells("NroDoc").Value) = folio).ToList()
+                Dim acepta = Sub()
+                                 f.DGVBuscar.CurrentCell = guias()(0).Cells("NroDoc")
+                                 f.Btnaceptar.PerformClick()
+                                 f.RadioButton1.Checked = True
+                                 f.ComboObra.Text = VELTEVIK_Obra
+                                 f.btngrabardoc.PerformClick()
+                             End Sub
+                Assert.Equal({"", "Guia de Despacho Electronica"}, CType(f.ComboTipoDoc.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Nombre"))).ToArray())
+                Assert.Equal({"52", "52"}, guias().Select(Function(r) CStr(r.Cells("TipoDte").Value)).ToArray())
+                acepta()
+                Assert.Equal("MessageBoxForm: Documento Aceptado Correctamente", d.Vistos.Last())
+                Assert.Single(guias())
+                acepta()
+                Assert.Equal("MessageBoxForm: Documento ya se encuentra ingresado", d.Vistos.Last())
+                Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("notas de credito"))
+                Dim vista As String() = Nothing
+                d.AlVer = Sub(w)
+                              Dim b = TryCast(w, FormBCompraDoc)
+                              If b Is Nothing Then Return
+                              vista = Filas(b.DGVBuscar1).Where(Function(r) CStr(r.Cells("NroDoc").Value) = folio).Select(Function(r) String.Join(" ", {"Tipodoc", "EstadoDoc", "Obra", "FEmision", "FechaVence"}.Select(Function(c) If(TypeOf r.Cells(c).Value Is Date, CDate(r.Cells(c).Value).ToString("yyyy-MM-dd"), CStr(r.Cells(c).Value))))).ToArray()
+                          End Sub
+                f.btnverguias.PerformClick()
+                Assert.Equal({"GDp.Compra Pendiente " & VELTEVIK_Obra & " " & fecha & " " & fecha}, vista)
+            End Using
+        End Using
     End Sub
 
 End Class
