@@ -275,6 +275,9 @@ Public Class DteTests
                 Assert.Equal({"GDp.Compra Pendiente " & VELTEVIK_Obra & " " & fecha & " " & fecha}, vista)
             End Using
         End Using
+        For Each x In {"a", "b"}
+            IO.File.Delete(IO.Path.Combine(entrada, "G" & folio & x & ".xml"))
+        Next
     End Sub
 
 End Class
