@@ -2,7 +2,8 @@ Imports Constructor
 Imports System.Reflection
 
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
-' in Tesoreria shows as paid; the product classes follow the seeded level lengths.
+' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
+' Reserva (issue 59).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -222,6 +223,38 @@ Public Class VentaInmobiliariaTests
                 Assert.Contains(f.TreeView1.Nodes.Cast(Of TreeNode)(), Function(n) n.Text.StartsWith("7700000/Casas G"))
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Admin. Clientes: a sale of a unit, saved with its Pie and Reserva, reopens with them; Editar > Grabar saves it
+    ' again and its Reserva button opens the reservation.
+    <Fact>
+    Public Sub Venta_ReabreConPieYReserva()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormVIAdminE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.txtMontoPie.Text = "100"
+                f.txtMontoReserva.Text = "20"
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdAdmin.Text
+            End Using
+            Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', " & id & ", 5901, 'U1', 'Unidad 1', 1000, 1000)")
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVIAdminE
+                f.Show()
+                Assert.Equal("100 20", CDbl(f.txtMontoPie.Text) & " " & CDbl(f.txtMontoReserva.Text))
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                f.ButtonReserva.PerformClick()
+            End Using
+            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVIReservaE"))
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
