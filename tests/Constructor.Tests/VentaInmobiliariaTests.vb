@@ -3,7 +3,7 @@ Imports System.Reflection
 
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
-' Reserva (issue 59).
+' Reserva, and an agenda's activity with its prospect's name (issue 59).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -256,6 +256,31 @@ Public Class VentaInmobiliariaTests
             Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVIReservaE"))
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
+    End Sub
+
+    ' Agenda Unificada: an activity of a prospect of the project, saved in Seguimiento, shows the prospect's name.
+    <Fact>
+    Public Sub Agenda_MuestraElNombreDelProspecto()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        VELTEVIK_Proyecto = "PA59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 0
+            Using f As New FormVISeguimientoE
+                f.Show()
+                f.TxtNombre.Text = "Prospecto A59"
+                f.TxtActividad.Text = "Llamar"
+                f.ButtonGrabarAct.PerformClick()
+            End Using
+            Using a As New FormVIAgendaUnificadaB
+                a.Show()
+                Assert.Equal({"Prospecto A59 Llamar"}, Filas(a.DGVBuscar).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("Actividad").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        VELTEVIK_Proyecto = proyecto
     End Sub
 
 End Class
