@@ -3,7 +3,7 @@ Imports System.Reflection
 
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
-' Reserva, and an agenda's activity with its prospect's name (issue 59).
+' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -99,7 +99,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay.
+    ' installment list, and picking it again leaves nothing to pay; Recálculo lists it with its payment.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -137,6 +137,17 @@ Public Class VentaInmobiliariaTests
                 Assert.Equal("100 0", CDbl(cuota.Cells("valorpagado").Value) & " " & CDbl(cuota.Cells("Saldo").Value))
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
+            End Using
+            ' Recálculo of the financing (as its Recalculo button opens it): the installment, and its payment with the
+            ' installment's financing and value, which Recalcular works the balance out against.
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = financiamiento
+            Using r As New FormVIRecalculo
+                r.Show()
+                Assert.Single(Filas(r.DGVParametros))
+                r.ButtonRecalcular.PerformClick()
+                Dim pago = Filas(r.DGVPagos).Single()
+                Assert.Equal(financiamiento & " 100", pago.Cells("IdFinan").Value & " " & CDbl(pago.Cells("ValorCuota").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
@@ -279,6 +290,24 @@ Public Class VentaInmobiliariaTests
                 Assert.Equal({"Prospecto A59 Llamar"}, Filas(a.DGVBuscar).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("Actividad").Value))
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Facturación > Dirección y Roles shows the session's project, not the first one saved.
+    <Fact>
+    Public Sub DireccionRoles_MuestraElProyectoActual()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5903, 'PD59', 'Proyecto D59')")
+        VELTEVIK_Proyecto = "PD59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using f As New FormVIFacturacionDireccionRoles
+                f.Show()
+                Assert.Equal("PD59 Proyecto D59", f.TxtCodProyecto.Text & " " & f.TxtNombreProyecto.Text)
+            End Using
         End Using
         VELTEVIK_Proyecto = proyecto
     End Sub
