@@ -283,7 +283,7 @@ Partial Public Class FormVIAdminE
         ' Nothing leaves the parameter unsupplied.
         Cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         Cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
-        Cmd.Parameters.AddWithValue("@CodProy", CStr(Val(TxtCodProy.Text)))
+        Cmd.Parameters.AddWithValue("@CodProy", TxtCodProy.Text)
 
         Cmd.Connection = Conn
         Rs = Cmd.ExecuteReader

@@ -68,10 +68,10 @@ Public Class FormVIFacturacionM
         Dim Ds As New DataSet
 
         conmd = New SqlCommand
-        ' Val turns a non-numeric project id into 0.
-        conmd.CommandText = String.Format("exec TORVEREX_VIproyecto_Buscar @cliente,@empresa,'" & Val(TxtIdProyecto.Text) & "'")
+        conmd.CommandText = String.Format("exec TORVEREX_VIproyecto_Buscar @cliente,@empresa,@codproy")
         conmd.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
         conmd.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
+        conmd.Parameters.AddWithValue("@codproy", TxtIdProyecto.Text)
         conmd.Connection = Conn
         Reader = conmd.ExecuteReader
         If Reader.Read Then

@@ -208,7 +208,13 @@ Partial Public Class Interprete
         End If
         Dim fila As Dictionary(Of String, Object) = Nothing
         If clave Is Nothing OrElse Not f.TryGetValue(clave, fila) OrElse fila Is Nothing Then Return r.Defecto
-        Return If(Campo(fila, r.Columna), r.Defecto)
+        ' A column the table lacks that its `alias <Table>: Name=Col` line names stands for that column (a sale's
+        ' lines, VIAdminDet, are the units VIProductoDet keeps by IdClave).
+        Dim tabla As Tabla = tablas.First(Function(x) String.Equals(x.Key, clave, StringComparison.OrdinalIgnoreCase)).Value
+        Dim nombres As Dictionary(Of String, String) = Nothing
+        Dim col As String = r.Columna
+        If Not tabla.TieneColumna(col) AndAlso Almacen.AliasColumna.TryGetValue(tabla.Nombre, nombres) AndAlso nombres.ContainsKey(col) Then col = nombres(col)
+        Return If(Campo(fila, col), r.Defecto)
     End Function
 
     ' A value, or CONVERT(type, value [, style]) of one (the program's dates are day-first text, as style 103).

@@ -9,7 +9,11 @@
 '       row's date Col). With <Lines> <Key>: one row per
 '       line of each selected row (the lines whose Key is the row's), the line's columns with the
 '       row's: an argument that names a column of the lines selects the lines, the others the rows,
-'       and the values and ranges apply to the joined row.
+'       and the values and ranges apply to the joined row. The Key may be several columns, and a column
+'       of the row matched to another of the lines (IdAdmin=IdClave: a sale's units; Cliente,Empresa: each
+'       of the company's rows); the table's `une` lines are taken again on the joined row (a third
+'       table's row named by columns of both), and after the colon Col = <Table>.Col gives a column of the
+'       row or of the line under another name where the joined row holds none (both have a Nombre).
 Imports System.Text.RegularExpressions
 
 Partial Public Class Interprete
@@ -53,17 +57,26 @@ Partial Public Class Interprete
                 junta.AgregaColumna(col, If(lineas.TieneColumna(col), lineas.TipoDe(col), t.TipoDe(col)))
             Next
             Dim propias = Elige(nombre, lineas, deLineas, cambios)
+            Dim pares = clave.Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
+            Dim otras = cambios.Select(Function(x) New With {.Col = x(0), .Ref = Regex.Match(x(1), "^([A-Za-z_]\w*)\.(\w+)$")}).Where(Function(x) x.Ref.Success).ToList()
+            For Each x In otras
+                Dim de As Tabla = If(String.Equals(x.Ref.Groups(1).Value, lineas.Nombre, StringComparison.OrdinalIgnoreCase), lineas, t)
+                junta.AgregaColumna(x.Col, de.TipoDe(x.Ref.Groups(2).Value))
+            Next
             Dim juntas As New List(Of Dictionary(Of String, Object))
             For Each f In filas
-                For Each l In propias.Where(Function(x) Valores.Iguales(Campo(x, clave), Campo(f, clave), lineas.TipoDe(clave)))
+                For Each l In propias.Where(Function(x) pares.All(Function(p) Valores.Iguales(Campo(x, p(1)), Campo(f, p(0)), lineas.TipoDe(p(1)))))
                     Dim j = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                     For Each c In l.Where(Function(x) x.Value IsNot Nothing)
                         j(c.Key) = c.Value
                     Next
+                    For Each x In otras.Where(Function(y) Campo(j, y.Col) Is Nothing)
+                        j(x.Col) = Campo(If(String.Equals(x.Ref.Groups(1).Value, lineas.Nombre, StringComparison.OrdinalIgnoreCase), l, f), x.Ref.Groups(2).Value)
+                    Next
                     juntas.Add(j)
                 Next
             Next
-            filas = juntas
+            filas = Une(junta, juntas)
         End If
         Dim vista As Tabla = junta
         Return filas.Where(Function(f) Cumple(vista, f, fijas, args) AndAlso EnRango(f, rangos)).ToList()
@@ -89,7 +102,7 @@ Partial Public Class Interprete
         Dim vista As New Tabla With {.Nombre = t.Nombre, .Columnas = t.Columnas, .Tipos = t.Tipos}
         For Each f In t.Filas
             Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
-            For Each x In cambios.Where(Function(c) t.TieneColumna(c(0)) AndAlso Campo(f, c(0)) Is Nothing)
+            For Each x In cambios.Where(Function(c) t.TieneColumna(c(0)) AndAlso Campo(f, c(0)) Is Nothing AndAlso Not Regex.IsMatch(c(1), "^[A-Za-z_]\w*\.\w+$"))
                 copia(x(0)) = Valores.Convierte(SinValor(f, x(1)), t.TipoDe(x(0)))
             Next
             vista.Filas.Add(copia)

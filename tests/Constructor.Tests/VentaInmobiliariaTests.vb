@@ -312,4 +312,80 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
+    ' Seguimiento Documentación: each sale of the project with each parameter of Parámetros > Documentación; a note typed
+    ' in the grid is saved and listed again.
+    <Fact>
+    Public Sub SeguimientoDocumental_ListaVentasPorParametro()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5905, 'PS59', 'Proyecto S59')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre) VALUES (@c, @e, 5905, 5905, 'PS59', 1, '77000000-9', 'Proveedor Demo')")
+        VELTEVIK_Proyecto = "PS59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "SeguimientoVI"
+            Using p As New FormVIPArametrosB
+                p.Show()
+                p.TxtNombre.Text = "Escritura S59"
+                p.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Seleccionar"
+            VELTEVIK_LlaveActual = ""
+            VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVISeguimientoDocumentalB
+                b.Show()
+                Dim fila = Filas(b.DGVBuscar).Single()
+                Assert.Equal("5905 Proveedor Demo Escritura S59", fila.Cells("IdAdmin").Value & " " & fila.Cells("NombreCliente").Value & " " & fila.Cells("NombreDocumento").Value)
+                b.DGVBuscar.CurrentCell = fila.Cells("Notas")
+                fila.Cells("Notas").Value = "Firma S59"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {New DataGridViewCellEventArgs(fila.Cells("Notas").ColumnIndex, 0)})
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal("Firma S59", Filas(b.DGVBuscar).Single().Cells("Notas").Value)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its line, the sale shows it
+    ' in its Datos Adicionales, and the mass billing screen invoices it.
+    <Fact>
+    Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5907, 'PF59', 'Proyecto F59')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Rol) VALUES (@c, @e, 'PF59', 5907, 5907, 'F102', 'Depto 102', '59-102')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, FEmision) VALUES (@c, @e, 5907, 5907, 'PF59', 1, '77000000-9', 'Proveedor Demo', '2026-04-15')")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', 5907, 5907, 'F102', 'Depto 102', 3000, 3000)")
+        VELTEVIK_Proyecto = "PF59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual10 = "FacturaDet"
+            Using f As New FormVIFacturacion
+                f.Show()
+                Dim fila = Filas(f.DGVBuscar).Single()
+                Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
+            VELTEVIK_LlaveActual = 5907
+            Using a As New FormVIAdminE
+                a.Show()
+                Assert.Equal({"F102"}, Filas(a.DGVDatosAd).Select(Function(r) CStr(r.Cells("CodProd2").Value)))
+            End Using
+            d.Vistos.Clear()
+            Using m As New FormVIFacturacionM
+                m.xdesde = "porfacturar"
+                m.Show()
+                Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single().Cells("Sel").Value = True
+                m.ButtonSeleccionar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F102'")
+            Assert.Equal({3000D, 3000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)), CDec(Ejecuta("SELECT montoitem FROM FE_DocDetalle WHERE VlrCodigo = 'F102'"))})
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
 End Class
