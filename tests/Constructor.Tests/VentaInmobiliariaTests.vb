@@ -354,7 +354,7 @@ Public Class VentaInmobiliariaTests
         Iniciar()
         Dim proyecto As String = VELTEVIK_Proyecto
         Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5907, 'PF59', 'Proyecto F59')")
-        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Rol) VALUES (@c, @e, 'PF59', 5907, 5907, 'F102', 'Depto 102', '59-102')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Rol, Precio) VALUES (@c, @e, 'PF59', 5907, 5907, 'F102', 'Depto 102', '59-102', 3000)")
         Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, FEmision) VALUES (@c, @e, 5907, 5907, 'PF59', 1, '77000000-9', 'Proveedor Demo', '2026-04-15')")
         Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', 5907, 5907, 'F102', 'Depto 102', 3000, 3000)")
         VELTEVIK_Proyecto = "PF59"
