@@ -49,9 +49,12 @@ Partial Public Class Interprete
     ' whose code is of the deepest level listed, each with its code cut to each listed level (the
     ' rest zero-filled: the class above it) as Name, and that class's name as NameCol. The lengths of
     ' the levels are the company's RecCantNivel1..5 (opciones), as FormERecursosClase builds its codes.
+    ' An argument named Bajo (Arg>Bajo) keeps the classes under that class alone (its code cut to the
+    ' level above: the class lists of Gestión de Compras and the resources' search, by the class picked above).
     Private Sub Niveles(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal niveles As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim codigo As String = cabeza(2)
+        Dim bajo As String = Convert.ToString(Arg(args, "Bajo")?.Valor, CultureInfo.InvariantCulture).Trim()
         Dim cliente As Object = Arg(args, "Cliente")?.Valor, empresa As Object = Arg(args, "Empresa")?.Valor
         Dim op = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.FirstOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), empresa, "nvarchar"))
         Dim largos = Enumerable.Range(1, 5).Select(Function(k) If(op Is Nothing, 0, CInt(ANumero(Campo(op, "RecCantNivel" & k))))).ToArray()
@@ -70,6 +73,7 @@ Partial Public Class Interprete
             Dim cod As String = Convert.ToString(Campo(f, codigo), CultureInfo.InvariantCulture).Trim()
             If total = 0 OrElse cod.Length <> total OrElse cod.Substring(hasta(ultimo - 1), largos(ultimo - 1)).Trim("0"c) = "" Then Continue For
             If cod.Substring(hasta(ultimo)).Trim("0"c) <> "" Then Continue For
+            If bajo <> "" AndAlso Not bajo.StartsWith(cod.Substring(0, hasta(ultimo - 1))) Then Continue For
             Dim fila As New List(Of Object)
             For Each x In pedidos
                 Dim arriba As String = cod.Substring(0, hasta(x.Nivel)).PadRight(total, "0"c)
@@ -80,5 +84,24 @@ Partial Public Class Interprete
         Next
         resp.Conjuntos.Add(c)
     End Sub
+
+    ' A resource class's code cut to each of the company's first levels (the rest zero-filled, as `niveles`
+    ' gives them) and that class's name (mrecclases): {code, name} a level; none where the class is empty.
+    Private Function ClasesArriba(ByVal cliente As Object, ByVal empresa As Object, ByVal clase As Object, ByVal niveles As Integer) As List(Of String())
+        Dim r As New List(Of String())
+        Dim cod As String = Convert.ToString(clase, CultureInfo.InvariantCulture).Trim()
+        If cod = "" Then Return r
+        Dim op = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.FirstOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), empresa, "nvarchar"))
+        Dim clases As Tabla = Almacen.ObtenTabla(BaseDatos, "mrecclases")
+        Dim hasta As Integer = 0
+        For k As Integer = 1 To niveles
+            hasta = Math.Min(cod.Length, hasta + If(op Is Nothing, 0, CInt(ANumero(Campo(op, "RecCantNivel" & k)))))
+            Dim arriba As String = cod.Substring(0, hasta).PadRight(cod.Length, "0"c)
+            Dim fila = clases.Filas.LastOrDefault(Function(f) Valores.Iguales(Campo(f, "Clase"), arriba, "nvarchar") AndAlso
+                Valores.Iguales(Campo(f, "Cliente"), cliente, "nvarchar") AndAlso Valores.Iguales(Campo(f, "Empresa"), empresa, "nvarchar"))
+            r.Add(New String() {arriba, If(fila Is Nothing, Nothing, Convert.ToString(Campo(fila, "Nombre")))})
+        Next
+        Return r
+    End Function
 
 End Class

@@ -42,7 +42,7 @@
 '   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (@Arg: the
 '                                       argument's; Col?=value: where the row holds none)
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
-'   partidacompleta
+'   partidacompleta, dashclases
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
@@ -84,7 +84,7 @@ Partial Public Class Interprete
         If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
         ' rehace <Table>; <rule>: the table is rebuilt first (Reglas.Abastecimiento.vb), then the rule (a por
         ' too).
-        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, resp)
+        If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, args, resp)
         ' por <Arg>: value = rule; value = rule; ...   the rule the argument's value picks (* = rule:
         ' any other value; none: the plain answer).
         If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then

@@ -7,7 +7,9 @@ Imports Constructor
 ' invoice's lines are picked from the supplier's order (FormBComprasOCRecursos) with their names and
 ' what is left to invoice, and are checked against that balance; an order line added by the order's
 ' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs. An order in
-' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier.
+' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier. Dash
+' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
+' budget's resources with what the orders bought and keeps what is typed to buy.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -102,21 +104,52 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' The orders of a class that Gestion de Compras opens (FormGClasesDoc, as its Button1 fills it) show an order
-    ' line's SubTot of 3.751,25 as the money the procedure's schema line types it.
+    ' Dash Gestión Compras saved: its levels are the works and the classes, 1 to 3 with their names, of the resources
+    ' their order lines bought (E3871's 6101871); its button on that class of level 3 lists the work's order lines of
+    ' the class (FormGClasesDoc), an order line's SubTot of 3.751,25 as the money the procedure's schema line types
+    ' it, each as an order (O.Compra and its number), and Ver documento opens the order.
     <Fact>
     Public Sub GestionCompras_ClaseMuestraElSubtotalDeLaOrden()
         Iniciar()
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot, Clase) VALUES (3871, 3871, 'E3871', 2.5, 1500.5, 3751.25, '0101871')")
+        Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES (@c, @e, '6100000', 'Obra gruesa 61'), (@c, @e, '6101000', 'Hormigones 61'), (@c, @e, '6101871', 'Cementos 61')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase) VALUES (@c, @e, 3871, 'E3871', 'Cemento 3871', 'SACO', '6101871')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, FEmision) VALUES (@c, @e, @o, 3871, 3871, '2026-03-02')")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot) VALUES (3871, 3871, 'E3871', 2.5, 1500.5, 3751.25)")
+        ' The rows under a row of the dashboard's grid (its DataSet's relations), as the grid expands it.
+        Dim hijos = Function(r As Infragistics.Win.UltraWinGrid.UltraGridRow) CType(r.GetType().GetMethod("ChildRowCollections", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r, Nothing), IEnumerable).
+            Cast(Of IEnumerable)().SelectMany(Function(c) c.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)()).ToList()
         Using d As New Dialogos
-            Using f As New FormGClasesDoc
-                f.KeyBuscar = "0101871"
-                f.Obra = VELTEVIK_Obra
-                f.wtipo = "OC-EP"
+            Dim vistos As New List(Of String), subtot As New List(Of Double)
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormGClasesDoc)
+                          If g Is Nothing Then Return
+                          Dim r = Filas(g.DGVBuscar).Single()
+                          vistos.Add(r.Cells("TipoDoc").Value & " " & r.Cells("NroDoc").Value)
+                          subtot.Add(CDbl(r.Cells("SubTot").Value))
+                          g.DGVBuscar.CurrentCell = r.Cells("TipoDoc")
+                          r.Selected = True
+                          Using d2 As New Dialogos
+                              d2.AlVer = Sub(x) If TypeOf x Is FormECompraOC Then vistos.Add(CType(x, FormECompraOC).TxtNroOCObra.Text)
+                              g.ButtonDoc.PerformClick()
+                          End Using
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEComprasGestionTodas With {.xtipo = "Compras"}
                 f.Show()
-                Assert.Equal({3751.25}, Filas(f.DGVBuscar).Select(Function(r) CDbl(r.Cells("SubTot").Value)).ToArray())
+                f.TxtDesc.Text = "Dash 61"
+                f.ButtonGrabar.PerformClick()
+                Dim obra = f.Grilla1.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) r.Cells("obra").Value & "" = VELTEVIK_Obra)
+                Dim c1 = hijos(obra).Single(Function(r) r.Cells("clase1").Value & "" = "6100000")
+                Dim c2 = hijos(c1).Single()
+                Dim c3 = hijos(c2).Single()
+                Assert.Equal("Obra gruesa 61 6101000 Hormigones 61 6101871 Cementos 61", String.Join(" ", c1.Cells("NombreClase1").Value, c2.Cells("clase2").Value, c2.Cells("NombreClase2").Value, c3.Cells("Clase3").Value, c3.Cells("NombreClase3").Value))
+                c3.Cells("NombreClase3").Activate()
+                f.Button1.PerformClick()
             End Using
-            Assert.Empty(d.Vistos)
+            Assert.Equal({"O.Compra 3871", "3871"}, vistos.ToArray())
+            Assert.Equal({3751.25}, subtot.ToArray())
+            Assert.Equal("MessageBoxForm: Grabado Exitosamente.", d.Vistos.First())
         End Using
     End Sub
 
@@ -381,6 +414,61 @@ Public Class ComprasTests
                 t.ButtonBuscar.PerformClick()
                 Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CStr(r.Cells("IdCabeza").Value) = id)
             End Using
+        End Using
+    End Sub
+
+    ' Gestión de Compras: a plan of OBRA1's work budget lists the budget's resources, each with what the budget takes
+    ' of it (area 2 x line 5 x analysis 12 = 120 of E6151 at 6.000; 60 of E6152 at 8.000), what the work's orders
+    ' bought (100 x 6.000, 50 x 8.000) and its class, of the classes picked; 20 of E6151 at 6.000 typed to buy are kept
+    ' reopened, projecting 720.000, no difference. The original budget, which the work has not, lists none.
+    <Fact>
+    Public Sub GestionCompras_PlanConLosRecursosDelPresupuesto()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES (@c, @e, '6200000', 'Obra gruesa 62'), (@c, @e, '6201000', 'Aridos 62'), (@c, @e, '6201001', 'Arenas 62'), (@c, @e, '6201002', 'Piedras 62')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase) VALUES (@c, @e, 6151, 'E6151', 'Arena 6151', 'M3', '6201001'), (@c, @e, 6152, 'E6152', 'Grava 6152', 'M3', '6201001')")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 6151, 6151, 'A6151', 'Losas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6151, 6151, 'A6151', 'P', 'P6151', 'Radier', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (6151, @c, @e, 6151, 'P6151', 'E6151', 'Arena 6151', 12, 6000), (6152, @c, @e, 6151, 'P6151', 'E6152', 'Grava 6152', 6, 8000)")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra) VALUES (@c, @e, @o, 6151, 6151)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Factor, Cantidad, Precio, SubTot) VALUES (6151, 6151, 'E6151', 1, 100, 6000, 600000), (6152, 6151, 'E6152', 1, 50, 8000, 400000)")
+        Dim lineas = Function(f As FormEComprasgestion) Filas(f.DGVRecursos).Select(Function(r) String.Join(" ", {"IdRec", "PptoCant", "PptoPrecio", "PptoValor", "CompradoCant", "CompradoValor", "PorComprarCant", "Proyectado", "Diferencia", "Clase3"}.
+                                                             Select(Function(c) If(TypeOf r.Cells(c).Value Is String, CStr(r.Cells(c).Value), CDbl(r.Cells(c).Value).ToString(Globalization.CultureInfo.InvariantCulture))))).ToArray()
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 6151 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra : VELTEVIK_LlaveActual3 = "Compras"
+                Using f As New FormEComprasgestion
+                    f.Show()
+                    f.TxtDescripcion.Text = "Plan 61"
+                    f.ButtonGrabar.PerformClick()
+                    VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                End Using
+                VELTEVIK_AccionActual = "Editar"
+                For Each vez In {1, 2}
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        Assert.Equal({"E6151 120 6000 720000 100 600000 " & If(vez = 1, "0 600000 120000", "20 720000 0") & " 6201001", "E6152 60 8000 480000 50 400000 0 400000 80000 6201001"}, lineas(f))
+                        ' The class lists: level 1, then 2 and 3 under the class picked; a class of level 3 without them lists none.
+                        f.ButtonEditar.PerformClick()
+                        f.ListBClaseN1.SelectedValue = "6200000"
+                        f.ListBClaseN2.SelectedValue = "6201000"
+                        For Each clase In {"6201002", "6201001"}
+                            f.ListBClaseN3.SelectedValue = clase
+                            f.ButtonActulizar.PerformClick()
+                            Assert.Equal(If(clase = "6201001", 2, 0), Filas(f.DGVRecursos).Count)
+                        Next
+                        Dim fila = Filas(f.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6151")
+                        f.DGVRecursos.CurrentCell = fila.Cells("PorComprarCant")
+                        fila.Cells("PorComprarPrecio").Value = 6000
+                        fila.Cells("PorComprarCant").Value = 20
+                        f.ComboTipoPto.SelectedIndex = 1
+                        Assert.Empty(Filas(f.DGVRecursos))
+                    End Using
+                Next
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
