@@ -2,7 +2,8 @@ Imports Constructor
 Imports System.Reflection
 
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
-' in Tesoreria shows as paid; the product classes follow the seeded level lengths.
+' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
+' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -98,7 +99,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay.
+    ' installment list, and picking it again leaves nothing to pay; Recálculo lists it with its payment.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -136,6 +137,17 @@ Public Class VentaInmobiliariaTests
                 Assert.Equal("100 0", CDbl(cuota.Cells("valorpagado").Value) & " " & CDbl(cuota.Cells("Saldo").Value))
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
+            End Using
+            ' Recálculo of the financing (as its Recalculo button opens it): the installment, and its payment with the
+            ' installment's financing and value, which Recalcular works the balance out against.
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = financiamiento
+            Using r As New FormVIRecalculo
+                r.Show()
+                Assert.Single(Filas(r.DGVParametros))
+                r.ButtonRecalcular.PerformClick()
+                Dim pago = Filas(r.DGVPagos).Single()
+                Assert.Equal(financiamiento & " 100", pago.Cells("IdFinan").Value & " " & CDbl(pago.Cells("ValorCuota").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
@@ -223,6 +235,157 @@ Public Class VentaInmobiliariaTests
             End Using
             Assert.Empty(d.Vistos)
         End Using
+    End Sub
+
+    ' Admin. Clientes: a sale of a unit, saved with its Pie and Reserva, reopens with them; Editar > Grabar saves it
+    ' again and its Reserva button opens the reservation.
+    <Fact>
+    Public Sub Venta_ReabreConPieYReserva()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormVIAdminE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.txtMontoPie.Text = "100"
+                f.txtMontoReserva.Text = "20"
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdAdmin.Text
+            End Using
+            Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', " & id & ", 5901, 'U1', 'Unidad 1', 1000, 1000)")
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVIAdminE
+                f.Show()
+                Assert.Equal("100 20", CDbl(f.txtMontoPie.Text) & " " & CDbl(f.txtMontoReserva.Text))
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+                f.ButtonReserva.PerformClick()
+            End Using
+            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVIReservaE"))
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Agenda Unificada: an activity of a prospect of the project, saved in Seguimiento, shows the prospect's name.
+    <Fact>
+    Public Sub Agenda_MuestraElNombreDelProspecto()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        VELTEVIK_Proyecto = "PA59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 0
+            Using f As New FormVISeguimientoE
+                f.Show()
+                f.TxtNombre.Text = "Prospecto A59"
+                f.TxtActividad.Text = "Llamar"
+                f.ButtonGrabarAct.PerformClick()
+            End Using
+            Using a As New FormVIAgendaUnificadaB
+                a.Show()
+                Assert.Equal({"Prospecto A59 Llamar"}, Filas(a.DGVBuscar).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("Actividad").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Facturación > Dirección y Roles shows the session's project, not the first one saved.
+    <Fact>
+    Public Sub DireccionRoles_MuestraElProyectoActual()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5903, 'PD59', 'Proyecto D59')")
+        VELTEVIK_Proyecto = "PD59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using f As New FormVIFacturacionDireccionRoles
+                f.Show()
+                Assert.Equal("PD59 Proyecto D59", f.TxtCodProyecto.Text & " " & f.TxtNombreProyecto.Text)
+            End Using
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Seguimiento Documentación: each sale of the project with each parameter of Parámetros > Documentación; a note typed
+    ' in the grid is saved and listed again.
+    <Fact>
+    Public Sub SeguimientoDocumental_ListaVentasPorParametro()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5905, 'PS59', 'Proyecto S59')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre) VALUES (@c, @e, 5905, 5905, 'PS59', 1, '77000000-9', 'Proveedor Demo')")
+        VELTEVIK_Proyecto = "PS59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "SeguimientoVI"
+            Using p As New FormVIPArametrosB
+                p.Show()
+                p.TxtNombre.Text = "Escritura S59"
+                p.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Seleccionar"
+            VELTEVIK_LlaveActual = ""
+            VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVISeguimientoDocumentalB
+                b.Show()
+                Dim fila = Filas(b.DGVBuscar).Single()
+                Assert.Equal("5905 Proveedor Demo Escritura S59", fila.Cells("IdAdmin").Value & " " & fila.Cells("NombreCliente").Value & " " & fila.Cells("NombreDocumento").Value)
+                b.DGVBuscar.CurrentCell = fila.Cells("Notas")
+                fila.Cells("Notas").Value = "Firma S59"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {New DataGridViewCellEventArgs(fila.Cells("Notas").ColumnIndex, 0)})
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal("Firma S59", Filas(b.DGVBuscar).Single().Cells("Notas").Value)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its line, the sale shows it
+    ' in its Datos Adicionales, and the mass billing screen invoices it.
+    <Fact>
+    Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 5907, 'PF59', 'Proyecto F59')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Rol, Precio) VALUES (@c, @e, 'PF59', 5907, 5907, 'F102', 'Depto 102', '59-102', 3000)")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, FEmision) VALUES (@c, @e, 5907, 5907, 'PF59', 1, '77000000-9', 'Proveedor Demo', '2026-04-15')")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', 5907, 5907, 'F102', 'Depto 102', 3000, 3000)")
+        VELTEVIK_Proyecto = "PF59"
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual10 = "FacturaDet"
+            Using f As New FormVIFacturacion
+                f.Show()
+                Dim fila = Filas(f.DGVBuscar).Single()
+                Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
+            VELTEVIK_LlaveActual = 5907
+            Using a As New FormVIAdminE
+                a.Show()
+                Assert.Equal({"F102"}, Filas(a.DGVDatosAd).Select(Function(r) CStr(r.Cells("CodProd2").Value)))
+            End Using
+            d.Vistos.Clear()
+            Using m As New FormVIFacturacionM
+                m.xdesde = "porfacturar"
+                m.Show()
+                Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single().Cells("Sel").Value = True
+                m.ButtonSeleccionar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F102'")
+            Assert.Equal({3000D, 3000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)), CDec(Ejecuta("SELECT montoitem FROM FE_DocDetalle WHERE VlrCodigo = 'F102'"))})
+        End Using
+        VELTEVIK_Proyecto = proyecto
     End Sub
 
 End Class
