@@ -119,8 +119,8 @@ Module Recepciones
     End Function
 
     ''' <summary>
-    ''' A table of the receptions that pass the filters: an empty filter (or a negative type, or a
-    ''' year/month of 0) lets every reception through.
+    ''' A table of the receptions that pass the filters: an empty filter (or a negative type, a folio
+    ''' of 0, or a year/month of 0) lets every reception through.
     ''' </summary>
     Public Function Tabla(ByVal base As String, ByVal cliente As String, ByVal empresa As String, ByVal estado As String, ByVal tipo As String, ByVal num As String,
                           ByVal rut As String, ByVal razon As String, ByVal subestado As String, ByVal ano As Integer, ByVal mes As Integer) As DataSet
@@ -131,7 +131,7 @@ Module Recepciones
         For Each r As Recepcion In Todas(base)
             If estado <> "" AndAlso estado <> "Todos" AndAlso Not EstadoCliente(r).Equals(estado, StringComparison.OrdinalIgnoreCase) Then Continue For
             If tipo <> "" AndAlso Val(tipo) >= 0 AndAlso r.Doc("TipoDTE") <> tipo.Trim() Then Continue For
-            If num <> "" AndAlso r.Doc("Folio") <> num.Trim() Then Continue For
+            If num <> "" AndAlso Val(num) <> 0 AndAlso r.Doc("Folio") <> num.Trim() Then Continue For
             If rut <> "" AndAlso Not r.Doc("RUTEmisor").Equals(rut.Trim(), StringComparison.OrdinalIgnoreCase) Then Continue For
             If razon <> "" AndAlso r.Doc("RznSoc").IndexOf(razon.Trim(), StringComparison.OrdinalIgnoreCase) < 0 Then Continue For
             If subestado <> "" AndAlso subestado <> "Todos" AndAlso Not Valor(r, "subestado").Equals(subestado, StringComparison.OrdinalIgnoreCase) Then Continue For

@@ -875,7 +875,9 @@ Module Soap
 
     ''' <summary>
     ''' BuscarConciliacionSII(ano, mes, tipo, folio, rut, estado): the received documents the tax
-    ''' office registers, to set against the program's purchases.
+    ''' office registers, to set against the program's purchases. ESTADO is RECIBIDO where the
+    ''' company acknowledged the goods' receipt (its Recibo, or ERM at the tax office), else NO
+    ''' RECIBIDO, the states FormDTEConsiliaSII offers and counts; estado filters by it.
     ''' </summary>
     Private Sub Conciliacion(ByVal ctx As HttpListenerContext, ByVal p As Peticion)
         Dim t As New DataTable("Conciliacion")
@@ -883,9 +885,11 @@ Module Soap
             t.Columns.Add(c)
         Next
         Dim tipo As String = If(Val(p.Param("tipo")) > 0, p.Param("tipo").Trim(), "")
-        Dim encontradas As DataSet = Recepciones.Tabla(p.Carpeta(""), p.Cliente, p.Empresa, p.Param("estado"), tipo, p.Param("folio"), p.Param("rut"), "", "", CInt(Val(p.Param("ano"))), CInt(Val(p.Param("mes"))))
+        Dim encontradas As DataSet = Recepciones.Tabla(p.Carpeta(""), p.Cliente, p.Empresa, "", tipo, p.Param("folio"), p.Param("rut"), "", "", CInt(Val(p.Param("ano"))), CInt(Val(p.Param("mes"))))
         For Each r As DataRow In encontradas.Tables(0).Rows
-            t.Rows.Add(r("cliente"), r("empresa"), r("RutEmisor"), r("RznSoc"), "", r("TipoDTE"), r("TipoDTEglosa"), r("Folio"), r("Fchemis"), r("MntTotal"), r("FECHA_HORA_RECEP_SII"), r("estadocliente"), r("TRACKID"))
+            Dim estado As String = If(r("acuse19983").ToString() <> "" OrElse r("fechaacuseSII").ToString() <> "", "RECIBIDO", "NO RECIBIDO")
+            If p.Param("estado").Trim() <> "" AndAlso Not estado.Equals(p.Param("estado").Trim(), StringComparison.OrdinalIgnoreCase) Then Continue For
+            t.Rows.Add(r("cliente"), r("empresa"), r("RutEmisor"), r("RznSoc"), "", r("TipoDTE"), r("TipoDTEglosa"), r("Folio"), r("Fchemis"), r("MntTotal"), r("FECHA_HORA_RECEP_SII"), estado, r("TRACKID"))
         Next
         Dim ds As New DataSet("NewDataSet")
         ds.Tables.Add(t)

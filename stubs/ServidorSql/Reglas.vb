@@ -40,7 +40,8 @@
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...]        saves to <Table> as a save verb does, and those values (@Arg: the
-'                                       argument's; Col?=value: where the row holds none)
+'                                       argument's; getdate(): the time of the save; Col?=value: where the
+'                                       row holds none)
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
@@ -439,7 +440,7 @@ Partial Public Class Interprete
         Dim clave As String = Nothing
         Dim fila = Graba(t, args, clave)
         For Each k In faltan.Where(Function(x) Campo(fila, x(0).TrimEnd("?"c)) Is Nothing)
-            fila(k(0).TrimEnd("?"c)) = Valores.Convierte(k(1), t.TipoDe(k(0).TrimEnd("?"c)))
+            fila(k(0).TrimEnd("?"c)) = Valores.Convierte(ValorDe(k(1), args), t.TipoDe(k(0).TrimEnd("?"c)))
         Next
         Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
         hecho.Comando = CmdInsert
@@ -449,6 +450,7 @@ Partial Public Class Interprete
     End Function
 
     Private Function ValorDe(ByVal lado As String, ByVal args As List(Of Argumento)) As Object
+        If String.Equals(lado, "getdate()", StringComparison.OrdinalIgnoreCase) Then Return DateTime.Now
         If Not lado.StartsWith("@") Then Return lado
         Dim a As Argumento = Arg(args, NombreDe(lado))
         Return If(a Is Nothing, Nothing, a.Valor)

@@ -6,7 +6,8 @@ Imports Constructor
 ' reaches the document service stand-in (which test.sh starts and which keeps what it generates
 ' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
 ' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
-' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows.
+' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows. A new DTE book opens INGRESADO,
+' and Conciliación SII lists the suppliers' documents the service received, RECIBIDO once acknowledged.
 Public Class DteTests
 
     ' A sales document of the seeded client saved in FormDTEVentaDocE (the type chosen from the list, which
@@ -225,6 +226,65 @@ Public Class DteTests
             Assert.Equal({"MessageBoxForm: Datos Actualizados Correctamente", "MessageBoxForm: El rango de folios 301 - 400 ya esta en uso."}, d.Vistos.ToArray())
         End Using
         Assert.Equal("301", ClaseFacturador.obtenerfolio(52))
+    End Sub
+
+    ' Libros DTE: a book added from Nuevo is listed and opens (Editar) entered today and INGRESADO, whose
+    ' Editar offers Enviar SII.
+    <Fact>
+    Public Sub LibroDTE_NuevoSeAbreIngresado()
+        Iniciar()
+        Dim estado As String = Nothing, ingreso As String = Nothing, enviar As Boolean
+        Using d As New Dialogos
+            Using l As New FormDTELibrosB
+                l.Show()
+                l.ButtonNuevo.PerformClick()
+                l.combonewoperacion.Text = aTipoLibrosDTE(0)
+                l.combotipolibro.Text = "MENSUAL"
+                l.combonewmes.Text = "7"
+                l.ButtonAgregarLbr.PerformClick()
+                l.ComboMes.Text = "7"
+                l.ButtonBuscar.PerformClick()
+                l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single().Cells("IdLBRCabeza")
+                d.AlVer = Sub(f)
+                              Dim e = TryCast(f, FormDTELibrosEdit)
+                              If e Is Nothing Then Return
+                              e.ButtonEditar.PerformClick()
+                              estado = e.txtestado.Text : ingreso = e.txtingreso.Text : enviar = e.ButtonEnviarSII.Enabled
+                          End Sub
+                l.ButtonEditar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"INGRESADO", Today.ToString("dd-MM-yyyy")}, {estado, ingreso})
+        Assert.True(enviar)
+    End Sub
+
+    ' Conciliación SII: the suppliers' documents of the month the service received (two put in its mailbox), with
+    ' no folio asked (0); the one whose goods' receipt was acknowledged (ERM) is RECIBIDO, the other NO RECIBIDO,
+    ' as the totals count them and the Estado filter picks them.
+    <Fact>
+    Public Sub ConciliacionSII_RecibidosYNoRecibidos()
+        Iniciar()
+        Dim entrada As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1", "recepciones", "entrada")
+        IO.Directory.CreateDirectory(entrada)
+        For Each folio In {58061, 58062}
+            IO.File.WriteAllText(IO.Path.Combine(entrada, "F" & folio & ".xml"), "<DTE><Documento><Encabezado><IdDoc><TipoDTE>33</TipoDTE><Folio>" & folio &
+                "</Folio><FchEmis>" & VELTEVIK_Fecha.ToString("yyyy-MM-dd") & "</FchEmis></IdDoc><Emisor><RUTEmisor>77000000-9</RUTEmisor><RznSoc>Proveedor Demo</RznSoc></Emisor>" &
+                "<Totales><MntTotal>1190</MntTotal></Totales></Encabezado></Documento></DTE>")
+        Next
+        ClaseFacturador.DTE_ACEPTACIONRECLAMODTE("77000000-9", "33", "58061", "ERM")
+        Using d As New Dialogos
+            Using f As New FormDTEConsiliaSII
+                f.Show()
+                Dim estados = Function() Filas(f.DGVBuscar).Where(Function(r) CStr(r.Cells("NroDoc").Value).StartsWith("5806")).
+                    Select(Function(r) r.Cells("NroDoc").Value & " " & r.Cells("EstadoDoc").Value).OrderBy(Function(x) x).ToArray()
+                Assert.Equal({"58061 RECIBIDO", "58062 NO RECIBIDO"}, estados())
+                Assert.Equal({"DTE Recibidos : 1", "DTE No Recibidos: 1"}, {f.lbltrecibidos.Text, f.lblnorecibidos.Text})
+                f.ComboEstadoDoc.Text = "NO RECIBIDO"
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({"58062 NO RECIBIDO"}, estados())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
     End Sub
 
 End Class
