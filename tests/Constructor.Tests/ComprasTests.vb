@@ -8,6 +8,7 @@ Imports Constructor
 ' what is left to invoice, and are checked against that balance; an order line added by the order's
 ' Nuevo takes its resource's unit as packing unit, which the invoice line taken from it needs. An order in
 ' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier.
+' Anticipos Proveedores finds an advance by its number and date.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -381,6 +382,46 @@ Public Class ComprasTests
                 t.ButtonBuscar.PerformClick()
                 Assert.DoesNotContain(Filas(t.DGVBuscar), Function(r) CStr(r.Cells("IdCabeza").Value) = id)
             End Using
+        End Using
+    End Sub
+
+    ' Anticipos Proveedores: an advance saved from Nuevo (En digitacion) is listed by its number (@anticipo) and
+    ' its date within Desde..Hasta, and not by another number or other dates.
+    <Fact>
+    Public Sub Anticipo_SeBuscaPorNumeroYFecha()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String, nro As Long
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = "0"
+            Using f As New FormEDocAnticipo
+                f.Show()
+                f.TxtIdResponsable.Text = "1"
+                f.TxtIdPer.Text = "1"
+                f.ComboTipo.Text = aTipoDocAnticipo(0)
+                f.TxtNumero.Text = "58"
+                f.TxtDescripcion.Text = "Anticipo 58"
+                f.TxtMontoAnticipo.Text = "500"
+                f.TxtMontoPendiente.Text = "500"
+                f.TxtMontoPagado.Text = "0"
+                f.ButtonGrabar.PerformClick()
+                id = f.TxtIdAnticipo.Text
+                nro = CLng(f.TxtNroAnticipo.Text)
+            End Using
+            VELTEVIK_LlaveActual = ""
+            Using l As New FormBDocAnticipo
+                l.Show()
+                l.ComboEstado.Text = aEstadoDoc(0)
+                For Each x In {New With {.Nro = nro, .Dia = VELTEVIK_Fecha.Date, .Esta = True}, New With {.Nro = nro + 1, .Dia = VELTEVIK_Fecha.Date, .Esta = False},
+                               New With {.Nro = nro, .Dia = VELTEVIK_Fecha.Date.AddDays(1), .Esta = False}}
+                    l.txtNAnticipo.Text = CStr(x.Nro)
+                    l.DTPDesde.Value = x.Dia
+                    l.DTPHasta.Value = x.Dia.AddDays(1)
+                    l.ButtonBuscar.PerformClick()
+                    Assert.Equal(x.Esta, Filas(l.DGVBuscar).Any(Function(r) CStr(r.Cells("IdAnticipo").Value) = id))
+                Next
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

@@ -3,7 +3,7 @@ Imports Constructor
 ' How saves, output parameters and searches answer the screens (the database stand-in's rules, issue
 ' 24): amounts of any size, a save of a stored record, the numbers and codes a save answers, keys of 0,
 ' free-text searches, mode parameters and the "may delete" check; and (issue 35) the filters searches
-' are given under another name, by position, or over a document's lines.
+' are given under another name, by position, or over a document's lines, and (issue 58) a slip's dates and id.
 Public Class RegistrosTests
 
     Private Shared Function Textos(ByVal g As DataGridView, ByVal col As String) As List(Of String)
@@ -465,7 +465,8 @@ Public Class RegistrosTests
     End Sub
 
     ' Boletas de Garantía: the search's number, RUT and name boxes (@boleta, @rut, @razonsocial) select by
-    ' the slip's own columns, the name by a part of it; a beneficiary's RUT left brings its name.
+    ' the slip's own columns, the name by a part of it; a beneficiary's RUT left brings its name. The list
+    ' takes the slips issued within its dates, and one opened from it (by its id) shows its own fields.
     <Fact>
     Public Sub BoletasDeGarantia_BuscaPorNumeroRutYNombre()
         Iniciar()
@@ -495,6 +496,20 @@ Public Class RegistrosTests
                 Assert.Equal({"BG-301"}, Textos(l.DGVBuscar, "N_Boleta"))
             End Using
             Assert.Equal({"MessageBoxForm: Grabado Exitosamente", "MessageBoxForm: Grabado Exitosamente"}, d.Vistos)
+            Using l As New FormBBoletaGarantia
+                l.Show()
+                l.TxtNBoleta.Text = "BG-302"
+                l.dtpfechaemisiondesde.Value = Today.AddDays(1)
+                l.ButtonBuscar.PerformClick()
+                Assert.Empty(Filas(l.DGVBuscar))
+                l.dtpfechaemisiondesde.Value = Today
+                l.ButtonBuscar.PerformClick()
+                l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single().Cells("N_Boleta")
+                Dim abierta As String = Nothing
+                d.AlVer = Sub(f) If TypeOf f Is FormEBoletaGarantia Then abierta = CType(f, FormEBoletaGarantia).txtNBoleta.Text
+                l.ButtonEditar.PerformClick()
+                Assert.Equal("BG-302", abierta)
+            End Using
         End Using
     End Sub
 
