@@ -23,6 +23,10 @@
 '                                       one of the kinds, numero = the header's Key; a kind @Arg is that
 '                                       argument's value), with its approvers and dates (Usuario1..4,
 '                                       Fecha1..4) and the columns the assignments give
+'   pendientes mestadosaprob <Arg>      what waits for the approval of the user <Arg> names: of what every
+'                                       other pendientes rule lists for the client and company, the
+'                                       documents whose approver slot names the user without a date, as
+'                                       TipoDocApro, Numero (the document's Key), Obra, Usuario1..4, Fecha1..4
 '   enorden <Table> <Col>               the rows the arguments select, as a search, in Col order
 '   balancecr <Lines>                   the balance by result centre (FormGConBalanceCR): one row per account
 '                                       of the balance (Cuenta, Nombre, TipoBalance, as balance gives them),
@@ -63,7 +67,11 @@ Partial Public Class Interprete
             Case "eresultado"
                 resp.Conjuntos.Add(Tabulado(nombre, EstadoResultado(t, args)))
             Case "pendientes"
-                resp.Conjuntos.Add(Resultado(nombre, t, Pendientes(cabeza, cambios, t, args), Nothing))
+                If String.Equals(cabeza(1), "mestadosaprob", StringComparison.OrdinalIgnoreCase) Then
+                    resp.Conjuntos.Add(PorAprobar(nombre, cabeza(2), args))
+                Else
+                    resp.Conjuntos.Add(Resultado(nombre, t, Pendientes(cabeza, cambios, t, args), Nothing))
+                End If
             Case "enorden"
                 Renombra(t, args)
                 resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, "busca").OrderBy(Function(f) ANumero(Campo(f, cabeza(2)))).ToList(), Nothing))
@@ -292,6 +300,33 @@ Partial Public Class Interprete
             filas.Add(fila)
         Next
         Return filas
+    End Function
+
+    ' The documents of every per-kind pendientes rule, for the client and company alone, that wait for the
+    ' user the argument names (a slot of theirs without its date). A rule whose kind an argument gives
+    ' (epAdminCabeza_AprobarRetAde's @TipoAprobacion) has none here.
+    Private Function PorAprobar(ByVal nombre As String, ByVal usuario As String, ByVal args As List(Of Argumento)) As Conjunto
+        Dim quien As String = Texto(args, usuario)
+        Dim vista As New Tabla With {.Nombre = "mestadosaprob"}
+        For Each c In {"TipoDocApro", "Numero", "Obra", "Usuario1", "Fecha1", "Usuario2", "Fecha2", "Usuario3", "Fecha3", "Usuario4", "Fecha4"}
+            vista.AgregaColumna(c, If(c = "Numero", "bigint", "nvarchar"))
+        Next
+        Dim filas As New List(Of Dictionary(Of String, Object))
+        For Each linea In Almacen.ReglasProc.Values.Where(Function(r) r.StartsWith("pendientes ", StringComparison.OrdinalIgnoreCase) AndAlso Not r.Contains("@"))
+            Dim dos As Integer = linea.IndexOf(":"c)
+            Dim cab() As String = linea.Substring(0, dos).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+            If String.Equals(cab(1), "mestadosaprob", StringComparison.OrdinalIgnoreCase) Then Continue For
+            Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso {"Cliente", "Empresa"}.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).
+                Select(Function(a) New Argumento With {.Nombre = a.Nombre, .Valor = a.Valor}).ToList()
+            For Each f In Pendientes(cab, Asignaciones(linea.Substring(dos + 1)), Almacen.ObtenTabla(BaseDatos, cab(1)), propios)
+                Dim doc = f
+                If Not Enumerable.Range(1, 4).Any(Function(k) quien <> "" AndAlso Valores.Iguales(Campo(doc, "Usuario" & k), quien, "nvarchar") AndAlso Valores.Vacio("Fecha" & k, Campo(doc, "Fecha" & k))) Then Continue For
+                Dim fila = vista.Columnas.ToDictionary(Function(c) c, Function(c) Campo(doc, c), StringComparer.OrdinalIgnoreCase)
+                fila("Numero") = Campo(doc, cab(2))
+                If Not filas.Any(Function(x) Valores.Iguales(x("TipoDocApro"), fila("TipoDocApro"), "nvarchar") AndAlso Valores.Iguales(x("Numero"), fila("Numero"), "bigint")) Then filas.Add(fila)
+            Next
+        Next
+        Return Resultado(nombre, vista, filas, Nothing)
     End Function
 
     ' The rows as the procedure's result: its schema columns, in order, from the rows' values.

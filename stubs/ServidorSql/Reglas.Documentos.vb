@@ -1,5 +1,6 @@
 ' Stand-in for SQL Server (the rules of documents against other records): the `fuera` form of a
-' regla line (the universal search's "Documentos en Libro que no están en Obra") and the `folios` and
+' regla line (the universal search's "Documentos en Libro que no están en Obra" and "Documentos que no
+' están en Contabilidad") and the `folios` and
 ' `folio` forms (the electronic documents' folio ranges: Administración de Folios and the next folio).
 Imports System.Globalization
 
@@ -7,7 +8,8 @@ Partial Public Class Interprete
 
     ' fuera <Table> <Col> en <Other>[,<Other>...] [<DateCol> entre <FromArg>,<ToArg>]: the rows the
     ' arguments select whose Col no row of the other tables of the same company holds (a book document
-    ' that no purchase or sales document of the works points to), dated within the two arguments.
+    ' that no purchase or sales document of the works points to; a purchase document no book document
+    ' is), dated within the two arguments; the arguments select as a search's do (a name by containment).
     Private Sub Fuera(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim col As String = cabeza(2)
@@ -22,7 +24,7 @@ Partial Public Class Interprete
             If a2 IsNot Nothing Then hasta = Valores.Convierte(a2.Valor, "datetime") : a2.Nombre = Nothing
         End If
         Dim empresa = Function(f As Dictionary(Of String, Object)) Convert.ToString(Campo(f, "Empresa"), CultureInfo.InvariantCulture).Trim().ToUpperInvariant()
-        Dim filas = Filtra(t, args).Where(Function(f)
+        Dim filas = Filtra(t, args, nombre, "buscar").Where(Function(f)
                                                Dim v As Object = Campo(f, col)
                                                If Not Valores.Vacio(col, v) AndAlso otras.Any(Function(o) o.Filas.Any(Function(x) Valores.Iguales(Campo(x, col), v, t.TipoDe(col)) AndAlso
                                                    (Not x.ContainsKey("Empresa") OrElse Not f.ContainsKey("Empresa") OrElse empresa(x) = empresa(f)))) Then Return False

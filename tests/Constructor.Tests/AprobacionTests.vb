@@ -2,7 +2,8 @@ Imports Constructor
 Imports System.Data.SqlClient
 
 ' A document's approval through the program's own routine (Cambia_Estado_CabezaForm1, which the
-' approval screens call after stamping the approver): the header of the kind it names is Aprobado.
+' approval screens call after stamping the approver): the header of the kind it names is Aprobado; the
+' menu's Vista de Aprobaciones Pendientes lists what waits for the user.
 Public Class AprobacionTests
 
     <Fact>
@@ -96,6 +97,26 @@ Public Class AprobacionTests
             Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Inic.Partida'")
         End Try
         Assert.Contains("Inic.Partida NºP4741 de " & VELTEVIK_NombreCR.Trim() & " OBRA1, empresa", CorreoTests.Decodificado(aviso))
+    End Sub
+
+    ' Vista de Aprobaciones Pendientes (the universal search's APROBACIONES): of the documents sent for approval
+    ' and not Aprobado, those whose approver slot names the signed-in user without a date: an assignment ADMIN
+    ' is the second approver of, not a request only another user approves, nor one ADMIN has signed.
+    <Fact>
+    Public Sub VistaDeAprobaciones_LoQueEsperaAlUsuario()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEpAdmin, EstadoAprobado) VALUES (@c, @e, @o, 9661, 'Por Aprobar')")
+        Ejecuta("INSERT INTO mestadosaprob (Cliente, Empresa, Obra, TipoDoc, numero, Usuario1, Fecha1, Usuario2) VALUES (@c, @e, @o, 'Asignacion EP', 9661, 'OTRO', '01-01-2026', 'ADMIN')")
+        Ejecuta("INSERT INTO compsrcabeza (Cliente, Empresa, Obra, IdSCabeza, EstadoAprobado) VALUES (@c, @e, @o, 9662, 'Por Aprobar')")
+        Ejecuta("INSERT INTO compsrcabeza (Cliente, Empresa, Obra, IdSCabeza, EstadoAprobado) VALUES (@c, @e, @o, 9663, 'Por Aprobar')")
+        Ejecuta("INSERT INTO mestadosaprob (Cliente, Empresa, Obra, TipoDoc, numero, Usuario1) VALUES (@c, @e, @o, 'S.Recursos', 9662, 'OTRO')")
+        Ejecuta("INSERT INTO mestadosaprob (Cliente, Empresa, Obra, TipoDoc, numero, Usuario1, Fecha1) VALUES (@c, @e, @o, 'S.Recursos', 9663, 'ADMIN', '01-01-2026')")
+        Using b As New FormBuscadorUniversal
+            b.ztipo = "APROBACIONES"
+            b.Show()
+            Dim r = Filas(b.DGVBuscar).Where(Function(f) CLng(f.Cells("Numero").Value) > 9660 AndAlso CLng(f.Cells("Numero").Value) < 9670)
+            Assert.Equal({"Asignacion EP 9661"}, r.Select(Function(f) f.Cells("TipoDocApro").Value & " " & f.Cells("Numero").Value).ToArray())
+        End Using
     End Sub
 
 End Class

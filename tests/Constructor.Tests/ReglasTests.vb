@@ -225,7 +225,9 @@ Public Class ReglasTests
 
     ' "Documentos en Libro que no están en Obra" (the universal search's LCDO): the book documents of
     ' the year to date that no purchase or sales document of the works points to. Three book
-    ' documents and the purchase document one of them was centralised from, as they are stored.
+    ' documents and the purchase document one of them was centralised from, as they are stored; and a
+    ' purchase document of no book, which "Documentos que no están en Contabilidad" (DOLC) lists and
+    ' "Todos los documentos" (EDC) with the other one. Texto is part of the name, Desde..Hasta the dates.
     <Fact>
     Public Sub LibroSinObra_LosDelLibroQueNingunDocumentoDeObraTiene()
         Iniciar()
@@ -238,17 +240,28 @@ Public Class ReglasTests
             cmd.Parameters.AddWithValue("@f", VELTEVIK_Fecha.Date.AddDays(l.Dias))
             cmd.ExecuteNonQuery()
         Next
-        Dim doc As New SqlClient.SqlCommand("insert into compdoccabeza (Cliente, Empresa, Obra, IdCabeza, IdLibroCabeza) values (@c, @e, @o, 97301, 97301)", Conn)
-        doc.Parameters.AddWithValue("@c", VELTEVIK_Cliente)
-        doc.Parameters.AddWithValue("@e", VELTEVIK_Empresa)
-        doc.Parameters.AddWithValue("@o", VELTEVIK_Obra)
-        doc.ExecuteNonQuery()
         Cierra_Coneccion()
-        Using b As New FormBuscadorUniversal
-            b.ztipo = "LCDO"
-            b.Show()
-            Assert.Equal({97302L}, Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdLibroCabeza").Value)).Where(Function(x) x > 97300 AndAlso x < 97400).ToArray())
-        End Using
+        For Each c In {97301, 97304}
+            Ejecuta("insert into compdoccabeza (Cliente, Empresa, Obra, IdCabeza, IdLibroCabeza, FechaDoc, Nombre) values (@p0, @p1, @p2, @p3, @p4, @p5, 'Proveedor Obra')",
+                    VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, c, If(c = 97301, 97301, 0), VELTEVIK_Fecha.Date)
+        Next
+        For Each x In {New With {.Tipo = "LCDO", .Col = "IdLibroCabeza", .Ids = {97302L}}, New With {.Tipo = "DOLC", .Col = "IdCabeza", .Ids = {97304L}},
+                       New With {.Tipo = "EDC", .Col = "IdCabeza", .Ids = {97301L, 97304L}}}
+            Using b As New FormBuscadorUniversal
+                b.ztipo = x.Tipo
+                b.Show()
+                Dim ids = Function() Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells(x.Col).Value)).Where(Function(n) n > 97300 AndAlso n < 97400).OrderBy(Function(n) n).ToArray()
+                Assert.Equal(x.Ids, ids())
+                b.TxtTexto.Text = "otro"
+                b.ButtonBuscar.PerformClick()
+                Assert.Empty(ids())
+                b.TxtTexto.Text = If(x.Tipo = "LCDO", "libro", "obra")
+                b.DTPDesde.Value = VELTEVIK_Fecha.Date.AddDays(1)
+                b.DTPHasta.Value = VELTEVIK_Fecha.Date.AddDays(1)
+                b.ButtonBuscar.PerformClick()
+                Assert.Empty(ids())
+            End Using
+        Next
     End Sub
 
     ' Runs a statement whose values are @p0, @p1... in order.
