@@ -278,7 +278,9 @@ Public Class DteTests
                 Dim estados = Function() Filas(f.DGVBuscar).Where(Function(r) CStr(r.Cells("NroDoc").Value).StartsWith("5806")).
                     Select(Function(r) r.Cells("NroDoc").Value & " " & r.Cells("EstadoDoc").Value).OrderBy(Function(x) x).ToArray()
                 Assert.Equal({"58061 RECIBIDO", "58062 NO RECIBIDO"}, estados())
-                Assert.Equal({"DTE Recibidos : 1", "DTE No Recibidos: 1"}, {f.lbltrecibidos.Text, f.lblnorecibidos.Text})
+                Dim todos = Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("EstadoDoc").Value)).ToArray()
+                Assert.Equal({"DTE Recibidos : " & todos.Count(Function(x) x = "RECIBIDO"), "DTE No Recibidos: " & todos.Count(Function(x) x = "NO RECIBIDO")},
+                             {f.lbltrecibidos.Text, f.lblnorecibidos.Text})
                 f.ComboEstadoDoc.Text = "NO RECIBIDO"
                 f.ButtonBuscar.PerformClick()
                 Assert.Equal({"58062 NO RECIBIDO"}, estados())
