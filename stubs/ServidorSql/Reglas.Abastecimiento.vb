@@ -238,17 +238,23 @@ Partial Public Class Interprete
         Next
     End Sub
 
+    ' A line's amount: its column's, else its quantity by its price.
+    Private Function Monto(ByVal l As Dictionary(Of String, Object), ByVal col As String) As Decimal
+        Return If(Campo(l, col) Is Nothing, ANumero(Campo(l, "Cantidad")) * ANumero(Campo(l, "Precio")), ANumero(Campo(l, col)))
+    End Function
+
     ' BodMovtosKardex from the store movements: the lines of bodsalidadetalle by their type (those
     ' of TiposQueEntran enter, the others leave), the full-item and several-location exits, and
     ' the purchase documents' lines kept in stock in a store (a credit note leaves). Each row has
     ' the document (Tipo, Numero, IdDocto, FEmision), the person, the resource and what it moved
-    ' (Entra, Sale); Cantidad is the store's balance of the resource after it.
+    ' (Entra, Sale) and its line's amount (EntraTotal, SaleTotal); Cantidad is the store's balance
+    ' of the resource after it.
     Private Sub RehaceKardex()
         Dim k As Tabla = Almacen.ObtenTabla(BaseDatos, "BodMovtosKardex")
         Dim personas As Tabla = Almacen.ObtenTabla(BaseDatos, "mpersonas")
         Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
         Dim nuevas As New List(Of Dictionary(Of String, Object))
-        Dim agrega = Sub(cab As Dictionary(Of String, Object), l As Dictionary(Of String, Object), tipo As Object, numero As Object, id As Object, fecha As Object, persona As Object, cantidad As Decimal, entra As Boolean)
+        Dim agrega = Sub(cab As Dictionary(Of String, Object), l As Dictionary(Of String, Object), tipo As Object, numero As Object, id As Object, fecha As Object, persona As Object, cantidad As Decimal, monto As Decimal, entra As Boolean)
                          Dim f = k.NuevaFila()
                          For Each n In {"Cliente", "Empresa", "Obra", "Bodega", "IdRec"}
                              f(n) = If(Campo(l, n), Campo(cab, n))
@@ -264,6 +270,8 @@ Partial Public Class Interprete
                          f("NombrePer") = persona
                          f("Entra") = If(entra, cantidad, 0D)
                          f("Sale") = If(entra, 0D, cantidad)
+                         f("EntraTotal") = If(entra, monto, 0D)
+                         f("SaleTotal") = If(entra, 0D, monto)
                          nuevas.Add(f)
                      End Sub
         ' The person a document names (who receives an exit, the supplier of a purchase): its name, else
@@ -280,7 +288,7 @@ Partial Public Class Interprete
                 If cab Is Nothing Then Continue For
                 Dim tipo As Object = If(par(2) <> "", par(2), If(Campo(cab, "TipoBod"), Campo(l, "TipoBod")))
                 Dim entra As Boolean = TiposQueEntran.Any(Function(x) Valores.Iguales(tipo, x, "nvarchar"))
-                agrega(cab, l, tipo, Campo(cab, "NroBodObra"), Campo(cab, "IdBCabeza"), Campo(cab, "FEmision"), nombreDe(cab, "Recibe", "IdRecibe"), ANumero(Campo(l, "Cantidad")), entra)
+                agrega(cab, l, tipo, Campo(cab, "NroBodObra"), Campo(cab, "IdBCabeza"), Campo(cab, "FEmision"), nombreDe(cab, "Recibe", "IdRecibe"), ANumero(Campo(l, "Cantidad")), Monto(l, "Total"), entra)
             Next
         Next
         For Each l In Almacen.ObtenTabla(BaseDatos, "compdocdetalle").Filas
@@ -292,7 +300,7 @@ Partial Public Class Interprete
             Dim sinObra = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
             sinObra.Remove("Obra")
             agrega(doc, sinObra, Campo(doc, "TipoDoc"), Campo(doc, "NroDoc"), Campo(doc, "IdCabeza"), If(Campo(doc, "FechaDoc"), Campo(doc, "FEmision")), nombreDe(doc, "Nombre", "IdPer"),
-                   ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor")), Not sale)
+                   ANumero(Campo(l, "Cantidad")) * FactorDe(Campo(l, "Factor")), Monto(l, "SubTot"), Not sale)
         Next
         ' In date order (undated last), each store's balance of the resource after each movement.
         Dim orden = nuevas.Select(Function(f, i) New With {f, i}).OrderBy(Function(x) If(Valores.Convierte(x.f("FEmision"), "datetime"), DateTime.MaxValue)).ThenBy(Function(x) x.i).Select(Function(x) x.f).ToList()

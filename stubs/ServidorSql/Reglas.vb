@@ -32,8 +32,9 @@
 '                                       <Source> it does not hold yet (Source's first column counts)
 '   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
-'                                       arguments select, with the terms over the group's rows (a
-'                                       plain column: the first row's value)
+'                                       arguments select (a name by containment), with the terms
+'                                       over the group's rows (a plain column: the first row's
+'                                       value; A / B: two names set before it, A over B)
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
 '                                       copies the lines of document FromArg to document Key, with
 '                                       the next LineKey
@@ -116,7 +117,7 @@ Partial Public Class Interprete
             Case "busca"
                 Renombra(t, args)
                 Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
-                resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
+                resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
                 Renombra(t, args)
@@ -218,8 +219,11 @@ Partial Public Class Interprete
                 For Each x In cambios
                     c.Columnas.Add(New Columna With {.Nombre = x(0), .Tipo = If(EsColumna(x(1)), t.TipoDe(x(1)), "decimal")})
                 Next
-                ' With arguments, only the rows they select (none when none selects); without, all.
-                Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, Nothing), t.Filas.ToList())
+                ' With arguments, only the rows they select (none when none selects); without, all. A name
+                ' (free text) selects by containment, as a search's does.
+                Dim libres = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso EsTextoLibre(a.Nombre) AndAlso t.TieneColumna(a.Nombre) AndAlso TypeOf a.Valor Is String).ToList()
+                Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, libres), t.Filas.ToList()).
+                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor))).ToList()
                 For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)
@@ -227,6 +231,14 @@ Partial Public Class Interprete
                         fila.Add(Campo(primera, n))
                     Next
                     For Each x In cambios
+                        ' A / B: two names this row set before, the first over the second (0 when it is 0).
+                        Dim p() As String = x(1).Split("/"c).Select(Function(y) y.Trim()).ToArray()
+                        Dim antes = Function(n As String) cambios.TakeWhile(Function(y) y IsNot x).ToList().FindIndex(Function(y) String.Equals(y(0), n, StringComparison.OrdinalIgnoreCase)) + grupo.Length
+                        If p.Length = 2 AndAlso antes(p(0)) >= grupo.Length AndAlso antes(p(1)) >= grupo.Length Then
+                            Dim divisor As Decimal = ANumero(fila(antes(p(1))))
+                            fila.Add(If(divisor = 0D, 0D, ANumero(fila(antes(p(0)))) / divisor))
+                            Continue For
+                        End If
                         fila.Add(If(EsColumna(x(1)), Campo(primera, x(1)), CObj(Expresion(x(1), primera, g.ToList()))))
                     Next
                     c.Filas.Add(fila.ToArray())

@@ -1,7 +1,8 @@
 Imports Constructor
 
 ' Bodega: returns to the store get their lines from the work's budget resources, each line with its own
-' id; Consumos por Ubicacion lists the lines charged to an area and item (a return counts negative).
+' id, and reopen with their recipient's and resources' names; Consumos por Ubicacion lists the lines
+' charged to an area and item (a return counts negative) with their quantities and amounts as numbers.
 Public Class BodegaConsumosTests
 
     <Fact>
@@ -10,6 +11,7 @@ Public Class BodegaConsumosTests
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
             Call New SqlClient.SqlCommand("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, IdRec, Nombre, Unidad) VALUES (9714, 'DEMO', 'EMP1', 0, 'REC-G14', 'Guantes G', 'PAR')", c).ExecuteNonQuery()
+            Call New SqlClient.SqlCommand("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES ('DEMO', 'EMP1', 9714, 'REC-G14', 'Guantes G', 'PAR')", c).ExecuteNonQuery()
         End Using
         Using d As New Dialogos
             d.AlVer = Sub(f)
@@ -44,6 +46,14 @@ Public Class BodegaConsumosTests
                     Dim linea = Filas(e.DGVRecursos).Single()
                     Assert.Equal("REC-G14", CStr(linea.Cells("IdRec").Value))
                     Assert.NotEqual(0L, CLng(linea.Cells("IdBDetalle").Value))
+                    VELTEVIK_LlaveActual = e.TxtIdBCabeza.Text
+                End Using
+                ' Reopened, it names its recipient and its line's resource.
+                VELTEVIK_AccionActual = "Editar"
+                Using e As New FormEBodSalida
+                    e.Show()
+                    Dim linea = Filas(e.DGVRecursos).Single()
+                    Assert.Equal({"Proveedor Demo", "Guantes G", "PAR"}, {e.TxtRecibe.Text, CStr(linea.Cells("Nombre").Value), CStr(linea.Cells("Unidad").Value)})
                 End Using
             Next
             d.AlVer = Nothing
@@ -53,6 +63,7 @@ Public Class BodegaConsumosTests
                 Dim fila = Filas(g.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "REC-G14")
                 Assert.Equal("AG1", CStr(fila.Cells("CodigoArea").Value))
                 Assert.Equal(-4D, CDec(fila.Cells("Cantidad").Value))
+                Assert.Equal(New Object() {-4D, 0D, 0D}, {fila.Cells("CantGasto").Value, fila.Cells("PUGasto").Value, fila.Cells("TotalGasto").Value})
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using

@@ -2,8 +2,9 @@ Imports System.Data.SqlClient
 Imports Constructor
 
 ' Stores: the stock and Kardex screens show what the store movements leave of each resource in each
-' store (Devolucion Bodega and the other returns enter, Salida Bodega and the other exits leave), and
-' an exit over the stock is checked as the company's StockNegativo says (No Permitir in the seed).
+' store (Devolucion Bodega and the other returns enter, Salida Bodega and the other exits leave) and what
+' it is worth, and an exit over the stock is checked as the company's StockNegativo says (No Permitir in
+' the seed).
 Public Class BodegaTests
 
     ' A new Salida en Partida Completa, its area and item picked (FormBAreaPartidaRec2).
@@ -17,8 +18,9 @@ Public Class BodegaTests
         Return p
     End Function
 
-    ' 65 of E3810 returned to BOD1 and 10 taken out leave 55 in stock and two Kardex rows; a new exit
-    ' document has no lines; an exit line of 60 is refused, one of 50 is saved and leaves 5.
+    ' 65 of E3810 returned to BOD1 and 10 taken out leave 55 in stock (the list's name box finds it by part
+    ' of its name) and two Kardex rows; a new exit document has no lines; an exit line of 60 is refused, one
+    ' of 50 is saved and leaves 5.
     <Fact>
     Public Sub StockYKardex_DeLosMovimientosDeLaBodega()
         Iniciar()
@@ -38,6 +40,17 @@ Public Class BodegaTests
                     End Function
         Using d As New Dialogos
             Assert.Equal(55.0, saldo())
+            ' The name box selects by part of the name.
+            For Each nombre In {"GRUESA", "Cemento"}
+                VELTEVIK_AccionActual = ""
+                Using s As New FormGRecursosStock
+                    s.Show()
+                    s.TxtNombre.Text = nombre
+                    s.ButtonBuscar.PerformClick()
+                    Assert.Equal(nombre = "GRUESA", Filas(s.DGVBuscar).Any(Function(x) CStr(x.Cells("IdRec").Value) = "E3810"))
+                    Assert.All(Filas(s.DGVBuscar), Sub(x) Assert.Contains(nombre, CStr(x.Cells("NombreRec").Value), StringComparison.OrdinalIgnoreCase))
+                End Using
+            Next
             VELTEVIK_LlaveActual = "E3810"
             VELTEVIK_LlaveActual2 = "BOD1"
             Using k As New FormGRecursosKardex
@@ -78,8 +91,8 @@ Public Class BodegaTests
     End Sub
 
     ' Exit lines (FormBRecursosMult) are valued at what the resource came in at in the work: 10 bought at
-    ' 6.000 and 10 at 8.000 (not those of another work at 1.000) give 7.000; where the company's
-    ' TipoPrecioBodega is Ultima Compra, the last purchase's 8.000.
+    ' 6.000 and 10 at 8.000 (not those of another work at 1.000) give 7.000, the Kardex's average price of
+    ' what is left; where the company's TipoPrecioBodega is Ultima Compra, the last purchase's 8.000.
     <Fact>
     Public Sub SalidaValorizada_ConLoQueEntroEnLaObra()
         Iniciar()
@@ -105,6 +118,13 @@ Public Class BodegaTests
                      End Function
         Using d As New Dialogos
             Assert.Equal("7000 35000", salida(5))
+            ' The Kardex's totals: 140.000 in, the exit's 35.000 out, 105.000 left at 7.000 a unit.
+            VELTEVIK_LlaveActual = "E4603"
+            VELTEVIK_LlaveActual2 = "BOD46"
+            Using k As New FormGRecursosKardex
+                k.Show()
+                Assert.Equal({140000.0, 35000.0, 105000.0, 7000.0}, {k.TxtEntraTotal, k.TxtSaleTotal, k.TxtSaldoTotal, k.TxtPrecPromPondAct}.Select(Function(x) CDbl(x.Text)).ToArray())
+            End Using
             Try
                 Ejecuta("UPDATE opciones SET TipoPrecioBodega = 'Ultima Compra' WHERE Cliente = @c AND Empresa = @e")
                 Assert.Equal("8000 16000", salida(2))

@@ -38,8 +38,8 @@ Public Class ExportarTests
             Dim filas = Leer(archivo)
             Assert.Equal(3, filas.Count)
             ' Shown columns in the order InitializeLayout gives them: 9, 10, 11, 12, 5 (Proveedor),
-            ' 14 (Fecha), 13.
-            Assert.Equal(New String() {"Entra", "Sale", "Tipo", "Numero", "Proveedor", "Fecha", "Cantidad"}, filas(0))
+            ' 14 (Fecha), 13, then the movement's amount (15, 16).
+            Assert.Equal(New String() {"Entra", "Sale", "Tipo", "Numero", "Proveedor", "Fecha", "Cantidad", "EntraTotal", "SaleTotal"}, filas(0))
             Assert.Equal(New String() {"10", "0", "Fac.Elect.", "4500", "Ferreteria Sur"}, filas(1).Take(5).ToArray())
             Assert.Contains("2026", filas(1)(5))
             Assert.Equal("10", filas(1)(6))
