@@ -89,7 +89,7 @@ Partial Public Class Interprete
                 LineasPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args)
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
             Case Else
-                Return False
+                Return ReglaObra(nombre, cabeza, args, resp)
         End Select
         Return True
     End Function

@@ -45,6 +45,9 @@
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
+'   recursosppto, stockcritico, ubicaciones, recursoubic
+'                                       a budget's resources to order, the work's critical stock, a
+'                                       budget line's locations and resource: Reglas.Obra.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a

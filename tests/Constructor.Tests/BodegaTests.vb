@@ -4,7 +4,7 @@ Imports Constructor
 ' Stores: the stock and Kardex screens show what the store movements leave of each resource in each
 ' store (Devolucion Bodega and the other returns enter, Salida Bodega and the other exits leave) and what
 ' it is worth, and an exit over the stock is checked as the company's StockNegativo says (No Permitir in
-' the seed).
+' the seed); Salida en Varias Ubicaciones takes from each location of a budget line what it has left.
 Public Class BodegaTests
 
     ' A new Salida en Partida Completa, its area and item picked (FormBAreaPartidaRec2).
@@ -347,6 +347,55 @@ Public Class BodegaTests
             Assert.Equal("6135 12269,23", recibe(3843, aTipoBod(10), "0", "OBRA9"))
             Assert.Empty(d.Vistos)
         End Using
+    End Sub
+
+    ' Salida en Varias Ubicaciones of 2 of E6130 a unit of its item's line, 10 of it in T1-D101 (3), T1-D102 (4) and
+    ' T2-D201 (3): the header reopens with its recipient, area, item and resource; Selec. Multiple names them, lists the
+    ' sectors once each and the sector's locations with what each budgets (6, 8), consumed and has left at the store's
+    ' 1.000; 5 taken from D102 are saved as the exit's line and leave 3 there.
+    <Fact>
+    Public Sub SalidaVariasUbicaciones_PorUbicacionDelaPartida()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 6130, 6130, 'A6130', 'Pisos')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6131, 6130, 'A6130', 'P', 'P6130', 'Ceramica', 10)")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 6130, 'E6130', 'Adhesivo 6130', 'SACO', 'Si')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad) VALUES (@c, @e, 6130, 6130, 'P6130', 'E6130', 'Adhesivo 6130', 'SACO', 2)")
+        Ejecuta("INSERT INTO obrapresupubic (Cliente, Empresa, Obra, CodigoArea, Partida, IdDet, GrupoUbic, Ubicacion, Cantidad) VALUES (@c, @e, @o, 'A6130', 'P6130', 6131, 'T1', 'D101', 3), (@c, @e, @o, 'A6130', 'P6130', 6131, 'T1', 'D102', 4), (@c, @e, @o, 'A6130', 'P6130', 6131, 'T2', 'D201', 3)")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 6130, 'Fac.Elect.', 61300, '2026-03-02')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Cantidad, Factor, Precio, SubTot, ConStock, Bodega) VALUES (6130, 6130, 'E6130', 20, 1, 1000, 20000, 'Si', 'BOD61')")
+        Ejecuta("INSERT INTO bodsalidavubiccabeza (Cliente, Empresa, Obra, IdBCabeza, NroBodObra, TipoBod, IdRecibe, CodigoArea, Partida, IdDet, IdRec, IdAnalisis, Bodega) VALUES (@c, @e, @o, 6130, 613, 'Sal.V.Ubicaciones', 1, 'A6130', 'P6130', 6131, 'E6130', 6130, 'BOD61')")
+        Dim ubicaciones = Function(u As FormBUbicacionesMult) Filas(u.DGVBuscar).Select(Function(r) String.Join(" ", {r.Cells("Ubicacion").Value, CDbl(r.Cells("Cantidad").Value), CDbl(r.Cells("CantConsumo").Value),
+                                                                                                          CDbl(r.Cells("CantSaldo").Value), CDbl(r.Cells("precio").Value)})).ToArray()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim u = TryCast(f, FormBUbicacionesMult)
+                          If u Is Nothing Then Return
+                          vistos.Add(String.Join(", ", {u.TxtNombreArea.Text, u.TxtNombrePartida.Text, u.TxtNombre.Text}))
+                          vistos.Add(String.Join(", ", u.ListBoxUbic.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Ubic")))))
+                          ' The sector picked (double click) lists its locations.
+                          u.ListBoxUbic.SelectedIndex = 0
+                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(u.ListBoxUbic, New Object() {EventArgs.Empty})
+                          vistos.AddRange(ubicaciones(u))
+                          u.DGVBuscar.CurrentCell = Filas(u.DGVBuscar).Last().Cells("Ubicacion")
+                          u.ButtonSeleccionar.PerformClick()
+                          u.TxtCantidad.Text = "5"
+                          u.ButtonGrabar.PerformClick()
+                          vistos.AddRange(ubicaciones(u))
+                      End Sub
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 6130
+            VELTEVIK_LlaveActual2 = aTipoBod(1)
+            Using v As New FormEBodSalidaVUbic
+                v.Show()
+                Assert.Equal({"Proveedor Demo", "Pisos", "Ceramica", "Adhesivo 6130"}, {v.TxtRecibe.Text, v.TxtNombreArea.Text, v.TxtNombrePartida.Text, v.TxtNombre.Text})
+                v.ButtonEditar.PerformClick()
+                v.ButtonSelecMultiple.PerformClick()
+            End Using
+            Assert.Equal({"FormBUbicacionesMult"}, d.Vistos.Select(Function(x) x.Split(":"c)(0)).ToArray())
+        End Using
+        Assert.Equal({"Pisos, Ceramica, Adhesivo 6130", "T1, T2", "D101 6 0 6 1000", "D102 8 0 8 1000", "D101 6 0 6 1000", "D102 8 5 3 1000"}, vistos.ToArray())
+        Assert.Equal("D102 5 5000", CStr(Ejecuta("SELECT Ubicacion FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")) & " " & CDbl(Ejecuta("SELECT Total FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")))
     End Sub
 
 End Class

@@ -3,7 +3,8 @@ Imports Constructor
 
 ' Recursos, the menu entry that opens FormBRecursos: a resource saved by Nuevo (FormERecursos, its code
 ' box open, a class of the last level) is shown in its grid after Buscar by its code, and a double click
-' on its row opens FormERecursos (the edit screen FormBRecursos opens for Chile), as a dialog, on it.
+' on its row opens FormERecursos (the edit screen FormBRecursos opens for Chile), as a dialog, on it; its
+' Stock Crítico tab keeps the resources ticked with their stock, open orders and what is left to order.
 Public Class RecursosTests
 
     <Fact>
@@ -117,6 +118,44 @@ Public Class RecursosTests
                 Assert.Equal("Ventana aluminio", l.TxtNombre.Text)
                 Assert.Equal("UN", l.TxtUnidad.Text)
             End Using
+        End Using
+    End Sub
+
+    ' Recursos > Stock Crítico: E6110 ticked in the list is kept as a critical resource of the work once, with its 4 in the
+    ' work's stores and the 10 its open order brings; a minimum of 20 typed leaves 6 to order; Eliminar takes it out.
+    <Fact>
+    Public Sub StockCritico_GuardaLosMarcadosConStockYPedidos()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock, Vigente) VALUES (@c, @e, 6110, 'E6110', 'Clavos 6110', 'KG', 'Si', 'Si')")
+        Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, FEmision) VALUES (@c, @e, @o, 6110, 'Devolucion Bodega', 611, '2026-03-02')")
+        Ejecuta("INSERT INTO bodsalidadetalle (IdBDetalle, IdBCabeza, IdRec, Cantidad, Bodega) VALUES (6110, 6110, 'E6110', 4, 'BOD61')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, EstadoOC) VALUES (@c, @e, @o, 6110, 611, 'Emitida')")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Factor, Precio, SubTot) VALUES (6110, 6110, 'E6110', 10, 1, 1000, 10000)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual6 = ""
+            VELTEVIK_LlaveActual8 = ""
+            Using b As New FormBRecursos
+                b.Show()
+                Dim critico = Function() Filas(b.DGVStockCritico).Where(Function(r) CStr(r.Cells("IdRecursoStock").Value) = "E6110").
+                                  Select(Function(r) String.Join(" ", {r.Cells("NombreSC").Value, CDbl(r.Cells("StockMinimo").Value), CDbl(r.Cells("CantidadStock").Value), CDbl(r.Cells("CantidadOC").Value), CDbl(r.Cells("APedir").Value)})).ToArray()
+                b.TxtIdRec.Text = "E6110"
+                b.ButtonBuscar.PerformClick()
+                For Each vez In {1, 2}
+                    Filas(b.DGVBuscar).Single().Cells("Sel").Value = True
+                    b.ButtonInsertarSelec.PerformClick()
+                Next
+                Assert.Equal({"Clavos 6110 0 4 10 0"}, critico())
+                b.TabRecursos.SelectedTab = b.TabStockCritico
+                Dim fila = Filas(b.DGVStockCritico).Single(Function(r) CStr(r.Cells("IdRecursoStock").Value) = "E6110")
+                b.DGVStockCritico.CurrentCell = fila.Cells("StockMinimo")
+                fila.Cells("StockMinimo").Value = 20
+                Assert.Equal({"Clavos 6110 20 4 10 6"}, critico())
+                Filas(b.DGVStockCritico).Single(Function(r) CStr(r.Cells("IdRecursoStock").Value) = "E6110").Cells("SelStock").Value = True
+                b.ButtonEliminarStock.PerformClick()
+                Assert.Empty(critico())
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
