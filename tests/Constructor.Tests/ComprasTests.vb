@@ -473,48 +473,6 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Orden de Compra > Llenar desde Ppto (FormBRecursosPresupuestoOCMult): the work budget holds 150 of E6120 (7,5 an item
-    ' unit, a line of 10 in an area of 2), its order of 100 leaves 50 to order, which picking it offers at the agreed price
-    ' of its purchase agreement (Verif_RecConvenio) and saves as the new order's line; the budget then has none left.
-    <Fact>
-    Public Sub OrdenDesdePresupuesto_LlenaLoQueFaltaPedir()
-        Iniciar()
-        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, NombreClase, TipoCosto, ConStock, Vigente) VALUES (@c, @e, 6120, 'E6120', 'Fierro 6120', 'KG', '0101001', 'Fierros', 'Materiales', 'Si', 'Si')")
-        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 6120, 6120, 'A6120', 'Casas', 2)")
-        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6120, 6120, 'A6120', 'P', 'P6120', 'Radier', 10)")
-        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 6120, 6120, 'P6120', 'E6120', 7.5, 6000)")
-        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 6120, 6120, 1, 'Peso', 1), (@c, @e, @o, 6121, 6121, 1, 'Peso', 1)")
-        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Factor, Precio, SubTot) VALUES (6120, 6120, 'E6120', 100, 1, 6000, 600000)")
-        Ejecuta("INSERT INTO compccdetalle (IdCCDetalle, IdRec, Cantidad, Precio, SubTot) VALUES (6120, 'E6120', 0, 5500, 0)")
-        Dim pendiente = Function(m As FormBRecursosPresupuestoOCMult) Filas(m.DGVBuscar).Where(Function(r) CStr(r.Cells("IdRec").Value) = "E6120").
-                            Select(Function(r) String.Join(" ", {CDbl(r.Cells("Cantidad").Value), CDbl(r.Cells("CantPedido").Value), CDbl(r.Cells("CantSaldoPedido").Value), r.Cells("ConStock").Value})).ToArray()
-        Using d As New Dialogos
-            d.AlVer = Sub(f) If d.Vistos.Last().Contains("Convenio") OrElse d.Vistos.Last().Contains("supera al Precio") Then f.DialogResult = DialogResult.Yes
-            Try
-                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 6120 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
-                For Each vez In {1, 2}
-                    VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6120 : VELTEVIK_LlaveActual2 = 6121 : VELTEVIK_LlaveActual3 = "1" : VELTEVIK_LlaveActual4 = ""
-                    Using m As New FormBRecursosPresupuestoOCMult
-                        m.Show()
-                        If vez = 2 Then
-                            Assert.Equal({"150 150 0 Si"}, pendiente(m))
-                            Exit For
-                        End If
-                        Assert.Equal({"150 100 50 Si"}, pendiente(m))
-                        m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6120").Cells("IdRec")
-                        m.ButtonSeleccionar.PerformClick()
-                        Assert.Equal({50.0, 5500.0}, {CDbl(m.TxtCantidad.Text), CDbl(m.TxtPrecio.Text)})
-                        m.ButtonGrabar.PerformClick()
-                    End Using
-                Next
-            Finally
-                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
-            End Try
-<<<<<<< HEAD
-            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
-        End Using
-    End Sub
-
     ' Anticipos Proveedores: an advance saved from Nuevo (En digitacion) is listed by its number (@anticipo) and
     ' its date within Desde..Hasta, and not by another number or other dates.
     <Fact>
@@ -555,6 +513,43 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Orden de Compra > Llenar desde Ppto (FormBRecursosPresupuestoOCMult): the work budget holds 150 of E6120 (7,5 an item
+    ' unit, a line of 10 in an area of 2), its order of 100 leaves 50 to order, which picking it offers at the agreed price
+    ' of its purchase agreement (Verif_RecConvenio) and saves as the new order's line; the budget then has none left.
+    <Fact>
+    Public Sub OrdenDesdePresupuesto_LlenaLoQueFaltaPedir()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, NombreClase, TipoCosto, ConStock, Vigente) VALUES (@c, @e, 6120, 'E6120', 'Fierro 6120', 'KG', '0101001', 'Fierros', 'Materiales', 'Si', 'Si')")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 6120, 6120, 'A6120', 'Casas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6120, 6120, 'A6120', 'P', 'P6120', 'Radier', 10)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 6120, 6120, 'P6120', 'E6120', 7.5, 6000)")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 6120, 6120, 1, 'Peso', 1), (@c, @e, @o, 6121, 6121, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Factor, Precio, SubTot) VALUES (6120, 6120, 'E6120', 100, 1, 6000, 600000)")
+        Ejecuta("INSERT INTO compccdetalle (IdCCDetalle, IdRec, Cantidad, Precio, SubTot) VALUES (6120, 'E6120', 0, 5500, 0)")
+        Dim pendiente = Function(m As FormBRecursosPresupuestoOCMult) Filas(m.DGVBuscar).Where(Function(r) CStr(r.Cells("IdRec").Value) = "E6120").
+                            Select(Function(r) String.Join(" ", {CDbl(r.Cells("Cantidad").Value), CDbl(r.Cells("CantPedido").Value), CDbl(r.Cells("CantSaldoPedido").Value), r.Cells("ConStock").Value})).ToArray()
+        Using d As New Dialogos
+            d.AlVer = Sub(f) If d.Vistos.Last().Contains("Convenio") OrElse d.Vistos.Last().Contains("supera al Precio") Then f.DialogResult = DialogResult.Yes
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 6120 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                For Each vez In {1, 2}
+                    VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6120 : VELTEVIK_LlaveActual2 = 6121 : VELTEVIK_LlaveActual3 = "1" : VELTEVIK_LlaveActual4 = ""
+                    Using m As New FormBRecursosPresupuestoOCMult
+                        m.Show()
+                        If vez = 2 Then
+                            Assert.Equal({"150 150 0 Si"}, pendiente(m))
+                            Exit For
+                        End If
+                        Assert.Equal({"150 100 50 Si"}, pendiente(m))
+                        m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6120").Cells("IdRec")
+                        m.ButtonSeleccionar.PerformClick()
+                        Assert.Equal({50.0, 5500.0}, {CDbl(m.TxtCantidad.Text), CDbl(m.TxtPrecio.Text)})
+                        m.ButtonGrabar.PerformClick()
+                    End Using
+                Next
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
             Assert.Contains("MessageBoxForm: Recurso con Convenio. ¿ Recuperar Precio ?", d.Vistos)
         End Using
         Assert.Equal("E6120 50 5500", CStr(Ejecuta("SELECT IdRec FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Precio FROM compocdetalle WHERE IdOCabeza = 6121")))
