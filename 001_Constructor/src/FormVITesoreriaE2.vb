@@ -253,6 +253,8 @@ Partial Public Class FormVITesoreriaE2
             Graba_Notas("Tesoreria", Val(TxtIdTesoreria.Text), "Modifica", "Modifica Movimiento de Tesoreria Nº" & TxtIdTesoreria.Text)
         End If
         MOD_AccionActual = "Editar"
+        Llena_DetalleFinan()
+        totalizaFinanciamiento()
         Activa_Campos(2)
     End Sub
 

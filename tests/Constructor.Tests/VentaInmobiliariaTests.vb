@@ -117,6 +117,8 @@ Public Class VentaInmobiliariaTests
             Using t As New FormVITesoreriaE2
                 t.Show()
                 t.ButtonGrabar.PerformClick()
+                ' Saved, it stays open in Editar with the financing's installments and their total.
+                Assert.Equal("1 100,00", Filas(t.DGVParametros).Count & " " & t.TxtTotalFin.Text)
                 movimiento = t.TxtIdTesoreria.Text
             End Using
             VELTEVIK_AccionActual = "Editar"
