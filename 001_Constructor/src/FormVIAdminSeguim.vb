@@ -90,6 +90,7 @@ Public Class FormVIAdminSeguim
             Cmd.Parameters.AddWithValue("@Actividad", TxtActividad.Text)
             Cmd.Parameters.AddWithValue("@Estado", TxtEstado.Text)
             Cmd.Parameters.AddWithValue("@Notas", TxtNotas.Text)
+            Cmd.Parameters.AddWithValue("@Usuario", VELTEVIK_Usuario & "")
             Cmd.ExecuteNonQuery()
             TxtIdSeguim.Text = pId.Value
             KeyBuscar = Val(TxtIdSeguim.Text)

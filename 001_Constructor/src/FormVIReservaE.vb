@@ -29,6 +29,21 @@ Public Class FormVIReservaE
         If IsNumeric(VELTEVIK_LlaveActual6) Then TxtMontoPie.Text = VELTEVIK_LlaveActual6
         If IsNumeric(VELTEVIK_LlaveActual7) Then TxtMontoReserva.Text = VELTEVIK_LlaveActual7
         Llena_Campos()
+        ' Opened by another screen (Reservas > Editar), the total is read from the sale.
+        If Me.Tag Is Nothing Then Llena_Total()
+    End Sub
+
+    Private Sub Llena_Total()
+        If Val(TxtIdAdmin.Text) = 0 Then Exit Sub
+        Abre_Coneccion(False)
+        Dim Cmd As New SqlCommand("exec TORVEREX_VIAdmin_Editar @Cliente,@Empresa,@IdAdmin", Conn)
+        Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        Cmd.Parameters.AddWithValue("@IdAdmin", CStr(Val(TxtIdAdmin.Text)))
+        Dim Rd As SqlDataReader = Cmd.ExecuteReader()
+        If Rd.Read() AndAlso Not DBNull.Value.Equals(Rd("Total")) Then TxtTotal.Text = CDbl(Rd("Total")).ToString("N2")
+        Rd.Close()
+        Cierra_Coneccion()
     End Sub
 
     Private Sub Llena_Campos()

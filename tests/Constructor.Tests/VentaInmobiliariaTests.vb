@@ -2,7 +2,8 @@ Imports Constructor
 Imports System.Reflection
 
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
-' in Tesoreria shows as paid; the product classes follow the seeded level lengths.
+' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a reservation shows its sale's
+' total and the agenda the user who wrote a sale's activity.
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -224,6 +225,43 @@ Public Class VentaInmobiliariaTests
                 Assert.Contains(f.TreeView1.Nodes.Cast(Of TreeNode)(), Function(n) n.Text.StartsWith("7700000/Casas G"))
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' A sale's reservation, saved from the sale, shows the sale's total from Reservas > Editar too; a follow-up
+    ' activity of the sale shows in Agenda Unificada with the user who wrote it as Responsable.
+    <Fact>
+    Public Sub Venta_ReservaYAgendaMuestranTotalYResponsable()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, Total) VALUES (@c, @e, 9730, 9730, 'P1', 1, '77000000-9', 'Proveedor Demo', 240180)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 9730
+            VELTEVIK_LlaveActual3 = "Proveedor Demo"
+            VELTEVIK_LlaveActual4 = 1
+            VELTEVIK_LlaveActual5 = "77000000-9"
+            Using f As New FormVIReservaE
+                f.Tag = "240.180,00"
+                f.Show()
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Using f As New FormVIAdminSeguim
+                f.Show()
+                f.TxtActividad.Text = "Visita 9730"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Dim total As String = Nothing
+            d.AlVer = Sub(f) If TypeOf f Is FormVIReservaE Then total = CType(f, FormVIReservaE).TxtTotal.Text
+            Using b As New FormVIReservaB
+                b.Show()
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("idAdmin").Value) = "9730").Cells("Nombre")
+                b.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal("240.180,00", total)
+            Using a As New FormVIAgendaUnificadaB
+                a.Show()
+                Assert.Equal("ADMIN", Filas(a.DGVBuscar).Single(Function(r) CStr(r.Cells("Actividad").Value) = "Visita 9730").Cells("Responsable").Value & "")
+            End Using
         End Using
     End Sub
 
