@@ -73,7 +73,6 @@ Public Class FormELibCompImporta
         Next
         Dim Cantidad As Integer = 0
         Try
-            Abre_Coneccion(False)
             For Each Fila As DataRow In Tabla.Rows
                 Dim Cmd As New SqlCommand
                 Cmd.CommandText = "exec TORVEREX_contlibrocabeza_Importar @Cliente,@Empresa,@Libro,@Ano,@Mes,@TipoDoc,@Rut,@RazonSocial,@NroDoc,@Fecha,@Exento,@Neto,@IVA,@Total,@Usuario"
@@ -92,8 +91,11 @@ Public Class FormELibCompImporta
                 Cmd.Parameters.AddWithValue("@IVA", Val(Fila("IVA") & ""))
                 Cmd.Parameters.AddWithValue("@Total", Val(Fila("Total") & ""))
                 Cmd.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
+                ' ChequeaRut opens and closes the shared connection, so it is opened for each document after it.
+                Abre_Coneccion(False)
                 Cmd.Connection = Conn
                 Cmd.ExecuteNonQuery()
+                Cierra_Coneccion()
                 Cantidad += 1
             Next
         Catch ex As Exception

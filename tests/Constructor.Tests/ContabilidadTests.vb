@@ -4,7 +4,7 @@ Imports Constructor
 ' statements) and the approvals of the documents that wait for them (advances, book documents), on
 ' vouchers and documents made through the program's screens and routines. The seed's 2026 accounts
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
-' compares what its own voucher adds.
+' compares what its own voucher adds. The book imports send each document of their file.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -558,6 +558,31 @@ Public Class ContabilidadTests
             a.DGVBuscar.CurrentCell = fila.Cells("IdNumero")
             boton(a).PerformClick()
         End Using
+    End Sub
+
+    ' Importa Libro Compras / Importa Libro Ventas: each document of the file read into the grid is sent to
+    ' its book, none failing on the connection the Rut check opens and closes.
+    <Fact>
+    Public Sub ImportaLibros_EnviaCadaDocumentoDelArchivo()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "libro-" & Guid.NewGuid().ToString("N") & ".csv")
+        Using d As New Dialogos
+            AbrePeriodo()
+            Dim importa = Sub(f As Form, tipo As String, leer As Button, importar As Button)
+                              IO.File.WriteAllText(archivo, "TipoDoc;Rut;RazonSocial;NroDoc;Fecha;Exento;Neto;IVA;Total" & vbLf & tipo & ";77000000-9;Proveedor Demo;9731;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";0;1000;190;1190" & vbLf)
+                              f.Show()
+                              d.Archivo = archivo
+                              leer.PerformClick()
+                              importar.PerformClick()
+                              f.Dispose()
+                          End Sub
+            Dim c As New FormELibCompImporta, v As New FormELibVentaImporta
+            importa(c, "Fac.Elect.", c.ButtonArchivo, c.ButtonImportar)
+            importa(v, "Fac.Vta.Elect.", v.ButtonArchivo, v.ButtonImportar)
+            Assert.Equal(2, d.Vistos.Where(Function(x) x.EndsWith("Documentos importados: 1")).Count())
+            Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("Connection"))
+        End Using
+        IO.File.Delete(archivo)
     End Sub
 
 End Class
