@@ -96,6 +96,7 @@ Public Class FormERemEnviaMailFormPago
                     crdoc.SetParameterValue("@Empresa", VELTEVIK_Empresa)
                     crdoc.SetParameterValue("@Ano", Val(TxtAno.Text))
                     crdoc.SetParameterValue("@Mes", Val(ComboMes.Text))
+                    crdoc.SetParameterValue("@CResultado", TxtCResultado.Text)
                     crdoc.SetParameterValue("@Rut", Rut)
                     Dim Destino As New DiskFileDestinationOptions()
                     Destino.DiskFileName = Archivo

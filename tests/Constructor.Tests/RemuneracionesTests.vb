@@ -5,8 +5,8 @@ Imports Constructor
 ' Cálculo (DSB, DBO, DLQ = DSB + DBO * 2 and the loans' DPR), a grid of DSB, DBO and DPR (Vista Ingreso
 ' Variables), two persons with a branch and their employee files in result centre CRD, and the month's
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
-' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month and a
-' preficha listed.
+' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
+' preficha listed and the month's slips mailed.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -426,6 +426,25 @@ Public Class RemuneracionesTests
                 b.ButtonEditar.PerformClick()
             End Using
             Assert.Equal(fecha, vista)
+        End Using
+    End Sub
+
+    ' Enviar Liquidaciones de Sueldo por Email: each file's slip of the centre is mailed, its report given the
+    ' centre as Emite Liquidaciones gives it.
+    <Fact>
+    Public Sub EnviarLiquidaciones_ElInformeRecibeElCentro()
+        Preparar()
+        ' The installed program's folder for the slips it writes.
+        IO.Directory.CreateDirectory(VELTEVIK_RutaTemporales)
+        Using d As New Dialogos
+            Using f As New FormERemEnviaMailFormPago
+                f.Show()
+                f.ButtonEnviar.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Liquidaciones enviadas: 2", d.Vistos)
+        End Using
+        Using pdf = UglyToad.PdfPig.PdfDocument.Open(IO.File.ReadAllBytes(VELTEVIK_RutaTemporales & "\liquidacion_1.pdf"))
+            Assert.Contains("@CResultado = " & Centro, String.Join(" ", pdf.GetPages().SelectMany(Function(p) p.GetWords()).Select(Function(w) w.Text)))
         End Using
     End Sub
 
