@@ -267,7 +267,7 @@ Partial Public Class FormEInicioPartida
     Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnviar.Click
         If TxtEstadoAprobado.Text = aEstadoAprobado(2) Then MsgBox("Inicio de Partida Aprobado.") : Exit Sub
         If Val(TxtIdPar.Text) = 0 Then Grabar()
-        Graba_Aprobadores(VELTEVIK_Obra, "Inic.Partida", Val(TxtIdPar.Text), Val(Replace(TxtTotalTrab.Text, ",", "")))
+        Graba_Aprobadores(VELTEVIK_Obra, "Inic.Partida", Val(TxtIdPar.Text), CDbl(TxtTotalTrab.Text))
         Envia_Email_Aprobadores(VELTEVIK_Obra, "Inic.Partida", "Inic.Partida", TxtPartida.Text, Val(TxtIdPar.Text))
         TxtEstadoAprobado.Text = aEstadoAprobado(1)
         Grabar()

@@ -4,7 +4,8 @@ Imports Constructor
 
 ' A budget's totals on records made through its screens: an item's total from its analysis lines
 ' (FormEPartidasSub), and an area's total from its item lines, then the budget's sum from its areas
-' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget.
+' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget. An
+' item's start is sent to its approvers with its total.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -299,6 +300,29 @@ Public Class PresupuestoTests
                     Assert.Equal(1, CInt(Filas(p.DGVAreas).Single().Cells("Orden").Value))
                 End Using
             Next
+        End Using
+    End Sub
+
+    ' Editar I.Partida, Grabar and Enviar: the start of an item whose work budget totals 240.180,00 is sent to its
+    ' approvers with that amount.
+    <Fact>
+    Public Sub InicioPartida_SeEnviaConSuTotal()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad, subtotal) VALUES (4750, 4750, 'A4750', 'P', 'P4750', 'Moldajes', 10, 240180)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 4750
+            VELTEVIK_LlaveActual2 = "P4750"
+            VELTEVIK_LlaveActual3 = "A4750"
+            VELTEVIK_LlaveActual4 = 4750
+            Using i As New FormEInicioPartida
+                i.Show()
+                Assert.Equal("240.180,00", i.TxtTotalTrab.Text)
+                i.ButtonEditar.PerformClick()
+                i.ButtonGrabar.PerformClick()
+                i.ButtonEnviar.PerformClick()
+                Assert.Equal(240180D, CDec(Ejecuta("SELECT Total FROM mestadosaprob WHERE Cliente = @c AND Empresa = @e AND TipoDoc = 'Inic.Partida' AND numero = " & i.TxtIdPar.Text)))
+            End Using
         End Using
     End Sub
 
