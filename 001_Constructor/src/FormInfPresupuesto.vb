@@ -404,6 +404,13 @@ Partial Public Class FormInfPresupuesto
         Next
         ComboNivelClase.SelectedIndex = 0
 
+        Lee_Presupuesto()
+    End Sub
+
+    ''' <summary>
+    ''' The currencies and the net split of the budget in TxtIdPpto.
+    ''' </summary>
+    Private Sub Lee_Presupuesto()
         ComboMoneda.Items.Clear()
         ComboMoneda.Items.Add(VELTEVIK_Moneda)
         wreparteneto = "No"

@@ -326,4 +326,52 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Informes > Presupuestos opened from the menu (no budget given): its help buttons pick the budget, an area of it
+    ' and a class of resources, and the budget picked enables the prints.
+    <Fact>
+    Public Sub InformePresupuesto_EligePresupuestoAreaYClase()
+        Iniciar()
+        For Each c In {New String() {"4700000", "Obra 4760"}, New String() {"4701000", "Moldes 4760"}, New String() {"4701001", "Moldaje M4760"}}
+            Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre) VALUES (@c, @e, '" & c(0) & "', '" & c(1) & "')")
+        Next
+        Using d As New Dialogos
+            Dim id As String
+            Using p = NuevoPresupuesto("Ppto informe 4760")
+                AreaNueva(d, p, "I1", "Area 4760", "1")
+                id = p.TxtIdPpto.Text
+            End Using
+            Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, NombreArea, tipolinea, partida, descripcion) VALUES (4760, " & id & ", 'I1', 'Area 4760', 'P', 'P4760', 'Moldaje')")
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormBPresupuesto Then
+                              Dim b = CType(w, FormBPresupuesto)
+                              b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdPpto").Value) = id).Cells("NombrePpto")
+                              b.ButtonSeleccionar.PerformClick()
+                          ElseIf TypeOf w Is FormBPresupuestoAreaPartida Then
+                              Dim a = CType(w, FormBPresupuestoAreaPartida)
+                              a.TreeView1.SelectedNode = a.TreeView1.Nodes(0)
+                              a.ButtonSeleccionar.PerformClick()
+                          ElseIf TypeOf w Is FormERecursosClase Then
+                              Dim c = CType(w, FormERecursosClase)
+                              c.TxtsubSubClase.Text = "m4760"
+                              c.ButtonBuscar.PerformClick()
+                              c.DGVBuscar.CurrentCell = Filas(c.DGVBuscar).Single().Cells("NombreSubSubClase")
+                              c.ButtonSeleccionar2.PerformClick()
+                          End If
+                      End Sub
+            VELTEVIK_AccionActual = "Seleccionar"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 0
+            VELTEVIK_LlaveActual3 = ""
+            Using f As New FormInfPresupuesto
+                f.Show()
+                f.ButtonAyudaPpto.PerformClick()
+                f.ButtonAyudaArea.PerformClick()
+                f.ButtonAyudaClase.PerformClick()
+                Assert.Equal({id, "Ppto informe 4760", "I1", "Area 4760", "4701001", "Moldaje M4760"},
+                             {f.TxtIdPpto.Text, f.TxtNombrePpto.Text, f.TxtCodigoArea.Text, f.TxtNombreArea.Text, f.TxtClase.Text, f.TxtNombreClase.Text})
+                Assert.True(f.ButtonImprimir.Enabled And f.ButtonImprimir1.Enabled)
+            End Using
+        End Using
+    End Sub
+
 End Class
