@@ -4,6 +4,8 @@ Imports System.Data.SqlClient
 Public Class FormBDecimales
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    ' While a change is saved and the list reloaded: the reload commits the cell again (Mono), which is not saved twice.
+    Private Grabando As Boolean
 
     Private Sub FormERemValorConstantes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
@@ -69,7 +71,8 @@ Public Class FormBDecimales
         ' Index 4 is the Cantidad column, so only edits to the decimal count are saved; the other
         ' columns never reach the database.
         If e.ColumnIndex = 4 Then
-            If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
+            If IsNothing(DGVBuscar.CurrentCell) Or Grabando Then Exit Sub
+            Grabando = True
             ' The key is kept before saving so that the reload in Buscar can find this row again
             ' and scroll back to it.
             KeyBuscar = DGVBuscar("Campo", DGVBuscar.CurrentCell.RowIndex).Value
@@ -105,6 +108,7 @@ Public Class FormBDecimales
             ' The list is reloaded even when saving failed, so the grid shows what the database
             ' holds.
             Call Buscar()
+            Grabando = False
         End If
 
     End Sub

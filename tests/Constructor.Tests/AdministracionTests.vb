@@ -105,4 +105,22 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' Decimales: a field's decimals typed in its cell, 2 changed to 3, are saved and listed, the screen going on.
+    <Fact>
+    Public Sub Decimales_SeEscribenEnSuCelda()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormBDecimales
+                f.Show()
+                Dim fila = Function() Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Campo").Value) = "Can_ObraPresup_Imprevistos")
+                f.DGVBuscar.CurrentCell = fila().Cells("Cantidad")
+                f.DGVBuscar.BeginEdit(True)
+                f.DGVBuscar.EditingControl.Text = "3"
+                f.DGVBuscar.EndEdit()
+                Assert.Equal(3, CInt(fila().Cells("Cantidad").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
