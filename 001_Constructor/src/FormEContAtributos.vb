@@ -68,6 +68,8 @@ Public Class FormEContAtributos
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         DGVUsuarios.EndEdit()
+        ' The cell's value is committed to its row's edit; the row's edit is ended too, so the row is marked changed.
+        BindingContext(Tabla).EndCurrentEdit()
         Try
             Abre_Coneccion(False)
             For Each Fila As DataRow In Tabla.Rows

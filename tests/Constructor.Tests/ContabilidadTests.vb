@@ -1,10 +1,12 @@
+Imports System.Reflection
 Imports Constructor
 
 ' The accounting reports worked out from the voucher lines (balance, ledger, account analysis, custom
 ' statements) and the approvals of the documents that wait for them (advances, book documents), on
 ' vouchers and documents made through the program's screens and routines. The seed's 2026 accounts
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
-' compares what its own voucher adds. The book imports send each document of their file.
+' compares what its own voucher adds. The book imports send each document of their file; Limitación de Tipo
+' Movimiento stores the boxes ticked.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -583,6 +585,34 @@ Public Class ContabilidadTests
             Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("Connection"))
         End Using
         IO.File.Delete(archivo)
+    End Sub
+
+    ' Limitación de Tipo Movimiento: a box ticked by mouse is stored ticked, whether Grabar follows at once or another
+    ' row is taken first; the screen reopened shows both.
+    <Fact>
+    Public Sub LimitacionTipoMovimiento_GrabaLoMarcado()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormEContAtributos
+                f.Show()
+                ' A click on a box: the grid focused, the box's cell current and its content clicked.
+                Dim marca = Sub(fila As Integer, tipo As String)
+                                f.DGVUsuarios.Focus()
+                                f.DGVUsuarios.CurrentCell = f.DGVUsuarios.Rows(fila).Cells(tipo)
+                                GetType(DataGridViewCheckBoxCell).GetMethod("OnContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVUsuarios.CurrentCell, {New DataGridViewCellEventArgs(f.DGVUsuarios.CurrentCell.ColumnIndex, fila)})
+                            End Sub
+                marca(0, "Traspaso")
+                f.ButtonGrabar.PerformClick()
+                marca(1, "Ajuste")
+                f.DGVUsuarios.CurrentCell = f.DGVUsuarios.Rows(0).Cells("Usuario")
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Using f As New FormEContAtributos
+                f.Show()
+                Assert.Equal({"True False", "False True"}, Filas(f.DGVUsuarios).Take(2).Select(Function(r) r.Cells("Traspaso").Value & " " & r.Cells("Ajuste").Value).ToArray())
+            End Using
+            Assert.Equal(2, d.Vistos.Where(Function(v) v.EndsWith("Datos grabados.")).Count())
+        End Using
     End Sub
 
 End Class
