@@ -371,11 +371,8 @@ Partial Public Class FormEPersonasM
             Return True
         End If
         TipoValidacion = IIf(comboDocIdentidad.SelectedIndex = 1, VELTEVIK_TipoIdentificador.Empresa, VELTEVIK_TipoIdentificador.Persona)
-        If VERIF_CI(TxtRut.Text.Trim, TipoValidacion) = False Then
-            MsgBox(VELTEVIK_NombreIdPersona & " No valido.")
-            Return False
-        End If
-        Return True
+        ' VERIF_CI says itself what is wrong.
+        Return VERIF_CI(TxtRut.Text.Trim, TipoValidacion)
     End Function
 
     Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click

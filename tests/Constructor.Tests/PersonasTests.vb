@@ -1,7 +1,8 @@
 Imports Constructor
 
 ' Personas, the first menu entry: a person saved in FormEPersonas (the edit screen FormBPersonas
-' opens for Chile) is found again by FormBPersonas' search.
+' opens for Chile) is found again by FormBPersonas' search; another country's screen (FormEPersonasM) says a wrong
+' identifier once.
 Public Class PersonasTests
 
     <Fact>
@@ -33,6 +34,33 @@ Public Class PersonasTests
             End Using
             Assert.Empty(d.Vistos)
         End Using
+    End Sub
+
+    ' Personas with the company in Peru (FormEPersonasM): a wrong DNI and a wrong RUC each say one message, VERIF_CI's.
+    <Fact>
+    Public Sub PersonaPeru_IdentificadorErradoDiceUnMensaje()
+        Iniciar()
+        Dim pais As String = VELTEVIK_Pais
+        VELTEVIK_Pais = "Peru"
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = ""
+                Using f As New FormEPersonasM
+                    f.Show()
+                    f.TxtRazonSocial.Text = "Constructora Lima"
+                    For Each tipo In {0, 1}
+                        f.comboDocIdentidad.SelectedIndex = tipo
+                        f.TxtRut.Text = "123"
+                        f.ButtonGrabar.PerformClick()
+                    Next
+                End Using
+                Assert.Equal({"MessageBoxForm: DNI no válido", "MessageBoxForm: RUC debe ser de 11 dígitos"}, d.Vistos.ToArray())
+            End Using
+        Finally
+            VELTEVIK_Pais = pais
+        End Try
     End Sub
 
 End Class
