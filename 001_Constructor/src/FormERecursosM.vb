@@ -122,10 +122,34 @@ Partial Public Class FormERecursosM
         End If
         Dr.Close()
         Cierra_Coneccion()
+        txtDesProduto.Text = DescripcionSAT("TORVEREX_MMX_CFDI_ClaveProdServ_Buscar", txtCodProducto.Text)
+        txtDesUnidad.Text = DescripcionSAT("TORVEREX_MMX_CFDI_ClaveUnidad_Buscar", txtCodUnidad.Text)
         If IsNumeric(TxtPUCompra.Text) Then TxtPUCompra.Text = CDbl(TxtPUCompra.Text).ToString("N2")
         If IsNumeric(TxtPCostoPromedio.Text) Then TxtPCostoPromedio.Text = CDbl(TxtPCostoPromedio.Text).ToString("N2")
         Llena_Detalle()
     End Sub
+
+    ''' <summary>
+    ''' The description of a SAT code, looked up in its catalog (administration database) as choosing it does
+    ''' (FormBProductosMX).
+    ''' </summary>
+    Private Function DescripcionSAT(ByVal Procedimiento As String, ByVal Codigo As String) As String
+        If Codigo = "" Then Return ""
+        Dim dt As New DataTable
+        Abre_Coneccion_ADM()
+        Dim da As New SqlDataAdapter("exec " & Procedimiento & " @Texto", Conn)
+        da.SelectCommand.Parameters.AddWithValue("@Texto", Codigo)
+        Try
+            da.Fill(dt)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        Cierra_Coneccion()
+        For Each Fila As DataRow In dt.Rows
+            If Fila("Codigo") & "" = Codigo Then Return Fila("Descripcion") & ""
+        Next
+        Return ""
+    End Function
 
     ''' <summary>
     ''' Fills the grids of the packing units and of the technical specification files of the

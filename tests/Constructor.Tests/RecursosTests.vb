@@ -3,7 +3,8 @@ Imports Constructor
 
 ' Recursos, the menu entry that opens FormBRecursos: a resource saved by Nuevo (FormERecursos, its code
 ' box open, a class of the last level) is shown in its grid after Buscar by its code, and a double click
-' on its row opens FormERecursos (the edit screen FormBRecursos opens for Chile), as a dialog, on it.
+' on its row opens FormERecursos (the edit screen FormBRecursos opens for Chile), as a dialog, on it; the other
+' countries' screen (FormERecursosM) reopens a resource with its SAT codes' descriptions.
 Public Class RecursosTests
 
     <Fact>
@@ -116,6 +117,47 @@ Public Class RecursosTests
                 GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l.TxtIdRec, New Object() {EventArgs.Empty})
                 Assert.Equal("Ventana aluminio", l.TxtNombre.Text)
                 Assert.Equal("UN", l.TxtUnidad.Text)
+            End Using
+        End Using
+    End Sub
+
+    ' Recursos of a company in Mexico (FormERecursosM): a saleable resource saved with its SAT product and unit codes,
+    ' picked from their catalogs, reopens with the codes and their descriptions.
+    <Fact>
+    Public Sub RecursoMexico_ReabreConLasDescripcionesSAT()
+        Iniciar()
+        For Each orden In {"INSERT INTO MMX_CFDI_ClaveProdServ (Codigo, Descripcion) VALUES ('72144770', 'Casas 4770')", "INSERT INTO MMX_CFDI_ClaveUnidad (Codigo, Descripcion) VALUES ('U47', 'Unidad 4770')"}
+            Using c As New SqlClient.SqlConnection(VELTEVIK_ConexionAdm)
+                c.Open()
+                Dim cmd As New SqlClient.SqlCommand(orden, c)
+                cmd.ExecuteNonQuery()
+            End Using
+        Next
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBProductosMX)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Codigo").Value) = If(b.MOD_LlaveActual = 98, "U47", "72144770")).Cells("Codigo")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using r As New FormERecursosM
+                r.Show()
+                r.TxtIdRec.Text = "REC-M4770"
+                r.TxtNombre.Text = "Casa 4770"
+                r.TxtUnidad.Text = "UN"
+                r.TxtClase.Text = "0902001"
+                r.CHKVendible.Checked = True
+                r.btnCodigo.PerformClick()
+                r.btnUnidad.PerformClick()
+                r.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "REC-M4770"
+            Using r As New FormERecursosM
+                r.Show()
+                Assert.Equal({"72144770 Casas 4770", "U47 Unidad 4770"}, {r.txtCodProducto.Text & " " & r.txtDesProduto.Text, r.txtCodUnidad.Text & " " & r.txtDesUnidad.Text})
             End Using
         End Using
     End Sub
