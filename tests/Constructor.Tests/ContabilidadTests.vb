@@ -1,10 +1,12 @@
+Imports System.Reflection
 Imports Constructor
 
 ' The accounting reports worked out from the voucher lines (balance, ledger, account analysis, custom
 ' statements) and the approvals of the documents that wait for them (advances, book documents), on
 ' vouchers and documents made through the program's screens and routines. The seed's 2026 accounts
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
-' compares what its own voucher adds.
+' compares what its own voucher adds. The book imports send each document of their file; Limitación de Tipo
+' Movimiento stores the boxes ticked.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -557,6 +559,59 @@ Public Class ContabilidadTests
             Assert.Equal("Anticipo Prov.", CStr(fila.Cells("TipoDocApro").Value))
             a.DGVBuscar.CurrentCell = fila.Cells("IdNumero")
             boton(a).PerformClick()
+        End Using
+    End Sub
+
+    ' Importa Libro Compras / Importa Libro Ventas: each document of the file read into the grid is sent to
+    ' its book, none failing on the connection the Rut check opens and closes.
+    <Fact>
+    Public Sub ImportaLibros_EnviaCadaDocumentoDelArchivo()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "libro-" & Guid.NewGuid().ToString("N") & ".csv")
+        Using d As New Dialogos
+            AbrePeriodo()
+            Dim importa = Sub(f As Form, tipo As String, leer As Button, importar As Button)
+                              IO.File.WriteAllText(archivo, "TipoDoc;Rut;RazonSocial;NroDoc;Fecha;Exento;Neto;IVA;Total" & vbLf & tipo & ";77000000-9;Proveedor Demo;9731;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";0;1000;190;1190" & vbLf)
+                              f.Show()
+                              d.Archivo = archivo
+                              leer.PerformClick()
+                              importar.PerformClick()
+                              f.Dispose()
+                          End Sub
+            Dim c As New FormELibCompImporta, v As New FormELibVentaImporta
+            importa(c, "Fac.Elect.", c.ButtonArchivo, c.ButtonImportar)
+            importa(v, "Fac.Vta.Elect.", v.ButtonArchivo, v.ButtonImportar)
+            Assert.Equal(2, d.Vistos.Where(Function(x) x.EndsWith("Documentos importados: 1")).Count())
+            Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("Connection"))
+        End Using
+        IO.File.Delete(archivo)
+    End Sub
+
+    ' Limitación de Tipo Movimiento: a box ticked by mouse is stored ticked, whether Grabar follows at once or another
+    ' row is taken first; the screen reopened shows both.
+    <Fact>
+    Public Sub LimitacionTipoMovimiento_GrabaLoMarcado()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormEContAtributos
+                f.Show()
+                ' A click on a box: the grid focused, the box's cell current and its content clicked.
+                Dim marca = Sub(fila As Integer, tipo As String)
+                                f.DGVUsuarios.Focus()
+                                f.DGVUsuarios.CurrentCell = f.DGVUsuarios.Rows(fila).Cells(tipo)
+                                GetType(DataGridViewCheckBoxCell).GetMethod("OnContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVUsuarios.CurrentCell, {New DataGridViewCellEventArgs(f.DGVUsuarios.CurrentCell.ColumnIndex, fila)})
+                            End Sub
+                marca(0, "Traspaso")
+                f.ButtonGrabar.PerformClick()
+                marca(1, "Ajuste")
+                f.DGVUsuarios.CurrentCell = f.DGVUsuarios.Rows(0).Cells("Usuario")
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Using f As New FormEContAtributos
+                f.Show()
+                Assert.Equal({"True False", "False True"}, Filas(f.DGVUsuarios).Take(2).Select(Function(r) r.Cells("Traspaso").Value & " " & r.Cells("Ajuste").Value).ToArray())
+            End Using
+            Assert.Equal(2, d.Vistos.Where(Function(v) v.EndsWith("Datos grabados.")).Count())
         End Using
     End Sub
 

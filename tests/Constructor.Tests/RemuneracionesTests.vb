@@ -6,7 +6,7 @@ Imports Constructor
 ' Variables), two persons with a branch and their employee files in result centre CRD, and the month's
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
-' preficha listed and a file's finiquito reopened.
+' preficha listed, a file's finiquito reopened and the month's slips mailed.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -449,6 +449,25 @@ Public Class RemuneracionesTests
             Next
         End Using
         Assert.Equal(1, CInt(Ejecuta("SELECT count(*) FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '1' AND tipoContrato = 'FiniquitoDesdeSistema'")))
+    End Sub
+
+    ' Enviar Liquidaciones de Sueldo por Email: each file's slip of the centre is mailed, its report given the
+    ' centre as Emite Liquidaciones gives it.
+    <Fact>
+    Public Sub EnviarLiquidaciones_ElInformeRecibeElCentro()
+        Preparar()
+        ' The installed program's folder for the slips it writes.
+        IO.Directory.CreateDirectory(VELTEVIK_RutaTemporales)
+        Using d As New Dialogos
+            Using f As New FormERemEnviaMailFormPago
+                f.Show()
+                f.ButtonEnviar.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Liquidaciones enviadas: 2", d.Vistos)
+        End Using
+        Using pdf = UglyToad.PdfPig.PdfDocument.Open(IO.File.ReadAllBytes(VELTEVIK_RutaTemporales & "\liquidacion_1.pdf"))
+            Assert.Contains("@CResultado = " & Centro, String.Join(" ", pdf.GetPages().SelectMany(Function(p) p.GetWords()).Select(Function(w) w.Text)))
+        End Using
     End Sub
 
 End Class
