@@ -485,13 +485,14 @@ Partial Public Class Interprete
     ' Descripcion..., RazonSocial..., Glosa...) or a column the schema's `contiene` line lists
     ' matches by containment, except in an Editar; an Editar that selects its record by a key of 0
     ' or empty and by nothing else besides the client, company, work and year answers no row, and
-    ' an Eliminar/Borrar (verb given, not a read) that names its record so deletes none.
+    ' an Eliminar/Borrar (verb given, not a read) that names its record so deletes none. A `busca`
+    ' rule's read (verb "regla") matches text so too, while its 0 stays a value.
     Private Function Filtra(ByVal t As Tabla, ByVal args As List(Of Argumento), Optional ByVal proc As String = Nothing, Optional ByVal verbo As String = Nothing) As List(Of Dictionary(Of String, Object))
         Dim borrar As Boolean = verbo IsNot Nothing AndAlso VerbosBorrar.Any(Function(v) verbo.StartsWith(v))
         Dim lectura As Boolean = verbo IsNot Nothing AndAlso Not borrar
         Dim editar As Boolean = lectura AndAlso verbo.StartsWith("edita")
         Dim nombrados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta() AndAlso t.TieneColumna(a.Nombre)).ToList()
-        Dim filtros = nombrados.Where(Function(a) Not Valores.Vacio(a.Nombre, a.Valor) AndAlso Not (lectura AndAlso EsCero(a.Valor))).ToList()
+        Dim filtros = nombrados.Where(Function(a) Not Valores.Vacio(a.Nombre, a.Valor) AndAlso Not (lectura AndAlso verbo <> "regla" AndAlso EsCero(a.Valor))).ToList()
         If (editar OrElse borrar) AndAlso nombrados.Count > filtros.Count AndAlso Not filtros.Any(Function(a) Not EsAmbito(a.Nombre)) Then Return New List(Of Dictionary(Of String, Object))
         Dim contiene As List(Of String) = Nothing
         If proc Is Nothing OrElse Not Almacen.ContieneProc.TryGetValue(proc, contiene) Then contiene = New List(Of String)

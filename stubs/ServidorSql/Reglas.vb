@@ -4,6 +4,7 @@
 '   busca <Table> [Col=value...] [Arg>Col...] [-Arg...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
+'                                       names by containment, as a search's, a 0 a value
 '                                       (Col!=value: other values; value @Arg: the argument's; value
 '                                       with %: a LIKE pattern, in lista too)
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
@@ -115,7 +116,7 @@ Partial Public Class Interprete
                 Return ReglaG(nombre, cabeza, cambios, t, args, resp)
             Case "busca"
                 Renombra(t, args)
-                Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
+                Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"

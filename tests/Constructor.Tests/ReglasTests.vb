@@ -1,7 +1,8 @@
 Imports Constructor
 
 ' The procedures of other verbs than save/search/delete, through the screens that call them: the
-' period check, the sums of a document's lines, the password change, the profiles' rights rows.
+' period check, the sums of a document's lines, the password change, the profiles' rights rows, a rule's
+' search by part of a description.
 Public Class ReglasTests
 
     ' Periodos Contables: the current month's period is created, a second one is refused; then the
@@ -439,6 +440,33 @@ Public Class ReglasTests
                 f.ButtonGrabar.PerformClick()
                 Assert.Equal({"01 Compras", "02 Ventas y Cobranza"}, f.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Name & " " & n.Text).ToArray())
                 Assert.Equal({"0101"}, f.TreeView1.Nodes("01").Nodes.Cast(Of TreeNode)().Select(Function(n) n.Name).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' A busca rule's text arguments match by containment, as a search's do: Estadísticas de Presupuestos with
+    ' part of a description lists the budgets that hold it.
+    <Fact>
+    Public Sub Busca_TextoPorContenido()
+        Iniciar()
+        Using d As New Dialogos
+            For k As Integer = 1 To 2
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                VELTEVIK_LlaveActual2 = ""
+                Using p As New FormEPresupuesto
+                    p.Show()
+                    p.TxtNombrePpto.Text = "Edificio 3 pisos"
+                    p.TxtDescripcion.Text = "Edificio 3 pisos"
+                    p.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Using b As New FormBPresupuestoEstadistica
+                b.Show()
+                b.TxtDescripcion.Text = "edificio"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal(2, Filas(b.DGVBuscar).Where(Function(r) CStr(r.Cells("Descripcion").Value) = "Edificio 3 pisos").Count())
             End Using
             Assert.Empty(d.Vistos)
         End Using
