@@ -4,7 +4,8 @@ Imports Constructor
 ' statements) and the approvals of the documents that wait for them (advances, book documents), on
 ' vouchers and documents made through the program's screens and routines. The seed's 2026 accounts
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
-' compares what its own voucher adds.
+' compares what its own voucher adds. Also Vouchers' Eliminar, a closed month, favourite accounts, a book's
+' import and the detractions' constancias.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -557,6 +558,72 @@ Public Class ContabilidadTests
             Assert.Equal("Anticipo Prov.", CStr(fila.Cells("TipoDocApro").Value))
             a.DGVBuscar.CurrentCell = fila.Cells("IdNumero")
             boton(a).PerformClick()
+        End Using
+    End Sub
+
+    ' Vouchers > Eliminar: a voucher none of whose lines is reconciled is deleted; one whose line Conciliación
+    ' Bancaria reconciled is refused.
+    <Fact>
+    Public Sub Vouchers_EliminarSoloSinLineasConciliadas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim libre As String = Voucher(d, "1101001", "2101001", 100, "", 0)
+            Dim conciliado As String = Voucher(d, "1101001", "2101001", 200, "", 0)
+            Dim linea As Long = CLng(Ejecuta("select IdMovtoDet from contmovtodetalle where Cuenta = '1101001' and IdMovto = " & conciliado))
+            VELTEVIK_LlaveActual = "1101001"
+            VELTEVIK_LlaveActual2 = "Caja Pesos"
+            Using f As New FormEConciliacion
+                f.Show()
+                f.DGVBuscar.ClearSelection()
+                Filas(f.DGVBuscar).Single(Function(r) CLng(r.Cells("IdMovtoDet").Value) = linea).Selected = True
+                f.ButtonConciliar.PerformClick()
+            End Using
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes)?.PerformClick()
+            For Each id In {libre, conciliado}
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = id
+                VELTEVIK_LlaveActual2 = "Editable"
+                Using v As New FormEContMov
+                    v.Show()
+                    v.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: ¿ Esta seguro de Eliminar ?", "MessageBoxForm: Movimiento con lineas conciliadas. Debe desconciliar antes de eliminar."}, d.Vistos)
+            Assert.Equal({0, 1}, {libre, conciliado}.Select(Function(x) CInt(Ejecuta("select count(*) from contmovtocabeza where IdMovto = " & x))).ToArray())
+        End Using
+    End Sub
+
+    ' Periodos: a month saved Cerrado with both Cierre boxes ticked refuses a new voucher of that month.
+    <Fact>
+    Public Sub Periodo_CerradoNoGrabaVouchers()
+        Iniciar()
+        Dim sesion As Date = VELTEVIK_Fecha
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using p As New FormEPeriodos
+                p.Show()
+                p.ComboAno.Text = Year(sesion) + 2
+                p.ComboMes.Text = "11"
+                p.ComboEstadoPeriodo.Text = "Cerrado"
+                p.chkCerrarLAuxiliares.Checked = True
+                p.chkCerrarVoucher.Checked = True
+                p.ButtonGrabar.PerformClick()
+            End Using
+            Try
+                VELTEVIK_Fecha = DateSerial(Year(sesion) + 2, 11, 10)
+                VELTEVIK_LlaveActual2 = "Editable"
+                Using v As New FormEContMov
+                    v.Show()
+                    v.ComboTipoMovto.Text = aTipoMovto(0)
+                    v.TxtGlosa.Text = "Mes cerrado"
+                    v.ButtonGrabar.PerformClick()
+                    Assert.Equal("0", v.TxtIdMovto.Text)
+                End Using
+            Finally
+                VELTEVIK_Fecha = sesion
+            End Try
+            Assert.Equal({"MessageBoxForm: Periodo Cerrado."}, d.Vistos)
         End Using
     End Sub
 
