@@ -34,6 +34,14 @@
 '                                       (FE_DocDetalle: its name, result centre and montoitem; Exento when
 '                                       indexe marks it exempt, else Afecto). The DTE's lines name no
 '                                       account, so the lines carry none.
+'   importa <Books> <Book>              TORVEREX_contlibrocabeza_Importar @Cliente, @Empresa, @Libro, @Ano, @Mes,
+'                                       @TipoDoc, @Rut, @RazonSocial, @NroDoc, @Fecha, @Exento, @Neto, @IVA,
+'                                       @Total, @Usuario (a line of a book's file imported; `por Libro` names
+'                                       the book of its code): a document of <Book> in month @Mes of @Ano,
+'                                       Pendiente, Por Aprobar and Automatica, with its type, number, date,
+'                                       amounts and the person of that RUT (the name given where none is), and
+'                                       an Afecto line of its Neto and an Exento line of its Exento, as the
+'                                       book's line screen saves them; answers the document (its IdLibroCabeza).
 '   lineaslibro <Lines> <Books>         TORVEREX_contlibrodetalle_Grabar / _Eliminar (a book document's line,
 '                                       FormEContDocEdit, and its Eliminar): saves or deletes the line as a
 '                                       save or delete verb does, then the document's Neto and Exento, which
@@ -82,6 +90,10 @@ Partial Public Class Interprete
                 Next
             Case "lineaslibro"
                 LineasLibro(nombre, t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza, args, resp)
+                Return
+            Case "importa"
+                Dim nuevo = CabezaDe(t.Nombre, "IdLibroCabeza", Importa(t, cabeza(2), args))
+                resp.Conjuntos.Add(Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {nuevo}, Nothing))
                 Return
             Case "traslada"
                 Dim id As Long = Traslada(args)
@@ -263,6 +275,40 @@ Partial Public Class Interprete
         NuevoVoucher(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
             {"Cliente", cliente}, {"Empresa", empresa}, {"Ano", ano}, {"Mes", mes}, {"Fecha", If(dia, DateSerial(ano, mes + 1, 0))}, {"Glosa", Texto(args, "Glosa")}}, lineas)
     End Sub
+
+    ' TORVEREX_contlibrocabeza_Importar: the book document of an imported line (the header comment); its id.
+    Private Function Importa(ByVal libros As Tabla, ByVal libro As String, ByVal args As List(Of Argumento)) As Long
+        Dim detalle As Tabla = Almacen.ObtenTabla(BaseDatos, "contlibrodetalle")
+        Dim id As Long = libros.SiguienteNumero("IdLibroCabeza")
+        Dim doc As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+        For Each n In {"Cliente", "Empresa", "TipoDoc", "NroDoc", "FechaDoc", "Rut", "Neto", "Exento", "Iva", "Total"}
+            doc(n) = If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Next
+        Dim persona = Almacen.ObtenTabla(BaseDatos, "mpersonas").Filas.LastOrDefault(Function(p) Valores.Iguales(Campo(p, "Cliente1"), doc("Cliente"), "nvarchar") AndAlso
+            Valores.Iguales(Campo(p, "Empresa"), doc("Empresa"), "nvarchar") AndAlso Valores.Iguales(Campo(p, "Rut"), doc("Rut"), "nvarchar"))
+        doc("IdPer") = If(persona Is Nothing, Nothing, Campo(persona, "IdPer"))
+        doc("Nombre") = Texto(args, "RazonSocial")
+        doc("Suma") = ANumero(doc("Neto")) + ANumero(doc("Exento"))
+        doc("TotalDoc") = doc("Total")
+        doc("IdLibroCabeza") = id
+        doc("tipolibro") = libro
+        doc("Ano") = Entero(args, "Ano")
+        doc("Mes") = Entero(args, "Mes")
+        doc("NroCorr") = Siguiente(libros, "NroCorr", {"Cliente", "Empresa"}.Select(Function(n) New Argumento With {.Nombre = n, .Valor = doc(n)}).ToList())
+        doc("EstadoCont") = "Pendiente"
+        doc("EstadoAprobado") = "Por Aprobar"
+        doc("TipoDigitacion") = "Automatica"
+        Dim fila = Convertida(libros, doc)
+        libros.Filas.Add(fila)
+        Copia(libros, fila)
+        For Each tipo In {"Afecto", "Exento"}
+            Dim valor As Decimal = ANumero(doc(If(tipo = "Afecto", "Neto", "Exento")))
+            If valor = 0D Then Continue For
+            detalle.Filas.Add(Convertida(detalle, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+                {"IdLibroDetalle", detalle.SiguienteNumero("IdLibroDetalle")}, {"IdLibroCabeza", id}, {"TipoTotal", tipo}, {"Valor", valor}}))
+        Next
+        Return id
+    End Function
 
     ' TORVEREX_compdoccabeza_Trasladar: the book document of a work's document (the header comment); its id.
     Private Function Traslada(ByVal args As List(Of Argumento)) As Long

@@ -56,9 +56,10 @@
 '   porcobrar <Docs> <Payments> ...     sales documents left to collect: Reglas.Ventas.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
-'   centraliza, centralizames, remcentraliza, traslada, lineaslibro
+'   centraliza, centralizames, remcentraliza, traslada, lineaslibro, importa
 '                                       a book document's or a month's vouchers, the payroll's voucher, a
-'                                       work's document into a book, a book document's line and amounts:
+'                                       work's document into a book, a book document's line and amounts, a
+'                                       line of a book's file imported:
 '                                       Reglas.Centraliza.vb
 '   paridad <Days> <Months>             a currency's rate on a date: Reglas.Monedas.vb
 '   lineasep <Header> <Assignment> <Lines> <Locations>
@@ -345,7 +346,7 @@ Partial Public Class Interprete
                 Niveles(nombre, t, cabeza, cambios, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
-            Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro"
+            Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro", "importa"
                 ReglaCentraliza(nombre, cabeza, t, args, resp)
             Case "rango", "cabeza", "concilia", "rama", "apertura"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)

@@ -627,4 +627,99 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Plan de Cuentas Favoritas: an account added is listed among the favourites by its name; Quitar takes it out.
+    <Fact>
+    Public Sub CuentasFavoritas_AgregaYQuita()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormECtasFavoritas
+                f.Show()
+                Dim nombres = Function(l As ListBox) l.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Nombre"))).ToArray()
+                f.ListBoxCuenta.SelectedIndex = Array.IndexOf(nombres(f.ListBoxCuenta), "Caja Pesos")
+                f.Grabar.PerformClick()
+                Assert.Equal({"Caja Pesos"}, nombres(f.ListBoxFavoritos))
+                f.ListBoxFavoritos.SelectedIndex = 0
+                f.Quitar.PerformClick()
+                Assert.Empty(nombres(f.ListBoxFavoritos))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Libros Auxiliares > Importar: a file's line imported into LC is a document of the Compras book with its
+    ' amounts and an Afecto and an Exento line, and into LV a document of the Ventas book.
+    <Fact>
+    Public Sub ImportaLibro_CadaLineaEsUnDocumentoDelLibro()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "libro-" & Guid.NewGuid().ToString("N") & ".csv")
+        IO.File.WriteAllLines(archivo, {"TipoDoc;Rut;RazonSocial;NroDoc;Fecha;Exento;Neto;IVA;Total",
+                                        "Fac.Elect.;77000000-9;Proveedor Demo;4471;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";100;1000;190;1290"})
+        Try
+            Using d As New Dialogos
+                AbrePeriodo()
+                d.Vistos.Clear()
+                For Each libro In {0, 1}
+                    Using f As New FormEImportaLibroAuxiliar
+                        f.Show()
+                        f.ComboLibro.SelectedIndex = libro
+                        d.Archivo = archivo
+                        f.ButtonArchivo.PerformClick()
+                        f.ButtonImportar.PerformClick()
+                    End Using
+                Next
+                Assert.Equal({"MessageBoxForm: Documentos importados: 1", "MessageBoxForm: Documentos importados: 1"}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).ToArray())
+                Dim id As String = ""
+                For Each libro In {"Compras", "Ventas"}
+                    VELTEVIK_AccionActual = "Buscar"
+                    VELTEVIK_LlaveActual = libro
+                    Using b As New FormBContDoc
+                        b.Show()
+                        Dim fila = Filas(b.DGVBuscar).Single(Function(r) CLng(r.Cells("NroDoc").Value) = 4471)
+                        Assert.Equal("Proveedor Demo", CStr(fila.Cells("Nombre").Value))
+                        If id = "" Then id = CStr(fila.Cells("IdLibroCabeza").Value)
+                    End Using
+                Next
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = id
+                VELTEVIK_LlaveActual2 = "Compras"
+                Using f As New FormEContDoc2
+                    f.Show()
+                    Assert.Equal({"1.000", "100", "1.290"}, {f.TxtNeto.Text, f.TxtExento.Text, f.TxtTotal.Text})
+                    Assert.Equal({"Afecto 1000", "Exento 100"}, Filas(f.DGVClases).Select(Function(r) r.Cells("TipoTotal").Value & " " & CDbl(r.Cells("Valor").Value)).ToArray())
+                End Using
+            End Using
+        Finally
+            IO.File.Delete(archivo)
+        End Try
+    End Sub
+
+    ' Comprobante de Detracciones: Pendientes lists the month's book documents with a detraction percentage (as
+    ' Libros Auxiliares' detraction stores it) and no constancia; one whose constancia is saved leaves it and stays
+    ' in Todos, which lists no document without a detraction.
+    <Fact>
+    Public Sub Detracciones_PendientesHastaSuConstancia()
+        Iniciar()
+        Using d As New Dialogos
+            Dim con As String = DocumentoDeCompra(d, 4481, 1000, 190)
+            Dim sin As String = DocumentoDeCompra(d, 4482, 500, 95)
+            Ejecuta("update contlibrocabeza set porcDetraccion = 12 where IdLibroCabeza = " & con)
+            d.Vistos.Clear()
+            Using f As New FormBContDetrae
+                f.Show()
+                Dim ids = Function() Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("IdLibroCabeza").Value)).Where(Function(x) x = con OrElse x = sin).ToArray()
+                Assert.Equal({con}, ids())
+                Dim fila = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("IdLibroCabeza").Value) = con)
+                f.DGVBuscar.CurrentCell = fila.Cells("NroDoc")
+                fila.Selected = True
+                f.TxtNroConstancia.Text = "C-4481"
+                f.ButtonGrabar.PerformClick()
+                Assert.Empty(ids())
+                f.ComboVer.Text = "Todos"
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({con}, ids())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
