@@ -6,7 +6,7 @@ Imports Constructor
 ' Variables), two persons with a branch and their employee files in result centre CRD, and the month's
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month and a
-' preficha listed.
+' preficha listed; the fichas of a RUT and the Previred fields.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -426,6 +426,52 @@ Public Class RemuneracionesTests
                 b.ButtonEditar.PerformClick()
             End Using
             Assert.Equal(fecha, vista)
+        End Using
+    End Sub
+
+    ' Busqueda Fichas x Rut: the fichas of the RUT typed, one of which Editar opens.
+    <Fact>
+    Public Sub FichasPorRut_ListaYAbreLasDelRut()
+        Preparar()
+        Using d As New Dialogos
+            Dim abierta As String = ""
+            d.AlVer = Sub(w) If TypeOf w Is FormERemFicha Then abierta = CType(w, FormERemFicha).TxtRut.Text
+            Using b As New FormRemFichaBRut
+                b.Show()
+                b.TxtRut.Text = "15.111.222-3"
+                b.ButtonBuscar.PerformClick()
+                Dim filas = b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().ToList()
+                Assert.NotEmpty(filas)
+                Assert.All(filas, Sub(r) Assert.Equal("15.111.222-3", CStr(r.Cells("Rut").Value)))
+                b.Grilla.ActiveRow = filas(0)
+                b.ButtonEditarNV.PerformClick()
+            End Using
+            Assert.Equal("15.111.222-3", abierta)
+        End Using
+    End Sub
+
+    ' Subir a Previred: the Previred file's fields are listed, and Editar gives a field the variable the list then
+    ' shows.
+    <Fact>
+    Public Sub Previred_ListaLosCamposYEditaSuVariable()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormERemObligasPreviredEdit)
+                          If e Is Nothing Then Return
+                          e.TxtCodVar.Text = "DSB"
+                          e.TxtNombre.Text = "Sueldo base"
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            Using f As New FormBRemObligadaPrevired
+                f.Show()
+                Dim campo = Function() Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Descripción").Value) = "Renta Imponible AFP")
+                f.DGVBuscar.CurrentCell = campo().Cells("Descripción")
+                campo().Selected = True
+                f.ButtonEditar.PerformClick()
+                Assert.Equal("DSB", CStr(campo().Cells("CodVar").Value))
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 

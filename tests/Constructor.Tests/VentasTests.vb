@@ -8,7 +8,7 @@ Imports System.Reflection
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
-' and margins typed.
+' and margins typed; a payroll's discharge to sales notes is listed and reopens with its year.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -440,6 +440,39 @@ Public Class VentasTests
                 l.Show()
                 Assert.Equal({"1.500", "12,50", "1.688"}, {l.TxtCosto.Text, l.TxtPorcMargen1.Text, l.TxtMargen1.Text})
             End Using
+        End Using
+    End Sub
+
+    ' Descarga de Remuneraciones Nota venta: a header saved from Nuevo is listed with its year, and Editar reopens it
+    ' with its year and month.
+    <Fact>
+    Public Sub DescargaRemuneraciones_ListaYReabreLaCabecera()
+        Iniciar()
+        Dim ano As String = CStr(Year(VELTEVIK_Fecha)), mes As String = CStr(Month(VELTEVIK_Fecha)), visto As String = ""
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormERemDescargaNV)
+                          If e Is Nothing Then Return
+                          If e.txtidremnv.Text.Trim() <> "0" Then
+                              visto = e.cboAño.Text & "/" & e.cboMes.Text
+                              Return
+                          End If
+                          e.cboAño.Text = ano
+                          e.cboMes.Text = mes
+                          e.txtMontoRem.Text = "250000"
+                          e.BtnGrabar.PerformClick()
+                      End Sub
+            Using b As New FormRemDescargaRemNV
+                b.Show()
+                b.ComboEstadoOC.SelectedIndex = 0
+                b.ButtonNuevo.PerformClick()
+                Dim fila = Filas(b.DGVBuscar).Single()
+                Assert.Equal(ano, CStr(fila.Cells("Año").Value))
+                b.DGVBuscar.CurrentCell = fila.Cells("Año")
+                fila.Selected = True
+                b.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal(ano & "/" & mes, visto)
         End Using
     End Sub
 
