@@ -4,6 +4,7 @@
 '   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [: Col = A si Col=value sino B, ...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
+'                                       names by containment, as a search's, a 0 a value
 '                                       (Col!=value: other values; value @Arg: the argument's; value
 '                                       with %: a LIKE pattern, in lista too); after the colon, columns
 '                                       answered on each row found
@@ -62,9 +63,10 @@
 '   porcobrar <Docs> <Payments> ...     sales documents left to collect: Reglas.Ventas.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
-'   centraliza, centralizames, remcentraliza, traslada, lineaslibro
+'   centraliza, centralizames, remcentraliza, traslada, lineaslibro, importa
 '                                       a book document's or a month's vouchers, the payroll's voucher, a
-'                                       work's document into a book, a book document's line and amounts:
+'                                       work's document into a book, a book document's line and amounts, a
+'                                       line of a book's file imported:
 '                                       Reglas.Centraliza.vb
 '   paridad <Days> <Months>             a currency's rate on a date: Reglas.Monedas.vb
 '   lineasep <Header> <Assignment> <Lines> <Locations>
@@ -127,7 +129,7 @@ Partial Public Class Interprete
                 Return ReglaG(nombre, cabeza, cambios, t, args, resp)
             Case "busca"
                 Renombra(t, args)
-                Dim filas = Filtra(t, args).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
+                Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
@@ -368,7 +370,7 @@ Partial Public Class Interprete
                 Niveles(nombre, t, cabeza, cambios, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
-            Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro"
+            Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro", "importa"
                 ReglaCentraliza(nombre, cabeza, t, args, resp)
             Case "rango", "cabeza", "concilia", "rama", "apertura"
                 Return ReglaRangos(nombre, texto, cabeza, t, args, resp)
