@@ -479,23 +479,8 @@ Public Class ComprasTests
     Public Sub Anticipo_SeBuscaPorNumeroYFecha()
         Iniciar()
         Using d As New Dialogos
-            Dim id As String, nro As Long
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = "0"
-            Using f As New FormEDocAnticipo
-                f.Show()
-                f.TxtIdResponsable.Text = "1"
-                f.TxtIdPer.Text = "1"
-                f.ComboTipo.Text = aTipoDocAnticipo(0)
-                f.TxtNumero.Text = "58"
-                f.TxtDescripcion.Text = "Anticipo 58"
-                f.TxtMontoAnticipo.Text = "500"
-                f.TxtMontoPendiente.Text = "500"
-                f.TxtMontoPagado.Text = "0"
-                f.ButtonGrabar.PerformClick()
-                id = f.TxtIdAnticipo.Text
-                nro = CLng(f.TxtNroAnticipo.Text)
-            End Using
+            Dim nro As Long
+            Dim id As String = NuevoAnticipo("58", "Anticipo 58", "500", nro)
             VELTEVIK_LlaveActual = ""
             Using l As New FormBDocAnticipo
                 l.Show()

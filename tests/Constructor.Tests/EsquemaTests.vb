@@ -13,21 +13,7 @@ Public Class EsquemaTests
     Public Sub AnticipoGrabado_SeVeAlReabrir()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = "0"
-            Using f As New FormEDocAnticipo
-                f.Show()
-                f.TxtIdResponsable.Text = "1"
-                f.TxtIdPer.Text = "1"
-                f.ComboTipo.Text = aTipoDocAnticipo(0)
-                f.TxtNumero.Text = "55"
-                f.TxtDescripcion.Text = "Anticipo obra gruesa"
-                f.TxtMontoAnticipo.Text = "1000"
-                f.TxtMontoPendiente.Text = "1000"
-                f.TxtMontoPagado.Text = "0"
-                f.ButtonGrabar.PerformClick()
-                VELTEVIK_LlaveActual = f.TxtIdAnticipo.Text
-            End Using
+            VELTEVIK_LlaveActual = NuevoAnticipo("55", "Anticipo obra gruesa", "1000")
             VELTEVIK_AccionActual = "Editar"
             Using f As New FormEDocAnticipo
                 f.Show()

@@ -113,4 +113,25 @@ Public Module Sesion
         End Using
     End Function
 
+    ''' <summary>An advance to supplier 1 of the given number, text and amount saved from Anticipos Proveedores > Nuevo;
+    ''' its IdAnticipo (its NroAnticipo in nro).</summary>
+    Public Function NuevoAnticipo(ByVal numero As String, ByVal descripcion As String, ByVal monto As String, Optional ByRef nro As Long = 0) As String
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = "0"
+        Using f As New FormEDocAnticipo
+            f.Show()
+            f.TxtIdResponsable.Text = "1"
+            f.TxtIdPer.Text = "1"
+            f.ComboTipo.Text = aTipoDocAnticipo(0)
+            f.TxtNumero.Text = numero
+            f.TxtDescripcion.Text = descripcion
+            f.TxtMontoAnticipo.Text = monto
+            f.TxtMontoPendiente.Text = monto
+            f.TxtMontoPagado.Text = "0"
+            f.ButtonGrabar.PerformClick()
+            nro = CLng(f.TxtNroAnticipo.Text)
+            Return f.TxtIdAnticipo.Text
+        End Using
+    End Function
+
 End Module
