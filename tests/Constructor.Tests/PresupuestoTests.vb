@@ -38,6 +38,18 @@ Public Class PresupuestoTests
         p.ButtonAreaNueva.PerformClick()
     End Sub
 
+    ' An item saved from its Nuevo (FormEPartidasSub, keys set by the caller) with its name and unit, in group G1; its code.
+    Private Shared Function PartidaNueva(ByVal nombre As String, ByVal unidad As String) As String
+        Using f As New FormEPartidasSub
+            f.Show()
+            f.TxtNombre.Text = nombre
+            f.TxtUnidad.Text = unidad
+            f.TxtGrupo.Text = "G1"
+            f.ButtonGrabar.PerformClick()
+            Return f.TxtPartida.Text
+        End Using
+    End Function
+
     ' Ver Partidas of the budget's current area (FormEPresupuestoArea): its Nuevo (FormEPartida2) worked by
     ' linea, then, where given, the area's screen worked by luego (with the windows it opens closed by d2).
     Private Shared Sub LineasDelArea(ByVal d As Dialogos, ByVal p As FormEPresupuesto, ByVal linea As Action(Of FormEPartida2),
@@ -106,15 +118,7 @@ Public Class PresupuestoTests
             VELTEVIK_LlaveActual2 = 0
             VELTEVIK_LlaveActual3 = 0
             VELTEVIK_LlaveActual4 = ""
-            Dim codigo As String
-            Using f As New FormEPartidasSub
-                f.Show()
-                f.TxtNombre.Text = "Moldaje PM"
-                f.TxtUnidad.Text = "m2"
-                f.TxtGrupo.Text = "G1"
-                f.ButtonGrabar.PerformClick()
-                codigo = f.TxtPartida.Text
-            End Using
+            Dim codigo As String = PartidaNueva("Moldaje PM", "m2")
             Dim clic = GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic)
             Using l As New FormEPartida2
                 l.Show()
@@ -316,15 +320,7 @@ Public Class PresupuestoTests
                 AreaNueva(d, p, "A61", "Muros 61", "1")
                 p.DGVAreas.CurrentCell = Filas(p.DGVAreas).Single().Cells("CodigoArea")
                 VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual2 = p.TxtIdPpto.Text : VELTEVIK_LlaveActual3 = 1 : VELTEVIK_LlaveActual4 = ""
-                Dim codigo As String
-                Using f As New FormEPartidasSub
-                    f.Show()
-                    f.TxtNombre.Text = "Hormigon 61"
-                    f.TxtUnidad.Text = "m3"
-                    f.TxtGrupo.Text = "G1"
-                    f.ButtonGrabar.PerformClick()
-                    codigo = f.TxtPartida.Text
-                End Using
+                Dim codigo As String = PartidaNueva("Hormigon 61", "m3")
                 Assert.Equal("000001", codigo)
                 LineasDelArea(d, p, Sub(l)
                                         l.TxtPartida3.Text = codigo
