@@ -219,14 +219,7 @@ Public Class BodegaTests
             Try
                 Ejecuta("UPDATE mobras SET IdPptoTrabajo = 4620 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
                 Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Inic.Partida', @Usuario1 = 'ADMIN'")
-                VELTEVIK_AccionActual = "Seleccionar"
-                VELTEVIK_LlaveActual = 4620
-                Using a As New FormBPresupuestoAreaPartida With {.MOD_desde = "Cerrar_Ini"}
-                    a.Show()
-                    a.TreeView1.SelectedNode = a.TreeView1.Nodes(0).Nodes(0)
-                    a.ButtonSeleccionar.PerformClick()
-                    a.ButtonSeleccionar.PerformClick()
-                End Using
+                ReabreYCierraPartida(4620)
                 Assert.Equal({"MessageBoxForm: Partida Cerrada. ¿ Desea REABRIR la partida para asignar consumos ?", "MessageBoxForm: Abierta",
                               "MessageBoxForm: Partida Abierta. ¿ Desea CERRAR la partida para asignar consumos ?"}, d.Vistos.ToArray())
                 d.Vistos.Clear()

@@ -331,14 +331,7 @@ Public Class PresupuestoTests
                                     End Sub)
                 d.Vistos.Clear()
                 d.AlVer = Sub(f) If d.Vistos.Last().Contains("REABRIR") Then f.DialogResult = DialogResult.Yes
-                VELTEVIK_AccionActual = "Seleccionar"
-                VELTEVIK_LlaveActual = p.TxtIdPpto.Text
-                Using a As New FormBPresupuestoAreaPartida With {.MOD_desde = "Cerrar_Ini"}
-                    a.Show()
-                    a.TreeView1.SelectedNode = a.TreeView1.Nodes(0).Nodes(0)
-                    a.ButtonSeleccionar.PerformClick()
-                    a.ButtonSeleccionar.PerformClick()
-                End Using
+                ReabreYCierraPartida(p.TxtIdPpto.Text)
                 Assert.Equal({"MessageBoxForm: Partida Cerrada. ¿ Desea REABRIR la partida para asignar consumos ?", "MessageBoxForm: Abierta",
                               "MessageBoxForm: Partida Abierta. ¿ Desea CERRAR la partida para asignar consumos ?"}, d.Vistos.ToArray())
             End Using

@@ -134,4 +134,17 @@ Public Module Sesion
         End Using
     End Function
 
+    ''' <summary>Abrir/Cerrar I.Partida (FormBPresupuestoAreaPartida) of the budget given: the first item of its first
+    ''' node selected twice, to reopen it and to close it again (the caller answers the questions).</summary>
+    Public Sub ReabreYCierraPartida(ByVal idPpto As Object)
+        VELTEVIK_AccionActual = "Seleccionar"
+        VELTEVIK_LlaveActual = idPpto
+        Using a As New FormBPresupuestoAreaPartida With {.MOD_desde = "Cerrar_Ini"}
+            a.Show()
+            a.TreeView1.SelectedNode = a.TreeView1.Nodes(0).Nodes(0)
+            a.ButtonSeleccionar.PerformClick()
+            a.ButtonSeleccionar.PerformClick()
+        End Using
+    End Sub
+
 End Module
