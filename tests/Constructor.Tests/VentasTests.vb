@@ -8,7 +8,7 @@ Imports System.Reflection
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
-' and margins typed.
+' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -439,6 +439,57 @@ Public Class VentasTests
             Using l As New FormCotizacionVentaRECR
                 l.Show()
                 Assert.Equal({"1.500", "12,50", "1.688"}, {l.TxtCosto.Text, l.TxtPorcMargen1.Text, l.TxtMargen1.Text})
+            End Using
+        End Using
+    End Sub
+
+    ' Cotización > Nuevo, two lines of the sales product PV-10 added with its line button (FormCotizacionVentaRECR,
+    ' which saves the product's code alone): both grids list them, with the product's name and unit; reopened from
+    ' Editar, a line opens in the line screen and one deleted leaves the other, which the totals count.
+    <Fact>
+    Public Sub Cotizacion_SusLineasSeListanEditanYBorran()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 9581, 'PV-10', 'Poste vial', 'UN')")
+        Dim lineas = Function(g As DataGridView) Filas(g).Select(Function(r) r.Cells("IdRec").Value & " " & r.Cells("Nombre").Value & " " & r.Cells("Unidad").Value).ToList()
+        Dim editada As String = ""
+        ' The line screens Cotización opens with ShowDialog, disposed at the end: one finalized after its owner fails under Mono.
+        Dim abiertas As New List(Of Form)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim l = TryCast(w, FormCotizacionVentaRECR)
+                          If l Is Nothing Then Return
+                          abiertas.Add(l)
+                          If Val(l.txtCotDetalle.Text) <> 0 Then editada = l.TxtIdRec.Text & " " & l.TxtCantidad.Text : Return
+                          l.TxtIdRec.Text = "PV-10" : l.TxtNombre.Text = "Poste vial" : l.TxtCantidad.Text = "2" : l.TxtPrecio.Text = "1000"
+                          Using New Dialogos
+                              l.ButtonGrabar.PerformClick()
+                          End Using
+                      End Sub
+            Dim id As String
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.TxtRut.Text = "77000000-9"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonDesdeRec.PerformClick()
+                f.ButtonDesdeRec.PerformClick()
+                Assert.Equal({"PV-10 Poste vial UN", "PV-10 Poste vial UN"}, lineas(f.DGVRecursos))
+                f.TabDetalle.SelectedTab = f.TabPage2
+                Assert.Equal(2, Filas(f.DGVMargen).Count)
+                id = f.TxtIdCotizacion.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(0).Cells("Nombre")
+                f.ButtonRecEditar.PerformClick()
+                f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(1).Cells("Nombre")
+                f.ButtonRecBorrar.PerformClick()
+                Assert.Equal({"PV-10 2,00", "PV-10 Poste vial UN", "2.000"}, {editada, lineas(f.DGVRecursos).Single(), f.TxtSuma.Text})
+                abiertas.ForEach(Sub(l) l.Dispose())
             End Using
         End Using
     End Sub
