@@ -442,6 +442,9 @@ Partial Public Class Interprete
             fila(k(0).TrimEnd("?"c)) = Valores.Convierte(k(1), t.TipoDe(k(0).TrimEnd("?"c)))
         Next
         Dim hecho As Conjunto = Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave)
+        ' As a save's: a caller that asks for output parameters gets them alone (NV por Facturar reads them after
+        ' closing the connection its reader is open on).
+        If args.Any(Function(a) a.Salida) Then hecho = New Conjunto With {.Cuenta = 1}
         hecho.Comando = CmdInsert
         resp.Conjuntos.Add(hecho)
         SalidasDeGrabacion(t, args, fila, clave)

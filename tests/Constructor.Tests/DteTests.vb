@@ -173,7 +173,7 @@ Public Class DteTests
     End Sub
 
     ' The same note in the other countries' screen (FormDTEVentaDocEM), saved and saved again as it then shows
-    ' its amounts and rate (20.000, 3.800, 23.800, 1,00): it reopens with them.
+    ' its amounts and rate (20.000, 3.800, 23.800, 1,00): it reopens with them and its type, and Editar edits it.
     <Fact>
     Public Sub NotaDeCreditoOtrosPaises_GrabarDeNuevoConservaMontosYCambio()
         Iniciar()
@@ -198,8 +198,11 @@ Public Class DteTests
             VELTEVIK_LlaveActual = id
             Using f As New FormDTEVentaDocEM
                 f.Show()
-                Assert.Equal({"20.000", "3.800", "23.800", "1,00"}, {f.TxtNeto.Text, f.TxtIva.Text, f.TxtTotal.Text, f.TxtCambio.Text})
+                f.ButtonEditar.PerformClick()
+                Assert.Equal({"20.000", "3.800", "23.800", "1,00", "NCr.Vta.Elect."}, {f.TxtNeto.Text, f.TxtIva.Text, f.TxtTotal.Text, f.TxtCambio.Text, f.ComboTipoDoc.Text})
+                Assert.True(f.ButtonGrabar.Enabled)
             End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

@@ -270,7 +270,8 @@ Public Class VentasTests
     End Sub
 
     ' NV por Facturar > Facturar (Peso, rate 1), which reads its grid by position: each line marked becomes an electronic
-    ' document of what is left of it, whose line keeps the note line (idguia), and leaves the list; the other stays.
+    ' document of what is left of it, whose line keeps the note line (idguia), and leaves the list; the other stays. The
+    ' document reopens in Emisión DTE as a Fac.Vta.Elect. (its code 33) still PENDIENTE.
     <Fact>
     Public Sub NVporFacturar_FacturarHaceElDocumentoDeLaLinea()
         Iniciar()
@@ -290,6 +291,12 @@ Public Class VentasTests
                 Assert.Equal({2000D, 2D, 2000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)),
                              CDec(Ejecuta("SELECT QtyItem FROM FE_DocDetalle WHERE idguia = " & linea)), CDec(Ejecuta("SELECT SubTot FROM FE_DocDetalle WHERE idguia = " & linea))})
                 Assert.Equal({"PV-4552"}, Listadas(f).Select(Function(r) CStr(r("IdRec"))).Where(Function(c) {"PV-4551", "PV-4552"}.Contains(c)))
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = documento
+            End Using
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                Assert.Equal({"Fac.Vta.Elect.", aEstadoDTE(0)}, {f.ComboTipoDoc.Text, f.TxtEstadoDTE.Text})
             End Using
         End Using
     End Sub
