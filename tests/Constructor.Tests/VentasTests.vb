@@ -458,15 +458,15 @@ Public Class VentasTests
         Iniciar()
         Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 9581, 'PV-10', 'Poste vial', 'UN')")
         Dim lineas = Function(g As DataGridView) Filas(g).Select(Function(r) r.Cells("IdRec").Value & " " & r.Cells("Nombre").Value & " " & r.Cells("Unidad").Value).ToList()
-        Dim editada As String = ""
+        Dim editada As String
         ' The line screens Cotización opens with ShowDialog, disposed at the end: one finalized after its owner fails under Mono.
-        Dim abiertas As New List(Of Form)
+        Dim abiertas As New List(Of FormCotizacionVentaRECR)
         Using d As New Dialogos
             d.AlVer = Sub(w)
                           Dim l = TryCast(w, FormCotizacionVentaRECR)
                           If l Is Nothing Then Return
                           abiertas.Add(l)
-                          If Val(l.txtCotDetalle.Text) <> 0 Then editada = l.TxtIdRec.Text & " " & l.TxtCantidad.Text : Return
+                          If Val(l.txtCotDetalle.Text) <> 0 Then Return
                           l.TxtIdRec.Text = "PV-10" : l.TxtNombre.Text = "Poste vial" : l.TxtCantidad.Text = "2" : l.TxtPrecio.Text = "1000"
                           Using New Dialogos
                               l.ButtonGrabar.PerformClick()
@@ -493,6 +493,7 @@ Public Class VentasTests
                 f.Show()
                 f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(0).Cells("Nombre")
                 f.ButtonRecEditar.PerformClick()
+                editada = abiertas.Last().TxtIdRec.Text & " " & abiertas.Last().TxtCantidad.Text
                 f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(1).Cells("Nombre")
                 f.ButtonRecBorrar.PerformClick()
                 Assert.Equal({"PV-10 2,00", "PV-10 Poste vial UN", "2.000"}, {editada, lineas(f.DGVRecursos).Single(), f.TxtSuma.Text})
