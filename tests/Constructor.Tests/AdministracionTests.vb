@@ -1,7 +1,7 @@
 Imports Constructor
 
 ' Administracion: the company's settings saved by Decimales and Opciones are what the screens that use
-' them read back.
+' them read back; Opciones' country is picked from the countries' list.
 Public Class AdministracionTests
 
     ' Decimales: the decimals given to a budget field are those an area's total shows.
@@ -102,6 +102,34 @@ Public Class AdministracionTests
                              f.DGVCCIntegrales.Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.HeaderText & " " & fila.Cells(c.Index).Value))
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Opciones > País "?" (FormBPais) lists the seeded countries with their codes and currencies; Peru picked there is
+    ' the company's country and currency on the screen.
+    <Fact>
+    Public Sub Opciones_PaisSeEligeDeLaLista()
+        Iniciar()
+        Dim paises As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBPais)
+                          If b Is Nothing Then Return
+                          paises.AddRange(Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("CodPais").Value & " " & r.Cells("NombrePais").Value & " " & r.Cells("NombreMoneda").Value)))
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("CodPais").Value) = "PE").Cells("NombrePais")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual6 = ""
+            Using f As New FormOpciones
+                f.Show()
+                f.TabControlOpc.SelectedTab = f.TabPage2
+                f.ButtonEditar.PerformClick()
+                f.ButtonAyudaPais.PerformClick()
+                Assert.Equal({"CL Chile Peso", "PE Peru Sol"}, paises)
+                Assert.Equal({"Peru", "Sol"}, {f.TxtPais.Text, f.cbmonedaPais.Text})
+            End Using
+            Assert.Equal({"FormBPais: "}, d.Vistos.Select(Function(v) v.Substring(0, v.IndexOf(" ") + 1)))
         End Using
     End Sub
 

@@ -6,7 +6,8 @@ Imports Constructor
 ' reaches the document service stand-in (which test.sh starts and which keeps what it generates
 ' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
 ' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
-' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows.
+' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows, and reopens with its type, Peru's
+' of a company set to Peru.
 Public Class DteTests
 
     ' A sales document of the seeded client saved in FormDTEVentaDocE (the type chosen from the list, which
@@ -228,6 +229,57 @@ Public Class DteTests
             Assert.Equal({"MessageBoxForm: Datos Actualizados Correctamente", "MessageBoxForm: El rango de folios 301 - 400 ya esta en uso."}, d.Vistos.ToArray())
         End Using
         Assert.Equal("301", ClaseFacturador.obtenerfolio(52))
+    End Sub
+
+    ' A company set to Peru (its country in Opciones, then the company chosen again): Emisión DTE > Nuevo opens the other
+    ' countries' screen with Peru's sales types, and a 01 Factura of 20.000 + 3.800 = 23.800 saved there reopens from the
+    ' list's Editar with its type, and its Editar edits it.
+    <Fact>
+    Public Sub Peru_FacturaSeGrabaYReabreConSuTipo()
+        Iniciar()
+        Dim id As String = "", reabierta As String = "", mensajes As New List(Of String)
+        Ejecuta("UPDATE opciones SET Pais = 'Peru' WHERE Cliente = @c AND Empresa = @e")
+        Try
+            Using d As New Dialogos
+                ElegirEmpresaYObra().Dispose()
+                d.AlVer = Sub(w)
+                              Dim f = TryCast(w, FormDTEVentaDocEM)
+                              If f Is Nothing Then Return
+                              Using i As New Dialogos
+                                  If id = "" Then
+                                      f.ComboTipoDoc.SelectedValue = "01"
+                                      f.TxtIdPer.Text = 1
+                                      f.TxtRut.Text = "20100000001"
+                                      f.TxtNombre.Text = "Ferreteria Lima"
+                                      f.TxtNeto.Text = 20000
+                                      f.TxtIva.Text = 3800
+                                      f.TxtTotal.Text = 23800
+                                      f.ButtonGrabar.PerformClick()
+                                      id = f.TxtIdDTECabeza.Text
+                                  Else
+                                      f.ButtonEditar.PerformClick()
+                                      reabierta = f.ComboTipoDoc.Text & " " & f.TxtTotal.Text & " " & f.ButtonGrabar.Enabled
+                                  End If
+                                  mensajes.AddRange(i.Vistos)
+                              End Using
+                          End Sub
+                VELTEVIK_EmisionDTETipoGuia = 1
+                VELTEVIK_LlaveActual2 = ""
+                Using b As New FormDTEVentaDocB
+                    b.Show()
+                    b.ButtonNuevo.PerformClick()
+                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdDTECabeza").Value) = id).Cells("Folio")
+                    b.ButtonEditar.PerformClick()
+                End Using
+            End Using
+            Assert.Equal("Factura 23.800,00 True", reabierta)
+            Assert.Empty(mensajes)
+        Finally
+            Ejecuta("UPDATE opciones SET Pais = 'Chile' WHERE Cliente = @c AND Empresa = @e")
+            Using New Dialogos
+                ElegirEmpresaYObra().Dispose()
+            End Using
+        End Try
     End Sub
 
 End Class
