@@ -8,7 +8,8 @@ Imports System.Reflection
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
-' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted.
+' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted; its
+' Imprimir and Resumen de Compras open their own reports.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -452,7 +453,7 @@ Public Class VentasTests
 
     ' Cotización > Nuevo, two lines of the sales product PV-10 added with its line button (FormCotizacionVentaRECR,
     ' which saves the product's code alone): both grids list them, with the product's name and unit; reopened from
-    ' Editar, a line opens in the line screen and one deleted leaves the other, which the totals count.
+    ' Editar, a line's Editar opens that line in the line screen and one deleted leaves the other, which the totals count.
     <Fact>
     Public Sub Cotizacion_SusLineasSeListanEditanYBorran()
         Iniciar()
@@ -492,14 +493,48 @@ Public Class VentasTests
             Using f As New FormVCotizacionaE
                 f.Show()
                 f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(0).Cells("Nombre")
+                Dim primera As String = CStr(f.DGVRecursos.Rows(0).Cells("IdCotizacionDet").Value)
                 f.ButtonRecEditar.PerformClick()
-                editada = abiertas.Last().TxtIdRec.Text & " " & abiertas.Last().TxtCantidad.Text
+                editada = abiertas.Count & " " & abiertas.Last().txtCotDetalle.Text
                 f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(1).Cells("Nombre")
                 f.ButtonRecBorrar.PerformClick()
-                Assert.Equal({"PV-10 2,00", "PV-10 Poste vial UN", "2.000"}, {editada, lineas(f.DGVRecursos).Single(), f.TxtSuma.Text})
+                Assert.NotEqual(0, Val(primera))
+                Assert.Equal({"3 " & primera, "PV-10 Poste vial UN", "2.000"}, {editada, lineas(f.DGVRecursos).Single(), f.TxtSuma.Text})
                 abiertas.ForEach(Sub(l) l.Dispose())
             End Using
         End Using
+    End Sub
+
+    ' Reports: Cotización's Imprimir opens the quotation report the company's options name (ImpCotizacion), and none
+    ' once the option is empty; Compras > Resumen de Compras opens its own report.
+    <Fact>
+    Public Sub Reportes_CadaPantallaAbreElSuyo()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If TypeOf w Is Reporting Then vistos.Add(Textos(w))
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.TxtRut.Text = "77000000-9"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonImprimir.PerformClick()
+                Ejecuta("UPDATE opciones SET ImpCotizacion = '' WHERE Cliente = @c AND Empresa = @e")
+                Try
+                    f.ButtonImprimir.PerformClick()
+                Finally
+                    Ejecuta("UPDATE opciones SET ImpCotizacion = 'Imp_CotizacionVenta' WHERE Cliente = @c AND Empresa = @e")
+                End Try
+            End Using
+            Using f As New FormInfComprasResumen
+                f.Show()
+                f.ButtonImprimir.PerformClick()
+            End Using
+        End Using
+        Dim informe = Function(v As String) v.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).First(Function(l) l.StartsWith("Informe:")).Trim()
+        Assert.Equal({"Informe: /ReportesConstructor/Chile/Imp_CotizacionVenta", "Informe:", "Informe: /ReportesConstructor/Chile/ResumenCompras"}, vistos.Select(informe))
     End Sub
 
 End Class
