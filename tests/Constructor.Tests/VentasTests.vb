@@ -8,7 +8,9 @@ Imports System.Reflection
 ' makes a factura from the client's sales note, whose lines then show what is invoiced and left of them, and checks a
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
-' and margins typed; a payroll's discharge to sales notes is listed and reopens with its year.
+' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted; its
+' Imprimir and Resumen de Compras open their own reports; a payroll's discharge to sales notes is listed and reopens
+' with its year.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -270,7 +272,8 @@ Public Class VentasTests
     End Sub
 
     ' NV por Facturar > Facturar (Peso, rate 1), which reads its grid by position: each line marked becomes an electronic
-    ' document of what is left of it, whose line keeps the note line (idguia), and leaves the list; the other stays.
+    ' document of what is left of it, whose line keeps the note line (idguia), and leaves the list; the other stays. The
+    ' document reopens in Emisión DTE as a Fac.Vta.Elect. (its code 33) still PENDIENTE.
     <Fact>
     Public Sub NVporFacturar_FacturarHaceElDocumentoDeLaLinea()
         Iniciar()
@@ -290,6 +293,12 @@ Public Class VentasTests
                 Assert.Equal({2000D, 2D, 2000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)),
                              CDec(Ejecuta("SELECT QtyItem FROM FE_DocDetalle WHERE idguia = " & linea)), CDec(Ejecuta("SELECT SubTot FROM FE_DocDetalle WHERE idguia = " & linea))})
                 Assert.Equal({"PV-4552"}, Listadas(f).Select(Function(r) CStr(r("IdRec"))).Where(Function(c) {"PV-4551", "PV-4552"}.Contains(c)))
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = documento
+            End Using
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                Assert.Equal({"Fac.Vta.Elect.", aEstadoDTE(0)}, {f.ComboTipoDoc.Text, f.TxtEstadoDTE.Text})
             End Using
         End Using
     End Sub
@@ -474,6 +483,92 @@ Public Class VentasTests
             End Using
             Assert.Equal(ano & "/" & mes, visto)
         End Using
+    End Sub
+
+    ' Cotización > Nuevo, two lines of the sales product PV-10 added with its line button (FormCotizacionVentaRECR,
+    ' which saves the product's code alone): both grids list them, with the product's name and unit; reopened from
+    ' Editar, a line's Editar opens that line in the line screen and one deleted leaves the other, which the totals count.
+    <Fact>
+    Public Sub Cotizacion_SusLineasSeListanEditanYBorran()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 9581, 'PV-10', 'Poste vial', 'UN')")
+        Dim lineas = Function(g As DataGridView) Filas(g).Select(Function(r) r.Cells("IdRec").Value & " " & r.Cells("Nombre").Value & " " & r.Cells("Unidad").Value).ToList()
+        Dim editada As String
+        ' The line screens Cotización opens with ShowDialog, disposed at the end: one finalized after its owner fails under Mono.
+        Dim abiertas As New List(Of FormCotizacionVentaRECR)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim l = TryCast(w, FormCotizacionVentaRECR)
+                          If l Is Nothing Then Return
+                          abiertas.Add(l)
+                          If Val(l.txtCotDetalle.Text) <> 0 Then Return
+                          l.TxtIdRec.Text = "PV-10" : l.TxtNombre.Text = "Poste vial" : l.TxtCantidad.Text = "2" : l.TxtPrecio.Text = "1000"
+                          Using New Dialogos
+                              l.ButtonGrabar.PerformClick()
+                          End Using
+                      End Sub
+            Dim id As String
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.TxtRut.Text = "77000000-9"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonDesdeRec.PerformClick()
+                f.ButtonDesdeRec.PerformClick()
+                Assert.Equal({"PV-10 Poste vial UN", "PV-10 Poste vial UN"}, lineas(f.DGVRecursos))
+                f.TabDetalle.SelectedTab = f.TabPage2
+                Assert.Equal(2, Filas(f.DGVMargen).Count)
+                id = f.TxtIdCotizacion.Text
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(0).Cells("Nombre")
+                Dim primera As String = CStr(f.DGVRecursos.Rows(0).Cells("IdCotizacionDet").Value)
+                f.ButtonRecEditar.PerformClick()
+                editada = abiertas.Count & " " & abiertas.Last().txtCotDetalle.Text
+                f.DGVRecursos.CurrentCell = f.DGVRecursos.Rows(1).Cells("Nombre")
+                f.ButtonRecBorrar.PerformClick()
+                Assert.NotEqual(0, Val(primera))
+                Assert.Equal({"3 " & primera, "PV-10 Poste vial UN", "2.000"}, {editada, lineas(f.DGVRecursos).Single(), f.TxtSuma.Text})
+                abiertas.ForEach(Sub(l) l.Dispose())
+            End Using
+        End Using
+    End Sub
+
+    ' Reports: Cotización's Imprimir opens the quotation report the company's options name (ImpCotizacion), and none
+    ' once the option is empty; Compras > Resumen de Compras opens its own report.
+    <Fact>
+    Public Sub Reportes_CadaPantallaAbreElSuyo()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If TypeOf w Is Reporting Then vistos.Add(Textos(w))
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVCotizacionaE
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.TxtRut.Text = "77000000-9"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonImprimir.PerformClick()
+                Ejecuta("UPDATE opciones SET ImpCotizacion = '' WHERE Cliente = @c AND Empresa = @e")
+                Try
+                    f.ButtonImprimir.PerformClick()
+                Finally
+                    Ejecuta("UPDATE opciones SET ImpCotizacion = 'Imp_CotizacionVenta' WHERE Cliente = @c AND Empresa = @e")
+                End Try
+            End Using
+            Using f As New FormInfComprasResumen
+                f.Show()
+                f.ButtonImprimir.PerformClick()
+            End Using
+        End Using
+        Dim informe = Function(v As String) v.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).First(Function(l) l.StartsWith("Informe:")).Trim()
+        Assert.Equal({"Informe: /ReportesConstructor/Chile/Imp_CotizacionVenta", "Informe:", "Informe: /ReportesConstructor/Chile/ResumenCompras"}, vistos.Select(informe))
     End Sub
 
 End Class
