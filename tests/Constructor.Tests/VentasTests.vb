@@ -9,7 +9,7 @@ Imports System.Reflection
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
 ' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted; its
-' Imprimir and Resumen de Compras open their own reports.
+' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -535,6 +535,46 @@ Public Class VentasTests
         End Using
         Dim informe = Function(v As String) v.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).First(Function(l) l.StartsWith("Informe:")).Trim()
         Assert.Equal({"Informe: /ReportesConstructor/Chile/Imp_CotizacionVenta", "Informe:", "Informe: /ReportesConstructor/Chile/ResumenCompras"}, vistos.Select(informe))
+    End Sub
+
+    ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide issued in Venta (GDp.Venta, the seed's LVG type) with a line
+    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice.
+    <Fact>
+    Public Sub FacturarGuias_LaGuiaSeListaYSeFactura()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 9582, 'PV-5801', 'Poste vial', 'UN')")
+        AbrePeriodo()
+        VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
+        Using d As New Dialogos
+            Dim guia As String
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            d.AlVer = Sub(w)
+                          Dim l = TryCast(w, FormVentaDocEEdit)
+                          If l Is Nothing Then Return
+                          Using New Dialogos
+                              l.TxtIdRec.Text = "PV-5801" : l.TxtNombre.Text = "Poste vial" : l.TxtCantidad.Text = "2" : l.TxtPrecio.Text = "1000"
+                              l.ButtonGrabar.PerformClick()
+                          End Using
+                      End Sub
+            Using f As New FormVentaDocE
+                f.Show()
+                guia = GrabaDocumento(f, "GDp.Venta", 1, "77000000-9", 5801)
+                f.ButtonRecNueva.PerformClick()
+            End Using
+            d.AlVer = Nothing
+            d.Vistos.Clear()
+            Using f As New FormBFacturaDoc
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim fila = f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CStr(r.Cells("IdCabeza").Value) = guia)
+                fila.Cells("Sel").Value = True
+                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
+                f.ButtonSeleccionar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            Assert.Equal(2000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2380")))
+        End Using
     End Sub
 
 End Class
