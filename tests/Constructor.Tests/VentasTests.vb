@@ -577,9 +577,10 @@ Public Class VentasTests
     Public Sub FacturarGuias_LaGuiaSeListaYSeFactura()
         Iniciar()
         Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 9582, 'PV-5801', 'Poste vial', 'UN')")
-        AbrePeriodo()
-        VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
         Using d As New Dialogos
+            ' The month's period is open, as the invoice's date needs (it may be open already).
+            AbrePeriodo()
+            VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
             Dim guia As String
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
