@@ -23,7 +23,10 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 status=0
 for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do
   n=$(basename "$d" .dll)
-  timeout 1800 mono "$runner" "$d" -noshadow -parallel none -xml "$out/tests/$n.xml" || status=1
+  # Constructor.Tests runs in the runner's own domain: Mono could hang unloading its test domain after the last test
+  # (a timer thread aborted while sorting). ActualizadorAPP.Tests keeps its domain, which reads its App.config.
+  dominio=; [ "$n" = Constructor.Tests ] && dominio=-noappdomain
+  timeout 1800 mono "$runner" "$d" -noshadow $dominio -parallel none -xml "$out/tests/$n.xml" || status=1
 done
 passed=0; failed=0
 for x in "$out"/tests/*.xml; do
