@@ -20,6 +20,9 @@ iniciar_servidores "$out"
 export XDG_DATA_HOME="$out/tests" MONO_IOMAP=all LANG=es_CL.UTF-8 CARPETA_CORREO="$out/correo" FONTCONFIG_FILE="$top/stubs/fuentes/fonts.conf"
 export CARPETA_DTE="$out/art/bin/ServiciosWeb/debug/datos"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# Mono's file dialogs open where its own settings (HOME/.mono/mwf_config) last left them, else on the Desktop: the tests
+# get a home of their own under out/tests, cleared above, with a Desktop, so no earlier run decides where they open.
+export HOME="$out/tests/home" && mkdir -p "$HOME/Desktop"
 status=0
 for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do
   n=$(basename "$d" .dll)
