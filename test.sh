@@ -29,7 +29,14 @@ for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do
   # Constructor.Tests runs in the runner's own domain: Mono could hang unloading its test domain after the last test
   # (a timer thread aborted while sorting). ActualizadorAPP.Tests keeps its domain, which reads its App.config.
   dominio=; [ "$n" = Constructor.Tests ] && dominio=-noappdomain
-  timeout 1800 mono "$runner" "$d" -noshadow $dominio -parallel none -xml "$out/tests/$n.xml" || status=1
+  # Mono can crash in native code (a corrupted heap, seen in libgdiplus and in the runtime, in a few runs out of many)
+  # and then hang in its own crash report: the runner is killed past its time, and a run that ends without its results
+  # is run once more on servers started again, as the tests expect the seed's data.
+  for intento in 1 2; do
+    timeout -k 10 900 mono "$runner" "$d" -noshadow $dominio -parallel none -xml "$out/tests/$n.xml" && break
+    [ -s "$out/tests/$n.xml" ] || [ $intento = 2 ] && { status=1; break; }
+    echo "$n ended without its results: run again"; reiniciar_servidores "$out"
+  done
 done
 passed=0; failed=0
 for x in "$out"/tests/*.xml; do

@@ -9,6 +9,7 @@ iniciar_servidores() {
   if [ -z "${DISPLAY:-}" ]; then
     # Xvfb picks a free display and writes its number to the file.
     Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$out/logs/display" >"$out/logs/xvfb.log" 2>&1 & PIDS+=($!)
+    PANTALLA_PROPIA=1
     for _ in $(seq 50); do [ -s "$out/logs/display" ] && break; sleep 0.1; done
     export DISPLAY=:$(cat "$out/logs/display")
     # A window manager on that display, as a desktop has: with none, Mono never activates a window.
@@ -34,6 +35,12 @@ iniciar_ftp() {
     while read -r e; do mkdir -p "$out/ftp/$e"; done
   chown -R adjuntos "$out/ftp"
   vsftpd "$dir/ftp/vsftpd.conf" -olocal_root="$out/ftp" -ovsftpd_log_file="$out/logs/vsftpd.log" >"$out/logs/ftp.log" 2>&1 & PIDS+=($!)
+}
+# Stops the servers and starts them again on the seed's data (and on a display of their own where they made one).
+reiniciar_servidores() {
+  detener_servidores; wait "${PIDS[@]}" 2>/dev/null
+  [ -n "${PANTALLA_PROPIA:-}" ] && unset DISPLAY
+  iniciar_servidores "$1"
 }
 detener_servidores() {
   [ ${#PIDS[@]} -gt 0 ] && kill "${PIDS[@]}" 2>/dev/null
