@@ -23,6 +23,18 @@ Public Class VentasTests
         Return l
     End Function
 
+    ' A quotation (FormVCotizacionaE) saved from Nuevo for client 1, open.
+    Private Shared Function CotizacionNueva() As FormVCotizacionaE
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        Dim f As New FormVCotizacionaE
+        f.Show()
+        f.TxtIdPer.Text = "1"
+        f.TxtRut.Text = "77000000-9"
+        f.ButtonGrabar.PerformClick()
+        Return f
+    End Function
+
     ' The lines NV por Facturar's grid shows.
     Private Shared Function Listadas(ByVal f As FormVentaNVporFacturar) As IEnumerable(Of DataRow)
         Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
@@ -392,13 +404,7 @@ Public Class VentasTests
         Dim marcadas = Function(f As FormVCotizacionaE) Filas(f.DGVCondiciones).Where(Function(r) CBool(r.Cells("Sel").Value)).Select(Function(r) CStr(r.Cells("idCondicion").Value)).ToList()
         Using d As New Dialogos
             Dim id As String
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using f As New FormVCotizacionaE
-                f.Show()
-                f.TxtIdPer.Text = "1"
-                f.TxtRut.Text = "77000000-9"
-                f.ButtonGrabar.PerformClick()
+            Using f As FormVCotizacionaE = CotizacionNueva()
                 f.TxtCambio.Text = "950,5"
                 f.TabDetalle.SelectedTab = f.TabPage3
                 Filas(f.DGVCondiciones).Single(Function(r) CStr(r.Cells("idCondicion").Value) = "9561").Cells("Sel").Value = True
@@ -508,13 +514,7 @@ Public Class VentasTests
                           End Using
                       End Sub
             Dim id As String
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using f As New FormVCotizacionaE
-                f.Show()
-                f.TxtIdPer.Text = "1"
-                f.TxtRut.Text = "77000000-9"
-                f.ButtonGrabar.PerformClick()
+            Using f As FormVCotizacionaE = CotizacionNueva()
                 f.ButtonDesdeRec.PerformClick()
                 f.ButtonDesdeRec.PerformClick()
                 Assert.Equal({"PV-10 Poste vial UN", "PV-10 Poste vial UN"}, lineas(f.DGVRecursos))
@@ -547,13 +547,7 @@ Public Class VentasTests
         Dim vistos As New List(Of String)
         Using d As New Dialogos
             d.AlVer = Sub(w) If TypeOf w Is Reporting Then vistos.Add(Textos(w))
-            VELTEVIK_AccionActual = "Nuevo"
-            VELTEVIK_LlaveActual = 0
-            Using f As New FormVCotizacionaE
-                f.Show()
-                f.TxtIdPer.Text = "1"
-                f.TxtRut.Text = "77000000-9"
-                f.ButtonGrabar.PerformClick()
+            Using f As FormVCotizacionaE = CotizacionNueva()
                 f.ButtonImprimir.PerformClick()
                 Ejecuta("UPDATE opciones SET ImpCotizacion = '' WHERE Cliente = @c AND Empresa = @e")
                 Try
