@@ -23,6 +23,9 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 # Mono's file dialogs open where its own settings (HOME/.mono/mwf_config) last left them, else on the Desktop: the tests
 # get a home of their own under out/tests, cleared above, with a Desktop, so no earlier run decides where they open.
 export HOME="$out/tests/home" && mkdir -p "$HOME/Desktop"
+# A nursery of 64 MB: fewer collections during a test, so fewer fonts and graphics finalized while a form draws (the
+# native crashes below came in 3 of 50 runs with Mono's default nursery, in none of 40 with this one).
+export MONO_GC_PARAMS=nursery-size=64m
 status=0
 for d in "$out"/art/bin/*.Tests/debug/*.Tests.dll; do
   n=$(basename "$d" .dll)
