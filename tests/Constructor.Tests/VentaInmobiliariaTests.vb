@@ -100,7 +100,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay; Recálculo lists it with its payment.
+    ' installment list, and picking it again leaves nothing to pay; the movement reopens with its payments' total;
+    ' Recálculo lists the installment with its payment and saves it.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -141,6 +142,11 @@ Public Class VentaInmobiliariaTests
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
             End Using
+            ' Reopened, the movement shows its payments' total.
+            Using t As New FormVITesoreriaE2
+                t.Show()
+                Assert.Equal("100,00", t.TxtTotal.Text)
+            End Using
             ' Recálculo of the financing (as its Recalculo button opens it): the installment, and its payment with the
             ' installment's financing and value, which Recalcular works the balance out against.
             VELTEVIK_LlaveActual = 0
@@ -151,8 +157,10 @@ Public Class VentaInmobiliariaTests
                 r.ButtonRecalcular.PerformClick()
                 Dim pago = Filas(r.DGVPagos).Single()
                 Assert.Equal(financiamiento & " 100", pago.Cells("IdFinan").Value & " " & CDbl(pago.Cells("ValorCuota").Value))
+                ' Grabar rewrites the payment and moves the movement's total by its change.
+                r.ButtonGrabarDatos.PerformClick()
             End Using
-            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+            Assert.Equal({"MessageBoxForm: Datos Actualizados."}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
         End Using
     End Sub
 
