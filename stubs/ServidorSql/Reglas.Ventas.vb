@@ -1,5 +1,6 @@
 ' Stand-in for SQL Server (the rule of the sales documents left to collect): the `porcobrar` form of a
-' regla line, what Ventas > Documentos por Cobrar lists (FormVentaNVporFacturar's Buscar).
+' regla line, what Ventas > Documentos por Cobrar lists (FormVentaNVporFacturar's Buscar); and `agregalinea`,
+' a guide imported line by line (Fact.Electrónica > Importar Guías para Facturar).
 
 Partial Public Class Interprete
 
@@ -31,5 +32,29 @@ Partial Public Class Interprete
             If ANumero(Campo(f, "Saldo")) > 0D Then filas.Add(f)
         Next
         resp.Conjuntos.Add(Resultado(nombre, vista, filas, Nothing))
+    End Sub
+
+    ' agregalinea <Header> <Key> <By> <Lines> <LineArgs> <SumProc> [words of graba] [: Col = value, ...]
+    ' one line of a document imported a line a call: the Header row whose By columns (a comma list) equal the
+    ' arguments', else a new one saved as `graba` saves it, from the arguments not in LineArgs with the head's
+    ' Col=value words and the values after the colon (its Key numbered); then a row of Lines under the header's Key
+    ' with the LineArgs arguments and the LineArgs' Col=term (as in `suma`, A*B a product: the line's total), and
+    ' the header's totals as the rule of SumProc sets them. The header.
+    Private Sub AgregaLinea(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Renombra(t, args)
+        Dim clave As String = cabeza(2), por() As String = cabeza(3).Split(","c), deLinea() As String = cabeza(5).Split(","c)
+        Dim enLinea = Function(a As Argumento) deLinea.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)
+        Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not enLinea(a)).ToList()
+        Dim fila = t.Filas.FirstOrDefault(Function(f) por.All(Function(n) Arg(propios, n) IsNot Nothing AndAlso Valores.Iguales(Campo(f, n), Arg(propios, n).Valor, t.TipoDe(n))))
+        If fila Is Nothing Then fila = GrabaRegla(nombre, {"graba", cabeza(1)}.Concat(cabeza.Skip(7)).ToArray(), t, propios, New Respuesta, cambios)
+        Dim suyos = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso enLinea(a)).ToList()
+        suyos.Add(New Argumento With {.Nombre = clave, .Valor = fila(clave)})
+        Dim dados = suyos.ToDictionary(Function(a) a.Nombre, Function(a) a.Valor, StringComparer.OrdinalIgnoreCase)
+        For Each k In Fijos(deLinea, 0)
+            suyos.Add(New Argumento With {.Nombre = k(0), .Valor = Expresion(k(1), dados, Nothing)})
+        Next
+        Graba(Almacen.ObtenTabla(BaseDatos, cabeza(4)), suyos, Nothing)
+        Regla(cabeza(6), New List(Of Argumento) From {New Argumento With {.Nombre = clave, .Valor = fila(clave)}}, New Respuesta)
+        resp.Conjuntos.Add(Resultado(nombre, t, New List(Of Dictionary(Of String, Object)) From {fila}, clave))
     End Sub
 End Class

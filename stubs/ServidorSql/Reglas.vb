@@ -61,6 +61,9 @@
 '                                       tree, the year's opening voucher: Reglas.Rangos.vb
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
 '   porcobrar <Docs> <Payments> ...     sales documents left to collect: Reglas.Ventas.vb
+'   agregalinea <Header> <Key> <By> <Lines> <LineArgs> <SumProc> ...
+'                                       a line of a document imported line by line, its header made
+'                                       the first time: Reglas.Ventas.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
 '                                       liquidation's invoice: Reglas.ParteRE.vb
 '   centraliza, centralizames, remcentraliza, traslada, lineaslibro, importa
@@ -387,6 +390,7 @@ Partial Public Class Interprete
             Case "nomina" : Nomina(nombre, cabeza, args, resp)
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "porcobrar" : PorCobrar(nombre, t, cabeza, cambios, args, resp)
+            Case "agregalinea" : AgregaLinea(nombre, t, cabeza, cambios, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case "paridad" : Paridad(cabeza, args, resp)
@@ -540,7 +544,7 @@ Partial Public Class Interprete
     End Sub
 
     ' term [+|- term]...: sum(Col) of the lines (sum(Table.Col): of that table's lines, which otras
-    ' gives), iva(Col), a column of the row, a number.
+    ' gives), iva(Col), a column of the row, a number, A*B (a product of those: a line's total).
     Private Function Expresion(ByVal texto As String, ByVal fila As Dictionary(Of String, Object), ByVal lineas As List(Of Dictionary(Of String, Object)),
                                Optional ByVal otras As Func(Of String, List(Of Dictionary(Of String, Object))) = Nothing) As Decimal
         Dim total As Decimal = 0D
@@ -551,7 +555,9 @@ Partial Public Class Interprete
             If w = "+" Then signo = 1D : Continue For
             If w = "-" Then signo = -1D : Continue For
             Dim v As Decimal
-            If w.StartsWith("sum(", StringComparison.OrdinalIgnoreCase) Then
+            If w.Contains("*"c) Then
+                v = w.Split("*"c).Aggregate(1D, Function(p, x) p * Expresion(x, fila, lineas, otras))
+            ElseIf w.StartsWith("sum(", StringComparison.OrdinalIgnoreCase) Then
                 Dim col As String = w.Substring(4).TrimEnd(")"c).Trim()
                 Dim de = If(col.Contains("."c) AndAlso otras IsNot Nothing, otras(col.Split("."c)(0)), lineas)
                 col = col.Split("."c).Last()

@@ -9,8 +9,8 @@ Imports System.Reflection
 ' line against what its note line has left; NV por Facturar's Facturar invoices the lines marked; Documentos por
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
 ' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted; its
-' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it;
-' a payroll's discharge to sales notes is listed and reopens with its year.
+' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it, and
+' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -566,7 +566,8 @@ Public Class VentasTests
     End Sub
 
     ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide issued in Venta (GDp.Venta, the seed's LVG type) with a line
-    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice.
+    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice;
+    ' so is a guide imported from a file (Importar Guías para Facturar) in two lines of one number, with their net.
     <Fact>
     Public Sub FacturarGuias_LaGuiaSeListaYSeFactura()
         Iniciar()
@@ -603,6 +604,28 @@ Public Class VentasTests
             End Using
             Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
             Assert.Equal(2000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2380")))
+            Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "guias-" & Guid.NewGuid().ToString("N") & ".csv")
+            Dim linea = Function(cantidad As String, precio As String) "5802;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";77000000-9;OBRA1;PV-5801;" & cantidad & ";" & precio & ";Despacho"
+            IO.File.WriteAllLines(archivo, {"NroDoc;Fecha;Rut;Obra;IdRec;Cantidad;Precio;Notas", linea("3", "500"), linea("1", "1000")})
+            Using f As New FormEGuiaVentaImporta
+                f.Show()
+                d.Archivo = archivo
+                f.ButtonArchivo.PerformClick()
+                f.ButtonImportar.PerformClick()
+            End Using
+            IO.File.Delete(archivo)
+            d.Vistos.Clear()
+            Using f As New FormBFacturaDoc
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim fila = f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CLng(r.Cells("NroDoc").Value) = 5802)
+                Assert.Equal(2500D, CDec(fila.Cells("Neto").Value))
+                fila.Cells("Sel").Value = True
+                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
+                f.ButtonSeleccionar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            Assert.Equal(2500D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2975")))
         End Using
     End Sub
 
