@@ -42,10 +42,11 @@
 '                                       the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
-'   graba <Table> [Col=value...] [: Col = value, ...]
+'   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
 '                                       saves to <Table> as a save verb does, and those values (@Arg: the
 '                                       argument's; getdate(): the time of the save; Col?=value: where the
-'                                       row holds none)
+'                                       row holds none); con: then, where <Other> holds no row of the saved
+'                                       row's Keys, saves one with them, each Col the argument's, and the values
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta, dashclases
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
@@ -457,6 +458,9 @@ Partial Public Class Interprete
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
     ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
+        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
+        Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
+        If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
         Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
         For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
@@ -474,8 +478,25 @@ Partial Public Class Interprete
         hecho.Comando = CmdInsert
         resp.Conjuntos.Add(hecho)
         SalidasDeGrabacion(t, args, fila, clave)
+        If otra IsNot Nothing AndAlso otra.Length > 1 Then GrabaCon(otra, fila, args)
         Return fila
     End Function
+
+    ' graba ... con <Other> <Key>[,<Key>...] [Col | Col=value]...: where Other holds no row whose Keys equal the
+    ' saved row's, one saved as a save verb saves it (its own key numbered), with those Keys, each Col of the
+    ' argument of its name and the values (an imported budget line's area, TORVEREX_obrapresup_ImportarLinea).
+    Private Sub GrabaCon(ByVal w() As String, ByVal fila As Dictionary(Of String, Object), ByVal args As List(Of Argumento))
+        Dim o As Tabla = Almacen.ObtenTabla(BaseDatos, w(0))
+        Dim claves() As String = w(1).Split(","c).Select(Function(k) k.Trim()).ToArray()
+        If o.Filas.Any(Function(f) claves.All(Function(k) Valores.Iguales(Campo(f, k), Campo(fila, k), o.TipoDe(k)))) Then Return
+        Dim suyos = claves.Select(Function(k) New Argumento With {.Nombre = k, .Valor = Campo(fila, k)}).ToList()
+        For Each x In w.Skip(2)
+            Dim p() As String = x.Split(New Char() {"="c}, 2)
+            suyos.Add(New Argumento With {.Nombre = p(0), .Valor = If(p.Length = 2, ValorDe(p(1), args), Arg(args, p(0))?.Valor)})
+        Next
+        Dim clave As String = Nothing
+        Graba(o, suyos, clave)
+    End Sub
 
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the
     ' arguments' Cliente and Empresa); a value no row holds stays (a document type by its SII code, mtipodoccont.CodSII).

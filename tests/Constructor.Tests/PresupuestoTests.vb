@@ -7,7 +7,7 @@ Imports Constructor
 ' (FormEPresupuesto). A line picked from a master item brings the item and its analysis into the budget. A new
 ' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida. Estadísticas de Presupuestos counts a budget's
 ' areas, items and resources within its dates, and Ppto Pedido-Comprado-Recibido lists the work's budget alone.
-' An item's start is sent to its approvers with its total.
+' An item's start is sent to its approvers with its total. Importar Presupuesto adds a file's area and its items.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -467,6 +467,41 @@ Public Class PresupuestoTests
                 Assert.True(f.ButtonImprimir.Enabled And f.ButtonImprimir1.Enabled)
             End Using
         End Using
+    End Sub
+
+    ' Importar Presupuesto (the budget's import button, FormEImportaPresupuesto): a file of two items in a new area
+    ' adds the area once, which the budget lists with its name, and its items, which its Ver Partidas lists with their
+    ' amounts (quantity by price).
+    <Fact>
+    Public Sub ImportaPresupuesto_CreaElAreaYSusPartidas()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "ppto-" & Guid.NewGuid().ToString("N") & ".csv")
+        IO.File.WriteAllLines(archivo, {"CodigoArea;NombreArea;Partida;NombrePartida;Unidad;Cantidad;Precio",
+                                        "AI61;Obra gruesa 61;PI1;Excavacion 61;m3;3;1500", "AI61;Obra gruesa 61;PI2;Hormigon 61;m3;2;7000"})
+        Using d As New Dialogos
+            Using p = NuevoPresupuesto("Ppto importado 61")
+                p.ButtonEditar.PerformClick()
+                p.btnImportaPresupuesto.PerformClick()
+                Using f = Application.OpenForms.OfType(Of FormEImportaPresupuesto)().Single()
+                    d.Archivo = archivo
+                    f.ButtonArchivo.PerformClick()
+                    f.ButtonImportar.PerformClick()
+                End Using
+                ' Back on the budget's window (Activated), its areas are read again.
+                GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p, {EventArgs.Empty})
+                Dim area = Filas(p.DGVAreas).Single()
+                Assert.Equal("AI61 Obra gruesa 61", area.Cells("CodigoArea").Value & " " & area.Cells("NombreArea").Value)
+                p.DGVAreas.CurrentCell = area.Cells("CodigoArea")
+                Dim partidas As String() = Nothing
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormEPresupuestoArea)
+                              If a IsNot Nothing Then partidas = Filas(a.DGVPartidas).Select(Function(r) CStr(r.Cells("Partida").Value) & " " & CStr(r.Cells("Descripcion").Value) & " " & CDbl(r.Cells("SubTotal").Value)).ToArray()
+                          End Sub
+                p.ButtonVerPartidas.PerformClick()
+                Assert.Equal({"PI1 Excavacion 61 4500", "PI2 Hormigon 61 14000"}, partidas)
+            End Using
+        End Using
+        IO.File.Delete(archivo)
     End Sub
 
 End Class
