@@ -593,16 +593,21 @@ Public Class VentasTests
                 f.ButtonRecNueva.PerformClick()
             End Using
             d.AlVer = Nothing
-            d.Vistos.Clear()
-            Using f As New FormBFacturaDoc
-                f.Show()
-                f.ButtonBuscar.PerformClick()
-                Dim fila = f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CStr(r.Cells("IdCabeza").Value) = guia)
-                fila.Cells("Sel").Value = True
-                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
-                f.ButtonSeleccionar.PerformClick()
-            End Using
-            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            ' Buscar lists the guide with its net, and Seleccionar, with it ticked, invoices it.
+            Dim factura = Sub(elegida As Func(Of Infragistics.Win.UltraWinGrid.UltraGridRow, Boolean), neto As Decimal)
+                              d.Vistos.Clear()
+                              Using f As New FormBFacturaDoc
+                                  f.Show()
+                                  f.ButtonBuscar.PerformClick()
+                                  Dim fila = f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(elegida)
+                                  Assert.Equal(neto, CDec(fila.Cells("Neto").Value))
+                                  fila.Cells("Sel").Value = True
+                                  f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
+                                  f.ButtonSeleccionar.PerformClick()
+                              End Using
+                              Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+                          End Sub
+            factura(Function(r) CStr(r.Cells("IdCabeza").Value) = guia, 2000D)
             Assert.Equal(2000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2380")))
             Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "guias-" & Guid.NewGuid().ToString("N") & ".csv")
             Dim linea = Function(cantidad As String, precio As String) "5802;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";77000000-9;OBRA1;PV-5801;" & cantidad & ";" & precio & ";Despacho"
@@ -614,17 +619,7 @@ Public Class VentasTests
                 f.ButtonImportar.PerformClick()
             End Using
             IO.File.Delete(archivo)
-            d.Vistos.Clear()
-            Using f As New FormBFacturaDoc
-                f.Show()
-                f.ButtonBuscar.PerformClick()
-                Dim fila = f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CLng(r.Cells("NroDoc").Value) = 5802)
-                Assert.Equal(2500D, CDec(fila.Cells("Neto").Value))
-                fila.Cells("Sel").Value = True
-                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
-                f.ButtonSeleccionar.PerformClick()
-            End Using
-            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            factura(Function(r) CLng(r.Cells("NroDoc").Value) = 5802, 2500D)
             Assert.Equal(2500D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2975")))
         End Using
     End Sub
