@@ -38,7 +38,7 @@ Partial Public Class Interprete
     ' one line of a document imported a line a call: the Header row whose By columns (a comma list) equal the
     ' arguments', else a new one saved as `graba` saves it, from the arguments not in LineArgs with the head's
     ' Col=value words and the values after the colon (its Key numbered); then a row of Lines under the header's Key
-    ' with the LineArgs arguments and the LineArgs' Col=term (as in `suma`, A*B a product: the line's total), and
+    ' with the LineArgs arguments and the LineArgs' Col=value (as in `graba`, @A*@B a product: the line's total), and
     ' the header's totals as the rule of SumProc sets them. The header.
     Private Sub AgregaLinea(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
@@ -49,9 +49,8 @@ Partial Public Class Interprete
         If fila Is Nothing Then fila = GrabaRegla(nombre, {"graba", cabeza(1)}.Concat(cabeza.Skip(7)).ToArray(), t, propios, New Respuesta, cambios)
         Dim suyos = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso enLinea(a)).ToList()
         suyos.Add(New Argumento With {.Nombre = clave, .Valor = fila(clave)})
-        Dim dados = suyos.ToDictionary(Function(a) a.Nombre, Function(a) a.Valor, StringComparer.OrdinalIgnoreCase)
         For Each k In Fijos(deLinea, 0)
-            suyos.Add(New Argumento With {.Nombre = k(0), .Valor = Expresion(k(1), dados, Nothing)})
+            suyos.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), suyos)})
         Next
         Graba(Almacen.ObtenTabla(BaseDatos, cabeza(4)), suyos, Nothing)
         Regla(cabeza(6), New List(Of Argumento) From {New Argumento With {.Nombre = clave, .Valor = fila(clave)}}, New Respuesta)

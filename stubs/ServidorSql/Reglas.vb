@@ -526,8 +526,11 @@ Partial Public Class Interprete
         Return copia
     End Function
 
+    ' A rule's value: getdate(), the time; @Arg, that argument's; @A*@B, the product of those arguments' (an imported
+    ' line's total); else the text itself.
     Private Function ValorDe(ByVal lado As String, ByVal args As List(Of Argumento)) As Object
         If String.Equals(lado, "getdate()", StringComparison.OrdinalIgnoreCase) Then Return DateTime.Now
+        If lado.StartsWith("@") AndAlso lado.Contains("*"c) Then Return lado.Split("*"c).Aggregate(1D, Function(p, x) p * ANumero(ValorDe(x, args)))
         If Not lado.StartsWith("@") Then Return lado
         Dim a As Argumento = Arg(args, NombreDe(lado))
         Return If(a Is Nothing, Nothing, a.Valor)
@@ -565,7 +568,7 @@ Partial Public Class Interprete
     End Sub
 
     ' term [+|- term]...: sum(Col) of the lines (sum(Table.Col): of that table's lines, which otras
-    ' gives), iva(Col), a column of the row, a number, A*B (a product of those: a line's total).
+    ' gives), iva(Col), a column of the row, a number.
     Private Function Expresion(ByVal texto As String, ByVal fila As Dictionary(Of String, Object), ByVal lineas As List(Of Dictionary(Of String, Object)),
                                Optional ByVal otras As Func(Of String, List(Of Dictionary(Of String, Object))) = Nothing) As Decimal
         Dim total As Decimal = 0D
@@ -576,9 +579,7 @@ Partial Public Class Interprete
             If w = "+" Then signo = 1D : Continue For
             If w = "-" Then signo = -1D : Continue For
             Dim v As Decimal
-            If w.Contains("*"c) Then
-                v = w.Split("*"c).Aggregate(1D, Function(p, x) p * Expresion(x, fila, lineas, otras))
-            ElseIf w.StartsWith("sum(", StringComparison.OrdinalIgnoreCase) Then
+            If w.StartsWith("sum(", StringComparison.OrdinalIgnoreCase) Then
                 Dim col As String = w.Substring(4).TrimEnd(")"c).Trim()
                 Dim de = If(col.Contains("."c) AndAlso otras IsNot Nothing, otras(col.Split("."c)(0)), lineas)
                 col = col.Split("."c).Last()
