@@ -276,6 +276,10 @@ Partial Public Class FormERemFicha
         ' The number 0 is converted implicitly and stored as the text "0", the same default the
         ' other numeric boxes get as strings.
         txtDiasPagar.Text = 0
+        ' A new ficha has no finiquito: not the contract, causal and box of the ficha shown before.
+        TxtidContratof.Text = ""
+        TxtCausal.Text = ""
+        Cheqfiniquito.Checked = False
         TxtNficha.Text = "" 'variables texto
         TxtIdPer.Text = ""
         TxtRut.Text = ""

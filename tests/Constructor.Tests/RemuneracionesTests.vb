@@ -6,7 +6,7 @@ Imports Constructor
 ' Variables), two persons with a branch and their employee files in result centre CRD, and the month's
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
-' preficha listed, a file's finiquito reopened and the month's slips mailed; the fichas of a RUT and the
+' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
 ' Previred fields.
 Public Class RemuneracionesTests
 
@@ -450,6 +450,32 @@ Public Class RemuneracionesTests
             Next
         End Using
         Assert.Equal(1, CInt(Ejecuta("SELECT count(*) FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '1' AND tipoContrato = 'FiniquitoDesdeSistema'")))
+    End Sub
+
+    ' Fichas > Nuevo after file 2 shown with its finiquito: the new file (3, of another centre) starts without one, so
+    ' its Grabar leaves file 2's finiquito under file 2.
+    <Fact>
+    Public Sub Finiquito_NoPasaALaFichaNueva()
+        Preparar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '2' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TxtCausal.Text = "Despido G68"
+                f.Cheqfiniquito.Checked = True
+                f.ButtonGrabar.PerformClick()
+                f.ButtonNuevo.PerformClick()
+                f.TxtRut.Text = "16.333.444-5"
+                f.TxtNficha.Text = "3"
+                f.TxtCresultado.Text = "CRD68"
+                f.TxtCelular.Text = "912345678"
+                f.TxtEmail.Text = "ana@demo.cl"
+                f.ButtonGrabar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("2", Ejecuta("SELECT Nficha FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Causal = 'Despido G68'"))
     End Sub
 
     ' Enviar Liquidaciones de Sueldo por Email: each file's slip of the centre is mailed, its report given the
