@@ -60,15 +60,15 @@ Public Class FormVIFacturacion
         End If
     End Sub
 
-    ' Edits the chosen sale note line, as the mass billing screen does.
+    ' Opens the sale the chosen line belongs to, as Admin. Clientes > Editar opens it.
     Private Sub Editar()
         If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
         If Not DGVBuscar.Columns.Contains("IdODetalle") Then Exit Sub
         Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
-        Dim f As New FormVNotaVentaEE
+        Dim f As New FormVIAdminE
         VELTEVIK_AccionActual = "Editar"
-        VELTEVIK_LlaveActual = DGVBuscar.Item("IdODetalle", Fila).Value
-        VELTEVIK_LlaveActual2 = DGVBuscar.Item("IdOCabeza", Fila).Value
+        VELTEVIK_LlaveActual = DGVBuscar.Item("IdAdmin", Fila).Value
+        VELTEVIK_LlaveActual2 = "AdminVI"
         KeyBuscar = Val(DGVBuscar.Item("IdODetalle", Fila).Value & "")
         f.ShowDialog()
         Buscar()

@@ -358,7 +358,7 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
-    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its line, the sale shows it
+    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its sale, which shows it
     ' in its Datos Adicionales, and the mass billing screen invoices it.
     <Fact>
     Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
@@ -376,13 +376,17 @@ Public Class VentaInmobiliariaTests
                 f.Show()
                 Dim fila = Filas(f.DGVBuscar).Single()
                 Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                Dim venta As String = "", unidades As String() = Nothing
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormVIAdminE)
+                              If a Is Nothing Then Return
+                              venta = a.TxtIdAdmin.Text
+                              unidades = Filas(a.DGVDatosAd).Select(Function(r) CStr(r.Cells("CodProd2").Value)).ToArray()
+                          End Sub
                 f.ButtonEditar.PerformClick()
-            End Using
-            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
-            VELTEVIK_LlaveActual = 5907
-            Using a As New FormVIAdminE
-                a.Show()
-                Assert.Equal({"F102"}, Filas(a.DGVDatosAd).Select(Function(r) CStr(r.Cells("CodProd2").Value)))
+                d.AlVer = Nothing
+                Assert.Equal("5907", venta)
+                Assert.Equal({"F102"}, unidades)
             End Using
             d.Vistos.Clear()
             Using m As New FormVIFacturacionM
