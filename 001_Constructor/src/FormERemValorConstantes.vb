@@ -6,6 +6,8 @@ Imports System.Data.SqlClient
 Public Class FormERemValorConstantes
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    ' While the list is reloaded: Mono commits the cell being edited into the new list, which is no change to save.
+    Private Recargando As Boolean
 
     Private Sub FormERemValorConstantes_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
@@ -34,6 +36,7 @@ Public Class FormERemValorConstantes
     ''' is set.
     ''' </summary>
     Private Sub Buscar()
+        Recargando = True
         Abre_Coneccion(False)
 
         Dim Sbql As String
@@ -77,6 +80,7 @@ Public Class FormERemValorConstantes
             DGVBuscar.DataSource = bs
             If index >= 0 Then DGVBuscar.FirstDisplayedScrollingRowIndex = index
         End If
+        Recargando = False
 
     End Sub
 
@@ -115,6 +119,7 @@ Public Class FormERemValorConstantes
     ''' Saves an edited cell straight to the database, then reloads the grid.
     ''' </summary>
     Private Sub DGVBuscar_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DGVBuscar.CellValueChanged
+        If Recargando Then Exit Sub
 
         ' Column 6 is Valor in the designer column order. ColumnIndex is the position in the
         ' Columns collection, so users dragging columns around does not change it.

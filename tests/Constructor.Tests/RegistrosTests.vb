@@ -639,7 +639,7 @@ Public Class RegistrosTests
     End Sub
 
     ' Constantes del Mes lists the month's variables as Variables saves them (its RemVaraiable is
-    ' RemVaraibles misspelt).
+    ' RemVaraibles misspelt); a Valor typed in its cell is saved once and listed, the screen going on.
     <Fact>
     Public Sub ConstantesDelMes_SonLasVariablesDelMes()
         Iniciar()
@@ -657,6 +657,13 @@ Public Class RegistrosTests
             Using k As New FormERemValorConstantes
                 k.Show()
                 Assert.Equal({"K901"}, Textos(k.DGVBuscar, "CodVar"))
+                ' Tab from the code's cell, open for editing on entry, to Valor; 7000 typed there.
+                While k.DGVBuscar.CurrentCell.OwningColumn.Name <> "Valor"
+                    GetType(DataGridView).GetMethod("ProcessTabKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(k.DGVBuscar, {Keys.Tab})
+                End While
+                k.DGVBuscar.EditingControl.Text = "7000"
+                k.DGVBuscar.EndEdit()
+                Assert.Equal(7000D, CDec(Filas(k.DGVBuscar)(0).Cells("Valor").Value))
             End Using
             Assert.Empty(d.Vistos)
         End Using
