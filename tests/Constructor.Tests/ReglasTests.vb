@@ -389,7 +389,7 @@ Public Class ReglasTests
         Ejecuta("DELETE FROM contmovtocabeza WHERE TipoMovto = 'Traspaso' AND NroMovto = 0 AND Ano = @p0", ano)
     End Sub
 
-    ' Date ranges and years: Calendario de Pagos lists the days of the year shown, Paridades the rates
+    ' Date ranges and years: Calendario de Pagos lists the days of the year shown (as dates), Paridades the rates
     ' of the chosen days, Resumen L.Sociales the summaries within the dates.
     <Fact>
     Public Sub Rangos_DeFechasYAnos()
@@ -404,10 +404,10 @@ Public Class ReglasTests
                 c.Show()
                 c.DTPFecha.Value = DateSerial(ano, 3, 5)
                 c.ButtonGrabar.PerformClick()
-                Dim dias = Function() Filas(c.DGVBuscar).Select(Function(r) CDate(r.Cells("Fecha").Value)).ToList()
-                Assert.Contains(DateSerial(ano, 3, 5), dias())
+                Dim dias = Function() Filas(c.DGVBuscar).Select(Function(r) r.Cells("Fecha").Value).ToList()
+                Assert.Contains(CObj(DateSerial(ano, 3, 5)), dias())
                 c.NumAno.Value = ano - 1
-                Assert.DoesNotContain(DateSerial(ano, 3, 5), dias())
+                Assert.DoesNotContain(CObj(DateSerial(ano, 3, 5)), dias())
             End Using
             Using p As New FormEParidades
                 p.Show()
