@@ -3,7 +3,7 @@
 '   SELECT [TOP n] [alias.]col | ISNULL([alias.]col, value) [AS name], ... FROM table [alias]
 '     {[INNER | LEFT [OUTER]] JOIN table [alias] ON ref = ref [AND ...]}...
 '     [WHERE ref = value | ref = ref | ref LIKE text [+ text]... | ref <=, >=, <, > value [AND ...]]
-'     [ORDER BY ref [ASC|DESC], ...]
+'     [GROUP BY ref, ...] [ORDER BY ref [ASC|DESC], ...]
 ' where a ref is [alias.]column, a text a literal or a @parameter, and a value may be CONVERT(type, value
 ' [, style]) (a machine consumption's tariff by its date, FormEMaqConsumo). What it can't read answers an
 ' empty result with the columns its select list names.
@@ -86,6 +86,16 @@ Partial Public Class Interprete
                 i += 1
                 Dim condiciones = CondicionesJunta(s, i, pars)
                 filas = filas.Where(Function(f) condiciones.All(Function(k) k(f, tablas))).ToList()
+            End If
+            ' GROUP BY refs: one row per group of their values (the select list holds no aggregate here).
+            If i + 1 < s.Count AndAlso s(i).Es("group") AndAlso s(i + 1).Es("by") Then
+                i += 2
+                Dim grupo As New List(Of Referencia)
+                Do
+                    grupo.Add(LeeReferencia(s, i))
+                    If i < s.Count AndAlso s(i).Es(",") Then i += 1 Else Exit Do
+                Loop
+                filas = filas.GroupBy(Function(f) ClaveGrupo(grupo.Select(Function(r) ValorDeReferencia(r, f, tablas)))).Select(Function(g) g.First()).ToList()
             End If
             If i + 1 < s.Count AndAlso s(i).Es("order") AndAlso s(i + 1).Es("by") Then
                 i += 2

@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server (the statements): reads TORVEREX_<Table>_<Verb> procedure calls and plain
-' SELECT (also joined by UNION)/INSERT/UPDATE/DELETE on one table with a WHERE of col = value
+' SELECT (also joined by UNION, or with GROUP BY)/INSERT/UPDATE/DELETE on one table with a WHERE of col = value
 ' joined by AND (a SELECT's, also a group (col = value OR col = value...) in parentheses; a SELECT
 ' over joined tables: Interprete.Junta.vb), and acts on the in-memory tables. What it can't read
 ' answers an empty result with the columns its select list names.
@@ -849,6 +849,7 @@ Partial Public Class Interprete
         Dim legible As Boolean = elems.All(Function(e) e.Legible)
         Dim conds As New List(Of KeyValuePair(Of String, Object))
         Dim orden As New List(Of KeyValuePair(Of String, Boolean))
+        Dim grupo As New List(Of String)
         Try
             If i < s.Count AndAlso s(i).Es("from") Then
                 i += 1
@@ -856,8 +857,8 @@ Partial Public Class Interprete
                 Dim nombre As String = NombreCompuesto(s, i, bd)
                 t2 = Almacen.ObtenTabla(If(String.IsNullOrEmpty(bd), BaseDatos, bd), nombre)
                 If i < s.Count AndAlso s(i).Es("as") Then i += 1
-                If i < s.Count AndAlso s(i).Clase = "i"c AndAlso Not (s(i).Es("where") OrElse s(i).Es("order") OrElse s(i).Es("with")) Then
-                    If s(i).Es("inner") OrElse s(i).Es("left") OrElse s(i).Es("right") OrElse s(i).Es("join") OrElse s(i).Es("group") OrElse s(i).Es("union") OrElse s(i).Es("cross") OrElse s(i).Es("full") Then Throw New NoLegible
+                If i < s.Count AndAlso s(i).Clase = "i"c AndAlso Not (s(i).Es("where") OrElse s(i).Es("order") OrElse s(i).Es("with") OrElse s(i).Es("group")) Then
+                    If s(i).Es("inner") OrElse s(i).Es("left") OrElse s(i).Es("right") OrElse s(i).Es("join") OrElse s(i).Es("union") OrElse s(i).Es("cross") OrElse s(i).Es("full") Then Throw New NoLegible
                     i += 1
                 End If
                 SaltaSugerencia(s, i)
@@ -866,7 +867,16 @@ Partial Public Class Interprete
             End If
             If i < s.Count AndAlso s(i).Es("where") Then
                 i += 1
-                conds = Condiciones(s, i, pars, "order")
+                conds = Condiciones(s, i, pars, If(s.Skip(i).Any(Function(x) x.Es("group")), "group", "order"))
+            End If
+            ' GROUP BY columns: one row per group of their values.
+            If i + 1 < s.Count AndAlso s(i).Es("group") AndAlso s(i + 1).Es("by") Then
+                i += 2
+                Do
+                    Dim bd As String = Nothing
+                    grupo.Add(NombreCompuesto(s, i, bd))
+                    If i < s.Count AndAlso s(i).Es(",") Then i += 1 Else Exit Do
+                Loop
             End If
             If i < s.Count AndAlso s(i).Es("order") Then
                 i += 2
@@ -930,6 +940,13 @@ Partial Public Class Interprete
             Dim ordenadas = filas.OrderBy(Function(f) Campo(f, col), Comparer(Of Object).Create(AddressOf Compara))
             filas = If(o.Value, filas.OrderByDescending(Function(f) Campo(f, col), Comparer(Of Object).Create(AddressOf Compara)), ordenadas).ToList()
         Next
+        If grupo.Count > 0 Then
+            ' A group's row: its aggregates over the group's rows, its other columns from the first of them.
+            For Each g In filas.GroupBy(Function(f) ClaveGrupo(grupo.Select(Function(n) Campo(f, n))))
+                c.Filas.Add(fuentes.Select(Function(e) If(e.Agregado IsNot Nothing, Agrega(e, g.ToList()), ValorElemento(e, g.First()))).ToArray())
+            Next
+            Return c
+        End If
         If fuentes.Any(Function(e) e.Agregado IsNot Nothing) Then
             If fuentes.Any(Function(e) e.Agregado Is Nothing AndAlso Not e.EsValor) Then Return c
             c.Filas.Add(fuentes.Select(Function(e) Agrega(e, filas)).ToArray())
@@ -942,6 +959,11 @@ Partial Public Class Interprete
         Next
         If tope >= 0 AndAlso c.Filas.Count > tope Then c.Filas.RemoveRange(tope, c.Filas.Count - tope)
         Return c
+    End Function
+
+    ' The key of a GROUP BY group: the values of its columns, as text without regard to case.
+    Private Shared Function ClaveGrupo(ByVal valores As IEnumerable(Of Object)) As String
+        Return String.Join(ChrW(1), valores.Select(Function(v) Convert.ToString(v, CultureInfo.InvariantCulture).ToUpperInvariant()))
     End Function
 
     ' The row meets the condition: its column equals the value; an OR group (key ""), one of its conditions.

@@ -7,7 +7,7 @@ Imports Constructor
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
 ' compares what its own voucher adds. The book imports send each document of their file; Limitación de Tipo
 ' Movimiento stores the boxes ticked. Also Vouchers' Eliminar, a closed month, favourite accounts, a book's
-' import and the detractions' constancias.
+' import, the detractions' constancias and Activo Fijo's lists.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -613,6 +613,24 @@ Public Class ContabilidadTests
                 Assert.Equal({"True False", "False True"}, Filas(f.DGVUsuarios).Take(2).Select(Function(r) r.Cells("Traspaso").Value & " " & r.Cells("Ajuste").Value).ToArray())
             End Using
             Assert.Equal(2, d.Vistos.Where(Function(v) v.EndsWith("Datos grabados.")).Count())
+        End Using
+    End Sub
+
+    ' Activo Fijo's year, month and account lists (a SELECT ... GROUP BY): each year, month and account of the
+    ' company's assets once, two assets of one account giving one entry.
+    <Fact>
+    Public Sub ActivoFijo_ListaCadaAnoMesYCuentaUnaVez()
+        Iniciar()
+        For Each x In {({"9701", "A70"}), ({"9702", "A70"}), ({"9703", "B70"})}
+            Ejecuta("INSERT INTO ContActivoFijo (Cliente, Empresa, IdAct, Ano, Mes, Cuenta, Descripcion) VALUES (@c, @e, " & x(0) & ", " & Now.Year & ", " & Now.Month & ", '" & x(1) & "', 'Activo G70')")
+        Next
+        Using d As New Dialogos
+            Using f As New FormEConActivoF
+                f.Show()
+                Dim veces = Function(l As ListBox, texto As Object) l.Items.Cast(Of DataRowView)().Count(Function(r) CStr(r(1)) = CStr(texto))
+                Assert.Equal({1, 1, 1, 1}, {veces(f.lstAnios, Now.Year), veces(f.lstMeses, Now.Month), veces(f.lstCuentas, "A70"), veces(f.lstCuentas, "B70")})
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

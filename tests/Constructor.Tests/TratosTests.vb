@@ -2,7 +2,7 @@ Imports Constructor
 
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
 ' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
-' worker lines show the worker's name and ficha.
+' worker lines show the worker's name and ficha; Tratos Cuadrilla's trato offers each crew of the work once.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -56,6 +56,25 @@ Public Class TratosTests
                 t.Show()
                 Assert.Equal({6D, 6D, 0D, 12000D, 12000D}, {t.TxtSumaCantDet, t.TxtSumaCantDetPer, t.TxtSaldoCant, t.TxtTotalUbic, t.TxtTotalPer}.Select(Function(x) CDec(x.Text)).ToArray())
                 Assert.Equal({"Proveedor Demo", "Muros", "Estuco", "Jornal estuco"}, {t.TxtRecibe.Text, t.TxtNombreArea.Text, t.TxtNombrePartida.Text, t.TxtNombre.Text})
+            End Using
+        End Using
+    End Sub
+
+    ' Tratos Cuadrilla's trato (FormEtrato2) offers the work's crews (TratoCuadrillaCab joined to tratocuadrilladet, the
+    ' crew rows, GROUP BY the crew's number): two workers of crew 47 and one of crew 48 give 47 and 48 once each.
+    <Fact>
+    Public Sub TratoCuadrilla_OfreceCadaCuadrillaUnaVez()
+        Iniciar()
+        For Each x In {({"9747", "47"}), ({"9748", "47"}), ({"9749", "48"})}
+            Ejecuta("INSERT INTO TratoCuadrilla (IdTratero, Fecha, Cliente, Empresa, Obra, NumeroCuadrilla) VALUES (" & x(0) & ", '2026-12-01', @c, @e, @o, '" & x(1) & "')")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using t As New FormEtrato2
+                t.Show()
+                Dim cuadrillas = t.ComboBoxCuadrilla.Items.Cast(Of DataRowView)().Select(Function(r) Convert.ToString(r("NumeroCuadrilla"))).ToArray()
+                Assert.Equal({1, 1}, {cuadrillas.Count(Function(c) c = "47"), cuadrillas.Count(Function(c) c = "48")})
             End Using
         End Using
     End Sub
