@@ -35,6 +35,9 @@ Partial Class FormBContactos
         Me.Vigente = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ButtonSeleccionar = New System.Windows.Forms.Button
         Me.ButtonSalir = New System.Windows.Forms.Button
+        Me.ButtonNuevo = New System.Windows.Forms.Button
+        Me.ButtonEditar = New System.Windows.Forms.Button
+        Me.ButtonEliminar = New System.Windows.Forms.Button
         CType(Me.DGVBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         Me.LblTxtIdPer.AutoSize = True
@@ -99,6 +102,24 @@ Partial Class FormBContactos
         Me.ButtonSalir.Text = "Salir"
         Me.ButtonSalir.UseVisualStyleBackColor = True
         Me.ButtonSalir.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ButtonNuevo.Location = New System.Drawing.Point(204, 378)
+        Me.ButtonNuevo.Name = "ButtonNuevo"
+        Me.ButtonNuevo.Size = New System.Drawing.Size(90, 28)
+        Me.ButtonNuevo.Text = "Nuevo"
+        Me.ButtonNuevo.UseVisualStyleBackColor = True
+        Me.ButtonNuevo.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ButtonEditar.Location = New System.Drawing.Point(300, 378)
+        Me.ButtonEditar.Name = "ButtonEditar"
+        Me.ButtonEditar.Size = New System.Drawing.Size(90, 28)
+        Me.ButtonEditar.Text = "Editar"
+        Me.ButtonEditar.UseVisualStyleBackColor = True
+        Me.ButtonEditar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ButtonEliminar.Location = New System.Drawing.Point(396, 378)
+        Me.ButtonEliminar.Name = "ButtonEliminar"
+        Me.ButtonEliminar.Size = New System.Drawing.Size(90, 28)
+        Me.ButtonEliminar.Text = "Eliminar"
+        Me.ButtonEliminar.UseVisualStyleBackColor = True
+        Me.ButtonEliminar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(720, 428)
@@ -109,6 +130,9 @@ Partial Class FormBContactos
         Me.Controls.Add(Me.DGVBuscar)
         Me.Controls.Add(Me.ButtonSeleccionar)
         Me.Controls.Add(Me.ButtonSalir)
+        Me.Controls.Add(Me.ButtonNuevo)
+        Me.Controls.Add(Me.ButtonEditar)
+        Me.Controls.Add(Me.ButtonEliminar)
         Me.Name = "FormBContactos"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Contactos"
@@ -133,4 +157,7 @@ Partial Class FormBContactos
     Friend WithEvents Vigente As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ButtonSeleccionar As System.Windows.Forms.Button
     Friend WithEvents ButtonSalir As System.Windows.Forms.Button
+    Friend WithEvents ButtonNuevo As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonEliminar As System.Windows.Forms.Button
 End Class

@@ -3,7 +3,8 @@ Option Compare Text
 ''' <summary>
 ''' Lists the contacts (table PerContactos) of the person whose IdPer arrives in VELTEVIK_LlaveActual.
 ''' The chosen row goes back through VELTEVIK_varnum1 (IdContacto), VELTEVIK_varnum2 (Sucursal) and
-''' VELTEVIK_varstr1 to VELTEVIK_varstr5 (Contacto, Telefono, Telefono2, EMail, Celular).
+''' VELTEVIK_varstr1 to VELTEVIK_varstr5 (Contacto, Telefono, Telefono2, EMail, Celular). Opened to edit
+''' ("Editar", the Chile person screen's Contactos), it adds, edits and deletes them, as FormEPersonasM does.
 ''' </summary>
 Public Class FormBContactos
     Public MOD_AccionActual As String
@@ -21,6 +22,9 @@ Public Class FormBContactos
         DGVBuscar.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         DGVBuscar.MultiSelect = False
         ButtonSeleccionar.Visible = (MOD_AccionActual = "Seleccionar")
+        For Each Boton As Button In {ButtonNuevo, ButtonEditar, ButtonEliminar}
+            Boton.Visible = (MOD_AccionActual = "Editar")
+        Next
         Llena_Persona()
         Llena_Datos()
     End Sub
@@ -81,6 +85,25 @@ Public Class FormBContactos
             VELTEVIK_varstr5 = DGVBuscar("Celular", Fila).Value.ToString
             Me.Close()
         End If
+    End Sub
+
+    Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
+        Grabar_Contacto(TxtIdPer.Text, 0, 0, "", "", "", "", "", "", "", "Si", "")
+        Llena_Datos()
+    End Sub
+
+    Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
+        If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
+        Dim F As DataGridViewRow = DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex)
+        Grabar_Contacto(TxtIdPer.Text, F.Cells("IdContacto").Value, F.Cells("Sucursal").Value, Celda(F, "Contacto"), Celda(F, "Cargo"), Celda(F, "Telefono"),
+                        Celda(F, "Telefono2"), Celda(F, "Fax"), Celda(F, "Celular"), Celda(F, "EMail"), Celda(F, "Vigente"), Celda(F, "Notas"))
+        Llena_Datos()
+    End Sub
+
+    Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
+        If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
+        Eliminar_Contacto(TxtIdPer.Text, DGVBuscar("IdContacto", DGVBuscar.CurrentCell.RowIndex).Value)
+        Llena_Datos()
     End Sub
 
     Private Sub ButtonSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSalir.Click

@@ -51,6 +51,7 @@ Partial Class FormEPersonas
         Me.ButtonEliminar = New System.Windows.Forms.Button
         Me.ButtonSucursales = New System.Windows.Forms.Button
         Me.ButtonSalir = New System.Windows.Forms.Button
+        Me.ButtonContactos = New System.Windows.Forms.Button
         Me.SuspendLayout()
         Me.LblTxtIdPer.AutoSize = True
         Me.LblTxtIdPer.Location = New System.Drawing.Point(12, 15)
@@ -173,7 +174,13 @@ Partial Class FormEPersonas
         Me.ButtonSucursales.Text = "Sucursales"
         Me.ButtonSucursales.UseVisualStyleBackColor = True
         Me.ButtonSucursales.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ButtonSalir.Location = New System.Drawing.Point(300, 266)
+        Me.ButtonContactos.Location = New System.Drawing.Point(300, 266)
+        Me.ButtonContactos.Name = "ButtonContactos"
+        Me.ButtonContactos.Size = New System.Drawing.Size(90, 28)
+        Me.ButtonContactos.Text = "Contactos"
+        Me.ButtonContactos.UseVisualStyleBackColor = True
+        Me.ButtonContactos.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ButtonSalir.Location = New System.Drawing.Point(396, 266)
         Me.ButtonSalir.Name = "ButtonSalir"
         Me.ButtonSalir.Size = New System.Drawing.Size(90, 28)
         Me.ButtonSalir.Text = "Salir"
@@ -213,6 +220,7 @@ Partial Class FormEPersonas
         Me.Controls.Add(Me.ButtonGrabar)
         Me.Controls.Add(Me.ButtonEliminar)
         Me.Controls.Add(Me.ButtonSucursales)
+        Me.Controls.Add(Me.ButtonContactos)
         Me.Controls.Add(Me.ButtonSalir)
         Me.Name = "FormEPersonas"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -253,4 +261,5 @@ Partial Class FormEPersonas
     Friend WithEvents ButtonEliminar As System.Windows.Forms.Button
     Friend WithEvents ButtonSucursales As System.Windows.Forms.Button
     Friend WithEvents ButtonSalir As System.Windows.Forms.Button
+    Friend WithEvents ButtonContactos As System.Windows.Forms.Button
 End Class

@@ -52,9 +52,10 @@ Public Class FormEPersonas
         CheckBProveedor.Checked = False
         CheckBEmpleado.Checked = False
         CheckBContratista.Checked = False
-        ' A new person has no branches or id yet.
+        ' A new person has no branches, contacts or id yet.
         ButtonEliminar.Enabled = (MOD_AccionActual = "Editar")
         ButtonSucursales.Enabled = (MOD_AccionActual = "Editar")
+        ButtonContactos.Enabled = (MOD_AccionActual = "Editar")
     End Sub
 
     Private Sub Inicia_Usuario()
@@ -188,6 +189,14 @@ Public Class FormEPersonas
         VELTEVIK_AccionActual = "Editar"
         VELTEVIK_LlaveActual = TxtIdPer.Text
         VELTEVIK_LlaveActual2 = TxtRazonSocial.Text
+        frm.ShowDialog()
+    End Sub
+
+    ' The person's contacts, added, edited and deleted in their list, as the other countries' screen does.
+    Private Sub ButtonContactos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonContactos.Click
+        Dim frm As New FormBContactos
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = TxtIdPer.Text
         frm.ShowDialog()
     End Sub
 

@@ -31,10 +31,16 @@ Public Class FormEPersonasDir
     Private Sub Inicia_campos()
         TxtIdPer.Enabled = False
         TxtSucursal.Enabled = False
-        ComboTipoSucursal.Items.Clear()
-        ComboTipoSucursal.Items.Add("Principal")
-        ComboTipoSucursal.Items.Add("Sucursal")
-        ComboTipoSucursal.SelectedIndex = 1
+        ' The types are Tablas > Tipo de Sucursal's (glosa 19), the list the fichas read too.
+        Dim Tipos As New DataTable
+        Abre_Coneccion(False)
+        Dim da As New SqlClient.SqlDataAdapter("exec TORVEREX_MGlosas_Buscar @Cliente,@Empresa,19", Conn)
+        da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
+        da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+        da.Fill(Tipos)
+        Cierra_Coneccion()
+        ComboTipoSucursal.DataSource = Tipos
+        ComboTipoSucursal.DisplayMember = "Nombre"
         For Each Caja As TextBox In New TextBox() {TxtDescripcion, TxtDireccion, TxtComuna, TxtProvincia, TxtRegion, TxtWeb, TxtTelefono, TxtTelefono2, TxtFax, TxtCelular, TxtNotas}
             Caja.Text = ""
         Next

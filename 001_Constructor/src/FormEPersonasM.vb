@@ -547,71 +547,22 @@ Partial Public Class FormEPersonasM
         ElseIf DGVSucursales.Rows.Count > 0 Then
             xSucursal = DGVSucursales("Sucursal", 0).Value
         End If
-        Grabar_Contacto(0, xSucursal, "", "", "", "", "", "", "", "Si", "")
+        Grabar_Contacto(TxtIdPer.Text, 0, xSucursal, "", "", "", "", "", "", "", "Si", "")
+        Llena_Contactos()
     End Sub
 
     Private Sub ButtonConEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConEditar.Click
         If Fila_Elegida(DGVContactos) = False Then Exit Sub
         Dim F As DataGridViewRow = DGVContactos.Rows(DGVContactos.CurrentCell.RowIndex)
-        Grabar_Contacto(F.Cells("IdContacto").Value, F.Cells("Sucursal2").Value, F.Cells("Contacto").Value & "", F.Cells("Cargo").Value & "",
+        Grabar_Contacto(TxtIdPer.Text, F.Cells("IdContacto").Value, F.Cells("Sucursal2").Value, F.Cells("Contacto").Value & "", F.Cells("Cargo").Value & "",
                         F.Cells("DataGridViewTextBoxColumn5").Value & "", F.Cells("DataGridViewTextBoxColumn6").Value & "", F.Cells("DataGridViewTextBoxColumn7").Value & "",
                         F.Cells("DataGridViewTextBoxColumn8").Value & "", F.Cells("EMail").Value & "", F.Cells("Vigente").Value & "", F.Cells("DataGridViewTextBoxColumn9").Value & "")
-    End Sub
-
-    ' Asks for the contact's data, starting from the values given, and saves it (IdContacto 0 = new).
-    Private Sub Grabar_Contacto(ByVal xIdContacto As Object, ByVal xSucursal As Object, ByVal xContacto As String, ByVal xCargo As String, ByVal xTelefono As String,
-                                ByVal xTelefono2 As String, ByVal xFax As String, ByVal xCelular As String, ByVal xEMail As String, ByVal xVigente As String, ByVal xNotas As String)
-        xContacto = InputBox("Contacto", "Contacto", xContacto)
-        If xContacto.Trim = "" Then Exit Sub
-        xCargo = InputBox("Cargo", "Contacto", xCargo)
-        xTelefono = InputBox("Telefono", "Contacto", xTelefono)
-        xCelular = InputBox("Celular", "Contacto", xCelular)
-        xEMail = InputBox("EMail", "Contacto", xEMail)
-        xVigente = IIf(InputBox("Vigente (Si/No)", "Contacto", IIf(xVigente = "", "Si", xVigente)) = "No", "No", "Si")
-        Try
-            Abre_Coneccion(False)
-            Dim cmd As New SqlClient.SqlCommand("TORVEREX_mpercontactos_Grabar", Conn)
-            cmd.CommandType = CommandType.StoredProcedure
-            cmd.Parameters.Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
-            cmd.Parameters.Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
-            cmd.Parameters.Add("@idper", SqlDbType.BigInt).Value = Val(TxtIdPer.Text)
-            cmd.Parameters.Add("@sucursal", SqlDbType.BigInt).Value = Val(xSucursal & "")
-            cmd.Parameters.Add("@idcontacto", SqlDbType.BigInt).Value = Val(xIdContacto & "")
-            cmd.Parameters.Add("@contacto", SqlDbType.VarChar, 40).Value = xContacto
-            cmd.Parameters.Add("@cargo", SqlDbType.VarChar, 20).Value = xCargo
-            cmd.Parameters.Add("@telefono", SqlDbType.VarChar, 15).Value = xTelefono
-            cmd.Parameters.Add("@telefono2", SqlDbType.VarChar, 15).Value = xTelefono2
-            cmd.Parameters.Add("@fax", SqlDbType.VarChar, 15).Value = xFax
-            cmd.Parameters.Add("@celular", SqlDbType.VarChar, 20).Value = xCelular
-            cmd.Parameters.Add("@email", SqlDbType.VarChar, 50).Value = xEMail
-            cmd.Parameters.Add("@vigente", SqlDbType.Char, 2).Value = xVigente
-            cmd.Parameters.Add("@notas", SqlDbType.VarChar, 100).Value = xNotas
-            cmd.ExecuteNonQuery()
-            Cierra_Coneccion()
-        Catch ex As Exception
-            Cierra_Coneccion()
-            MsgBox(ex.ToString)
-        End Try
         Llena_Contactos()
     End Sub
 
     Private Sub ButtonConBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConBorrar.Click
         If Fila_Elegida(DGVContactos) = False Then Exit Sub
-        If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Try
-            Abre_Coneccion(False)
-            Dim cmd As New SqlClient.SqlCommand("TORVEREX_mpercontactos_Eliminar", Conn)
-            cmd.CommandType = CommandType.StoredProcedure
-            cmd.Parameters.Add("@cliente", SqlDbType.VarChar, 10).Value = VELTEVIK_Cliente
-            cmd.Parameters.Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
-            cmd.Parameters.Add("@idper", SqlDbType.BigInt).Value = Val(TxtIdPer.Text)
-            cmd.Parameters.Add("@idcontacto", SqlDbType.BigInt).Value = Val(DGVContactos("IdContacto", DGVContactos.CurrentCell.RowIndex).Value & "")
-            cmd.ExecuteNonQuery()
-            Cierra_Coneccion()
-        Catch ex As Exception
-            Cierra_Coneccion()
-            MsgBox(ex.ToString)
-        End Try
+        Eliminar_Contacto(TxtIdPer.Text, DGVContactos("IdContacto", DGVContactos.CurrentCell.RowIndex).Value)
         Llena_Contactos()
     End Sub
 

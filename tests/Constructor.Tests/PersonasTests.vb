@@ -1,8 +1,8 @@
 Imports Constructor
 
 ' Personas, the first menu entry: a person saved in FormEPersonas (the edit screen FormBPersonas
-' opens for Chile) is found again by FormBPersonas' search; another country's screen (FormEPersonasM) says a wrong
-' identifier once.
+' opens for Chile) is found again by FormBPersonas' search, and its contacts are kept from there; a branch is of a type
+' of Tipo de Sucursal; another country's screen (FormEPersonasM) says a wrong identifier once.
 Public Class PersonasTests
 
     <Fact>
@@ -31,6 +31,75 @@ Public Class PersonasTests
                 Dim filas = Sesion.Filas(b.DGVBuscar)
                 Assert.Single(filas)
                 Assert.Equal("Constructora Andina Ltda.", CStr(filas(0).Cells("RazonSocial").Value))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Personas with the company in Chile: Contactos opens the person's contacts to edit, where Nuevo adds two (each field
+    ' asked in turn), Editar renames the second and Eliminar deletes the first, as the other countries' screen does.
+    <Fact>
+    Public Sub PersonaChile_SusContactosSeAgreganEditanYEliminan()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = "20.068.072-3"
+            Using e As New FormEPersonas
+                e.Show()
+                e.TxtRazonSocial.Text = "Constructora G72"
+                e.ButtonGrabar.PerformClick()
+            End Using
+            Dim id As Long = VELTEVIK_LlaveActual5, abierta As String = ""
+            d.AlVer = Sub(w) If TypeOf w Is FormBContactos Then abierta = CType(w, FormBContactos).TxtIdPer.Text & " " & CType(w, FormBContactos).ButtonNuevo.Visible
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using e As New FormEPersonas
+                e.Show()
+                e.ButtonContactos.PerformClick()
+            End Using
+            Assert.Equal(id & " True", abierta)
+            ' Each question of a contact (Mono's InputBox: one box and OK) answered in turn; Eliminar's confirmed.
+            Dim respuestas As New Queue(Of String)({"Ana Soto", "Jefa", "", "", "ana@g72.cl", "Si", "Luis Rojas", "", "", "", "", "Si", "Luis Rojas P", "", "", "", "", "Si"})
+            d.AlVer = Sub(w)
+                          Dim caja = w.Controls.OfType(Of TextBox)().FirstOrDefault()
+                          If caja Is Nothing Then w.DialogResult = DialogResult.Yes : Return
+                          caja.Text = respuestas.Dequeue()
+                          CType(w.AcceptButton, Button).PerformClick()
+                      End Sub
+            Using c As New FormBContactos
+                c.Show()
+                c.ButtonNuevo.PerformClick()
+                c.ButtonNuevo.PerformClick()
+                c.DGVBuscar.CurrentCell = Filas(c.DGVBuscar)(1).Cells("Contacto")
+                c.ButtonEditar.PerformClick()
+                c.DGVBuscar.CurrentCell = Filas(c.DGVBuscar)(0).Cells("Contacto")
+                c.ButtonEliminar.PerformClick()
+                Assert.Equal({"Luis Rojas P"}, Filas(c.DGVBuscar).Select(Function(r) CStr(r.Cells("Contacto").Value)))
+            End Using
+        End Using
+    End Sub
+
+    ' A person's branch screen offers the types of Tablas > Tipo de Sucursal (glosa 19), one added there included.
+    <Fact>
+    Public Sub Sucursal_OfreceLosTiposDeTipoDeSucursal()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 19
+            Using g As New FormBGlosas
+                g.Show()
+                g.ButtonNuevo.PerformClick()
+                g.TxtCodigo.Text = "B"
+                g.TxtNombre.Text = "Bodega G72"
+                g.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual2 = 1
+            Using s As New FormEPersonasDir
+                s.Show()
+                Assert.Contains("Bodega G72", s.ComboTipoSucursal.Items.Cast(Of Object)().Select(Function(x) s.ComboTipoSucursal.GetItemText(x)))
             End Using
             Assert.Empty(d.Vistos)
         End Using
