@@ -194,7 +194,8 @@ Public Class FormERemValorConstantes
                     Catch ex As System.Exception
                         MsgBox(ex.ToString)
                     End Try
-                    Buscar()
+                    ' Reloaded once the grid has finished the edit (the Enter's move to the next row, under Mono).
+                    BeginInvoke(New MethodInvoker(AddressOf Buscar))
 
                 End If
             End If

@@ -639,31 +639,39 @@ Public Class RegistrosTests
     End Sub
 
     ' Constantes del Mes lists the month's variables as Variables saves them (its RemVaraiable is
-    ' RemVaraibles misspelt); a Valor typed in its cell is saved once and listed, the screen going on.
+    ' RemVaraibles misspelt); a Valor typed in the first's cell and Enter is saved once and listed, the screen going on.
     <Fact>
     Public Sub ConstantesDelMes_SonLasVariablesDelMes()
         Iniciar()
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
-            Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemVaraibles_Grabar", c) With {.CommandType = CommandType.StoredProcedure}
-            For Each p In {New Object() {"@Cliente", VELTEVIK_Cliente}, New Object() {"@Empresa", VELTEVIK_Empresa}, New Object() {"@Ano", 2031}, New Object() {"@Mes", 4},
-                           New Object() {"@IdVariable", 0}, New Object() {"@CodVar", "K901"}, New Object() {"@Nombre", "Tope colación"}, New Object() {"@Valor", 5000}}
-                cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
+            For Each codigo In {"K901", "K902"}
+                Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemVaraibles_Grabar", c) With {.CommandType = CommandType.StoredProcedure}
+                For Each p In {New Object() {"@Cliente", VELTEVIK_Cliente}, New Object() {"@Empresa", VELTEVIK_Empresa}, New Object() {"@Ano", 2031}, New Object() {"@Mes", 4},
+                               New Object() {"@IdVariable", 0}, New Object() {"@CodVar", codigo}, New Object() {"@Nombre", "Tope colación"}, New Object() {"@Valor", 5000}}
+                    cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
+                Next
+                cmd.ExecuteNonQuery()
             Next
-            cmd.ExecuteNonQuery()
         End Using
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 2031 : VELTEVIK_LlaveActual3 = 4
             Using k As New FormERemValorConstantes
                 k.Show()
-                Assert.Equal({"K901"}, Textos(k.DGVBuscar, "CodVar"))
-                ' Tab from the code's cell, open for editing on entry, to Valor; 7000 typed there.
+                Assert.Equal({"K901", "K902"}, Textos(k.DGVBuscar, "CodVar"))
+                ' Tab from the code's cell, open for editing on entry, to Valor; 7000 typed there and Enter, each key as the
+                ' cell's box receives it.
+                Dim tecla = Sub(t As Keys)
+                                Dim m = Message.Create(k.DGVBuscar.EditingControl.Handle, &H100, New IntPtr(t), IntPtr.Zero)
+                                k.DGVBuscar.EditingControl.PreProcessMessage(m)
+                                Application.DoEvents()
+                            End Sub
                 While k.DGVBuscar.CurrentCell.OwningColumn.Name <> "Valor"
-                    GetType(DataGridView).GetMethod("ProcessTabKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(k.DGVBuscar, {Keys.Tab})
+                    tecla(Keys.Tab)
                 End While
                 k.DGVBuscar.EditingControl.Text = "7000"
-                k.DGVBuscar.EndEdit()
-                Assert.Equal(7000D, CDec(Filas(k.DGVBuscar)(0).Cells("Valor").Value))
+                tecla(Keys.Enter)
+                Assert.Equal({7000D, 7000D}, {CDec(Ejecuta("SELECT Valor FROM RemVaraibles WHERE CodVar = 'K901'")), CDec(Filas(k.DGVBuscar)(0).Cells("Valor").Value)})
             End Using
             Assert.Empty(d.Vistos)
         End Using
