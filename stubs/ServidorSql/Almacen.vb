@@ -142,7 +142,8 @@ Public Class Almacen
     '                copia <Table>: Col[=OtherCol], ... de <Other> por OtherCol[=Col], ...
     '                                                         (a save copies those columns from the last matching row of Other)
     '                une <Table>: ... (as copia)              (a read takes those columns from the last matching row of Other)
-    '                calcula <Table>: Col = Col / Col         (a save that passes both works the column out)
+    '                calcula <Table>: Col = Col / Col         (a save that passes both works the column out;
+    '                                 Col = A si Col=value sino B: each save, by the row's value)
     '                tabla|proc <Name>: Col type=value        (the column answers value where a row holds none)
 
     '                modo <Procedure>: param, ...             (parameters that are a mode or a flag: not matched)

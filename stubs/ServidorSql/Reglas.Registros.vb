@@ -19,11 +19,17 @@ Partial Public Class Interprete
     End Function
 
     ' calcula <Table>: Col = A / B   a save that passes A and B sets Col to A over B (0 when B is 0):
-    ' a budget line's unit price from the subtotal and quantity its screens send.
+    ' a budget line's unit price from the subtotal and quantity its screens send; Col = A si Col2=value sino B:
+    ' each save sets Col to A where the row holds Col2=value, else B (a user's right is Activo where Ver allows).
     Private Sub Calcula(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object), ByVal dadas As List(Of Argumento))
         Dim lista As List(Of String()) = Nothing
         If Not Almacen.CalculaTabla.TryGetValue(t.Nombre, lista) Then Return
         For Each c In lista
+            If Not c(1).Contains("/"c) Then
+                t.AgregaColumna(c(0), "nvarchar")
+                fila(c(0)) = Valores.Convierte(ValorEn(t, fila, c(1), dadas), t.TipoDe(c(0)))
+                Continue For
+            End If
             Dim p() As String = c(1).Split("/"c).Select(Function(x) x.Trim()).ToArray()
             If p.Length <> 2 OrElse Not p.All(Function(x) dadas.Any(Function(a) String.Equals(a.Nombre, x, StringComparison.OrdinalIgnoreCase))) Then Continue For
             Dim divisor As Decimal = ANumero(Campo(fila, p(1)))

@@ -20,9 +20,10 @@
 '                                       the lines (sum(Other.Col): of another table's lines, by the same
 '                                       Keys), iva(Col): Col by the company's IVA (opciones) / 100
 '                                       to the unit, a header column, or a number
-'   estado <Table> [crea]: Col = value, ...
+'   estado <Table> [crea [Col=value...]]: Col = value, ...
 '                                       sets the columns of the rows the other arguments select (crea:
-'                                       adds the row when there is none); a value is @param or text;
+'                                       adds the row when there is none, with those values); a value is
+'                                       @param or text; the table's calcula columns follow;
 '                                       @param(3 Col, 4 Col...) = value sets the column the argument
 '                                       names by number; @Out = Si/No answers the output parameter
 '                                       Si when a row was set, else No
@@ -47,6 +48,9 @@
 '                                       argument's; getdate(): the time of the save; Col?=value: where the
 '                                       row holds none); con: then, where <Other> holds no row of the saved
 '                                       row's Keys, saves one with them, each Col the argument's, and the values
+'   graba <Table> ... copia <Source> <By>,... a <Lines> <Key>,... [Col | Col=SourceCol]...
+'                                       then saves to <Lines> each Source row of the saved row's By, with its
+'                                       Keys and the Source row's columns
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta, dashclases
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
@@ -178,6 +182,11 @@ Partial Public Class Interprete
                         t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
                         nueva(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
                     Next
+                    ' crea Col=value...: the values the added row starts with (a user's rights not granted: Denegado).
+                    For Each k In Fijos(cabeza, 3)
+                        t.AgregaColumna(k(0), "nvarchar")
+                        nueva(k(0)) = Valores.Convierte(ValorDe(k(1), args), t.TipoDe(k(0)))
+                    Next
                     t.Filas.Add(nueva)
                     filas.Add(nueva)
                 End If
@@ -198,6 +207,8 @@ Partial Public Class Interprete
                         f(col) = Valores.Convierte(v, t.TipoDe(col))
                     Next
                 Next
+                ' The columns the table's calcula lines work out follow the values set (a right's Activo its Ver).
+                filas.ForEach(Sub(f) Calcula(t, f, args))
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "copia"
@@ -462,8 +473,9 @@ Partial Public Class Interprete
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
     ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
-        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
+        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase) OrElse String.Equals(w, "copia", StringComparison.OrdinalIgnoreCase))
         Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
+        Dim copia As Boolean = con >= 0 AndAlso String.Equals(cabeza(con), "copia", StringComparison.OrdinalIgnoreCase)
         If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
         Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
         For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
@@ -482,9 +494,27 @@ Partial Public Class Interprete
         hecho.Comando = CmdInsert
         resp.Conjuntos.Add(hecho)
         SalidasDeGrabacion(t, args, fila, clave)
-        If otra IsNot Nothing AndAlso otra.Length > 1 Then GrabaCon(otra, fila, args)
+        If otra IsNot Nothing AndAlso otra.Length > 1 Then If copia Then GrabaCopia(otra, fila) Else GrabaCon(otra, fila, args)
         Return fila
     End Function
+
+    ' graba ... copia <Source> <By>[,<By>...] a <Lines> <Key>[,<Key>...] [Col | Col=SourceCol]...: after the save, each row
+    ' of Source whose By columns equal the saved row's (none where one is empty) saved to Lines as a save verb saves it (by
+    ' its key: a row there already is updated), with the saved row's Keys and each Col of the Source row's column of its
+    ' name, or of SourceCol (a user saved with a profile: its rights rows, TORVEREX_admin_usuarios_Grabar).
+    Private Sub GrabaCopia(ByVal w() As String, ByVal fila As Dictionary(Of String, Object))
+        Dim o As Tabla = Almacen.ObtenTabla(BaseDatos, w(0)), l As Tabla = Almacen.ObtenTabla(BaseDatos, w(3))
+        Dim por() As String = w(1).Split(","c)
+        If por.Any(Function(k) Valores.Vacio(k, Campo(fila, k))) Then Return
+        For Each f In o.Filas.Where(Function(x) por.All(Function(k) Valores.Iguales(Campo(x, k), Campo(fila, k), o.TipoDe(k)))).ToList()
+            Dim suyos = w(4).Split(","c).Select(Function(k) New Argumento With {.Nombre = k, .Valor = Campo(fila, k)}).ToList()
+            For Each x In w.Skip(5)
+                suyos.Add(New Argumento With {.Nombre = x.Split("="c)(0), .Valor = Campo(f, x.Split("="c).Last())})
+            Next
+            Dim clave As String = Nothing
+            Graba(l, suyos, clave)
+        Next
+    End Sub
 
     ' graba ... con <Other> <Key>[,<Key>...] [Col | Col=value]...: where Other holds no row whose Keys equal the
     ' saved row's, one saved as a save verb saves it (its own key numbered), with those Keys, each Col of the
@@ -520,10 +550,15 @@ Partial Public Class Interprete
     Private Function Responde(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal cambios As List(Of String()), ByVal args As List(Of Argumento)) As Dictionary(Of String, Object)
         Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
         For Each x In cambios
-            Dim m = Text.RegularExpressions.Regex.Match(x(1), "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
-            copia(x(0)) = If(Not m.Success, ValorDe(x(1), args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
+            copia(x(0)) = ValorEn(t, f, x(1), args)
         Next
         Return copia
+    End Function
+
+    ' A rule's value on a row: A si Col=value sino B, A where the row has Col=value, else B; any other, as ValorDe.
+    Private Function ValorEn(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal lado As String, ByVal args As List(Of Argumento)) As Object
+        Dim m = Text.RegularExpressions.Regex.Match(lado, "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
+        Return If(Not m.Success, ValorDe(lado, args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
     End Function
 
     ' A rule's value: getdate(), the time; @Arg, that argument's; @A*@B, the product of those arguments' (an imported

@@ -200,6 +200,67 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' Usuarios: CONSULTA saved with a profile (Perfiles: Administracion and Tablas allowed) holds its rights, and Un
+    ' Permiso y sus Usuarios grants him Ver of an option he had no row of (its other rights denied, as the grid shows):
+    ' signed in, his menu enables Empresas, Perfiles, Personas and that option, Presupuestos.
+    <Fact>
+    Public Sub Usuario_TomaLosDerechosDeSuPerfilYDeUnPermiso()
+        Iniciar()
+        Dim clic = Sub(g As DataGridView, c As DataGridViewCell)
+                       g.CurrentCell = c
+                       GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)})
+                   End Sub
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using p As New FormEPerfiles
+                p.Show()
+                p.ButtonNuevo.PerformClick()
+                p.TxtPerfil.Text = "SUP71"
+                p.TxtNombrePerfil.Text = "Supervisor"
+                p.ComboActivo.Text = "Si"
+                p.ButtonGrabar.PerformClick()
+                p.ButtonEditar.PerformClick()
+                For Each menu In {1, 2}
+                    p.ListMenu.SelectedIndex = menu
+                    p.ButtonPermitirTodo.PerformClick()
+                Next
+            End Using
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBPerfiles)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Perfil").Value) = "SUP71").Cells("Perfil")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            Using u As New FormBUsuarios
+                u.Show()
+                clic(u.DGVBuscar, Filas(u.DGVBuscar).Single(Function(r) CStr(r.Cells("Usuario").Value) = "CONSULTA").Cells("Usuario"))
+                u.ButtonAyudaPerfil.PerformClick()
+                u.ButtonGrabar.PerformClick()
+            End Using
+            Using p As New FormEPermisosUsuarios
+                p.Show()
+                p.ListMenu.SelectedIndex = 3
+                clic(p.DGMenu, Filas(p.DGMenu).Single(Function(r) CStr(r.Cells(0).Value) = "C1").Cells(1))
+                p.DGVOpciones.CurrentCell = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA").Cells("Ver")
+                p.ButtonOpcEstado.PerformClick()
+                Dim fila = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA")
+                Assert.Equal("Permitido Denegado", fila.Cells("Ver").Value & " " & fila.Cells("Crear").Value)
+            End Using
+            Assert.Equal({"FormBPerfiles: "}, d.Vistos.Select(Function(v) v.Substring(0, v.IndexOf(" ") + 1)))
+            Try
+                Ingresar("consulta123", "CONSULTA").Dispose()
+                Using m As New FormMenuPpal
+                    m.Show()
+                    Assert.Equal({True, True, True, True}, {m.EmpresasToolStripMenuItem.Enabled, m.PerfilesToolStripMenuItem.Enabled, m.PersonasToolStripMenuItem1.Enabled, m.PresupuestoToolStripMenuItem1.Enabled})
+                End Using
+            Finally
+                Ingresar("demo123").Dispose()
+            End Try
+        End Using
+    End Sub
+
     ' Ordenes de Compra Vencidas: of the work's orders, those due before the chosen day and not
     ' closed.
     <Fact>
