@@ -32,7 +32,8 @@
 '                                       (those whose LinesKey is the row's Key) with the next LineKey
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
-'                                       <Source> it does not hold yet (Source's first column counts)
+'                                       <Source> they select (those naming its columns) that it does
+'                                       not hold yet (Source's key, else its first column, counts)
 '   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
 '                                       arguments select (a name by containment), with the terms
@@ -649,20 +650,21 @@ Partial Public Class Interprete
         Return If(propia Is Nothing, 0D, ANumero(Campo(propia, "IVA")))
     End Function
 
-    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments.
+    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments (the source's rows
+    ' those of them that name its columns select; its key, else its first column, counts), the table's Id key numbered.
     Private Sub CopiaA(ByVal nombre As String, ByVal origen As Tabla, ByVal t As Tabla, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In propios
             t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
         Next
-        Dim primera As String = origen.Columnas.FirstOrDefault()
+        Dim primera As String = If(Almacen.Claves(origen.Nombre).Count = 1, Almacen.Claves(origen.Nombre)(0).Split("="c)(0), origen.Columnas.FirstOrDefault())
         Dim nuevas As New List(Of Dictionary(Of String, Object))
         If primera Is Nothing Then
             resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Return
         End If
-        For Each o In origen.Filas
+        For Each o In origen.Filas.Where(Function(x) propios.All(Function(a) Not origen.TieneColumna(a.Nombre) OrElse Valores.Iguales(Campo(x, a.Nombre), a.Valor, origen.TipoDe(a.Nombre))))
             Dim ya As Boolean = t.Filas.Any(Function(f) Valores.Iguales(Campo(f, primera), Campo(o, primera), origen.TipoDe(primera)) AndAlso
                 propios.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
             If ya Then Continue For
@@ -677,6 +679,9 @@ Partial Public Class Interprete
             For Each x In cambios
                 t.AgregaColumna(x(0), "nvarchar")
                 nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
+            Next
+            For Each k In Almacen.Claves(t.Nombre).Where(Function(c) Valores.EsId(c) AndAlso Campo(nueva, c) Is Nothing)
+                nueva(k) = Valores.Convierte(t.SiguienteNumero(k), t.TipoDe(k))
             Next
             t.Filas.Add(nueva)
             nuevas.Add(nueva)

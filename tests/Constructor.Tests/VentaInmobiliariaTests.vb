@@ -29,6 +29,32 @@ Public Class VentaInmobiliariaTests
         Return f
     End Function
 
+    ' A product of type Departamento saved from Productos > Nuevo; its IdDocumento.
+    Private Shared Function NuevoProducto(ByVal nombre As String) As String
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = "Producto"
+        Using f As New FormVIProductosE
+            f.Show()
+            f.ComboTipoProducto.Text = "Departamento"
+            f.TxtNombre.Text = nombre
+            f.TxtClase.Text = "7700000"
+            f.TxtUnidad.Text = "Un"
+            f.ButtonGrabar.PerformClick()
+            Return f.TxtIdDocumento.Text
+        End Using
+    End Function
+
+    ' The product's screen opened from Productos > Editar.
+    Private Shared Function Producto(ByVal id As String) As FormVIProductosE
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = id
+        VELTEVIK_LlaveActual2 = "Producto"
+        Dim f As New FormVIProductosE
+        f.Show()
+        Return f
+    End Function
+
     <Fact>
     Public Sub Venta_GuardaRutYNombreDelCliente()
         Iniciar()
@@ -397,6 +423,58 @@ Public Class VentaInmobiliariaTests
             Assert.Equal({3000D, 3000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)), CDec(Ejecuta("SELECT montoitem FROM FE_DocDetalle WHERE VlrCodigo = 'F102'"))})
         End Using
         VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Productos: a product's characteristics are the parameters of its type (Parámetros of Uso Departamento), a value
+    ' typed in Editar shows on its row; a second product lists its own, without the first one's value.
+    <Fact>
+    Public Sub Producto_CaracteristicasDeSuTipoSeEditan()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Departamento"
+            Using p As New FormVIPArametrosB
+                p.Show()
+                p.TxtNombre.Text = "Orientacion 71"
+                p.ButtonGrabar.PerformClick()
+            End Using
+            d.AlVer = Sub(f)
+                          If Not TypeOf f Is FormVIParametrosEdit Then Return
+                          CType(f, FormVIParametrosEdit).TxtValor.Text = "Norte"
+                          CType(f, FormVIParametrosEdit).ButtonGrabar.PerformClick()
+                      End Sub
+            Dim vistas As New List(Of String)
+            For Each nombre In {"Depto 71A", "Depto 71B"}
+                Using f = Producto(NuevoProducto(nombre))
+                    Dim fila = Function() Filas(f.DGVParametros).Single(Function(r) CStr(r.Cells("Nombre").Value) = "Orientacion 71")
+                    If vistas.Count = 0 Then
+                        f.ButtonEditar.PerformClick()
+                        f.DGVParametros.CurrentCell = fila().Cells("Nombre")
+                        f.ButtonEdit.PerformClick()
+                    End If
+                    vistas.Add(fila().Cells("TipoDato").Value & " " & fila().Cells("Valor").Value)
+                End Using
+            Next
+            Assert.Equal({"Texto Norte", "Texto "}, vistas)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Productos > Eliminar: a product a project's unit holds is refused; one no unit holds goes on to the question.
+    <Fact>
+    Public Sub Producto_DeUnaUnidadNoSeElimina()
+        Iniciar()
+        Using d As New Dialogos
+            Dim usado As String = NuevoProducto("Depto 71C"), libre As String = NuevoProducto("Depto 71D")
+            Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio, IdRec) VALUES (@c, @e, 'PV1', 5971, 5971, '103', 'Depto 103', 1000, " & usado & ")")
+            d.Vistos.Clear()
+            For Each id In {usado, libre}
+                Using f = Producto(id)
+                    f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: El registro esta en uso. No se puede eliminar. Está presente en un proyecto.", "MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
     End Sub
 
     ' A sale's reservation, saved from the sale, shows the sale's total from Reservas > Editar too; a follow-up
