@@ -12,9 +12,11 @@ Public Class FormVIPromesaE
     Private Sub FormVIPromesaE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The caller gives the sale (IdAdmin) in VELTEVIK_LlaveActual and its client in VELTEVIK_LlaveActual3 (name),
         ' VELTEVIK_LlaveActual4 (IdPer) and VELTEVIK_LlaveActual5 (Rut); the promesa of that sale is loaded if it exists.
+        ' The search (FormVIPromesaB, a modal window) gives the promesa it opens in VELTEVIK_LlaveActual10, which nothing
+        ' clears: it counts only while the search is open.
         MOD_AccionActual = VELTEVIK_AccionActual
         TxtIdAdmin.Text = Val(VELTEVIK_LlaveActual & "")
-        TxtIdPromesa.Text = Val(VELTEVIK_LlaveActual10 & "")
+        TxtIdPromesa.Text = If(Application.OpenForms.OfType(Of FormVIPromesaB)().Any(), Val(VELTEVIK_LlaveActual10 & ""), 0)
         TxtNombre.Text = VELTEVIK_LlaveActual3 & ""
         TxtIdPer.Text = Val(VELTEVIK_LlaveActual4 & "")
         TxtRut.Text = VELTEVIK_LlaveActual5 & ""

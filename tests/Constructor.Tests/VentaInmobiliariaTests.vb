@@ -4,7 +4,8 @@ Imports System.Reflection
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
 ' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
-' shows its sale's total and the agenda the user who wrote a sale's activity.
+' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
+' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -474,6 +475,60 @@ Public Class VentaInmobiliariaTests
                 End Using
             Next
             Assert.Equal({"MessageBoxForm: El registro esta en uso. No se puede eliminar. Está presente en un proyecto.", "MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Busquedas > Promesas and Escrituras list those of the session's project (their sale's) dated up to Hasta, a promise with
+    ' its date and project; after a promise is opened there, Admin. Clientes > Promesa of another sale opens that sale's.
+    <Fact>
+    Public Sub PromesasYEscrituras_DelProyectoHastaLaFecha()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, 7101, 7101, 'P1', 1, 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, 7102, 7102, 'PX71', 1, 'Proveedor Demo')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            For Each id In {7101, 7102}
+                VELTEVIK_LlaveActual = id
+                Using p As New FormVIPromesaE
+                    p.Show()
+                    p.TxtNroPromesa.Text = "PR-" & id
+                    p.ButtonGrabar.PerformClick()
+                End Using
+                Using e As New FormVIEscrituraE
+                    e.Show()
+                    e.TxtNroEscritura.Text = "ES-" & id
+                    e.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim abierta As String = Nothing
+            d.AlVer = Sub(f) If TypeOf f Is FormVIPromesaE Then abierta = CType(f, FormVIPromesaE).TxtNroPromesa.Text
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVIPromesaB
+                b.Show()
+                Dim fila = Filas(b.DGVBuscar).Single(Function(r) {"7101", "7102"}.Contains(CStr(r.Cells("IdAdmin").Value)))
+                Assert.Equal("PR-7101 " & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & " P1", fila.Cells("NroPromesa").Value & " " & CDate(fila.Cells("FEMISION").Value).ToString("dd-MM-yyyy") & " " & fila.Cells("CODPROY").Value)
+                b.DGVBuscar.CurrentCell = fila.Cells("NroPromesa")
+                b.ButtonEditar.PerformClick()
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(-3)
+                b.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdAdmin").Value) = "7101")
+            End Using
+            Using b As New FormVIEscrituraB
+                b.Show()
+                Assert.Equal({"ES-7101"}, Filas(b.DGVBuscar).Where(Function(r) {"7101", "7102"}.Contains(CStr(r.Cells("IdAdmin").Value))).Select(Function(r) CStr(r.Cells("NroEscritura").Value)))
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(-3)
+                b.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdAdmin").Value) = "7101")
+            End Using
+            Assert.Equal("PR-7101", abierta)
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 7102
+            Using a As New FormVIAdminE
+                a.Show()
+                a.ButtonPromesa.PerformClick()
+            End Using
+            Assert.Equal("PR-7102", abierta)
         End Using
     End Sub
 
