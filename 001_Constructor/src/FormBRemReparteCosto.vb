@@ -390,8 +390,8 @@ Partial Public Class FormBRemReparteCosto
             cmd.Parameters.Add("@idrec", SqlDbType.VarChar, 20).Value = TxtIdRec.Text
             cmd.Parameters.Add("@recurso", SqlDbType.VarChar, 120).Value = TxtNombrerec.Text
             cmd.Parameters.Add("@unidad", SqlDbType.VarChar, 20).Value = TxtUnidad.Text
-            cmd.Parameters.Add("@Cantidad", SqlDbType.Decimal).Value = CDec(Val(Replace(TxtCantidadPorRepartir.Text, ",", "")))
-            cmd.Parameters.Add("@CostoEmpresa", SqlDbType.Decimal).Value = CDec(Val(Replace(TxtValorPorRepartir.Text, ",", "")))
+            cmd.Parameters.Add("@Cantidad", SqlDbType.Decimal).Value = CDec(TxtCantidadPorRepartir.Text)
+            cmd.Parameters.Add("@CostoEmpresa", SqlDbType.Decimal).Value = CDec(TxtValorPorRepartir.Text)
             cmd.Parameters.Add("@Iddetpar", SqlDbType.BigInt).Value = Val(TxtIdDet1.Text)
             cmd.Parameters.Add("@Idanalisis", SqlDbType.BigInt).Value = Val(TxtIdAnalisis.Text)
             cmd.Parameters.Add("@Factor", SqlDbType.Decimal).Value = CDec(xfactor)

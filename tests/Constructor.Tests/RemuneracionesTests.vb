@@ -517,4 +517,29 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20 units) spread to an area and item is
+    ' saved as 400.000 and 10, so the screen shows 50 % spread and 400.000 left.
+    <Fact>
+    Public Sub CentralizacionACosto_ReparteElPorcentaje()
+        Iniciar()
+        Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
+                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7107, 7107, 'Juan', 'Reparto', 'HH', 20, 800000)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Sueldos"
+            Using f As New FormBRemReparteCosto
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) = "7107").Cells("Nombre")
+                f.ButtonSeleccionar.PerformClick()
+                f.TxtCodigoArea.Text = "A71"
+                f.TxtPartida.Text = "000071"
+                f.TxtPorcejePorRepartir.Text = "50"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"50,00", "10,00", "Falta repartir 400.000,00"}, {f.TxtPorcRepartido.Text, f.TxtCantRepartido.Text, f.LblDescuadre.Text})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
