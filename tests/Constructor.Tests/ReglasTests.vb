@@ -200,17 +200,39 @@ Public Class ReglasTests
         End Using
     End Sub
 
-    ' Usuarios: CONSULTA saved with a profile (Perfiles: Administracion and Tablas allowed) holds its rights, and Un
-    ' Permiso y sus Usuarios grants him Ver of an option he had no row of (its other rights denied, as the grid shows):
-    ' signed in, his menu enables Empresas, Perfiles, Personas and that option, Presupuestos.
+    ' Un Permiso y sus Usuarios grants CONSULTA Ver of an option he has no row of, Presupuestos (its other rights denied,
+    ' as the grid shows): signed in, his menu enables it. Then Usuarios saves him with a profile (Perfiles: Administracion
+    ' and Tablas allowed): signed in, he holds its rights, Empresas and Perfiles enabled and Presupuestos denied.
     <Fact>
-    Public Sub Usuario_TomaLosDerechosDeSuPerfilYDeUnPermiso()
+    Public Sub Usuario_TomaLosDerechosDeUnPermisoYDeSuPerfil()
         Iniciar()
         Dim clic = Sub(g As DataGridView, c As DataGridViewCell)
                        g.CurrentCell = c
                        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)})
                    End Sub
+        ' Empresas, Perfiles, Personas and Presupuestos as CONSULTA's menu enables them.
+        Dim menu = Function()
+                       Try
+                           Ingresar("consulta123", "CONSULTA").Dispose()
+                           Using m As New FormMenuPpal
+                               m.Show()
+                               Return {m.EmpresasToolStripMenuItem.Enabled, m.PerfilesToolStripMenuItem.Enabled, m.PersonasToolStripMenuItem1.Enabled, m.PresupuestoToolStripMenuItem1.Enabled}
+                           End Using
+                       Finally
+                           Ingresar("demo123").Dispose()
+                       End Try
+                   End Function
         Using d As New Dialogos
+            Using p As New FormEPermisosUsuarios
+                p.Show()
+                p.ListMenu.SelectedIndex = 3
+                clic(p.DGMenu, Filas(p.DGMenu).Single(Function(r) CStr(r.Cells(0).Value) = "C1").Cells(1))
+                p.DGVOpciones.CurrentCell = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA").Cells("Ver")
+                p.ButtonOpcEstado.PerformClick()
+                Dim fila = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA")
+                Assert.Equal("Permitido Denegado", fila.Cells("Ver").Value & " " & fila.Cells("Crear").Value)
+            End Using
+            Assert.Equal({False, False, True, True}, menu())
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = ""
             Using p As New FormEPerfiles
@@ -221,8 +243,8 @@ Public Class ReglasTests
                 p.ComboActivo.Text = "Si"
                 p.ButtonGrabar.PerformClick()
                 p.ButtonEditar.PerformClick()
-                For Each menu In {1, 2}
-                    p.ListMenu.SelectedIndex = menu
+                For Each letra In {1, 2}
+                    p.ListMenu.SelectedIndex = letra
                     p.ButtonPermitirTodo.PerformClick()
                 Next
             End Using
@@ -239,25 +261,8 @@ Public Class ReglasTests
                 u.ButtonAyudaPerfil.PerformClick()
                 u.ButtonGrabar.PerformClick()
             End Using
-            Using p As New FormEPermisosUsuarios
-                p.Show()
-                p.ListMenu.SelectedIndex = 3
-                clic(p.DGMenu, Filas(p.DGMenu).Single(Function(r) CStr(r.Cells(0).Value) = "C1").Cells(1))
-                p.DGVOpciones.CurrentCell = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA").Cells("Ver")
-                p.ButtonOpcEstado.PerformClick()
-                Dim fila = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA")
-                Assert.Equal("Permitido Denegado", fila.Cells("Ver").Value & " " & fila.Cells("Crear").Value)
-            End Using
+            Assert.Equal({True, True, True, False}, menu())
             Assert.Equal({"FormBPerfiles: "}, d.Vistos.Select(Function(v) v.Substring(0, v.IndexOf(" ") + 1)))
-            Try
-                Ingresar("consulta123", "CONSULTA").Dispose()
-                Using m As New FormMenuPpal
-                    m.Show()
-                    Assert.Equal({True, True, True, True}, {m.EmpresasToolStripMenuItem.Enabled, m.PerfilesToolStripMenuItem.Enabled, m.PersonasToolStripMenuItem1.Enabled, m.PresupuestoToolStripMenuItem1.Enabled})
-                End Using
-            Finally
-                Ingresar("demo123").Dispose()
-            End Try
         End Using
     End Sub
 
