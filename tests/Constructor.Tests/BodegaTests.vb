@@ -201,7 +201,8 @@ Public Class BodegaTests
         Iniciar()
         Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4620, 4620, 'A4620', 'Losas')")
         Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (4620, 4620, 'A4620', 'T', '', 'Obra gruesa', 0), (4621, 4620, 'A4620', 'P', 'P46201', 'Hormigon H30', 10)")
-        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre) VALUES (@c, @e, 4620, 'P46201', 'Hormigon H30')")
+        ' A master item (budget 0) of the same code, never opened, is not the budget's.
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre) VALUES (@c, @e, 0, 'P46201', 'Hormigon maestro'), (@c, @e, 4620, 'P46201', 'Hormigon H30')")
         Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 4620, 'E4620', 'Cemento 4620', 'SACO', 'Si'), (@c, @e, 4621, 'E4621', 'Grava 4621', 'M3', 'Si'), (@c, @e, 4622, 'E4622', 'Aditivo 4622', 'LT', 'Si')")
         Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad) VALUES (@c, @e, 4620, 4620, 'P46201', 'E4620', 'Cemento 4620', 'SACO', 2), (@c, @e, 4621, 4620, 'P46201', 'E4621', 'Grava 4621', 'M3', 3), (@c, @e, 4622, 4620, 'P46201', 'E4622', 'Aditivo 4622', 'LT', 1)")
         Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 4620, 'Fac.Elect.', 46200, '2026-03-02')")
