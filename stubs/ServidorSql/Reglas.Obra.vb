@@ -2,7 +2,9 @@
 ' forms of Reglas.vb can't state, as their callers show them; issue 61):
 '   recursosppto <Analysis>
 '                     TORVEREX_obrapresupanalisis_VerRecursos (Llenar desde Ppto and the other pickers of the
-'                     budget's resources): one row a resource of the budget @IdPpto's analysis, with its name,
+'                     budget's resources; VerRecursos2, the store movements' picker, given the work's budget, 0
+'                     for a work without one): one row a resource of the budget @IdPpto's analysis (0: the master
+'                     items'), with its name,
 '                     unit, class, cost type and ConStock (mrecursos; else the analysis line's; none: empty),
 '                     PUnitario its analysis price, Cantidad what the budget holds of it (each item line's
 '                     quantity by its area's, none: 1, by the item's analysis quantity), CantPedido and
@@ -74,7 +76,8 @@ Partial Public Class Interprete
         Dim dado = Dados(args)
         Dim ppto = CabezaDe("obrapresup", "IdPpto", v("IdPpto"))
         Dim deLaEmpresa = Function(f As Dictionary(Of String, Object)) Valores.Iguales(Campo(f, "Cliente"), v("Cliente"), "nvarchar") AndAlso Valores.Iguales(Campo(f, "Empresa"), v("Empresa"), "nvarchar")
-        Dim delPpto = Function(f As Dictionary(Of String, Object), col As String) Not Valores.Vacio("IdPpto", v("IdPpto")) AndAlso Valores.Iguales(Campo(f, col), v("IdPpto"), "bigint")
+        ' A budget of 0 is the master items' (a work without one), not any budget.
+        Dim delPpto = Function(f As Dictionary(Of String, Object), col As String) Valores.Iguales(Campo(f, col), v("IdPpto"), "bigint")
         Dim areas = Almacen.ObtenTabla(BaseDatos, "obrapresuparea").Filas.Where(Function(a) delPpto(a, "IdPpto")).ToList()
         Dim lineas = Almacen.ObtenTabla(BaseDatos, "obrapresupdet").Filas.Where(Function(l) delPpto(l, "idppto") AndAlso Not Valores.Vacio("partida", Campo(l, "partida"))).ToList()
         Dim filas As New Dictionary(Of String, Dictionary(Of String, Object))(StringComparer.OrdinalIgnoreCase)

@@ -25,7 +25,7 @@ Public Class BodegaTests
     Public Sub StockYKardex_DeLosMovimientosDeLaBodega()
         Iniciar()
         Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3810, 'E3810', 'Arena gruesa', 'M3', 'Si')")
-        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdRec, Nombre, Unidad) VALUES (@c, @e, 3810, 'E3810', 'Arena gruesa', 'M3')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, IdRec, Nombre, Unidad) VALUES (@c, @e, 3810, 0, 'E3810', 'Arena gruesa', 'M3')")
         Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, FEmision, Recibe) VALUES (@c, @e, @o, 3810, 'Devolucion Bodega', 381, '2026-03-02', 'Bodeguero'), (@c, @e, @o, 3811, 'Salida Bodega', 382, '2026-03-09', 'Jefe de Obra')")
         Ejecuta("INSERT INTO bodsalidadetalle (IdBDetalle, IdBCabeza, IdRec, Cantidad, Bodega) VALUES (3810, 3810, 'E3810', 65, 'BOD1'), (3811, 3811, 'E3810', 10, 'BOD1')")
         Dim saldo = Function() As Double
@@ -97,7 +97,7 @@ Public Class BodegaTests
     Public Sub SalidaValorizada_ConLoQueEntroEnLaObra()
         Iniciar()
         Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 4603, 'E4603', 'Cemento 46', 'SACO', 'Si')")
-        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdRec, Nombre, Unidad) VALUES (@c, @e, 4603, 'E4603', 'Cemento 46', 'SACO')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, IdRec, Nombre, Unidad) VALUES (@c, @e, 4603, 0, 'E4603', 'Cemento 46', 'SACO')")
         Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 4603, 'Fac.Elect.', 46030, '2026-03-02'), (@c, @e, @o, 4604, 'Fac.Elect.', 46040, '2026-03-05'), (@c, @e, 'OBRA9', 4605, 'Fac.Elect.', 46050, '2026-03-09')")
         Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Cantidad, Factor, Precio, SubTot, ConStock, Bodega) VALUES (4604, 4604, 'E4603', 10, 1, 8000, 80000, 'Si', 'BOD46'), (4603, 4603, 'E4603', 10, 1, 6000, 60000, 'Si', 'BOD46'), (4605, 4605, 'E4603', 10, 1, 1000, 10000, 'Si', 'BOD9')")
         Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, FEmision) VALUES (@c, @e, @o, 4603, 'Salida Bodega', 4603, '2026-03-10')")
@@ -135,16 +135,17 @@ Public Class BodegaTests
         End Using
     End Sub
 
-    ' The pickers of the work budget's areas, items and resources: an exit line's (FormBAreaPartidaRec3,
-    ' FormBRecursosMult) lists the budget's areas, an area's items (the box finds them by description)
+    ' The pickers of the work budget's areas, items and resources: an exit line's (FormBRecursosMult) lists each resource
+    ' of the budget once with what it holds (R4610: 4 of its item by 2, though the master items and another budget hold
+    ' it too), its area picker (FormBAreaPartidaRec3) the budget's areas, an area's items (the box finds them by description)
     ' and gives back the area and item picked; Salida en Partida Completa's (FormBAreaPartidaRec2) lists
     ' the item's resources too.
     <Fact>
     Public Sub Salida_AreaPartidaYRecursoDelPresupuesto()
         Iniciar()
         Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4610, 4610, 'A4610', 'Fundaciones'), (@c, @e, 4611, 4611, 'A4611', 'Otro presupuesto'), (@c, @e, 4612, 4610, 'B4610', 'Terminaciones')")
-        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4610, 4610, 'A4610', 'T', '', 'Obra gruesa'), (4611, 4610, 'A4610', 'P', 'P4610', 'Hormigon H25'), (4612, 4610, 'B4610', 'P', 'P4612', 'Pintura')")
-        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre) VALUES (@c, @e, 4610, 4610, 'P4610', 'R4610', 'Cemento especial'), (@c, @e, 4611, 4610, 'P4612', 'R4612', 'Latex')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (4610, 4610, 'A4610', 'T', '', 'Obra gruesa', 0), (4611, 4610, 'A4610', 'P', 'P4610', 'Hormigon H25', 4), (4612, 4610, 'B4610', 'P', 'P4612', 'Pintura', 1)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre, Cantidad) VALUES (@c, @e, 4610, 4610, 'P4610', 'R4610', 'Cemento especial', 2), (@c, @e, 4611, 4610, 'P4612', 'R4612', 'Latex', 3), (@c, @e, 4613, 0, 'P4610', 'R4610', 'Cemento especial', 2), (@c, @e, 4614, 4611, 'P4610', 'R4610', 'Cemento especial', 2)")
         Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, AsignaCosto) VALUES (@c, @e, 4610, 'P4610', 'Hormigon H25', 'Abierta')")
         Dim listados As New List(Of String)
         Dim lista = Sub(l As ListBox, col As String) listados.Add(String.Join(", ", l.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r(col)))))
@@ -176,6 +177,7 @@ Public Class BodegaTests
                 VELTEVIK_LlaveActual2 = aTipoBod(3)
                 Using m As New FormBRecursosMult
                     m.Show()
+                    Assert.Equal({"R4610 8", "R4612 3"}, Filas(m.DGVBuscar).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("Cantidad").Value)).ToArray())
                     m.ButtonAyudaAreaPartida.PerformClick()
                     Assert.Equal("A4610 P4610 4611", m.TxtCodigoArea.Text & " " & m.TxtPartida.Text & " " & m.TxtIdDet.Text)
                 End Using
