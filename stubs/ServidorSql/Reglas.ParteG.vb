@@ -9,7 +9,8 @@
 '                                       those of <Rooms> the arguments select and those the lines name
 '   consumos <Header> <Lines> <Key> [<Header> <Lines> <Key>]...: Col = Source, ...
 '                                       each line (of Lines, by Key) of a header, with the header's
-'                                       columns, that has an area (CodigoArea): a store exit charged to
+'                                       columns (each with its table's `une` columns: the names of the
+'                                       resource, work, area and item), that has an area (CodigoArea): a store exit charged to
 '                                       an area and item; the arguments select among them (client,
 '                                       company, work, area, item, resource). A return to the store
 '                                       (a TipoBod Devolucion...) counts its Cantidad and Total negative,
@@ -82,8 +83,8 @@ Partial Public Class Interprete
         For k As Integer = 1 To cabeza.Length - 3 Step 3
             Dim cabezas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(k)), lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(k + 1))
             Dim clave As String = cabeza(k + 2)
-            For Each h In cabezas.Filas
-                For Each l In lineas.Filas.Where(Function(x) Valores.Iguales(Campo(x, clave), Campo(h, clave), lineas.TipoDe(clave)))
+            For Each h In Une(cabezas, cabezas.Filas.ToList())
+                For Each l In Une(lineas, lineas.Filas.Where(Function(x) Valores.Iguales(Campo(x, clave), Campo(h, clave), lineas.TipoDe(clave))).ToList())
                     Dim fila = New Dictionary(Of String, Object)(h, StringComparer.OrdinalIgnoreCase)
                     For Each par In l
                         If par.Value IsNot Nothing Then fila(par.Key) = par.Value

@@ -19,16 +19,17 @@ Partial Public Class Interprete
     End Function
 
     ' calcula <Table>: Col = A / B   a save that passes A and B sets Col to A over B (0 when B is 0):
-    ' a budget line's unit price from the subtotal and quantity its screens send.
+    ' a budget line's unit price from the subtotal and quantity its screens send; Col = A - B: A less B (what a
+    ' several-location exit line had left to give, its budget less what was given before it).
     Private Sub Calcula(ByVal t As Tabla, ByVal fila As Dictionary(Of String, Object), ByVal dadas As List(Of Argumento))
         Dim lista As List(Of String()) = Nothing
         If Not Almacen.CalculaTabla.TryGetValue(t.Nombre, lista) Then Return
         For Each c In lista
-            Dim p() As String = c(1).Split("/"c).Select(Function(x) x.Trim()).ToArray()
+            Dim p() As String = c(1).Split("/"c, "-"c).Select(Function(x) x.Trim()).ToArray()
             If p.Length <> 2 OrElse Not p.All(Function(x) dadas.Any(Function(a) String.Equals(a.Nombre, x, StringComparison.OrdinalIgnoreCase))) Then Continue For
             Dim divisor As Decimal = ANumero(Campo(fila, p(1)))
             t.AgregaColumna(c(0), "decimal")
-            fila(c(0)) = Valores.Convierte(If(divisor = 0D, 0D, ANumero(Campo(fila, p(0))) / divisor), t.TipoDe(c(0)))
+            fila(c(0)) = Valores.Convierte(If(c(1).Contains("-"c), ANumero(Campo(fila, p(0))) - divisor, If(divisor = 0D, 0D, ANumero(Campo(fila, p(0))) / divisor)), t.TipoDe(c(0)))
         Next
     End Sub
 

@@ -2,7 +2,8 @@ Imports Constructor
 
 ' Bodega: returns to the store get their lines from the work's budget resources, each line with its own
 ' id, and reopen with their recipient's and resources' names; Consumos por Ubicacion lists the lines
-' charged to an area and item (a return counts negative) with their quantities and amounts as numbers.
+' charged to an area and item (a return counts negative) with their quantities and amounts as numbers and
+' the names of their resource, work, area and item.
 Public Class BodegaConsumosTests
 
     <Fact>
@@ -12,6 +13,8 @@ Public Class BodegaConsumosTests
             c.Open()
             Call New SqlClient.SqlCommand("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, IdRec, Nombre, Unidad) VALUES (9714, 'DEMO', 'EMP1', 0, 'REC-G14', 'Guantes G', 'PAR')", c).ExecuteNonQuery()
             Call New SqlClient.SqlCommand("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES ('DEMO', 'EMP1', 9714, 'REC-G14', 'Guantes G', 'PAR')", c).ExecuteNonQuery()
+            Call New SqlClient.SqlCommand("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES ('DEMO', 'EMP1', 9714, 9714, 'AG1', 'Area G')", c).ExecuteNonQuery()
+            Call New SqlClient.SqlCommand("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (9714, 9714, 'AG1', 'P', 'PG1', 'Partida G')", c).ExecuteNonQuery()
         End Using
         Using d As New Dialogos
             d.AlVer = Sub(f)
@@ -28,6 +31,7 @@ Public Class BodegaConsumosTests
                           If m.TxtCodigoArea.Visible Then
                               m.TxtCodigoArea.Text = "AG1"
                               m.TxtPartida.Text = "PG1"
+                              m.TxtIdDet.Text = "9714"
                           End If
                           Filas(m.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "REC-G14").Cells("CantidadSal").Value = 4
                           m.ButtonGrabar.PerformClick()
@@ -61,7 +65,7 @@ Public Class BodegaConsumosTests
                 g.Show()
                 g.ButtonBuscar.PerformClick()
                 Dim fila = Filas(g.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "REC-G14")
-                Assert.Equal("AG1", CStr(fila.Cells("CodigoArea").Value))
+                Assert.Equal({"AG1", "Guantes G", "PAR", "Obra Demo", "Area G", "Partida G"}, {"CodigoArea", "NombreRecurso", "Uni_Rec", "NombreObra", "NombreArea", "NombrePartida"}.Select(Function(n) CStr(fila.Cells(n).Value)).ToArray())
                 Assert.Equal(-4D, CDec(fila.Cells("Cantidad").Value))
                 Assert.Equal(New Object() {-4D, 0D, 0D}, {fila.Cells("CantGasto").Value, fila.Cells("PUGasto").Value, fila.Cells("TotalGasto").Value})
             End Using

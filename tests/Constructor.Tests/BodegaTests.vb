@@ -348,7 +348,8 @@ Public Class BodegaTests
     ' Salida en Varias Ubicaciones of 2 of E6130 a unit of its item's line, 10 of it in T1-D101 (3), T1-D102 (4) and
     ' T2-D201 (3): the header reopens with its recipient, area, item and resource; Selec. Multiple names them, lists the
     ' sectors once each and the sector's locations with what each budgets (6, 8), consumed and has left at the store's
-    ' 1.000; 5 taken from D102 are saved as the exit's line and leave 3 there.
+    ' 1.000; 5 taken from D102 are saved as the exit's line and leave 3 there, the line reopens with the 8 it had left and
+    ' Consumos por Ubicacion lists it with its names.
     <Fact>
     Public Sub SalidaVariasUbicaciones_PorUbicacionDelaPartida()
         Iniciar()
@@ -389,6 +390,19 @@ Public Class BodegaTests
                 v.ButtonSelecMultiple.PerformClick()
             End Using
             Assert.Equal({"FormBUbicacionesMult"}, d.Vistos.Select(Function(x) x.Split(":"c)(0)).ToArray())
+            ' Reopened, the line keeps the 8 D102 had left when picked; Consumos por Ubicacion names its resource, work,
+            ' area and item.
+            VELTEVIK_LlaveActual = 6130
+            Using v As New FormEBodSalidaVUbic
+                v.Show()
+                Assert.Equal({8.0}, Filas(v.DGVRecursos).Select(Function(r) CDbl(r.Cells("CantSaldo").Value)).ToArray())
+            End Using
+            Using g As New FormGObraConsumos
+                g.Show()
+                g.ButtonBuscar.PerformClick()
+                Dim fila = Filas(g.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6130")
+                Assert.Equal({"Adhesivo 6130", "SACO", "Obra Demo", "Pisos", "Ceramica"}, {"NombreRecurso", "Uni_Rec", "NombreObra", "NombreArea", "NombrePartida"}.Select(Function(n) CStr(fila.Cells(n).Value)).ToArray())
+            End Using
         End Using
         Assert.Equal({"Pisos, Ceramica, Adhesivo 6130", "T1, T2", "D101 6 0 6 1000", "D102 8 0 8 1000", "D101 6 0 6 1000", "D102 8 5 3 1000"}, vistos.ToArray())
         Assert.Equal("D102 5 5000", CStr(Ejecuta("SELECT Ubicacion FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")) & " " & CDbl(Ejecuta("SELECT Total FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")))
