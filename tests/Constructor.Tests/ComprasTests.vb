@@ -151,6 +151,13 @@ Public Class ComprasTests
             Assert.Equal({"O.Compra 3871", "3871"}, vistos.ToArray())
             Assert.Equal({3751.25}, subtot.ToArray())
             Assert.Equal("MessageBoxForm: Grabado Exitosamente.", d.Vistos.First())
+            ' Dash Gestión Compras' list shows the dashboard saved.
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using b As New FormBComprasGestionTodas
+                b.Show()
+                Assert.Contains(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("Descripcion").Value) = "Dash 61" AndAlso CLng(r.Cells("IdAvance").Value) > 0)
+            End Using
         End Using
     End Sub
 
