@@ -435,7 +435,8 @@ Public Class PresupuestoTests
                 AreaNueva(d, p, "I1", "Area 4760", "1")
                 id = p.TxtIdPpto.Text
             End Using
-            Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, NombreArea, tipolinea, partida, descripcion) VALUES (4760, " & id & ", 'I1', 'Area 4760', 'P', 'P4760', 'Moldaje')")
+            ' The line holds no area name, as one saved through the screens: the area's is shown.
+            Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4760, " & id & ", 'I1', 'P', 'P4760', 'Moldaje')")
             d.AlVer = Sub(w)
                           If TypeOf w Is FormBPresupuesto Then
                               Dim b = CType(w, FormBPresupuesto)
