@@ -36,17 +36,7 @@ Partial Public Class Interprete
         End If
         Renombra(t, args)
         If lineas IsNot Nothing Then Renombra(lineas, args)
-        ' Col=@From..@To: the two arguments are the ends of the range, not columns.
-        Dim rangos As New List(Of Object())
-        For Each w In cabeza.Skip(desde)
-            Dim m As Match = Regex.Match(w, "^(\w+)=@(\w+)\.\.@(\w+)$")
-            If Not m.Success Then Continue For
-            Dim extremos = {m.Groups(2).Value, m.Groups(3).Value}.Select(Function(n) Arg(args, n)).ToArray()
-            For Each a In extremos.Where(Function(x) x IsNot Nothing)
-                a.Nombre = Nothing
-            Next
-            rangos.Add(New Object() {m.Groups(1).Value, extremos.Select(Function(a) If(a Is Nothing, Nothing, Valores.Convierte(a.Valor, "datetime"))).ToArray()})
-        Next
+        Dim rangos = RangosDe(cabeza, desde, args)
         Dim fijas = Fijos(cabeza, desde).Where(Function(k) Not k(1).Contains("..")).ToList()
         ' The arguments naming a column of the lines select the lines; the others the rows.
         Dim deLineas = args.Where(Function(a) lineas IsNot Nothing AndAlso a.Nombre IsNot Nothing AndAlso lineas.TieneColumna(a.Nombre)).ToList()
@@ -82,6 +72,22 @@ Partial Public Class Interprete
         End If
         Dim vista As Tabla = junta
         Return filas.Where(Function(f) Cumple(vista, f, fijas, args) AndAlso EnRango(f, rangos)).ToList()
+    End Function
+
+    ' Col=@From..@To words of a rule's head from the given position on (also agrupa's): the two arguments are the ends of
+    ' the range, not columns; each range's column and its ends as dates.
+    Private Function RangosDe(ByVal cabeza() As String, ByVal desde As Integer, ByVal args As List(Of Argumento)) As List(Of Object())
+        Dim r As New List(Of Object())
+        For Each w In cabeza.Skip(desde)
+            Dim m As Match = Regex.Match(w, "^(\w+)=@(\w+)\.\.@(\w+)$")
+            If Not m.Success Then Continue For
+            Dim extremos = {m.Groups(2).Value, m.Groups(3).Value}.Select(Function(n) Arg(args, n)).ToArray()
+            For Each a In extremos.Where(Function(x) x IsNot Nothing)
+                a.Nombre = Nothing
+            Next
+            r.Add(New Object() {m.Groups(1).Value, extremos.Select(Function(a) If(a Is Nothing, Nothing, Valores.Convierte(a.Valor, "datetime"))).ToArray()})
+        Next
+        Return r
     End Function
 
     ' Each range's date column holds a date within its ends (none given: any; a row without the date

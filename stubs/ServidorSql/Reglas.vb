@@ -32,9 +32,10 @@
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> it does not hold yet (Source's first column counts)
-'   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
+'   agrupa <Table> <Col>[,Col...] [Col=@From..@To...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
-'                                       arguments select (a name by containment), with the terms
+'                                       arguments select (a name by containment; a date Col within the
+'                                       two arguments' dates, as lista's), with the terms
 '                                       over the group's rows (a plain column: the first row's
 '                                       value; A / B: two names set before it, A over B)
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
@@ -229,6 +230,7 @@ Partial Public Class Interprete
                 If nuevas.Count > 0 Then Salidas(args, nuevas(0), clave)
             Case "agrupa"
                 Renombra(t, args)
+                Dim rangos = RangosDe(cabeza, 3, args)
                 Dim grupo() As String = cabeza(2).Split(","c).Select(Function(x) x.Trim()).ToArray()
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
                 For Each n In grupo
@@ -241,7 +243,7 @@ Partial Public Class Interprete
                 ' (free text) selects by containment, as a search's does.
                 Dim libres = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso EsTextoLibre(a.Nombre) AndAlso t.TieneColumna(a.Nombre) AndAlso TypeOf a.Valor Is String).ToList()
                 Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, libres), t.Filas.ToList()).
-                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor))).ToList()
+                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor)) AndAlso EnRango(f, rangos)).ToList()
                 For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)

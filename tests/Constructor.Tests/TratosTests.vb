@@ -2,7 +2,7 @@ Imports Constructor
 
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
 ' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
-' worker lines show the worker's name and ficha.
+' worker lines show the worker's name and ficha; Resumen de Tratos sums the period's tratos.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -57,6 +57,29 @@ Public Class TratosTests
                 Assert.Equal({6D, 6D, 0D, 12000D, 12000D}, {t.TxtSumaCantDet, t.TxtSumaCantDetPer, t.TxtSaldoCant, t.TxtTotalUbic, t.TxtTotalPer}.Select(Function(x) CDec(x.Text)).ToArray())
                 Assert.Equal({"Proveedor Demo", "Muros", "Estuco", "Jornal estuco"}, {t.TxtRecibe.Text, t.TxtNombreArea.Text, t.TxtNombrePartida.Text, t.TxtNombre.Text})
             End Using
+        End Using
+    End Sub
+
+    ' Resumen de Tratos of May 2025: its amount is the total of the workers' lines of the work's tratos dated then (15.000;
+    ' not April's trato nor another work's), and 1.500 more give a factor of 1,1.
+    <Fact>
+    Public Sub TratoResumen_SumaLosTratosDelPeriodo()
+        Iniciar()
+        Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, NroTratoObra, FEmision, TotalUbic, TotalPer) VALUES (6771, @c, @e, @o, 6771, '2025-05-10', 15000, 15000), (6772, @c, @e, @o, 6772, '2025-04-30', 9000, 9000), (6773, @c, @e, 'OBRA9', 6773, '2025-05-10', 7000, 7000)")
+        Dim pierdeFoco = Sub(c As Control) GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using r As New FormETratoResumen
+                r.Show()
+                r.DTPDesde.Value = New Date(2025, 5, 1)
+                r.DTPHasta.Value = New Date(2025, 5, 31)
+                pierdeFoco(r.DTPHasta)
+                r.TxtValor1.Text = "1500"
+                pierdeFoco(r.TxtValor1)
+                Assert.Equal({"15.000,00", "1,1000", "16.500,00"}, {r.TxtMontoTratos.Text, r.TxtFactor.Text, r.TxtTotal.Text})
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
