@@ -45,8 +45,8 @@
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
 '                                       saves to <Table> as a save verb does, and those values (@Arg: the
-'                                       argument's; getdate(): the time of the save; Col?=value: where the
-'                                       row holds none); con: then, where <Other> holds no row of the saved
+'                                       argument's; getdate(): the time of the save; Col?=value, after the
+'                                       colon Col? = value: where the row holds none); con: then, where <Other> holds no row of the saved
 '                                       row's Keys, saves one with them, each Col the argument's, and the values
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta, dashclases
@@ -462,13 +462,14 @@ Partial Public Class Interprete
 
     ' graba <Table> [Col=value...]: saves as a save verb does; the head's Col=value words are values the save
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
-    ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
+    ' row holds none), and so are the Col = value after the colon (a value with spaces; Col? = value too). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
         Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
         Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
         If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
-        Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
+        Dim dados = Fijos(cabeza, 2).Concat(If(cambios, New List(Of String()))).ToList()
+        Dim faltan = dados.Where(Function(k) k(0).EndsWith("?")).ToList()
+        For Each k In dados.Where(Function(x) Not x(0).EndsWith("?"))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)

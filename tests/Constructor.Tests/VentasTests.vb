@@ -459,7 +459,7 @@ Public Class VentasTests
     End Sub
 
     ' Descarga de Remuneraciones Nota venta: a header saved from Nuevo is listed with its year, and Editar reopens it
-    ' with its year and month.
+    ' with its year, month and the state it was saved in (En digitacion).
     <Fact>
     Public Sub DescargaRemuneraciones_ListaYReabreLaCabecera()
         Iniciar()
@@ -469,7 +469,7 @@ Public Class VentasTests
                           Dim e = TryCast(w, FormERemDescargaNV)
                           If e Is Nothing Then Return
                           If e.txtidremnv.Text.Trim() <> "0" Then
-                              visto = e.cboAño.Text & "/" & e.cboMes.Text
+                              visto = e.cboAño.Text & "/" & e.cboMes.Text & " " & e.TxtEstado.Text
                               Return
                           End If
                           e.cboAño.Text = ano
@@ -487,7 +487,7 @@ Public Class VentasTests
                 fila.Selected = True
                 b.ButtonEditar.PerformClick()
             End Using
-            Assert.Equal(ano & "/" & mes, visto)
+            Assert.Equal(ano & "/" & mes & " " & aEstadoDoc(0), visto)
         End Using
     End Sub
 
