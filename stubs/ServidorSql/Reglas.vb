@@ -358,12 +358,19 @@ Partial Public Class Interprete
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
+                ' <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
+                ' row's Key (and those values) go with it (a voucher's lines). A key of 0 deletes none, as an Eliminar.
+                Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
+                cabeza = lineas(0).Split(" "c)
                 Renombra(t, args)
-                Dim filas = Selecciona(t, args, Nothing)
+                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "elimina")).ToList()
                 Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    For Each w In lineas.Skip(1)
+                        BorraLineas(w.Split(" "c), f, args)
+                    Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
@@ -500,6 +507,15 @@ Partial Public Class Interprete
         Next
         Dim clave As String = Nothing
         Graba(o, suyos, clave)
+    End Sub
+
+    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]: a deleted header row's lines.
+    Private Sub BorraLineas(ByVal w() As String, ByVal fila As Dictionary(Of String, Object), ByVal args As List(Of Argumento))
+        Dim k() As String = (w(1) & "=" & w(1)).Split("="c)
+        For Each n In w(0).Split(","c)
+            Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, n)
+            l.Filas.RemoveAll(Function(x) Valores.Iguales(Campo(x, k(1)), Campo(fila, k(0)), l.TipoDe(k(1))) AndAlso Cumple(l, x, Fijos(w, 2), args))
+        Next
     End Sub
 
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the

@@ -648,6 +648,31 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers > Eliminar takes the voucher's lines with it: the next voucher, which gets the deleted one's id again,
+    ' lists its own two lines alone.
+    <Fact>
+    Public Sub Vouchers_EliminarLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim borrado As String = Voucher(d, "1101001", "2101001", 300, "", 0)
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes)?.PerformClick()
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = borrado
+            Using v As New FormEContMov
+                v.Show()
+                v.ButtonEliminar.PerformClick()
+            End Using
+            Dim nuevo As String = Voucher(d, "1101001", "2101001", 400, "", 0)
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = nuevo
+            Using v As New FormEContMov
+                v.Show()
+                Assert.Equal(borrado, nuevo)
+                Assert.Equal({400D, 0D}, Filas(v.DGVCuentas).Select(Function(r) CDec(r.Cells("Debe").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' Periodos: a month saved Cerrado with both Cierre boxes ticked refuses a new voucher of that month.
     <Fact>
     Public Sub Periodo_CerradoNoGrabaVouchers()
