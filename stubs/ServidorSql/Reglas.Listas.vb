@@ -115,13 +115,16 @@ Partial Public Class Interprete
     ' The value a column never set counts as: the one written, year(Col) / month(Col) of the row's date
     ' Col (none when the row has no date), or count(Other.Col): how many different values, not empty, Col
     ' holds among the rows of Other whose columns of t's key equal the row's (a budget's areas, items and
-    ' resources by its IdPpto).
+    ' resources by its IdPpto); count(Other.Col por OtherCol=Col, OtherCol=value...): among the rows of Other whose
+    ' OtherCol holds the row's Col (a value where t has no such column: the invoice lines of a guide, by their
+    ' document's class).
     Private Function SinValor(ByVal f As Dictionary(Of String, Object), ByVal valor As String, ByVal t As Tabla) As Object
-        Dim cuenta As Match = Regex.Match(valor, "^count\(\s*(\w+)\.(\w+)\s*\)$", RegexOptions.IgnoreCase)
+        Dim cuenta As Match = Regex.Match(valor, "^count\(\s*(\w+)\.(\w+)\s*(?:por\s+(.+))?\)$", RegexOptions.IgnoreCase)
         If cuenta.Success Then
             Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, cuenta.Groups(1).Value), col As String = cuenta.Groups(2).Value
-            Dim claves = Almacen.Claves(t.Nombre)
-            Return otra.Filas.Where(Function(o) claves.All(Function(k) Valores.Iguales(Campo(o, k), Campo(f, k), otra.TipoDe(k)))).
+            Dim pares = If(cuenta.Groups(3).Success, cuenta.Groups(3).Value.Split(","c).Select(Function(p) p.Split("="c).Select(Function(x) x.Trim()).ToArray()),
+                           Almacen.Claves(t.Nombre).Select(Function(k) {k, k})).ToList()
+            Return otra.Filas.Where(Function(o) pares.All(Function(k) Valores.Iguales(Campo(o, k(0)), If(t.TieneColumna(k(1)), Campo(f, k(1)), k(1)), otra.TipoDe(k(0))))).
                 Select(Function(o) Convert.ToString(Campo(o, col), CultureInfo.InvariantCulture).Trim().ToUpperInvariant()).Where(Function(v) v <> "").Distinct().Count()
         End If
         Dim m As Match = Regex.Match(valor, "^(year|month)\(\s*(\w+)\s*\)$", RegexOptions.IgnoreCase)

@@ -566,8 +566,9 @@ Public Class VentasTests
     End Sub
 
     ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide issued in Venta (GDp.Venta, the seed's LVG type) with a line
-    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice;
-    ' so is a guide imported from a file (Importar Guías para Facturar) in two lines of one number, with their net.
+    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice,
+    ' after which it is listed as Terminado alone; so is a guide imported from a file (Importar Guías para Facturar) in two
+    ' lines of one number, with their net.
     <Fact>
     Public Sub FacturarGuias_LaGuiaSeListaYSeFactura()
         Iniciar()
@@ -609,6 +610,17 @@ Public Class VentasTests
                           End Sub
             factura(Function(r) CStr(r.Cells("IdCabeza").Value) = guia, 2000D)
             Assert.Equal(2000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2380")))
+            ' The guide invoiced leaves Pendiente and is listed under Terminado, where its number finds it alone.
+            Using f As New FormBFacturaDoc
+                f.Show()
+                Dim listadas = Function(estado As Integer, nro As String)
+                                   f.ComboEstadoOC.SelectedIndex = estado : f.TxtNroDoc.Text = nro
+                                   f.ButtonBuscar.PerformClick()
+                                   Return f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells("IdCabeza").Value)).ToArray()
+                               End Function
+                Assert.DoesNotContain(guia, listadas(0, "0"))
+                Assert.Equal({guia}, listadas(1, "5801"))
+            End Using
             Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "guias-" & Guid.NewGuid().ToString("N") & ".csv")
             Dim linea = Function(cantidad As String, precio As String) "5802;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";77000000-9;OBRA1;PV-5801;" & cantidad & ";" & precio & ";Despacho"
             IO.File.WriteAllLines(archivo, {"NroDoc;Fecha;Rut;Obra;IdRec;Cantidad;Precio;Notas", linea("3", "500"), linea("1", "1000")})
