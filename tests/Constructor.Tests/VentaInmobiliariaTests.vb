@@ -358,8 +358,9 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
-    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its line, the sale shows it
-    ' in its Datos Adicionales, and the mass billing screen invoices it.
+    ' Facturación of the project: a sale's unit is listed with its project data (the Rol typed in Dirección y Roles), Editar
+    ' opens its line, the sale shows it in its Datos Adicionales, and the mass billing screen invoices it, after which its
+    ' list leaves it out.
     <Fact>
     Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
         Iniciar()
@@ -371,11 +372,20 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = "PF59"
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
+            ' Dirección y Roles lists the sold unit, and the Rol typed there is what Facturación shows.
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using r As New FormVIFacturacionDireccionRoles
+                r.Show()
+                Dim celda = Filas(r.DGVDetalle).Single(Function(x) CStr(x.Cells("CodProd").Value) = "F102").Cells("Rol")
+                r.DGVDetalle.CurrentCell = celda
+                celda.Value = "59-102B"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r.DGVDetalle, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
+            End Using
             VELTEVIK_LlaveActual10 = "FacturaDet"
             Using f As New FormVIFacturacion
                 f.Show()
                 Dim fila = Filas(f.DGVBuscar).Single()
-                Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                Assert.Equal("F102 59-102B 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
                 f.ButtonEditar.PerformClick()
             End Using
             Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
@@ -391,6 +401,7 @@ Public Class VentaInmobiliariaTests
                 Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
                 grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single().Cells("Sel").Value = True
                 m.ButtonSeleccionar.PerformClick()
+                Assert.Equal(0, grilla.Rows.Count)
             End Using
             Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
             Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F102'")
