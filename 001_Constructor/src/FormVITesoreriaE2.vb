@@ -280,6 +280,8 @@ Partial Public Class FormVITesoreriaE2
             cmd.Parameters.Add("@TipoMov", SqlDbType.VarChar, 20).Value = CbTipoMov.Text
             cmd.Parameters.Add("@Estado", SqlDbType.VarChar, 20).Value = TxtEstado.Text
             cmd.Parameters.Add("@EstadoAprobado", SqlDbType.VarChar, 20).Value = TxtEstadoAprobado.Text
+            cmd.Parameters.Add("@TotalTesoreriaDetFinMP", SqlDbType.Money).Value = CDbl(TxtTotalPagos.Text)
+            cmd.Parameters.Add("@TotalTesoreriaDetFinMPais", SqlDbType.Money).Value = CDbl(TxtTotalPagosPesos.Text)
             cmd.ExecuteNonQuery()
             Cierra_Coneccion()
             TxtIdTesoreria.Text = Id.Value
@@ -393,6 +395,7 @@ Partial Public Class FormVITesoreriaE2
         editandoDetTesoreria = False
         desCuotas()
         Refresca_Detalles()
+        Grabar()
     End Sub
 
     ''' <summary>
@@ -437,6 +440,7 @@ Partial Public Class FormVITesoreriaE2
         End Try
         KeyBuscar1 = 0
         Refresca_Detalles()
+        Grabar()
     End Sub
 
     ''' <summary>

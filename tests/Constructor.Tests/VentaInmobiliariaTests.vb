@@ -100,8 +100,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay; the movement reopens with its payments' total;
-    ' Recálculo lists the installment with its payment and saves it.
+    ' installment list, and picking it again leaves nothing to pay; the movement is listed and reopens with its payments'
+    ' total; Recálculo lists the installment with its payment and saves it, moving that total by the payment's change.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -142,7 +142,18 @@ Public Class VentaInmobiliariaTests
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
             End Using
+            ' The list of movements shows the total the movement was saved with.
+            Dim enLista = Function()
+                              VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual5 = "" : VELTEVIK_LlaveActual9 = ""
+                              Using b As New FormVITesoreriaB1
+                                  b.Show()
+                                  Return CDbl(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdTesoreria").Value) = movimiento).Cells("TotalTesoreriaDetFinMP").Value)
+                              End Using
+                          End Function
+            Assert.Equal(100.0, enLista())
             ' Reopened, the movement shows its payments' total.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = movimiento
             Using t As New FormVITesoreriaE2
                 t.Show()
                 Assert.Equal("100,00", t.TxtTotal.Text)
@@ -161,6 +172,8 @@ Public Class VentaInmobiliariaTests
                 r.ButtonGrabarDatos.PerformClick()
             End Using
             Assert.Equal({"MessageBoxForm: Datos Actualizados."}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+            ' No rate at its due date: the payment is worth 0 now, and the movement's total moves by that change once.
+            Assert.Equal(0.0, enLista())
         End Using
     End Sub
 
