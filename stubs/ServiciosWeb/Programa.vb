@@ -15,7 +15,8 @@
 ' folder per cliente_empresa of the SOAP AuthHeader: recibidos\ (every document received, as
 ' received), emitidos\ (generated documents, T<tipo>F<folio>.xml), libros\, envios\ (one file per
 ' track id), cesiones\, historial.txt, config.txt (name=value; the issuer's RUT, RUT_ENVIA,
-' FECHA_RESOLUCION and NRO_RESOLUCION are written there by hand), and recepciones\: suppliers'
+' FECHA_RESOLUCION and NRO_RESOLUCION may be written there by hand, else emisores.txt beside the exe holds
+' them per cliente and empresa), and recepciones\: suppliers'
 ' documents are the XML files put in recepciones\entrada\. TraerArchivos lists the files of
 ' ARCHIVOS\<version>\, where ARCHIVOS is the second argument (servidores.sh gives the folder
 ' archivos\ beside this file), else datos\archivos. A CAF loaded (ActualizaCAF) also has its folio

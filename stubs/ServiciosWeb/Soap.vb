@@ -361,7 +361,8 @@ Module Soap
         Resultado(ctx, p, "0", "Libro generado", id)
     End Sub
 
-    ''' <summary>enviaLibro(libro, periodo, tipoLibro, id): sends a kept book; Observacion is the track id.</summary>
+    ''' <summary>enviaLibro(libro, periodo, tipoLibro, id): sends a kept book; Observacion is the tax office's receipt,
+    ''' RECEPCIONDTE with its TRACKID, which Libros DTE's Enviar SII reads.</summary>
     Private Sub EnviaLibro(ByVal ctx As HttpListenerContext, ByVal p As Peticion)
         Dim id As String = p.Param("id").Trim()
         Dim archivo As String = Directory.GetFiles(p.Carpeta("libros"), id & "_*.xml").FirstOrDefault()
@@ -371,7 +372,7 @@ Module Soap
         End If
         Dim track As String = NuevoEnvio(p, archivo)
         Anotar(p, p.Param("libro"), p.Param("periodo"), "enviaLibro", "TrackID " & track)
-        Resultado(ctx, p, "0", "Enviado", track)
+        Resultado(ctx, p, "0", "Enviado", "<RECEPCIONDTE><TRACKID>" & track & "</TRACKID></RECEPCIONDTE>")
     End Sub
 
 #End Region
@@ -547,7 +548,8 @@ Module Soap
         Resultado(ctx, p, "00", "CAF vigente actualizado", "")
     End Sub
 
-    ''' <summary>BuscarEmisor: the issuer's registration (RUT, RUT_ENVIA, FECHA_RESOLUCION, NRO_RESOLUCION) from config.txt.</summary>
+    ''' <summary>BuscarEmisor: the issuer's registration (RUT, RUT_ENVIA, FECHA_RESOLUCION, NRO_RESOLUCION) from config.txt,
+    ''' else from emisores.txt.</summary>
     Private Sub BuscarEmisor(ByVal ctx As HttpListenerContext, ByVal p As Peticion)
         Dim t As New DataTable("Emisor")
         Dim cols As String() = {"RUT", "RUT_ENVIA", "FECHA_RESOLUCION", "NRO_RESOLUCION"}
@@ -556,6 +558,14 @@ Module Soap
         Next
         Dim d As Dictionary(Of String, String) = LeerConfig(p)
         If d.ContainsKey("RUT") Then t.Rows.Add(cols.Select(Function(c) If(d.ContainsKey(c), d(c), "")).ToArray())
+        ' None written there by hand: the one emisores.txt (beside the exe) holds for the client and company, one a line,
+        ' cliente;empresa and the four fields (the seed's company).
+        Dim archivo As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "emisores.txt")
+        If t.Rows.Count = 0 AndAlso File.Exists(archivo) Then
+            For Each c In File.ReadAllLines(archivo).Select(Function(l) l.Split(";"c)).Where(Function(x) x.Length = 6 AndAlso String.Equals(x(0), p.Cliente, StringComparison.OrdinalIgnoreCase) AndAlso String.Equals(x(1), p.Empresa, StringComparison.OrdinalIgnoreCase))
+                t.Rows.Add(c.Skip(2).ToArray())
+            Next
+        End If
         Dim ds As New DataSet("NewDataSet")
         ds.Tables.Add(t)
         DataSetResultado(ctx, p, ds)

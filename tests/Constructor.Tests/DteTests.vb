@@ -7,7 +7,8 @@ Imports Constructor
 ' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
 ' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
 ' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows. A supplier's guide received
-' there is accepted into the work once, as the company's guide type. A new DTE book opens INGRESADO, and
+' there is accepted into the work once, as the company's guide type. A new DTE book opens INGRESADO, two books open
+' each its own and one is sent to the tax office with its track id, and
 ' Conciliación SII lists the suppliers' documents the service received, RECIBIDO once acknowledged. A document of
 ' the other countries' screen reopens with its type, Peru's of a company set to Peru.
 Public Class DteTests
@@ -313,6 +314,51 @@ Public Class DteTests
         End Using
         Assert.Equal({"INGRESADO", Today.ToString("dd-MM-yyyy")}, {estado, ingreso})
         Assert.True(enviar)
+    End Sub
+
+    ' Libros DTE: of two books (Compras of month 12, Ventas of month 11), Editar opens each its own; Enviar SII of the
+    ' Ventas one sends it with the issuer the service holds for EMP1, and it leaves INGRESADO with the track id the
+    ' service answers, which its notes (FormEAuditoria in LBR mode) read back.
+    <Fact>
+    Public Sub LibroDTE_EditarAbreElSuyoYSeEnvia()
+        Iniciar()
+        Dim libros As New List(Of String), estado As String = Nothing, track As String = Nothing, vistos() As String = {}
+        Using d As New Dialogos
+            Using l As New FormDTELibrosB
+                l.Show()
+                For Each x In {New With {.Libro = aTipoLibrosDTE(0), .Mes = "12"}, New With {.Libro = aTipoLibrosDTE(1), .Mes = "11"}}
+                    l.ButtonNuevo.PerformClick()
+                    l.combonewoperacion.Text = x.Libro
+                    l.combotipolibro.Text = "MENSUAL"
+                    l.combonewmes.Text = x.Mes
+                    l.ButtonAgregarLbr.PerformClick()
+                Next
+                d.AlVer = Sub(f)
+                              Dim e = TryCast(f, FormDTELibrosEdit)
+                              If e Is Nothing Then Return
+                              libros.Add(e.txtoperacion.Text & " " & e.txtmes.Text)
+                              If e.txtmes.Text <> "11" Then Return
+                              Using n As New Dialogos
+                                  n.AlVer = Sub(w) If TypeOf w Is FormEAuditoria Then track = CType(w, FormEAuditoria).xfolio
+                                  e.ButtonEditar.PerformClick()
+                                  e.ButtonEnviarSII.PerformClick()
+                                  estado = e.txtestado.Text
+                                  e.ButtonNotas.PerformClick()
+                                  vistos = n.Vistos.ToArray()
+                              End Using
+                          End Sub
+                For Each mes In {"12", "11"}
+                    l.ComboMes.Text = mes
+                    l.ButtonBuscar.PerformClick()
+                    l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single().Cells("IdLBRCabeza")
+                    l.ButtonEditar.PerformClick()
+                Next
+            End Using
+        End Using
+        Assert.Contains("MessageBoxForm: Libro Enviado Correctamente al SII", vistos)
+        Assert.Equal({"Compras 12", "Ventas 11"}, libros)
+        Assert.Equal({"ENVIADO", CStr(Ejecuta("SELECT trackid FROM FE_librocabeza WHERE Libro = 'Ventas' AND mes = 11"))}, {estado, track})
+        Assert.NotEqual("", track)
     End Sub
 
     ' Conciliación SII: the suppliers' documents of the month the service received (two put in its mailbox), with
