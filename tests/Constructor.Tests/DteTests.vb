@@ -236,8 +236,8 @@ Public Class DteTests
 
     ' Recepción de Guías: a supplier's guide 52 (30.000 + 5.700) the document service received, twice (re-sent), beside
     ' an invoice 33: the screen lists the guides alone and offers their type; ACD to OBRA1 takes the first to the work as
-    ' EMP1's guide type of the supplier, Pendiente and dated as issued (Ver Guías lists it), and leaves it Aceptado; ACD
-    ' of the copy finds it already entered, offering no credit note.
+    ' EMP1's guide type of the supplier, Pendiente and dated as issued (Ver Guías lists it with its supplier), and leaves
+    ' it Aceptado; ACD of the copy finds it already entered, offering no credit note.
     <Fact>
     Public Sub GuiaRecibida_SeAceptaUnaVezALaObra()
         Iniciar()
@@ -275,10 +275,10 @@ Public Class DteTests
                 d.AlVer = Sub(w)
                               Dim b = TryCast(w, FormBCompraDoc)
                               If b Is Nothing Then Return
-                              vista = Filas(b.DGVBuscar1).Where(Function(r) CStr(r.Cells("NroDoc").Value) = folio).Select(Function(r) String.Join(" ", {"Tipodoc", "EstadoDoc", "Obra", "FEmision", "FechaVence"}.Select(Function(c) If(TypeOf r.Cells(c).Value Is Date, CDate(r.Cells(c).Value).ToString("yyyy-MM-dd"), CStr(r.Cells(c).Value))))).ToArray()
+                              vista = Filas(b.DGVBuscar1).Where(Function(r) CStr(r.Cells("NroDoc").Value) = folio).Select(Function(r) String.Join(" ", {"Tipodoc", "EstadoDoc", "Obra", "FEmision", "FechaVence", "Nombre"}.Select(Function(c) If(TypeOf r.Cells(c).Value Is Date, CDate(r.Cells(c).Value).ToString("yyyy-MM-dd"), CStr(r.Cells(c).Value))))).ToArray()
                           End Sub
                 f.btnverguias.PerformClick()
-                Assert.Equal({"GDp.Compra Pendiente " & VELTEVIK_Obra & " " & fecha & " " & fecha}, vista)
+                Assert.Equal({"GDp.Compra Pendiente " & VELTEVIK_Obra & " " & fecha & " " & fecha & " Proveedor Demo"}, vista)
             End Using
         End Using
         For Each x In {"a", "b"}
