@@ -100,8 +100,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay; the movement reopens with its payments' total;
-    ' Recálculo lists the installment with its payment and saves it.
+    ' installment list, and picking it again leaves nothing to pay; the movement is listed and reopens with its payments'
+    ' total; Recálculo lists the installment with its payment and saves it, moving that total by the payment's change.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -142,7 +142,18 @@ Public Class VentaInmobiliariaTests
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
             End Using
+            ' The list of movements shows the total the movement was saved with.
+            Dim enLista = Function()
+                              VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual5 = "" : VELTEVIK_LlaveActual9 = ""
+                              Using b As New FormVITesoreriaB1
+                                  b.Show()
+                                  Return CDbl(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdTesoreria").Value) = movimiento).Cells("TotalTesoreriaDetFinMP").Value)
+                              End Using
+                          End Function
+            Assert.Equal(100.0, enLista())
             ' Reopened, the movement shows its payments' total.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = movimiento
             Using t As New FormVITesoreriaE2
                 t.Show()
                 Assert.Equal("100,00", t.TxtTotal.Text)
@@ -161,6 +172,8 @@ Public Class VentaInmobiliariaTests
                 r.ButtonGrabarDatos.PerformClick()
             End Using
             Assert.Equal({"MessageBoxForm: Datos Actualizados."}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+            ' No rate at its due date: the payment is worth 0 now, and the movement's total moves by that change once.
+            Assert.Equal(0.0, enLista())
         End Using
     End Sub
 
@@ -358,8 +371,9 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
-    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its line, the sale shows it
-    ' in its Datos Adicionales, and the mass billing screen invoices it.
+    ' Facturación of the project: a sale's unit is listed with its project data (the Rol typed in Dirección y Roles), Editar
+    ' opens its line, the sale shows it in its Datos Adicionales, and the mass billing screen invoices it, after which its
+    ' list leaves it out.
     <Fact>
     Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
         Iniciar()
@@ -371,11 +385,20 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = "PF59"
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
+            ' Dirección y Roles lists the sold unit, and the Rol typed there is what Facturación shows.
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using r As New FormVIFacturacionDireccionRoles
+                r.Show()
+                Dim celda = Filas(r.DGVDetalle).Single(Function(x) CStr(x.Cells("CodProd").Value) = "F102").Cells("Rol")
+                r.DGVDetalle.CurrentCell = celda
+                celda.Value = "59-102B"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r.DGVDetalle, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
+            End Using
             VELTEVIK_LlaveActual10 = "FacturaDet"
             Using f As New FormVIFacturacion
                 f.Show()
                 Dim fila = Filas(f.DGVBuscar).Single()
-                Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                Assert.Equal("F102 59-102B 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
                 f.ButtonEditar.PerformClick()
             End Using
             Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
@@ -391,6 +414,7 @@ Public Class VentaInmobiliariaTests
                 Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
                 grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single().Cells("Sel").Value = True
                 m.ButtonSeleccionar.PerformClick()
+                Assert.Equal(0, grilla.Rows.Count)
             End Using
             Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
             Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F102'")
