@@ -5,7 +5,7 @@
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       names by containment, as a search's, a 0 a value
-'                                       (Col!=value: other values; value @Arg: the argument's; value
+'                                       (Col!=value: other values; Col|Col=value: either column's; value @Arg: the argument's; value
 '                                       with %: a LIKE pattern, in lista too); after the colon, columns
 '                                       answered on each row found
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
@@ -402,13 +402,13 @@ Partial Public Class Interprete
         Return True
     End Function
 
-    ' The row has each Col=value (Col!=value: has not).
+    ' The row has each Col=value (Col!=value: has not; Col|Col=value: either column has it).
     ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
             Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
-            If Valores.Iguales(Campo(f, col), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
+            If col.Split("|"c).Any(Function(c) Valores.Iguales(Campo(f, c), v, t.TipoDe(c))) = k(0).EndsWith("!") Then Return False
         Next
         Return True
     End Function

@@ -397,4 +397,31 @@ Public Class DteTests
         End Try
     End Sub
 
+    ' The receiver's address (the address button of FormDTEVentaDocE) is the principal branch, saved in Personas, of the
+    ' document's person, the second of two (issue 69).
+    <Fact>
+    Public Sub Direccion_EsLaSucursalPrincipalDeLaPersona()
+        Iniciar()
+        Using d As New Dialogos
+            For Each s In {New Object() {6941, "Principal", "Av. Uno 41"}, New Object() {6942, "Sucursal", "Bodega 42"}, New Object() {6942, "Principal", "Av. Dos 42"}}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = s(0)
+                Using b As New FormEPersonasDir
+                    b.Show()
+                    b.ComboTipoSucursal.Text = CStr(s(1))
+                    b.TxtDescripcion.Text = CStr(s(1))
+                    b.TxtDireccion.Text = CStr(s(2))
+                    b.TxtComuna.Text = "Temuco"
+                    b.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.TxtIdPer.Text = 6942
+                f.btnayudadireccion.PerformClick()
+                Assert.Equal("Av. Dos 42 Temuco", f.txtdireccion.Text & " " & f.txtcomuna.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -26,4 +26,27 @@ Public Class EmpleadosTests
         End Using
     End Sub
 
+    ' A new employment of another person (Personas > Empleado) opens blank, not with the first person's work and ficha
+    ' (issue 69).
+    <Fact>
+    Public Sub EmpleadoNuevo_NoTraeElDeOtraPersona()
+        Iniciar()
+        Using d As New Dialogos
+            For Each per In {903, 904}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = per
+                VELTEVIK_LlaveActual2 = 0
+                VELTEVIK_LlaveActual3 = "Persona"
+                Using e As New FormEPersonasEmpl
+                    e.Show()
+                    Assert.Equal(" 0", e.TxtObra.Text & " " & e.TxtNroFichaObra.Text)
+                    e.TxtObra.Text = "OBRA1"
+                    e.ComboTipoContrato.SelectedIndex = 0
+                    e.TxtNroFichaObra.Text = CStr(per)
+                    e.ButtonGrabar.PerformClick()
+                End Using
+            Next
+        End Using
+    End Sub
+
 End Class

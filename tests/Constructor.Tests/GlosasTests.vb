@@ -72,4 +72,28 @@ Public Class GlosasTests
         End Using
     End Sub
 
+    ' Tesorería's bank list (FormVITesoreriaE2, list 1 written in the exec) holds the banks saved in their list
+    ' (FormBGlosas1), not the electronic document types of list 14 (issue 69).
+    <Fact>
+    Public Sub Bancos_DeTesoreriaSonLosDeSuLista()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 1
+            Using g As New FormBGlosas1
+                g.Show()
+                g.TxtCodigo.Text = "B69"
+                g.TxtNombre.Text = "Banco 69"
+                g.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual4 = 1 : VELTEVIK_LlaveActual8 = 0
+            Using t As New FormVITesoreriaE2
+                t.Show()
+                Dim bancos = t.CmbBanco.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToList()
+                Assert.Contains("Banco 69", bancos)
+                Assert.DoesNotContain("Factura Electronica", bancos)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -142,6 +142,34 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
+    ' Ingreso (FormEMaq): a new tariff reads the machine terms of the order line of the tariff picked, which has none,
+    ' not those another line holds (saved as the order's machine line saves them), and the machine is saved again with
+    ' its factor (issue 69).
+    <Fact>
+    Public Sub TarifaNueva_LeeLosTerminosDeSuLinea()
+        Iniciar()
+        OrdenDeHoras(6941, 10, 1000)
+        OrdenDeHoras(6942, 10, 1000)
+        Ejecuta("exec TORVEREX_compocdetMaq_Grabar @IdODetalle = 6941, @idocabeza = 6941, @TipoMinimo = 'Diario', @CantMinimo = 8")
+        Using d As New Dialogos
+            Dim maq As Long = Maquina(d, 6942)
+            d.AlVer = Nothing
+            d.Vistos.Clear()
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = maq
+            VELTEVIK_LlaveActual2 = ""
+            Using m As New FormEMaq
+                m.Show()
+                m.ButtonEditar.PerformClick()
+                Dim factor As String = m.TxtFactor.Text
+                m.DGVTarifas.CurrentCell = Filas(m.DGVTarifas).Single().Cells("IdODetalle")
+                m.ButtonTFNueva.PerformClick()
+                Assert.Equal(factor, m.TxtFactor.Text)
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
     ' The machine's type, picked in Ingreso (FormEMaq) as text, reopens there and in a new consumption,
     ' which then takes its hours from the hour meter (its panel shown).
     <Fact>

@@ -309,6 +309,72 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Two budgets with an area QA and an item 000001 each: Leyes Sociales of a work (FormEObrasLlssEdit) picks them
+    ' in the work budget and shows that budget's area name and takes its item, open there and closed in the other
+    ' (Nombre_de_Area, CHEQUEA_ASIGNA_PARTIDAS); the budget utility's area copy takes a code the destination budget lacks
+    ' (issue 69).
+    <Fact>
+    Public Sub AreaYPartida_SonLasDeSuPresupuesto()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 6951, 6951, 'QA', 'Fundaciones 51'), (@c, @e, 6952, 6952, 'QA', 'Fundaciones 52')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (6951, 6951, 'QA', 'P', '000001', 'Excavacion 51'), (6952, 6952, 'QA', 'P', '000001', 'Excavacion 52')")
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, AsignaCosto) VALUES (@c, @e, 6951, '000001', 'Excavacion 51', 'Cerrada'), (@c, @e, 6952, '000001', 'Excavacion 52', 'Abierta')")
+        Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, IdPptoTrabajo) VALUES (@c, @e, 'Q6952', 6952)")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim r3 = TryCast(w, FormBAreaPartidaRec3)
+                          If r3 Is Nothing Then Return
+                          r3.ListBArea.SelectedValue = "QA"
+                          r3.ListBpartida.SelectedValue = 6952L
+                          r3.ButtonSeleccionar2.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = "Q6952"
+            VELTEVIK_LlaveActual2 = 0
+            Using l As New FormEObrasLlssEdit
+                l.Show()
+                l.ButtonAyudaAreaPartida.PerformClick()
+                Assert.Equal("Fundaciones 52 000001", l.TxtNombreArea.Text & " " & l.TxtPartida.Text)
+            End Using
+            Using u As New FormUtilPresupuesto
+                u.Show()
+                u.TabControl1.SelectedTab = u.TabPage4
+                u.TxtIdPptoO4.Text = "6951" : u.TxtIdPptoD4.Text = "6952" : u.TxtCodigoArea4.Text = "QA" : u.TxtAreaNueva4.Text = "QZ"
+                u.ButtonGrabar4.PerformClick()
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Partida Cerrada") OrElse v.Contains("ya existe"))
+        End Using
+    End Sub
+
+    ' Ubicaciones of a work's working budget (FormEPresupuesto) opens that work's location groups, and the area screen of a
+    ' budget no work holds offers none, of the budget that work holds does (mobras_BuscarPptoAsignado; issue 69).
+    <Fact>
+    Public Sub Ubicaciones_SonDeLaObraDelPresupuesto()
+        Iniciar()
+        Dim obra As String = ""
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormEGrupoUbicaciones Then obra = CType(w, FormEGrupoUbicaciones).MOD_LlaveActual
+                      End Sub
+            Using p = NuevoPresupuesto("Ppto trabajo 69")
+                Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, IdPpto, IdPptoTrabajo) VALUES (@c, @e, 'Q6962', 0, " & p.TxtIdPpto.Text & ")")
+                p.ButtonEditar.PerformClick()
+                p.ButtonUbicaciones.PerformClick()
+                Dim ofrece As New List(Of Boolean)
+                For Each ppto In {p.TxtIdPpto.Text, "6961"}
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ppto
+                    Using a As New FormEPresupuestoAreaEdit
+                        a.Show()
+                        a.ComboTipoUbicacion.SelectedIndex = 1
+                        ofrece.Add(a.ButtonUbicaciones.Enabled)
+                    End Using
+                Next
+                Assert.Equal({True, False}, ofrece.ToArray())
+            End Using
+        End Using
+        Assert.Equal("Q6962", obra)
+    End Sub
+
     ' A budget's new item gets a code of 6 characters (000001, its code box is closed) and, on an area's line,
     ' opens for costs from Abrir/Cerrar I.Partida (FormBPresupuestoAreaPartida reads the code as the first 6
     ' characters of the item's node): reopened, then offered to close.

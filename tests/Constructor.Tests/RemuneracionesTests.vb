@@ -452,6 +452,37 @@ Public Class RemuneracionesTests
         Assert.Equal(1, CInt(Ejecuta("SELECT count(*) FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '1' AND tipoContrato = 'FiniquitoDesdeSistema'")))
     End Sub
 
+    ' Fichas > the finiquito's Actualizar, on each of two fichas: its parameters and variables grids list its own contract's
+    ' (issue 69).
+    <Fact>
+    Public Sub FiniquitoParametros_SonLosDeSuContrato()
+        Preparar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            For Each nficha In {"1", "2"}
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '" & nficha & "' AND Ano = " & ano & " AND Mes = " & mes)
+                Using f As New FormERemFicha
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.Cheqfiniquito.Checked = True
+                    f.TxtCausal.Text = "Renuncia " & nficha
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                ' A variable of the contract, as the variables grid saves one.
+                Ejecuta("exec TORVEREX_RemContratoDetalleValorVar_Grabar @IdContDet = 0, @Codvar = 'V69', @Valor = 1, @IdContrato = " &
+                        Ejecuta("SELECT IdContrato FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '" & nficha & "' AND tipoContrato = 'FiniquitoDesdeSistema'"))
+                Using f As New FormERemFicha
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.TabControlFicha.SelectedTab = f.tabFiniquito
+                    f.ButtonActualizar2.PerformClick()
+                    Assert.Equal("1 1", Filas(f.DGVParam).Count & " " & Filas(f.DGVBuscarV).Count)
+                End Using
+            Next
+        End Using
+    End Sub
+
     ' Enviar Liquidaciones de Sueldo por Email: each file's slip of the centre is mailed, its report given the
     ' centre as Emite Liquidaciones gives it.
     <Fact>

@@ -436,4 +436,47 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone (issue 69).
+    <Fact>
+    Public Sub Proyecto_ListaSusUnidades()
+        Iniciar()
+        Using d As New Dialogos
+            For Each u In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Proyecto"
+                Using f As New FormVIProyectoE
+                    f.Show()
+                    f.TxtCodProyecto.Text = "PRY" & u : f.TxtNombreProyecto.Text = "Edificio " & u
+                    f.ButtonGrabar.PerformClick()
+                    f.Cod_ProyGrilla.Text = "D" & u : f.TxtNombre.Text = "Depto " & u
+                    f.Grabar_Producto.PerformClick()
+                    Assert.Equal({"Depto " & u}, Filas(f.DGVContactos).Select(Function(r) CStr(r.Cells("NombreProd").Value)).ToArray())
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ' Cotizaciones (FormVICotizacionE), the second of two quotes: its Actualizar lists its own parameters, not those a machine
+    ' of the same id holds; it lists its own attachment and shows its own simulation (each saved as the program's procedures
+    ' save them; issue 69).
+    <Fact>
+    Public Sub Cotizacion_ParametrosAdjuntosYSimulacionSonLosSuyos()
+        Iniciar()
+        For Each id In {6981, 6982}
+            Ejecuta("exec TORVEREX_VIParametrosRecibe_Actualizar @Cliente = @c, @Empresa = @e, @idDesde = " & id & ", @uso = '', @IdTipoDesde = 'Maquinaria'")
+            Ejecuta("exec TORVEREX_madjuntos_Grabar @cliente = @c, @empresa = @e, @tipodoc = 'Cotizacion', @numero = " & id & ", @archivo = 'plano" & id & ".pdf'")
+            Ejecuta("exec TORVEREX_VICotizSimulacion_Grabar @IdCot = " & id & ", @SimuMntfinanciar = 1000, @SimuNroCuotas = " & (id - 6960) & ", @SimuPago = 50, @SimuTasa = 4")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 6982 : VELTEVIK_LlaveActual2 = "Cotizacion"
+            Using c As New FormVICotizacionE
+                c.Show()
+                c.ButtonEditar.PerformClick()
+                c.ButtonActualizar.PerformClick()
+                Assert.Equal(1, Filas(c.DGVParametros).Count)
+                Assert.Equal({"plano6982.pdf"}, Filas(c.DGVAdjuntos).Select(Function(r) CStr(r.Cells("Archivo").Value)).ToArray())
+                Assert.Equal("22 50,00", c.TxtCuotas.Text & " " & c.TxtPago.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -394,6 +394,42 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' A sales document (Venta) and an electronic one of the same id each list the payment made from their own Pago
+    ' (FormVentaDocE's, of kind Doc; FormDteVentaPagoB's, of kind Dt; issue 69).
+    <Fact>
+    Public Sub Pagos_CadaDocumentoListaLosDeSuTipo()
+        Iniciar()
+        Dim monto As String = ""
+        Dim montos = Function(g As DataGridView) Filas(g).Select(Function(r) CDbl(r.Cells("MontoCredito").Value)).ToArray()
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim p = TryCast(w, FormDTEVentaPagoE)
+                          If p Is Nothing Then Return
+                          p.TxtFormaPago.Text = "Transferencia"
+                          p.TxtMonto.Text = monto
+                          p.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                Dim id As String = GrabaDocumento(f, "Fac.Vta.Elect.", 1, "77000000-9", 6921)
+                Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, Folio, MntTotal) VALUES (@c, @e, @o, " & id & ", 33, 6921, 100)")
+                monto = "100"
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = id
+                Using b As New FormDteVentaPagoB
+                    b.Show()
+                    b.ButtonNuevoPago.PerformClick()
+                    Assert.Equal({100.0}, montos(b.DGVPago))
+                End Using
+                monto = "200"
+                f.ButtonNuevoPago.PerformClick()
+                Assert.Equal({200.0}, montos(f.DGVPago))
+            End Using
+        End Using
+    End Sub
+
     ' Cotización (FormVCotizacionaE): a quotation saved from Nuevo, then saved again with one of its conditions ticked
     ' and the rate typed as 950,5, reopens as its search's Editar opens it with that rate, its client's name and that
     ' condition alone ticked.
@@ -454,6 +490,26 @@ Public Class VentasTests
             Using l As New FormCotizacionVentaRECR
                 l.Show()
                 Assert.Equal({"1.500", "12,50", "1.688"}, {l.TxtCosto.Text, l.TxtPorcMargen1.Text, l.TxtMargen1.Text})
+            End Using
+        End Using
+    End Sub
+
+    ' The line screens of a sales note (FormVNotaVentaRECR) and of a quotation (FormCotizacionVentaRECR) read their own
+    ' header, the second of two, and show its currency (issue 69).
+    <Fact>
+    Public Sub LineaNueva_LeeLaMonedaDeSuCabecera()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventaoccabeza (Cliente, Empresa, Obra, IdOCabeza, IdPer, Rut, Moneda, Cambio) VALUES (@c, @e, @o, 6901, 1, '77000000-9', 'Peso', 1), (@c, @e, @o, 6902, 1, '77000000-9', 'Dolar', 950)")
+        Ejecuta("INSERT INTO VentaCotizacioncabeza (Cliente, Empresa, Obra, IdCotizacion, IdPer, RUT, Moneda, Cambio) VALUES (@c, @e, @o, 6911, 1, '77000000-9', 'Peso', 1), (@c, @e, @o, 6912, 1, '77000000-9', 'Dolar', 950)")
+        Using d As New Dialogos
+            Using l = NuevaLinea("6902")
+                Assert.Equal("Dolar", l.LblMoneda.Text)
+            End Using
+            VELTEVIK_LlaveActual2 = 6912
+            VELTEVIK_LlaveActual8 = ""
+            Using l As New FormCotizacionVentaRECR
+                l.Show()
+                Assert.Equal("Dolar", l.LblMoneda.Text)
             End Using
         End Using
     End Sub
