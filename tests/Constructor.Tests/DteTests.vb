@@ -424,4 +424,34 @@ Public Class DteTests
         End Using
     End Sub
 
+    ' A document's rate (FormDTEVentaDocE's currency button, the currency picked from list 12) is its currency's of the
+    ' document's day, not another currency's or another day's (issue 69).
+    <Fact>
+    Public Sub Cambio_EsElDeSuMonedaYDia()
+        Iniciar()
+        Ejecuta("INSERT INTO mconversionmoneda (Cliente, Empresa, Moneda, Fecha, ValorPesos) VALUES (@c, @e, 'Euro 69', '2026-03-16', 1050), (@c, @e, 'Dolar 69', '2026-03-15', 900), (@c, @e, 'Dolar 69', '2026-03-16', 950)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = 12
+            Using g As New FormBGlosas
+                g.Show()
+                g.ButtonNuevo.PerformClick()
+                g.TxtCodigo.Text = "D69" : g.TxtNombre.Text = "Dolar 69"
+                g.ButtonGrabar.PerformClick()
+            End Using
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormBGlosas)
+                          If g Is Nothing Then Return
+                          g.DGVBuscar.CurrentCell = Filas(g.DGVBuscar).First(Function(r) CStr(r.Cells("Nombre").Value) = "Dolar 69").Cells("Nombre")
+                          g.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.DTPFechaDoc.Value = New Date(2026, 3, 16)
+                f.btnayudamoneda.PerformClick()
+                Assert.Equal("Dolar 69 950,00", f.TxtMoneda.Text & " " & f.TxtCambio.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -49,4 +49,31 @@ Public Class EmpleadosTests
         End Using
     End Sub
 
+    ' A person employed in the work under Tratos and under Fijo (Personas > Empleado): Remuneraciones' line
+    ' (FormERemuneraEdit, by his RUT) takes his Fijo employment's ficha (issue 69).
+    <Fact>
+    Public Sub EmpleadoFijo_EsElQueTomaRemuneraciones()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, Empleado, Vigente) VALUES (@c, @e, 905, '19050000-4', 'Obrero 905', 'Si', 'Si')")
+        Using d As New Dialogos
+            For Each tipo In {0, 1}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 905 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "Persona"
+                Using e As New FormEPersonasEmpl
+                    e.Show()
+                    e.TxtObra.Text = VELTEVIK_Obra
+                    e.ComboTipoContrato.SelectedIndex = tipo
+                    e.TxtNroFichaObra.Text = CStr(951 + tipo)
+                    e.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0
+            Using r As New FormERemuneraEdit
+                r.Show()
+                r.TxtRut.Text = "19050000-4"
+                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(r.TxtRut, {EventArgs.Empty})
+                Assert.Equal("952", r.TxtNroFichaObra.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class

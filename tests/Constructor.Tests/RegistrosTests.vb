@@ -535,6 +535,59 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Screens that write their record's id into the exec of its Editar open that record, the second of two saved from them:
+    ' a Balance Personalizado's header (FormEContEResulCabeza), a work's Leyes Sociales row (FormEObrasLlssEdit) and a
+    ' budget advance (FormEAvancePpto; issue 69).
+    <Fact>
+    Public Sub Editar_ConSuIdEnLaLlamada_AbreSuRegistro()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            For Each n In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0
+                Using f As New FormEContEResulCabeza
+                    f.Show()
+                    f.TxtNombre.Text = "Balance " & n
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                VELTEVIK_LlaveActual = VELTEVIK_Obra
+                Using f As New FormEObrasLlssEdit
+                    f.Show()
+                    f.TxtCodigoArea.Text = "L" & n : f.TxtPartida.Text = "P" & n : f.TxtIdRec.Text = "R" & n
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim avances As New List(Of String)
+            For Each n In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+                Using f As New FormEAvancePpto
+                    f.Show()
+                    f.TxtDescripcion.Text = "Avance " & n
+                    f.ButtonGrabar.PerformClick()
+                    avances.Add(f.TxtIdAvance.Text)
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdERCabeza FROM ContEResultadoCabeza WHERE Nombre = 'Balance 692'")
+            Using f As New FormEContEResulCabeza
+                f.Show()
+                vistos.Add(f.TxtNombre.Text)
+            End Using
+            VELTEVIK_LlaveActual = VELTEVIK_Obra
+            VELTEVIK_LlaveActual2 = Ejecuta("SELECT IdObraLlss FROM MObrasLlss WHERE CodigoArea = 'L692'")
+            Using f As New FormEObrasLlssEdit
+                f.Show()
+                vistos.Add(f.TxtCodigoArea.Text)
+            End Using
+            VELTEVIK_LlaveActual = avances(1) : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+            Using f As New FormEAvancePpto
+                f.Show()
+                vistos.Add(f.TxtDescripcion.Text)
+            End Using
+        End Using
+        Assert.Equal({"Balance 692", "L692", "Avance 692"}, vistos.ToArray())
+    End Sub
+
     ' A quote's units (FormVIProductosEEdit, FormVICotizacionE): each line is saved for its module and
     ' document, a new line opens empty, the save shows no "already in another Admin" notice, the quote
     ' lists its own lines alone, and a line deleted there (by its key, @IdClave) is gone.

@@ -344,6 +344,21 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Variables Obligadas of a month hold the net pay (Id 7) and the base (Id 18): the base's calculation
+    ' (FormERemCalculoBase) takes each by its Id (issue 69).
+    <Fact>
+    Public Sub Obligadas_CadaUnaSeLeePorSuId()
+        Iniciar()
+        Ejecuta("INSERT INTO RemObligadas (IdObligada, Cliente, Empresa, Ano, Mes, Id, CodVar, Nombre) VALUES (9746, @c, @e, 2046, 7, 18, 'DBA', 'Base'), (9747, @c, @e, 2046, 7, 7, 'DLQ', 'Liquido')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual6 = 2046 : VELTEVIK_LlaveActual7 = 7
+            Using f As New FormERemCalculoBase
+                f.Show()
+                Assert.Equal("DLQ DBA", f.TxtCodVar.Text & " " & f.TxtCodVar2.Text)
+            End Using
+        End Using
+    End Sub
+
     ' Cargar Préstamos: file 2's loans saved in its Préstamos, 600.000 in 6 instalments from the month
     ' before and 600.000 in 6 ended the month before; the month's instalment of the first, 100.000, is
     ' its DPR in Ingreso Valores del Mes.

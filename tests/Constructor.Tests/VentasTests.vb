@@ -430,6 +430,30 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' Seguimiento Email's state list (FormSeguimientoEmailB, list 3 written in the exec) holds the entries saved in that
+    ' list of the sales code tables (FormVentaGlosas), not another list's (issue 69).
+    <Fact>
+    Public Sub SeguimientoEmail_EstadosSonLosDeSuLista()
+        Iniciar()
+        Using d As New Dialogos
+            For Each g In {New With {.Lista = 3, .Nombre = "Enviado 69"}, New With {.Lista = 4, .Nombre = "Otra lista 69"}}
+                VELTEVIK_AccionActual = "Buscar"
+                VELTEVIK_LlaveActual = g.Lista
+                Using f As New FormVentaGlosas
+                    f.Show()
+                    f.TxtNombre.Text = g.Nombre
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Using s As New FormSeguimientoEmailB
+                s.Show()
+                Dim estados = s.ComboEstado.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Nombre"))).ToList()
+                Assert.Contains("Enviado 69", estados)
+                Assert.DoesNotContain("Otra lista 69", estados)
+            End Using
+        End Using
+    End Sub
+
     ' Cotización (FormVCotizacionaE): a quotation saved from Nuevo, then saved again with one of its conditions ticked
     ' and the rate typed as 950,5, reopens as its search's Editar opens it with that rate, its client's name and that
     ' condition alone ticked.
