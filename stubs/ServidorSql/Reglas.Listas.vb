@@ -36,17 +36,7 @@ Partial Public Class Interprete
         End If
         Renombra(t, args)
         If lineas IsNot Nothing Then Renombra(lineas, args)
-        ' Col=@From..@To: the two arguments are the ends of the range, not columns.
-        Dim rangos As New List(Of Object())
-        For Each w In cabeza.Skip(desde)
-            Dim m As Match = Regex.Match(w, "^(\w+)=@(\w+)\.\.@(\w+)$")
-            If Not m.Success Then Continue For
-            Dim extremos = {m.Groups(2).Value, m.Groups(3).Value}.Select(Function(n) Arg(args, n)).ToArray()
-            For Each a In extremos.Where(Function(x) x IsNot Nothing)
-                a.Nombre = Nothing
-            Next
-            rangos.Add(New Object() {m.Groups(1).Value, extremos.Select(Function(a) If(a Is Nothing, Nothing, Valores.Convierte(a.Valor, "datetime"))).ToArray()})
-        Next
+        Dim rangos = RangosDe(cabeza, desde, args)
         Dim fijas = Fijos(cabeza, desde).Where(Function(k) Not k(1).Contains("..")).ToList()
         ' The arguments naming a column of the lines select the lines; the others the rows.
         Dim deLineas = args.Where(Function(a) lineas IsNot Nothing AndAlso a.Nombre IsNot Nothing AndAlso lineas.TieneColumna(a.Nombre)).ToList()
@@ -84,6 +74,22 @@ Partial Public Class Interprete
         Return filas.Where(Function(f) Cumple(vista, f, fijas, args) AndAlso EnRango(f, rangos)).ToList()
     End Function
 
+    ' Col=@From..@To words of a rule's head from the given position on (also agrupa's): the two arguments are the ends of
+    ' the range, not columns; each range's column and its ends as dates.
+    Private Function RangosDe(ByVal cabeza() As String, ByVal desde As Integer, ByVal args As List(Of Argumento)) As List(Of Object())
+        Dim r As New List(Of Object())
+        For Each w In cabeza.Skip(desde)
+            Dim m As Match = Regex.Match(w, "^(\w+)=@(\w+)\.\.@(\w+)$")
+            If Not m.Success Then Continue For
+            Dim extremos = {m.Groups(2).Value, m.Groups(3).Value}.Select(Function(n) Arg(args, n)).ToArray()
+            For Each a In extremos.Where(Function(x) x IsNot Nothing)
+                a.Nombre = Nothing
+            Next
+            r.Add(New Object() {m.Groups(1).Value, extremos.Select(Function(a) If(a Is Nothing, Nothing, Valores.Convierte(a.Valor, "datetime"))).ToArray()})
+        Next
+        Return r
+    End Function
+
     ' Each range's date column holds a date within its ends (none given: any; a row without the date
     ' is outside a range given).
     Private Function EnRango(ByVal f As Dictionary(Of String, Object), ByVal rangos As List(Of Object())) As Boolean
@@ -115,13 +121,16 @@ Partial Public Class Interprete
     ' The value a column never set counts as: the one written, year(Col) / month(Col) of the row's date
     ' Col (none when the row has no date), or count(Other.Col): how many different values, not empty, Col
     ' holds among the rows of Other whose columns of t's key equal the row's (a budget's areas, items and
-    ' resources by its IdPpto).
+    ' resources by its IdPpto); count(Other.Col por OtherCol=Col, OtherCol=value...): among the rows of Other whose
+    ' OtherCol holds the row's Col (a value where t has no such column: the invoice lines of a guide, by their
+    ' document's class).
     Private Function SinValor(ByVal f As Dictionary(Of String, Object), ByVal valor As String, ByVal t As Tabla) As Object
-        Dim cuenta As Match = Regex.Match(valor, "^count\(\s*(\w+)\.(\w+)\s*\)$", RegexOptions.IgnoreCase)
+        Dim cuenta As Match = Regex.Match(valor, "^count\(\s*(\w+)\.(\w+)\s*(?:por\s+(.+))?\)$", RegexOptions.IgnoreCase)
         If cuenta.Success Then
             Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, cuenta.Groups(1).Value), col As String = cuenta.Groups(2).Value
-            Dim claves = Almacen.Claves(t.Nombre)
-            Return otra.Filas.Where(Function(o) claves.All(Function(k) Valores.Iguales(Campo(o, k), Campo(f, k), otra.TipoDe(k)))).
+            Dim pares = If(cuenta.Groups(3).Success, cuenta.Groups(3).Value.Split(","c).Select(Function(p) p.Split("="c).Select(Function(x) x.Trim()).ToArray()),
+                           Almacen.Claves(t.Nombre).Select(Function(k) {k, k})).ToList()
+            Return otra.Filas.Where(Function(o) pares.All(Function(k) Valores.Iguales(Campo(o, k(0)), If(t.TieneColumna(k(1)), Campo(f, k(1)), k(1)), otra.TipoDe(k(0))))).
                 Select(Function(o) Convert.ToString(Campo(o, col), CultureInfo.InvariantCulture).Trim().ToUpperInvariant()).Where(Function(v) v <> "").Distinct().Count()
         End If
         Dim m As Match = Regex.Match(valor, "^(year|month)\(\s*(\w+)\s*\)$", RegexOptions.IgnoreCase)

@@ -5,7 +5,7 @@
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       names by containment, as a search's, a 0 a value
-'                                       (Col!=value: other values; value @Arg: the argument's; value
+'                                       (Col!=value: other values; Col|Col=value: either column's; value @Arg: the argument's; value
 '                                       with %: a LIKE pattern, in lista too); after the colon, columns
 '                                       answered on each row found
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
@@ -34,9 +34,10 @@
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> they select (those naming its columns) that it does
 '                                       not hold yet (Source's key, else its first column, counts)
-'   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
+'   agrupa <Table> <Col>[,Col...] [Col=@From..@To...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
-'                                       arguments select (a name by containment), with the terms
+'                                       arguments select (a name by containment; a date Col within the
+'                                       two arguments' dates, as lista's), with the terms
 '                                       over the group's rows (a plain column: the first row's
 '                                       value; A / B: two names set before it, A over B)
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
@@ -46,8 +47,8 @@
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
 '                                       saves to <Table> as a save verb does, and those values (@Arg: the
-'                                       argument's; getdate(): the time of the save; Col?=value: where the
-'                                       row holds none); con: then, where <Other> holds no row of the saved
+'                                       argument's; getdate(): the time of the save; Col?=value, after the
+'                                       colon Col? = value: where the row holds none); con: then, where <Other> holds no row of the saved
 '                                       row's Keys, saves one with them, each Col the argument's, and the values
 '   graba <Table> ... copia <Source> <By>,... a <Lines> <Key>,... [Col | Col=SourceCol]...
 '                                       then saves to <Lines> each Source row of the saved row's By, with its
@@ -241,6 +242,7 @@ Partial Public Class Interprete
                 If nuevas.Count > 0 Then Salidas(args, nuevas(0), clave)
             Case "agrupa"
                 Renombra(t, args)
+                Dim rangos = RangosDe(cabeza, 3, args)
                 Dim grupo() As String = cabeza(2).Split(","c).Select(Function(x) x.Trim()).ToArray()
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
                 For Each n In grupo
@@ -253,7 +255,7 @@ Partial Public Class Interprete
                 ' (free text) selects by containment, as a search's does.
                 Dim libres = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso EsTextoLibre(a.Nombre) AndAlso t.TieneColumna(a.Nombre) AndAlso TypeOf a.Valor Is String).ToList()
                 Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, libres), t.Filas.ToList()).
-                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor))).ToList()
+                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor)) AndAlso EnRango(f, rangos)).ToList()
                 For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)
@@ -370,12 +372,19 @@ Partial Public Class Interprete
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
+                ' <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
+                ' row's Key (and those values) go with it (a voucher's lines). A key of 0 deletes none, as an Eliminar.
+                Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
+                cabeza = lineas(0).Split(" "c)
                 Renombra(t, args)
-                Dim filas = Selecciona(t, args, Nothing)
+                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "elimina")).ToList()
                 Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    For Each w In lineas.Skip(1)
+                        BorraLineas(w.Split(" "c), f, args)
+                    Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
@@ -414,13 +423,13 @@ Partial Public Class Interprete
         Return True
     End Function
 
-    ' The row has each Col=value (Col!=value: has not).
+    ' The row has each Col=value (Col!=value: has not; Col|Col=value: either column has it).
     ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
             Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
-            If Valores.Iguales(Campo(f, col), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
+            If col.Split("|"c).Any(Function(c) Valores.Iguales(Campo(f, c), v, t.TipoDe(c))) = k(0).EndsWith("!") Then Return False
         Next
         Return True
     End Function
@@ -472,14 +481,15 @@ Partial Public Class Interprete
 
     ' graba <Table> [Col=value...]: saves as a save verb does; the head's Col=value words are values the save
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
-    ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
+    ' row holds none), and so are the Col = value after the colon (a value with spaces; Col? = value too). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
         Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase) OrElse String.Equals(w, "copia", StringComparison.OrdinalIgnoreCase))
         Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
         Dim copia As Boolean = con >= 0 AndAlso String.Equals(cabeza(con), "copia", StringComparison.OrdinalIgnoreCase)
         If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
-        Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
+        Dim dados = Fijos(cabeza, 2).Concat(If(cambios, New List(Of String()))).ToList()
+        Dim faltan = dados.Where(Function(k) k(0).EndsWith("?")).ToList()
+        For Each k In dados.Where(Function(x) Not x(0).EndsWith("?"))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
@@ -531,6 +541,15 @@ Partial Public Class Interprete
         Next
         Dim clave As String = Nothing
         Graba(o, suyos, clave)
+    End Sub
+
+    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]: a deleted header row's lines.
+    Private Sub BorraLineas(ByVal w() As String, ByVal fila As Dictionary(Of String, Object), ByVal args As List(Of Argumento))
+        Dim k() As String = (w(1) & "=" & w(1)).Split("="c)
+        For Each n In w(0).Split(","c)
+            Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, n)
+            l.Filas.RemoveAll(Function(x) Valores.Iguales(Campo(x, k(1)), Campo(fila, k(0)), l.TipoDe(k(1))) AndAlso Cumple(l, x, Fijos(w, 2), args))
+        Next
     End Sub
 
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the

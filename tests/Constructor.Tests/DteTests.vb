@@ -7,7 +7,8 @@ Imports Constructor
 ' under the folder in CARPETA_DTE, one folder per cliente_empresa) with that document's folio and
 ' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
 ' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows. A supplier's guide received
-' there is accepted into the work once, as the company's guide type. A new DTE book opens INGRESADO, and
+' there is accepted into the work once, as the company's guide type. A new DTE book opens INGRESADO, two books open
+' each its own and one is sent to the tax office with its track id, and
 ' Conciliación SII lists the suppliers' documents the service received, RECIBIDO once acknowledged. A document of
 ' the other countries' screen reopens with its type, Peru's of a company set to Peru.
 Public Class DteTests
@@ -235,8 +236,8 @@ Public Class DteTests
 
     ' Recepción de Guías: a supplier's guide 52 (30.000 + 5.700) the document service received, twice (re-sent), beside
     ' an invoice 33: the screen lists the guides alone and offers their type; ACD to OBRA1 takes the first to the work as
-    ' EMP1's guide type of the supplier, Pendiente and dated as issued (Ver Guías lists it), and leaves it Aceptado; ACD
-    ' of the copy finds it already entered, offering no credit note.
+    ' EMP1's guide type of the supplier, Pendiente and dated as issued (Ver Guías lists it with its supplier), and leaves
+    ' it Aceptado; ACD of the copy finds it already entered, offering no credit note.
     <Fact>
     Public Sub GuiaRecibida_SeAceptaUnaVezALaObra()
         Iniciar()
@@ -274,10 +275,10 @@ Public Class DteTests
                 d.AlVer = Sub(w)
                               Dim b = TryCast(w, FormBCompraDoc)
                               If b Is Nothing Then Return
-                              vista = Filas(b.DGVBuscar1).Where(Function(r) CStr(r.Cells("NroDoc").Value) = folio).Select(Function(r) String.Join(" ", {"Tipodoc", "EstadoDoc", "Obra", "FEmision", "FechaVence"}.Select(Function(c) If(TypeOf r.Cells(c).Value Is Date, CDate(r.Cells(c).Value).ToString("yyyy-MM-dd"), CStr(r.Cells(c).Value))))).ToArray()
+                              vista = Filas(b.DGVBuscar1).Where(Function(r) CStr(r.Cells("NroDoc").Value) = folio).Select(Function(r) String.Join(" ", {"Tipodoc", "EstadoDoc", "Obra", "FEmision", "FechaVence", "Nombre"}.Select(Function(c) If(TypeOf r.Cells(c).Value Is Date, CDate(r.Cells(c).Value).ToString("yyyy-MM-dd"), CStr(r.Cells(c).Value))))).ToArray()
                           End Sub
                 f.btnverguias.PerformClick()
-                Assert.Equal({"GDp.Compra Pendiente " & VELTEVIK_Obra & " " & fecha & " " & fecha}, vista)
+                Assert.Equal({"GDp.Compra Pendiente " & VELTEVIK_Obra & " " & fecha & " " & fecha & " Proveedor Demo"}, vista)
             End Using
         End Using
         For Each x In {"a", "b"}
@@ -313,6 +314,51 @@ Public Class DteTests
         End Using
         Assert.Equal({"INGRESADO", Today.ToString("dd-MM-yyyy")}, {estado, ingreso})
         Assert.True(enviar)
+    End Sub
+
+    ' Libros DTE: of two books (Compras of month 12, Ventas of month 11), Editar opens each its own; Enviar SII of the
+    ' Ventas one sends it with the issuer the service holds for EMP1, and it leaves INGRESADO with the track id the
+    ' service answers, which its notes (FormEAuditoria in LBR mode) read back.
+    <Fact>
+    Public Sub LibroDTE_EditarAbreElSuyoYSeEnvia()
+        Iniciar()
+        Dim libros As New List(Of String), estado As String = Nothing, track As String = Nothing, vistos() As String = {}
+        Using d As New Dialogos
+            Using l As New FormDTELibrosB
+                l.Show()
+                For Each x In {New With {.Libro = aTipoLibrosDTE(0), .Mes = "12"}, New With {.Libro = aTipoLibrosDTE(1), .Mes = "11"}}
+                    l.ButtonNuevo.PerformClick()
+                    l.combonewoperacion.Text = x.Libro
+                    l.combotipolibro.Text = "MENSUAL"
+                    l.combonewmes.Text = x.Mes
+                    l.ButtonAgregarLbr.PerformClick()
+                Next
+                d.AlVer = Sub(f)
+                              Dim e = TryCast(f, FormDTELibrosEdit)
+                              If e Is Nothing Then Return
+                              libros.Add(e.txtoperacion.Text & " " & e.txtmes.Text)
+                              If e.txtmes.Text <> "11" Then Return
+                              Using n As New Dialogos
+                                  n.AlVer = Sub(w) If TypeOf w Is FormEAuditoria Then track = CType(w, FormEAuditoria).xfolio
+                                  e.ButtonEditar.PerformClick()
+                                  e.ButtonEnviarSII.PerformClick()
+                                  estado = e.txtestado.Text
+                                  e.ButtonNotas.PerformClick()
+                                  vistos = n.Vistos.ToArray()
+                              End Using
+                          End Sub
+                For Each mes In {"12", "11"}
+                    l.ComboMes.Text = mes
+                    l.ButtonBuscar.PerformClick()
+                    l.DGVBuscar.CurrentCell = Filas(l.DGVBuscar).Single().Cells("IdLBRCabeza")
+                    l.ButtonEditar.PerformClick()
+                Next
+            End Using
+        End Using
+        Assert.Contains("MessageBoxForm: Libro Enviado Correctamente al SII", vistos)
+        Assert.Equal({"Compras 12", "Ventas 11"}, libros)
+        Assert.Equal({"ENVIADO", CStr(Ejecuta("SELECT trackid FROM FE_librocabeza WHERE Libro = 'Ventas' AND mes = 11"))}, {estado, track})
+        Assert.NotEqual("", track)
     End Sub
 
     ' Conciliación SII: the suppliers' documents of the month the service received (two put in its mailbox), with
@@ -395,6 +441,63 @@ Public Class DteTests
                 ElegirEmpresaYObra().Dispose()
             End Using
         End Try
+    End Sub
+
+    ' The receiver's address (the address button of FormDTEVentaDocE) is the principal branch, saved in Personas, of the
+    ' document's person, the second of two (issue 69).
+    <Fact>
+    Public Sub Direccion_EsLaSucursalPrincipalDeLaPersona()
+        Iniciar()
+        Using d As New Dialogos
+            For Each s In {New Object() {6941, "Principal", "Av. Uno 41"}, New Object() {6942, "Sucursal", "Bodega 42"}, New Object() {6942, "Principal", "Av. Dos 42"}}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = s(0)
+                Using b As New FormEPersonasDir
+                    b.Show()
+                    b.ComboTipoSucursal.Text = CStr(s(1))
+                    b.TxtDescripcion.Text = CStr(s(1))
+                    b.TxtDireccion.Text = CStr(s(2))
+                    b.TxtComuna.Text = "Temuco"
+                    b.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.TxtIdPer.Text = 6942
+                f.btnayudadireccion.PerformClick()
+                Assert.Equal("Av. Dos 42 Temuco", f.txtdireccion.Text & " " & f.txtcomuna.Text)
+            End Using
+        End Using
+    End Sub
+
+    ' A document's rate (FormDTEVentaDocE's currency button, the currency picked from list 12) is its currency's of the
+    ' document's day, not another currency's or another day's (issue 69).
+    <Fact>
+    Public Sub Cambio_EsElDeSuMonedaYDia()
+        Iniciar()
+        Ejecuta("INSERT INTO mconversionmoneda (Cliente, Empresa, Moneda, Fecha, ValorPesos) VALUES (@c, @e, 'Euro 69', '2026-03-16', 1050), (@c, @e, 'Dolar 69', '2026-03-15', 900), (@c, @e, 'Dolar 69', '2026-03-16', 950)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = 12
+            Using g As New FormBGlosas
+                g.Show()
+                g.ButtonNuevo.PerformClick()
+                g.TxtCodigo.Text = "D69" : g.TxtNombre.Text = "Dolar 69"
+                g.ButtonGrabar.PerformClick()
+            End Using
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormBGlosas)
+                          If g Is Nothing Then Return
+                          g.DGVBuscar.CurrentCell = Filas(g.DGVBuscar).First(Function(r) CStr(r.Cells("Nombre").Value) = "Dolar 69").Cells("Nombre")
+                          g.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormDTEVentaDocE
+                f.Show()
+                f.DTPFechaDoc.Value = New Date(2026, 3, 16)
+                f.btnayudamoneda.PerformClick()
+                Assert.Equal("Dolar 69 950,00", f.TxtMoneda.Text & " " & f.TxtCambio.Text)
+            End Using
+        End Using
     End Sub
 
 End Class

@@ -127,8 +127,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay; the movement reopens with its payments' total;
-    ' Recálculo lists the installment with its payment and saves it.
+    ' installment list, and picking it again leaves nothing to pay; the movement is listed and reopens with its payments'
+    ' total; Recálculo lists the installment with its payment and saves it, moving that total by the payment's change.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -169,7 +169,18 @@ Public Class VentaInmobiliariaTests
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
             End Using
+            ' The list of movements shows the total the movement was saved with.
+            Dim enLista = Function()
+                              VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual5 = "" : VELTEVIK_LlaveActual9 = ""
+                              Using b As New FormVITesoreriaB1
+                                  b.Show()
+                                  Return CDbl(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdTesoreria").Value) = movimiento).Cells("TotalTesoreriaDetFinMP").Value)
+                              End Using
+                          End Function
+            Assert.Equal(100.0, enLista())
             ' Reopened, the movement shows its payments' total.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = movimiento
             Using t As New FormVITesoreriaE2
                 t.Show()
                 Assert.Equal("100,00", t.TxtTotal.Text)
@@ -188,6 +199,8 @@ Public Class VentaInmobiliariaTests
                 r.ButtonGrabarDatos.PerformClick()
             End Using
             Assert.Equal({"MessageBoxForm: Datos Actualizados."}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+            ' No rate at its due date: the payment is worth 0 now, and the movement's total moves by that change once.
+            Assert.Equal(0.0, enLista())
         End Using
     End Sub
 
@@ -385,8 +398,9 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
-    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its line, the sale shows it
-    ' in its Datos Adicionales, and the mass billing screen invoices it.
+    ' Facturación of the project: a sale's unit is listed with its project data (the Rol typed in Dirección y Roles), Editar
+    ' opens its line, the sale shows it in its Datos Adicionales, and the mass billing screen invoices it, after which its
+    ' list leaves it out.
     <Fact>
     Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
         Iniciar()
@@ -398,11 +412,20 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = "PF59"
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
+            ' Dirección y Roles lists the sold unit, and the Rol typed there is what Facturación shows.
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using r As New FormVIFacturacionDireccionRoles
+                r.Show()
+                Dim celda = Filas(r.DGVDetalle).Single(Function(x) CStr(x.Cells("CodProd").Value) = "F102").Cells("Rol")
+                r.DGVDetalle.CurrentCell = celda
+                celda.Value = "59-102B"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r.DGVDetalle, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
+            End Using
             VELTEVIK_LlaveActual10 = "FacturaDet"
             Using f As New FormVIFacturacion
                 f.Show()
                 Dim fila = Filas(f.DGVBuscar).Single()
-                Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                Assert.Equal("F102 59-102B 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
                 f.ButtonEditar.PerformClick()
             End Using
             Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
@@ -418,6 +441,7 @@ Public Class VentaInmobiliariaTests
                 Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
                 grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single().Cells("Sel").Value = True
                 m.ButtonSeleccionar.PerformClick()
+                Assert.Equal(0, grilla.Rows.Count)
             End Using
             Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
             Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F102'")
@@ -565,6 +589,51 @@ Public Class VentaInmobiliariaTests
             Using a As New FormVIAgendaUnificadaB
                 a.Show()
                 Assert.Equal("ADMIN", Filas(a.DGVBuscar).Single(Function(r) CStr(r.Cells("Actividad").Value) = "Visita 9730").Cells("Responsable").Value & "")
+            End Using
+        End Using
+    End Sub
+
+    ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone (issue 69).
+    <Fact>
+    Public Sub Proyecto_ListaSusUnidades()
+        Iniciar()
+        Using d As New Dialogos
+            For Each u In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Proyecto"
+                Using f As New FormVIProyectoE
+                    f.Show()
+                    f.TxtCodProyecto.Text = "PRY" & u : f.TxtNombreProyecto.Text = "Edificio " & u
+                    f.ButtonGrabar.PerformClick()
+                    f.Cod_ProyGrilla.Text = "D" & u : f.TxtNombre.Text = "Depto " & u
+                    f.Grabar_Producto.PerformClick()
+                    Assert.Equal({"Depto " & u}, Filas(f.DGVContactos).Select(Function(r) CStr(r.Cells("NombreProd").Value)).ToArray())
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ' Cotizaciones (FormVICotizacionE), the second of two quotes: its Actualizar lists its own parameters (one, of its type's),
+    ' not those a machine of the same id holds; it lists its own attachment and shows its own simulation (each saved as the
+    ' program's procedures save them; issue 69).
+    <Fact>
+    Public Sub Cotizacion_ParametrosAdjuntosYSimulacionSonLosSuyos()
+        Iniciar()
+        Ejecuta("exec GPF_VISubirFormato_Insertar @id = 0, @Cliente = @c, @Empresa = @e, @uso = 'Casa 69', @tipo = 'Cotizacion', @Archivo = 'casa69.docx'")
+        Ejecuta("exec TORVEREX_VIParametros_Grabar @IdParametro = 0, @Cliente = @c, @Empresa = @e, @Nombre = 'Orientacion 69', @TipoDato = 'Texto', @Uso = 'Casa 69'")
+        For Each id In {6981, 6982}
+            Ejecuta("exec TORVEREX_VIParametrosRecibe_Actualizar @Cliente = @c, @Empresa = @e, @idDesde = " & id & ", @uso = 'Casa 69', @IdTipoDesde = 'Maquinaria'")
+            Ejecuta("exec TORVEREX_madjuntos_Grabar @cliente = @c, @empresa = @e, @tipodoc = 'Cotizacion', @numero = " & id & ", @archivo = 'plano" & id & ".pdf'")
+            Ejecuta("exec TORVEREX_VICotizSimulacion_Grabar @IdCot = " & id & ", @SimuMntfinanciar = 1000, @SimuNroCuotas = " & (id - 6960) & ", @SimuPago = 50, @SimuTasa = 4")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 6982 : VELTEVIK_LlaveActual2 = "Cotizacion"
+            Using c As New FormVICotizacionE
+                c.Show()
+                c.ButtonEditar.PerformClick()
+                c.ButtonActualizar.PerformClick()
+                Assert.Equal(1, Filas(c.DGVParametros).Count)
+                Assert.Equal({"plano6982.pdf"}, Filas(c.DGVAdjuntos).Select(Function(r) CStr(r.Cells("Archivo").Value)).ToArray())
+                Assert.Equal("22 50,00", c.TxtCuotas.Text & " " & c.TxtPago.Text)
             End Using
         End Using
     End Sub

@@ -394,6 +394,66 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' A sales document (Venta) and an electronic one of the same id each list the payment made from their own Pago
+    ' (FormVentaDocE's, of kind Doc; FormDteVentaPagoB's, of kind Dt; issue 69).
+    <Fact>
+    Public Sub Pagos_CadaDocumentoListaLosDeSuTipo()
+        Iniciar()
+        Dim monto As String = ""
+        Dim montos = Function(g As DataGridView) Filas(g).Select(Function(r) CDbl(r.Cells("MontoCredito").Value)).ToArray()
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim p = TryCast(w, FormDTEVentaPagoE)
+                          If p Is Nothing Then Return
+                          p.TxtFormaPago.Text = "Transferencia"
+                          p.TxtMonto.Text = monto
+                          p.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                Dim id As String = GrabaDocumento(f, "Fac.Vta.Elect.", 1, "77000000-9", 6921)
+                Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, Folio, MntTotal) VALUES (@c, @e, @o, " & id & ", 33, 6921, 100)")
+                monto = "100"
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = id
+                Using b As New FormDteVentaPagoB
+                    b.Show()
+                    b.ButtonNuevoPago.PerformClick()
+                    Assert.Equal({100.0}, montos(b.DGVPago))
+                End Using
+                monto = "200"
+                f.ButtonNuevoPago.PerformClick()
+                Assert.Equal({200.0}, montos(f.DGVPago))
+            End Using
+        End Using
+    End Sub
+
+    ' Seguimiento Email's state list (FormSeguimientoEmailB, list 3 written in the exec) holds the entries saved in that
+    ' list of the sales code tables (FormVentaGlosas), not another list's (issue 69).
+    <Fact>
+    Public Sub SeguimientoEmail_EstadosSonLosDeSuLista()
+        Iniciar()
+        Using d As New Dialogos
+            For Each g In {New With {.Lista = 3, .Nombre = "Enviado 69"}, New With {.Lista = 4, .Nombre = "Otra lista 69"}}
+                VELTEVIK_AccionActual = "Buscar"
+                VELTEVIK_LlaveActual = g.Lista
+                Using f As New FormVentaGlosas
+                    f.Show()
+                    f.TxtNombre.Text = g.Nombre
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Using s As New FormSeguimientoEmailB
+                s.Show()
+                Dim estados = s.ComboEstado.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Nombre"))).ToList()
+                Assert.Contains("Enviado 69", estados)
+                Assert.DoesNotContain("Otra lista 69", estados)
+            End Using
+        End Using
+    End Sub
+
     ' Cotización (FormVCotizacionaE): a quotation saved from Nuevo, then saved again with one of its conditions ticked
     ' and the rate typed as 950,5, reopens as its search's Editar opens it with that rate, its client's name and that
     ' condition alone ticked.
@@ -458,8 +518,28 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' The line screens of a sales note (FormVNotaVentaRECR) and of a quotation (FormCotizacionVentaRECR) read their own
+    ' header, the second of two, and show its currency (issue 69).
+    <Fact>
+    Public Sub LineaNueva_LeeLaMonedaDeSuCabecera()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventaoccabeza (Cliente, Empresa, Obra, IdOCabeza, IdPer, Rut, Moneda, Cambio) VALUES (@c, @e, @o, 6901, 1, '77000000-9', 'Peso', 1), (@c, @e, @o, 6902, 1, '77000000-9', 'Dolar', 950)")
+        Ejecuta("INSERT INTO VentaCotizacioncabeza (Cliente, Empresa, Obra, IdCotizacion, IdPer, RUT, Moneda, Cambio) VALUES (@c, @e, @o, 6911, 1, '77000000-9', 'Peso', 1), (@c, @e, @o, 6912, 1, '77000000-9', 'Dolar', 950)")
+        Using d As New Dialogos
+            Using l = NuevaLinea("6902")
+                Assert.Equal("Dolar", l.LblMoneda.Text)
+            End Using
+            VELTEVIK_LlaveActual2 = 6912
+            VELTEVIK_LlaveActual8 = ""
+            Using l As New FormCotizacionVentaRECR
+                l.Show()
+                Assert.Equal("Dolar", l.LblMoneda.Text)
+            End Using
+        End Using
+    End Sub
+
     ' Descarga de Remuneraciones Nota venta: a header saved from Nuevo is listed with its year, and Editar reopens it
-    ' with its year and month.
+    ' with its year, month and the state it was saved in (En digitacion).
     <Fact>
     Public Sub DescargaRemuneraciones_ListaYReabreLaCabecera()
         Iniciar()
@@ -469,7 +549,7 @@ Public Class VentasTests
                           Dim e = TryCast(w, FormERemDescargaNV)
                           If e Is Nothing Then Return
                           If e.txtidremnv.Text.Trim() <> "0" Then
-                              visto = e.cboAño.Text & "/" & e.cboMes.Text
+                              visto = e.cboAño.Text & "/" & e.cboMes.Text & " " & e.TxtEstado.Text
                               Return
                           End If
                           e.cboAño.Text = ano
@@ -487,7 +567,7 @@ Public Class VentasTests
                 fila.Selected = True
                 b.ButtonEditar.PerformClick()
             End Using
-            Assert.Equal(ano & "/" & mes, visto)
+            Assert.Equal(ano & "/" & mes & " " & aEstadoDoc(0), visto)
         End Using
     End Sub
 
@@ -566,8 +646,9 @@ Public Class VentasTests
     End Sub
 
     ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide issued in Venta (GDp.Venta, the seed's LVG type) with a line
-    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice;
-    ' so is a guide imported from a file (Importar Guías para Facturar) in two lines of one number, with their net.
+    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice,
+    ' after which it is listed as Terminado alone; so is a guide imported from a file (Importar Guías para Facturar) in two
+    ' lines of one number, with their net.
     <Fact>
     Public Sub FacturarGuias_LaGuiaSeListaYSeFactura()
         Iniciar()
@@ -609,6 +690,17 @@ Public Class VentasTests
                           End Sub
             factura(Function(r) CStr(r.Cells("IdCabeza").Value) = guia, 2000D)
             Assert.Equal(2000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2380")))
+            ' The guide invoiced leaves Pendiente and is listed under Terminado, where its number finds it alone.
+            Using f As New FormBFacturaDoc
+                f.Show()
+                Dim listadas = Function(estado As Integer, nro As String)
+                                   f.ComboEstadoOC.SelectedIndex = estado : f.TxtNroDoc.Text = nro
+                                   f.ButtonBuscar.PerformClick()
+                                   Return f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells("IdCabeza").Value)).ToArray()
+                               End Function
+                Assert.DoesNotContain(guia, listadas(0, "0"))
+                Assert.Equal({guia}, listadas(1, "5801"))
+            End Using
             Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "guias-" & Guid.NewGuid().ToString("N") & ".csv")
             Dim linea = Function(cantidad As String, precio As String) "5802;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";77000000-9;OBRA1;PV-5801;" & cantidad & ";" & precio & ";Despacho"
             IO.File.WriteAllLines(archivo, {"NroDoc;Fecha;Rut;Obra;IdRec;Cantidad;Precio;Notas", linea("3", "500"), linea("1", "1000")})
