@@ -7,7 +7,7 @@ Imports Constructor
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened and the month's slips mailed; the fichas of a RUT and the
-' Previred fields.
+' Previred fields; a ficha's cargas and licences, each its own.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -489,6 +489,53 @@ Public Class RemuneracionesTests
                 b.ButtonEditarNV.PerformClick()
             End Using
             Assert.Equal("15.111.222-3", abierta)
+        End Using
+    End Sub
+
+    ' Fichas > Cargas, as a ficha opens its carga: a carga saved from Nueva for each of two fichas (Nueva shows none);
+    ' the second's Editar shows its own, and its Eliminar deletes it alone.
+    <Fact>
+    Public Sub Cargas_CadaFichaLaSuya()
+        Iniciar()
+        Dim carga = Function(id As Object, ficha As String) As FormERemCargas
+                        VELTEVIK_AccionActual = If(Val(id) = 0, "Nuevo", "Editar")
+                        VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = ficha
+                        Dim f As New FormERemCargas
+                        f.Show()
+                        Return f
+                    End Function
+        Using d As New Dialogos
+            For Each ficha In {"F731", "F732"}
+                Using f = carga(0, ficha)
+                    Assert.Equal("", f.TxtNombre.Text)
+                    f.TxtNombre.Text = "Carga " & ficha
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Using f = carga(Ejecuta("SELECT Idcarga FROM RemCargas WHERE NFicha = 'F732'"), "F732")
+                Assert.Equal("Carga F732", f.TxtNombre.Text)
+                f.ButtonEliminar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({1, 0}, {"F731", "F732"}.Select(Function(x) CInt(Ejecuta("SELECT count(*) FROM RemCargas WHERE NFicha = '" & x & "'"))).ToArray())
+    End Sub
+
+    ' Fichas > Licencias > Editar of the ficha's licence (Fractura, 7 days) shows it, not another ficha's saved before.
+    <Fact>
+    Public Sub Licencias_EditarMuestraLaDeLaFila()
+        Preparar()
+        Ejecuta("INSERT INTO RemLicencias (ID, Cliente, Empresa, NFicha, CResultado, Descripcion, NDiasLicencia, Desde, Hasta) VALUES (7321, @c, @e, '2', 'CRD', 'Gripe', 3, '2026-03-02', '2026-03-04'), (7322, @c, @e, '1', 'CRD', 'Fractura', 7, '2026-03-02', '2026-03-08')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '1' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TabControlFicha.SelectedTab = f.TabPage15
+                f.DgvLicencia.CurrentCell = Filas(f.DgvLicencia).Single().Cells("DataGridViewTextBoxColumn6")
+                f.btnLicEditar.PerformClick()
+                Assert.Equal({"Fractura", "7"}, {f.txtLicDescripcion.Text, f.txtLicDias.Text})
+            End Using
         End Using
     End Sub
 
