@@ -10,7 +10,8 @@ Imports System.Reflection
 ' Cobrar lists the documents left unpaid; a quotation reopens with its rate, client and conditions, and its line with the cost
 ' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted; its
 ' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it, and
-' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year.
+' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year; a
+' document's Estado and Notas show its own.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -622,6 +623,31 @@ Public Class VentasTests
             factura(Function(r) CLng(r.Cells("NroDoc").Value) = 5802, 2500D)
             Assert.Equal(2500D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2975")))
         End Using
+    End Sub
+
+    ' Venta > Estado and Notas of the second of two documents show its own state and note, not the first's.
+    <Fact>
+    Public Sub Venta_EstadoYNotasDelDocumento()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormEEstados Then vistos.AddRange(Filas(CType(w, FormEEstados).DGVRecursos).Select(Function(r) CStr(r.Cells("Estado").Value)))
+                          If TypeOf w Is FormEAuditoria Then vistos.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Notas").Value)))
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                For Each nro In {7391, 7392}
+                    If f.ButtonNuevo.Enabled Then f.ButtonNuevo.PerformClick()
+                    GrabaDocumento(f, "Bol.Vta.Elect.", 1, "77000000-9", nro)
+                Next
+                f.ButtonEstado.PerformClick()
+                f.ButtonNotas.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({aEstadoDoc(0), "Crea Bol.Vta.Elect. Nº7392 Sucursal:" & VELTEVIK_Obra}, vistos)
     End Sub
 
 End Class
