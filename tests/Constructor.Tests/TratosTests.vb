@@ -2,7 +2,8 @@ Imports Constructor
 
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
 ' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
-' worker lines show the worker's name and ficha.
+' worker lines show the worker's name and ficha; a location line saved is checked against its own budget's analysis
+' and reopens with its balance.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -98,6 +99,36 @@ Public Class TratosTests
             End Using
             Assert.Empty(d.Vistos)
         End Using
+    End Sub
+
+    ' Tratos > a location line saved from its screen (FormETratoEdit): its resource's approval is that of the analysis line
+    ' of the work budget's item (not the master item's, pending, saved first), and reopened it shows what is left of its
+    ' budget quantity, 10 less 4 given.
+    <Fact>
+    Public Sub TratoLinea_SeApruebaPorSuPresupuestoYReabreConSuSaldo()
+        Iniciar()
+        Ejecuta("INSERT INTO InicioPartida (Cliente, Empresa, IdPar, IdPpto, Partida, EstadoAprobado) VALUES (@c, @e, 7310, 7310, 'P7310', 'Aprobado')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, EstadoAprobado) VALUES (@c, @e, 7311, 0, 'P7310', 'R7310', 'Por Aprobar'), (@c, @e, 7312, 7310, 'P7310', 'R7310', 'Aprobado')")
+        Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, Partida, IdRec, IdAnalisis, Estado, EstadoAprobado) VALUES (7310, @c, @e, @o, 'Trato', 'P7310', 'R7310', 7312, 'En digitacion', 'No Enviado')")
+        Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7310 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 7310 : VELTEVIK_LlaveActual4 = 1
+                Using f As New FormETratoEdit
+                    f.Show()
+                    f.TxtUbicacion.Text = "U7310" : f.TxtCantPpto.Text = "10" : f.TxtCantEntregado.Text = "4" : f.TxtCantidad.Text = "3" : f.TxtPrecio.Text = "1000"
+                    f.ButtonGrabar.PerformClick()
+                    VELTEVIK_LlaveActual = f.TxtIdTDetalle.Text
+                End Using
+                VELTEVIK_AccionActual = "Editar"
+                Using f As New FormETratoEdit
+                    f.Show()
+                    Assert.Equal(6.0, CDbl(f.TxtCantSaldo.Text))
+                End Using
+            End Using
+        Finally
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        End Try
     End Sub
 
 End Class
