@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar); an advance reopens in its currency.
+' assignment (Actualizar); an advance reopens in its currency; contracts are listed within their dates.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -177,6 +177,25 @@ Public Class EstadosPagoTests
                 Assert.Equal({"Adelanto G69", "Peso"}, {f.TxtDescripcion.Text, f.TxtMoneda.Text})
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Administracion EP lists the contracts issued within its dates alone.
+    <Fact>
+    Public Sub Contratos_SeListanPorSusFechas()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Nombre, FEmision) VALUES (@c, @e, @o, 7331, 7331, 1, 'Proveedor Demo', getdate()), (@c, @e, @o, 7332, 7332, 1, 'Proveedor Demo', '2015-01-05')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual3 = ""
+            Using b As New FormBEPAdmin
+                b.Show()
+                b.DTPDesde.Value = VELTEVIK_Fecha.Date.AddDays(-1)
+                b.ButtonBuscar.PerformClick()
+                Dim ids = Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdEPAdmin").Value)).ToList()
+                Assert.Contains(7331L, ids)
+                Assert.DoesNotContain(7332L, ids)
+            End Using
         End Using
     End Sub
 

@@ -605,24 +605,31 @@ Public Class RegistrosTests
     End Sub
 
     ' Movimientos del Personal: a movement is listed under its ficha's result centre, the list's @Obra
-    ' (the session's, in a box the user can't change).
+    ' (the session's, in a box the user can't change), and in its ficha's period, the list's Año and Mes: one of
+    ' the ficha of the month before is not.
     <Fact>
     Public Sub MovimientoDelPersonal_SeListaEnElCentroDeSuFicha()
         Iniciar()
+        Dim antes As Date = VELTEVIK_Fecha.AddMonths(-1)
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
-            Dim cmd As New SqlClient.SqlCommand("INSERT INTO RemFicha (Cliente, Empresa, Ano, Mes, IdFicha, Rut, Apellido1, Nombres, CResultado) VALUES (@Cliente, @Empresa, 2026, 1, 9171, '17171717-1', 'Fuentes', 'Rosa', 'CRM71')", c)
+            Dim cmd As New SqlClient.SqlCommand("INSERT INTO RemFicha (Cliente, Empresa, Ano, Mes, IdFicha, Rut, Apellido1, Nombres, CResultado) VALUES (@Cliente, @Empresa, @Ano, @Mes, 9171, '17171717-1', 'Fuentes', 'Rosa', 'CRM71'), (@Cliente, @Empresa, @Ano2, @Mes2, 9172, '17171717-1', 'Fuentes', 'Rosa', 'CRM71')", c)
             cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+            For Each p In {New Object() {"@Ano", Year(VELTEVIK_Fecha)}, New Object() {"@Mes", Month(VELTEVIK_Fecha)}, New Object() {"@Ano2", antes.Year}, New Object() {"@Mes2", antes.Month}}
+                cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
+            Next
             cmd.ExecuteNonQuery()
         End Using
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9171
-            Using f As New FormERemMovPersonal
-                f.Show()
-                f.TxtIdMov.Text = "LIC" : f.TxtDescripcionMov.Text = "Licencia" : f.txtApellido1.Text = "Fuentes"
-                f.ButtonGrabar.PerformClick()
-            End Using
+            For Each m In {New With {.Ficha = 9171, .Texto = "Licencia"}, New With {.Ficha = 9172, .Texto = "Permiso"}}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = m.Ficha
+                Using f As New FormERemMovPersonal
+                    f.Show()
+                    f.TxtIdMov.Text = "LIC" : f.TxtDescripcionMov.Text = m.Texto : f.txtApellido1.Text = "Fuentes"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
             Dim centro As String = VELTEVIK_CResultado
             Try
                 VELTEVIK_CResultado = "CRM71" : VELTEVIK_AccionActual = "Buscar"

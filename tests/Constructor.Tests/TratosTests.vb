@@ -3,7 +3,7 @@ Imports Constructor
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
 ' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
 ' worker lines show the worker's name and ficha; a location line saved is checked against its own budget's analysis
-' and reopens with its balance.
+' and reopens with its balance; the list finds a trato by area, resource and dates.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -40,7 +40,7 @@ Public Class TratosTests
         Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4634, 4634, 'A4634', 'Muros')")
         Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4634, 4634, 'A4634', 'P', 'P4634', 'Estuco')")
         Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre) VALUES (@c, @e, 4634, 'M4634', 'Jornal estuco')")
-        Ejecuta("INSERT INTO tratocabeza2 (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, Estado, EstadoAprobado, Factor, Precio, TotalLlss, cuadrilla, folio, IdRecibe, CodigoArea, Partida, IdDet, IdRec) VALUES (4631, @c, @e, @o, 'Trato', 4631, 'En digitacion', 'No Enviado', 1, 2000, 0, 1, 4631, 1, 'A4634', 'P4634', 4634, 'M4634')")
+        Ejecuta("INSERT INTO tratocabeza2 (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, FEmision, Estado, EstadoAprobado, Factor, Precio, TotalLlss, cuadrilla, folio, IdRecibe, CodigoArea, Partida, IdDet, IdRec) VALUES (4631, @c, @e, @o, 'Trato', 4631, getdate(), 'En digitacion', 'No Enviado', 1, 2000, 0, 1, 4631, 1, 'A4634', 'P4634', 4634, 'M4634')")
         Ejecuta("INSERT INTO tratodetalle (IdTDetalle, idtcabeza, Ubicacion, Cantidad, Precio, Total, Factor) VALUES (4632, 4631, 'U4632', 6, 2000, 12000, 1)")
         Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4633, 4631, 1, '77000000-9', 6, 2000, 12000, 1)")
         Using d As New Dialogos
@@ -129,6 +129,28 @@ Public Class TratosTests
         Finally
             Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
         End Try
+    End Sub
+
+    ' Tratos' list (FormBTrato): the area or the resource typed lists the tratos of that area or resource issued
+    ' within its dates alone.
+    <Fact>
+    Public Sub Tratos_SeBuscanPorAreaRecursoYFechas()
+        Iniciar()
+        Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, FEmision, CodigoArea, IdRec, Estado) VALUES (7321, @c, @e, @o, 'Trato', getdate(), 'A7321', 'R7321', 'En digitacion'), (7322, @c, @e, @o, 'Trato', getdate(), 'A7322', 'R7322', 'En digitacion'), (7323, @c, @e, @o, 'Trato', '2015-01-05', 'A7321', 'R7322', 'En digitacion')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = "Trato"
+            Using b As New FormBTrato
+                b.Show()
+                Dim lista = Function(area As String, recurso As String) As String()
+                                b.TxtArea.Text = area : b.TxtRecurso.Text = recurso
+                                b.ButtonBuscar.PerformClick()
+                                Return Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdTCabeza").Value)).ToArray()
+                            End Function
+                Assert.Equal({"7321"}, lista("A7321", ""))
+                Assert.Equal({"7322"}, lista("", "R7322"))
+            End Using
+        End Using
     End Sub
 
 End Class
