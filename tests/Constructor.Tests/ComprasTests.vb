@@ -10,7 +10,8 @@ Imports Constructor
 ' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier. Dash
 ' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
-' advance by its number and date. An order filled from the work budget takes what is left to order of each resource.
+' advance by its number and date, and its pending amount is the order's or contract's picked. An order filled from the
+' work budget takes what is left to order of each resource.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -538,6 +539,32 @@ Public Class ComprasTests
             Assert.Contains("MessageBoxForm: Recurso con Convenio. ¿ Recuperar Precio ?", d.Vistos)
         End Using
         Assert.Equal("E6120 50 5500", CStr(Ejecuta("SELECT IdRec FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Precio FROM compocdetalle WHERE IdOCabeza = 6121")))
+    End Sub
+
+    ' Anticipos Proveedores: the Monto Pendiente of an advance is the Total of the order or contract picked, the second of two.
+    <Fact>
+    Public Sub Anticipo_MontoPendienteDelDocumentoElegido()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio, Total) VALUES (@c, @e, @o, 7361, 7361, 1, 'Peso', 1, 1190000), (@c, @e, @o, 7362, 7362, 1, 'Dolar', 950, 250)")
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Nombre, Total) VALUES (@c, @e, @o, 7363, 7363, 1, 'Proveedor Demo', 500000), (@c, @e, @o, 7364, 7364, 1, 'Proveedor Demo', 300)")
+        Using d As New Dialogos
+            ' The pickers: the second order, the second contract.
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormBCompraOC Then VELTEVIK_varnum1 = 7362
+                          If TypeOf w Is FormBEPAdmin Then VELTEVIK_varnum1 = 7364
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = "0"
+            Using f As New FormEDocAnticipo
+                f.Show()
+                Dim pendiente = Function(tipo As String) As Double
+                                    f.ComboTipo.Text = tipo
+                                    f.ButtonAyudaNumero.PerformClick()
+                                    Return CDbl(f.TxtMontoPendiente.Text)
+                                End Function
+                Assert.Equal({250.0, 300.0}, {pendiente(aTipoDocAnticipo(1)), pendiente(aTipoDocAnticipo(0))})
+            End Using
+        End Using
     End Sub
 
 End Class
