@@ -35,7 +35,7 @@ Public Class FormECompraOCEdit
         TxtUnidad.Text = ""
         TxtUniEmbalaje.Text = ""
         TxtFactor.Text = "1"
-        TxtCambio.Text = "1"
+        TxtCambio.Text = FormECompraOCEditMult.Busca_Cambio(TxtIdOCabeza.Text)
         TxtCantidad.Text = "0"
         TxtPrecio.Text = "0"
         TxtDescDet.Text = "0"
@@ -75,7 +75,6 @@ Public Class FormECompraOCEdit
             TxtUnidad.Text = Texto(dr, "Unidad", "")
             TxtUniEmbalaje.Text = Texto(dr, "UniEmbalaje", "")
             TxtFactor.Text = Texto(dr, "Factor", 1)
-            TxtCambio.Text = Texto(dr, "Cambio", 1)
             TxtCantidad.Text = CDbl(Texto(dr, "Cantidad", 0)).ToString("N4")
             TxtPrecio.Text = CDbl(Texto(dr, "Precio", 0)).ToString("N4")
             TxtDescDet.Text = CDbl(Texto(dr, "DescDet", 0)).ToString("N2")

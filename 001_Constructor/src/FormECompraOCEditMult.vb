@@ -17,7 +17,7 @@ Public Class FormECompraOCEditMult
         TxtIdOCabeza.Text = Val(VELTEVIK_LlaveActual2 & "")
         TxtIdOCabeza.ReadOnly = True
         TxtCambio.ReadOnly = True
-        TxtCambio.Text = Busca_Cambio()
+        TxtCambio.Text = Busca_Cambio(TxtIdOCabeza.Text)
         DGVLineas.AllowUserToAddRows = False
         DGVLineas.Columns("IdRec").ReadOnly = True
         DGVLineas.Columns("Nombre").ReadOnly = True
@@ -28,13 +28,14 @@ Public Class FormECompraOCEditMult
         DGVLineas.Columns("CodPartida").Visible = conDetalle
     End Sub
 
-    Private Function Busca_Cambio() As Double
+    ' The order's rate (1 when it has none), which its lines take (FormECompraOCEdit too).
+    Friend Shared Function Busca_Cambio(ByVal idOCabeza As String) As Double
         Dim wcambio As Double = 1
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_compoccabeza_editar @Cliente, @Empresa, @IdOCabeza", Conn)
         cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
         cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-        cmd.Parameters.AddWithValue("@IdOCabeza", TxtIdOCabeza.Text)
+        cmd.Parameters.AddWithValue("@IdOCabeza", idOCabeza)
         Dim dr As SqlDataReader = cmd.ExecuteReader
         If dr.Read Then
             If Not DBNull.Value.Equals(dr("Cambio")) Then wcambio = dr("Cambio")

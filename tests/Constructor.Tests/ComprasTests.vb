@@ -11,7 +11,7 @@ Imports Constructor
 ' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
 ' advance by its number and date, and its pending amount is the order's or contract's picked. An order filled from the
-' work budget takes what is left to order of each resource.
+' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -565,6 +565,25 @@ Public Class ComprasTests
                 Assert.Equal({250.0, 300.0}, {pendiente(aTipoDocAnticipo(1)), pendiente(aTipoDocAnticipo(0))})
             End Using
         End Using
+    End Sub
+
+    ' Orden de Compra > a line of a dollar order at 950 (FormECompraOCEdit) shows its order's rate, and its Grabar saves
+    ' the price in pesos by it: 30 x 950.
+    <Fact>
+    Public Sub OrdenEnDolares_SuLineaTomaElCambioDeLaOrden()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 7381, 7381, 1, 'Dolar', 950)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot) VALUES (7381, 7381, 'R7381', 1, 30, 30)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7381 : VELTEVIK_LlaveActual2 = 7381 : VELTEVIK_LlaveActual5 = False
+            Using f As New FormECompraOCEdit
+                f.Show()
+                Assert.Equal(950.0, CDbl(f.TxtCambio.Text))
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal(28500.0, CDbl(Ejecuta("SELECT PrecioPesos FROM compocdetalle WHERE IdODetalle = 7381")))
     End Sub
 
 End Class
