@@ -355,19 +355,30 @@ Partial Public Class Interprete
             Case "lista"
                 Lista(nombre, t, cabeza, cambios, args, resp)
             Case "borra"
-                ' borra <Table>: deletes the rows the arguments select (none when none selects), as
+                ' borra <Table>: deletes the rows the arguments select (none when none selects, nor where
+                ' an Eliminar deletes none: a key of 0 beside client, company, work and year alone), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions);
+                ' borra <Table> con <Lines> <Col> [con <Lines> <Col>]...: the Lines rows whose Col holds that
+                ' of a row deleted before (the document's, or an earlier con's) go with it (a document's lines).
                 Renombra(t, args)
-                Dim filas = Selecciona(t, args, Nothing)
-                Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
+                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "borra")).ToList()
+                Dim h As Tabla = If(cabeza.Length < 4 OrElse cabeza(2).ToLowerInvariant() = "con", Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
                     Next
+                Next
+                Dim borradas As New List(Of Dictionary(Of String, Object))(filas)
+                For k As Integer = 2 To cabeza.Length - 3
+                    If cabeza(k).ToLowerInvariant() <> "con" Then Continue For
+                    Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(k + 1)), col As String = cabeza(k + 2)
+                    Dim suyas = l.Filas.Where(Function(y) borradas.Any(Function(f) Campo(f, col) IsNot Nothing AndAlso Valores.Iguales(Campo(y, col), Campo(f, col), l.TipoDe(col)))).ToList()
+                    suyas.ForEach(Sub(y) l.Filas.Remove(y))
+                    borradas.AddRange(suyas)
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"

@@ -6,7 +6,8 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar); an advance reopens in its currency; contracts are listed within their dates.
+' assignment (Actualizar); an advance reopens in its currency; contracts are listed within their dates, and a
+' deleted payment state takes its lines with it.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -197,6 +198,24 @@ Public Class EstadosPagoTests
                 Assert.DoesNotContain(7332L, ids)
             End Using
         End Using
+    End Sub
+
+    ' Estado de Pago > Eliminar takes the state's lines and their locations with it; the contract's other state keeps its own.
+    <Fact>
+    Public Sub Eliminar_SeLlevaSusLineasYUbicaciones()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 7341, 7341, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado) VALUES (7341, 7341, 1, 'En digitacion', 'En digitacion'), (7342, 7341, 2, 'En digitacion', 'En digitacion')")
+        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPCabeza, Nombre) VALUES (7341, 7341, 'Moldaje G73'), (7342, 7342, 'Moldaje G73')")
+        Ejecuta("INSERT INTO epdetalleubic (IdEPDetalleUbic, IdEPDetalle, Ubicacion) VALUES (7341, 7341, 'U1'), (7342, 7342, 'U1')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7342 : VELTEVIK_LlaveActual2 = 7341 : VELTEVIK_LlaveActual3 = 7341
+            Using f As New FormEEPago
+                f.Show()
+                f.ButtonEliminar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({1, 0, 1, 0}, {"epdetalle WHERE IdEPCabeza = 7341", "epdetalle WHERE IdEPCabeza = 7342", "epdetalleubic WHERE IdEPDetalle = 7341", "epdetalleubic WHERE IdEPDetalle = 7342"}.Select(Function(x) CInt(Ejecuta("SELECT count(*) FROM " & x))).ToArray())
     End Sub
 
 End Class
