@@ -32,9 +32,10 @@
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> it does not hold yet (Source's first column counts)
-'   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
+'   agrupa <Table> <Col>[,Col...] [Col=@From..@To...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
-'                                       arguments select (a name by containment), with the terms
+'                                       arguments select (a name by containment; a date Col within the
+'                                       two arguments' dates, as lista's), with the terms
 '                                       over the group's rows (a plain column: the first row's
 '                                       value; A / B: two names set before it, A over B)
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
@@ -44,8 +45,8 @@
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
 '                                       saves to <Table> as a save verb does, and those values (@Arg: the
-'                                       argument's; getdate(): the time of the save; Col?=value: where the
-'                                       row holds none); con: then, where <Other> holds no row of the saved
+'                                       argument's; getdate(): the time of the save; Col?=value, after the
+'                                       colon Col? = value: where the row holds none); con: then, where <Other> holds no row of the saved
 '                                       row's Keys, saves one with them, each Col the argument's, and the values
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta, dashclases
@@ -229,6 +230,7 @@ Partial Public Class Interprete
                 If nuevas.Count > 0 Then Salidas(args, nuevas(0), clave)
             Case "agrupa"
                 Renombra(t, args)
+                Dim rangos = RangosDe(cabeza, 3, args)
                 Dim grupo() As String = cabeza(2).Split(","c).Select(Function(x) x.Trim()).ToArray()
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
                 For Each n In grupo
@@ -241,7 +243,7 @@ Partial Public Class Interprete
                 ' (free text) selects by containment, as a search's does.
                 Dim libres = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso EsTextoLibre(a.Nombre) AndAlso t.TieneColumna(a.Nombre) AndAlso TypeOf a.Valor Is String).ToList()
                 Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, libres), t.Filas.ToList()).
-                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor))).ToList()
+                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor)) AndAlso EnRango(f, rangos)).ToList()
                 For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)
@@ -355,30 +357,28 @@ Partial Public Class Interprete
             Case "lista"
                 Lista(nombre, t, cabeza, cambios, args, resp)
             Case "borra"
-                ' borra <Table>: deletes the rows the arguments select (none when none selects, nor where
-                ' an Eliminar deletes none: a key of 0 beside client, company, work and year alone), as
+                ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions);
-                ' borra <Table> con <Lines> <Col> [con <Lines> <Col>]...: the Lines rows whose Col holds that
-                ' of a row deleted before (the document's, or an earlier con's) go with it (a document's lines).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
+                ' <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
+                ' row's Key (and those values) go with it (a voucher's lines), or an earlier con's deleted line's (a
+                ' payment state's lines' locations, by the line's IdEPDetalle). A key of 0 deletes none, as an Eliminar.
+                Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
+                cabeza = lineas(0).Split(" "c)
                 Renombra(t, args)
-                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "borra")).ToList()
-                Dim h As Tabla = If(cabeza.Length < 4 OrElse cabeza(2).ToLowerInvariant() = "con", Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
+                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "elimina")).ToList()
+                Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    Dim suyas As New List(Of Dictionary(Of String, Object)) From {f}
+                    For Each w In lineas.Skip(1)
+                        suyas.AddRange(BorraLineas(w.Split(" "c), suyas, args))
+                    Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
                     Next
-                Next
-                Dim borradas As New List(Of Dictionary(Of String, Object))(filas)
-                For k As Integer = 2 To cabeza.Length - 3
-                    If cabeza(k).ToLowerInvariant() <> "con" Then Continue For
-                    Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(k + 1)), col As String = cabeza(k + 2)
-                    Dim suyas = l.Filas.Where(Function(y) borradas.Any(Function(f) Campo(f, col) IsNot Nothing AndAlso Valores.Iguales(Campo(y, col), Campo(f, col), l.TipoDe(col)))).ToList()
-                    suyas.ForEach(Sub(y) l.Filas.Remove(y))
-                    borradas.AddRange(suyas)
                 Next
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
@@ -471,13 +471,14 @@ Partial Public Class Interprete
 
     ' graba <Table> [Col=value...]: saves as a save verb does; the head's Col=value words are values the save
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
-    ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
+    ' row holds none), and so are the Col = value after the colon (a value with spaces; Col? = value too). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
         Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
         Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
         If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
-        Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
+        Dim dados = Fijos(cabeza, 2).Concat(If(cambios, New List(Of String()))).ToList()
+        Dim faltan = dados.Where(Function(k) k(0).EndsWith("?")).ToList()
+        For Each k In dados.Where(Function(x) Not x(0).EndsWith("?"))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
@@ -512,6 +513,20 @@ Partial Public Class Interprete
         Dim clave As String = Nothing
         Graba(o, suyos, clave)
     End Sub
+
+    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]: the lines of a deleted header row (or of a
+    ' line deleted with it), which it deletes and answers.
+    Private Function BorraLineas(ByVal w() As String, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
+        Dim k() As String = (w(1) & "=" & w(1)).Split("="c)
+        Dim borradas As New List(Of Dictionary(Of String, Object))
+        For Each n In w(0).Split(","c)
+            Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, n)
+            Dim suyas = l.Filas.Where(Function(x) filas.Any(Function(f) Valores.Iguales(Campo(x, k(1)), Campo(f, k(0)), l.TipoDe(k(1)))) AndAlso Cumple(l, x, Fijos(w, 2), args)).ToList()
+            suyas.ForEach(Sub(x) l.Filas.Remove(x))
+            borradas.AddRange(suyas)
+        Next
+        Return borradas
+    End Function
 
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the
     ' arguments' Cliente and Empresa); a value no row holds stays (a document type by its SII code, mtipodoccont.CodSII).

@@ -460,7 +460,7 @@ Public Class VentasTests
     End Sub
 
     ' Descarga de Remuneraciones Nota venta: a header saved from Nuevo is listed with its year, and Editar reopens it
-    ' with its year and month.
+    ' with its year, month and the state it was saved in (En digitacion).
     <Fact>
     Public Sub DescargaRemuneraciones_ListaYReabreLaCabecera()
         Iniciar()
@@ -470,7 +470,7 @@ Public Class VentasTests
                           Dim e = TryCast(w, FormERemDescargaNV)
                           If e Is Nothing Then Return
                           If e.txtidremnv.Text.Trim() <> "0" Then
-                              visto = e.cboAño.Text & "/" & e.cboMes.Text
+                              visto = e.cboAño.Text & "/" & e.cboMes.Text & " " & e.TxtEstado.Text
                               Return
                           End If
                           e.cboAño.Text = ano
@@ -488,7 +488,7 @@ Public Class VentasTests
                 fila.Selected = True
                 b.ButtonEditar.PerformClick()
             End Using
-            Assert.Equal(ano & "/" & mes, visto)
+            Assert.Equal(ano & "/" & mes & " " & aEstadoDoc(0), visto)
         End Using
     End Sub
 
@@ -567,8 +567,9 @@ Public Class VentasTests
     End Sub
 
     ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide issued in Venta (GDp.Venta, the seed's LVG type) with a line
-    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice;
-    ' so is a guide imported from a file (Importar Guías para Facturar) in two lines of one number, with their net.
+    ' of 2 at 1.000 of a sales product is listed by Buscar, and Seleccionar, with the month's period open, makes its invoice,
+    ' after which it is listed as Terminado alone; so is a guide imported from a file (Importar Guías para Facturar) in two
+    ' lines of one number, with their net.
     <Fact>
     Public Sub FacturarGuias_LaGuiaSeListaYSeFactura()
         Iniciar()
@@ -610,6 +611,17 @@ Public Class VentasTests
                           End Sub
             factura(Function(r) CStr(r.Cells("IdCabeza").Value) = guia, 2000D)
             Assert.Equal(2000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 2380")))
+            ' The guide invoiced leaves Pendiente and is listed under Terminado, where its number finds it alone.
+            Using f As New FormBFacturaDoc
+                f.Show()
+                Dim listadas = Function(estado As Integer, nro As String)
+                                   f.ComboEstadoOC.SelectedIndex = estado : f.TxtNroDoc.Text = nro
+                                   f.ButtonBuscar.PerformClick()
+                                   Return f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells("IdCabeza").Value)).ToArray()
+                               End Function
+                Assert.DoesNotContain(guia, listadas(0, "0"))
+                Assert.Equal({guia}, listadas(1, "5801"))
+            End Using
             Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "guias-" & Guid.NewGuid().ToString("N") & ".csv")
             Dim linea = Function(cantidad As String, precio As String) "5802;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";77000000-9;OBRA1;PV-5801;" & cantidad & ";" & precio & ";Despacho"
             IO.File.WriteAllLines(archivo, {"NroDoc;Fecha;Rut;Obra;IdRec;Cantidad;Precio;Notas", linea("3", "500"), linea("1", "1000")})
