@@ -362,7 +362,8 @@ Partial Public Class Interprete
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
                 ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
                 ' <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
-                ' row's Key (and those values) go with it (a voucher's lines). A key of 0 deletes none, as an Eliminar.
+                ' row's Key (and those values) go with it (a voucher's lines), or an earlier con's deleted line's (a
+                ' payment state's lines' locations, by the line's IdEPDetalle). A key of 0 deletes none, as an Eliminar.
                 Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
                 cabeza = lineas(0).Split(" "c)
                 Renombra(t, args)
@@ -370,8 +371,9 @@ Partial Public Class Interprete
                 Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    Dim suyas As New List(Of Dictionary(Of String, Object)) From {f}
                     For Each w In lineas.Skip(1)
-                        BorraLineas(w.Split(" "c), f, args)
+                        suyas.AddRange(BorraLineas(w.Split(" "c), suyas, args))
                     Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
@@ -512,14 +514,19 @@ Partial Public Class Interprete
         Graba(o, suyos, clave)
     End Sub
 
-    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]: a deleted header row's lines.
-    Private Sub BorraLineas(ByVal w() As String, ByVal fila As Dictionary(Of String, Object), ByVal args As List(Of Argumento))
+    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]: the lines of a deleted header row (or of a
+    ' line deleted with it), which it deletes and answers.
+    Private Function BorraLineas(ByVal w() As String, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
         Dim k() As String = (w(1) & "=" & w(1)).Split("="c)
+        Dim borradas As New List(Of Dictionary(Of String, Object))
         For Each n In w(0).Split(","c)
             Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, n)
-            l.Filas.RemoveAll(Function(x) Valores.Iguales(Campo(x, k(1)), Campo(fila, k(0)), l.TipoDe(k(1))) AndAlso Cumple(l, x, Fijos(w, 2), args))
+            Dim suyas = l.Filas.Where(Function(x) filas.Any(Function(f) Valores.Iguales(Campo(x, k(1)), Campo(f, k(0)), l.TipoDe(k(1)))) AndAlso Cumple(l, x, Fijos(w, 2), args)).ToList()
+            suyas.ForEach(Sub(x) l.Filas.Remove(x))
+            borradas.AddRange(suyas)
         Next
-    End Sub
+        Return borradas
+    End Function
 
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the
     ' arguments' Cliente and Empresa); a value no row holds stays (a document type by its SII code, mtipodoccont.CodSII).
