@@ -20,9 +20,10 @@
 '                                       the lines (sum(Other.Col): of another table's lines, by the same
 '                                       Keys), iva(Col): Col by the company's IVA (opciones) / 100
 '                                       to the unit, a header column, or a number
-'   estado <Table> [crea]: Col = value, ...
+'   estado <Table> [crea [Col=value...]]: Col = value, ...
 '                                       sets the columns of the rows the other arguments select (crea:
-'                                       adds the row when there is none); a value is @param or text;
+'                                       adds the row when there is none, with those values); a value is
+'                                       @param or text; the table's calcula columns follow;
 '                                       @param(3 Col, 4 Col...) = value sets the column the argument
 '                                       names by number; @Out = Si/No answers the output parameter
 '                                       Si when a row was set, else No
@@ -31,7 +32,8 @@
 '                                       (those whose LinesKey is the row's Key) with the next LineKey
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
-'                                       <Source> it does not hold yet (Source's first column counts)
+'                                       <Source> they select (those naming its columns) that it does
+'                                       not hold yet (Source's key, else its first column, counts)
 '   agrupa <Table> <Col>[,Col...] [Col=@From..@To...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
 '                                       arguments select (a name by containment; a date Col within the
@@ -48,6 +50,9 @@
 '                                       argument's; getdate(): the time of the save; Col?=value, after the
 '                                       colon Col? = value: where the row holds none); con: then, where <Other> holds no row of the saved
 '                                       row's Keys, saves one with them, each Col the argument's, and the values
+'   graba <Table> ... copia <Source> <By>,... a <Lines> <Key>,... [Col | Col=SourceCol]...
+'                                       then saves to <Lines> each Source row of the saved row's By, with its
+'                                       Keys and the Source row's columns
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta, dashclases
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
@@ -179,6 +184,11 @@ Partial Public Class Interprete
                         t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
                         nueva(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
                     Next
+                    ' crea Col=value...: the values the added row starts with (a user's rights not granted: Denegado).
+                    For Each k In Fijos(cabeza, 3)
+                        t.AgregaColumna(k(0), "nvarchar")
+                        nueva(k(0)) = Valores.Convierte(ValorDe(k(1), args), t.TipoDe(k(0)))
+                    Next
                     t.Filas.Add(nueva)
                     filas.Add(nueva)
                 End If
@@ -199,6 +209,8 @@ Partial Public Class Interprete
                         f(col) = Valores.Convierte(v, t.TipoDe(col))
                     Next
                 Next
+                ' The columns the table's calcula lines work out follow the values set (a right's Activo its Ver).
+                filas.ForEach(Sub(f) Calcula(t, f, args))
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "copia"
@@ -473,8 +485,9 @@ Partial Public Class Interprete
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
     ' row holds none), and so are the Col = value after the colon (a value with spaces; Col? = value too). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
-        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
+        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase) OrElse String.Equals(w, "copia", StringComparison.OrdinalIgnoreCase))
         Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
+        Dim copia As Boolean = con >= 0 AndAlso String.Equals(cabeza(con), "copia", StringComparison.OrdinalIgnoreCase)
         If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
         Dim dados = Fijos(cabeza, 2).Concat(If(cambios, New List(Of String()))).ToList()
         Dim faltan = dados.Where(Function(k) k(0).EndsWith("?")).ToList()
@@ -494,9 +507,27 @@ Partial Public Class Interprete
         hecho.Comando = CmdInsert
         resp.Conjuntos.Add(hecho)
         SalidasDeGrabacion(t, args, fila, clave)
-        If otra IsNot Nothing AndAlso otra.Length > 1 Then GrabaCon(otra, fila, args)
+        If otra IsNot Nothing AndAlso otra.Length > 1 Then If copia Then GrabaCopia(otra, fila) Else GrabaCon(otra, fila, args)
         Return fila
     End Function
+
+    ' graba ... copia <Source> <By>[,<By>...] a <Lines> <Key>[,<Key>...] [Col | Col=SourceCol]...: after the save, each row
+    ' of Source whose By columns equal the saved row's (none where one is empty) saved to Lines as a save verb saves it (by
+    ' its key: a row there already is updated), with the saved row's Keys and each Col of the Source row's column of its
+    ' name, or of SourceCol (a user saved with a profile: its rights rows, TORVEREX_admin_usuarios_Grabar).
+    Private Sub GrabaCopia(ByVal w() As String, ByVal fila As Dictionary(Of String, Object))
+        Dim o As Tabla = Almacen.ObtenTabla(BaseDatos, w(0)), l As Tabla = Almacen.ObtenTabla(BaseDatos, w(3))
+        Dim por() As String = w(1).Split(","c)
+        If por.Any(Function(k) Valores.Vacio(k, Campo(fila, k))) Then Return
+        For Each f In o.Filas.Where(Function(x) por.All(Function(k) Valores.Iguales(Campo(x, k), Campo(fila, k), o.TipoDe(k)))).ToList()
+            Dim suyos = w(4).Split(","c).Select(Function(k) New Argumento With {.Nombre = k, .Valor = Campo(fila, k)}).ToList()
+            For Each x In w.Skip(5)
+                suyos.Add(New Argumento With {.Nombre = x.Split("="c)(0), .Valor = Campo(f, x.Split("="c).Last())})
+            Next
+            Dim clave As String = Nothing
+            Graba(l, suyos, clave)
+        Next
+    End Sub
 
     ' graba ... con <Other> <Key>[,<Key>...] [Col | Col=value]...: where Other holds no row whose Keys equal the
     ' saved row's, one saved as a save verb saves it (its own key numbered), with those Keys, each Col of the
@@ -546,10 +577,15 @@ Partial Public Class Interprete
     Private Function Responde(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal cambios As List(Of String()), ByVal args As List(Of Argumento)) As Dictionary(Of String, Object)
         Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
         For Each x In cambios
-            Dim m = Text.RegularExpressions.Regex.Match(x(1), "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
-            copia(x(0)) = If(Not m.Success, ValorDe(x(1), args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
+            copia(x(0)) = ValorEn(t, f, x(1), args)
         Next
         Return copia
+    End Function
+
+    ' A rule's value on a row: A si Col=value sino B, A where the row has Col=value, else B; any other, as ValorDe.
+    Private Function ValorEn(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal lado As String, ByVal args As List(Of Argumento)) As Object
+        Dim m = Text.RegularExpressions.Regex.Match(lado, "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
+        Return If(Not m.Success, ValorDe(lado, args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
     End Function
 
     ' A rule's value: getdate(), the time; @Arg, that argument's; @A*@B, the product of those arguments' (an imported
@@ -640,20 +676,21 @@ Partial Public Class Interprete
         Return If(propia Is Nothing, 0D, ANumero(Campo(propia, "IVA")))
     End Function
 
-    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments.
+    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments (the source's rows
+    ' those of them that name its columns select; its key, else its first column, counts), the table's Id key numbered.
     Private Sub CopiaA(ByVal nombre As String, ByVal origen As Tabla, ByVal t As Tabla, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In propios
             t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
         Next
-        Dim primera As String = origen.Columnas.FirstOrDefault()
+        Dim primera As String = If(Almacen.Claves(origen.Nombre).Count = 1, Almacen.Claves(origen.Nombre)(0).Split("="c)(0), origen.Columnas.FirstOrDefault())
         Dim nuevas As New List(Of Dictionary(Of String, Object))
         If primera Is Nothing Then
             resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Return
         End If
-        For Each o In origen.Filas
+        For Each o In origen.Filas.Where(Function(x) propios.All(Function(a) Not origen.TieneColumna(a.Nombre) OrElse Valores.Iguales(Campo(x, a.Nombre), a.Valor, origen.TipoDe(a.Nombre))))
             Dim ya As Boolean = t.Filas.Any(Function(f) Valores.Iguales(Campo(f, primera), Campo(o, primera), origen.TipoDe(primera)) AndAlso
                 propios.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
             If ya Then Continue For
@@ -668,6 +705,9 @@ Partial Public Class Interprete
             For Each x In cambios
                 t.AgregaColumna(x(0), "nvarchar")
                 nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
+            Next
+            For Each k In Almacen.Claves(t.Nombre).Where(Function(c) Valores.EsId(c) AndAlso Campo(nueva, c) Is Nothing)
+                nueva(k) = Valores.Convierte(t.SiguienteNumero(k), t.TipoDe(k))
             Next
             t.Filas.Add(nueva)
             nuevas.Add(nueva)

@@ -4,7 +4,8 @@ Imports System.Reflection
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
 ' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
-' shows its sale's total and the agenda the user who wrote a sale's activity.
+' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
+' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -26,6 +27,32 @@ Public Class VentaInmobiliariaTests
         f.TxtNombreProy.Text = "PG1"
         f.ButtonGrabar.PerformClick()
         AgregaCuota(f, vence, uf)
+        Return f
+    End Function
+
+    ' A product of type Departamento saved from Productos > Nuevo; its IdDocumento.
+    Private Shared Function NuevoProducto(ByVal nombre As String) As String
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = "Producto"
+        Using f As New FormVIProductosE
+            f.Show()
+            f.ComboTipoProducto.Text = "Departamento"
+            f.TxtNombre.Text = nombre
+            f.TxtClase.Text = "7700000"
+            f.TxtUnidad.Text = "Un"
+            f.ButtonGrabar.PerformClick()
+            Return f.TxtIdDocumento.Text
+        End Using
+    End Function
+
+    ' The product's screen opened from Productos > Editar.
+    Private Shared Function Producto(ByVal id As String) As FormVIProductosE
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = id
+        VELTEVIK_LlaveActual2 = "Producto"
+        Dim f As New FormVIProductosE
+        f.Show()
         Return f
     End Function
 
@@ -423,6 +450,112 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
+    ' Productos: a product's characteristics are the parameters of its type (Parámetros of Uso Departamento), a value
+    ' typed in Editar shows on its row; a second product lists its own, without the first one's value.
+    <Fact>
+    Public Sub Producto_CaracteristicasDeSuTipoSeEditan()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Departamento"
+            Using p As New FormVIPArametrosB
+                p.Show()
+                p.TxtNombre.Text = "Orientacion 71"
+                p.ButtonGrabar.PerformClick()
+            End Using
+            d.AlVer = Sub(f)
+                          If Not TypeOf f Is FormVIParametrosEdit Then Return
+                          CType(f, FormVIParametrosEdit).TxtValor.Text = "Norte"
+                          CType(f, FormVIParametrosEdit).ButtonGrabar.PerformClick()
+                      End Sub
+            Dim vistas As New List(Of String)
+            For Each nombre In {"Depto 71A", "Depto 71B"}
+                Using f = Producto(NuevoProducto(nombre))
+                    Dim fila = Function() Filas(f.DGVParametros).Single(Function(r) CStr(r.Cells("Nombre").Value) = "Orientacion 71")
+                    If vistas.Count = 0 Then
+                        f.ButtonEditar.PerformClick()
+                        f.DGVParametros.CurrentCell = fila().Cells("Nombre")
+                        f.ButtonEdit.PerformClick()
+                    End If
+                    vistas.Add(fila().Cells("TipoDato").Value & " " & fila().Cells("Valor").Value)
+                End Using
+            Next
+            Assert.Equal({"Texto Norte", "Texto "}, vistas)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Productos > Eliminar: a product a project's unit holds is refused; one no unit holds goes on to the question.
+    <Fact>
+    Public Sub Producto_DeUnaUnidadNoSeElimina()
+        Iniciar()
+        Using d As New Dialogos
+            Dim usado As String = NuevoProducto("Depto 71C"), libre As String = NuevoProducto("Depto 71D")
+            Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio, IdRec) VALUES (@c, @e, 'PV1', 5971, 5971, '103', 'Depto 103', 1000, " & usado & ")")
+            d.Vistos.Clear()
+            For Each id In {usado, libre}
+                Using f = Producto(id)
+                    f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: El registro esta en uso. No se puede eliminar. Está presente en un proyecto.", "MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Busquedas > Promesas and Escrituras list those of the session's project (their sale's) dated up to Hasta, a promise with
+    ' its date and project; after a promise is opened there, Admin. Clientes > Promesa of another sale opens that sale's.
+    <Fact>
+    Public Sub PromesasYEscrituras_DelProyectoHastaLaFecha()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, 7101, 7101, 'P1', 1, 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, 7102, 7102, 'PX71', 1, 'Proveedor Demo')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            For Each id In {7101, 7102}
+                VELTEVIK_LlaveActual = id
+                Using p As New FormVIPromesaE
+                    p.Show()
+                    p.TxtNroPromesa.Text = "PR-" & id
+                    p.ButtonGrabar.PerformClick()
+                End Using
+                Using e As New FormVIEscrituraE
+                    e.Show()
+                    e.TxtNroEscritura.Text = "ES-" & id
+                    e.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim abierta As String = Nothing
+            d.AlVer = Sub(f) If TypeOf f Is FormVIPromesaE Then abierta = CType(f, FormVIPromesaE).TxtNroPromesa.Text
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVIPromesaB
+                b.Show()
+                Dim fila = Filas(b.DGVBuscar).Single(Function(r) {"7101", "7102"}.Contains(CStr(r.Cells("IdAdmin").Value)))
+                Assert.Equal("PR-7101 " & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & " P1", fila.Cells("NroPromesa").Value & " " & CDate(fila.Cells("FEMISION").Value).ToString("dd-MM-yyyy") & " " & fila.Cells("CODPROY").Value)
+                b.DGVBuscar.CurrentCell = fila.Cells("NroPromesa")
+                b.ButtonEditar.PerformClick()
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(-3)
+                b.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdAdmin").Value) = "7101")
+            End Using
+            Using b As New FormVIEscrituraB
+                b.Show()
+                Assert.Equal({"ES-7101"}, Filas(b.DGVBuscar).Where(Function(r) {"7101", "7102"}.Contains(CStr(r.Cells("IdAdmin").Value))).Select(Function(r) CStr(r.Cells("NroEscritura").Value)))
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(-3)
+                b.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdAdmin").Value) = "7101")
+            End Using
+            Assert.Equal("PR-7101", abierta)
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 7102
+            Using a As New FormVIAdminE
+                a.Show()
+                a.ButtonPromesa.PerformClick()
+            End Using
+            Assert.Equal("PR-7102", abierta)
+        End Using
+    End Sub
+
     ' A sale's reservation, saved from the sale, shows the sale's total from Reservas > Editar too; a follow-up
     ' activity of the sale shows in Agenda Unificada with the user who wrote it as Responsable.
     <Fact>
@@ -479,14 +612,16 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
-    ' Cotizaciones (FormVICotizacionE), the second of two quotes: its Actualizar lists its own parameters, not those a machine
-    ' of the same id holds; it lists its own attachment and shows its own simulation (each saved as the program's procedures
-    ' save them; issue 69).
+    ' Cotizaciones (FormVICotizacionE), the second of two quotes: its Actualizar lists its own parameters (one, of its type's),
+    ' not those a machine of the same id holds; it lists its own attachment and shows its own simulation (each saved as the
+    ' program's procedures save them; issue 69).
     <Fact>
     Public Sub Cotizacion_ParametrosAdjuntosYSimulacionSonLosSuyos()
         Iniciar()
+        Ejecuta("exec GPF_VISubirFormato_Insertar @id = 0, @Cliente = @c, @Empresa = @e, @uso = 'Casa 69', @tipo = 'Cotizacion', @Archivo = 'casa69.docx'")
+        Ejecuta("exec TORVEREX_VIParametros_Grabar @IdParametro = 0, @Cliente = @c, @Empresa = @e, @Nombre = 'Orientacion 69', @TipoDato = 'Texto', @Uso = 'Casa 69'")
         For Each id In {6981, 6982}
-            Ejecuta("exec TORVEREX_VIParametrosRecibe_Actualizar @Cliente = @c, @Empresa = @e, @idDesde = " & id & ", @uso = '', @IdTipoDesde = 'Maquinaria'")
+            Ejecuta("exec TORVEREX_VIParametrosRecibe_Actualizar @Cliente = @c, @Empresa = @e, @idDesde = " & id & ", @uso = 'Casa 69', @IdTipoDesde = 'Maquinaria'")
             Ejecuta("exec TORVEREX_madjuntos_Grabar @cliente = @c, @empresa = @e, @tipodoc = 'Cotizacion', @numero = " & id & ", @archivo = 'plano" & id & ".pdf'")
             Ejecuta("exec TORVEREX_VICotizSimulacion_Grabar @IdCot = " & id & ", @SimuMntfinanciar = 1000, @SimuNroCuotas = " & (id - 6960) & ", @SimuPago = 50, @SimuTasa = 4")
         Next
