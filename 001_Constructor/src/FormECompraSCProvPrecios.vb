@@ -225,10 +225,10 @@ Public Class FormECompraSCProvPrecios
 
             ' Positions 8, 9 and 10 are Precio, DescDet and SubTot in the designer's column order.
             ' Every Cells(n) in this file depends on that order, so reordering columns in the
-            ' designer changes what each index reads. The result is cell 8 × cell 5, less the
+            ' designer changes what each index reads. The result is cell 8 × cell 6 (Cantidad), less the
             ' DescDet percent, rounded through "N2". For example, 100 × 3 = 300, minus 10% =
             ' 270.00.
-            importe = (CDbl(DGVRecursos.CurrentRow.Cells(8).Value) * CDbl(DGVRecursos.CurrentRow.Cells(5).Value) - CDbl(DGVRecursos.CurrentRow.Cells(8).Value) * CDbl(DGVRecursos.CurrentRow.Cells(5).Value) * CDbl(DGVRecursos.CurrentRow.Cells(9).Value) / 100).ToString("N2")
+            importe = (CDbl(DGVRecursos.CurrentRow.Cells(8).Value) * CDbl(DGVRecursos.CurrentRow.Cells(6).Value) - CDbl(DGVRecursos.CurrentRow.Cells(8).Value) * CDbl(DGVRecursos.CurrentRow.Cells(6).Value) * CDbl(DGVRecursos.CurrentRow.Cells(9).Value) / 100).ToString("N2")
             DGVRecursos.CurrentRow.Cells(10).Value = importe.ToString()
 
         Catch ex As Exception
@@ -281,11 +281,11 @@ Public Class FormECompraSCProvPrecios
             cmd.Parameters.Add(prmt7)
 
             Dim prmt8 As New SqlParameter("@Cantidad", SqlDbType.Money)
-            prmt8.Value = CDbl(DGVRecursos.CurrentRow.Cells(5).Value)
+            prmt8.Value = CDbl(DGVRecursos.CurrentRow.Cells(6).Value)
             cmd.Parameters.Add(prmt8)
 
             Dim prmt9 As New SqlParameter("@Notas", SqlDbType.VarChar)
-            prmt9.Value = DGVRecursos.CurrentRow.Cells(6).Value
+            prmt9.Value = DGVRecursos.CurrentRow.Cells(7).Value
             cmd.Parameters.Add(prmt9)
 
             Dim parmt10 As New SqlParameter("@IdSCotDetalleProvAct", SqlDbType.BigInt)
@@ -315,13 +315,13 @@ Public Class FormECompraSCProvPrecios
         'Tecla ENTER
         If e.KeyData = Keys.Enter Then
             'VALIDAR
-            If DGVRecursos.CurrentRow.Cells(5).Value.ToString() = "" Then
+            If DGVRecursos.CurrentRow.Cells(6).Value.ToString() = "" Then
                 Exit Sub
             End If
-            If DGVRecursos.CurrentRow.Cells(7).Value.ToString() = "" Then
+            If DGVRecursos.CurrentRow.Cells(8).Value.ToString() = "" Then
                 Exit Sub
             End If
-            If DGVRecursos.CurrentRow.Cells(5).Value.ToString() = "" And DGVRecursos.CurrentRow.Cells(7).Value.ToString() = "" Then
+            If DGVRecursos.CurrentRow.Cells(6).Value.ToString() = "" And DGVRecursos.CurrentRow.Cells(8).Value.ToString() = "" Then
                 Exit Sub
             End If
             'Llamar al cálculo
@@ -343,15 +343,15 @@ Public Class FormECompraSCProvPrecios
     ''' sequence each time.
     ''' </summary>
     Private Sub DGVRecursos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVRecursos.CellEndEdit
-        ' A DBNull cell reads as "", so a blank column 5 or 7 stops here before anything is
+        ' A DBNull cell reads as "", so a blank column 6 or 8 (Cantidad, Precio) stops here before anything is
         ' calculated or saved.
-        If DGVRecursos.CurrentRow.Cells(5).Value.ToString() = "" Then
+        If DGVRecursos.CurrentRow.Cells(6).Value.ToString() = "" Then
             Exit Sub
         End If
-        If DGVRecursos.CurrentRow.Cells(7).Value.ToString() = "" Then
+        If DGVRecursos.CurrentRow.Cells(8).Value.ToString() = "" Then
             Exit Sub
         End If
-        If DGVRecursos.CurrentRow.Cells(5).Value.ToString() = "" And DGVRecursos.CurrentRow.Cells(7).Value.ToString() = "" Then
+        If DGVRecursos.CurrentRow.Cells(6).Value.ToString() = "" And DGVRecursos.CurrentRow.Cells(8).Value.ToString() = "" Then
             Exit Sub
         End If
         'Llamar al cálculo

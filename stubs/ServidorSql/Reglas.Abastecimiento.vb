@@ -19,10 +19,12 @@
 '   rehace ComprasGestionDet; <rule>
 '                     the lines of the purchase plan @IdAvance from its work's budget of @TipoPto and the work's
 '                     orders (RehacePlan), then the rule
-'   rehace Ventaocdetalle; <rule>
+'   rehace Ventaocdetalle; <rule> (rehace compocdetalle: a purchase order's lines)
 '                     each sales-note line's CantCompra and TotalCompra (what the sales documents, and the
 '                     electronic ones of class Segun N.Venta, hold of it) and Saldo (its amount less that;
 '                     ValSaldo too) and CantSaldo, then the rule
+'   rehace <Table> <Lines> <Key>: Col = term...; <rule>
+'                     every row of the table worked out from its lines as `suma` works them out, then the rule
 '   saldomaq maqcontratotarifas
 '                     Saldo: the machine's tariffs' quantity less their consumption (as
 '                     maqcontratotarifas_Sumar), less the machine's other consumptions and @Cantidad
@@ -249,12 +251,18 @@ Partial Public Class Interprete
     End Function
 
     ' rehace <Table>; <rule>: rebuilds the table, answers nothing more when no rule follows, and
-    ' gives back the rule that follows.
+    ' gives back the rule that follows. rehace <Table> <Lines> <Key>: Col = term...: every row of the table
+    ' worked out from its lines as `suma` works out the rows it selects (what the orders took of each request line).
     Private Function Rehace(ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As String
         Dim punto As Integer = texto.IndexOf(";"c)
         Dim tabla As String = If(punto < 0, texto.Substring(7), texto.Substring(7, punto - 7)).Trim()
         If String.Equals(tabla, "BodMovtosKardex", StringComparison.OrdinalIgnoreCase) Then RehaceKardex()
-        If String.Equals(tabla, "Ventaocdetalle", StringComparison.OrdinalIgnoreCase) Then RehaceFacturado(tabla)
+        If Facturan.ContainsKey(tabla) Then RehaceFacturado(tabla)
+        If tabla.Contains(":"c) Then
+            Dim w() As String = tabla.Substring(0, tabla.IndexOf(":"c)).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, w(0))
+            SumaFilas(t, Almacen.ObtenTabla(BaseDatos, w(1)), w(2).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList(), Asignaciones(tabla.Substring(tabla.IndexOf(":"c) + 1)), t.Filas.ToList())
+        End If
         If String.Equals(tabla, "ComprasGestionDet", StringComparison.OrdinalIgnoreCase) Then RehacePlan(Almacen.ObtenTabla(BaseDatos, tabla), args)
         Dim resto As String = If(punto < 0, "", texto.Substring(punto + 1).Trim())
         If resto = "" Then resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})

@@ -31,7 +31,8 @@
 '                                       (those whose LinesKey is the row's Key) with the next LineKey
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
-'                                       <Source> it does not hold yet (Source's first column counts)
+'                                       <Source> it does not hold yet (Source's key, else its first column,
+'                                       counts; of the rows the arguments naming Source's columns select)
 '   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
 '                                       arguments select (a name by containment), with the terms
@@ -154,13 +155,7 @@ Partial Public Class Interprete
                 Dim ceros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso claves.Any(Function(c) String.Equals(c(0), a.Nombre, StringComparison.OrdinalIgnoreCase)) AndAlso
                                            Valores.EsNumero(a.Valor) AndAlso Convert.ToDecimal(a.Valor) = 0D).ToList()
                 Dim filas = Selecciona(t, args, Nothing).Where(Function(f) ceros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
-                For Each f In filas
-                    Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
-                    For Each x In cambios
-                        t.AgregaColumna(x(0), "money")
-                        f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
-                    Next
-                Next
+                SumaFilas(t, lineas, claves, cambios, filas)
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "estado"
@@ -358,12 +353,17 @@ Partial Public Class Interprete
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); ... con <Lines>
+                ' <Key>...: its lines go with it (BorraLineas).
                 Renombra(t, args)
+                Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
+                Dim lineas() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
+                If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
                 Dim filas = Selecciona(t, args, Nothing)
                 Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    If lineas IsNot Nothing Then BorraLineas(lineas, f, args)
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
@@ -502,6 +502,14 @@ Partial Public Class Interprete
         Graba(o, suyos, clave)
     End Sub
 
+    ' borra ... con <Lines> <Key>[=<LineKey>][,<Key>...] [Col=value...]: the Lines rows whose LineKey columns hold the
+    ' deleted row's Key and that hold each value (@Arg: the argument's) go with it (a request's lines, a profile's rights).
+    Private Sub BorraLineas(ByVal w() As String, ByVal fila As Dictionary(Of String, Object), ByVal args As List(Of Argumento))
+        Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, w(0))
+        Dim claves = w(1).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
+        l.Filas.RemoveAll(Function(y) claves.All(Function(c) Valores.Iguales(Campo(y, c(1)), Campo(fila, c(0)), l.TipoDe(c(1)))) AndAlso Cumple(l, y, Fijos(w, 2), args))
+    End Sub
+
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the
     ' arguments' Cliente and Empresa); a value no row holds stays (a document type by its SII code, mtipodoccont.CodSII).
     Private Sub Traduce(ByVal w As String, ByVal args As List(Of Argumento))
@@ -594,6 +602,17 @@ Partial Public Class Interprete
         Return total
     End Function
 
+    ' Each row's columns set, in order, from its lines (those whose keys hold the row's), as `suma` sets them.
+    Private Sub SumaFilas(ByVal t As Tabla, ByVal lineas As Tabla, ByVal claves As List(Of String()), ByVal cambios As List(Of String()), ByVal filas As List(Of Dictionary(Of String, Object)))
+        For Each f In filas
+            Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
+            For Each x In cambios
+                t.AgregaColumna(x(0), "money")
+                f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
+            Next
+        Next
+    End Sub
+
     ' A term that is a plain column name (its value is taken as it is).
     Private Function EsColumna(ByVal termino As String) As Boolean
         Dim d As Decimal
@@ -614,20 +633,24 @@ Partial Public Class Interprete
         Return If(propia Is Nothing, 0D, ANumero(Campo(propia, "IVA")))
     End Function
 
-    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments.
+    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments (of those the arguments
+    ' that name a column of Source select: a quote request's lines for one of its suppliers), its key (the table's
+    ' declared Id... key) numbered and the table's `copia` columns taken as a save takes them; the table's rows the
+    ' arguments select.
     Private Sub CopiaA(ByVal nombre As String, ByVal origen As Tabla, ByVal t As Tabla, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In propios
             t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
         Next
-        Dim primera As String = origen.Columnas.FirstOrDefault()
+        Dim primera As String = If(Almacen.Claves(origen.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).FirstOrDefault(), origen.Columnas.FirstOrDefault())
         Dim nuevas As New List(Of Dictionary(Of String, Object))
         If primera Is Nothing Then
             resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Return
         End If
-        For Each o In origen.Filas
+        Dim suyos = propios.Where(Function(a) origen.TieneColumna(a.Nombre)).ToList()
+        For Each o In If(suyos.Count = 0, origen.Filas.ToList(), Selecciona(origen, suyos, Nothing))
             Dim ya As Boolean = t.Filas.Any(Function(f) Valores.Iguales(Campo(f, primera), Campo(o, primera), origen.TipoDe(primera)) AndAlso
                 propios.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
             If ya Then Continue For
@@ -643,10 +666,14 @@ Partial Public Class Interprete
                 t.AgregaColumna(x(0), "nvarchar")
                 nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
             Next
+            For Each k In Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).Where(Function(c) Valores.EsId(c) AndAlso Campo(nueva, c) Is Nothing)
+                nueva(k) = Valores.Convierte(t.SiguienteNumero(k), t.TipoDe(k))
+            Next
+            Copia(t, nueva)
             t.Filas.Add(nueva)
             nuevas.Add(nueva)
         Next
-        resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+        resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, propios), Nothing))
     End Sub
 
     ' TORVEREX_admin_usuariosopciones_Buscar @cliente, '', @letramenu: the options of that menu

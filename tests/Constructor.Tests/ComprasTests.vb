@@ -11,6 +11,8 @@ Imports Constructor
 ' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
 ' advance by its number and date. An order filled from the work budget takes what is left to order of each resource.
+' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
+' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -47,6 +49,59 @@ Public Class ComprasTests
             l.ButtonGrabar.PerformClick()
         End Using
     End Sub
+
+    ' A resource request (Fuera de Ppto.) saved from Solicitud de Recursos > Nuevo, its lines ("E7011 10": resource and
+    ' quantity) saved from its Nueva line screen (FormECompraSREditMult); it stays open.
+    Private Shared Function NuevaSolicitud(ByVal d As Dialogos, ParamArray lineas() As String) As FormECompraSR
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+        Dim f As New FormECompraSR
+        f.Show()
+        f.ComboModoSR.SelectedIndex = 1
+        f.TxtDescripcion.Text = "Solicitud " & lineas(0)
+        f.ButtonGrabar.PerformClick()
+        d.AlVer = Sub(w)
+                      Dim m = TryCast(w, FormECompraSREditMult)
+                      If m Is Nothing Then Return
+                      Using d2 As New Dialogos
+                          For Each l In lineas
+                              m.TxtIdRec.Text = l.Split(" "c)(0) : m.TxtNombre.Text = l : m.TxtUniEmbalaje.Text = "UN" : m.TxtFactor.Text = "1"
+                              m.TxtCantidad.Text = l.Split(" "c)(1)
+                              m.ButtonGrabar.PerformClick()
+                          Next
+                      End Using
+                  End Sub
+        f.ButtonRecNueva.PerformClick()
+        d.AlVer = Nothing
+        Return f
+    End Function
+
+    ' A quote request saved from Solicitud de Cotización > Nuevo, its lines filled from the resource request of that
+    ' number (Llenar desde S.Recursos) where one is given, and the seeded supplier added with the mail given; it stays open.
+    Private Shared Function NuevaCotizacion(ByVal d As Dialogos, ByVal nroSR As String, ByVal mail As String) As FormECompraSC
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+        Dim f As New FormECompraSC
+        f.Show()
+        f.TxtDescripcion.Text = "Cotizacion " & nroSR
+        f.ButtonGrabar.PerformClick()
+        d.AlVer = Sub(w)
+                      Dim b = TryCast(w, FormBCompraSRRecursosMult)
+                      If b IsNot Nothing Then
+                          b.TxtNroSRObra.Text = nroSR
+                          b.ButtonBuscar.PerformClick()
+                          Filas(b.DGVBuscar).ForEach(Sub(r) r.Selected = True)
+                          b.ButtonAgregar.PerformClick()
+                      End If
+                      Dim p = TryCast(w, FormECompraSCProvEdit)
+                      If p Is Nothing Then Return
+                      p.TxtIdPer.Text = "1"
+                      p.TxtEMail.Text = mail
+                      p.ButtonGrabar.PerformClick()
+                  End Sub
+        If nroSR IsNot Nothing Then f.ButtonLlenarSRMult.PerformClick()
+        f.ButtonProvNueva.PerformClick()
+        d.AlVer = Nothing
+        Return f
+    End Function
 
     <Fact>
     Public Sub SolicitudRecursos_ReGrabadaSeBuscaPorNumero()
@@ -538,6 +593,144 @@ Public Class ComprasTests
             Assert.Contains("MessageBoxForm: Recurso con Convenio. ¿ Recuperar Precio ?", d.Vistos)
         End Using
         Assert.Equal("E6120 50 5500", CStr(Ejecuta("SELECT IdRec FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Precio FROM compocdetalle WHERE IdOCabeza = 6121")))
+    End Sub
+
+    ' Solicitud de Recursos: the lines saved from its Nueva have nothing bought (Comprado 0), and Eliminar of one deletes it.
+    <Fact>
+    Public Sub SolicitudRecursos_LineaSinComprasSeElimina()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevaSolicitud(d, "E7011 10", "E7012 5")
+                Assert.Equal({0.0, 0.0}, Filas(f.DGVRecursos).Select(Function(r) CDbl(r.Cells("CantCompra").Value)).ToArray())
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos)(1).Cells("IdRec")
+                f.ButtonRecBorrar.PerformClick()
+                Assert.Equal({"E7011"}, Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Orden de Compra > Llenar desde S.Recursos (FormBCompraSRRecursosMultOC): the request asked for offers its lines with
+    ' what is left to order (10 and 5), which Agregar puts on the order; then only the other request's line is left.
+    <Fact>
+    Public Sub OrdenDesdeSolicitud_LlenaLoQueFaltaPedir()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 7021, 7021, 1, 'Peso', 1)")
+        Using d As New Dialogos
+            Dim nro As String
+            Using f = NuevaSolicitud(d, "E7021 10", "E7022 5")
+                nro = f.TxtNroSRObra.Text
+            End Using
+            NuevaSolicitud(d, "E7023 3").Dispose()
+            For Each numero In {nro, "0"}
+                VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 7021 : VELTEVIK_LlaveActual3 = "1" : VELTEVIK_LlaveActual4 = "FP"
+                Using m As New FormBCompraSRRecursosMultOC
+                    m.Show()
+                    m.TxtNroSRObra.Text = numero
+                    m.ButtonBuscar.PerformClick()
+                    Dim suyas = Filas(m.DGVBuscar).Where(Function(r) CStr(r.Cells("IdRec").Value).StartsWith("E702")).ToList()
+                    Assert.Equal(If(numero = "0", {"E7023 3"}, {"E7021 10", "E7022 5"}), suyas.Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("CantSaldo").Value)).ToArray())
+                    m.DGVBuscar.ClearSelection()
+                    suyas.ForEach(Sub(r) r.Selected = (numero <> "0"))
+                    If numero <> "0" Then m.ButtonAgregar.PerformClick()
+                End Using
+            Next
+        End Using
+        Assert.Equal(15.0, CDbl(Ejecuta("SELECT sum(Cantidad) FROM compocdetalle WHERE IdOCabeza = 7021")))
+    End Sub
+
+    ' Solicitud de Recursos > Compara Pto. (FormBComprasSRAyu): of a line of 20, a quote request asked 20 and an order 12,
+    ' of which an invoice received 8: 20 quoted, 12 bought, 8 received, 8 left; Act.Compra then shows it bought and quoted.
+    <Fact>
+    Public Sub SolicitudRecursos_CuadroDeLoCotizadoCompradoYRecibido()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevaSolicitud(d, "E7031 20")
+                Dim id As Object = Filas(f.DGVRecursos).Single().Cells("IdSDetalle").Value
+                Ejecuta("INSERT INTO compscdetalle (IdSCotDetalle, IdSCotCabeza, IdRec, Cantidad, IdSDetalle) VALUES (7031, 7031, 'E7031', 20, " & id & ")")
+                Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Factor, Cantidad, IdSDetalle) VALUES (7031, 7031, 'E7031', 1, 12, " & id & ")")
+                Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, ClaseDoc) VALUES (@c, @e, @o, 7031, 'Fac.Elect.', 'Segun O.Compra')")
+                Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, IdRec, Factor, Cantidad, SubTot) VALUES (7031, 7031, 7031, 'E7031', 1, 8, 0)")
+                Dim cuadro As String = ""
+                d.AlVer = Sub(w)
+                              Dim c = TryCast(w, FormBComprasSRAyu)
+                              If c IsNot Nothing Then cuadro = String.Join(" ", {"CantCotizada", "CantComprada", "CantRecibida", "CantSaldo"}.Select(Function(n) CDbl(Filas(c.DGVBuscar).Single().Cells(n).Value)))
+                          End Sub
+                f.ButtonCuadro.PerformClick()
+                Assert.Equal("20 12 8 8", cuadro)
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single().Cells("IdRec")
+                f.ButtonActCompra.PerformClick()
+                Assert.Equal({12.0, 20.0}, {CDbl(Filas(f.DGVRecursos).Single().Cells("CantCompra").Value), CDbl(Filas(f.DGVRecursos).Single().Cells("CantCotiza").Value)})
+            End Using
+        End Using
+    End Sub
+
+    ' A request deleted from its screen takes its lines: the next new request, which takes its id, lists only its own.
+    <Fact>
+    Public Sub SolicitudEliminada_SeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using f = NuevaSolicitud(d, "E7141 4")
+                id = f.TxtIdSCabeza.Text
+                f.ButtonEliminar.PerformClick()
+            End Using
+            Using f = NuevaSolicitud(d, "E7142 2")
+                Assert.Equal(id, f.TxtIdSCabeza.Text)
+                Assert.Equal({"E7142"}, Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Solicitud de Cotización > Precios (FormECompraSCProvPrecios): the supplier has a row for the request's line (10 of
+    ' E7041), whose price typed (1.500) makes the supplier's total, 15.000 (17.850 with VAT); the order filled from the
+    ' quote request (FormBCompraSCRecursosMultOC) takes the line at that price.
+    <Fact>
+    Public Sub CotizacionPrecioDelProveedor_LlegaALaOrden()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 7041, 7041, 1, 'Peso', 1)")
+        Using d As New Dialogos
+            Dim nro As String, totales As Double() = Nothing
+            Using s = NuevaSolicitud(d, "E7041 10")
+                nro = s.TxtNroSRObra.Text
+            End Using
+            Using f = NuevaCotizacion(d, nro, "")
+                d.AlVer = Sub(w)
+                              Dim p = TryCast(w, FormECompraSCProvPrecios)
+                              If p Is Nothing Then Return
+                              Dim r = Filas(p.DGVRecursos).Single()
+                              p.DGVRecursos.CurrentCell = r.Cells("Precio")
+                              r.Cells("Precio").Value = 1500
+                              GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.DGVRecursos, {New DataGridViewCellEventArgs(r.Cells("Precio").ColumnIndex, r.Index)})
+                              totales = {CDbl(p.TxtNeto.Text), CDbl(p.TxtTotal.Text)}
+                          End Sub
+                f.DGVProveedores.CurrentCell = Filas(f.DGVProveedores).Single().Cells("NombrePer")
+                f.ButtonProvPrecios.PerformClick()
+                nro = f.TxtNroCotObra.Text
+            End Using
+            Assert.Equal({15000.0, 17850.0}, totales)
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 7041 : VELTEVIK_LlaveActual2 = 1 : VELTEVIK_LlaveActual3 = "1"
+            Using m As New FormBCompraSCRecursosMultOC
+                m.Show()
+                m.TxtNroSCObra.Text = nro
+                m.ButtonBuscar.PerformClick()
+                Filas(m.DGVBuscar).Single().Selected = True
+                m.ButtonAgregar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal(15000.0, CDbl(Ejecuta("SELECT SubTot FROM compocdetalle WHERE IdOCabeza = 7041")))
+    End Sub
+
+    ' Solicitud de Cotización > Enviar: the supplier saved with its mail carries it (the grid's Mail) and the request is sent.
+    <Fact>
+    Public Sub CotizacionEnviada_ConElCorreoDelProveedor()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevaCotizacion(d, Nothing, "proveedor@localhost")
+                Assert.Equal("proveedor@localhost", CStr(Filas(f.DGVProveedores).Single().Cells("Email").Value))
+                f.ButtonEnviar.PerformClick()
+            End Using
+            Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
+        End Using
     End Sub
 
 End Class
