@@ -12,7 +12,8 @@ Imports Constructor
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
 ' advance by its number and date. An order filled from the work budget takes what is left to order of each resource.
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
-' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it.
+' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it. Despacho
+' de Documentos filters and numbers the dispatches.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -730,6 +731,36 @@ Public Class ComprasTests
                 f.ButtonEnviar.PerformClick()
             End Using
             Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
+        End Using
+    End Sub
+
+    ' Despacho de Documentos: Nuevo proposes the work's next dispatch number; an invoice marked with it (Selec.Registro)
+    ' is listed under Despachado and the other under S/Despachar, and Nuevo then proposes the number after it.
+    <Fact>
+    Public Sub DespachoDeDocumentos_FiltraYNumera()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String)
+            For Each nro In {"70601", "70602"}
+                Using f = NuevaFactura(nro)
+                    ids.Add(f.TxtIdCabeza.Text)
+                End Using
+            Next
+            Using f As New FormECompraDocDespacho
+                f.Show()
+                f.ButtonNuevo.PerformClick()
+                Dim primero = CLng(f.TxtNroDespachoA.Text)
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCabeza").Value) = ids(0)).Cells("NroDoc")
+                f.ButtonSelecReg.PerformClick()
+                For Each x In {"Despachado", "S/Despachar"}
+                    f.ComboDespacho.Text = x
+                    f.ButtonBuscar.PerformClick()
+                    Dim lista = Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("IdCabeza").Value)).ToList()
+                    Assert.Equal({x = "Despachado", x <> "Despachado"}, {lista.Contains(ids(0)), lista.Contains(ids(1))})
+                Next
+                f.ButtonNuevo.PerformClick()
+                Assert.Equal(primero + 1, CLng(f.TxtNroDespachoA.Text))
+            End Using
         End Using
     End Sub
 
