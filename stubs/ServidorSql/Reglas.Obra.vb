@@ -28,6 +28,14 @@
 '   recursoubic <Table>
 '                     TORVEREX_obrapresupareapartidarec_Editar: the resource's analysis line of the budget
 '                     line @IdDet's item, with NombreArea (its area) and Descripcion (the line's)
+'   avance <Lines>
+'                     TORVEREX_obraavance_Actualiza / _ActualizaA (Avance de Ptos' Actualizar): the report @IdAvance's
+'                     lines, one per analysis line of each item line of each area of its work's budget (mobras
+'                     IdPptoTrabajo), with their codes, names, units, CantArea, CantPartida, CantRec, PrecRec, TotRec
+'                     (CantRec by PrecRec), CantTotPpto (the three quantities' product), PrecTotPpto and ValTotPpto; a
+'                     line it held keeps its progress, one no longer in the budget leaves it. With @cantidad
+'                     (_GrabarAvanceManual): CantEjecArea of the lines the other arguments name (area, item,
+'                     resource), AvanceManual A. Then each line's figures as FormEAvancePptoA works them out
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -44,6 +52,9 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(Resultado(nombre, t, Ubicaciones(t, args), Nothing))
             Case "recursoubic"
                 resp.Conjuntos.Add(Resultado(nombre, t, RecursoDeLinea(args), Nothing))
+            Case "avance"
+                LineasAvance(t, args)
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
             Case Else
                 Return False
         End Select
@@ -178,6 +189,71 @@ Partial Public Class Interprete
         Next
         Return filas
     End Function
+
+    Private Sub LineasAvance(ByVal t As Tabla, ByVal args As List(Of Argumento))
+        Dim id As Object = ValorArg(args, "IdAvance"), avance = CabezaDe("obraavance", "IdAvance", id)
+        If avance Is Nothing Then Return
+        Dim delAvance = Function(f As Dictionary(Of String, Object)) Valores.Iguales(Campo(f, "IdAvance"), id, "bigint")
+        Dim cantidad = Arg(args, "cantidad")
+        If cantidad IsNot Nothing Then
+            For Each f In Selecciona(t, args, New List(Of Argumento) From {cantidad})
+                f("CantEjecArea") = Valores.Convierte(cantidad.Valor, t.TipoDe("CantEjecArea"))
+                f("AvanceManual") = "A"
+            Next
+        Else
+            Dim o = Almacen.ObtenTabla(BaseDatos, "mobras").Filas.LastOrDefault(Function(x) {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(x, n), Campo(avance, n), "nvarchar")))
+            Dim ppto As Object = If(o Is Nothing, Nothing, Campo(o, "IdPptoTrabajo"))
+            Dim delPpto = Function(f As Dictionary(Of String, Object)) Not Valores.Vacio("IdPpto", ppto) AndAlso Valores.Iguales(Campo(f, "IdPpto"), ppto, "bigint")
+            Dim areas = Almacen.ObtenTabla(BaseDatos, "obrapresuparea").Filas.Where(delPpto).ToList()
+            Dim analisis = Almacen.ObtenTabla(BaseDatos, "obrapresupanalisis").Filas.Where(delPpto).ToList()
+            Dim vistas As New List(Of Dictionary(Of String, Object))
+            For Each l In Almacen.ObtenTabla(BaseDatos, "obrapresupdet").Filas.Where(Function(x) delPpto(x) AndAlso Not Valores.Vacio("partida", Campo(x, "partida")))
+                Dim area = areas.LastOrDefault(Function(x) Valores.Iguales(Campo(x, "CodigoArea"), Campo(l, "codigoarea"), "nvarchar"))
+                For Each a In analisis.Where(Function(x) Valores.Iguales(Campo(x, "Partida"), Campo(l, "partida"), "nvarchar"))
+                    Dim f = t.Filas.FirstOrDefault(Function(x) delAvance(x) AndAlso Valores.Iguales(Campo(x, "IdDet"), Campo(l, "IdDet"), "bigint") AndAlso Valores.Iguales(Campo(x, "IdAnalisis"), Campo(a, "IdAnalisis"), "bigint"))
+                    If f Is Nothing Then
+                        f = t.NuevaFila()
+                        f("IdAvanceDet") = Valores.Convierte(t.SiguienteNumero("IdAvanceDet"), t.TipoDe("IdAvanceDet"))
+                        f("IdAvance") = Valores.Convierte(id, t.TipoDe("IdAvance"))
+                        t.Filas.Add(f)
+                    End If
+                    Dim rec = RecursoDe(Campo(avance, "Cliente"), Campo(avance, "Empresa"), Campo(a, "IdRec"))
+                    Dim deRec = Function(n As String) If(Campo(a, n), If(rec Is Nothing, Nothing, Campo(rec, n)))
+                    Dim cantArea As Decimal = If(area Is Nothing, 1D, ANumero(Campo(area, "Cantidad")))
+                    Dim datos As New Dictionary(Of String, Object) From {
+                        {"CodigoArea", Campo(l, "codigoarea")}, {"NombreArea", If(area Is Nothing, Nothing, Campo(area, "NombreArea"))}, {"UnidadArea", If(area Is Nothing, Nothing, Campo(area, "Unidad"))},
+                        {"Partida", Campo(l, "partida")}, {"IdDet", Campo(l, "IdDet")}, {"NombrePartida", Campo(l, "descripcion")}, {"UnidadPartida", Campo(l, "Unidad")},
+                        {"IdRec", Campo(a, "IdRec")}, {"IdAnalisis", Campo(a, "IdAnalisis")}, {"NombreRec", deRec("Nombre")}, {"UnidadRec", deRec("Unidad")}, {"TipoCosto", deRec("TipoCosto")},
+                        {"CantArea", cantArea}, {"CantPartida", ANumero(Campo(l, "cantidad"))}, {"CantRec", ANumero(Campo(a, "Cantidad"))}, {"PrecRec", ANumero(Campo(a, "PUnitario"))},
+                        {"TotRec", ANumero(Campo(a, "Cantidad")) * ANumero(Campo(a, "PUnitario"))}, {"PrecTotPpto", ANumero(Campo(a, "PUnitario"))},
+                        {"CantTotPpto", cantArea * ANumero(Campo(l, "cantidad")) * ANumero(Campo(a, "Cantidad"))}}
+                    datos("ValTotPpto") = CDec(datos("CantTotPpto")) * CDec(datos("PrecRec"))
+                    For Each v In datos
+                        f(v.Key) = Valores.Convierte(v.Value, t.TipoDe(v.Key))
+                    Next
+                    vistas.Add(f)
+                Next
+            Next
+            t.Filas.RemoveAll(Function(f) delAvance(f) AndAlso Not vistas.Contains(f))
+        End If
+        ' The figures FormEAvancePptoA works out from the progress (what is not spent, nor priced to spend, counts 0).
+        For Each f In t.Filas.Where(delAvance)
+            Dim n = Function(c As String) ANumero(Campo(f, c))
+            Dim ejec As Decimal = n("CantEjecArea") * n("CantPartida")
+            Dim cifras As New Dictionary(Of String, Decimal) From {
+                {"CantEjecArea", n("CantEjecArea")}, {"CantGasto", n("CantGasto")}, {"ValGasto", n("ValGasto")}, {"PUnitPorGastar", n("PUnitPorGastar")}, {"ValTotPptoO", n("ValTotPptoO")},
+                {"CantEjecPartida", ejec}, {"CantPpto", n("CantRec") * ejec}, {"ValPpto", n("TotRec") * ejec}}
+            cifras("CantDif") = cifras("CantPpto") - cifras("CantGasto")
+            cifras("ValDif") = cifras("ValPpto") - cifras("ValGasto")
+            cifras("CantPorGastar") = n("CantArea") * n("CantPartida") * n("CantRec") - cifras("CantPpto")
+            cifras("TotalPorGastar") = cifras("CantPorGastar") * cifras("PUnitPorGastar")
+            cifras("CostoEsperado") = cifras("TotalPorGastar") + cifras("ValGasto")
+            cifras("Diferencia") = cifras("ValTotPptoO") - cifras("CostoEsperado")
+            For Each c In cifras
+                f(c.Key) = Valores.Convierte(c.Value, t.TipoDe(c.Key))
+            Next
+        Next
+    End Sub
 
     Private Function RecursoDeLinea(ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
         Dim v = Function(n As String) ValorArg(args, n)

@@ -8,6 +8,7 @@ Imports Constructor
 ' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida. Estadísticas de Presupuestos counts a budget's
 ' areas, items and resources within its dates, and Ppto Pedido-Comprado-Recibido lists the work's budget alone.
 ' An item's start is sent to its approvers with its total. Importar Presupuesto adds a file's area and its items.
+' A progress report takes its lines from the work budget and keeps an area's advance.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -502,6 +503,51 @@ Public Class PresupuestoTests
             End Using
         End Using
         IO.File.Delete(archivo)
+    End Sub
+
+    ' Avance (por gastar): Actualizar makes a report's line from the work budget (area 2 x item 5 x 3 of E7071 at 1.000:
+    ' 30 and 30.000); a second report reopens as itself, and 1 of its area typed as its advance is kept: 15 and 15.000 of
+    ' the budget done, its totals' Ppto E.
+    <Fact>
+    Public Sub Avance_LineasDelPresupuestoYSuAvance()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 7071, 7071, 'A7071', 'Losas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (7071, 7071, 'A7071', 'Partida', 'P7071', 'Radier', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (7071, @c, @e, 7071, 'P7071', 'E7071', 'Cemento 7071', 3, 1000)")
+        Dim abre = Function(id As String) As FormEAvancePptoA
+                       VELTEVIK_AccionActual = If(id = "0", "Nuevo", "Editar") : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+                       Dim f As New FormEAvancePptoA
+                       f.Show()
+                       Return f
+                   End Function
+        Dim lineas = Function(f As FormEAvancePptoA) f.tabla.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", {"IdRec", "CantTotPpto", "ValTotPpto", "CantEjecArea", "ValPpto"}.Select(Function(c) r(c).ToString()))).ToArray()
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7071 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Dim ids As New List(Of String)
+                For Each desc In {"Avance 1", "Avance 2"}
+                    Using f = abre("0")
+                        f.TxtDescripcion.Text = desc
+                        f.ButtonGrabar.PerformClick()
+                        ids.Add(f.TxtIdAvance.Text)
+                    End Using
+                Next
+                Using f = abre(ids(1))
+                    Assert.Equal({"Avance 2", "E7071 30 30000 0 0"}, {f.TxtDescripcion.Text}.Concat(lineas(f)).ToArray())
+                    f.ListBArea.SelectedValue = "A7071"
+                    f.TxtCantAAreaToda.Text = "1"
+                    f.ButtonAvanceArea.PerformClick()
+                End Using
+                Using f = abre(ids(1))
+                    Assert.Equal({"E7071 30 30000 1 15000"}, lineas(f))
+                    f.ButtonBuscar.PerformClick()
+                    Assert.Equal(15000.0, CDbl(f.TxtSumaPptoE.Text))
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.Empty(d.Vistos)
+        End Using
     End Sub
 
 End Class
