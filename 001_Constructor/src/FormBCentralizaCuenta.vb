@@ -66,9 +66,9 @@ Public Class FormBCentralizaCuenta
         End Try
         Cierra_Coneccion()
         With ComboTipo
-            .DataSource = dt
             .DisplayMember = "Libro"
             .ValueMember = "Libro"
+            .DataSource = dt
         End With
     End Sub
 

@@ -7,7 +7,8 @@ Imports Constructor
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
 ' compares what its own voucher adds. The book imports send each document of their file; Limitación de Tipo
 ' Movimiento stores the boxes ticked. Also Vouchers' Eliminar, a closed month, favourite accounts, a book's
-' import and the detractions' constancias.
+' import and the detractions' constancias. Activo Fijo's filters, a custom balance's Editar and Eliminar and
+' Parametros de Contabilizacion's document types.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -774,6 +775,100 @@ Public Class ContabilidadTests
                 Assert.Equal({con}, ids())
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Activo Fijo: two assets saved from Nuevo are found by their document number and by a part of their description or
+    ' of their supplier's name, which the list shows with its RUT; one reopened with that RUT is saved again.
+    <Fact>
+    Public Sub ActivoFijo_SeBuscaPorDocumentoDescripcionYProveedor()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormEConActivoF
+                f.Show()
+                For Each x In {"7101 Grua", "7102 Camion"}
+                    d.AlVer = Sub(w)
+                                  Dim a = TryCast(w, FormEConActivoFEdit)
+                                  If a Is Nothing Then Return
+                                  a.txtCuenta.Text = "1101001" : a.TxtTipoDoc.Text = "Fac.Elect." : a.TxtNroDoc.Text = x.Split(" "c)(0) : a.txtNumAct.Text = x.Split(" "c)(0)
+                                  a.TxtIdPer.Text = "1" : a.TxtRut.Text = "77000000-9" : a.txtDescripcion.Text = x : a.txtCantidad.Text = "1"
+                                  a.txtValorInicial.Text = "1000" : a.txtAltas.Text = "0" : a.txtVidaUtilAsig.Text = "10" : a.txtVidaUtilConsumida.Text = "1" : a.txtDepreciacionApert.Text = "0"
+                                  a.ButtonGrabar.PerformClick()
+                              End Sub
+                    f.Button2.PerformClick()
+                Next
+                Dim busca = Function(nro As String, descripcion As String, proveedor As String) As String()
+                                f.TxtNroDoc1.Text = nro : f.TxtDescripcion1.Text = descripcion : f.txtproveedor.Text = proveedor
+                                f.ButtonBuscar1.PerformClick()
+                                Return Filas(f.DGVBuscar1).Where(Function(r) (r.Cells("Descripcion").Value & "").StartsWith("710")).
+                                    Select(Function(r) CStr(r.Cells("NroDoc").Value & " " & r.Cells("rut").Value & " " & r.Cells("Nombre").Value)).ToArray()
+                            End Function
+                Assert.Equal({"7101 77000000-9 Proveedor Demo"}, busca("7101", "", ""))
+                Assert.Equal({"7102 77000000-9 Proveedor Demo"}, busca("", "cam", ""))
+                Assert.Equal(2, busca("", "", "demo").Length)
+                Assert.Empty(busca("", "", "otro"))
+                d.AlVer = Sub(w) If TypeOf w Is FormEConActivoFEdit Then CType(w, FormEConActivoFEdit).ButtonGrabar.PerformClick()
+                busca("7101", "", "")
+                f.DGVBuscar1.CurrentCell = Filas(f.DGVBuscar1).Single(Function(r) CStr(r.Cells("Descripcion").Value) = "7101 Grua").Cells("Descripcion")
+                f.Button3.PerformClick()
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Configurar Balances Personalizados: a layout reopens (Editar) with its own name; deleted, it takes its lines, so the
+    ' next new layout, which takes its id, has none.
+    <Fact>
+    Public Sub BalancePersonalizado_SeEditaYSeEliminaConSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nuevo = Sub(nombre As String)
+                            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                            Using f As New FormEContEResulCabeza
+                                f.Show()
+                                f.TxtNombre.Text = nombre
+                                f.ButtonGrabar.PerformClick()
+                            End Using
+                        End Sub
+            nuevo("Balance G70 A")
+            nuevo("Balance G70 B")
+            Dim id As Long = CLng(Ejecuta("SELECT max(IdERCabeza) FROM ContEResultadoCabeza"))
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id : VELTEVIK_LlaveActual3 = 0
+            Using e As New FormEContEResultado
+                e.Show()
+                e.ComboTipoLinea.Text = "Total"
+                e.TxtDescripcion.Text = "Total B"
+                e.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormEContEResulCabeza
+                f.Show()
+                Assert.Equal("Balance G70 B", f.TxtNombre.Text)
+                f.ButtonEliminar.PerformClick()
+            End Using
+            nuevo("Balance G70 C")
+            Assert.Equal(id, CLng(Ejecuta("SELECT max(IdERCabeza) FROM ContEResultadoCabeza")))
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = "Balance G70 C"
+            Using b As New FormBContEResultado
+                b.Show()
+                Assert.Empty(Filas(b.DGVBuscar))
+            End Using
+        End Using
+    End Sub
+
+    ' Parametros de Contabilizacion (FormBCentralizaCuenta): the document types listed are the company country's of the
+    ' book chosen (LC: its invoices, not the guide of LCG).
+    <Fact>
+    Public Sub ParametrosContabilizacion_ListaLosTiposDelLibro()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormBCentralizaCuenta
+                f.Show()
+                f.ComboTipo.SelectedValue = "LC"
+                Dim tipos = f.LbTipoDoc.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("TipoDoc"))).ToList()
+                Assert.Contains("Fac.Elect.", tipos)
+                Assert.DoesNotContain("GDp.Compra", tipos)
+            End Using
         End Using
     End Sub
 

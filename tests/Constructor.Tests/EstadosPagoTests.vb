@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar); an advance reopens in its currency.
+' assignment (Actualizar); an advance reopens in its currency. Informe de Control EP lists the work's states.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -177,6 +177,36 @@ Public Class EstadosPagoTests
                 Assert.Equal({"Adelanto G69", "Peso"}, {f.TxtDescripcion.Text, f.TxtMoneda.Text})
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Informe de Control EP (FormInfEpControl) lists the work's payment states with their contract and its contractor's
+    ' RUT, and Editar opens the state of the row chosen.
+    <Fact>
+    Public Sub InformeControlEP_ListaLosEstadosDePagoDeLaObra()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 7081, 7081, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Using d As New Dialogos
+            Dim ids As New List(Of String), abierto As String = ""
+            For k As Integer = 1 To 2
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 7081 : VELTEVIK_LlaveActual3 = 7081
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonGrabar.PerformClick()
+                    ids.Add(f.TxtIdEPCabeza.Text)
+                End Using
+            Next
+            d.AlVer = Sub(w) If TypeOf w Is FormEEPago Then abierto = CType(w, FormEEPago).TxtIdEPCabeza.Text
+            Using f As New FormInfEpControl
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim filas = f.DgvItem.Rows.Cast(Of UltraGridRow)().Where(Function(r) CStr(r.Cells("IDEpadmin").Value) = "7081").ToList()
+                Assert.Equal(ids, filas.Select(Function(r) CStr(r.Cells("IdEPCabeza").Value)))
+                Assert.All(filas, Sub(r) Assert.Equal("77000000-9", CStr(r.Cells("rut").Value)))
+                f.DgvItem.ActiveRow = filas(1)
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal(ids(1), abierto)
         End Using
     End Sub
 
