@@ -160,13 +160,7 @@ Partial Public Class Interprete
                 Dim ceros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso claves.Any(Function(c) String.Equals(c(0), a.Nombre, StringComparison.OrdinalIgnoreCase)) AndAlso
                                            Valores.EsNumero(a.Valor) AndAlso Convert.ToDecimal(a.Valor) = 0D).ToList()
                 Dim filas = Selecciona(t, args, Nothing).Where(Function(f) ceros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
-                For Each f In filas
-                    Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
-                    For Each x In cambios
-                        t.AgregaColumna(x(0), "money")
-                        f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
-                    Next
-                Next
+                SumaFilas(t, lineas, claves, cambios, filas)
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "estado"
@@ -373,7 +367,7 @@ Partial Public Class Interprete
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
                 ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
-                ' <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
+                ' <Lines>[,<Lines>...] <Key>[=<LineKey>][,<Key>...] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
                 ' row's Key (and those values) go with it (a voucher's lines), or an earlier con's deleted line's (a
                 ' payment state's lines' locations, by the line's IdEPDetalle). A key of 0 deletes none, as an Eliminar.
                 Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
@@ -545,14 +539,15 @@ Partial Public Class Interprete
         Graba(o, suyos, clave)
     End Sub
 
-    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>] [Col=value...]: the lines of a deleted header row (or of a
-    ' line deleted with it), which it deletes and answers.
+    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>][,<Key>...] [Col=value...]: the lines of a deleted header row (or
+    ' of a line deleted with it), whose LineKey columns hold its Key columns' values and that hold each value (@Arg: the
+    ' argument's), which it deletes and answers (a voucher's lines, a profile's rights).
     Private Function BorraLineas(ByVal w() As String, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
-        Dim k() As String = (w(1) & "=" & w(1)).Split("="c)
+        Dim claves = w(1).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
         Dim borradas As New List(Of Dictionary(Of String, Object))
         For Each n In w(0).Split(","c)
             Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, n)
-            Dim suyas = l.Filas.Where(Function(x) filas.Any(Function(f) Valores.Iguales(Campo(x, k(1)), Campo(f, k(0)), l.TipoDe(k(1)))) AndAlso Cumple(l, x, Fijos(w, 2), args)).ToList()
+            Dim suyas = l.Filas.Where(Function(x) filas.Any(Function(f) claves.All(Function(k) Valores.Iguales(Campo(x, k(1)), Campo(f, k(0)), l.TipoDe(k(1))))) AndAlso Cumple(l, x, Fijos(w, 2), args)).ToList()
             suyas.ForEach(Sub(x) l.Filas.Remove(x))
             borradas.AddRange(suyas)
         Next
@@ -656,6 +651,17 @@ Partial Public Class Interprete
         Return total
     End Function
 
+    ' Each row's columns set, in order, from its lines (those whose keys hold the row's), as `suma` sets them.
+    Private Sub SumaFilas(ByVal t As Tabla, ByVal lineas As Tabla, ByVal claves As List(Of String()), ByVal cambios As List(Of String()), ByVal filas As List(Of Dictionary(Of String, Object)))
+        For Each f In filas
+            Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
+            For Each x In cambios
+                t.AgregaColumna(x(0), "money")
+                f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
+            Next
+        Next
+    End Sub
+
     ' A term that is a plain column name (its value is taken as it is).
     Private Function EsColumna(ByVal termino As String) As Boolean
         Dim d As Decimal
@@ -676,8 +682,10 @@ Partial Public Class Interprete
         Return If(propia Is Nothing, 0D, ANumero(Campo(propia, "IVA")))
     End Function
 
-    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments (the source's rows
-    ' those of them that name its columns select; its key, else its first column, counts), the table's Id key numbered.
+    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments (of those the arguments
+    ' that name a column of Source select: a quote request's lines for one of its suppliers), its key (the table's
+    ' declared Id... key) numbered and the table's `copia` columns taken as a save takes them; the table's rows the
+    ' arguments select.
     Private Sub CopiaA(ByVal nombre As String, ByVal origen As Tabla, ByVal t As Tabla, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()).ToList()
@@ -706,13 +714,14 @@ Partial Public Class Interprete
                 t.AgregaColumna(x(0), "nvarchar")
                 nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
             Next
-            For Each k In Almacen.Claves(t.Nombre).Where(Function(c) Valores.EsId(c) AndAlso Campo(nueva, c) Is Nothing)
+            For Each k In Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).Where(Function(c) Valores.EsId(c) AndAlso Campo(nueva, c) Is Nothing)
                 nueva(k) = Valores.Convierte(t.SiguienteNumero(k), t.TipoDe(k))
             Next
+            Copia(t, nueva)
             t.Filas.Add(nueva)
             nuevas.Add(nueva)
         Next
-        resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+        resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, propios), Nothing))
     End Sub
 
     ' TORVEREX_admin_usuariosopciones_Buscar @cliente, '', @letramenu: the options of that menu
