@@ -26,9 +26,11 @@
 '                                       @param(3 Col, 4 Col...) = value sets the column the argument
 '                                       names by number; @Out = Si/No answers the output parameter
 '                                       Si when a row was set, else No
-'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>]
+'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>] [: Col = value, ...]
 '                                       copies the selected rows with the next Key, and their lines
-'                                       (those whose LinesKey is the row's Key) with the next LineKey
+'                                       (those whose LinesKey is the row's Key) with the next LineKey;
+'                                       the copies take the values (@Arg: the argument's, which then
+'                                       selects nothing)
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> it does not hold yet (Source's first column counts)
@@ -209,9 +211,14 @@ Partial Public Class Interprete
                 Dim claves() As String = (cabeza(2) & "=" & cabeza(2)).Split("="c)
                 Dim clave As String = claves(0), enlace As String = claves(1)
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
-                For Each f In Selecciona(t, args, Nothing)
+                ' After the colon, Col = value: what the copies take instead (@Arg: that argument's, which selects nothing).
+                Dim comoValor = args.Where(Function(a) cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()
+                For Each f In Selecciona(t, args, comoValor)
                     Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                     nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+                    For Each x In cambios
+                        nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
+                    Next
                     t.Filas.Add(nueva)
                     nuevas.Add(nueva)
                     If cabeza.Length > 4 Then

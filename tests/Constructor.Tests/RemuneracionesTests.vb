@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports Constructor
 
 ' Remuneraciones on records made through its screens: the month's period, variables of Modelo de
@@ -489,6 +489,36 @@ Public Class RemuneracionesTests
                 b.ButtonEditarNV.PerformClick()
             End Using
             Assert.Equal("15.111.222-3", abierta)
+        End Using
+    End Sub
+
+    ' Abrir o Cerrar Mes > Editar Fichas Período, the month after the session's opened in Periodos: the session month's two
+    ' fichas of the centre, selected and carried by Abrir, are the new period's, each with its own number and RUT.
+    <Fact>
+    Public Sub AbrirMes_LlevaLasFichasAlPeriodo()
+        Preparar()
+        Dim sig As Date = DateAdd(DateInterval.Month, 1, VELTEVIK_Fecha)
+        Using d As New Dialogos
+            If Estado_PeriodoR(sig.Year, sig.Month) = "" Then
+                VELTEVIK_AccionActual = "Seleccionar"
+                Using p As New FormBPeriodoR
+                    p.Show()
+                    p.TxtAno.Text = sig.Year
+                    p.TxtMes.Text = sig.Month
+                    p.ButtonNuevo.PerformClick()
+                End Using
+            End If
+            VELTEVIK_AccionActual = "Buscar" & Chr(34)
+            Using f As New FormERemAbrirMes
+                f.Show()
+                f.TxtAno.Text = sig.Year
+                f.ComboMes.Text = sig.Month
+                f.ButtonBuscar.PerformClick()
+                f.DGVAnterior.SelectAll()
+                f.ButtonAbrir.PerformClick()
+                Assert.Equal({"1 15.111.222-3", "2 16.333.444-5"}, Filas(f.DGVBuscar).Select(Function(r) r.Cells("NFicha").Value & " " & r.Cells("Rut").Value).OrderBy(Function(x) x).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 
