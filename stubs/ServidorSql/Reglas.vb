@@ -42,6 +42,9 @@
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
 '                                       copies the lines of document FromArg to document Key, with
 '                                       the next LineKey
+'   anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]
+'                                       copies to the Key document the lines of the one of its Cols
+'                                       dated last before its month, with the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
@@ -283,6 +286,23 @@ Partial Public Class Interprete
                         nuevas.Add(copia)
                     Next
                 End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+            Case "anterior"
+                ' anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]: the lines of the Header row of the same
+                ' Cols as the Key argument's, dated last before its month, copied to it with the next LineKey.
+                Dim cab As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3)), clave As String = cabeza(4)
+                Dim fecha = Function(f As Dictionary(Of String, Object)) Valores.Convierte(Campo(f, cabeza(5)), "datetime")
+                Dim propia = If(Arg(args, clave) Is Nothing, Nothing, cab.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, clave), Arg(args, clave).Valor, cab.TipoDe(clave))))
+                Dim previa = If(propia Is Nothing OrElse fecha(propia) Is Nothing, Nothing, cab.Filas.Where(Function(f) cabeza(6).Split(","c).All(Function(c) Valores.Iguales(Campo(f, c), Campo(propia, c), cab.TipoDe(c))) AndAlso
+                    fecha(f) IsNot Nothing AndAlso CDate(fecha(f)) < DateSerial(CDate(fecha(propia)).Year, CDate(fecha(propia)).Month, 1)).OrderBy(Function(f) CDate(fecha(f))).LastOrDefault())
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                For Each l In If(previa Is Nothing, New List(Of Dictionary(Of String, Object)), t.Filas.Where(Function(y) Valores.Iguales(Campo(y, clave), Campo(previa, clave), t.TipoDe(clave))).ToList())
+                    Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                    copia(clave) = Valores.Convierte(Campo(propia, clave), t.TipoDe(clave))
+                    copia(cabeza(2)) = Valores.Convierte(t.SiguienteNumero(cabeza(2)), t.TipoDe(cabeza(2)))
+                    t.Filas.Add(copia)
+                    nuevas.Add(copia)
+                Next
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Case "ordena"
                 ' ordena <Table> <Col>: the selected rows renumbered 1, 3, 5... in their Col order.

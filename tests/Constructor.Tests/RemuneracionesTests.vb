@@ -522,6 +522,61 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Costos Obra > Sueldos > Descarga Remuneraciones: a download of the work dated as given saved from Nuevo, with a line of
+    ' resource idRec (FormERemuneraEdit) and a social-charge line (FormERemuneraLlssEdit) when given one; its IdRemun.
+    Private Shared Function Descarga(ByVal fecha As Date, Optional ByVal idRec As String = "") As String
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+        Dim id As String
+        Using f As New FormERemunera
+            f.Show()
+            f.DTPFecha.Value = fecha
+            f.TxtDescripcion.Text = "Descarga " & fecha.ToString("MM-yyyy")
+            f.ButtonGrabar.PerformClick()
+            id = f.TxtIdRemun.Text
+        End Using
+        If idRec = "" Then Return id
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+        Using l As New FormERemuneraEdit
+            l.Show()
+            l.TxtIdPer.Text = "1" : l.TxtIdEmpleado.Text = "1" : l.TxtCodigoArea.Text = "A72" : l.TxtPartida.Text = "P72" : l.TxtIdRec.Text = idRec
+            l.TxtCantReal.Text = "2" : l.TxtPrecioReal.Text = "1000"
+            l.ButtonGrabar.PerformClick()
+        End Using
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+        Using l As New FormERemuneraLlssEdit
+            l.Show()
+            l.TxtNombreRec.Text = "Leyes " & idRec
+            l.TxtPorcentaje.Text = "20"
+            l.ButtonGrabar.PerformClick()
+        End Using
+        Return id
+    End Function
+
+    ' Descarga Remuneraciones: a download of the session's month after one of the month before with its lines; its Editar's
+    ' Llenar Anterior and Traer Llss bring the earlier download's line and social-charge line into it, and the earlier one keeps its own.
+    <Fact>
+    Public Sub DescargaRemuneraciones_TraeLasLineasDeLaAnterior()
+        Iniciar()
+        Using d As New Dialogos
+            Dim anterior As String = Descarga(DateAdd(DateInterval.Month, -1, VELTEVIK_Fecha), "E7231")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha) : VELTEVIK_LlaveActual2 = ""
+            For Each id In {VELTEVIK_LlaveActual, anterior}
+                VELTEVIK_LlaveActual = id
+                Using f As New FormERemunera
+                    f.Show()
+                    If id <> anterior Then
+                        f.ButtonEditar.PerformClick()
+                        f.ButtonLlenarAnterior.PerformClick()
+                        f.ButtonTraerLlss.PerformClick()
+                    End If
+                    Assert.Equal({"E7231 2000"}, Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("SubTotalReal").Value)).ToArray())
+                    Assert.Equal({"Leyes E7231"}, Filas(f.DGVLlss).Select(Function(r) CStr(r.Cells("NombreRec1").Value)).ToArray())
+                End Using
+            Next
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
     ' Subir a Previred: the Previred file's fields are listed, and Editar gives a field the variable the list then
     ' shows.
     <Fact>
