@@ -20,6 +20,8 @@ Public Class FormEComprasGestionDetCos
     Public xclase1 As String
     Public xclase2 As String
     Public xclase3 As String
+    ' While an edited cell is saved and the grid reloaded: the reload commits the cell again (Mono), which is not saved twice.
+    Private Grabando As Boolean
 
 
     Private Sub FormEComprasGestionDetCos_Activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -173,6 +175,8 @@ Public Class FormEComprasGestionDetCos
 
         Dim idx As Integer
         Dim idy As Integer
+        If Grabando Then Exit Sub
+        Grabando = True
 
         ' Values are read from the current cell's row, not from e.RowIndex, so this handler relies
         ' on the edited cell being the current one. Nothing is saved unless that cell is also
@@ -374,6 +378,7 @@ Public Class FormEComprasGestionDetCos
                 DGVRecursos.CurrentCell = DGVRecursos(idy, idx)
             End If
         End If
+        Grabando = False
 
     End Sub
     Private Sub Grabar_PorGastar()

@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
+﻿' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
 ' can't state, as their callers show them):
 '   (an order line is a purchase order's, compocdetalle, or a sales note's, Ventaocdetalle: Facturan says
 '   which document lines hold it)
@@ -19,6 +19,9 @@
 '   rehace ComprasGestionDet; <rule>
 '                     the lines of the purchase plan @IdAvance from its work's budget of @TipoPto and the work's
 '                     orders (RehacePlan), then the rule
+'   rehace ComprasGestionCostosAvance; <rule>
+'                     the breakdown of the cost plan @IdAvance's lines by its budget's areas and items, with what
+'                     Por Gastar and the manual advance saved (RehaceCostos), then the rule
 '   rehace Ventaocdetalle; <rule>
 '                     each sales-note line's CantCompra and TotalCompra (what the sales documents, and the
 '                     electronic ones of class Segun N.Venta, hold of it) and Saldo (its amount less that;
@@ -256,6 +259,7 @@ Partial Public Class Interprete
         If String.Equals(tabla, "BodMovtosKardex", StringComparison.OrdinalIgnoreCase) Then RehaceKardex()
         If String.Equals(tabla, "Ventaocdetalle", StringComparison.OrdinalIgnoreCase) Then RehaceFacturado(tabla)
         If String.Equals(tabla, "ComprasGestionDet", StringComparison.OrdinalIgnoreCase) Then RehacePlan(Almacen.ObtenTabla(BaseDatos, tabla), args)
+        If String.Equals(tabla, "ComprasGestionCostosAvance", StringComparison.OrdinalIgnoreCase) Then RehaceCostos(Almacen.ObtenTabla(BaseDatos, tabla), args)
         Dim resto As String = If(punto < 0, "", texto.Substring(punto + 1).Trim())
         If resto = "" Then resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
         Return resto
@@ -325,6 +329,61 @@ Partial Public Class Interprete
                 f(v.Key) = Valores.Convierte(v.Value, t.TipoDe(v.Key))
             Next
         Next
+    End Sub
+
+    ' A cost plan's breakdown (Gestión de Costos > Por Gastar, FormEComprasGestionDetCos: @IdAvance), made with the plan's
+    ' lines as RehacePlan left them: for each line, a row per line of its budget (of its TipoPto) whose item's analysis
+    ' holds its resource, with the area's, the line's and the analysis line's codes, names, units and quantities, TotRec
+    ' (the analysis quantity by its price), CantTotPpto (area by line by analysis quantity), PrecTotPpto and ValTotPpto,
+    ' and the plan line's classes. What Por Gastar saved stays (0 on a new row) and TotalPorGastar is its product; of the
+    ' quantity done the manual advance saved by area or by item (AvanceManual), the other is worked out by the line's
+    ' quantity, and EjecPorc (of the area), CantPpto and ValPpto (of the resource) from them, as FormEAvancePptoA works
+    ' them out. A row whose line or budget line is gone leaves the plan.
+    Private Sub RehaceCostos(ByVal t As Tabla, ByVal args As List(Of Argumento))
+        Dim id As Argumento = Arg(args, "IdAvance")
+        Dim plan = If(id Is Nothing, Nothing, CabezaDe("obraavance", "IdAvance", id.Valor))
+        If plan Is Nothing Then Return
+        Dim o = Almacen.ObtenTabla(BaseDatos, "mobras").Filas.LastOrDefault(Function(f) {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(f, n), Campo(plan, n), "nvarchar")))
+        Dim hechas As New List(Of Dictionary(Of String, Object))
+        For Each pl In Almacen.ObtenTabla(BaseDatos, "ComprasGestionDet").Filas.Where(Function(f) Valores.Iguales(Campo(f, "IdAvance"), id.Valor, "bigint")).ToList()
+            Dim ppto As Object = If(o Is Nothing, Nothing, Campo(o, If(String.Equals(Convert.ToString(Campo(pl, "TipoPto")), "Original", StringComparison.OrdinalIgnoreCase), "IdPpto", "IdPptoTrabajo")))
+            Dim delPpto = Function(f As Dictionary(Of String, Object)) ppto IsNot Nothing AndAlso Not EsCero(ppto) AndAlso Valores.Iguales(Campo(f, "IdPpto"), ppto, "bigint")
+            For Each a In Almacen.ObtenTabla(BaseDatos, "obrapresupanalisis").Filas.Where(Function(f) delPpto(f) AndAlso Valores.Iguales(Campo(f, "IdRec"), Campo(pl, "IdRec"), "nvarchar")).ToList()
+                For Each l In Almacen.ObtenTabla(BaseDatos, "obrapresupdet").Filas.Where(Function(f) delPpto(f) AndAlso Valores.Iguales(Campo(f, "partida"), Campo(a, "Partida"), "nvarchar")).ToList()
+                    Dim area = Almacen.ObtenTabla(BaseDatos, "obrapresuparea").Filas.LastOrDefault(Function(f) delPpto(f) AndAlso Valores.Iguales(Campo(f, "CodigoArea"), Campo(l, "codigoarea"), "nvarchar"))
+                    Dim c = t.Filas.FirstOrDefault(Function(x) {"IdAvanceDet", "IdDet", "IdAnalisis"}.All(Function(n) Valores.Iguales(Campo(x, n), Campo(If(n = "IdAvanceDet", pl, If(n = "IdDet", l, a)), n), "bigint")))
+                    If c Is Nothing Then
+                        c = t.NuevaFila()
+                        c("IdAvanceRec") = Valores.Convierte(t.SiguienteNumero("IdAvanceRec"), t.TipoDe("IdAvanceRec"))
+                        t.Filas.Add(c)
+                    End If
+                    hechas.Add(c)
+                    Dim rec = RecursoDe(Campo(plan, "Cliente"), Campo(plan, "Empresa"), Campo(pl, "IdRec"))
+                    Dim cantArea As Decimal = FactorDe(If(area Is Nothing, Nothing, Campo(area, "Cantidad"))), cantPartida As Decimal = ANumero(Campo(l, "cantidad"))
+                    Dim cantRec As Decimal = ANumero(Campo(a, "Cantidad")), precio As Decimal = ANumero(Campo(a, "PUnitario"))
+                    Dim porPartida As Boolean = String.Equals(Convert.ToString(Campo(c, "AvanceManual")), "Partida", StringComparison.OrdinalIgnoreCase)
+                    Dim ejecPartida As Decimal = If(porPartida, ANumero(Campo(c, "CantEjecPartida")), ANumero(Campo(c, "CantEjecArea")) * cantPartida)
+                    Dim ejecArea As Decimal = If(porPartida, If(cantPartida = 0D, 0D, ejecPartida / cantPartida), ANumero(Campo(c, "CantEjecArea")))
+                    Dim columnas As New Dictionary(Of String, Object) From {
+                        {"IdAvance", id.Valor}, {"IdAvanceDet", Campo(pl, "IdAvanceDet")}, {"IdDet", Campo(l, "IdDet")}, {"IdAnalisis", Campo(a, "IdAnalisis")},
+                        {"IdRec", Campo(pl, "IdRec")}, {"NombreRec", If(If(rec Is Nothing, Nothing, Campo(rec, "Nombre")), Campo(a, "Nombre"))}, {"UnidadRec", Campo(pl, "Unidad")},
+                        {"TipoCosto", Campo(pl, "TipoCosto")}, {"ComentarioRec", Campo(a, "Comentario")}, {"CodigoArea", Campo(l, "codigoarea")},
+                        {"NombreArea", If(area Is Nothing, Nothing, Campo(area, "NombreArea"))}, {"UnidadArea", If(area Is Nothing, Nothing, Campo(area, "Unidad"))}, {"CantArea", cantArea},
+                        {"Partida", Campo(l, "partida")}, {"NombrePartida", Campo(l, "descripcion")}, {"UnidadPartida", Campo(l, "Unidad")}, {"CantPartida", cantPartida},
+                        {"CantRec", cantRec}, {"PrecRec", precio}, {"TotRec", cantRec * precio}, {"CantTotPpto", cantArea * cantPartida * cantRec}, {"PrecTotPpto", precio},
+                        {"ValTotPpto", cantArea * cantPartida * cantRec * precio}, {"Clase1", Campo(pl, "Clase1")}, {"Clase2", Campo(pl, "Clase2")}, {"Clase3", Campo(pl, "Clase3")},
+                        {"CantPorGastar", ANumero(Campo(c, "CantPorGastar"))}, {"PunitPorGastar", ANumero(Campo(c, "PunitPorGastar"))},
+                        {"TotalPorGastar", ANumero(Campo(c, "CantPorGastar")) * ANumero(Campo(c, "PunitPorGastar"))},
+                        {"CantEjecArea", ejecArea}, {"CantEjecPartida", ejecPartida}, {"EjecPorc", ejecArea * 100D / cantArea},
+                        {"CantPpto", ejecPartida * cantRec}, {"ValPpto", ejecPartida * cantRec * precio}}
+                    For Each v In columnas
+                        t.AgregaColumna(v.Key, "nvarchar")
+                        c(v.Key) = Valores.Convierte(v.Value, t.TipoDe(v.Key))
+                    Next
+                Next
+            Next
+        Next
+        t.Filas.RemoveAll(Function(f) Valores.Iguales(Campo(f, "IdAvance"), id.Valor, "bigint") AndAlso Not hechas.Contains(f))
     End Sub
 
     ' Each order line's CantCompra and TotalCompra, what the documents hold of it, and what is left:

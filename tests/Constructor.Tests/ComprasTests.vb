@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Constructor
 
@@ -471,6 +471,56 @@ Public Class ComprasTests
             End Try
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
+    End Sub
+
+    ' Gestión de Costos > Por Gastar (FormEComprasGestionDetCos, from a cost plan of OBRA1's work budget): the plan's lines by
+    ' the budget's area and item, E7241 (area 2 x line 5 x analysis 3 = 30 at 4.000) and E7242 (10 at 9.000); 10 at 4.000
+    ' typed to spend on E7241 and 50 % of the area done on E7242 are kept reopened, with their totals and what that advance
+    ' gives of the resource (1 of the area, 5 of the line, 5 x 9.000).
+    <Fact>
+    Public Sub GestionCostos_PorGastarPorAreaYPartida()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 7241, 7241, 'A7241', 'Casas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (7241, 7241, 'A7241', 'P', 'P7241', 'Muros', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (7241, @c, @e, 7241, 'P7241', 'E7241', 'Ladrillo', 3, 4000), (7242, @c, @e, 7241, 'P7241', 'E7242', 'Mortero', 1, 9000)")
+        Dim lineas = Function(g As FormEComprasGestionDetCos) Filas(g.DGVRecursos).Select(Function(r) String.Join(" ", {"IdRec", "CodigoArea", "NombrePartida", "CantTotPpto", "ValTotPpto", "CantPorGastar", "TotalPorGastar", "CantEjecArea", "CantEjecPartida", "CantPpto", "ValPpto"}.
+                                                             Select(Function(c) If(TypeOf r.Cells(c).Value Is String, CStr(r.Cells(c).Value), CDbl(r.Cells(c).Value).ToString(Globalization.CultureInfo.InvariantCulture))))).ToArray()
+        Dim vistas As New List(Of String())
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormEComprasGestionDetCos)
+                          If g Is Nothing Then Return
+                          vistas.Add(lineas(g))
+                          If vistas.Count > 1 Then Return
+                          For Each x In {({"E7241", "CantPorGastar", "10"}), ({"E7241", "PunitPorGastar", "4000"}), ({"E7242", "EjecPorc", "50"})}
+                              g.DGVRecursos.CurrentCell = Filas(g.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = x(0)).Cells(x(1))
+                              g.DGVRecursos.BeginEdit(True)
+                              g.DGVRecursos.EditingControl.Text = x(2)
+                              g.DGVRecursos.EndEdit()
+                          Next
+                      End Sub
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7241 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra : VELTEVIK_LlaveActual3 = "Consumos"
+                Using f As New FormEComprasgestion
+                    f.Show()
+                    f.TxtDescripcion.Text = "Plan de costos 72"
+                    f.ButtonGrabar.PerformClick()
+                    VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                End Using
+                VELTEVIK_AccionActual = "Editar"
+                For Each vez In {1, 2}
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        f.ButtonPorGastar.PerformClick()
+                    End Using
+                Next
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+        End Using
+        Assert.Equal({"E7241 A7241 Muros 30 120000 0 0 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 0 0 0 0"}, vistas(0))
+        Assert.Equal({"E7241 A7241 Muros 30 120000 10 40000 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 1 5 5 45000"}, vistas(1))
     End Sub
 
     ' Anticipos Proveedores: an advance saved from Nuevo (En digitacion) is listed by its number (@anticipo) and
