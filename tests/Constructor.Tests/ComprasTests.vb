@@ -154,6 +154,36 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Avance > DashBoard Base (FormBDash): two dashboards saved from its Nuevo (FormEDash) are listed with the day they were
+    ' made; its Numero DashBoard lists the second alone.
+    <Fact>
+    Public Sub DashBoardBase_FiltraPorNumeroYMuestraSuCreacion()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nombre As String = ""
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormEDash)
+                          If e Is Nothing Then Return
+                          e.TxtDescripcion.Text = nombre
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBDash
+                b.Show()
+                For Each nombre In {"Dash base 72 A", "Dash base 72 B"}
+                    b.ButtonNuevo.PerformClick()
+                Next
+                b.ButtonBuscar.PerformClick()
+                b.TxtNombreObra.Text = CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("descripcion").Value) = "Dash base 72 B").Cells("Nro").Value)
+                b.ButtonBuscar.PerformClick()
+                Dim lista = Filas(b.DGVBuscar)
+                Assert.Equal({"Dash base 72 B"}, lista.Select(Function(r) CStr(r.Cells("descripcion").Value)).ToArray())
+                Assert.Equal(Today, CDate(lista(0).Cells("FechaCreacion").Value).Date)
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
     ' Exchange rates: an order in dollars of 1 December 2026 takes the dollar's December value Paridades stores
     ' (950) and keeps it reopened; on 2 December, the value stored for that day (960, as a sales document saves
     ' its day's rate); on 30 November, with none, the screen asks for the rate by hand.
