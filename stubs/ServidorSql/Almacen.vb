@@ -151,7 +151,7 @@ Public Class Almacen
     '                                                         (what TORVEREX_CONTROL_ELIMINA's @Tipo names; en: its only holder)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
     ' datetime, date, varbinary.
-    ' Rules:         regla <Procedure>: <rule> ...            (the rule of a procedure: see Reglas.vb)
+    ' Rules:         regla <Procedure>: <rule> ...            (the rule of a procedure: see Reglas.vb; none: plain, whatever its verb)
     Public Sub CargaEsquema(ByVal ruta As String)
         For Each linea In File.ReadAllLines(ruta)
             Dim l As String = linea.Trim()

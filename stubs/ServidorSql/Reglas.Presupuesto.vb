@@ -1,7 +1,8 @@
 ' Stand-in for SQL Server (the rules of a budget's totals): the `sumaareas` form of a regla line,
 ' TORVEREX_obrapresup_SumaAreas (FormEPresupuesto.Suma after an area is saved or deleted). An item's
 ' own total from its analysis lines is a plain `suma` (TORVEREX_mpartidas_Suma). The `traepartida` form: a budget
-' line that names an item its budget does not hold brings the item in (TORVEREX_obrapresupdet_Grabar).
+' line that names an item its budget does not hold brings the item in (TORVEREX_obrapresupdet_Grabar). The `iguala` form:
+' rows that take columns of another row of the same table (a budget's prices from another budget's).
 Partial Public Class Interprete
 
     ' sumaareas <Budget> <Areas> <Lines>: each area of the selected budgets that has item lines (the
@@ -77,5 +78,29 @@ Partial Public Class Interprete
                 If par Is items Then Exit For
             Next
         Next
+    End Sub
+    ' iguala <Table> <Col> <ToArg> <FromArg> <By>[,<By>...]: Col = value, ...: each row the other arguments select whose Col
+    ' is the ToArg's takes, from the last row of the same Bys whose Col is the FromArg's, the columns the values name (X = Y:
+    ' that row's Y), then the values of arguments (@A*@B: of the row's own columns, as the values taken leave them): a budget's
+    ' analysis lines take another budget's prices of their resources (TORVEREX_obrapresup_ActualizarPrecios).
+    Private Sub Iguala(ByVal nombre As String, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Renombra(t, args)
+        Dim hacia As Argumento = Arg(args, cabeza(3)), desde As Argumento = Arg(args, cabeza(4))
+        Dim otros = args.Where(Function(a) a IsNot hacia AndAlso a IsNot desde).ToList()
+        Dim de = Function(a As Argumento) If(a Is Nothing, New List(Of Dictionary(Of String, Object)), Filtra(t, otros).Where(Function(f) Valores.Iguales(Campo(f, cabeza(2)), a.Valor, t.TipoDe(cabeza(2)))).ToList())
+        Dim fuentes = de(desde), hechas As New List(Of Dictionary(Of String, Object))
+        For Each f In de(hacia)
+            Dim o = fuentes.LastOrDefault(Function(x) cabeza(5).Split(","c).All(Function(c) Valores.Iguales(Campo(x, c), Campo(f, c), t.TipoDe(c))))
+            If o Is Nothing OrElse desde Is Nothing Then Continue For
+            For Each x In cambios.Where(Function(y) Not y(1).StartsWith("@"))
+                f(x(0)) = Valores.Convierte(Campo(o, x(1)), t.TipoDe(x(0)))
+            Next
+            Dim propios = f.Select(Function(k) New Argumento With {.Nombre = k.Key, .Valor = k.Value}).ToList()
+            For Each x In cambios.Where(Function(y) y(1).StartsWith("@"))
+                f(x(0)) = Valores.Convierte(ValorDe(x(1), propios), t.TipoDe(x(0)))
+            Next
+            hechas.Add(f)
+        Next
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = hechas.Count})
     End Sub
 End Class

@@ -58,6 +58,9 @@
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
 '                                       budget line's locations and resource: Reglas.Obra.vb
+'   iguala <Table> <Col> <ToArg> <FromArg> <By>,...: Col = value, ...
+'                                       the rows of the ToArg take columns of the FromArg's row of the
+'                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
@@ -409,6 +412,7 @@ Partial Public Class Interprete
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
+            Case "iguala" : Iguala(nombre, cabeza, cambios, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)

@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Constructor
 
@@ -395,6 +395,45 @@ Public Class PresupuestoTests
             Finally
                 Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
             End Try
+        End Using
+    End Sub
+
+    ' Presupuesto > Utilidades of a budget, Act.Precio desde otro Ppto.: its resources take the origin budget's prices (E7261
+    ' 5.000 for 1.000), a resource the origin lacks keeps its own, the origin keeps its prices and no budget is added; Act.Precio
+    ' desde compra changes none.
+    <Fact>
+    Public Sub UtilidadPrecios_DesdeOtroPresupuesto()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String)
+            For Each nombre In {"Ppto origen 72", "Ppto destino 72"}
+                Using p = NuevoPresupuesto(nombre)
+                    ids.Add(p.TxtIdPpto.Text)
+                End Using
+            Next
+            Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Cantidad, PUnitario, ValorTotal) VALUES (7261, @c, @e, " & ids(0) & ", 'P7261', 'E7261', 1, 5000, 5000), " &
+                    "(7262, @c, @e, " & ids(1) & ", 'P7262', 'E7261', 2, 1000, 2000), (7263, @c, @e, " & ids(1) & ", 'P7262', 'E7263', 1, 3000, 3000)")
+            Dim presupuestos As Object = Ejecuta("SELECT count(*) FROM obrapresup")
+            VELTEVIK_LlaveActual = ids(1) : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = ""
+            Using u As New FormUtilPresupuesto
+                u.Show()
+                u.TabControl1.SelectedTab = u.TabPage3
+                u.TxtIdPptoO3.Text = ids(0)
+                u.ButtonGrabar3.PerformClick()
+                u.TabControl1.SelectedTab = u.TabPage2
+                u.TxtDesviacion2.Text = "5"
+                u.ButtonGrabar2.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Proceso Terminado.", "MessageBoxForm: Proceso Terminado."}, d.Vistos.ToArray())
+            Assert.Equal(presupuestos, Ejecuta("SELECT count(*) FROM obrapresup"))
+            ' Each budget's item, its analysis lines with their prices and totals.
+            For Each x In {New With {.Id = ids(0), .Partida = "P7261", .Precios = "E7261 5000 5000"}, New With {.Id = ids(1), .Partida = "P7262", .Precios = "E7261 5000 10000, E7263 3000 3000"}}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = x.Partida : VELTEVIK_LlaveActual2 = x.Id
+                Using f As New FormEPartidasSub
+                    f.Show()
+                    Assert.Equal(x.Precios, String.Join(", ", Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("PUnitario").Value) & " " & CDbl(r.Cells("ValorTotal").Value)).OrderBy(Function(y) y)))
+                End Using
+            Next
         End Using
     End Sub
 
