@@ -388,12 +388,17 @@ Partial Public Class Interprete
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> con
+                ' <Lines>[,<Lines>...] <Col>: the rows of those tables whose Col holds a deleted row's go too (its lines).
                 Renombra(t, args)
                 Dim filas = Selecciona(t, args, Nothing)
-                Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
+                Dim con As Boolean = cabeza.Length > 4 AndAlso cabeza(2).ToLowerInvariant() = "con"
+                Dim h As Tabla = If(cabeza.Length < 4 OrElse con, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    For Each l In If(con, cabeza(3).Split(","c).Select(Function(n) Almacen.ObtenTabla(BaseDatos, n)), Enumerable.Empty(Of Tabla)())
+                        l.Filas.RemoveAll(Function(y) Valores.Iguales(Campo(y, cabeza(4)), Campo(f, cabeza(4)), l.TipoDe(cabeza(4))))
+                    Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))

@@ -267,6 +267,44 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Convenio de Compra > Eliminar of an agreement with a line (FormECompraCCEdit): the next agreement, numbered as it,
+    ' starts without the line.
+    <Fact>
+    Public Sub ConvenioDeCompra_EliminadoSeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Dim ids As New List(Of String)
+            For Each vez In {1, 2}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                Using f As New FormECompraCC
+                    f.Show()
+                    f.TxtIdPer.Text = "1"
+                    f.TxtDescripcion.Text = "Convenio 72 " & vez
+                    f.ButtonGrabar.PerformClick()
+                    ids.Add(f.TxtIdCCCabeza.Text)
+                End Using
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ids.Last() : VELTEVIK_LlaveActual3 = "1"
+                If vez = 1 Then
+                    Using l As New FormECompraCCEdit
+                        l.Show()
+                        l.TxtIdRec.Text = "E7272" : l.TxtNombre.Text = "Cemento 72" : l.TxtUniEmbalaje.Text = "SACO" : l.TxtFactor.Text = "1"
+                        l.TxtCantidad.Text = "10" : l.TxtPrecio.Text = "5000" : l.TxtDescDet.Text = "0" : l.TxtSubTot.Text = "50000"
+                        l.ComboEstadoLinea.SelectedIndex = 0
+                        l.ButtonGrabar.PerformClick()
+                    End Using
+                End If
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = ids.Last()
+                Using f As New FormECompraCC
+                    f.Show()
+                    Assert.Equal(If(vez = 1, 1, 0), Filas(f.DGVRecursos).Count)
+                    If vez = 1 Then f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal(ids(0), ids(1))
+        End Using
+    End Sub
+
     ' An order of E3801 100 x 6000 and E3802 50 x 8000 (neto 1,000,000) is invoiced from its lines:
     ' neto 1,000,000, IVA 190,000, total 1,190,000, and the reopened invoice shows the supplier; a
     ' second invoice of the same lines finds nothing left and is refused.
@@ -506,7 +544,8 @@ Public Class ComprasTests
     ' Gestión de Costos > Por Gastar (FormEComprasGestionDetCos, from a cost plan of OBRA1's work budget): the plan's lines by
     ' the budget's area and item, E7241 (area 2 x line 5 x analysis 3 = 30 at 4.000) and E7242 (10 at 9.000); 10 at 4.000
     ' typed to spend on E7241 and 50 % of the area done on E7242 are kept reopened, with their totals and what that advance
-    ' gives of the resource (1 of the area, 5 of the line, 5 x 9.000).
+    ' gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, the next one, numbered as it, starts
+    ' without them.
     <Fact>
     Public Sub GestionCostos_PorGastarPorAreaYPartida()
         Iniciar()
@@ -519,7 +558,8 @@ Public Class ComprasTests
         Using d As New Dialogos
             d.AlVer = Sub(w)
                           Dim g = TryCast(w, FormEComprasGestionDetCos)
-                          If g Is Nothing Then Return
+                          ' The plan's Eliminar, answered Yes.
+                          If g Is Nothing Then w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick() : Return
                           vistas.Add(lineas(g))
                           If vistas.Count > 1 Then Return
                           For Each x In {({"E7241", "CantPorGastar", "10"}), ({"E7241", "PunitPorGastar", "4000"}), ({"E7242", "EjecPorc", "50"})}
@@ -539,11 +579,23 @@ Public Class ComprasTests
                     VELTEVIK_LlaveActual = f.TxtIdAvance.Text
                 End Using
                 VELTEVIK_AccionActual = "Editar"
-                For Each vez In {1, 2}
+                For Each vez In {1, 2, 3}
                     Using f As New FormEComprasgestion
                         f.Show()
                         f.ButtonPorGastar.PerformClick()
+                        If vez = 2 Then f.ButtonEliminar.PerformClick()
                     End Using
+                    If vez <> 2 Then Continue For
+                    Dim borrado As String = VELTEVIK_LlaveActual
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        f.TxtDescripcion.Text = "Plan de costos 72 b"
+                        f.ButtonGrabar.PerformClick()
+                        VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                    End Using
+                    Assert.Equal(borrado, VELTEVIK_LlaveActual)
+                    VELTEVIK_AccionActual = "Editar"
                 Next
             Finally
                 Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
@@ -551,6 +603,7 @@ Public Class ComprasTests
         End Using
         Assert.Equal({"E7241 A7241 Muros 30 120000 0 0 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 0 0 0 0"}, vistas(0))
         Assert.Equal({"E7241 A7241 Muros 30 120000 10 40000 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 1 5 5 45000"}, vistas(1))
+        Assert.Equal(vistas(0), vistas(2))
     End Sub
 
     ' Anticipos Proveedores: an advance saved from Nuevo (En digitacion) is listed by its number (@anticipo) and

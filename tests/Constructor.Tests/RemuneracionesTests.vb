@@ -577,6 +577,29 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them.
+    <Fact>
+    Public Sub DescargaRemuneraciones_EliminadaSeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Dim id As String = Descarga(VELTEVIK_Fecha, "E7271")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormERemunera
+                f.Show()
+                f.ButtonEliminar.PerformClick()
+            End Using
+            VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha)
+            Assert.Equal(id, VELTEVIK_LlaveActual)
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormERemunera
+                f.Show()
+                Assert.Empty(Filas(f.DGVRecursos))
+                Assert.Empty(Filas(f.DGVLlss))
+            End Using
+        End Using
+    End Sub
+
     ' Subir a Previred: the Previred file's fields are listed, and Editar gives a field the variable the list then
     ' shows.
     <Fact>
