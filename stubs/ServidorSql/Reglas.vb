@@ -1,13 +1,14 @@
 ﻿' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
 ' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
 ' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
-'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [: Col = A si Col=value sino B, ...]
+'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [siempre] [: Col = A si Col=value sino B, ...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       names by containment, as a search's, a 0 a value
 '                                       (Col!=value: other values; value @Arg: the argument's; value
-'                                       with %: a LIKE pattern, in lista too); after the colon, columns
-'                                       answered on each row found
+'                                       with %: a LIKE pattern, in lista too; empty: none, as a column
+'                                       never set); after the colon, columns answered on each row found;
+'                                       siempre: none found, one row of the procedure's defaults
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
 '                                       Arg: its name, or its position for a value the caller passes
 '                                       without one)
@@ -143,6 +144,8 @@ Partial Public Class Interprete
                 Renombra(t, args)
                 Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
+                ' siempre: a row even where none is found, of the procedure's defaults (`proc` Col type=value).
+                If filas.Count = 0 AndAlso cabeza.Contains("siempre", StringComparer.OrdinalIgnoreCase) Then filas.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
@@ -439,12 +442,13 @@ Partial Public Class Interprete
     End Function
 
     ' The row has each Col=value (Col!=value: has not).
-    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books).
+    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books); an empty value is
+    ' no value, which a column never set holds too (Col!=: the row holds one).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
             Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
-            If Valores.Iguales(Campo(f, col), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
+            If Valores.Iguales(If(Campo(f, col), If(k(1) = "", "", Nothing)), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
         Next
         Return True
     End Function

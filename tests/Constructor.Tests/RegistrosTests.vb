@@ -305,7 +305,7 @@ Public Class RegistrosTests
             VELTEVIK_LlaveActual2 = ""
             Using e As New FormEPersonas
                 e.Show()
-                e.TxtRut.Text = "9876543-3"
+                e.TxtRut.Text = "19876543-0"
                 e.TxtRazonSocial.Text = "Luis Perez Mora"
                 e.TxtNombre.Text = "Luis Perez"
                 e.CheckBCliente.Checked = True

@@ -169,7 +169,7 @@ Public Class ReglasTests
             VELTEVIK_LlaveActual2 = ""
             Using e As New FormEPersonas
                 e.Show()
-                e.TxtRut.Text = "77.555.444-3"
+                e.TxtRut.Text = "77555444-4"
                 e.TxtRazonSocial.Text = "Inmobiliaria Cordillera"
                 e.TxtNombre.Text = "Cordillera"
                 e.CheckBCliente.Checked = True

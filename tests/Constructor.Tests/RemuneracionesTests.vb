@@ -125,7 +125,7 @@ Public Class RemuneracionesTests
                 d.AlVer = Nothing
             End Using
 
-            For Each p In {({"15.111.222-3", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16.333.444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
+            For Each p In {({"15111222-6", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16333444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
                 VELTEVIK_AccionActual = "Nuevo"
                 VELTEVIK_LlaveActual = 0
                 VELTEVIK_LlaveActual2 = ""
@@ -218,7 +218,7 @@ Public Class RemuneracionesTests
                 r.TxtCodVar.Text = "DLQ"
                 r.ButtonBuscar.PerformClick()
                 Dim lista = Sesion.Filas(r.DGVBuscar)
-                Assert.Equal({"15.111.222-3", "16.333.444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
+                Assert.Equal({"15111222-6", "16333444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
                 Assert.All(lista, Sub(x) Assert.Equal("DSB + DBO * 2", CStr(x.Cells("Formula").Value)))
                 Assert.All(lista, Sub(x) Assert.Equal("DSB, DBO", CStr(x.Cells("CamposFormula").Value)))
                 Assert.Equal({700000D, 450000D}, lista.Select(Function(x) CDec(x.Cells("Valor").Value)).ToArray())
@@ -391,14 +391,14 @@ Public Class RemuneracionesTests
             d.AlVer = Sub(f)
                           Dim e = TryCast(f, FormERemPreFicha)
                           If e Is Nothing Then Return
-                          e.TxtRut.Text = "16.333.444-5"
+                          e.TxtRut.Text = "16333444-5"
                           GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(e.TxtRut, New Object() {EventArgs.Empty})
                           nombre = e.TxtNombre.Text
                           e.ButtonGrabar.PerformClick()
                       End Sub
             Using b = NuevaPreficha()
                 Assert.Equal(Centro, b.TxtCResultado.Text)
-                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16.333.444-5")
+                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16333444-5")
                 Assert.Equal("Abarca", CStr(fila.Cells("Apellido1").Value))
                 Assert.Equal("Ana Abarca Diaz", nombre)
             End Using
@@ -418,12 +418,12 @@ Public Class RemuneracionesTests
                               vista = e.DtpFIVaca.Value
                               Return
                           End If
-                          e.TxtRut.Text = "15.111.222-3"
+                          e.TxtRut.Text = "15111222-6"
                           e.DtpFIVaca.Value = fecha
                           e.ButtonGrabar.PerformClick()
                       End Sub
             Using b = NuevaPreficha()
-                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15.111.222-3").Cells("Rut")
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15111222-6").Cells("Rut")
                 b.ButtonEditar.PerformClick()
             End Using
             Assert.Equal(fecha, vista)
@@ -480,15 +480,15 @@ Public Class RemuneracionesTests
             d.AlVer = Sub(w) If TypeOf w Is FormERemFicha Then abierta = CType(w, FormERemFicha).TxtRut.Text
             Using b As New FormRemFichaBRut
                 b.Show()
-                b.TxtRut.Text = "15.111.222-3"
+                b.TxtRut.Text = "15111222-6"
                 b.ButtonBuscar.PerformClick()
                 Dim filas = b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().ToList()
                 Assert.NotEmpty(filas)
-                Assert.All(filas, Sub(r) Assert.Equal("15.111.222-3", CStr(r.Cells("Rut").Value)))
+                Assert.All(filas, Sub(r) Assert.Equal("15111222-6", CStr(r.Cells("Rut").Value)))
                 b.Grilla.ActiveRow = filas(0)
                 b.ButtonEditarNV.PerformClick()
             End Using
-            Assert.Equal("15.111.222-3", abierta)
+            Assert.Equal("15111222-6", abierta)
         End Using
     End Sub
 
@@ -516,7 +516,7 @@ Public Class RemuneracionesTests
                 f.ButtonBuscar.PerformClick()
                 f.DGVAnterior.SelectAll()
                 f.ButtonAbrir.PerformClick()
-                Assert.Equal({"1 15.111.222-3", "2 16.333.444-5"}, Filas(f.DGVBuscar).Select(Function(r) r.Cells("NFicha").Value & " " & r.Cells("Rut").Value).OrderBy(Function(x) x).ToArray())
+                Assert.Equal({"1 15111222-6", "2 16333444-5"}, Filas(f.DGVBuscar).Select(Function(r) r.Cells("NFicha").Value & " " & r.Cells("Rut").Value).OrderBy(Function(x) x).ToArray())
             End Using
             Assert.Empty(d.Vistos)
         End Using
