@@ -334,11 +334,11 @@ Partial Public Class Interprete
     ' A cost plan's breakdown (Gestión de Costos > Por Gastar, FormEComprasGestionDetCos: @IdAvance), made with the plan's
     ' lines as RehacePlan left them: for each line, a row per line of its budget (of its TipoPto) whose item's analysis
     ' holds its resource, with the area's, the line's and the analysis line's codes, names, units and quantities, TotRec
-    ' (the analysis quantity by its price), CantTotPpto (area by line by analysis quantity), PrecTotPpto and ValTotPpto,
-    ' and the plan line's classes. What Por Gastar saved stays (0 on a new row) and TotalPorGastar is its product; of the
-    ' quantity done the manual advance saved by area or by item (AvanceManual), the other is worked out by the line's
-    ' quantity, and EjecPorc (of the area), CantPpto and ValPpto (of the resource) from them, as FormEAvancePptoA works
-    ' them out. A row whose line or budget line is gone leaves the plan.
+    ' (the analysis quantity by its price), CantTotPpto (area by line by analysis quantity), PrecTotPpto and ValTotPpto.
+    ' What Por Gastar saved stays (0 on a new row) and TotalPorGastar is its product; of the quantity done the manual
+    ' advance saved by area (CantEjecArea) or else by item, the other is worked out by the line's quantity, and EjecPorc
+    ' (of the area), CantPpto and ValPpto (of the resource) from them, as FormEAvancePptoA works them out. A row whose line
+    ' or budget line is gone leaves the plan.
     Private Sub RehaceCostos(ByVal t As Tabla, ByVal args As List(Of Argumento))
         Dim id As Argumento = Arg(args, "IdAvance")
         Dim plan = If(id Is Nothing, Nothing, CabezaDe("obraavance", "IdAvance", id.Valor))
@@ -361,7 +361,7 @@ Partial Public Class Interprete
                     Dim rec = RecursoDe(Campo(plan, "Cliente"), Campo(plan, "Empresa"), Campo(pl, "IdRec"))
                     Dim cantArea As Decimal = FactorDe(If(area Is Nothing, Nothing, Campo(area, "Cantidad"))), cantPartida As Decimal = ANumero(Campo(l, "cantidad"))
                     Dim cantRec As Decimal = ANumero(Campo(a, "Cantidad")), precio As Decimal = ANumero(Campo(a, "PUnitario"))
-                    Dim porPartida As Boolean = String.Equals(Convert.ToString(Campo(c, "AvanceManual")), "Partida", StringComparison.OrdinalIgnoreCase)
+                    Dim porPartida As Boolean = ANumero(Campo(c, "CantEjecArea")) = 0D
                     Dim ejecPartida As Decimal = If(porPartida, ANumero(Campo(c, "CantEjecPartida")), ANumero(Campo(c, "CantEjecArea")) * cantPartida)
                     Dim ejecArea As Decimal = If(porPartida, If(cantPartida = 0D, 0D, ejecPartida / cantPartida), ANumero(Campo(c, "CantEjecArea")))
                     Dim columnas As New Dictionary(Of String, Object) From {
@@ -371,7 +371,7 @@ Partial Public Class Interprete
                         {"NombreArea", If(area Is Nothing, Nothing, Campo(area, "NombreArea"))}, {"UnidadArea", If(area Is Nothing, Nothing, Campo(area, "Unidad"))}, {"CantArea", cantArea},
                         {"Partida", Campo(l, "partida")}, {"NombrePartida", Campo(l, "descripcion")}, {"UnidadPartida", Campo(l, "Unidad")}, {"CantPartida", cantPartida},
                         {"CantRec", cantRec}, {"PrecRec", precio}, {"TotRec", cantRec * precio}, {"CantTotPpto", cantArea * cantPartida * cantRec}, {"PrecTotPpto", precio},
-                        {"ValTotPpto", cantArea * cantPartida * cantRec * precio}, {"Clase1", Campo(pl, "Clase1")}, {"Clase2", Campo(pl, "Clase2")}, {"Clase3", Campo(pl, "Clase3")},
+                        {"ValTotPpto", cantArea * cantPartida * cantRec * precio},
                         {"CantPorGastar", ANumero(Campo(c, "CantPorGastar"))}, {"PunitPorGastar", ANumero(Campo(c, "PunitPorGastar"))},
                         {"TotalPorGastar", ANumero(Campo(c, "CantPorGastar")) * ANumero(Campo(c, "PunitPorGastar"))},
                         {"CantEjecArea", ejecArea}, {"CantEjecPartida", ejecPartida}, {"EjecPorc", ejecArea * 100D / cantArea},
