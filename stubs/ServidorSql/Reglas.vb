@@ -1,13 +1,14 @@
 ﻿' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
 ' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
 ' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
-'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [: Col = A si Col=value sino B, ...]
+'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [siempre] [: Col = A si Col=value sino B, ...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       names by containment, as a search's, a 0 a value
 '                                       (Col!=value: other values; Col|Col=value: either column's; value @Arg: the argument's; value
-'                                       with %: a LIKE pattern, in lista too); after the colon, columns
-'                                       answered on each row found
+'                                       with %: a LIKE pattern, in lista too; empty: none, as a column
+'                                       never set); after the colon, columns answered on each row found;
+'                                       siempre: none found, one row of the procedure's defaults
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
 '                                       Arg: its name, or its position for a value the caller passes
 '                                       without one)
@@ -27,9 +28,11 @@
 '                                       @param(3 Col, 4 Col...) = value sets the column the argument
 '                                       names by number; @Out = Si/No answers the output parameter
 '                                       Si when a row was set, else No
-'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>]
+'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>] [: Col = value, ...]
 '                                       copies the selected rows with the next Key, and their lines
-'                                       (those whose LinesKey is the row's Key) with the next LineKey
+'                                       (those whose LinesKey is the row's Key) with the next LineKey;
+'                                       the copies take the values (@Arg: the argument's, which then
+'                                       selects nothing)
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> they select (those naming its columns) that it does
@@ -43,6 +46,9 @@
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
 '                                       copies the lines of document FromArg to document Key, with
 '                                       the next LineKey
+'   anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]
+'                                       copies to the Key document the lines of the one of its Cols
+'                                       dated last before its month, with the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
@@ -59,6 +65,9 @@
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
 '                                       budget line's locations and resource: Reglas.Obra.vb
+'   iguala <Table> <Col> <ToArg> <FromArg> <By>,...: Col = value, ...
+'                                       the rows of the ToArg take columns of the FromArg's row of the
+'                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
@@ -141,6 +150,8 @@ Partial Public Class Interprete
                 Renombra(t, args)
                 Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
+                ' siempre: a row even where none is found, of the procedure's defaults (`proc` Col type=value).
+                If filas.Count = 0 AndAlso cabeza.Contains("siempre", StringComparer.OrdinalIgnoreCase) Then filas.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
@@ -216,9 +227,14 @@ Partial Public Class Interprete
                 Dim claves() As String = (cabeza(2) & "=" & cabeza(2)).Split("="c)
                 Dim clave As String = claves(0), enlace As String = claves(1)
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
-                For Each f In Selecciona(t, args, Nothing)
+                ' After the colon, Col = value: what the copies take instead (@Arg: that argument's, which selects nothing).
+                Dim comoValor = args.Where(Function(a) cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()
+                For Each f In Selecciona(t, args, comoValor)
                     Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                     nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+                    For Each x In cambios
+                        nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
+                    Next
                     t.Filas.Add(nueva)
                     nuevas.Add(nueva)
                     If cabeza.Length > 4 Then
@@ -284,6 +300,23 @@ Partial Public Class Interprete
                         nuevas.Add(copia)
                     Next
                 End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+            Case "anterior"
+                ' anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]: the lines of the Header row of the same
+                ' Cols as the Key argument's, dated last before its month, copied to it with the next LineKey.
+                Dim cab As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3)), clave As String = cabeza(4)
+                Dim fecha = Function(f As Dictionary(Of String, Object)) Valores.Convierte(Campo(f, cabeza(5)), "datetime")
+                Dim propia = If(Arg(args, clave) Is Nothing, Nothing, cab.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, clave), Arg(args, clave).Valor, cab.TipoDe(clave))))
+                Dim previa = If(propia Is Nothing OrElse fecha(propia) Is Nothing, Nothing, cab.Filas.Where(Function(f) cabeza(6).Split(","c).All(Function(c) Valores.Iguales(Campo(f, c), Campo(propia, c), cab.TipoDe(c))) AndAlso
+                    fecha(f) IsNot Nothing AndAlso CDate(fecha(f)) < DateSerial(CDate(fecha(propia)).Year, CDate(fecha(propia)).Month, 1)).OrderBy(Function(f) CDate(fecha(f))).LastOrDefault())
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                For Each l In If(previa Is Nothing, New List(Of Dictionary(Of String, Object)), t.Filas.Where(Function(y) Valores.Iguales(Campo(y, clave), Campo(previa, clave), t.TipoDe(clave))).ToList())
+                    Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                    copia(clave) = Valores.Convierte(Campo(propia, clave), t.TipoDe(clave))
+                    copia(cabeza(2)) = Valores.Convierte(t.SiguienteNumero(cabeza(2)), t.TipoDe(cabeza(2)))
+                    t.Filas.Add(copia)
+                    nuevas.Add(copia)
+                Next
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Case "ordena"
                 ' ordena <Table> <Col>: the selected rows renumbered 1, 3, 5... in their Col order.
@@ -399,6 +432,7 @@ Partial Public Class Interprete
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
+            Case "iguala" : Iguala(nombre, cabeza, cambios, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
@@ -420,12 +454,13 @@ Partial Public Class Interprete
     End Function
 
     ' The row has each Col=value (Col!=value: has not; Col|Col=value: either column has it).
-    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books).
+    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books); an empty value is
+    ' no value, which a column never set holds too (Col!=: the row holds one).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
             Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
-            If col.Split("|"c).Any(Function(c) Valores.Iguales(Campo(f, c), v, t.TipoDe(c))) = k(0).EndsWith("!") Then Return False
+            If col.Split("|"c).Any(Function(c) Valores.Iguales(If(Campo(f, c), If(k(1) = "", "", Nothing)), v, t.TipoDe(c))) = k(0).EndsWith("!") Then Return False
         Next
         Return True
     End Function

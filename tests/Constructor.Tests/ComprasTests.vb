@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Constructor
 
@@ -165,6 +165,36 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Avance > DashBoard Base (FormBDash): two dashboards saved from its Nuevo (FormEDash) are listed with the day they were
+    ' made; its Numero DashBoard lists the second alone.
+    <Fact>
+    Public Sub DashBoardBase_FiltraPorNumeroYMuestraSuCreacion()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nombre As String = ""
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormEDash)
+                          If e Is Nothing Then Return
+                          e.TxtDescripcion.Text = nombre
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBDash
+                b.Show()
+                For Each nombre In {"Dash base 72 A", "Dash base 72 B"}
+                    b.ButtonNuevo.PerformClick()
+                Next
+                b.ButtonBuscar.PerformClick()
+                b.TxtNombreObra.Text = CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("descripcion").Value) = "Dash base 72 B").Cells("Nro").Value)
+                b.ButtonBuscar.PerformClick()
+                Dim lista = Filas(b.DGVBuscar)
+                Assert.Equal({"Dash base 72 B"}, lista.Select(Function(r) CStr(r.Cells("descripcion").Value)).ToArray())
+                Assert.Equal(Today, CDate(lista(0).Cells("FechaCreacion").Value).Date)
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
     ' Exchange rates: an order in dollars of 1 December 2026 takes the dollar's December value Paridades stores
     ' (950) and keeps it reopened; on 2 December, the value stored for that day (960, as a sales document saves
     ' its day's rate); on 30 November, with none, the screen asks for the rate by hand.
@@ -245,6 +275,44 @@ Public Class ComprasTests
                 Assert.Equal("Proveedor Demo", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCCCabeza").Value) = id).Cells("Nombre").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Convenio de Compra > Eliminar of an agreement with a line (FormECompraCCEdit): the next agreement, numbered as it,
+    ' starts without the line.
+    <Fact>
+    Public Sub ConvenioDeCompra_EliminadoSeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Dim ids As New List(Of String)
+            For Each vez In {1, 2}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                Using f As New FormECompraCC
+                    f.Show()
+                    f.TxtIdPer.Text = "1"
+                    f.TxtDescripcion.Text = "Convenio 72 " & vez
+                    f.ButtonGrabar.PerformClick()
+                    ids.Add(f.TxtIdCCCabeza.Text)
+                End Using
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ids.Last() : VELTEVIK_LlaveActual3 = "1"
+                If vez = 1 Then
+                    Using l As New FormECompraCCEdit
+                        l.Show()
+                        l.TxtIdRec.Text = "E7272" : l.TxtNombre.Text = "Cemento 72" : l.TxtUniEmbalaje.Text = "SACO" : l.TxtFactor.Text = "1"
+                        l.TxtCantidad.Text = "10" : l.TxtPrecio.Text = "5000" : l.TxtDescDet.Text = "0" : l.TxtSubTot.Text = "50000"
+                        l.ComboEstadoLinea.SelectedIndex = 0
+                        l.ButtonGrabar.PerformClick()
+                    End Using
+                End If
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = ids.Last()
+                Using f As New FormECompraCC
+                    f.Show()
+                    Assert.Equal(If(vez = 1, 1, 0), Filas(f.DGVRecursos).Count)
+                    If vez = 1 Then f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal(ids(0), ids(1))
         End Using
     End Sub
 
@@ -482,6 +550,71 @@ Public Class ComprasTests
             End Try
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
+    End Sub
+
+    ' Gestión de Costos > Por Gastar (FormEComprasGestionDetCos, from a cost plan of OBRA1's work budget): the plan's lines by
+    ' the budget's area and item, E7241 (area 2 x line 5 x analysis 3 = 30 at 4.000) and E7242 (10 at 9.000); 10 at 4.000
+    ' typed to spend on E7241 and 50 % of the area done on E7242 are kept reopened, with their totals and what that advance
+    ' gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, the next one, numbered as it, starts
+    ' without them.
+    <Fact>
+    Public Sub GestionCostos_PorGastarPorAreaYPartida()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 7241, 7241, 'A7241', 'Casas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (7241, 7241, 'A7241', 'P', 'P7241', 'Muros', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (7241, @c, @e, 7241, 'P7241', 'E7241', 'Ladrillo', 3, 4000), (7242, @c, @e, 7241, 'P7241', 'E7242', 'Mortero', 1, 9000)")
+        Dim lineas = Function(g As FormEComprasGestionDetCos) Filas(g.DGVRecursos).Select(Function(r) String.Join(" ", {"IdRec", "CodigoArea", "NombrePartida", "CantTotPpto", "ValTotPpto", "CantPorGastar", "TotalPorGastar", "CantEjecArea", "CantEjecPartida", "CantPpto", "ValPpto"}.
+                                                             Select(Function(c) If(TypeOf r.Cells(c).Value Is String, CStr(r.Cells(c).Value), CDbl(r.Cells(c).Value).ToString(Globalization.CultureInfo.InvariantCulture))))).ToArray()
+        Dim vistas As New List(Of String())
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormEComprasGestionDetCos)
+                          ' The plan's Eliminar, answered Yes.
+                          If g Is Nothing Then w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick() : Return
+                          vistas.Add(lineas(g))
+                          If vistas.Count > 1 Then Return
+                          For Each x In {({"E7241", "CantPorGastar", "10"}), ({"E7241", "PunitPorGastar", "4000"}), ({"E7242", "EjecPorc", "50"})}
+                              g.DGVRecursos.CurrentCell = Filas(g.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = x(0)).Cells(x(1))
+                              g.DGVRecursos.BeginEdit(True)
+                              g.DGVRecursos.EditingControl.Text = x(2)
+                              g.DGVRecursos.EndEdit()
+                          Next
+                      End Sub
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7241 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra : VELTEVIK_LlaveActual3 = "Consumos"
+                Using f As New FormEComprasgestion
+                    f.Show()
+                    f.TxtDescripcion.Text = "Plan de costos 72"
+                    f.ButtonGrabar.PerformClick()
+                    VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                End Using
+                VELTEVIK_AccionActual = "Editar"
+                For Each vez In {1, 2, 3}
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        f.ButtonPorGastar.PerformClick()
+                        If vez = 2 Then f.ButtonEliminar.PerformClick()
+                    End Using
+                    If vez <> 2 Then Continue For
+                    Dim borrado As String = VELTEVIK_LlaveActual
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        f.TxtDescripcion.Text = "Plan de costos 72 b"
+                        f.ButtonGrabar.PerformClick()
+                        VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                    End Using
+                    Assert.Equal(borrado, VELTEVIK_LlaveActual)
+                    VELTEVIK_AccionActual = "Editar"
+                Next
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+        End Using
+        Assert.Equal({"E7241 A7241 Muros 30 120000 0 0 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 0 0 0 0"}, vistas(0))
+        Assert.Equal({"E7241 A7241 Muros 30 120000 10 40000 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 1 5 5 45000"}, vistas(1))
+        Assert.Equal(vistas(0), vistas(2))
     End Sub
 
     ' Anticipos Proveedores: an advance saved from Nuevo (En digitacion) is listed by its number (@anticipo) and

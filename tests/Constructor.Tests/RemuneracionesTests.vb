@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports Constructor
 
 ' Remuneraciones on records made through its screens: the month's period, variables of Modelo de
@@ -125,7 +125,7 @@ Public Class RemuneracionesTests
                 d.AlVer = Nothing
             End Using
 
-            For Each p In {({"15.111.222-3", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16.333.444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
+            For Each p In {({"15111222-6", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16333444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
                 VELTEVIK_AccionActual = "Nuevo"
                 VELTEVIK_LlaveActual = 0
                 VELTEVIK_LlaveActual2 = ""
@@ -218,7 +218,7 @@ Public Class RemuneracionesTests
                 r.TxtCodVar.Text = "DLQ"
                 r.ButtonBuscar.PerformClick()
                 Dim lista = Sesion.Filas(r.DGVBuscar)
-                Assert.Equal({"15.111.222-3", "16.333.444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
+                Assert.Equal({"15111222-6", "16333444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
                 Assert.All(lista, Sub(x) Assert.Equal("DSB + DBO * 2", CStr(x.Cells("Formula").Value)))
                 Assert.All(lista, Sub(x) Assert.Equal("DSB, DBO", CStr(x.Cells("CamposFormula").Value)))
                 Assert.Equal({700000D, 450000D}, lista.Select(Function(x) CDec(x.Cells("Valor").Value)).ToArray())
@@ -406,14 +406,14 @@ Public Class RemuneracionesTests
             d.AlVer = Sub(f)
                           Dim e = TryCast(f, FormERemPreFicha)
                           If e Is Nothing Then Return
-                          e.TxtRut.Text = "16.333.444-5"
+                          e.TxtRut.Text = "16333444-5"
                           GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(e.TxtRut, New Object() {EventArgs.Empty})
                           nombre = e.TxtNombre.Text
                           e.ButtonGrabar.PerformClick()
                       End Sub
             Using b = NuevaPreficha()
                 Assert.Equal(Centro, b.TxtCResultado.Text)
-                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16.333.444-5")
+                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16333444-5")
                 Assert.Equal("Abarca", CStr(fila.Cells("Apellido1").Value))
                 Assert.Equal("Ana Abarca Diaz", nombre)
             End Using
@@ -433,12 +433,12 @@ Public Class RemuneracionesTests
                               vista = e.DtpFIVaca.Value
                               Return
                           End If
-                          e.TxtRut.Text = "15.111.222-3"
+                          e.TxtRut.Text = "15111222-6"
                           e.DtpFIVaca.Value = fecha
                           e.ButtonGrabar.PerformClick()
                       End Sub
             Using b = NuevaPreficha()
-                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15.111.222-3").Cells("Rut")
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15111222-6").Cells("Rut")
                 b.ButtonEditar.PerformClick()
             End Using
             Assert.Equal(fecha, vista)
@@ -526,15 +526,123 @@ Public Class RemuneracionesTests
             d.AlVer = Sub(w) If TypeOf w Is FormERemFicha Then abierta = CType(w, FormERemFicha).TxtRut.Text
             Using b As New FormRemFichaBRut
                 b.Show()
-                b.TxtRut.Text = "15.111.222-3"
+                b.TxtRut.Text = "15111222-6"
                 b.ButtonBuscar.PerformClick()
                 Dim filas = b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().ToList()
                 Assert.NotEmpty(filas)
-                Assert.All(filas, Sub(r) Assert.Equal("15.111.222-3", CStr(r.Cells("Rut").Value)))
+                Assert.All(filas, Sub(r) Assert.Equal("15111222-6", CStr(r.Cells("Rut").Value)))
                 b.Grilla.ActiveRow = filas(0)
                 b.ButtonEditarNV.PerformClick()
             End Using
-            Assert.Equal("15.111.222-3", abierta)
+            Assert.Equal("15111222-6", abierta)
+        End Using
+    End Sub
+
+    ' Abrir o Cerrar Mes > Editar Fichas Período, the month after the session's opened in Periodos: the session month's two
+    ' fichas of the centre, selected and carried by Abrir, are the new period's, each with its own number and RUT.
+    <Fact>
+    Public Sub AbrirMes_LlevaLasFichasAlPeriodo()
+        Preparar()
+        Dim sig As Date = DateAdd(DateInterval.Month, 1, VELTEVIK_Fecha)
+        Using d As New Dialogos
+            If Estado_PeriodoR(sig.Year, sig.Month) = "" Then
+                VELTEVIK_AccionActual = "Seleccionar"
+                Using p As New FormBPeriodoR
+                    p.Show()
+                    p.TxtAno.Text = sig.Year
+                    p.TxtMes.Text = sig.Month
+                    p.ButtonNuevo.PerformClick()
+                End Using
+            End If
+            VELTEVIK_AccionActual = "Buscar" & Chr(34)
+            Using f As New FormERemAbrirMes
+                f.Show()
+                f.TxtAno.Text = sig.Year
+                f.ComboMes.Text = sig.Month
+                f.ButtonBuscar.PerformClick()
+                f.DGVAnterior.SelectAll()
+                f.ButtonAbrir.PerformClick()
+                Assert.Equal({"1 15111222-6", "2 16333444-5"}, Filas(f.DGVBuscar).Select(Function(r) r.Cells("NFicha").Value & " " & r.Cells("Rut").Value).OrderBy(Function(x) x).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Costos Obra > Sueldos > Descarga Remuneraciones: a download of the work dated as given saved from Nuevo, with a line of
+    ' resource idRec (FormERemuneraEdit) and a social-charge line (FormERemuneraLlssEdit) when given one; its IdRemun.
+    Private Shared Function Descarga(ByVal fecha As Date, Optional ByVal idRec As String = "") As String
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+        Dim id As String
+        Using f As New FormERemunera
+            f.Show()
+            f.DTPFecha.Value = fecha
+            f.TxtDescripcion.Text = "Descarga " & fecha.ToString("MM-yyyy")
+            f.ButtonGrabar.PerformClick()
+            id = f.TxtIdRemun.Text
+        End Using
+        If idRec = "" Then Return id
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+        Using l As New FormERemuneraEdit
+            l.Show()
+            l.TxtIdPer.Text = "1" : l.TxtIdEmpleado.Text = "1" : l.TxtCodigoArea.Text = "A72" : l.TxtPartida.Text = "P72" : l.TxtIdRec.Text = idRec
+            l.TxtCantReal.Text = "2" : l.TxtPrecioReal.Text = "1000"
+            l.ButtonGrabar.PerformClick()
+        End Using
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+        Using l As New FormERemuneraLlssEdit
+            l.Show()
+            l.TxtNombreRec.Text = "Leyes " & idRec
+            l.TxtPorcentaje.Text = "20"
+            l.ButtonGrabar.PerformClick()
+        End Using
+        Return id
+    End Function
+
+    ' Descarga Remuneraciones: a download of the session's month after one of the month before with its lines; its Editar's
+    ' Llenar Anterior and Traer Llss bring the earlier download's line and social-charge line into it, and the earlier one keeps its own.
+    <Fact>
+    Public Sub DescargaRemuneraciones_TraeLasLineasDeLaAnterior()
+        Iniciar()
+        Using d As New Dialogos
+            Dim anterior As String = Descarga(DateAdd(DateInterval.Month, -1, VELTEVIK_Fecha), "E7231")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha) : VELTEVIK_LlaveActual2 = ""
+            For Each id In {VELTEVIK_LlaveActual, anterior}
+                VELTEVIK_LlaveActual = id
+                Using f As New FormERemunera
+                    f.Show()
+                    If id <> anterior Then
+                        f.ButtonEditar.PerformClick()
+                        f.ButtonLlenarAnterior.PerformClick()
+                        f.ButtonTraerLlss.PerformClick()
+                    End If
+                    Assert.Equal({"E7231 2000"}, Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("SubTotalReal").Value)).ToArray())
+                    Assert.Equal({"Leyes E7231"}, Filas(f.DGVLlss).Select(Function(r) CStr(r.Cells("NombreRec1").Value)).ToArray())
+                End Using
+            Next
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them.
+    <Fact>
+    Public Sub DescargaRemuneraciones_EliminadaSeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Dim id As String = Descarga(VELTEVIK_Fecha, "E7271")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormERemunera
+                f.Show()
+                f.ButtonEliminar.PerformClick()
+            End Using
+            VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha)
+            Assert.Equal(id, VELTEVIK_LlaveActual)
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormERemunera
+                f.Show()
+                Assert.Empty(Filas(f.DGVRecursos))
+                Assert.Empty(Filas(f.DGVLlss))
+            End Using
         End Using
     End Sub
 
