@@ -1,13 +1,14 @@
 ﻿' Stand-in for SQL Server (the rules of procedures): what a procedure does when its verb is none of
 ' the save/search/delete verbs, or when its result is not the rows of the table it is named for.
 ' Each such procedure has a `regla` line in esquema.txt, read from what its callers pass and read:
-'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [: Col = A si Col=value sino B, ...]
+'   busca <Table> [Col=value...] [Arg>Col...] [-Arg...] [siempre] [: Col = A si Col=value sino B, ...]
 '                                       the rows of <Table> its arguments select (checks: whether the
 '                                       record, period or code exists, and its state), and the values;
 '                                       names by containment, as a search's, a 0 a value
-'                                       (Col!=value: other values; value @Arg: the argument's; value
-'                                       with %: a LIKE pattern, in lista too); after the colon, columns
-'                                       answered on each row found
+'                                       (Col!=value: other values; Col|Col=value: either column's; value @Arg: the argument's; value
+'                                       with %: a LIKE pattern, in lista too; empty: none, as a column
+'                                       never set); after the colon, columns answered on each row found;
+'                                       siempre: none found, one row of the procedure's defaults
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
 '                                       Arg: its name, or its position for a value the caller passes
 '                                       without one)
@@ -20,39 +21,53 @@
 '                                       the lines (sum(Other.Col): of another table's lines, by the same
 '                                       Keys), iva(Col): Col by the company's IVA (opciones) / 100
 '                                       to the unit, a header column, or a number
-'   estado <Table> [crea]: Col = value, ...
+'   estado <Table> [crea [Col=value...]]: Col = value, ...
 '                                       sets the columns of the rows the other arguments select (crea:
-'                                       adds the row when there is none); a value is @param or text;
+'                                       adds the row when there is none, with those values); a value is
+'                                       @param or text; the table's calcula columns follow;
 '                                       @param(3 Col, 4 Col...) = value sets the column the argument
 '                                       names by number; @Out = Si/No answers the output parameter
 '                                       Si when a row was set, else No
-'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>]
+'   copia <Table> <Key>[=<LinesKey>] [<Lines> <LineKey>] [: Col = value, ...]
 '                                       copies the selected rows with the next Key, and their lines
-'                                       (those whose LinesKey is the row's Key) with the next LineKey
+'                                       (those whose LinesKey is the row's Key) with the next LineKey;
+'                                       the copies take the values (@Arg: the argument's, which then
+'                                       selects nothing)
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
-'                                       <Source> it does not hold yet (Source's first column counts)
-'   agrupa <Table> <Col>[,Col...]: Name = term [+|- term]..., ...
+'                                       <Source> they select (those naming its columns) that it does
+'                                       not hold yet (Source's key, else its first column, counts)
+'   agrupa <Table> <Col>[,Col...] [Col=@From..@To...]: Name = term [+|- term]..., ...
 '                                       one row per value of the columns among the rows the
-'                                       arguments select (a name by containment), with the terms
+'                                       arguments select (a name by containment; a date Col within the
+'                                       two arguments' dates, as lista's), with the terms
 '                                       over the group's rows (a plain column: the first row's
 '                                       value; A / B: two names set before it, A over B)
 '   copialineas <Lines> <Key> <FromArg> <LineKey>
 '                                       copies the lines of document FromArg to document Key, with
 '                                       the next LineKey
+'   anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]
+'                                       copies to the Key document the lines of the one of its Cols
+'                                       dated last before its month, with the next LineKey
 '   ordena <Table> <Col>                renumbers the selected rows 1, 3, 5... in their Col order (a
 '                                       line moved by 3 passes its neighbour)
 '   graba <Table> [Col=value...] [con <Other> <Key>[,<Key>...] [Col | Col=value]...] [: Col = value, ...]
 '                                       saves to <Table> as a save verb does, and those values (@Arg: the
-'                                       argument's; getdate(): the time of the save; Col?=value: where the
-'                                       row holds none); con: then, where <Other> holds no row of the saved
+'                                       argument's; getdate(): the time of the save; Col?=value, after the
+'                                       colon Col? = value: where the row holds none); con: then, where <Other> holds no row of the saved
 '                                       row's Keys, saves one with them, each Col the argument's, and the values
+'   graba <Table> ... copia <Source> <By>,... a <Lines> <Key>,... [Col | Col=SourceCol]...
+'                                       then saves to <Lines> each Source row of the saved row's By, with its
+'                                       Keys and the Source row's columns
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
 '   partidacompleta, dashclases
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
 '                                       budget line's locations and resource: Reglas.Obra.vb
+'   iguala <Table> <Col> <ToArg> <FromArg> <By>,...: Col = value, ...
+'                                       the rows of the ToArg take columns of the FromArg's row of the
+'                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
@@ -135,6 +150,8 @@ Partial Public Class Interprete
                 Renombra(t, args)
                 Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
+                ' siempre: a row even where none is found, of the procedure's defaults (`proc` Col type=value).
+                If filas.Count = 0 AndAlso cabeza.Contains("siempre", StringComparer.OrdinalIgnoreCase) Then filas.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "cuenta"
@@ -154,13 +171,7 @@ Partial Public Class Interprete
                 Dim ceros = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso claves.Any(Function(c) String.Equals(c(0), a.Nombre, StringComparison.OrdinalIgnoreCase)) AndAlso
                                            Valores.EsNumero(a.Valor) AndAlso Convert.ToDecimal(a.Valor) = 0D).ToList()
                 Dim filas = Selecciona(t, args, Nothing).Where(Function(f) ceros.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre)))).ToList()
-                For Each f In filas
-                    Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
-                    For Each x In cambios
-                        t.AgregaColumna(x(0), "money")
-                        f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
-                    Next
-                Next
+                SumaFilas(t, lineas, claves, cambios, filas)
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "estado"
@@ -177,6 +188,11 @@ Partial Public Class Interprete
                     For Each a In args.Where(Function(y) y.Nombre IsNot Nothing AndAlso Not usados.Contains(y) AndAlso Not y.SoloRespuesta())
                         t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
                         nueva(a.Nombre) = Valores.Convierte(a.Valor, t.TipoDe(a.Nombre))
+                    Next
+                    ' crea Col=value...: the values the added row starts with (a user's rights not granted: Denegado).
+                    For Each k In Fijos(cabeza, 3)
+                        t.AgregaColumna(k(0), "nvarchar")
+                        nueva(k(0)) = Valores.Convierte(ValorDe(k(1), args), t.TipoDe(k(0)))
                     Next
                     t.Filas.Add(nueva)
                     filas.Add(nueva)
@@ -198,6 +214,8 @@ Partial Public Class Interprete
                         f(col) = Valores.Convierte(v, t.TipoDe(col))
                     Next
                 Next
+                ' The columns the table's calcula lines work out follow the values set (a right's Activo its Ver).
+                filas.ForEach(Sub(f) Calcula(t, f, args))
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
                 If filas.Count > 0 Then Salidas(args, filas(0), Nothing)
             Case "copia"
@@ -209,9 +227,14 @@ Partial Public Class Interprete
                 Dim claves() As String = (cabeza(2) & "=" & cabeza(2)).Split("="c)
                 Dim clave As String = claves(0), enlace As String = claves(1)
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
-                For Each f In Selecciona(t, args, Nothing)
+                ' After the colon, Col = value: what the copies take instead (@Arg: that argument's, which selects nothing).
+                Dim comoValor = args.Where(Function(a) cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()
+                For Each f In Selecciona(t, args, comoValor)
                     Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                     nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+                    For Each x In cambios
+                        nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
+                    Next
                     t.Filas.Add(nueva)
                     nuevas.Add(nueva)
                     If cabeza.Length > 4 Then
@@ -229,6 +252,7 @@ Partial Public Class Interprete
                 If nuevas.Count > 0 Then Salidas(args, nuevas(0), clave)
             Case "agrupa"
                 Renombra(t, args)
+                Dim rangos = RangosDe(cabeza, 3, args)
                 Dim grupo() As String = cabeza(2).Split(","c).Select(Function(x) x.Trim()).ToArray()
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna)}
                 For Each n In grupo
@@ -241,7 +265,7 @@ Partial Public Class Interprete
                 ' (free text) selects by containment, as a search's does.
                 Dim libres = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso EsTextoLibre(a.Nombre) AndAlso t.TieneColumna(a.Nombre) AndAlso TypeOf a.Valor Is String).ToList()
                 Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, libres), t.Filas.ToList()).
-                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor))).ToList()
+                    Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor)) AndAlso EnRango(f, rangos)).ToList()
                 For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)
@@ -276,6 +300,23 @@ Partial Public Class Interprete
                         nuevas.Add(copia)
                     Next
                 End If
+                resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+            Case "anterior"
+                ' anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]: the lines of the Header row of the same
+                ' Cols as the Key argument's, dated last before its month, copied to it with the next LineKey.
+                Dim cab As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3)), clave As String = cabeza(4)
+                Dim fecha = Function(f As Dictionary(Of String, Object)) Valores.Convierte(Campo(f, cabeza(5)), "datetime")
+                Dim propia = If(Arg(args, clave) Is Nothing, Nothing, cab.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, clave), Arg(args, clave).Valor, cab.TipoDe(clave))))
+                Dim previa = If(propia Is Nothing OrElse fecha(propia) Is Nothing, Nothing, cab.Filas.Where(Function(f) cabeza(6).Split(","c).All(Function(c) Valores.Iguales(Campo(f, c), Campo(propia, c), cab.TipoDe(c))) AndAlso
+                    fecha(f) IsNot Nothing AndAlso CDate(fecha(f)) < DateSerial(CDate(fecha(propia)).Year, CDate(fecha(propia)).Month, 1)).OrderBy(Function(f) CDate(fecha(f))).LastOrDefault())
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                For Each l In If(previa Is Nothing, New List(Of Dictionary(Of String, Object)), t.Filas.Where(Function(y) Valores.Iguales(Campo(y, clave), Campo(previa, clave), t.TipoDe(clave))).ToList())
+                    Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                    copia(clave) = Valores.Convierte(Campo(propia, clave), t.TipoDe(clave))
+                    copia(cabeza(2)) = Valores.Convierte(t.SiguienteNumero(cabeza(2)), t.TipoDe(cabeza(2)))
+                    t.Filas.Add(copia)
+                    nuevas.Add(copia)
+                Next
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Case "ordena"
                 ' ordena <Table> <Col>: the selected rows renumbered 1, 3, 5... in their Col order.
@@ -358,12 +399,21 @@ Partial Public Class Interprete
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
                 ' TORVEREX_mobrasCalendarioEliminar); borra <Table> <Holders> <Col>: the Holders rows whose
-                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions).
+                ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
+                ' <Lines>[,<Lines>...] <Key>[=<LineKey>][,<Key>...] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
+                ' row's Key (and those values) go with it (a voucher's lines), or an earlier con's deleted line's (a
+                ' payment state's lines' locations, by the line's IdEPDetalle). A key of 0 deletes none, as an Eliminar.
+                Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
+                cabeza = lineas(0).Split(" "c)
                 Renombra(t, args)
-                Dim filas = Selecciona(t, args, Nothing)
+                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "elimina")).ToList()
                 Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)
+                    Dim suyas As New List(Of Dictionary(Of String, Object)) From {f}
+                    For Each w In lineas.Skip(1)
+                        suyas.AddRange(BorraLineas(w.Split(" "c), suyas, args))
+                    Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))
                         x(cabeza(3)) = Valores.Convierte(0, h.TipoDe(cabeza(3)))
@@ -382,6 +432,7 @@ Partial Public Class Interprete
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
+            Case "iguala" : Iguala(nombre, cabeza, cambios, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
@@ -402,13 +453,14 @@ Partial Public Class Interprete
         Return True
     End Function
 
-    ' The row has each Col=value (Col!=value: has not).
-    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books).
+    ' The row has each Col=value (Col!=value: has not; Col|Col=value: either column has it).
+    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books); an empty value is
+    ' no value, which a column never set holds too (Col!=: the row holds one).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
             Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
-            If Valores.Iguales(Campo(f, col), v, t.TipoDe(col)) = k(0).EndsWith("!") Then Return False
+            If col.Split("|"c).Any(Function(c) Valores.Iguales(If(Campo(f, c), If(k(1) = "", "", Nothing)), v, t.TipoDe(c))) = k(0).EndsWith("!") Then Return False
         Next
         Return True
     End Function
@@ -460,13 +512,15 @@ Partial Public Class Interprete
 
     ' graba <Table> [Col=value...]: saves as a save verb does; the head's Col=value words are values the save
     ' writes besides the arguments (value @Arg: that argument's; Col?=value: the column's value where the saved
-    ' row holds none), and so are the Col = value after the colon (a value with spaces). The row saved.
+    ' row holds none), and so are the Col = value after the colon (a value with spaces; Col? = value too). The row saved.
     Private Function GrabaRegla(ByVal nombre As String, ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal cambios As List(Of String()) = Nothing) As Dictionary(Of String, Object)
-        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase))
+        Dim con As Integer = Array.FindIndex(cabeza, Function(w) String.Equals(w, "con", StringComparison.OrdinalIgnoreCase) OrElse String.Equals(w, "copia", StringComparison.OrdinalIgnoreCase))
         Dim otra() As String = If(con < 0, Nothing, cabeza.Skip(con + 1).ToArray())
+        Dim copia As Boolean = con >= 0 AndAlso String.Equals(cabeza(con), "copia", StringComparison.OrdinalIgnoreCase)
         If con >= 0 Then cabeza = cabeza.Take(con).ToArray()
-        Dim faltan = Fijos(cabeza, 2).Where(Function(k) k(0).EndsWith("?")).ToList()
-        For Each k In Fijos(cabeza, 2).Where(Function(x) Not x(0).EndsWith("?")).Concat(If(cambios, New List(Of String())))
+        Dim dados = Fijos(cabeza, 2).Concat(If(cambios, New List(Of String()))).ToList()
+        Dim faltan = dados.Where(Function(k) k(0).EndsWith("?")).ToList()
+        For Each k In dados.Where(Function(x) Not x(0).EndsWith("?"))
             args.Add(New Argumento With {.Nombre = k(0), .Valor = ValorDe(k(1), args)})
         Next
         Renombra(t, args)
@@ -482,9 +536,27 @@ Partial Public Class Interprete
         hecho.Comando = CmdInsert
         resp.Conjuntos.Add(hecho)
         SalidasDeGrabacion(t, args, fila, clave)
-        If otra IsNot Nothing AndAlso otra.Length > 1 Then GrabaCon(otra, fila, args)
+        If otra IsNot Nothing AndAlso otra.Length > 1 Then If copia Then GrabaCopia(otra, fila) Else GrabaCon(otra, fila, args)
         Return fila
     End Function
+
+    ' graba ... copia <Source> <By>[,<By>...] a <Lines> <Key>[,<Key>...] [Col | Col=SourceCol]...: after the save, each row
+    ' of Source whose By columns equal the saved row's (none where one is empty) saved to Lines as a save verb saves it (by
+    ' its key: a row there already is updated), with the saved row's Keys and each Col of the Source row's column of its
+    ' name, or of SourceCol (a user saved with a profile: its rights rows, TORVEREX_admin_usuarios_Grabar).
+    Private Sub GrabaCopia(ByVal w() As String, ByVal fila As Dictionary(Of String, Object))
+        Dim o As Tabla = Almacen.ObtenTabla(BaseDatos, w(0)), l As Tabla = Almacen.ObtenTabla(BaseDatos, w(3))
+        Dim por() As String = w(1).Split(","c)
+        If por.Any(Function(k) Valores.Vacio(k, Campo(fila, k))) Then Return
+        For Each f In o.Filas.Where(Function(x) por.All(Function(k) Valores.Iguales(Campo(x, k), Campo(fila, k), o.TipoDe(k)))).ToList()
+            Dim suyos = w(4).Split(","c).Select(Function(k) New Argumento With {.Nombre = k, .Valor = Campo(fila, k)}).ToList()
+            For Each x In w.Skip(5)
+                suyos.Add(New Argumento With {.Nombre = x.Split("="c)(0), .Valor = Campo(f, x.Split("="c).Last())})
+            Next
+            Dim clave As String = Nothing
+            Graba(l, suyos, clave)
+        Next
+    End Sub
 
     ' graba ... con <Other> <Key>[,<Key>...] [Col | Col=value]...: where Other holds no row whose Keys equal the
     ' saved row's, one saved as a save verb saves it (its own key numbered), with those Keys, each Col of the
@@ -501,6 +573,21 @@ Partial Public Class Interprete
         Dim clave As String = Nothing
         Graba(o, suyos, clave)
     End Sub
+
+    ' borra ... con <Lines>[,<Lines>...] <Key>[=<LineKey>][,<Key>...] [Col=value...]: the lines of a deleted header row (or
+    ' of a line deleted with it), whose LineKey columns hold its Key columns' values and that hold each value (@Arg: the
+    ' argument's), which it deletes and answers (a voucher's lines, a profile's rights).
+    Private Function BorraLineas(ByVal w() As String, ByVal filas As List(Of Dictionary(Of String, Object)), ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
+        Dim claves = w(1).Split(","c).Select(Function(k) (k & "=" & k).Split("="c)).ToList()
+        Dim borradas As New List(Of Dictionary(Of String, Object))
+        For Each n In w(0).Split(","c)
+            Dim l As Tabla = Almacen.ObtenTabla(BaseDatos, n)
+            Dim suyas = l.Filas.Where(Function(x) filas.Any(Function(f) claves.All(Function(k) Valores.Iguales(Campo(x, k(1)), Campo(f, k(0)), l.TipoDe(k(1))))) AndAlso Cumple(l, x, Fijos(w, 2), args)).ToList()
+            suyas.ForEach(Sub(x) l.Filas.Remove(x))
+            borradas.AddRange(suyas)
+        Next
+        Return borradas
+    End Function
 
     ' Arg~Table.Col: an argument given as Table's Col stands for the Arg column of that table's row (of the
     ' arguments' Cliente and Empresa); a value no row holds stays (a document type by its SII code, mtipodoccont.CodSII).
@@ -520,10 +607,15 @@ Partial Public Class Interprete
     Private Function Responde(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal cambios As List(Of String()), ByVal args As List(Of Argumento)) As Dictionary(Of String, Object)
         Dim copia = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
         For Each x In cambios
-            Dim m = Text.RegularExpressions.Regex.Match(x(1), "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
-            copia(x(0)) = If(Not m.Success, ValorDe(x(1), args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
+            copia(x(0)) = ValorEn(t, f, x(1), args)
         Next
         Return copia
+    End Function
+
+    ' A rule's value on a row: A si Col=value sino B, A where the row has Col=value, else B; any other, as ValorDe.
+    Private Function ValorEn(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal lado As String, ByVal args As List(Of Argumento)) As Object
+        Dim m = Text.RegularExpressions.Regex.Match(lado, "^(.*?)\s+si\s+(\S+)\s+sino\s+(.*)$")
+        Return If(Not m.Success, ValorDe(lado, args), If(Cumple(t, f, Fijos({m.Groups(2).Value}, 0), args), m.Groups(1).Value, m.Groups(3).Value))
     End Function
 
     ' A rule's value: getdate(), the time; @Arg, that argument's; @A*@B, the product of those arguments' (an imported
@@ -594,6 +686,17 @@ Partial Public Class Interprete
         Return total
     End Function
 
+    ' Each row's columns set, in order, from its lines (those whose keys hold the row's), as `suma` sets them.
+    Private Sub SumaFilas(ByVal t As Tabla, ByVal lineas As Tabla, ByVal claves As List(Of String()), ByVal cambios As List(Of String()), ByVal filas As List(Of Dictionary(Of String, Object)))
+        For Each f In filas
+            Dim de = Function(lt As Tabla) lt.Filas.Where(Function(l) claves.All(Function(c) Valores.Iguales(Campo(l, c(1)), Campo(f, c(0)), lt.TipoDe(c(1))))).ToList()
+            For Each x In cambios
+                t.AgregaColumna(x(0), "money")
+                f(x(0)) = Valores.Convierte(Expresion(x(1), f, de(lineas), Function(n) de(Almacen.ObtenTabla(BaseDatos, n))), t.TipoDe(x(0)))
+            Next
+        Next
+    End Sub
+
     ' A term that is a plain column name (its value is taken as it is).
     Private Function EsColumna(ByVal termino As String) As Boolean
         Dim d As Decimal
@@ -614,20 +717,23 @@ Partial Public Class Interprete
         Return If(propia Is Nothing, 0D, ANumero(Campo(propia, "IVA")))
     End Function
 
-    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments.
+    ' copia <Source> a <Table>: each source row the table does not hold yet for these arguments (of those the arguments
+    ' that name a column of Source select: a quote request's lines for one of its suppliers), its key (the table's
+    ' declared Id... key) numbered and the table's `copia` columns taken as a save takes them; the table's rows the
+    ' arguments select.
     Private Sub CopiaA(ByVal nombre As String, ByVal origen As Tabla, ByVal t As Tabla, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Renombra(t, args)
         Dim propios = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()).ToList()
         For Each a In propios
             t.AgregaColumna(a.Nombre, Valores.TipoDeValor(a.Valor))
         Next
-        Dim primera As String = origen.Columnas.FirstOrDefault()
+        Dim primera As String = If(Almacen.Claves(origen.Nombre).Count = 1, Almacen.Claves(origen.Nombre)(0).Split("="c)(0), origen.Columnas.FirstOrDefault())
         Dim nuevas As New List(Of Dictionary(Of String, Object))
         If primera Is Nothing Then
             resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
             Return
         End If
-        For Each o In origen.Filas
+        For Each o In origen.Filas.Where(Function(x) propios.All(Function(a) Not origen.TieneColumna(a.Nombre) OrElse Valores.Iguales(Campo(x, a.Nombre), a.Valor, origen.TipoDe(a.Nombre))))
             Dim ya As Boolean = t.Filas.Any(Function(f) Valores.Iguales(Campo(f, primera), Campo(o, primera), origen.TipoDe(primera)) AndAlso
                 propios.All(Function(a) Valores.Iguales(Campo(f, a.Nombre), a.Valor, t.TipoDe(a.Nombre))))
             If ya Then Continue For
@@ -643,10 +749,14 @@ Partial Public Class Interprete
                 t.AgregaColumna(x(0), "nvarchar")
                 nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
             Next
+            For Each k In Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).Where(Function(c) Valores.EsId(c) AndAlso Campo(nueva, c) Is Nothing)
+                nueva(k) = Valores.Convierte(t.SiguienteNumero(k), t.TipoDe(k))
+            Next
+            Copia(t, nueva)
             t.Filas.Add(nueva)
             nuevas.Add(nueva)
         Next
-        resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
+        resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, propios), Nothing))
     End Sub
 
     ' TORVEREX_admin_usuariosopciones_Buscar @cliente, '', @letramenu: the options of that menu

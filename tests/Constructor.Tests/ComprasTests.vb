@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Constructor
 
@@ -10,7 +10,11 @@ Imports Constructor
 ' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier. Dash
 ' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
-' advance by its number and date. An order filled from the work budget takes what is left to order of each resource.
+' advance by its number and date, and its pending amount is the order's or contract's picked. An order filled from the
+' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
+' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
+' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it. Despacho
+' de Documentos filters and numbers the dispatches.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -151,6 +155,43 @@ Public Class ComprasTests
             Assert.Equal({"O.Compra 3871", "3871"}, vistos.ToArray())
             Assert.Equal({3751.25}, subtot.ToArray())
             Assert.Equal("MessageBoxForm: Grabado Exitosamente.", d.Vistos.First())
+            ' Dash Gestión Compras' list shows the dashboard saved.
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using b As New FormBComprasGestionTodas
+                b.Show()
+                Assert.Contains(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("Descripcion").Value) = "Dash 61" AndAlso CLng(r.Cells("IdAvance").Value) > 0)
+            End Using
+        End Using
+    End Sub
+
+    ' Avance > DashBoard Base (FormBDash): two dashboards saved from its Nuevo (FormEDash) are listed with the day they were
+    ' made; its Numero DashBoard lists the second alone.
+    <Fact>
+    Public Sub DashBoardBase_FiltraPorNumeroYMuestraSuCreacion()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nombre As String = ""
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormEDash)
+                          If e Is Nothing Then Return
+                          e.TxtDescripcion.Text = nombre
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBDash
+                b.Show()
+                For Each nombre In {"Dash base 72 A", "Dash base 72 B"}
+                    b.ButtonNuevo.PerformClick()
+                Next
+                b.ButtonBuscar.PerformClick()
+                b.TxtNombreObra.Text = CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("descripcion").Value) = "Dash base 72 B").Cells("Nro").Value)
+                b.ButtonBuscar.PerformClick()
+                Dim lista = Filas(b.DGVBuscar)
+                Assert.Equal({"Dash base 72 B"}, lista.Select(Function(r) CStr(r.Cells("descripcion").Value)).ToArray())
+                Assert.Equal(Today, CDate(lista(0).Cells("FechaCreacion").Value).Date)
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
 
@@ -234,6 +275,44 @@ Public Class ComprasTests
                 Assert.Equal("Proveedor Demo", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCCCabeza").Value) = id).Cells("Nombre").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Convenio de Compra > Eliminar of an agreement with a line (FormECompraCCEdit): the next agreement, numbered as it,
+    ' starts without the line.
+    <Fact>
+    Public Sub ConvenioDeCompra_EliminadoSeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Dim ids As New List(Of String)
+            For Each vez In {1, 2}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                Using f As New FormECompraCC
+                    f.Show()
+                    f.TxtIdPer.Text = "1"
+                    f.TxtDescripcion.Text = "Convenio 72 " & vez
+                    f.ButtonGrabar.PerformClick()
+                    ids.Add(f.TxtIdCCCabeza.Text)
+                End Using
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ids.Last() : VELTEVIK_LlaveActual3 = "1"
+                If vez = 1 Then
+                    Using l As New FormECompraCCEdit
+                        l.Show()
+                        l.TxtIdRec.Text = "E7272" : l.TxtNombre.Text = "Cemento 72" : l.TxtUniEmbalaje.Text = "SACO" : l.TxtFactor.Text = "1"
+                        l.TxtCantidad.Text = "10" : l.TxtPrecio.Text = "5000" : l.TxtDescDet.Text = "0" : l.TxtSubTot.Text = "50000"
+                        l.ComboEstadoLinea.SelectedIndex = 0
+                        l.ButtonGrabar.PerformClick()
+                    End Using
+                End If
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = ids.Last()
+                Using f As New FormECompraCC
+                    f.Show()
+                    Assert.Equal(If(vez = 1, 1, 0), Filas(f.DGVRecursos).Count)
+                    If vez = 1 Then f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal(ids(0), ids(1))
         End Using
     End Sub
 
@@ -473,6 +552,71 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Gestión de Costos > Por Gastar (FormEComprasGestionDetCos, from a cost plan of OBRA1's work budget): the plan's lines by
+    ' the budget's area and item, E7241 (area 2 x line 5 x analysis 3 = 30 at 4.000) and E7242 (10 at 9.000); 10 at 4.000
+    ' typed to spend on E7241 and 50 % of the area done on E7242 are kept reopened, with their totals and what that advance
+    ' gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, the next one, numbered as it, starts
+    ' without them.
+    <Fact>
+    Public Sub GestionCostos_PorGastarPorAreaYPartida()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 7241, 7241, 'A7241', 'Casas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (7241, 7241, 'A7241', 'P', 'P7241', 'Muros', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (7241, @c, @e, 7241, 'P7241', 'E7241', 'Ladrillo', 3, 4000), (7242, @c, @e, 7241, 'P7241', 'E7242', 'Mortero', 1, 9000)")
+        Dim lineas = Function(g As FormEComprasGestionDetCos) Filas(g.DGVRecursos).Select(Function(r) String.Join(" ", {"IdRec", "CodigoArea", "NombrePartida", "CantTotPpto", "ValTotPpto", "CantPorGastar", "TotalPorGastar", "CantEjecArea", "CantEjecPartida", "CantPpto", "ValPpto"}.
+                                                             Select(Function(c) If(TypeOf r.Cells(c).Value Is String, CStr(r.Cells(c).Value), CDbl(r.Cells(c).Value).ToString(Globalization.CultureInfo.InvariantCulture))))).ToArray()
+        Dim vistas As New List(Of String())
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, FormEComprasGestionDetCos)
+                          ' The plan's Eliminar, answered Yes.
+                          If g Is Nothing Then w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick() : Return
+                          vistas.Add(lineas(g))
+                          If vistas.Count > 1 Then Return
+                          For Each x In {({"E7241", "CantPorGastar", "10"}), ({"E7241", "PunitPorGastar", "4000"}), ({"E7242", "EjecPorc", "50"})}
+                              g.DGVRecursos.CurrentCell = Filas(g.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = x(0)).Cells(x(1))
+                              g.DGVRecursos.BeginEdit(True)
+                              g.DGVRecursos.EditingControl.Text = x(2)
+                              g.DGVRecursos.EndEdit()
+                          Next
+                      End Sub
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7241 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra : VELTEVIK_LlaveActual3 = "Consumos"
+                Using f As New FormEComprasgestion
+                    f.Show()
+                    f.TxtDescripcion.Text = "Plan de costos 72"
+                    f.ButtonGrabar.PerformClick()
+                    VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                End Using
+                VELTEVIK_AccionActual = "Editar"
+                For Each vez In {1, 2, 3}
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        f.ButtonPorGastar.PerformClick()
+                        If vez = 2 Then f.ButtonEliminar.PerformClick()
+                    End Using
+                    If vez <> 2 Then Continue For
+                    Dim borrado As String = VELTEVIK_LlaveActual
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                    Using f As New FormEComprasgestion
+                        f.Show()
+                        f.TxtDescripcion.Text = "Plan de costos 72 b"
+                        f.ButtonGrabar.PerformClick()
+                        VELTEVIK_LlaveActual = f.TxtIdAvance.Text
+                    End Using
+                    Assert.Equal(borrado, VELTEVIK_LlaveActual)
+                    VELTEVIK_AccionActual = "Editar"
+                Next
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+        End Using
+        Assert.Equal({"E7241 A7241 Muros 30 120000 0 0 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 0 0 0 0"}, vistas(0))
+        Assert.Equal({"E7241 A7241 Muros 30 120000 10 40000 0 0 0 0", "E7242 A7241 Muros 10 90000 0 0 1 5 5 45000"}, vistas(1))
+        Assert.Equal(vistas(0), vistas(2))
+    End Sub
+
     ' Anticipos Proveedores: an advance saved from Nuevo (En digitacion) is listed by its number (@anticipo) and
     ' its date within Desde..Hasta, and not by another number or other dates.
     <Fact>
@@ -538,6 +682,272 @@ Public Class ComprasTests
             Assert.Contains("MessageBoxForm: Recurso con Convenio. ¿ Recuperar Precio ?", d.Vistos)
         End Using
         Assert.Equal("E6120 50 5500", CStr(Ejecuta("SELECT IdRec FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Precio FROM compocdetalle WHERE IdOCabeza = 6121")))
+    End Sub
+
+    ' Anticipos Proveedores: the Monto Pendiente of an advance is the Total of the order or contract picked, the second of two.
+    <Fact>
+    Public Sub Anticipo_MontoPendienteDelDocumentoElegido()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio, Total) VALUES (@c, @e, @o, 7361, 7361, 1, 'Peso', 1, 1190000), (@c, @e, @o, 7362, 7362, 1, 'Dolar', 950, 250)")
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Nombre, Total) VALUES (@c, @e, @o, 7363, 7363, 1, 'Proveedor Demo', 500000), (@c, @e, @o, 7364, 7364, 1, 'Proveedor Demo', 300)")
+        Using d As New Dialogos
+            ' The pickers: the second order, the second contract.
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormBCompraOC Then VELTEVIK_varnum1 = 7362
+                          If TypeOf w Is FormBEPAdmin Then VELTEVIK_varnum1 = 7364
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = "0"
+            Using f As New FormEDocAnticipo
+                f.Show()
+                Dim pendiente = Function(tipo As String) As Double
+                                    f.ComboTipo.Text = tipo
+                                    f.ButtonAyudaNumero.PerformClick()
+                                    Return CDbl(f.TxtMontoPendiente.Text)
+                                End Function
+                Assert.Equal({250.0, 300.0}, {pendiente(aTipoDocAnticipo(1)), pendiente(aTipoDocAnticipo(0))})
+            End Using
+        End Using
+    End Sub
+
+    ' Orden de Compra > a line of a dollar order at 950 (FormECompraOCEdit) shows its order's rate, and its Grabar saves
+    ' the price in pesos by it: 30 x 950.
+    <Fact>
+    Public Sub OrdenEnDolares_SuLineaTomaElCambioDeLaOrden()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 7381, 7381, 1, 'Dolar', 950)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Cantidad, Precio, SubTot) VALUES (7381, 7381, 'R7381', 1, 30, 30)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7381 : VELTEVIK_LlaveActual2 = 7381 : VELTEVIK_LlaveActual5 = False
+            Using f As New FormECompraOCEdit
+                f.Show()
+                Assert.Equal(950.0, CDbl(f.TxtCambio.Text))
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal(28500.0, CDbl(Ejecuta("SELECT PrecioPesos FROM compocdetalle WHERE IdODetalle = 7381")))
+    End Sub
+
+    ' A resource request (Fuera de Ppto.) saved from Solicitud de Recursos > Nuevo, its lines ("E7011 10": resource and
+    ' quantity) saved from its Nueva line screen (FormECompraSREditMult); it stays open.
+    Private Shared Function NuevaSolicitud(ByVal d As Dialogos, ParamArray lineas() As String) As FormECompraSR
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+        Dim f As New FormECompraSR
+        f.Show()
+        f.ComboModoSR.SelectedIndex = 1
+        f.TxtDescripcion.Text = "Solicitud " & lineas(0)
+        f.ButtonGrabar.PerformClick()
+        d.AlVer = Sub(w)
+                      Dim m = TryCast(w, FormECompraSREditMult)
+                      If m Is Nothing Then Return
+                      Using d2 As New Dialogos
+                          For Each l In lineas
+                              m.TxtIdRec.Text = l.Split(" "c)(0) : m.TxtNombre.Text = l : m.TxtUniEmbalaje.Text = "UN" : m.TxtFactor.Text = "1"
+                              m.TxtCantidad.Text = l.Split(" "c)(1)
+                              m.ButtonGrabar.PerformClick()
+                          Next
+                      End Using
+                  End Sub
+        f.ButtonRecNueva.PerformClick()
+        d.AlVer = Nothing
+        Return f
+    End Function
+
+    ' A quote request saved from Solicitud de Cotización > Nuevo, its lines filled from the resource request of that
+    ' number (Llenar desde S.Recursos) where one is given, and the seeded supplier added with the mail given; it stays open.
+    Private Shared Function NuevaCotizacion(ByVal d As Dialogos, ByVal nroSR As String, ByVal mail As String) As FormECompraSC
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+        Dim f As New FormECompraSC
+        f.Show()
+        f.TxtDescripcion.Text = "Cotizacion " & nroSR
+        f.ButtonGrabar.PerformClick()
+        d.AlVer = Sub(w)
+                      Dim b = TryCast(w, FormBCompraSRRecursosMult)
+                      If b IsNot Nothing Then
+                          b.TxtNroSRObra.Text = nroSR
+                          b.ButtonBuscar.PerformClick()
+                          Filas(b.DGVBuscar).ForEach(Sub(r) r.Selected = True)
+                          b.ButtonAgregar.PerformClick()
+                      End If
+                      Dim p = TryCast(w, FormECompraSCProvEdit)
+                      If p Is Nothing Then Return
+                      p.TxtIdPer.Text = "1"
+                      p.TxtEMail.Text = mail
+                      p.ButtonGrabar.PerformClick()
+                  End Sub
+        If nroSR IsNot Nothing Then f.ButtonLlenarSRMult.PerformClick()
+        f.ButtonProvNueva.PerformClick()
+        d.AlVer = Nothing
+        Return f
+    End Function
+
+    ' Solicitud de Recursos: the lines saved from its Nueva have nothing bought (Comprado 0), and Eliminar of one deletes it.
+    <Fact>
+    Public Sub SolicitudRecursos_LineaSinComprasSeElimina()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevaSolicitud(d, "E7011 10", "E7012 5")
+                Assert.Equal({0.0, 0.0}, Filas(f.DGVRecursos).Select(Function(r) CDbl(r.Cells("CantCompra").Value)).ToArray())
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos)(1).Cells("IdRec")
+                f.ButtonRecBorrar.PerformClick()
+                Assert.Equal({"E7011"}, Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Orden de Compra > Llenar desde S.Recursos (FormBCompraSRRecursosMultOC): the request asked for offers its lines with
+    ' what is left to order (10 and 5), which Agregar puts on the order; then only the other request's line is left.
+    <Fact>
+    Public Sub OrdenDesdeSolicitud_LlenaLoQueFaltaPedir()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 7021, 7021, 1, 'Peso', 1)")
+        Using d As New Dialogos
+            Dim nro As String
+            Using f = NuevaSolicitud(d, "E7021 10", "E7022 5")
+                nro = f.TxtNroSRObra.Text
+            End Using
+            NuevaSolicitud(d, "E7023 3").Dispose()
+            For Each numero In {nro, "0"}
+                VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 7021 : VELTEVIK_LlaveActual3 = "1" : VELTEVIK_LlaveActual4 = "FP"
+                Using m As New FormBCompraSRRecursosMultOC
+                    m.Show()
+                    m.TxtNroSRObra.Text = numero
+                    m.ButtonBuscar.PerformClick()
+                    Dim suyas = Filas(m.DGVBuscar).Where(Function(r) CStr(r.Cells("IdRec").Value).StartsWith("E702")).ToList()
+                    Assert.Equal(If(numero = "0", {"E7023 3"}, {"E7021 10", "E7022 5"}), suyas.Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("CantSaldo").Value)).ToArray())
+                    m.DGVBuscar.ClearSelection()
+                    suyas.ForEach(Sub(r) r.Selected = (numero <> "0"))
+                    If numero <> "0" Then m.ButtonAgregar.PerformClick()
+                End Using
+            Next
+        End Using
+        Assert.Equal(15.0, CDbl(Ejecuta("SELECT sum(Cantidad) FROM compocdetalle WHERE IdOCabeza = 7021")))
+    End Sub
+
+    ' Solicitud de Recursos > Compara Pto. (FormBComprasSRAyu): of a line of 20, a quote request asked 20 and an order 12,
+    ' of which an invoice received 8: 20 quoted, 12 bought, 8 received, 8 left; Act.Compra then shows it bought and quoted.
+    <Fact>
+    Public Sub SolicitudRecursos_CuadroDeLoCotizadoCompradoYRecibido()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevaSolicitud(d, "E7031 20")
+                Dim id As Object = Filas(f.DGVRecursos).Single().Cells("IdSDetalle").Value
+                Ejecuta("INSERT INTO compscdetalle (IdSCotDetalle, IdSCotCabeza, IdRec, Cantidad, IdSDetalle) VALUES (7031, 7031, 'E7031', 20, " & id & ")")
+                Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Factor, Cantidad, IdSDetalle) VALUES (7031, 7031, 'E7031', 1, 12, " & id & ")")
+                Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, ClaseDoc) VALUES (@c, @e, @o, 7031, 'Fac.Elect.', 'Segun O.Compra')")
+                Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, IdRec, Factor, Cantidad, SubTot) VALUES (7031, 7031, 7031, 'E7031', 1, 8, 0)")
+                Dim cuadro As String = ""
+                d.AlVer = Sub(w)
+                              Dim c = TryCast(w, FormBComprasSRAyu)
+                              If c IsNot Nothing Then cuadro = String.Join(" ", {"CantCotizada", "CantComprada", "CantRecibida", "CantSaldo"}.Select(Function(n) CDbl(Filas(c.DGVBuscar).Single().Cells(n).Value)))
+                          End Sub
+                f.ButtonCuadro.PerformClick()
+                Assert.Equal("20 12 8 8", cuadro)
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single().Cells("IdRec")
+                f.ButtonActCompra.PerformClick()
+                Assert.Equal({12.0, 20.0}, {CDbl(Filas(f.DGVRecursos).Single().Cells("CantCompra").Value), CDbl(Filas(f.DGVRecursos).Single().Cells("CantCotiza").Value)})
+            End Using
+        End Using
+    End Sub
+
+    ' A request deleted from its screen takes its lines: the next new request, which takes its id, lists only its own.
+    <Fact>
+    Public Sub SolicitudEliminada_SeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using f = NuevaSolicitud(d, "E7141 4")
+                id = f.TxtIdSCabeza.Text
+                f.ButtonEliminar.PerformClick()
+            End Using
+            Using f = NuevaSolicitud(d, "E7142 2")
+                Assert.Equal(id, f.TxtIdSCabeza.Text)
+                Assert.Equal({"E7142"}, Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Solicitud de Cotización > Precios (FormECompraSCProvPrecios): the supplier has a row for the request's line (10 of
+    ' E7041), whose price typed (1.500) makes the supplier's total, 15.000 (17.850 with VAT); the order filled from the
+    ' quote request (FormBCompraSCRecursosMultOC) takes the line at that price.
+    <Fact>
+    Public Sub CotizacionPrecioDelProveedor_LlegaALaOrden()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 7041, 7041, 1, 'Peso', 1)")
+        Using d As New Dialogos
+            Dim nro As String, totales As Double() = Nothing
+            Using s = NuevaSolicitud(d, "E7041 10")
+                nro = s.TxtNroSRObra.Text
+            End Using
+            Using f = NuevaCotizacion(d, nro, "")
+                d.AlVer = Sub(w)
+                              Dim p = TryCast(w, FormECompraSCProvPrecios)
+                              If p Is Nothing Then Return
+                              Dim r = Filas(p.DGVRecursos).Single()
+                              p.DGVRecursos.CurrentCell = r.Cells("Precio")
+                              r.Cells("Precio").Value = 1500
+                              GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.DGVRecursos, {New DataGridViewCellEventArgs(r.Cells("Precio").ColumnIndex, r.Index)})
+                              totales = {CDbl(p.TxtNeto.Text), CDbl(p.TxtTotal.Text)}
+                          End Sub
+                f.DGVProveedores.CurrentCell = Filas(f.DGVProveedores).Single().Cells("NombrePer")
+                f.ButtonProvPrecios.PerformClick()
+                nro = f.TxtNroCotObra.Text
+            End Using
+            Assert.Equal({15000.0, 17850.0}, totales)
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 7041 : VELTEVIK_LlaveActual2 = 1 : VELTEVIK_LlaveActual3 = "1"
+            Using m As New FormBCompraSCRecursosMultOC
+                m.Show()
+                m.TxtNroSCObra.Text = nro
+                m.ButtonBuscar.PerformClick()
+                Filas(m.DGVBuscar).Single().Selected = True
+                m.ButtonAgregar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal(15000.0, CDbl(Ejecuta("SELECT SubTot FROM compocdetalle WHERE IdOCabeza = 7041")))
+    End Sub
+
+    ' Solicitud de Cotización > Enviar: the supplier saved with its mail carries it (the grid's Mail) and the request is sent.
+    <Fact>
+    Public Sub CotizacionEnviada_ConElCorreoDelProveedor()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevaCotizacion(d, Nothing, "proveedor@localhost")
+                Assert.Equal("proveedor@localhost", CStr(Filas(f.DGVProveedores).Single().Cells("Email").Value))
+                f.ButtonEnviar.PerformClick()
+            End Using
+            Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
+        End Using
+    End Sub
+
+    ' Despacho de Documentos: Nuevo proposes the work's next dispatch number; an invoice marked with it (Selec.Registro)
+    ' is listed under Despachado and the other under S/Despachar, and Nuevo then proposes the number after it.
+    <Fact>
+    Public Sub DespachoDeDocumentos_FiltraYNumera()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String)
+            For Each nro In {"70601", "70602"}
+                Using f = NuevaFactura(nro)
+                    ids.Add(f.TxtIdCabeza.Text)
+                End Using
+            Next
+            Using f As New FormECompraDocDespacho
+                f.Show()
+                f.ButtonNuevo.PerformClick()
+                Dim primero = CLng(f.TxtNroDespachoA.Text)
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCabeza").Value) = ids(0)).Cells("NroDoc")
+                f.ButtonSelecReg.PerformClick()
+                For Each x In {"Despachado", "S/Despachar"}
+                    f.ComboDespacho.Text = x
+                    f.ButtonBuscar.PerformClick()
+                    Dim lista = Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("IdCabeza").Value)).ToList()
+                    Assert.Equal({x = "Despachado", x <> "Despachado"}, {lista.Contains(ids(0)), lista.Contains(ids(1))})
+                Next
+                f.ButtonNuevo.PerformClick()
+                Assert.Equal(primero + 1, CLng(f.TxtNroDespachoA.Text))
+            End Using
+        End Using
     End Sub
 
 End Class

@@ -6,7 +6,8 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar); an advance reopens in its currency.
+' assignment (Actualizar); an advance reopens in its currency; contracts are listed within their dates, and a
+' deleted payment state takes its lines with it. Informe de Control EP lists the work's states.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -177,6 +178,73 @@ Public Class EstadosPagoTests
                 Assert.Equal({"Adelanto G69", "Peso"}, {f.TxtDescripcion.Text, f.TxtMoneda.Text})
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Administracion EP lists the contracts issued within its dates alone.
+    <Fact>
+    Public Sub Contratos_SeListanPorSusFechas()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Nombre, FEmision) VALUES (@c, @e, @o, 7331, 7331, 1, 'Proveedor Demo', getdate()), (@c, @e, @o, 7332, 7332, 1, 'Proveedor Demo', '2015-01-05')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual3 = ""
+            Using b As New FormBEPAdmin
+                b.Show()
+                b.DTPDesde.Value = VELTEVIK_Fecha.Date.AddDays(-1)
+                b.ButtonBuscar.PerformClick()
+                Dim ids = Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdEPAdmin").Value)).ToList()
+                Assert.Contains(7331L, ids)
+                Assert.DoesNotContain(7332L, ids)
+            End Using
+        End Using
+    End Sub
+
+    ' Estado de Pago > Eliminar takes the state's lines and their locations with it; the contract's other state keeps its own.
+    <Fact>
+    Public Sub Eliminar_SeLlevaSusLineasYUbicaciones()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 7341, 7341, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado) VALUES (7341, 7341, 1, 'En digitacion', 'En digitacion'), (7342, 7341, 2, 'En digitacion', 'En digitacion')")
+        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPCabeza, Nombre) VALUES (7341, 7341, 'Moldaje G73'), (7342, 7342, 'Moldaje G73')")
+        Ejecuta("INSERT INTO epdetalleubic (IdEPDetalleUbic, IdEPDetalle, Ubicacion) VALUES (7341, 7341, 'U1'), (7342, 7342, 'U1')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7342 : VELTEVIK_LlaveActual2 = 7341 : VELTEVIK_LlaveActual3 = 7341
+            Using f As New FormEEPago
+                f.Show()
+                f.ButtonEliminar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({1, 0, 1, 0}, {"epdetalle WHERE IdEPCabeza = 7341", "epdetalle WHERE IdEPCabeza = 7342", "epdetalleubic WHERE IdEPDetalle = 7341", "epdetalleubic WHERE IdEPDetalle = 7342"}.Select(Function(x) CInt(Ejecuta("SELECT count(*) FROM " & x))).ToArray())
+    End Sub
+
+    ' Informe de Control EP (FormInfEpControl) lists the work's payment states with their contract and its contractor's
+    ' RUT, and Editar opens the state of the row chosen.
+    <Fact>
+    Public Sub InformeControlEP_ListaLosEstadosDePagoDeLaObra()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 7081, 7081, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Using d As New Dialogos
+            Dim ids As New List(Of String), abierto As String = ""
+            For k As Integer = 1 To 2
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 7081 : VELTEVIK_LlaveActual3 = 7081
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonGrabar.PerformClick()
+                    ids.Add(f.TxtIdEPCabeza.Text)
+                End Using
+            Next
+            d.AlVer = Sub(w) If TypeOf w Is FormEEPago Then abierto = CType(w, FormEEPago).TxtIdEPCabeza.Text
+            Using f As New FormInfEpControl
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim filas = f.DgvItem.Rows.Cast(Of UltraGridRow)().Where(Function(r) CStr(r.Cells("IDEpadmin").Value) = "7081").ToList()
+                Assert.Equal(ids, filas.Select(Function(r) CStr(r.Cells("IdEPCabeza").Value)))
+                Assert.All(filas, Sub(r) Assert.Equal("77000000-9", CStr(r.Cells("rut").Value)))
+                f.DgvItem.ActiveRow = filas(1)
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal(ids(1), abierto)
         End Using
     End Sub
 

@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Constructor
 
@@ -8,6 +8,7 @@ Imports Constructor
 ' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida. Estadísticas de Presupuestos counts a budget's
 ' areas, items and resources within its dates, and Ppto Pedido-Comprado-Recibido lists the work's budget alone.
 ' An item's start is sent to its approvers with its total. Importar Presupuesto adds a file's area and its items.
+' A progress report takes its lines from the work budget and keeps an area's advance.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -309,6 +310,72 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Two budgets with an area QA and an item 000001 each: Leyes Sociales of a work (FormEObrasLlssEdit) picks them
+    ' in the work budget and shows that budget's area name and takes its item, open there and closed in the other
+    ' (Nombre_de_Area, CHEQUEA_ASIGNA_PARTIDAS); the budget utility's area copy takes a code the destination budget lacks
+    ' (issue 69).
+    <Fact>
+    Public Sub AreaYPartida_SonLasDeSuPresupuesto()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 6951, 6951, 'QA', 'Fundaciones 51'), (@c, @e, 6952, 6952, 'QA', 'Fundaciones 52')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (6951, 6951, 'QA', 'P', '000001', 'Excavacion 51'), (6952, 6952, 'QA', 'P', '000001', 'Excavacion 52')")
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, AsignaCosto) VALUES (@c, @e, 6951, '000001', 'Excavacion 51', 'Cerrada'), (@c, @e, 6952, '000001', 'Excavacion 52', 'Abierta')")
+        Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, IdPptoTrabajo) VALUES (@c, @e, 'Q6952', 6952)")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim r3 = TryCast(w, FormBAreaPartidaRec3)
+                          If r3 Is Nothing Then Return
+                          r3.ListBArea.SelectedValue = "QA"
+                          r3.ListBpartida.SelectedValue = 6952L
+                          r3.ButtonSeleccionar2.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = "Q6952"
+            VELTEVIK_LlaveActual2 = 0
+            Using l As New FormEObrasLlssEdit
+                l.Show()
+                l.ButtonAyudaAreaPartida.PerformClick()
+                Assert.Equal("Fundaciones 52 000001", l.TxtNombreArea.Text & " " & l.TxtPartida.Text)
+            End Using
+            Using u As New FormUtilPresupuesto
+                u.Show()
+                u.TabControl1.SelectedTab = u.TabPage4
+                u.TxtIdPptoO4.Text = "6951" : u.TxtIdPptoD4.Text = "6952" : u.TxtCodigoArea4.Text = "QA" : u.TxtAreaNueva4.Text = "QZ"
+                u.ButtonGrabar4.PerformClick()
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Partida Cerrada") OrElse v.Contains("ya existe"))
+        End Using
+    End Sub
+
+    ' Ubicaciones of a work's working budget (FormEPresupuesto) opens that work's location groups, and the area screen of a
+    ' budget no work holds offers none, of the budget that work holds does (mobras_BuscarPptoAsignado; issue 69).
+    <Fact>
+    Public Sub Ubicaciones_SonDeLaObraDelPresupuesto()
+        Iniciar()
+        Dim obra As String = ""
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormEGrupoUbicaciones Then obra = CType(w, FormEGrupoUbicaciones).MOD_LlaveActual
+                      End Sub
+            Using p = NuevoPresupuesto("Ppto trabajo 69")
+                Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, IdPpto, IdPptoTrabajo) VALUES (@c, @e, 'Q6962', 0, " & p.TxtIdPpto.Text & ")")
+                p.ButtonEditar.PerformClick()
+                p.ButtonUbicaciones.PerformClick()
+                Dim ofrece As New List(Of Boolean)
+                For Each ppto In {p.TxtIdPpto.Text, "6961"}
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ppto
+                    Using a As New FormEPresupuestoAreaEdit
+                        a.Show()
+                        a.ComboTipoUbicacion.SelectedIndex = 1
+                        ofrece.Add(a.ButtonUbicaciones.Enabled)
+                    End Using
+                Next
+                Assert.Equal({True, False}, ofrece.ToArray())
+            End Using
+        End Using
+        Assert.Equal("Q6962", obra)
+    End Sub
+
     ' A budget's new item gets a code of 6 characters (000001, its code box is closed) and, on an area's line,
     ' opens for costs from Abrir/Cerrar I.Partida (FormBPresupuestoAreaPartida reads the code as the first 6
     ' characters of the item's node): reopened, then offered to close.
@@ -398,6 +465,45 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Presupuesto > Utilidades of a budget, Act.Precio desde otro Ppto.: its resources take the origin budget's prices (E7261
+    ' 5.000 for 1.000), a resource the origin lacks keeps its own, the origin keeps its prices and no budget is added; Act.Precio
+    ' desde compra changes none.
+    <Fact>
+    Public Sub UtilidadPrecios_DesdeOtroPresupuesto()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String)
+            For Each nombre In {"Ppto origen 72", "Ppto destino 72"}
+                Using p = NuevoPresupuesto(nombre)
+                    ids.Add(p.TxtIdPpto.Text)
+                End Using
+            Next
+            Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Cantidad, PUnitario, ValorTotal) VALUES (7261, @c, @e, " & ids(0) & ", 'P7261', 'E7261', 1, 5000, 5000), " &
+                    "(7262, @c, @e, " & ids(1) & ", 'P7262', 'E7261', 2, 1000, 2000), (7263, @c, @e, " & ids(1) & ", 'P7262', 'E7263', 1, 3000, 3000)")
+            Dim presupuestos As Object = Ejecuta("SELECT count(*) FROM obrapresup")
+            VELTEVIK_LlaveActual = ids(1) : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = ""
+            Using u As New FormUtilPresupuesto
+                u.Show()
+                u.TabControl1.SelectedTab = u.TabPage3
+                u.TxtIdPptoO3.Text = ids(0)
+                u.ButtonGrabar3.PerformClick()
+                u.TabControl1.SelectedTab = u.TabPage2
+                u.TxtDesviacion2.Text = "5"
+                u.ButtonGrabar2.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Proceso Terminado.", "MessageBoxForm: Proceso Terminado."}, d.Vistos.ToArray())
+            Assert.Equal(presupuestos, Ejecuta("SELECT count(*) FROM obrapresup"))
+            ' Each budget's item, its analysis lines with their prices and totals.
+            For Each x In {New With {.Id = ids(0), .Partida = "P7261", .Precios = "E7261 5000 5000"}, New With {.Id = ids(1), .Partida = "P7262", .Precios = "E7261 5000 10000, E7263 3000 3000"}}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = x.Partida : VELTEVIK_LlaveActual2 = x.Id
+                Using f As New FormEPartidasSub
+                    f.Show()
+                    Assert.Equal(x.Precios, String.Join(", ", Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("PUnitario").Value) & " " & CDbl(r.Cells("ValorTotal").Value)).OrderBy(Function(y) y)))
+                End Using
+            Next
+        End Using
+    End Sub
+
     ' Editar I.Partida, Grabar and Enviar: the start of an item whose work budget totals 240.180,00 is sent to its
     ' approvers with that amount.
     <Fact>
@@ -435,7 +541,8 @@ Public Class PresupuestoTests
                 AreaNueva(d, p, "I1", "Area 4760", "1")
                 id = p.TxtIdPpto.Text
             End Using
-            Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, NombreArea, tipolinea, partida, descripcion) VALUES (4760, " & id & ", 'I1', 'Area 4760', 'P', 'P4760', 'Moldaje')")
+            ' The line holds no area name, as one saved through the screens: the area's is shown.
+            Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4760, " & id & ", 'I1', 'P', 'P4760', 'Moldaje')")
             d.AlVer = Sub(w)
                           If TypeOf w Is FormBPresupuesto Then
                               Dim b = CType(w, FormBPresupuesto)
@@ -502,6 +609,51 @@ Public Class PresupuestoTests
             End Using
         End Using
         IO.File.Delete(archivo)
+    End Sub
+
+    ' Avance (por gastar): Actualizar makes a report's line from the work budget (area 2 x item 5 x 3 of E7071 at 1.000:
+    ' 30 and 30.000); a second report reopens as itself, and 1 of its area typed as its advance is kept: 15 and 15.000 of
+    ' the budget done, its totals' Ppto E.
+    <Fact>
+    Public Sub Avance_LineasDelPresupuestoYSuAvance()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 7071, 7071, 'A7071', 'Losas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (7071, 7071, 'A7071', 'Partida', 'P7071', 'Radier', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (7071, @c, @e, 7071, 'P7071', 'E7071', 'Cemento 7071', 3, 1000)")
+        Dim abre = Function(id As String) As FormEAvancePptoA
+                       VELTEVIK_AccionActual = If(id = "0", "Nuevo", "Editar") : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+                       Dim f As New FormEAvancePptoA
+                       f.Show()
+                       Return f
+                   End Function
+        Dim lineas = Function(f As FormEAvancePptoA) f.tabla.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", {"IdRec", "CantTotPpto", "ValTotPpto", "CantEjecArea", "ValPpto"}.Select(Function(c) r(c).ToString()))).ToArray()
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7071 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Dim ids As New List(Of String)
+                For Each desc In {"Avance 1", "Avance 2"}
+                    Using f = abre("0")
+                        f.TxtDescripcion.Text = desc
+                        f.ButtonGrabar.PerformClick()
+                        ids.Add(f.TxtIdAvance.Text)
+                    End Using
+                Next
+                Using f = abre(ids(1))
+                    Assert.Equal({"Avance 2", "E7071 30 30000 0 0"}, {f.TxtDescripcion.Text}.Concat(lineas(f)).ToArray())
+                    f.ListBArea.SelectedValue = "A7071"
+                    f.TxtCantAAreaToda.Text = "1"
+                    f.ButtonAvanceArea.PerformClick()
+                End Using
+                Using f = abre(ids(1))
+                    Assert.Equal({"E7071 30 30000 1 15000"}, lineas(f))
+                    f.ButtonBuscar.PerformClick()
+                    Assert.Equal(15000.0, CDbl(f.TxtSumaPptoE.Text))
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.Empty(d.Vistos)
+        End Using
     End Sub
 
 End Class

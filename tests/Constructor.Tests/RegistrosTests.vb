@@ -305,7 +305,7 @@ Public Class RegistrosTests
             VELTEVIK_LlaveActual2 = ""
             Using e As New FormEPersonas
                 e.Show()
-                e.TxtRut.Text = "9876543-3"
+                e.TxtRut.Text = "19876543-0"
                 e.TxtRazonSocial.Text = "Luis Perez Mora"
                 e.TxtNombre.Text = "Luis Perez"
                 e.CheckBCliente.Checked = True
@@ -535,6 +535,59 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Screens that write their record's id into the exec of its Editar open that record, the second of two saved from them:
+    ' a Balance Personalizado's header (FormEContEResulCabeza), a work's Leyes Sociales row (FormEObrasLlssEdit) and a
+    ' budget advance (FormEAvancePpto; issue 69).
+    <Fact>
+    Public Sub Editar_ConSuIdEnLaLlamada_AbreSuRegistro()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            For Each n In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0
+                Using f As New FormEContEResulCabeza
+                    f.Show()
+                    f.TxtNombre.Text = "Balance " & n
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                VELTEVIK_LlaveActual = VELTEVIK_Obra
+                Using f As New FormEObrasLlssEdit
+                    f.Show()
+                    f.TxtCodigoArea.Text = "L" & n : f.TxtPartida.Text = "P" & n : f.TxtIdRec.Text = "R" & n
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim avances As New List(Of String)
+            For Each n In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+                Using f As New FormEAvancePpto
+                    f.Show()
+                    f.TxtDescripcion.Text = "Avance " & n
+                    f.ButtonGrabar.PerformClick()
+                    avances.Add(f.TxtIdAvance.Text)
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdERCabeza FROM ContEResultadoCabeza WHERE Nombre = 'Balance 692'")
+            Using f As New FormEContEResulCabeza
+                f.Show()
+                vistos.Add(f.TxtNombre.Text)
+            End Using
+            VELTEVIK_LlaveActual = VELTEVIK_Obra
+            VELTEVIK_LlaveActual2 = Ejecuta("SELECT IdObraLlss FROM MObrasLlss WHERE CodigoArea = 'L692'")
+            Using f As New FormEObrasLlssEdit
+                f.Show()
+                vistos.Add(f.TxtCodigoArea.Text)
+            End Using
+            VELTEVIK_LlaveActual = avances(1) : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+            Using f As New FormEAvancePpto
+                f.Show()
+                vistos.Add(f.TxtDescripcion.Text)
+            End Using
+        End Using
+        Assert.Equal({"Balance 692", "L692", "Avance 692"}, vistos.ToArray())
+    End Sub
+
     ' A quote's units (FormVIProductosEEdit, FormVICotizacionE): each line is saved for its module and
     ' document, a new line opens empty, the save shows no "already in another Admin" notice, the quote
     ' lists its own lines alone, and a line deleted there (by its key, @IdClave) is gone.
@@ -605,24 +658,31 @@ Public Class RegistrosTests
     End Sub
 
     ' Movimientos del Personal: a movement is listed under its ficha's result centre, the list's @Obra
-    ' (the session's, in a box the user can't change).
+    ' (the session's, in a box the user can't change), and in its ficha's period, the list's Año and Mes: one of
+    ' the ficha of the month before is not.
     <Fact>
     Public Sub MovimientoDelPersonal_SeListaEnElCentroDeSuFicha()
         Iniciar()
+        Dim antes As Date = VELTEVIK_Fecha.AddMonths(-1)
         Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
             c.Open()
-            Dim cmd As New SqlClient.SqlCommand("INSERT INTO RemFicha (Cliente, Empresa, Ano, Mes, IdFicha, Rut, Apellido1, Nombres, CResultado) VALUES (@Cliente, @Empresa, 2026, 1, 9171, '17171717-1', 'Fuentes', 'Rosa', 'CRM71')", c)
+            Dim cmd As New SqlClient.SqlCommand("INSERT INTO RemFicha (Cliente, Empresa, Ano, Mes, IdFicha, Rut, Apellido1, Nombres, CResultado) VALUES (@Cliente, @Empresa, @Ano, @Mes, 9171, '17171717-1', 'Fuentes', 'Rosa', 'CRM71'), (@Cliente, @Empresa, @Ano2, @Mes2, 9172, '17171717-1', 'Fuentes', 'Rosa', 'CRM71')", c)
             cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+            For Each p In {New Object() {"@Ano", Year(VELTEVIK_Fecha)}, New Object() {"@Mes", Month(VELTEVIK_Fecha)}, New Object() {"@Ano2", antes.Year}, New Object() {"@Mes2", antes.Month}}
+                cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
+            Next
             cmd.ExecuteNonQuery()
         End Using
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9171
-            Using f As New FormERemMovPersonal
-                f.Show()
-                f.TxtIdMov.Text = "LIC" : f.TxtDescripcionMov.Text = "Licencia" : f.txtApellido1.Text = "Fuentes"
-                f.ButtonGrabar.PerformClick()
-            End Using
+            For Each m In {New With {.Ficha = 9171, .Texto = "Licencia"}, New With {.Ficha = 9172, .Texto = "Permiso"}}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = m.Ficha
+                Using f As New FormERemMovPersonal
+                    f.Show()
+                    f.TxtIdMov.Text = "LIC" : f.TxtDescripcionMov.Text = m.Texto : f.txtApellido1.Text = "Fuentes"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
             Dim centro As String = VELTEVIK_CResultado
             Try
                 VELTEVIK_CResultado = "CRM71" : VELTEVIK_AccionActual = "Buscar"

@@ -169,7 +169,7 @@ Public Class ReglasTests
             VELTEVIK_LlaveActual2 = ""
             Using e As New FormEPersonas
                 e.Show()
-                e.TxtRut.Text = "77.555.444-3"
+                e.TxtRut.Text = "77555444-4"
                 e.TxtRazonSocial.Text = "Inmobiliaria Cordillera"
                 e.TxtNombre.Text = "Cordillera"
                 e.CheckBCliente.Checked = True
@@ -197,6 +197,72 @@ Public Class ReglasTests
                 Assert.Equal("Permitido", CStr(admin.Cells("Ver").Value))
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Un Permiso y sus Usuarios grants CONSULTA Ver of an option he has no row of, Presupuestos (its other rights denied,
+    ' as the grid shows): signed in, his menu enables it. Then Usuarios saves him with a profile (Perfiles: Administracion
+    ' and Tablas allowed): signed in, he holds its rights, Empresas and Perfiles enabled and Presupuestos denied.
+    <Fact>
+    Public Sub Usuario_TomaLosDerechosDeUnPermisoYDeSuPerfil()
+        Iniciar()
+        Dim clic = Sub(g As DataGridView, c As DataGridViewCell)
+                       g.CurrentCell = c
+                       GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)})
+                   End Sub
+        ' Empresas, Perfiles, Personas and Presupuestos as CONSULTA's menu enables them.
+        Dim menu = Function()
+                       Try
+                           Ingresar("consulta123", "CONSULTA").Dispose()
+                           Using m As New FormMenuPpal
+                               m.Show()
+                               Return {m.EmpresasToolStripMenuItem.Enabled, m.PerfilesToolStripMenuItem.Enabled, m.PersonasToolStripMenuItem1.Enabled, m.PresupuestoToolStripMenuItem1.Enabled}
+                           End Using
+                       Finally
+                           Ingresar("demo123").Dispose()
+                       End Try
+                   End Function
+        Using d As New Dialogos
+            Using p As New FormEPermisosUsuarios
+                p.Show()
+                p.ListMenu.SelectedIndex = 3
+                clic(p.DGMenu, Filas(p.DGMenu).Single(Function(r) CStr(r.Cells(0).Value) = "C1").Cells(1))
+                p.DGVOpciones.CurrentCell = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA").Cells("Ver")
+                p.ButtonOpcEstado.PerformClick()
+                Dim fila = Filas(p.DGVOpciones).Single(Function(r) CStr(r.Cells(1).Value) = "CONSULTA")
+                Assert.Equal("Permitido Denegado", fila.Cells("Ver").Value & " " & fila.Cells("Crear").Value)
+            End Using
+            Assert.Equal({False, False, True, True}, menu())
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = ""
+            Using p As New FormEPerfiles
+                p.Show()
+                p.ButtonNuevo.PerformClick()
+                p.TxtPerfil.Text = "SUP71"
+                p.TxtNombrePerfil.Text = "Supervisor"
+                p.ComboActivo.Text = "Si"
+                p.ButtonGrabar.PerformClick()
+                p.ButtonEditar.PerformClick()
+                For Each letra In {1, 2}
+                    p.ListMenu.SelectedIndex = letra
+                    p.ButtonPermitirTodo.PerformClick()
+                Next
+            End Using
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBPerfiles)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Perfil").Value) = "SUP71").Cells("Perfil")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            Using u As New FormBUsuarios
+                u.Show()
+                clic(u.DGVBuscar, Filas(u.DGVBuscar).Single(Function(r) CStr(r.Cells("Usuario").Value) = "CONSULTA").Cells("Usuario"))
+                u.ButtonAyudaPerfil.PerformClick()
+                u.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Equal({True, True, True, False}, menu())
+            Assert.Equal({"FormBPerfiles: "}, d.Vistos.Select(Function(v) v.Substring(0, v.IndexOf(" ") + 1)))
         End Using
     End Sub
 

@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports Constructor
 
 ' Remuneraciones on records made through its screens: the month's period, variables of Modelo de
@@ -7,7 +7,7 @@ Imports Constructor
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
-' Previred fields.
+' Previred fields; a ficha's cargas and licences, each its own.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -125,7 +125,7 @@ Public Class RemuneracionesTests
                 d.AlVer = Nothing
             End Using
 
-            For Each p In {({"15.111.222-3", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16.333.444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
+            For Each p In {({"15111222-6", "1", "Perez", "Soto", "Juan", "Banco Uno", "1001"}), ({"16333444-5", "2", "Abarca", "Diaz", "Ana", "Banco Uno", "1002"})}
                 VELTEVIK_AccionActual = "Nuevo"
                 VELTEVIK_LlaveActual = 0
                 VELTEVIK_LlaveActual2 = ""
@@ -218,7 +218,7 @@ Public Class RemuneracionesTests
                 r.TxtCodVar.Text = "DLQ"
                 r.ButtonBuscar.PerformClick()
                 Dim lista = Sesion.Filas(r.DGVBuscar)
-                Assert.Equal({"15.111.222-3", "16.333.444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
+                Assert.Equal({"15111222-6", "16333444-5"}, lista.Select(Function(x) CStr(x.Cells("Rut").Value)).ToArray())
                 Assert.All(lista, Sub(x) Assert.Equal("DSB + DBO * 2", CStr(x.Cells("Formula").Value)))
                 Assert.All(lista, Sub(x) Assert.Equal("DSB, DBO", CStr(x.Cells("CamposFormula").Value)))
                 Assert.Equal({700000D, 450000D}, lista.Select(Function(x) CDec(x.Cells("Valor").Value)).ToArray())
@@ -344,6 +344,21 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Variables Obligadas of a month hold the net pay (Id 7) and the base (Id 18): the base's calculation
+    ' (FormERemCalculoBase) takes each by its Id (issue 69).
+    <Fact>
+    Public Sub Obligadas_CadaUnaSeLeePorSuId()
+        Iniciar()
+        Ejecuta("INSERT INTO RemObligadas (IdObligada, Cliente, Empresa, Ano, Mes, Id, CodVar, Nombre) VALUES (9746, @c, @e, 2046, 7, 18, 'DBA', 'Base'), (9747, @c, @e, 2046, 7, 7, 'DLQ', 'Liquido')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual6 = 2046 : VELTEVIK_LlaveActual7 = 7
+            Using f As New FormERemCalculoBase
+                f.Show()
+                Assert.Equal("DLQ DBA", f.TxtCodVar.Text & " " & f.TxtCodVar2.Text)
+            End Using
+        End Using
+    End Sub
+
     ' Cargar Préstamos: file 2's loans saved in its Préstamos, 600.000 in 6 instalments from the month
     ' before and 600.000 in 6 ended the month before; the month's instalment of the first, 100.000, is
     ' its DPR in Ingreso Valores del Mes.
@@ -391,14 +406,14 @@ Public Class RemuneracionesTests
             d.AlVer = Sub(f)
                           Dim e = TryCast(f, FormERemPreFicha)
                           If e Is Nothing Then Return
-                          e.TxtRut.Text = "16.333.444-5"
+                          e.TxtRut.Text = "16333444-5"
                           GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(e.TxtRut, New Object() {EventArgs.Empty})
                           nombre = e.TxtNombre.Text
                           e.ButtonGrabar.PerformClick()
                       End Sub
             Using b = NuevaPreficha()
                 Assert.Equal(Centro, b.TxtCResultado.Text)
-                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16.333.444-5")
+                Dim fila = Sesion.Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "16333444-5")
                 Assert.Equal("Abarca", CStr(fila.Cells("Apellido1").Value))
                 Assert.Equal("Ana Abarca Diaz", nombre)
             End Using
@@ -418,12 +433,12 @@ Public Class RemuneracionesTests
                               vista = e.DtpFIVaca.Value
                               Return
                           End If
-                          e.TxtRut.Text = "15.111.222-3"
+                          e.TxtRut.Text = "15111222-6"
                           e.DtpFIVaca.Value = fecha
                           e.ButtonGrabar.PerformClick()
                       End Sub
             Using b = NuevaPreficha()
-                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15.111.222-3").Cells("Rut")
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Rut").Value) = "15111222-6").Cells("Rut")
                 b.ButtonEditar.PerformClick()
             End Using
             Assert.Equal(fecha, vista)
@@ -467,7 +482,7 @@ Public Class RemuneracionesTests
                 f.Cheqfiniquito.Checked = True
                 f.ButtonGrabar.PerformClick()
                 f.ButtonNuevo.PerformClick()
-                f.TxtRut.Text = "16.333.444-5"
+                f.TxtRut.Text = "16333444-5"
                 f.TxtNficha.Text = "3"
                 f.TxtCresultado.Text = "CRD68"
                 f.TxtCelular.Text = "912345678"
@@ -476,6 +491,37 @@ Public Class RemuneracionesTests
             End Using
         End Using
         Assert.Equal("2", Ejecuta("SELECT Nficha FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Causal = 'Despido G68'"))
+    End Sub
+
+    ' Fichas > the finiquito's Actualizar, on each of two fichas: its parameters and variables grids list its own contract's
+    ' (issue 69).
+    <Fact>
+    Public Sub FiniquitoParametros_SonLosDeSuContrato()
+        Preparar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            For Each nficha In {"1", "2"}
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '" & nficha & "' AND Ano = " & ano & " AND Mes = " & mes)
+                Using f As New FormERemFicha
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.Cheqfiniquito.Checked = True
+                    f.TxtCausal.Text = "Renuncia " & nficha
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                ' A variable of the contract, as the variables grid saves one.
+                Ejecuta("exec TORVEREX_RemContratoDetalleValorVar_Grabar @IdContDet = 0, @Codvar = 'V69', @Valor = 1, @IdContrato = " &
+                        Ejecuta("SELECT IdContrato FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '" & nficha & "' AND tipoContrato = 'FiniquitoDesdeSistema'"))
+                Using f As New FormERemFicha
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.TabControlFicha.SelectedTab = f.tabFiniquito
+                    f.ButtonActualizar2.PerformClick()
+                    Assert.Equal("1 1", Filas(f.DGVParam).Count & " " & Filas(f.DGVBuscarV).Count)
+                End Using
+            Next
+        End Using
     End Sub
 
     ' Enviar Liquidaciones de Sueldo por Email: each file's slip of the centre is mailed, its report given the
@@ -506,15 +552,170 @@ Public Class RemuneracionesTests
             d.AlVer = Sub(w) If TypeOf w Is FormERemFicha Then abierta = CType(w, FormERemFicha).TxtRut.Text
             Using b As New FormRemFichaBRut
                 b.Show()
-                b.TxtRut.Text = "15.111.222-3"
+                b.TxtRut.Text = "15111222-6"
                 b.ButtonBuscar.PerformClick()
                 Dim filas = b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().ToList()
                 Assert.NotEmpty(filas)
-                Assert.All(filas, Sub(r) Assert.Equal("15.111.222-3", CStr(r.Cells("Rut").Value)))
+                Assert.All(filas, Sub(r) Assert.Equal("15111222-6", CStr(r.Cells("Rut").Value)))
                 b.Grilla.ActiveRow = filas(0)
                 b.ButtonEditarNV.PerformClick()
             End Using
-            Assert.Equal("15.111.222-3", abierta)
+            Assert.Equal("15111222-6", abierta)
+        End Using
+    End Sub
+
+    ' Abrir o Cerrar Mes > Editar Fichas Período, the month after the session's opened in Periodos: the session month's two
+    ' fichas of the centre, selected and carried by Abrir, are the new period's, each with its own number and RUT.
+    <Fact>
+    Public Sub AbrirMes_LlevaLasFichasAlPeriodo()
+        Preparar()
+        Dim sig As Date = DateAdd(DateInterval.Month, 1, VELTEVIK_Fecha)
+        Using d As New Dialogos
+            If Estado_PeriodoR(sig.Year, sig.Month) = "" Then
+                VELTEVIK_AccionActual = "Seleccionar"
+                Using p As New FormBPeriodoR
+                    p.Show()
+                    p.TxtAno.Text = sig.Year
+                    p.TxtMes.Text = sig.Month
+                    p.ButtonNuevo.PerformClick()
+                End Using
+            End If
+            VELTEVIK_AccionActual = "Buscar" & Chr(34)
+            Using f As New FormERemAbrirMes
+                f.Show()
+                f.TxtAno.Text = sig.Year
+                f.ComboMes.Text = sig.Month
+                f.ButtonBuscar.PerformClick()
+                f.DGVAnterior.SelectAll()
+                f.ButtonAbrir.PerformClick()
+                Assert.Equal({"1 15111222-6", "2 16333444-5"}, Filas(f.DGVBuscar).Select(Function(r) r.Cells("NFicha").Value & " " & r.Cells("Rut").Value).OrderBy(Function(x) x).ToArray())
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Costos Obra > Sueldos > Descarga Remuneraciones: a download of the work dated as given saved from Nuevo, with a line of
+    ' resource idRec (FormERemuneraEdit) and a social-charge line (FormERemuneraLlssEdit) when given one; its IdRemun.
+    Private Shared Function Descarga(ByVal fecha As Date, Optional ByVal idRec As String = "") As String
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+        Dim id As String
+        Using f As New FormERemunera
+            f.Show()
+            f.DTPFecha.Value = fecha
+            f.TxtDescripcion.Text = "Descarga " & fecha.ToString("MM-yyyy")
+            f.ButtonGrabar.PerformClick()
+            id = f.TxtIdRemun.Text
+        End Using
+        If idRec = "" Then Return id
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+        Using l As New FormERemuneraEdit
+            l.Show()
+            l.TxtIdPer.Text = "1" : l.TxtIdEmpleado.Text = "1" : l.TxtCodigoArea.Text = "A72" : l.TxtPartida.Text = "P72" : l.TxtIdRec.Text = idRec
+            l.TxtCantReal.Text = "2" : l.TxtPrecioReal.Text = "1000"
+            l.ButtonGrabar.PerformClick()
+        End Using
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+        Using l As New FormERemuneraLlssEdit
+            l.Show()
+            l.TxtNombreRec.Text = "Leyes " & idRec
+            l.TxtPorcentaje.Text = "20"
+            l.ButtonGrabar.PerformClick()
+        End Using
+        Return id
+    End Function
+
+    ' Descarga Remuneraciones: a download of the session's month after one of the month before with its lines; its Editar's
+    ' Llenar Anterior and Traer Llss bring the earlier download's line and social-charge line into it, and the earlier one keeps its own.
+    <Fact>
+    Public Sub DescargaRemuneraciones_TraeLasLineasDeLaAnterior()
+        Iniciar()
+        Using d As New Dialogos
+            Dim anterior As String = Descarga(DateAdd(DateInterval.Month, -1, VELTEVIK_Fecha), "E7231")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha) : VELTEVIK_LlaveActual2 = ""
+            For Each id In {VELTEVIK_LlaveActual, anterior}
+                VELTEVIK_LlaveActual = id
+                Using f As New FormERemunera
+                    f.Show()
+                    If id <> anterior Then
+                        f.ButtonEditar.PerformClick()
+                        f.ButtonLlenarAnterior.PerformClick()
+                        f.ButtonTraerLlss.PerformClick()
+                    End If
+                    Assert.Equal({"E7231 2000"}, Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("SubTotalReal").Value)).ToArray())
+                    Assert.Equal({"Leyes E7231"}, Filas(f.DGVLlss).Select(Function(r) CStr(r.Cells("NombreRec1").Value)).ToArray())
+                End Using
+            Next
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them.
+    <Fact>
+    Public Sub DescargaRemuneraciones_EliminadaSeLlevaSusLineas()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            Dim id As String = Descarga(VELTEVIK_Fecha, "E7271")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormERemunera
+                f.Show()
+                f.ButtonEliminar.PerformClick()
+            End Using
+            VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha)
+            Assert.Equal(id, VELTEVIK_LlaveActual)
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormERemunera
+                f.Show()
+                Assert.Empty(Filas(f.DGVRecursos))
+                Assert.Empty(Filas(f.DGVLlss))
+            End Using
+        End Using
+    End Sub
+
+    ' Fichas > Cargas, as a ficha opens its carga: a carga saved from Nueva for each of two fichas (Nueva shows none);
+    ' the second's Editar shows its own, and its Eliminar deletes it alone.
+    <Fact>
+    Public Sub Cargas_CadaFichaLaSuya()
+        Iniciar()
+        Dim carga = Function(id As Object, ficha As String) As FormERemCargas
+                        VELTEVIK_AccionActual = If(Val(id) = 0, "Nuevo", "Editar")
+                        VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = ficha
+                        Dim f As New FormERemCargas
+                        f.Show()
+                        Return f
+                    End Function
+        Using d As New Dialogos
+            For Each ficha In {"F731", "F732"}
+                Using f = carga(0, ficha)
+                    Assert.Equal("", f.TxtNombre.Text)
+                    f.TxtNombre.Text = "Carga " & ficha
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Using f = carga(Ejecuta("SELECT Idcarga FROM RemCargas WHERE NFicha = 'F732'"), "F732")
+                Assert.Equal("Carga F732", f.TxtNombre.Text)
+                f.ButtonEliminar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({1, 0}, {"F731", "F732"}.Select(Function(x) CInt(Ejecuta("SELECT count(*) FROM RemCargas WHERE NFicha = '" & x & "'"))).ToArray())
+    End Sub
+
+    ' Fichas > Licencias > Editar of the ficha's licence (Fractura, 7 days) shows it, not another ficha's saved before.
+    <Fact>
+    Public Sub Licencias_EditarMuestraLaDeLaFila()
+        Preparar()
+        Ejecuta("INSERT INTO RemLicencias (ID, Cliente, Empresa, NFicha, CResultado, Descripcion, NDiasLicencia, Desde, Hasta) VALUES (7321, @c, @e, '2', 'CRD', 'Gripe', 3, '2026-03-02', '2026-03-04'), (7322, @c, @e, '1', 'CRD', 'Fractura', 7, '2026-03-02', '2026-03-08')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '1' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TabControlFicha.SelectedTab = f.TabPage15
+                f.DgvLicencia.CurrentCell = Filas(f.DgvLicencia).Single().Cells("DataGridViewTextBoxColumn6")
+                f.btnLicEditar.PerformClick()
+                Assert.Equal({"Fractura", "7"}, {f.txtLicDescripcion.Text, f.txtLicDias.Text})
+            End Using
         End Using
     End Sub
 
@@ -540,6 +741,31 @@ Public Class RemuneracionesTests
                 Assert.Equal("DSB", CStr(campo().Cells("CodVar").Value))
             End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20 units) spread to an area and item is
+    ' saved as 400.000 and 10, so the screen shows 50 % spread and 400.000 left.
+    <Fact>
+    Public Sub CentralizacionACosto_ReparteElPorcentaje()
+        Iniciar()
+        Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
+                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7107, 7107, 'Juan', 'Reparto', 'HH', 20, 800000)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Sueldos"
+            Using f As New FormBRemReparteCosto
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) = "7107").Cells("Nombre")
+                f.ButtonSeleccionar.PerformClick()
+                f.TxtCodigoArea.Text = "A71"
+                f.TxtPartida.Text = "000071"
+                f.TxtPorcejePorRepartir.Text = "50"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"50,00", "10,00", "Falta repartir 400.000,00"}, {f.TxtPorcRepartido.Text, f.TxtCantRepartido.Text, f.LblDescuadre.Text})
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

@@ -4,7 +4,8 @@ Imports System.Reflection
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
 ' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
-' shows its sale's total and the agenda the user who wrote a sale's activity.
+' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
+' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -26,6 +27,32 @@ Public Class VentaInmobiliariaTests
         f.TxtNombreProy.Text = "PG1"
         f.ButtonGrabar.PerformClick()
         AgregaCuota(f, vence, uf)
+        Return f
+    End Function
+
+    ' A product of type Departamento saved from Productos > Nuevo; its IdDocumento.
+    Private Shared Function NuevoProducto(ByVal nombre As String) As String
+        VELTEVIK_AccionActual = "Nuevo"
+        VELTEVIK_LlaveActual = 0
+        VELTEVIK_LlaveActual2 = "Producto"
+        Using f As New FormVIProductosE
+            f.Show()
+            f.ComboTipoProducto.Text = "Departamento"
+            f.TxtNombre.Text = nombre
+            f.TxtClase.Text = "7700000"
+            f.TxtUnidad.Text = "Un"
+            f.ButtonGrabar.PerformClick()
+            Return f.TxtIdDocumento.Text
+        End Using
+    End Function
+
+    ' The product's screen opened from Productos > Editar.
+    Private Shared Function Producto(ByVal id As String) As FormVIProductosE
+        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_LlaveActual = id
+        VELTEVIK_LlaveActual2 = "Producto"
+        Dim f As New FormVIProductosE
+        f.Show()
         Return f
     End Function
 
@@ -100,8 +127,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Tesoreria (FormVITesoreriaE2): an installment of 100 UF paid in full shows as paid, with nothing left, in the
-    ' installment list, and picking it again leaves nothing to pay; the movement reopens with its payments' total;
-    ' Recálculo lists the installment with its payment and saves it.
+    ' installment list, and picking it again leaves nothing to pay; the movement is listed and reopens with its payments'
+    ' total; Recálculo lists the installment with its payment and saves it, moving that total by the payment's change.
     <Fact>
     Public Sub Cuota_PagadaEnTesoreriaQuedaSinSaldo()
         Iniciar()
@@ -142,7 +169,18 @@ Public Class VentaInmobiliariaTests
                 elige()
                 Assert.Equal(0.0, CDbl(t.txtSaldoPagar.Text))
             End Using
+            ' The list of movements shows the total the movement was saved with.
+            Dim enLista = Function()
+                              VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual5 = "" : VELTEVIK_LlaveActual9 = ""
+                              Using b As New FormVITesoreriaB1
+                                  b.Show()
+                                  Return CDbl(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdTesoreria").Value) = movimiento).Cells("TotalTesoreriaDetFinMP").Value)
+                              End Using
+                          End Function
+            Assert.Equal(100.0, enLista())
             ' Reopened, the movement shows its payments' total.
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = movimiento
             Using t As New FormVITesoreriaE2
                 t.Show()
                 Assert.Equal("100,00", t.TxtTotal.Text)
@@ -161,6 +199,8 @@ Public Class VentaInmobiliariaTests
                 r.ButtonGrabarDatos.PerformClick()
             End Using
             Assert.Equal({"MessageBoxForm: Datos Actualizados."}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+            ' No rate at its due date: the payment is worth 0 now, and the movement's total moves by that change once.
+            Assert.Equal(0.0, enLista())
         End Using
     End Sub
 
@@ -358,8 +398,9 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
-    ' Facturación of the project: a sale's unit is listed with its project data, Editar opens its sale, which shows it
-    ' in its Datos Adicionales, and the mass billing screen invoices it.
+    ' Facturación of the project: a sale's unit is listed with its project data (the Rol typed in Dirección y Roles), Editar
+    ' opens its sale, which shows it in its Datos Adicionales, and the mass billing screen invoices it, after which its
+    ' list leaves it out.
     <Fact>
     Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
         Iniciar()
@@ -371,11 +412,20 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = "PF59"
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
+            ' Dirección y Roles lists the sold unit, and the Rol typed there is what Facturación shows.
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using r As New FormVIFacturacionDireccionRoles
+                r.Show()
+                Dim celda = Filas(r.DGVDetalle).Single(Function(x) CStr(x.Cells("CodProd").Value) = "F102").Cells("Rol")
+                r.DGVDetalle.CurrentCell = celda
+                celda.Value = "59-102B"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r.DGVDetalle, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
+            End Using
             VELTEVIK_LlaveActual10 = "FacturaDet"
             Using f As New FormVIFacturacion
                 f.Show()
                 Dim fila = Filas(f.DGVBuscar).Single()
-                Assert.Equal("F102 59-102 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                Assert.Equal("F102 59-102B 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
                 Dim venta As String = "", unidades As String() = Nothing
                 d.AlVer = Sub(w)
                               Dim a = TryCast(w, FormVIAdminE)
@@ -395,12 +445,119 @@ Public Class VentaInmobiliariaTests
                 Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
                 grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single().Cells("Sel").Value = True
                 m.ButtonSeleccionar.PerformClick()
+                Assert.Equal(0, grilla.Rows.Count)
             End Using
             Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
             Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F102'")
             Assert.Equal({3000D, 3000D}, {CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)), CDec(Ejecuta("SELECT montoitem FROM FE_DocDetalle WHERE VlrCodigo = 'F102'"))})
         End Using
         VELTEVIK_Proyecto = proyecto
+    End Sub
+
+    ' Productos: a product's characteristics are the parameters of its type (Parámetros of Uso Departamento), a value
+    ' typed in Editar shows on its row; a second product lists its own, without the first one's value.
+    <Fact>
+    Public Sub Producto_CaracteristicasDeSuTipoSeEditan()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Departamento"
+            Using p As New FormVIPArametrosB
+                p.Show()
+                p.TxtNombre.Text = "Orientacion 71"
+                p.ButtonGrabar.PerformClick()
+            End Using
+            d.AlVer = Sub(f)
+                          If Not TypeOf f Is FormVIParametrosEdit Then Return
+                          CType(f, FormVIParametrosEdit).TxtValor.Text = "Norte"
+                          CType(f, FormVIParametrosEdit).ButtonGrabar.PerformClick()
+                      End Sub
+            Dim vistas As New List(Of String)
+            For Each nombre In {"Depto 71A", "Depto 71B"}
+                Using f = Producto(NuevoProducto(nombre))
+                    Dim fila = Function() Filas(f.DGVParametros).Single(Function(r) CStr(r.Cells("Nombre").Value) = "Orientacion 71")
+                    If vistas.Count = 0 Then
+                        f.ButtonEditar.PerformClick()
+                        f.DGVParametros.CurrentCell = fila().Cells("Nombre")
+                        f.ButtonEdit.PerformClick()
+                    End If
+                    vistas.Add(fila().Cells("TipoDato").Value & " " & fila().Cells("Valor").Value)
+                End Using
+            Next
+            Assert.Equal({"Texto Norte", "Texto "}, vistas)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Productos > Eliminar: a product a project's unit holds is refused; one no unit holds goes on to the question.
+    <Fact>
+    Public Sub Producto_DeUnaUnidadNoSeElimina()
+        Iniciar()
+        Using d As New Dialogos
+            Dim usado As String = NuevoProducto("Depto 71C"), libre As String = NuevoProducto("Depto 71D")
+            Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio, IdRec) VALUES (@c, @e, 'PV1', 5971, 5971, '103', 'Depto 103', 1000, " & usado & ")")
+            d.Vistos.Clear()
+            For Each id In {usado, libre}
+                Using f = Producto(id)
+                    f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"MessageBoxForm: El registro esta en uso. No se puede eliminar. Está presente en un proyecto.", "MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Busquedas > Promesas and Escrituras list those of the session's project (their sale's) dated up to Hasta, a promise with
+    ' its date and project; after a promise is opened there, Admin. Clientes > Promesa of another sale opens that sale's.
+    <Fact>
+    Public Sub PromesasYEscrituras_DelProyectoHastaLaFecha()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, 7101, 7101, 'P1', 1, 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, 7102, 7102, 'PX71', 1, 'Proveedor Demo')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            For Each id In {7101, 7102}
+                VELTEVIK_LlaveActual = id
+                Using p As New FormVIPromesaE
+                    p.Show()
+                    p.TxtNroPromesa.Text = "PR-" & id
+                    p.ButtonGrabar.PerformClick()
+                End Using
+                Using e As New FormVIEscrituraE
+                    e.Show()
+                    e.TxtNroEscritura.Text = "ES-" & id
+                    e.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim abierta As String = Nothing
+            d.AlVer = Sub(f) If TypeOf f Is FormVIPromesaE Then abierta = CType(f, FormVIPromesaE).TxtNroPromesa.Text
+            VELTEVIK_LlaveActual = 0
+            VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVIPromesaB
+                b.Show()
+                Dim fila = Filas(b.DGVBuscar).Single(Function(r) {"7101", "7102"}.Contains(CStr(r.Cells("IdAdmin").Value)))
+                Assert.Equal("PR-7101 " & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & " P1", fila.Cells("NroPromesa").Value & " " & CDate(fila.Cells("FEMISION").Value).ToString("dd-MM-yyyy") & " " & fila.Cells("CODPROY").Value)
+                b.DGVBuscar.CurrentCell = fila.Cells("NroPromesa")
+                b.ButtonEditar.PerformClick()
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(-3)
+                b.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdAdmin").Value) = "7101")
+            End Using
+            Using b As New FormVIEscrituraB
+                b.Show()
+                Assert.Equal({"ES-7101"}, Filas(b.DGVBuscar).Where(Function(r) {"7101", "7102"}.Contains(CStr(r.Cells("IdAdmin").Value))).Select(Function(r) CStr(r.Cells("NroEscritura").Value)))
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(-3)
+                b.ButtonBuscar.PerformClick()
+                Assert.DoesNotContain(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("IdAdmin").Value) = "7101")
+            End Using
+            Assert.Equal("PR-7101", abierta)
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 7102
+            Using a As New FormVIAdminE
+                a.Show()
+                a.ButtonPromesa.PerformClick()
+            End Using
+            Assert.Equal("PR-7102", abierta)
+        End Using
     End Sub
 
     ' A sale's reservation, saved from the sale, shows the sale's total from Reservas > Editar too; a follow-up
@@ -436,6 +593,51 @@ Public Class VentaInmobiliariaTests
             Using a As New FormVIAgendaUnificadaB
                 a.Show()
                 Assert.Equal("ADMIN", Filas(a.DGVBuscar).Single(Function(r) CStr(r.Cells("Actividad").Value) = "Visita 9730").Cells("Responsable").Value & "")
+            End Using
+        End Using
+    End Sub
+
+    ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone (issue 69).
+    <Fact>
+    Public Sub Proyecto_ListaSusUnidades()
+        Iniciar()
+        Using d As New Dialogos
+            For Each u In {"691", "692"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Proyecto"
+                Using f As New FormVIProyectoE
+                    f.Show()
+                    f.TxtCodProyecto.Text = "PRY" & u : f.TxtNombreProyecto.Text = "Edificio " & u
+                    f.ButtonGrabar.PerformClick()
+                    f.Cod_ProyGrilla.Text = "D" & u : f.TxtNombre.Text = "Depto " & u
+                    f.Grabar_Producto.PerformClick()
+                    Assert.Equal({"Depto " & u}, Filas(f.DGVContactos).Select(Function(r) CStr(r.Cells("NombreProd").Value)).ToArray())
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ' Cotizaciones (FormVICotizacionE), the second of two quotes: its Actualizar lists its own parameters (one, of its type's),
+    ' not those a machine of the same id holds; it lists its own attachment and shows its own simulation (each saved as the
+    ' program's procedures save them; issue 69).
+    <Fact>
+    Public Sub Cotizacion_ParametrosAdjuntosYSimulacionSonLosSuyos()
+        Iniciar()
+        Ejecuta("exec GPF_VISubirFormato_Insertar @id = 0, @Cliente = @c, @Empresa = @e, @uso = 'Casa 69', @tipo = 'Cotizacion', @Archivo = 'casa69.docx'")
+        Ejecuta("exec TORVEREX_VIParametros_Grabar @IdParametro = 0, @Cliente = @c, @Empresa = @e, @Nombre = 'Orientacion 69', @TipoDato = 'Texto', @Uso = 'Casa 69'")
+        For Each id In {6981, 6982}
+            Ejecuta("exec TORVEREX_VIParametrosRecibe_Actualizar @Cliente = @c, @Empresa = @e, @idDesde = " & id & ", @uso = 'Casa 69', @IdTipoDesde = 'Maquinaria'")
+            Ejecuta("exec TORVEREX_madjuntos_Grabar @cliente = @c, @empresa = @e, @tipodoc = 'Cotizacion', @numero = " & id & ", @archivo = 'plano" & id & ".pdf'")
+            Ejecuta("exec TORVEREX_VICotizSimulacion_Grabar @IdCot = " & id & ", @SimuMntfinanciar = 1000, @SimuNroCuotas = " & (id - 6960) & ", @SimuPago = 50, @SimuTasa = 4")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 6982 : VELTEVIK_LlaveActual2 = "Cotizacion"
+            Using c As New FormVICotizacionE
+                c.Show()
+                c.ButtonEditar.PerformClick()
+                c.ButtonActualizar.PerformClick()
+                Assert.Equal(1, Filas(c.DGVParametros).Count)
+                Assert.Equal({"plano6982.pdf"}, Filas(c.DGVAdjuntos).Select(Function(r) CStr(r.Cells("Archivo").Value)).ToArray())
+                Assert.Equal("22 50,00", c.TxtCuotas.Text & " " & c.TxtPago.Text)
             End Using
         End Using
     End Sub
