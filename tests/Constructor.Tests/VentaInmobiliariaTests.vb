@@ -399,7 +399,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Facturación of the project: a sale's unit is listed with its project data (the Rol typed in Dirección y Roles), Editar
-    ' opens its line, the sale shows it in its Datos Adicionales, and the mass billing screen invoices it, after which its
+    ' opens its sale, which shows it in its Datos Adicionales, and the mass billing screen invoices it, after which its
     ' list leaves it out.
     <Fact>
     Public Sub Facturacion_ListaYFacturaLaUnidadDeLaVenta()
@@ -426,13 +426,17 @@ Public Class VentaInmobiliariaTests
                 f.Show()
                 Dim fila = Filas(f.DGVBuscar).Single()
                 Assert.Equal("F102 59-102B 5907", fila.Cells("CodProd").Value & " " & fila.Cells("Rol").Value & " " & fila.Cells("IdOCabeza").Value)
+                Dim venta As String = "", unidades As String() = Nothing
+                d.AlVer = Sub(w)
+                              Dim a = TryCast(w, FormVIAdminE)
+                              If a Is Nothing Then Return
+                              venta = a.TxtIdAdmin.Text
+                              unidades = Filas(a.DGVDatosAd).Select(Function(r) CStr(r.Cells("CodProd2").Value)).ToArray()
+                          End Sub
                 f.ButtonEditar.PerformClick()
-            End Using
-            Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormVNotaVentaEE"))
-            VELTEVIK_LlaveActual = 5907
-            Using a As New FormVIAdminE
-                a.Show()
-                Assert.Equal({"F102"}, Filas(a.DGVDatosAd).Select(Function(r) CStr(r.Cells("CodProd2").Value)))
+                d.AlVer = Nothing
+                Assert.Equal("5907", venta)
+                Assert.Equal({"F102"}, unidades)
             End Using
             d.Vistos.Clear()
             Using m As New FormVIFacturacionM
