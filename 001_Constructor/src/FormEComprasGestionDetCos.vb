@@ -264,7 +264,7 @@ Public Class FormEComprasGestionDetCos
 
                     End Try
 
-                    Llena_Campos(0)
+                    BeginInvoke(New MethodInvoker(Sub() Llena_Campos(0)))
                 ElseIf e.ColumnIndex = 32 Then
 
                     Dim vsql1 As String
@@ -318,7 +318,7 @@ Public Class FormEComprasGestionDetCos
 
                     End Try
 
-                    Llena_Campos(0)
+                    BeginInvoke(New MethodInvoker(Sub() Llena_Campos(0)))
                 ElseIf e.ColumnIndex = 33 Then
 
                     Dim vsql1 As String
@@ -370,15 +370,16 @@ Public Class FormEComprasGestionDetCos
 
                     End Try
 
-                    Llena_Campos(0)
+                    BeginInvoke(New MethodInvoker(Sub() Llena_Campos(0)))
                 End If
                 ' The reload rebinds the grid, so the cursor is put back by position. The row
                 ' index is the old one, so it lands on the same record only if the procedure
-                ' returns the rows in the same order.
-                DGVRecursos.CurrentCell = DGVRecursos(idy, idx)
+                ' returns the rows in the same order. Reload and cursor wait until the grid has finished the edit: the Enter's
+                ' or a click's move to another cell would reach the reloaded grid's stale cells (Mono).
+                BeginInvoke(New MethodInvoker(Sub() DGVRecursos.CurrentCell = DGVRecursos(idy, idx)))
             End If
         End If
-        Grabando = False
+        BeginInvoke(New MethodInvoker(Sub() Grabando = False))
 
     End Sub
     Private Sub Grabar_PorGastar()
@@ -417,7 +418,7 @@ Public Class FormEComprasGestionDetCos
 
             ' Reloading here shows the values as stored. The caller does not reload again for
             ' columns 36 and 37.
-            Llena_Campos(0)
+            BeginInvoke(New MethodInvoker(Sub() Llena_Campos(0)))
 
 
         Catch ex As Exception

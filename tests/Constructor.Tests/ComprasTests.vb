@@ -554,9 +554,9 @@ Public Class ComprasTests
 
     ' Gestión de Costos > Por Gastar (FormEComprasGestionDetCos, from a cost plan of OBRA1's work budget): the plan's lines by
     ' the budget's area and item, E7241 (area 2 x line 5 x analysis 3 = 30 at 4.000) and E7242 (10 at 9.000); 10 at 4.000
-    ' typed to spend on E7241 and 50 % of the area done on E7242 are kept reopened, with their totals and what that advance
-    ' gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, the next one, numbered as it, starts
-    ' without them.
+    ' typed to spend on E7241 and 50 % of the area done on E7242, each in its cell and Enter, are kept reopened, with their
+    ' totals and what that advance gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, the
+    ' next one, numbered as it, starts without them.
     <Fact>
     Public Sub GestionCostos_PorGastarPorAreaYPartida()
         Iniciar()
@@ -577,7 +577,7 @@ Public Class ComprasTests
                               g.DGVRecursos.CurrentCell = Filas(g.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = x(0)).Cells(x(1))
                               g.DGVRecursos.BeginEdit(True)
                               g.DGVRecursos.EditingControl.Text = x(2)
-                              g.DGVRecursos.EndEdit()
+                              Tecla(g.DGVRecursos, Keys.Enter)
                           Next
                       End Sub
             Try

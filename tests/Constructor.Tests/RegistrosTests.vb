@@ -721,16 +721,11 @@ Public Class RegistrosTests
                 Assert.Equal({"K901", "K902"}, Textos(k.DGVBuscar, "CodVar"))
                 ' Tab from the code's cell, open for editing on entry, to Valor; 7000 typed there and Enter, each key as the
                 ' cell's box receives it.
-                Dim tecla = Sub(t As Keys)
-                                Dim m = Message.Create(k.DGVBuscar.EditingControl.Handle, &H100, New IntPtr(t), IntPtr.Zero)
-                                k.DGVBuscar.EditingControl.PreProcessMessage(m)
-                                Application.DoEvents()
-                            End Sub
                 While k.DGVBuscar.CurrentCell.OwningColumn.Name <> "Valor"
-                    tecla(Keys.Tab)
+                    Tecla(k.DGVBuscar, Keys.Tab)
                 End While
                 k.DGVBuscar.EditingControl.Text = "7000"
-                tecla(Keys.Enter)
+                Tecla(k.DGVBuscar, Keys.Enter)
                 Assert.Equal({7000D, 7000D}, {CDec(Ejecuta("SELECT Valor FROM RemVaraibles WHERE CodVar = 'K901'")), CDec(Filas(k.DGVBuscar)(0).Cells("Valor").Value)})
             End Using
             Assert.Empty(d.Vistos)

@@ -39,6 +39,13 @@ Public Module Sesion
         Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToList()
     End Function
 
+    ''' <summary>A key pressed in the grid's cell being edited, as the cell's box receives it.</summary>
+    Public Sub Tecla(ByVal g As DataGridView, ByVal t As Keys)
+        Dim m = Message.Create(g.EditingControl.Handle, &H100, New IntPtr(t), IntPtr.Zero)
+        g.EditingControl.PreProcessMessage(m)
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>The session's month opened from Periodos Contables > Nuevo (it may be open already).</summary>
     Public Sub AbrePeriodo()
         VELTEVIK_AccionActual = "Nuevo"
