@@ -106,9 +106,11 @@ Public Class FormBDecimales
                 MsgBox(ex.ToString)
             End Try
             ' The list is reloaded even when saving failed, so the grid shows what the database
-            ' holds.
-            Call Buscar()
-            Grabando = False
+            ' holds, once the grid has finished the edit (the Enter's or a click's move to another cell, under Mono).
+            BeginInvoke(New MethodInvoker(Sub()
+                                              Buscar()
+                                              Grabando = False
+                                          End Sub))
         End If
 
     End Sub

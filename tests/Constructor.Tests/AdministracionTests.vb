@@ -105,7 +105,7 @@ Public Class AdministracionTests
         End Using
     End Sub
 
-    ' Decimales: a field's decimals typed in its cell, 2 changed to 3, are saved and listed, the screen going on.
+    ' Decimales: a field's decimals typed in its cell, 2 changed to 3, and Enter are saved and listed, the screen going on.
     <Fact>
     Public Sub Decimales_SeEscribenEnSuCelda()
         Iniciar()
@@ -116,7 +116,7 @@ Public Class AdministracionTests
                 f.DGVBuscar.CurrentCell = fila().Cells("Cantidad")
                 f.DGVBuscar.BeginEdit(True)
                 f.DGVBuscar.EditingControl.Text = "3"
-                f.DGVBuscar.EndEdit()
+                Tecla(f.DGVBuscar, Keys.Enter)
                 Assert.Equal(3, CInt(fila().Cells("Cantidad").Value))
             End Using
             Assert.Empty(d.Vistos)
