@@ -20,13 +20,14 @@
 '                     OCpendiente (what the work's open orders, lines and orders not Terminado, have left to
 '                     invoice), DIFERENCIA (stock and orders less the minimum) and APedir (the amount typed,
 '                     else what is left to order to reach the minimum)
-'   ubicaciones <Locations>
+'   ubicaciones <Locations> [<Headers> <Lines> <Key>]
 '                     TORVEREX_obrapresupubic_LlenarBodega (Salida en Varias Ubicaciones > Selec. Multiple): the
 '                     budget line @IdDet's locations in the work (of the sector @GrupoUbic when given), each with
 '                     Cantidad its quantity by the resource's analysis quantity (@IdAnalisis, else the item's
 '                     line of @IdRec), CantConsumo what the work's several-location exits of the line and
-'                     resource gave there, CantSaldo the rest, precio the resource's store price (preciobod)
-'                     and TotalSaldo CantSaldo by precio
+'                     resource gave there (with Headers, Lines and Key: what the lines of those documents gave,
+'                     a trato's for LlenarTrato), CantSaldo the rest, precio the price the arguments give
+'                     (@Precio), else the resource's store price (preciobod), and TotalSaldo CantSaldo by precio
 '   recursoubic <Table>
 '                     TORVEREX_obrapresupareapartidarec_Editar: the resource's analysis line of the budget
 '                     line @IdDet's item, with NombreArea (its area) and Descripcion (the line's)
@@ -51,7 +52,7 @@ Partial Public Class Interprete
             Case "stockcritico"
                 resp.Conjuntos.Add(Resultado(nombre, t, StockCritico(t, args), Nothing))
             Case "ubicaciones"
-                resp.Conjuntos.Add(Resultado(nombre, t, Ubicaciones(t, args), Nothing))
+                resp.Conjuntos.Add(Resultado(nombre, t, Ubicaciones(t, args, If(cabeza.Length > 4, cabeza.Skip(2).ToArray(), {"bodsalidavubiccabeza", "bodsalidavubicdetalle", "IdBCabeza"})), Nothing))
             Case "recursoubic"
                 resp.Conjuntos.Add(Resultado(nombre, t, RecursoDeLinea(args), Nothing))
             Case "avance"
@@ -162,7 +163,7 @@ Partial Public Class Interprete
         Return filas
     End Function
 
-    Private Function Ubicaciones(ByVal ubic As Tabla, ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
+    Private Function Ubicaciones(ByVal ubic As Tabla, ByVal args As List(Of Argumento), ByVal docs() As String) As List(Of Dictionary(Of String, Object))
         Dim v = Function(n As String) ValorArg(args, n)
         Dim iguales = Function(f As Dictionary(Of String, Object), cols() As String) cols.All(Function(n) Valores.Iguales(Campo(f, n), v(n), "nvarchar"))
         Dim linea = CabezaDe("obrapresupdet", "IdDet", v("IdDet"))
@@ -173,12 +174,12 @@ Partial Public Class Interprete
             Return iguales(a, {"Cliente", "Empresa", "IdRec"}) AndAlso Valores.Iguales(Campo(a, "IdPpto"), Campo(linea, "idppto"), "bigint") AndAlso Valores.Iguales(Campo(a, "Partida"), Campo(linea, "partida"), "nvarchar")
         End Function)
         Dim porUnidad As Decimal = If(analisis Is Nothing, 0D, ANumero(Campo(analisis, "Cantidad")))
-        ' What the work's several-location exits of the line and resource gave at each location.
-        Dim salidas = Almacen.ObtenTabla(BaseDatos, "bodsalidavubiccabeza").Filas.Where(Function(c) iguales(c, {"Cliente", "Empresa", "Obra", "IdRec"}) AndAlso
-            Valores.Iguales(Campo(c, "IdDet"), v("IdDet"), "bigint")).Select(Function(c) Campo(c, "IdBCabeza")).ToList()
-        Dim dadas = Almacen.ObtenTabla(BaseDatos, "bodsalidavubicdetalle").Filas.Where(Function(l) salidas.Any(Function(s) Valores.Iguales(Campo(l, "IdBCabeza"), s, "bigint"))).ToList()
+        ' What the work's documents of the line and resource (several-location exits, tratos) gave at each location.
+        Dim salidas = Almacen.ObtenTabla(BaseDatos, docs(0)).Filas.Where(Function(c) iguales(c, {"Cliente", "Empresa", "Obra", "IdRec"}) AndAlso
+            Valores.Iguales(Campo(c, "IdDet"), v("IdDet"), "bigint")).Select(Function(c) Campo(c, docs(2))).ToList()
+        Dim dadas = Almacen.ObtenTabla(BaseDatos, docs(1)).Filas.Where(Function(l) salidas.Any(Function(s) Valores.Iguales(Campo(l, docs(2)), s, "bigint"))).ToList()
         Dim precios = PrecioEnObra(args.Where(Function(a) a.Nombre IsNot Nothing AndAlso {"Cliente", "Empresa", "Obra", "IdRec"}.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList())
-        Dim precio As Decimal = If(precios.Filas.Count = 0, 0D, ANumero(precios.Filas(0)(0)))
+        Dim precio As Decimal = If(Arg(args, "Precio") IsNot Nothing, ANumero(v("Precio")), If(precios.Filas.Count = 0, 0D, ANumero(precios.Filas(0)(0))))
         For Each u In ubic.Filas.Where(Function(x) iguales(x, {"Cliente", "Empresa", "Obra"}) AndAlso Valores.Iguales(Campo(x, "IdDet"), v("IdDet"), "bigint") AndAlso
                                            (Valores.Vacio("GrupoUbic", v("GrupoUbic")) OrElse iguales(x, {"GrupoUbic"})))
             Dim f = New Dictionary(Of String, Object)(u, StringComparer.OrdinalIgnoreCase)

@@ -3,8 +3,8 @@ Imports Constructor
 ' Tratos Cuadrilla: a worker entered in the day's crew from his ficha is listed by the crew screen,
 ' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
 ' worker lines show the worker's name and ficha; Resumen de Tratos sums the period's tratos; a location line saved is
-' checked against its own budget's analysis and reopens with its balance; the list finds a trato by area, resource and dates;
-' Tratos Cuadrilla's trato offers each crew of the work once.
+' checked against its own budget's analysis and reopens with its balance; Selec. Multiple reads its own trato and work; the
+' list finds a trato by area, resource and dates; Tratos Cuadrilla's trato offers each crew of the work once.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -172,6 +172,52 @@ Public Class TratosTests
         Finally
             Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
         End Try
+    End Sub
+
+    ' Tratos > Selec. Multiple of the second of two tratos, each of its own work (the session's and OB7401, whose work
+    ' budget holds its item): it lists its line's location in its work, 5 by the resource's 2, at the trato's price; 4 taken
+    ' there are checked against its own work's budget (no message) and listed again as given.
+    <Fact>
+    Public Sub TratoSelecMultiple_LeeSuTratoYSuObra()
+        Iniciar()
+        Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, IdPptoTrabajo) VALUES (@c, @e, 'OB7401', 7401)")
+        Ejecuta("INSERT INTO InicioPartida (Cliente, Empresa, IdPar, IdPpto, Partida, EstadoAprobado) VALUES (@c, @e, 7401, 7401, 'P7401', 'Aprobado')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (7401, 7401, 'A7401', 'P', 'P7401', 'Radier')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, EstadoAprobado) VALUES (@c, @e, 7401, 7401, 'P7401', 'R7401', 2, 'Aprobado')")
+        Ejecuta("INSERT INTO obrapresupubic (Cliente, Empresa, Obra, CodigoArea, Partida, IdDet, GrupoUbic, Ubicacion, Cantidad) VALUES (@c, @e, 'OB7401', 'A7401', 'P7401', 7401, 'T1', 'D101', 5)")
+        Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, Estado, EstadoAprobado, Factor, Precio, CodigoArea, Partida, IdDet, IdRec, IdAnalisis) VALUES " &
+                "(7401, @c, @e, @o, 'Trato', 7401, 'En digitacion', 'No Enviado', 1, 900, 'A7400', 'P7400', 7400, 'R7400', 7400), (7402, @c, @e, 'OB7401', 'Trato', 7402, 'En digitacion', 'No Enviado', 1, 1500, 'A7401', 'P7401', 7401, 'R7401', 7401)")
+        Dim obra As String = VELTEVIK_Obra, listadas As New List(Of String)
+        VELTEVIK_Obra = "OB7401"
+        Try
+            Using d As New Dialogos
+                d.AlVer = Sub(f)
+                              Dim u = TryCast(f, FormBUbicacionesMult)
+                              If u Is Nothing Then Return
+                              Dim lista = Function() Filas(u.DGVBuscar).Select(Function(r) String.Join(" ", {r.Cells("Ubicacion").Value, CDbl(r.Cells("Cantidad").Value), CDbl(r.Cells("CantConsumo").Value), CDbl(r.Cells("precio").Value)}))
+                              listadas.AddRange(lista())
+                              u.DGVBuscar.CurrentCell = Filas(u.DGVBuscar)(0).Cells("Ubicacion")
+                              u.ButtonSeleccionar.PerformClick()
+                              u.TxtCantidad.Text = "4"
+                              ' Its messages are closed by a helper of their own: the outer one's timer is busy here.
+                              Using m As New Dialogos
+                                  u.ButtonGrabar.PerformClick()
+                                  listadas.AddRange(m.Vistos)
+                              End Using
+                              listadas.AddRange(lista())
+                          End Sub
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 7402
+                Using t As New FormETrato
+                    t.Show()
+                    t.ButtonEditar.PerformClick()
+                    t.ButtonSelecMultiple.PerformClick()
+                End Using
+            End Using
+        Finally
+            VELTEVIK_Obra = obra
+        End Try
+        Assert.Equal({"D101 10 0 1500", "D101 10 4 1500"}, listadas)
     End Sub
 
     ' Tratos' list (FormBTrato): the area or the resource typed lists the tratos of that area or resource issued
