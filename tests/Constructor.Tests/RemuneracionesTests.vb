@@ -649,26 +649,30 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them.
+    ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them;
+    ' Nuevo, while that download holds them, shows none.
     <Fact>
     Public Sub DescargaRemuneraciones_EliminadaSeLlevaSusLineas()
         Iniciar()
+        Dim lineas = Function(remun As String) As Integer
+                         VELTEVIK_AccionActual = If(remun = "0", "Nuevo", "Editar") : VELTEVIK_LlaveActual = remun : VELTEVIK_LlaveActual2 = ""
+                         Using f As New FormERemunera
+                             f.Show()
+                             Return Filas(f.DGVRecursos).Count + Filas(f.DGVLlss).Count
+                         End Using
+                     End Function
         Using d As New Dialogos
             d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
             Dim id As String = Descarga(VELTEVIK_Fecha, "E7271")
+            Assert.Equal(0, lineas("0"))
             VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = ""
             Using f As New FormERemunera
                 f.Show()
                 f.ButtonEliminar.PerformClick()
             End Using
-            VELTEVIK_LlaveActual = Descarga(VELTEVIK_Fecha)
-            Assert.Equal(id, VELTEVIK_LlaveActual)
-            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual2 = ""
-            Using f As New FormERemunera
-                f.Show()
-                Assert.Empty(Filas(f.DGVRecursos))
-                Assert.Empty(Filas(f.DGVLlss))
-            End Using
+            Dim siguiente As String = Descarga(VELTEVIK_Fecha)
+            Assert.Equal(id, siguiente)
+            Assert.Equal(0, lineas(siguiente))
         End Using
     End Sub
 
