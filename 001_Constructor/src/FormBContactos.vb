@@ -88,9 +88,22 @@ Public Class FormBContactos
     End Sub
 
     Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
-        Grabar_Contacto(TxtIdPer.Text, 0, 0, "", "", "", "", "", "", "", "Si", "")
+        Grabar_Contacto(TxtIdPer.Text, 0, Primera_Sucursal(), "", "", "", "", "", "", "", "Si", "")
         Llena_Datos()
     End Sub
+
+    ' A new contact goes to the person's first branch, as FormEPersonasM gives one when no branch is chosen (none: 0).
+    Private Function Primera_Sucursal() As Object
+        Dim Tabla As New DataTable
+        Abre_Coneccion(False)
+        Dim da As New SqlClient.SqlDataAdapter("exec TORVEREX_mpersucursales_buscar @cliente, @empresa, @idper", Conn)
+        da.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente & "")
+        da.SelectCommand.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa & "")
+        da.SelectCommand.Parameters.AddWithValue("@idper", Val(TxtIdPer.Text))
+        da.Fill(Tabla)
+        Cierra_Coneccion()
+        Return If(Tabla.Rows.Count > 0, Tabla.Rows(0)("Sucursal"), 0)
+    End Function
 
     Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
         If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub

@@ -38,7 +38,8 @@ Public Class PersonasTests
     End Sub
 
     ' Personas with the company in Chile: Contactos opens the person's contacts to edit, where Nuevo adds two (each field
-    ' asked in turn), Editar renames the second and Eliminar deletes the first, as the other countries' screen does.
+    ' asked in turn) to the person's branch, Editar renames the second and Eliminar deletes the first, as the other
+    ' countries' screen does.
     <Fact>
     Public Sub PersonaChile_SusContactosSeAgreganEditanYEliminan()
         Iniciar()
@@ -53,6 +54,13 @@ Public Class PersonasTests
             End Using
             Dim id As Long = VELTEVIK_LlaveActual5, abierta As String = ""
             Assert.Empty(d.Vistos)
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = id
+            Using s As New FormEPersonasDir
+                s.Show()
+                s.TxtDescripcion.Text = "Casa Matriz G72"
+                s.ButtonGrabar.PerformClick()
+            End Using
+            Dim sucursal = Ejecuta("SELECT Sucursal FROM mpersucursales WHERE IdPer = " & id)
             d.AlVer = Sub(w) If TypeOf w Is FormBContactos Then abierta = CType(w, FormBContactos).TxtIdPer.Text & " " & CType(w, FormBContactos).ButtonNuevo.Visible
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual = id
@@ -77,7 +85,7 @@ Public Class PersonasTests
                 c.ButtonEditar.PerformClick()
                 c.DGVBuscar.CurrentCell = Filas(c.DGVBuscar)(0).Cells("Contacto")
                 c.ButtonEliminar.PerformClick()
-                Assert.Equal({"Luis Rojas P"}, Filas(c.DGVBuscar).Select(Function(r) CStr(r.Cells("Contacto").Value)))
+                Assert.Equal({"Luis Rojas P " & sucursal}, Filas(c.DGVBuscar).Select(Function(r) r.Cells("Contacto").Value & " " & r.Cells("Sucursal").Value))
             End Using
         End Using
     End Sub
