@@ -649,6 +649,24 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Descarga Remuneraciones' list from the first of the session's month lists a download of the month, not one of the
+    ' month before.
+    <Fact>
+    Public Sub DescargaRemuneraciones_SeListanPorSusFechas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim anterior As String = Descarga(DateAdd(DateInterval.Month, -1, VELTEVIK_Fecha)), actual As String = Descarga(VELTEVIK_Fecha)
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = ""
+            Using b As New FormBRemunera
+                b.Show()
+                b.DTPDesde.Value = VELTEVIK_Fecha.AddDays(1 - VELTEVIK_Fecha.Day)
+                b.ButtonBuscar.PerformClick()
+                Dim listadas = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdRemun").Value)).ToList()
+                Assert.Equal({True, False}, {listadas.Contains(actual), listadas.Contains(anterior)})
+            End Using
+        End Using
+    End Sub
+
     ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them;
     ' Nuevo, while that download holds them, shows none.
     <Fact>

@@ -9,7 +9,7 @@ Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
     ' side's quantity and total and their difference, and Enviar refuses it; its worker grid shows the
-    ' worker's name and his ficha number in the work.
+    ' worker's name and his ficha number in the work; a new trato shows neither line.
     <Fact>
     Public Sub Trato_SumaUbicacionesYTraterosYNoEnviaSiDifieren()
         Iniciar()
@@ -19,6 +19,12 @@ Public Class TratosTests
         Ejecuta("INSERT INTO mperempleados (cliente, empresa, IdEmpleado, IdPer, Obra, NroFichaObra, TipoContrato, Activo) VALUES (@c, @e, 94601, 94601, @o, 46, 'Tratos', 'Si')")
         Ejecuta("INSERT INTO tratodetalleper (IdTDetallePer, idtcabeza, idper, rut, cantidad, precio, total, Factor) VALUES (4603, 4601, 94601, '46.010.100-1', 20, 1400, 28000, 1)")
         Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using t As New FormETrato
+                t.Show()
+                Assert.Equal({0, 0}, {Filas(t.DGVUbicac).Count, Filas(t.DGVTrateros).Count})
+            End Using
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual = 4601
             Using t As New FormETrato
