@@ -1,4 +1,4 @@
-﻿' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
+' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
 ' can't state, as their callers show them):
 '   (an order line is a purchase order's, compocdetalle, or a sales note's, Ventaocdetalle: Facturan says
 '   which document lines hold it)
@@ -375,16 +375,12 @@ Partial Public Class Interprete
                     Dim columnas As New Dictionary(Of String, Object) From {
                         {"IdAvance", id.Valor}, {"IdAvanceDet", Campo(pl, "IdAvanceDet")}, {"IdDet", Campo(l, "IdDet")}, {"IdAnalisis", Campo(a, "IdAnalisis")},
                         {"IdRec", Campo(pl, "IdRec")}, {"NombreRec", If(If(rec Is Nothing, Nothing, Campo(rec, "Nombre")), Campo(a, "Nombre"))}, {"UnidadRec", Campo(pl, "Unidad")},
-                        {"TipoCosto", Campo(pl, "TipoCosto")}, {"ComentarioRec", Campo(a, "Comentario")}, {"CodigoArea", Campo(l, "codigoarea")},
-                        {"NombreArea", If(area Is Nothing, Nothing, Campo(area, "NombreArea"))}, {"UnidadArea", If(area Is Nothing, Nothing, Campo(area, "Unidad"))}, {"CantArea", cantArea},
-                        {"Partida", Campo(l, "partida")}, {"NombrePartida", Campo(l, "descripcion")}, {"UnidadPartida", Campo(l, "Unidad")}, {"CantPartida", cantPartida},
-                        {"CantRec", cantRec}, {"PrecRec", precio}, {"TotRec", cantRec * precio}, {"CantTotPpto", cantArea * cantPartida * cantRec}, {"PrecTotPpto", precio},
-                        {"ValTotPpto", cantArea * cantPartida * cantRec * precio},
+                        {"TipoCosto", Campo(pl, "TipoCosto")}, {"ComentarioRec", Campo(a, "Comentario")}}
+                    For Each v In columnas.Concat(ColumnasPpto(area, l, a, cantArea)).Concat(New Dictionary(Of String, Object) From {
                         {"CantPorGastar", ANumero(Campo(c, "CantPorGastar"))}, {"PunitPorGastar", ANumero(Campo(c, "PunitPorGastar"))},
                         {"TotalPorGastar", ANumero(Campo(c, "CantPorGastar")) * ANumero(Campo(c, "PunitPorGastar"))},
                         {"CantEjecArea", ejecArea}, {"CantEjecPartida", ejecPartida}, {"EjecPorc", ejecArea * 100D / cantArea},
-                        {"CantPpto", ejecPartida * cantRec}, {"ValPpto", ejecPartida * cantRec * precio}}
-                    For Each v In columnas
+                        {"CantPpto", ejecPartida * cantRec}, {"ValPpto", ejecPartida * cantRec * precio}})
                         t.AgregaColumna(v.Key, "nvarchar")
                         c(v.Key) = Valores.Convierte(v.Value, t.TipoDe(v.Key))
                     Next

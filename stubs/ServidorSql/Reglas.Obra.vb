@@ -194,6 +194,18 @@ Partial Public Class Interprete
         Return filas
     End Function
 
+    ' The columns a budget line's analysis line gives a report of it (Avance de Ptos' lines, a cost plan's Por Gastar): the
+    ' area's, the line's and the analysis line's codes, names, units and quantities (the area's as given), TotRec (the
+    ' analysis quantity by its price), CantTotPpto (area by line by analysis quantity), PrecTotPpto and ValTotPpto.
+    Private Function ColumnasPpto(ByVal area As Dictionary(Of String, Object), ByVal l As Dictionary(Of String, Object), ByVal a As Dictionary(Of String, Object), ByVal cantArea As Decimal) As Dictionary(Of String, Object)
+        Dim cantPartida As Decimal = ANumero(Campo(l, "cantidad")), cantRec As Decimal = ANumero(Campo(a, "Cantidad")), precio As Decimal = ANumero(Campo(a, "PUnitario"))
+        Return New Dictionary(Of String, Object) From {
+            {"CodigoArea", Campo(l, "codigoarea")}, {"NombreArea", If(area Is Nothing, Nothing, Campo(area, "NombreArea"))}, {"UnidadArea", If(area Is Nothing, Nothing, Campo(area, "Unidad"))},
+            {"CantArea", cantArea}, {"Partida", Campo(l, "partida")}, {"NombrePartida", Campo(l, "descripcion")}, {"UnidadPartida", Campo(l, "Unidad")}, {"CantPartida", cantPartida},
+            {"CantRec", cantRec}, {"PrecRec", precio}, {"TotRec", cantRec * precio}, {"CantTotPpto", cantArea * cantPartida * cantRec}, {"PrecTotPpto", precio},
+            {"ValTotPpto", cantArea * cantPartida * cantRec * precio}}
+    End Function
+
     Private Sub LineasAvance(ByVal t As Tabla, ByVal args As List(Of Argumento))
         Dim id As Object = ValorArg(args, "IdAvance"), avance = CabezaDe("obraavance", "IdAvance", id)
         If avance Is Nothing Then Return
@@ -223,16 +235,10 @@ Partial Public Class Interprete
                     End If
                     Dim rec = RecursoDe(Campo(avance, "Cliente"), Campo(avance, "Empresa"), Campo(a, "IdRec"))
                     Dim deRec = Function(n As String) If(Campo(a, n), If(rec Is Nothing, Nothing, Campo(rec, n)))
-                    Dim cantArea As Decimal = If(area Is Nothing, 1D, ANumero(Campo(area, "Cantidad")))
                     Dim datos As New Dictionary(Of String, Object) From {
-                        {"CodigoArea", Campo(l, "codigoarea")}, {"NombreArea", If(area Is Nothing, Nothing, Campo(area, "NombreArea"))}, {"UnidadArea", If(area Is Nothing, Nothing, Campo(area, "Unidad"))},
-                        {"Partida", Campo(l, "partida")}, {"IdDet", Campo(l, "IdDet")}, {"NombrePartida", Campo(l, "descripcion")}, {"UnidadPartida", Campo(l, "Unidad")},
-                        {"IdRec", Campo(a, "IdRec")}, {"IdAnalisis", Campo(a, "IdAnalisis")}, {"NombreRec", deRec("Nombre")}, {"UnidadRec", deRec("Unidad")}, {"TipoCosto", deRec("TipoCosto")},
-                        {"CantArea", cantArea}, {"CantPartida", ANumero(Campo(l, "cantidad"))}, {"CantRec", ANumero(Campo(a, "Cantidad"))}, {"PrecRec", ANumero(Campo(a, "PUnitario"))},
-                        {"TotRec", ANumero(Campo(a, "Cantidad")) * ANumero(Campo(a, "PUnitario"))}, {"PrecTotPpto", ANumero(Campo(a, "PUnitario"))},
-                        {"CantTotPpto", cantArea * ANumero(Campo(l, "cantidad")) * ANumero(Campo(a, "Cantidad"))}}
-                    datos("ValTotPpto") = CDec(datos("CantTotPpto")) * CDec(datos("PrecRec"))
-                    For Each v In datos
+                        {"IdDet", Campo(l, "IdDet")}, {"IdRec", Campo(a, "IdRec")}, {"IdAnalisis", Campo(a, "IdAnalisis")}, {"NombreRec", deRec("Nombre")}, {"UnidadRec", deRec("Unidad")},
+                        {"TipoCosto", deRec("TipoCosto")}}
+                    For Each v In ColumnasPpto(area, l, a, If(area Is Nothing, 1D, ANumero(Campo(area, "Cantidad")))).Concat(datos)
                         f(v.Key) = Valores.Convierte(v.Value, t.TipoDe(v.Key))
                     Next
                     vistas.Add(f)
