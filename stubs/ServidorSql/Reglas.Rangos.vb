@@ -1,7 +1,7 @@
 ' Stand-in for SQL Server (rules of issue 39, part F): searches by date ranges and years, voucher
 ' lines read with their header's columns, the bank reconciliation's lines, the next code of a tree,
 ' and the LIKE patterns of plain SQL. Their `regla` lines are in esquema.txt:
-'   rango <Table>: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, Col > 0, ...
+'   rango <Table>: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, Col > 0, Col - Col <> 0, ...
 '                                       a search of <Table> (as Buscar) whose rows also meet each
 '                                       comparison; a date compares by its day; an empty or 0
 '                                       argument compares nothing (the screen's "any")
@@ -82,23 +82,24 @@ Partial Public Class Interprete
             Where(Function(x) x.Key <> "" AndAlso x.Value <> 0D).OrderBy(Function(x) x.Key, StringComparer.Ordinal).ToList()
     End Function
 
-    ' One comparison of a rule: the column (Anio: its year), the operator and the argument's value.
+    ' One comparison of a rule: the column (Anio: its year; Menos: less another column), the operator and the argument's value.
     Private Class Comparacion
         Public Columna As String
+        Public Menos As String
         Public Anio As Boolean
         Public Operador As String
         Public Valor As Object
     End Class
 
-    ' "Col op @Arg" and "year(Col) = @Arg" items of the rule; the arguments they name select no
-    ' column by equality then. An argument empty, 0 or not a date or number compares nothing.
+    ' "Col op @Arg", "year(Col) = @Arg" and "Col - Col op number" items of the rule (op also <>); the arguments they name
+    ' select no column by equality then. An argument empty, 0 or not a date or number compares nothing.
     Private Function Comparaciones(ByVal resto As String, ByVal args As List(Of Argumento)) As List(Of Comparacion)
         Dim r As New List(Of Comparacion)
         For Each parte In resto.Split(","c)
-            Dim m As Match = Regex.Match(parte.Trim(), "^(?:year\(\s*(\w+)\s*\)|(\w+))\s*(>=|<=|<|>|=)\s*(?:@(\w+)|(-?\d+))$", RegexOptions.IgnoreCase)
+            Dim m As Match = Regex.Match(parte.Trim(), "^(?:year\(\s*(\w+)\s*\)|(\w+)(?:\s*-\s*(?<menos>\w+))?)\s*(>=|<=|<>|<|>|=)\s*(?:@(\w+)|(-?\d+))$", RegexOptions.IgnoreCase)
             If Not m.Success Then Continue For
             ' A number: the column against it (Saldo > 0).
-            If m.Groups(5).Success Then r.Add(New Comparacion With {.Columna = m.Groups(2).Value, .Operador = m.Groups(3).Value, .Valor = CDec(m.Groups(5).Value)}) : Continue For
+            If m.Groups(5).Success Then r.Add(New Comparacion With {.Columna = m.Groups(2).Value, .Operador = m.Groups(3).Value, .Valor = CDec(m.Groups(5).Value), .Menos = If(m.Groups("menos").Success, m.Groups("menos").Value, Nothing)}) : Continue For
             Dim a As Argumento = Arg(args, m.Groups(4).Value)
             If a Is Nothing Then Continue For
             a.Nombre = Nothing
@@ -111,9 +112,9 @@ Partial Public Class Interprete
         Return r
     End Function
 
-    ' Whether a comparison's result (c, as CompareTo) meets its operator: >=, <=, >, <, else =.
+    ' Whether a comparison's result (c, as CompareTo) meets its operator: <>, >=, <=, >, <, else =.
     Private Shared Function CumpleOperador(ByVal operador As String, ByVal c As Integer) As Boolean
-        Return If(operador = ">=", c >= 0, If(operador = "<=", c <= 0, If(operador = ">", c > 0, If(operador = "<", c < 0, c = 0))))
+        Return If(operador = "<>", c <> 0, If(operador = ">=", c >= 0, If(operador = "<=", c <= 0, If(operador = ">", c > 0, If(operador = "<", c < 0, c = 0)))))
     End Function
 
     Private Function Cumplen(ByVal f As Dictionary(Of String, Object), ByVal comparaciones As List(Of Comparacion)) As Boolean
@@ -127,6 +128,9 @@ Partial Public Class Interprete
                 v = Valores.Convierte(Campo(f, k.Columna), If(k.Anio, "datetime", "decimal"))
                 If v Is Nothing Then Return False
                 If k.Anio Then v = CDec(CDate(v).Year)
+                Dim menos As Object = If(k.Menos Is Nothing, 0D, Valores.Convierte(Campo(f, k.Menos), "decimal"))
+                If menos Is Nothing Then Return False
+                v = CDec(v) - CDec(menos)
             End If
             Dim dado As Object = If(TypeOf k.Valor Is DateTime, CObj(CDate(k.Valor).Date), k.Valor)
             Dim c As Integer = Compara(v, dado)
@@ -136,7 +140,7 @@ Partial Public Class Interprete
     End Function
 
     ' The lines, each with its header's columns: those the line lacks or leaves NULL, and each
-    ' "Name = HeaderCol" of the rule, in a table of their own that a search reads.
+    ' "Name = HeaderCol" of the rule, and the lines' `une` columns, in a table of their own that a search reads.
     Private Function ConCabeza(ByVal lineas As Tabla, ByVal cabezas As Tabla, ByVal clave As String, ByVal resto As String) As Tabla
         Dim u As New Tabla With {.Nombre = lineas.Nombre}
         For Each c In lineas.Columnas
@@ -165,6 +169,7 @@ Partial Public Class Interprete
                     fila(n(0)) = Campo(c, n(1))
                 Next
             End If
+            Copia(u, fila, Nothing, Almacen.UneTabla)
             u.Filas.Add(fila)
         Next
         Return u

@@ -13,7 +13,8 @@ Imports Constructor
 ' advance by its number and date, and its pending amount is the order's or contract's picked. An order filled from the
 ' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
-' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it. Despacho
+' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it; the request
+' and quote line pickers filter by the resource's class, and a quote's requester brings its own mail. Despacho
 ' de Documentos filters and numbers the dispatches.
 Public Class ComprasTests
 
@@ -917,6 +918,54 @@ Public Class ComprasTests
                 f.ButtonEnviar.PerformClick()
             End Using
             Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
+        End Using
+    End Sub
+
+    ' The request and quote line pickers list by the class of the line's resource: class C7802 (its code in Llenar desde
+    ' S.Recursos, part of its name in Llenar desde S.Cotización) offers the second resource's line alone.
+    <Fact>
+    Public Sub PickersDeLineas_PorClaseDelRecurso()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRec, Nombre, Unidad, Clase, NombreClase) VALUES (@c, @e, 'E7801', 'Recurso 7801', 'UN', 'C7801', 'Aridos 7801'), (@c, @e, 'E7802', 'Recurso 7802', 'UN', 'C7802', 'Maderas 7802')")
+        Using d As New Dialogos
+            Dim nroSR As String, nroSC As String
+            Using s = NuevaSolicitud(d, "E7801 1", "E7802 2")
+                nroSR = s.TxtNroSRObra.Text
+            End Using
+            Using f = NuevaCotizacion(d, nroSR, "")
+                f.DGVProveedores.CurrentCell = Filas(f.DGVProveedores).Single().Cells("NombrePer")
+                f.ButtonProvPrecios.PerformClick()
+                nroSC = f.TxtNroCotObra.Text
+            End Using
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 1
+            Using b As New FormBCompraSRRecursosMult
+                b.Show()
+                b.TxtNroSRObra.Text = nroSR : b.TxtClase.Text = "C7802"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"E7802"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            End Using
+            Using m As New FormBCompraSCRecursosMultOC
+                m.Show()
+                m.TxtNroSCObra.Text = nroSC : m.TxtNombreClase.Text = "Maderas"
+                m.ButtonBuscar.PerformClick()
+                Assert.Equal({"E7802"}, Filas(m.DGVBuscar).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Solicitud de Cotización: the requester picked brings the mail of the person of that name, not the last person's.
+    <Fact>
+    Public Sub CotizacionSolicitante_TraeElCorreoDeSuPersona()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Nombre, Email) VALUES (@c, @e, 7851, 'Administrador', 'admin7851@localhost'), (@c, @e, 7852, 'Consulta', 'consulta7852@localhost')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormECompraSC
+                f.Show()
+                f.cboSolicita.SelectedIndex = 1
+                f.cboSolicita.SelectedIndex = 0
+                Assert.Equal({"Administrador", "admin7851@localhost"}, {f.cboSolicita.Text, f.TxtEMail.Text})
+            End Using
         End Using
     End Sub
 

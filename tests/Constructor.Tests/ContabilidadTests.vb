@@ -6,9 +6,9 @@ Imports Constructor
 ' vouchers and documents made through the program's screens and routines. The seed's 2026 accounts
 ' 1101001 (asset) and 2101001 (liability) take the vouchers; other tests post to them too, so each test
 ' compares what its own voucher adds. The book imports send each document of their file; Limitación de Tipo
-' Movimiento stores the boxes ticked. Also Vouchers' Eliminar, a closed month, favourite accounts, a book's
-' import and the detractions' constancias. Activo Fijo's filters, a custom balance's Editar and Eliminar and
-' Parametros de Contabilizacion's document types; Activo Fijo's year, month and account lists.
+' Movimiento stores the boxes ticked. Also Vouchers' Eliminar and Cuadratura, a closed month, favourite accounts, a
+' book's import and the detractions' constancias. Activo Fijo's filters, a custom balance's Editar and Eliminar and
+' Parametros de Contabilizacion's document types; Activo Fijo's year, month and account lists; each book's types.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -420,6 +420,32 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers' Cuadratura: Cuadrado lists a voucher whose Debe and Haber totals are equal, Descuadrado one of 100 against
+    ' 50 (deleted after, as the list warns of it on opening).
+    <Fact>
+    Public Sub Vouchers_CuadraturaPorSusTotales()
+        Iniciar()
+        Using d As New Dialogos
+            Dim cuadrado As String = Voucher(d, "1101001", "2101001", 100, "", 0)
+            Dim descuadrado As String = Voucher(d, "1101001", "2101001", 100, "", 0, "", 50)
+            Try
+                VELTEVIK_AccionActual = "Buscar"
+                Using b As New FormBContMov
+                    b.Show()
+                    For Each x In {"Cuadrado", "Descuadrado"}
+                        b.ComboCuadratura.Text = x
+                        b.ButtonBuscar.PerformClick()
+                        Dim ids = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdMovto").Value)).ToList()
+                        Assert.Equal({x = "Cuadrado", x = "Descuadrado"}, {ids.Contains(cuadrado), ids.Contains(descuadrado)})
+                    Next
+                End Using
+            Finally
+                Ejecuta("DELETE FROM contmovtodetalle WHERE IdMovto = " & descuadrado)
+                Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = " & descuadrado)
+            End Try
+        End Using
+    End Sub
+
     ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
     ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
     ' filter lists those alone.
@@ -440,6 +466,26 @@ Public Class ContabilidadTests
                 Assert.Contains(descuadrado, ids)
                 Assert.DoesNotContain(cuadrado, ids)
             End Using
+        End Using
+    End Sub
+
+    ' Libros Auxiliares offers each purchase book its own types: Compras those of Libro LC... (no sales or fee type),
+    ' Honorarios the fee receipt (LH), Otras compras the LCO type.
+    <Fact>
+    Public Sub LibrosAuxiliares_TiposDeSuLibro()
+        Iniciar()
+        Using d As New Dialogos
+            Dim tipos = Function(libro As String) As String()
+                            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = libro
+                            Using b As New FormBContDoc
+                                b.Show()
+                                Return b.ComboTipoDoc.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray()
+                            End Using
+                        End Function
+            Dim compras = tipos("Compras")
+            Assert.Equal({True, True, False, False}, {"GDp.Compra", "Otro Doc.Compra", "Fac.Vta.Elect.", "Bol.Honorarios"}.Select(Function(x) compras.Contains(x)))
+            Assert.Equal({"", "Bol.Honorarios"}, tipos("Honorarios"))
+            Assert.Equal({"", "Otro Doc.Compra"}, tipos("Otras compras"))
         End Using
     End Sub
 
@@ -508,7 +554,7 @@ Public Class ContabilidadTests
 
     ' A two-line voucher through the Vouchers screen: Debe to one account, Haber to the other, the Haber
     ' line with the document given, both of the result centre given. Answers the voucher's id.
-    Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long, Optional ByVal centro As String = "") As String
+    Private Function Voucher(ByVal d As Dialogos, ByVal debe As String, ByVal haber As String, ByVal monto As Decimal, ByVal tipoDoc As String, ByVal nroDoc As Long, Optional ByVal centro As String = "", Optional ByVal montoHaber As Decimal = -1) As String
         Dim lineas As Integer = 0
         d.AlVer = Sub(f)
                       Dim l = TryCast(f, FormEContMovEdit)
@@ -519,7 +565,7 @@ Public Class ContabilidadTests
                       l.TxtNroDoc.Text = nroDoc
                       l.TxtCResultado.Text = centro
                       l.TxtDebe.Text = If(lineas = 1, monto, 0)
-                      l.TxtHaber.Text = If(lineas = 1, 0, monto)
+                      l.TxtHaber.Text = If(lineas = 1, 0, If(montoHaber < 0, monto, montoHaber))
                       l.ButtonGrabar.PerformClick()
                   End Sub
         VELTEVIK_AccionActual = "Nuevo"
@@ -726,14 +772,17 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' Plan de Cuentas Favoritas: an account added is listed among the favourites by its name; Quitar takes it out.
+    ' Plan de Cuentas Favoritas: the accounts offered are the year's (not an account of the year before); an account added
+    ' is listed among the favourites by its name; Quitar takes it out.
     <Fact>
     Public Sub CuentasFavoritas_AgregaYQuita()
         Iniciar()
+        Ejecuta("INSERT INTO mplancuenta (Cliente, Empresa, Ano, IdCtaCont, Cuenta, Nombre) VALUES (@c, @e, " & Year(VELTEVIK_Fecha) - 1 & ", 7811, '1101781', 'Caja 7811')")
         Using d As New Dialogos
             Using f As New FormECtasFavoritas
                 f.Show()
                 Dim nombres = Function(l As ListBox) l.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Nombre"))).ToArray()
+                Assert.DoesNotContain("Caja 7811", nombres(f.ListBoxCuenta))
                 f.ListBoxCuenta.SelectedIndex = Array.IndexOf(nombres(f.ListBoxCuenta), "Caja Pesos")
                 f.Grabar.PerformClick()
                 Assert.Equal({"Caja Pesos"}, nombres(f.ListBoxFavoritos))

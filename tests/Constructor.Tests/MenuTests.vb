@@ -1,7 +1,7 @@
 Imports Constructor
 
 ' The menu: FormMenuPpal opens after the sign-in, enables each entry by the options the user holds
-' (the seed grants ADMIN every code, CONSULTA Personas, B1, alone) and opens the entry's screen.
+' (the seed grants ADMIN every code, CONSULTA Personas, B1, alone) and opens the entry's screen; its support notices.
 Public Class MenuTests
 
     <Fact>
@@ -76,6 +76,44 @@ Public Class MenuTests
                 VELTEVIK_Obra = obra
                 VELTEVIK_CResultado = centro
             End Try
+        End Using
+    End Sub
+
+    ' Support notices: the answer another user writes on the user's ticket is listed, not the user's own comment nor the
+    ' answer on another user's ticket; Omitir takes it out.
+    <Fact>
+    Public Sub NotificacionesSoporte_RespuestasHastaOmitirlas()
+        Iniciar()
+        Dim usuario As String = VELTEVIK_Usuario
+        Using d As New Dialogos
+            Try
+                For Each notas In {"ADMIN|ADMIN Propio 78|SOPORTE Respuesta 78A", "CONSULTA|SOPORTE Respuesta 78C"}.Select(Function(x) x.Split("|"c))
+                    VELTEVIK_Usuario = notas(0) : VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                    Using f As New FormESoporte
+                        f.Show()
+                        f.TxtTexto.Text = "Ticket 78 de " & notas(0)
+                        f.ButtonGrabar.PerformClick()
+                        For Each n In notas.Skip(1)
+                            VELTEVIK_Usuario = n.Split(" "c)(0)
+                            f.TextComentario.Text = n
+                            f.ButtonGrabarNotas.PerformClick()
+                        Next
+                    End Using
+                Next
+            Finally
+                VELTEVIK_Usuario = usuario
+            End Try
+            Dim m As New FormMenuPpal
+            m.Show()
+            Dim fila = Filas(m.DGVNotSoporte).Single()
+            Assert.Equal("SOPORTE Respuesta 78A", CStr(fila.Cells("Comentario").Value))
+            m.DGVNotSoporte.CurrentCell = fila.Cells("Omitir")
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVNotSoporte, {New DataGridViewCellEventArgs(fila.Cells("Omitir").ColumnIndex, fila.Index)})
+            m.Dispose()
+            m = New FormMenuPpal
+            m.Show()
+            Assert.Empty(Filas(m.DGVNotSoporte))
+            m.Dispose()
         End Using
     End Sub
 
