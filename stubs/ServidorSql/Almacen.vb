@@ -37,7 +37,7 @@ Public Class Tabla
         Return New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
     End Function
 
-    ' Next number for a numbered key column: one more than the largest stored.
+    ' Next number for a numbered key column: one more than the largest stored (an Id... column: or given).
     Public Function SiguienteNumero(ByVal col As String) As Long
         Dim max As Long = 0
         For Each f In Filas
@@ -46,7 +46,19 @@ Public Class Tabla
                 If CLng(v) > max Then max = CLng(v)
             End If
         Next
-        Return max + 1
+        Return Identidad(col, max + 1)
+    End Function
+
+    ' Per Id... column, the largest number given: as SQL Server's identity, an id is never given
+    ' twice, not even after its row is deleted (issue 76: a new sale listed the deleted one's states).
+    Private Dados As New Dictionary(Of String, Long)(StringComparer.OrdinalIgnoreCase)
+
+    Public Function Identidad(ByVal col As String, ByVal n As Long) As Long
+        If Not Valores.EsId(col) Then Return n
+        Dim dado As Long
+        If Dados.TryGetValue(col, dado) AndAlso dado >= n Then n = dado + 1
+        Dados(col) = n
+        Return n
     End Function
 End Class
 

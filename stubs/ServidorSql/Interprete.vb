@@ -548,7 +548,7 @@ Partial Public Class Interprete
     ' count) among the rows sharing the given values of the columns the schema's `numera` line
     ' lists (Graba writes a Col(n) of that line as text of n digits, zero-filled); without one, an
     ' Id... column across the table, any other (NroAvance...) among the rows of the same client
-    ' and company.
+    ' and company; an Id... column's is past every id it has given too (Tabla.Identidad).
     Private Function Siguiente(ByVal t As Tabla, ByVal col As String, ByVal args As List(Of Argumento)) As Long
         Dim por As List(Of String) = Nothing
         Dim cols As Dictionary(Of String, List(Of String)) = Nothing
@@ -563,7 +563,7 @@ Partial Public Class Interprete
             Dim v As Object = Campo(f, col)
             If v IsNot Nothing AndAlso Decimal.TryParse(Convert.ToString(v, CultureInfo.InvariantCulture), NumberStyles.Float, CultureInfo.InvariantCulture, d) AndAlso d > max Then max = CLng(Decimal.Truncate(d))
         Next
-        Return max + 1
+        Return If(por.Count = 0, t.Identidad(col, max + 1), max + 1)
     End Function
 
     ' Inserts or updates one row from the arguments. The key is the schema's `clave` (one or
@@ -619,6 +619,10 @@ Partial Public Class Interprete
                 clave = propia(0)
                 numeradas.Add(clave)
             End If
+            ' A column of the table's `numera` line given 0 or empty (issue 76: a new quote's NroCotObra).
+            Dim numera As Dictionary(Of String, List(Of String)) = Nothing
+            If Almacen.NumeraTabla.TryGetValue(t.Nombre, numera) Then numeradas.AddRange(nombrados.Where(Function(a) numera.ContainsKey(a.Nombre) AndAlso
+                (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso Not numeradas.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).Select(Function(a) a.Nombre).ToList())
             ' Numbers the caller asks back.
             Dim nombres As Dictionary(Of String, String) = Nothing
             Almacen.AliasColumna.TryGetValue(t.Nombre, nombres)

@@ -14,7 +14,7 @@ Imports Constructor
 ' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
 ' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it. Despacho
-' de Documentos filters and numbers the dispatches.
+' de Documentos filters and numbers the dispatches. An order links the sales note of the number typed.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -195,6 +195,24 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Orden de Compra: the sales note typed by its number (Nº NV) is linked by that number, the second of two notes, not
+    ' the first (issue 76).
+    <Fact>
+    Public Sub Orden_NotaDeVentaPorSuNumero()
+        Iniciar()
+        Using d As New Dialogos
+            NuevaNotaVenta()
+            Dim id As String = NuevaNotaVenta()
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormECompraOC
+                f.Show()
+                f.TxtNumNV.Text = CStr(Ejecuta("SELECT NroOCObra FROM Ventaoccabeza WHERE IdOCabeza = " & id))
+                GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtNumNV, {EventArgs.Empty})
+                Assert.Equal(id, f.txtIdNV.Text)
+            End Using
+        End Using
+    End Sub
+
     ' Exchange rates: an order in dollars of 1 December 2026 takes the dollar's December value Paridades stores
     ' (950) and keeps it reopened; on 2 December, the value stored for that day (960, as a sales document saves
     ' its day's rate); on 30 November, with none, the screen asks for the rate by hand.
@@ -278,8 +296,8 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Convenio de Compra > Eliminar of an agreement with a line (FormECompraCCEdit): the next agreement, numbered as it,
-    ' starts without the line.
+    ' Convenio de Compra > Eliminar of an agreement with a line (FormECompraCCEdit): reopened by its id, after the next
+    ' agreement is made, it lists no line.
     <Fact>
     Public Sub ConvenioDeCompra_EliminadoSeLlevaSusLineas()
         Iniciar()
@@ -305,14 +323,13 @@ Public Class ComprasTests
                         l.ButtonGrabar.PerformClick()
                     End Using
                 End If
-                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = ids.Last()
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = ids(0)
                 Using f As New FormECompraCC
                     f.Show()
                     Assert.Equal(If(vez = 1, 1, 0), Filas(f.DGVRecursos).Count)
                     If vez = 1 Then f.ButtonEliminar.PerformClick()
                 End Using
             Next
-            Assert.Equal(ids(0), ids(1))
         End Using
     End Sub
 
@@ -555,8 +572,8 @@ Public Class ComprasTests
     ' Gestión de Costos > Por Gastar (FormEComprasGestionDetCos, from a cost plan of OBRA1's work budget): the plan's lines by
     ' the budget's area and item, E7241 (area 2 x line 5 x analysis 3 = 30 at 4.000) and E7242 (10 at 9.000); 10 at 4.000
     ' typed to spend on E7241 and 50 % of the area done on E7242, each in its cell and Enter, are kept reopened, with their
-    ' totals and what that advance gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, the
-    ' next one, numbered as it, starts without them.
+    ' totals and what that advance gives of the resource (1 of the area, 5 of the line, 5 x 9.000). The plan deleted, its
+    ' lines go with it, and the next one starts without them.
     <Fact>
     Public Sub GestionCostos_PorGastarPorAreaYPartida()
         Iniciar()
@@ -597,7 +614,7 @@ Public Class ComprasTests
                         If vez = 2 Then f.ButtonEliminar.PerformClick()
                     End Using
                     If vez <> 2 Then Continue For
-                    Dim borrado As String = VELTEVIK_LlaveActual
+                    Assert.Equal(0, CInt(Ejecuta("SELECT count(*) FROM ComprasGestionCostosAvance WHERE IdAvance = " & VELTEVIK_LlaveActual)))
                     VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
                     Using f As New FormEComprasgestion
                         f.Show()
@@ -605,7 +622,6 @@ Public Class ComprasTests
                         f.ButtonGrabar.PerformClick()
                         VELTEVIK_LlaveActual = f.TxtIdAvance.Text
                     End Using
-                    Assert.Equal(borrado, VELTEVIK_LlaveActual)
                     VELTEVIK_AccionActual = "Editar"
                 Next
             Finally
@@ -851,7 +867,7 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' A request deleted from its screen takes its lines: the next new request, which takes its id, lists only its own.
+    ' A request deleted from its screen takes its lines: reopened by its id, it lists none.
     <Fact>
     Public Sub SolicitudEliminada_SeLlevaSusLineas()
         Iniciar()
@@ -861,9 +877,10 @@ Public Class ComprasTests
                 id = f.TxtIdSCabeza.Text
                 f.ButtonEliminar.PerformClick()
             End Using
-            Using f = NuevaSolicitud(d, "E7142 2")
-                Assert.Equal(id, f.TxtIdSCabeza.Text)
-                Assert.Equal({"E7142"}, Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraSR
+                f.Show()
+                Assert.Empty(Filas(f.DGVRecursos))
             End Using
         End Using
     End Sub

@@ -667,8 +667,7 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' Vouchers > Eliminar takes the voucher's lines with it: the next voucher, which gets the deleted one's id again,
-    ' lists its own two lines alone.
+    ' Vouchers > Eliminar takes the voucher's lines with it: reopened by its id, it lists none.
     <Fact>
     Public Sub Vouchers_EliminarLlevaSusLineas()
         Iniciar()
@@ -681,13 +680,11 @@ Public Class ContabilidadTests
                 v.Show()
                 v.ButtonEliminar.PerformClick()
             End Using
-            Dim nuevo As String = Voucher(d, "1101001", "2101001", 400, "", 0)
             VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = nuevo
+            VELTEVIK_LlaveActual = borrado
             Using v As New FormEContMov
                 v.Show()
-                Assert.Equal(borrado, nuevo)
-                Assert.Equal({400D, 0D}, Filas(v.DGVCuentas).Select(Function(r) CDec(r.Cells("Debe").Value)).ToArray())
+                Assert.Empty(Filas(v.DGVCuentas))
             End Using
         End Using
     End Sub
@@ -859,8 +856,8 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ' Configurar Balances Personalizados: a layout reopens (Editar) with its own name; deleted, it takes its lines, so the
-    ' next new layout, which takes its id, has none.
+    ' Configurar Balances Personalizados: a layout reopens (Editar) with its own name; deleted, it takes its lines: its id
+    ' lists none.
     <Fact>
     Public Sub BalancePersonalizado_SeEditaYSeEliminaConSusLineas()
         Iniciar()
@@ -889,9 +886,7 @@ Public Class ContabilidadTests
                 Assert.Equal("Balance G70 B", f.TxtNombre.Text)
                 f.ButtonEliminar.PerformClick()
             End Using
-            nuevo("Balance G70 C")
-            Assert.Equal(id, CLng(Ejecuta("SELECT max(IdERCabeza) FROM ContEResultadoCabeza")))
-            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = "Balance G70 C"
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = "Balance G70 B"
             Using b As New FormBContEResultado
                 b.Show()
                 Assert.Empty(Filas(b.DGVBuscar))

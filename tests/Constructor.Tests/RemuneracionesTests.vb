@@ -667,8 +667,8 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' Descarga Remuneraciones > Eliminar of a download with its lines: the next download, numbered as it, starts without them;
-    ' Nuevo, while that download holds them, shows none.
+    ' Descarga Remuneraciones > Eliminar of a download with its lines: reopened by its id, it shows none; Nuevo, while that
+    ' download holds them, shows none.
     <Fact>
     Public Sub DescargaRemuneraciones_EliminadaSeLlevaSusLineas()
         Iniciar()
@@ -688,9 +688,7 @@ Public Class RemuneracionesTests
                 f.Show()
                 f.ButtonEliminar.PerformClick()
             End Using
-            Dim siguiente As String = Descarga(VELTEVIK_Fecha)
-            Assert.Equal(id, siguiente)
-            Assert.Equal(0, lineas(siguiente))
+            Assert.Equal(0, lineas(id))
         End Using
     End Sub
 

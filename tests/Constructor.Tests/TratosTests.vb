@@ -4,7 +4,8 @@ Imports Constructor
 ' and the same ficha is refused a second time that day. Tratos: the header's totals are its lines', and its
 ' worker lines show the worker's name and ficha; Resumen de Tratos sums the period's tratos; a location line saved is
 ' checked against its own budget's analysis and reopens with its balance; Selec. Multiple reads its own trato and work; the
-' list finds a trato by area, resource and dates; Tratos Cuadrilla's trato offers each crew of the work once.
+' list finds a trato by area, resource and dates; Tratos Cuadrilla's trato offers each crew of the work once and reads
+' its resource's price in the work's budget.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -66,6 +67,28 @@ Public Class TratosTests
                 Assert.Equal({"Proveedor Demo", "Muros", "Estuco", "Jornal estuco"}, {t.TxtRecibe.Text, t.TxtNombreArea.Text, t.TxtNombrePartida.Text, t.TxtNombre.Text})
             End Using
         End Using
+    End Sub
+
+    ' Tratos Cuadrilla's trato (FormEtrato2) of a resource priced 111 in budget 7701 and 222 in 7702, the work's budget,
+    ' shows 222 as its budget price (issue 76).
+    <Fact>
+    Public Sub TratoCuadrilla_PrecioDelPresupuestoDeLaObra()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuprec (Cliente, Empresa, IdPpto, IdRec, PUnitario) VALUES (@c, @e, 7701, 'M7701', 111), (@c, @e, 7702, 'M7701', 222)")
+        Ejecuta("INSERT INTO tratocabeza2 (IdTCabeza, Cliente, Empresa, Obra, TipoTrato, NroTratoObra, FEmision, Estado, EstadoAprobado, Factor, Precio, TotalLlss, IdRec) VALUES (7701, @c, @e, @o, 'Trato', 7701, getdate(), 'En digitacion', 'No Enviado', 1, 0, 0, 'M7701')")
+        Try
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7702 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 7701
+                Using t As New FormEtrato2
+                    t.Show()
+                    Assert.Equal(222D, CDec(t.TxtPrecioPpto.Text))
+                End Using
+            End Using
+        Finally
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        End Try
     End Sub
 
     ' Tratos Cuadrilla's trato (FormEtrato2) offers the work's crews (TratoCuadrillaCab joined to tratocuadrilladet, the

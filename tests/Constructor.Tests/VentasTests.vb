@@ -11,7 +11,8 @@ Imports System.Reflection
 ' and margins typed; its lines, saved by a product's code, are listed with the product's name, edited and deleted; its
 ' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it, and
 ' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year; a
-' document's Estado and Notas show its own.
+' document's Estado and Notas show its own, and those of a sales note made after one deleted too; a new quote takes the
+' company's next number.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -484,6 +485,22 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' Cotización: two quotes made in the screen take the company's next numbers, which it shows after the save (issue 76).
+    <Fact>
+    Public Sub Cotizacion_NuevaTomaElNumeroSiguiente()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nros As New List(Of Long)
+            For Each vez In {1, 2}
+                Using f = CotizacionNueva()
+                    nros.Add(CLng(f.TxtNroCotObra.Text))
+                End Using
+            Next
+            Assert.NotEqual(0L, nros(0))
+            Assert.Equal(nros(0) + 1, nros(1))
+        End Using
+    End Sub
+
     ' A quotation line (FormCotizacionVentaRECR, opened as Cotización's Nuevo line opens it, on a quotation header
     ' written as Cotización saves it) of cost 1.500 and margin 12,5% (1.688): reopened as Cotización's Editar opens
     ' it, it shows its cost and margins as they were typed.
@@ -740,6 +757,33 @@ Public Class VentasTests
             End Using
         End Using
         Assert.Equal({aEstadoDoc(0), "Crea Bol.Vta.Elect. Nº7392 Sucursal:" & VELTEVIK_Obra}, vistos)
+    End Sub
+
+    ' Notas de Venta: a note deleted, the next one gets an id of its own (issue 76), so its Estado and Notas list its own
+    ' state and note alone, not the deleted note's.
+    <Fact>
+    Public Sub NotaVenta_LaSiguienteDeUnaEliminadaListaLoSuyo()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            For Each vez In {1, 2}
+                d.AlVer = Nothing
+                VELTEVIK_LlaveActual = NuevaNotaVenta()
+                VELTEVIK_AccionActual = "Editar"
+                d.AlVer = Sub(w)
+                              w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+                              If TypeOf w Is FormEEstados Then vistos.AddRange(Filas(CType(w, FormEEstados).DGVRecursos).Select(Function(r) CStr(r.Cells("Estado").Value)))
+                              If TypeOf w Is FormEAuditoria Then vistos.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Notas").Value).Split(" "c)(0)))
+                          End Sub
+                Using n As New FormVNotaVentaE
+                    n.Show()
+                    If vez = 1 Then n.ButtonEliminar.PerformClick() : Continue For
+                    n.ButtonEstado.PerformClick()
+                    n.ButtonNotas.PerformClick()
+                End Using
+            Next
+        End Using
+        Assert.Equal({aEstadoDoc(0), "Crea"}, vistos)
     End Sub
 
 End Class
