@@ -70,7 +70,7 @@ Public Class TratosTests
     End Sub
 
     ' Tratos Cuadrilla's trato (FormEtrato2) of a resource priced 111 in budget 7701 and 222 in 7702, the work's budget,
-    ' shows 222 as its budget price (issue 76).
+    ' shows 222 as its budget price, and 0 once the work has no budget (issue 76).
     <Fact>
     Public Sub TratoCuadrilla_PrecioDelPresupuestoDeLaObra()
         Iniciar()
@@ -89,6 +89,13 @@ Public Class TratosTests
         Finally
             Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
         End Try
+        ' A work without a budget (0) has no budget price: the resource's own (none), not any budget's.
+        Using d As New Dialogos
+            Using t As New FormEtrato2
+                t.Show()
+                Assert.Equal(0D, CDec(t.TxtPrecioPpto.Text))
+            End Using
+        End Using
     End Sub
 
     ' Tratos Cuadrilla's trato (FormEtrato2) offers the work's crews (TratoCuadrillaCab joined to tratocuadrilladet, the
