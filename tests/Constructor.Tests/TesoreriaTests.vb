@@ -1,7 +1,7 @@
 Imports Constructor
 
 ' Venta Inmob. > Tesoreria (FormVITesoreriaB1): the list opens and shows the movements dated within
-' the chosen dates, each with its sale's number and client.
+' the chosen dates, of the project of their sale and of the approval state chosen, each with its sale's number and client.
 Public Class TesoreriaTests
 
     ' The list as the menu opens it, with no sale or client chosen before, between the dates given.
@@ -44,10 +44,31 @@ Public Class TesoreriaTests
         Cierra_Coneccion()
         Using d As New Dialogos
             Using f = Tesoreria(DateSerial(ano, 1, 1), DateSerial(ano, 6, 30))
+                f.ComboProyecto.Text = ""
                 f.ButtonBuscar.PerformClick()
                 Assert.Equal({9661L}, Filas(f.DGVBuscar).Select(Function(r) CLng(r.Cells("IdTesoreria").Value)).Where(Function(x) x > 9660).ToArray())
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Of three movements (saved as FormVITesoreriaE2 saves them), the list of the session's project and state Aprobado
+    ' gives the approved one of a sale of that project, not the pending one nor another project's (issues 76.5, 78.3).
+    <Fact>
+    Public Sub Tesoreria_ListaPorProyectoDeLaVentaYAprobacion()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), ids As New List(Of Long)
+        For Each v In {"7831 P1 Aprobado", "7831 P1 Pendiente", "7832 PK2 Aprobado"}
+            Dim w() As String = v.Split(" "c)
+            Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Nombre) VALUES (@c, @e, " & w(0) & ", " & w(0) & ", '" & w(1) & "', 1, 'Proveedor Demo')")
+            ids.Add(CLng(Ejecuta("exec TORVEREX_VITesoreriaCab_Grabar @IdTesoreria = 0, @Cliente = @c, @Empresa = @e, @IdAdmin = " & w(0) & ", @Fecha = '" & DateSerial(ano, 5, 5).ToString("yyyy-MM-dd") & "', @EstadoAprobado = '" & w(2) & "'")))
+        Next
+        Using d As New Dialogos
+            Using f = Tesoreria(DateSerial(ano, 1, 1), DateSerial(ano, 12, 31))
+                f.ComboEstadoAprobado.Text = "Aprobado"
+                f.ButtonBuscar.PerformClick()
+                Assert.Equal({ids(0)}, Filas(f.DGVBuscar).Select(Function(r) CLng(r.Cells("IdTesoreria").Value)).Where(Function(x) ids.Contains(x)))
+            End Using
         End Using
     End Sub
 
@@ -56,7 +77,7 @@ Public Class TesoreriaTests
     <Fact>
     Public Sub Tesoreria_MovimientoDeUnaVentaSeListaYSeEdita()
         Iniciar()
-        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, RazonSocial) VALUES (@c, @e, 4701, 4701, 'P1', 1, '77000000-9', 'Proveedor Demo', 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, FEmision, IdPer, Rut, Nombre, RazonSocial) VALUES (@c, @e, 4701, 4701, 'P1', getdate(), 1, '77000000-9', 'Proveedor Demo', 'Proveedor Demo')")
         Dim ano As Integer = Year(VELTEVIK_Fecha)
         Using d As New Dialogos
             Dim editado As String = Nothing
@@ -90,7 +111,7 @@ Public Class TesoreriaTests
     <Fact>
     Public Sub Tesoreria_DelMenuTrasUnaVentaNoTraeSusValores()
         Iniciar()
-        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, RazonSocial) VALUES (@c, @e, 4702, 4702, 'P1', 1, '77000000-9', 'Proveedor Demo', 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, FEmision, IdPer, Rut, Nombre, RazonSocial) VALUES (@c, @e, 4702, 4702, 'P1', getdate(), 1, '77000000-9', 'Proveedor Demo', 'Proveedor Demo')")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual = 4702

@@ -5,7 +5,8 @@ Imports System.Reflection
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
 ' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
 ' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
-' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71).
+' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71), as
+' the sales and reservations are (issue 78).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -77,7 +78,7 @@ Public Class VentaInmobiliariaTests
             Dim id As String
             Using f As New FormVIAdminE
                 f.Show()
-                f.TxtCodProy.Text = "PG1"
+                f.TxtCodProy.Text = "P1"
                 f.TxtRut.Text = "12345678-5"
                 f.ButtonAyudaPersona.PerformClick()
                 f.ButtonGrabar.PerformClick()
@@ -89,7 +90,7 @@ Public Class VentaInmobiliariaTests
                 f.Show()
                 Assert.Equal("12345678-5", f.TxtRut.Text)
                 Assert.Equal("Cliente G", f.TxtNombre.Text)
-                Assert.Equal("PG1", f.TxtCodProy.Text)
+                Assert.Equal("P1", f.TxtCodProy.Text)
             End Using
             d.AlVer = Nothing
             VELTEVIK_AccionActual = "Seleccionar"
@@ -174,6 +175,7 @@ Public Class VentaInmobiliariaTests
                               VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual5 = "" : VELTEVIK_LlaveActual9 = ""
                               Using b As New FormVITesoreriaB1
                                   b.Show()
+                                  b.ComboProyecto.Text = "" : b.ButtonBuscar.PerformClick()
                                   Return CDbl(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdTesoreria").Value) = movimiento).Cells("TotalTesoreriaDetFinMP").Value)
                               End Using
                           End Function
@@ -557,6 +559,39 @@ Public Class VentaInmobiliariaTests
                 a.ButtonPromesa.PerformClick()
             End Using
             Assert.Equal("PR-7102", abierta)
+        End Using
+    End Sub
+
+    ' Admin. Clientes and Busquedas > Reservas list, for June to August, the sales issued then of the session's project and
+    ' the reservations made then for them, not March's nor another project's (issue 78).
+    <Fact>
+    Public Sub VentasYReservas_DelProyectoEntreLasFechas()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), ids = {"7811", "7812", "7813"}
+        Using d As New Dialogos
+            For Each v In {"7811 P1 3", "7812 P1 7", "7813 PX78 7"}
+                Dim w() As String = v.Split(" "c), dia As Date = DateSerial(ano, CInt(w(2)), 10)
+                Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, FEmision, IdPer, Nombre) VALUES (@c, @e, " & w(0) & ", " & w(0) & ", '" & w(1) & "', '" & dia.ToString("yyyy-MM-dd") & "', 1, 'Proveedor Demo')")
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = w(0)
+                Using r As New FormVIReservaE
+                    r.Show()
+                    r.DTPFechaReserva.Value = dia
+                    r.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVIAdminB
+                b.Show()
+                b.DTPDesde.Value = DateSerial(ano, 6, 1) : b.DTPHasta.Value = DateSerial(ano, 8, 31)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"7812"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdAdmin").Value)).Where(Function(x) ids.Contains(x)))
+            End Using
+            Using b As New FormVIReservaB
+                b.Show()
+                b.DTPDesde.Value = DateSerial(ano, 6, 1) : b.DTPHasta.Value = DateSerial(ano, 8, 31)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"7812"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("idAdmin").Value)).Where(Function(x) ids.Contains(x)))
+            End Using
         End Using
     End Sub
 
