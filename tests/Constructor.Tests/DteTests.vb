@@ -8,7 +8,7 @@ Imports Constructor
 ' data, and the screen stores the service's answer (state and track id); a document saved again, here or in the
 ' other countries' screen (FormDTEVentaDocEM), keeps the amounts and rate it shows. A supplier's guide received
 ' there is accepted into the work once, as the company's guide type. A new DTE book opens INGRESADO, two books open
-' each its own and one is sent to the tax office with its track id, and
+' each its own and one is sent to the tax office with its track id, books and documents are listed by their filters, and
 ' Conciliación SII lists the suppliers' documents the service received, RECIBIDO once acknowledged. A document of
 ' the other countries' screen reopens with its type, Peru's of a company set to Peru.
 Public Class DteTests
@@ -359,6 +359,50 @@ Public Class DteTests
         Assert.Equal({"Compras 12", "Ventas 11"}, libros)
         Assert.Equal({"ENVIADO", CStr(Ejecuta("SELECT trackid FROM FE_librocabeza WHERE Libro = 'Ventas' AND mes = 11"))}, {estado, track})
         Assert.NotEqual("", track)
+    End Sub
+
+    ' Libros DTE: of two books of a month, the Estado ENVIADO lists the one the tax office was sent, not the INGRESADO
+    ' one (issue 78).
+    <Fact>
+    Public Sub LibroDTE_SeBuscaPorSuEstadoSII()
+        Iniciar()
+        Ejecuta("INSERT INTO FE_librocabeza (Cliente, Empresa, IdLBRCabeza, Libro, tipo, ano, mes, EstadoSII) VALUES (@c, @e, 7851, 'Ventas', 'MENSUAL', " & Year(VELTEVIK_Fecha) &
+                ", 4, 'INGRESADO'), (@c, @e, 7852, 'Ventas', 'MENSUAL', " & Year(VELTEVIK_Fecha) & ", 4, 'ENVIADO')")
+        Using d As New Dialogos
+            Using l As New FormDTELibrosB
+                l.Show()
+                l.ComboMes.Text = "4"
+                l.ComboEstadoDoc.Text = "ENVIADO"
+                l.ButtonBuscar.PerformClick()
+                Assert.Equal({"7852"}, Filas(l.DGVBuscar).Select(Function(r) CStr(r.Cells("IdLBRCabeza").Value)).Where(Function(x) x.StartsWith("785")))
+            End Using
+        End Using
+    End Sub
+
+    ' Emisión DTE (FormDTEVentaDocB), June to August: the guides' list gives July's guide, the others' list of a customer's
+    ' name July's invoice of that customer, not March's (issue 78).
+    <Fact>
+    Public Sub EmisionDTE_ListaPorTipoFechasYCliente()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        For Each v In {"7841 52 7 Norte", "7842 33 7 Sur", "7843 33 3 Sur"}
+            Dim w() As String = v.Split(" "c)
+            Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, FchEmis, RznSocRecep, Nombre) VALUES (@c, @e, @o, " & w(0) & ", '" & w(1) & "', '" &
+                    DateSerial(ano, CInt(w(2)), 10).ToString("yyyy-MM-dd") & "', 'Cliente " & w(3) & "', 'Tipo " & w(1) & "')")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual2 = ""
+            For Each x In {New With {.Tipo = 2, .Nombre = "", .Id = "7841"}, New With {.Tipo = 1, .Nombre = "sur", .Id = "7842"}}
+                VELTEVIK_EmisionDTETipoGuia = x.Tipo
+                Using b As New FormDTEVentaDocB
+                    b.Show()
+                    b.DtpDesde.Value = DateSerial(ano, 6, 1) : b.DtpHasta.Value = DateSerial(ano, 8, 31)
+                    b.TxtNombre.Text = x.Nombre
+                    b.ButtonBuscar.PerformClick()
+                    Assert.Equal({x.Id}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdDTECabeza").Value)).Where(Function(i) i.StartsWith("784")))
+                End Using
+            Next
+        End Using
     End Sub
 
     ' Conciliación SII: the suppliers' documents of the month the service received (two put in its mailbox), with
