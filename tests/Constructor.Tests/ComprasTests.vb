@@ -10,7 +10,9 @@ Imports Constructor
 ' another currency takes its rate of the day or month, and a purchase agreement shows and finds its supplier. Dash
 ' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
-' advance by its number and date, and its pending amount is the order's or contract's picked. An order filled from the
+' advance by its number, date, approval and reference, and its pending amount is the order's or contract's picked. The
+' lists of orders, requests, agreements, documents and blocked documents give those of their dates (and an order's
+' supplier and number). An order filled from the
 ' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
 ' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it. Despacho
@@ -639,6 +641,93 @@ Public Class ComprasTests
                 Next
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Anticipos Proveedores: of two advances, Aprobado lists the approved one, and a N° Referencia the one of that number
+    ' (issue 78).
+    <Fact>
+    Public Sub Anticipo_SeBuscaPorAprobacionYReferencia()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids = {NuevoAnticipo("7871", "Anticipo 7871", "100"), NuevoAnticipo("7872", "Anticipo 7872", "100")}
+            Ejecuta("UPDATE docanticipo SET EstadoAprobado = 'Aprobado' WHERE IdAnticipo = " & ids(1))
+            VELTEVIK_LlaveActual = ""
+            Using l As New FormBDocAnticipo
+                l.Show()
+                l.ComboEstado.Text = aEstadoDoc(0)
+                For Each x In {New With {.Aprobado = "Aprobado", .Referencia = "", .Id = ids(1)}, New With {.Aprobado = "", .Referencia = "7871", .Id = ids(0)}}
+                    l.ComboEstadoAprobado.Text = x.Aprobado : l.txtNReferencia.Text = x.Referencia
+                    l.ButtonBuscar.PerformClick()
+                    Assert.Equal({x.Id}, Filas(l.DGVBuscar).Select(Function(r) CStr(r.Cells("IdAnticipo").Value)).Where(Function(i) ids.Contains(i)))
+                Next
+            End Using
+        End Using
+    End Sub
+
+    ' Orden de Compra's list, June to August: a part of the supplier's name gives July's order of that supplier, not March's
+    ' nor another supplier's, and a Número its own order alone (issues 76.3, 78).
+    <Fact>
+    Public Sub OrdenDeCompra_SeBuscaPorFechasProveedorYNumero()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        For Each v In {"7861 3 Sur", "7862 7 Sur", "7863 7 Norte"}
+            Dim w() As String = v.Split(" "c)
+            Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, FEmision, Nombre) VALUES (@c, @e, @o, " & w(0) & ", " & w(0) & ", '" &
+                    DateSerial(ano, CInt(w(1)), 10).ToString("yyyy-MM-dd") & "', 'Proveedor " & w(2) & "')")
+        Next
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBCompraOC
+                b.Show()
+                b.DTPDesde.Value = DateSerial(ano, 6, 1) : b.DTPHasta.Value = DateSerial(ano, 8, 31)
+                For Each x In {New With {.Proveedor = "sur", .Numero = "0", .Id = "7862"}, New With {.Proveedor = "", .Numero = "7863", .Id = "7863"}}
+                    b.TxtProveedor.Text = x.Proveedor : b.TxtNumero.Text = x.Numero
+                    b.ButtonBuscar.PerformClick()
+                    Assert.Equal({x.Id}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdOCabeza").Value)).Where(Function(i) i.StartsWith("786")))
+                Next
+            End Using
+        End Using
+    End Sub
+
+    ' Solicitud de Recursos, Convenio de Compra, Documentos de Compra (by F.Emisión) and Bloqueo documento de compra's blocked
+    ' documents, June to August: each list gives July's record, not March's (issue 78).
+    <Fact>
+    Public Sub ListasDeCompra_SoloLasDeLasFechas()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        For Each m In {3, 7}
+            Dim v As String = "787" & m & ", 787" & m & ", '" & DateSerial(ano, m, 10).ToString("yyyy-MM-dd") & "')"
+            Ejecuta("INSERT INTO compsrcabeza (Cliente, Empresa, Obra, IdSCabeza, NroSRObra, FEmision) VALUES (@c, @e, @o, " & v)
+            Ejecuta("INSERT INTO compcccabeza (Cliente, Empresa, IdCCCabeza, NroCCObra, FEmision) VALUES (@c, @e, " & v)
+            Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, NroDoc, FechaDoc) VALUES (@c, @e, @o, " & v)
+            Ejecuta("INSERT INTO ContBloqueoFactura (Cliente, Empresa, Id, NroDoc, FechaEmision) VALUES (@c, @e, " & v)
+        Next
+        Dim lista = Sub(desde As DateTimePicker, hasta As DateTimePicker, boton As Button, g As DataGridView, col As String)
+                        desde.Value = DateSerial(ano, 6, 1) : hasta.Value = DateSerial(ano, 8, 31)
+                        boton.PerformClick()
+                        Assert.Equal({"7877"}, Filas(g).Select(Function(r) CStr(r.Cells(col).Value)).Where(Function(i) i.StartsWith("787")))
+                    End Sub
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "" : VELTEVIK_LlaveActual4 = ""
+            Using b As New FormBCompraSR
+                b.Show()
+                b.ComboEstadoSR.SelectedIndex = 0
+                lista(b.DTPDesde, b.DTPHasta, b.ButtonBuscar, b.DGVBuscar, "IdSCabeza")
+            End Using
+            Using b As New FormBCompraCC
+                b.Show()
+                b.ComboEstadoCC.SelectedIndex = 0
+                lista(b.DTPDesde, b.DTPHasta, b.ButtonBuscar, b.DGVBuscar, "IdCCCabeza")
+            End Using
+            Using b As New FormBCompraDoc
+                b.Show()
+                lista(b.DTPDesde1, b.DTPHasta1, b.ButtonBuscar1, b.DGVBuscar1, "IdCabeza")
+            End Using
+            Using b As New FormEContBloqueoFactura
+                b.Show()
+                lista(b.DTPFechaIniBloqueados, b.DTPFechaFinBloqueados, b.BtnBuscarBloqueados, b.DGVBloqueados, "Id")
+            End Using
         End Using
     End Sub
 
