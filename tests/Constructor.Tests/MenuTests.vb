@@ -80,7 +80,7 @@ Public Class MenuTests
     End Sub
 
     ' Support notices: the answer another user writes on the user's ticket is listed, not the user's own comment nor the
-    ' answer on another user's ticket; Omitir takes it out.
+    ' answer on another user's ticket; Ver shows it with its ticket, Omitir takes it out.
     <Fact>
     Public Sub NotificacionesSoporte_RespuestasHastaOmitirlas()
         Iniciar()
@@ -107,6 +107,13 @@ Public Class MenuTests
             m.Show()
             Dim fila = Filas(m.DGVNotSoporte).Single()
             Assert.Equal("SOPORTE Respuesta 78A", CStr(fila.Cells("Comentario").Value))
+            ' Ver shows the ticket and the answer.
+            Dim visto As String = Nothing
+            d.AlVer = Sub(f) If TypeOf f Is FormENotificacionSoporte Then visto = CType(f, FormENotificacionSoporte).TxtSoporteCab.Text & "|" & CType(f, FormENotificacionSoporte).TxtSoporteResp.Text
+            m.DGVNotSoporte.CurrentCell = fila.Cells("Ver")
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVNotSoporte, {New DataGridViewCellEventArgs(fila.Cells("Ver").ColumnIndex, fila.Index)})
+            Assert.Equal("Ticket 78 de ADMIN|SOPORTE Respuesta 78A", visto)
+            Assert.Equal({"FormENotificacionSoporte: Detalle Soporte"}, d.Vistos)
             m.DGVNotSoporte.CurrentCell = fila.Cells("Omitir")
             GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVNotSoporte, {New DataGridViewCellEventArgs(fila.Cells("Omitir").ColumnIndex, fila.Index)})
             m.Dispose()
