@@ -124,6 +124,14 @@ Partial Public Class FormBRemReparteCosto
 
 
     ''' <summary>
+    ''' A number as the program writes it (es-CL, decimal comma), read as the save reads it (CDec); none: 0.
+    ''' </summary>
+    Private Function Numero(ByVal v As Object) As Decimal
+        If IsNumeric(v) Then Return CDec(v)
+        Return 0
+    End Function
+
+    ''' <summary>
     ''' Opens on the current month: the employees' company cost of the month to spread over the
     ''' areas, items and resources of the site's work budget.
     ''' </summary>
@@ -228,7 +236,7 @@ Partial Public Class FormBRemReparteCosto
         DGVBuscar.DataSource = Vista
         Dim xSuma As Double
         For Each Fila As DataRow In Tabla.Rows
-            If Tabla.Columns.Contains("CostoEmpresa") Then xSuma = xSuma + Val(Fila("CostoEmpresa") & "")
+            If Tabla.Columns.Contains("CostoEmpresa") Then xSuma = xSuma + Numero(Fila("CostoEmpresa"))
         Next
         txtSumaCant.Text = xSuma.ToString("N2")
         If KeyBuscar <> 0 AndAlso Tabla.Columns.Contains("Id") Then
@@ -251,8 +259,8 @@ Partial Public Class FormBRemReparteCosto
         TxtApellidoP1.Text = DGVBuscar.Item("Apellido1", i).Value & ""
         TxtApellidoM1.Text = DGVBuscar.Item("Apellido2", i).Value & ""
         TxtCargo2.Text = DGVBuscar.Item("Cargo", i).Value & ""
-        xcantidadOriginal = Val(DGVBuscar.Item("Cantidad", i).Value & "")
-        xCostoEmpresaOriginal = Val(DGVBuscar.Item("CostoEmpresa", i).Value & "")
+        xcantidadOriginal = Numero(DGVBuscar.Item("Cantidad", i).Value)
+        xCostoEmpresaOriginal = Numero(DGVBuscar.Item("CostoEmpresa", i).Value)
         xunidadAntes = DGVBuscar.Item("Unidad", i).Value & ""
         PanelGrabar.Enabled = True
         Llena_Detalle()
@@ -271,8 +279,8 @@ Partial Public Class FormBRemReparteCosto
         DGVdetalle.DataSource = dt
         Dim xValor, xCant As Double
         For Each Fila As DataRow In dt.Rows
-            If dt.Columns.Contains("CostoEmpresa") Then xValor = xValor + Val(Fila("CostoEmpresa") & "")
-            If dt.Columns.Contains("Cantidad") Then xCant = xCant + Val(Fila("Cantidad") & "")
+            If dt.Columns.Contains("CostoEmpresa") Then xValor = xValor + Numero(Fila("CostoEmpresa"))
+            If dt.Columns.Contains("Cantidad") Then xCant = xCant + Numero(Fila("Cantidad"))
         Next
         TxtValorRepartido.Text = xValor.ToString("N2")
         TxtCantRepartido.Text = xCant.ToString("N2")
@@ -364,7 +372,7 @@ Partial Public Class FormBRemReparteCosto
     ''' </summary>
     Private Sub TxtPorcejePorRepartir_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPorcejePorRepartir.LostFocus
         If Not IsNumeric(TxtPorcejePorRepartir.Text) Then TxtPorcejePorRepartir.Text = 0
-        xfactor = IIf(Val(TxtFactor.Text) <> 0, Val(TxtFactor.Text), 1)
+        xfactor = IIf(Numero(TxtFactor.Text) <> 0, Numero(TxtFactor.Text), 1)
         TxtValorPorRepartir.Text = (xCostoEmpresaOriginal * CDbl(TxtPorcejePorRepartir.Text) / 100).ToString("N2")
         TxtCantidadPorRepartir.Text = (xcantidadOriginal * CDbl(TxtPorcejePorRepartir.Text) / 100 * xfactor).ToString("N2")
     End Sub
@@ -423,12 +431,12 @@ Partial Public Class FormBRemReparteCosto
         TxtIdRec.Text = DGVdetalle.Item("idrec", i).Value & ""
         TxtNombrerec.Text = DGVdetalle.Item("recurso", i).Value & ""
         TxtUnidad.Text = DGVdetalle.Item("unidadB", i).Value & ""
-        TxtFactor.Text = Val(DGVdetalle.Item("Factor", i).Value & "")
+        TxtFactor.Text = Numero(DGVdetalle.Item("Factor", i).Value)
         TxtIdAnalisis.Text = Val(DGVdetalle.Item("Idanalisis", i).Value & "")
         TxtIdDet1.Text = Val(DGVdetalle.Item("Iddetpar", i).Value & "")
-        TxtValorPorRepartir.Text = Val(DGVdetalle.Item("CostoEmpresaB", i).Value & "").ToString("N2")
-        TxtCantidadPorRepartir.Text = Val(DGVdetalle.Item("CantidadB", i).Value & "").ToString("N2")
-        TxtPorcejePorRepartir.Text = CDbl(IIf(xCostoEmpresaOriginal <> 0, Val(DGVdetalle.Item("CostoEmpresaB", i).Value & "") * 100 / xCostoEmpresaOriginal, 0)).ToString("N2")
+        TxtValorPorRepartir.Text = Numero(DGVdetalle.Item("CostoEmpresaB", i).Value).ToString("N2")
+        TxtCantidadPorRepartir.Text = Numero(DGVdetalle.Item("CantidadB", i).Value).ToString("N2")
+        TxtPorcejePorRepartir.Text = CDbl(IIf(xCostoEmpresaOriginal <> 0, Numero(DGVdetalle.Item("CostoEmpresaB", i).Value) * 100 / xCostoEmpresaOriginal, 0)).ToString("N2")
     End Sub
 
     Private Sub ButtonEliminarLinea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarLinea.Click

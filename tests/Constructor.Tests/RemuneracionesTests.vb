@@ -7,7 +7,7 @@ Imports Constructor
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
-' Previred fields; a ficha's cargas and licences, each its own.
+' Previred fields; a ficha's cargas and licences, each its own; Centralización a Costo's spread, its hours with decimals.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -786,6 +786,33 @@ Public Class RemuneracionesTests
                 f.TxtPorcejePorRepartir.Text = "50"
                 f.ButtonGrabar.PerformClick()
                 Assert.Equal({"50,00", "10,00", "Falta repartir 400.000,00"}, {f.TxtPorcRepartido.Text, f.TxtCantRepartido.Text, f.LblDescuadre.Text})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Centralización a Costo: a worker's 7,5 HH spread 100 % is saved and shown as 7,50 spread, and the line clicked comes
+    ' back into the fields with its 7,50 (the hours read as the save reads them, not Val of the text, which stops at the comma).
+    <Fact>
+    Public Sub CentralizacionACosto_LeeLasHorasConDecimales()
+        Iniciar()
+        Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
+                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7707, 7707, 'Ana', 'Reparto', 'HH', 7.5, 300000)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Sueldos"
+            Using f As New FormBRemReparteCosto
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) = "7707").Cells("Nombre")
+                f.ButtonSeleccionar.PerformClick()
+                f.TxtCodigoArea.Text = "A71"
+                f.TxtPartida.Text = "000071"
+                f.TxtPorcejePorRepartir.Text = "100"
+                f.ButtonGrabar.PerformClick()
+                f.DGVdetalle.CurrentCell = Filas(f.DGVdetalle).Single().Cells("recurso")
+                GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVdetalle, {EventArgs.Empty})
+                Assert.Equal({"7,50", "7,50"}, {f.TxtCantRepartido.Text, f.TxtCantidadPorRepartir.Text})
             End Using
             Assert.Empty(d.Vistos)
         End Using
