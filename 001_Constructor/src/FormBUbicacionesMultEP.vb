@@ -122,12 +122,13 @@ Public Class FormBUbicacionesMultEP
             cmd.Parameters.Add("@Ubicacion", SqlDbType.VarChar, 20).Value = TxtUbicacion.Text
             cmd.Parameters.Add("@precio", SqlDbType.Money).Value = wprecio
             cmd.Parameters.Add("@Factor", SqlDbType.Money).Value = wfactor
-            cmd.Parameters.Add("@CantAvance", SqlDbType.Money).Value = CantAvance
+            ' As the EP's line (FormEEPagoEdit): CantAvance/TotAvance accumulated (Anterior + this payment's), CantAcum/TotAcum to pay.
+            cmd.Parameters.Add("@CantAvance", SqlDbType.Money).Value = wCantAnterior + CantAvance
             cmd.Parameters.Add("@CantAnterior", SqlDbType.Money).Value = wCantAnterior
-            cmd.Parameters.Add("@CantAcum", SqlDbType.Money).Value = wCantAnterior + CantAvance
-            cmd.Parameters.Add("@TotAvance", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtTotAvance.Text), TxtTotAvance.Text, 0))
+            cmd.Parameters.Add("@CantAcum", SqlDbType.Money).Value = CantAvance
+            cmd.Parameters.Add("@TotAvance", SqlDbType.Money).Value = Math.Round((wCantAnterior + CantAvance) * wprecio * wfactor, 2)
             cmd.Parameters.Add("@TotAnterior", SqlDbType.Money).Value = Math.Round(wCantAnterior * wprecio * wfactor, 2)
-            cmd.Parameters.Add("@TotAcum", SqlDbType.Money).Value = Math.Round((wCantAnterior + CantAvance) * wprecio * wfactor, 2)
+            cmd.Parameters.Add("@TotAcum", SqlDbType.Money).Value = CDbl(IIf(IsNumeric(TxtTotAvance.Text), TxtTotAvance.Text, 0))
             cmd.Parameters.Add("@IdEPDetalleUbicAct", SqlDbType.BigInt).Direction = ParameterDirection.Output
             cmd.ExecuteNonQuery()
             Cierra_Coneccion()

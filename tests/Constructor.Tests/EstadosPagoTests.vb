@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar); an advance reopens in its currency; contracts are listed within their dates, and a
+' assignment (Actualizar) and its locations' advance from Selec. Múltiple as its line screen reads it; an advance reopens in its currency; contracts are listed within their dates, and a
 ' deleted payment state takes its lines with it. Informe de Control EP lists the work's states.
 Public Class EstadosPagoTests
 
@@ -154,6 +154,38 @@ Public Class EstadosPagoTests
                 avance(f, "70")
                 Assert.Equal({30000.0, 30000.0, 35700.0}, totales(f))
             End Using
+        End Using
+    End Sub
+
+    ' A line of location type Area with an analysis > Selec. Múltiple: 2 more at a location where earlier states paid 4 are
+    ' saved as its line screen reads them, Acumulado 6 and A Pagar 2 (2,000 at 1000). Its list (obrapresupubic_LlenarEP,
+    ' plain in the stand-in) is given the location's row as the procedure answers it.
+    <Fact>
+    Public Sub SelecMultiple_GuardaAcumuladoYAPagar()
+        Iniciar()
+        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPCabeza, TipoUbicacion, CodigoArea, Partida, IdDet, IdRec, IdAnalisis, Nombre, Precio, Factor) VALUES (7771, 7771, 'Area', 'A77', '000077', 7771, 'R77', 7771, 'Moldaje G77', 1000, 1)")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim m = TryCast(w, FormBUbicacionesMultEP)
+                          If m Is Nothing Then Return
+                          Dim lista As New DataTable
+                          For Each c In {"GrupoUbic", "Ubicacion", "Cantidad", "CantAnterior", "CantSaldo", "Precio"}
+                              lista.Columns.Add(c, If(c.StartsWith("Cant") OrElse c = "Precio", GetType(Decimal), GetType(String)))
+                          Next
+                          lista.Rows.Add("P1", "Depto 101", 10D, 4D, 6D, 1000D)
+                          m.DGVBuscar.DataSource = lista
+                          m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single().Cells("Ubicacion")
+                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVBuscar, {EventArgs.Empty})
+                          m.TxtCantAvance.Text = "2"
+                          m.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7771 : VELTEVIK_LlaveActual2 = 7771 : VELTEVIK_LlaveActual3 = 0 : VELTEVIK_LlaveActual4 = 0 : VELTEVIK_LlaveActual5 = 1
+            Using l As New FormEEPagoEdit
+                l.Show()
+                l.ButtonSelecMultiple.PerformClick()
+                Assert.Equal({"6,0000", "4,0000", "2,0000", "2.000,00"}, {l.TxtCantAvance.Text, l.TxtCantAnterior.Text, l.TxtCantAcum.Text, l.TxtTotAcum.Text})
+            End Using
+            Assert.Equal({"FormBUbicacionesMultEP: Ubicaciones del Estado de Pago"}, d.Vistos)
         End Using
     End Sub
 
