@@ -16,7 +16,7 @@ Public Class FormVIPArametrosB
         MOD_Uso = VELTEVIK_LlaveActual2 & ""
         LabelUso.Text = "Parámetros de " & MOD_Uso
         KeyBuscar = 0
-        ComboTipoDato.Items.AddRange(New Object() {"Texto", "Numero", "Fecha"})
+        ComboTipoDato.Items.AddRange(New Object() {"Texto", "Numerico", "Fecha", "Lista"})
         ComboObligatorio.Items.AddRange(New Object() {"Si", "No"})
         ComboActivo.Items.AddRange(New Object() {"Si", "No"})
         DGVBuscar.AutoGenerateColumns = False

@@ -280,8 +280,9 @@ Partial Public Class FormVITesoreriaE2
             cmd.Parameters.Add("@TipoMov", SqlDbType.VarChar, 20).Value = CbTipoMov.Text
             cmd.Parameters.Add("@Estado", SqlDbType.VarChar, 20).Value = TxtEstado.Text
             cmd.Parameters.Add("@EstadoAprobado", SqlDbType.VarChar, 20).Value = TxtEstadoAprobado.Text
-            cmd.Parameters.Add("@TotalTesoreriaDetFinMP", SqlDbType.Money).Value = CDbl(TxtTotalPagos.Text)
-            cmd.Parameters.Add("@TotalTesoreriaDetFinMPais", SqlDbType.Money).Value = CDbl(TxtTotalPagosPesos.Text)
+            ' The payments' sums as stored (Recálculo keeps four decimals and moves this total by each change), not the boxes' N2.
+            cmd.Parameters.Add("@TotalTesoreriaDetFinMP", SqlDbType.Money).Value = Suma_Columna(DGVPagos, "ValorCuotaMProy")
+            cmd.Parameters.Add("@TotalTesoreriaDetFinMPais", SqlDbType.Money).Value = Suma_Columna(DGVPagos, "ValorCuotaMPais")
             cmd.ExecuteNonQuery()
             Cierra_Coneccion()
             TxtIdTesoreria.Text = Id.Value

@@ -5,7 +5,8 @@ Imports System.Reflection
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
 ' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
 ' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
-' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71).
+' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71);
+' a characteristic of the numeric type is edited as a number, and Tesorería's total is its payments' sum as stored.
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -201,6 +202,40 @@ Public Class VentaInmobiliariaTests
             Assert.Equal({"MessageBoxForm: Datos Actualizados."}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
             ' No rate at its due date: the payment is worth 0 now, and the movement's total moves by that change once.
             Assert.Equal(0.0, enLista())
+        End Using
+    End Sub
+
+    ' Tesoreria: a movement's total is its payments' sum as they are stored: beside a payment Recálculo left at 38,9561,
+    ' one of 10 more makes it 48,9561, not the 48,96 its box shows, so a later Recálculo moves it from the payments' own.
+    <Fact>
+    Public Sub Tesoreria_TotalEsLaSumaDeSusPagos()
+        Iniciar()
+        Using d As New Dialogos
+            Dim financiamiento As String, cuota As String
+            Using f = NuevoFinanciamiento(9777, New Date(2027, 5, 20), "100")
+                financiamiento = f.TxtIdFinanciamiento.Text
+                cuota = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = financiamiento : VELTEVIK_LlaveActual4 = 1 : VELTEVIK_LlaveActual8 = 0
+            Dim movimiento As String
+            Using t As New FormVITesoreriaE2
+                t.Show()
+                t.ButtonGrabar.PerformClick()
+                movimiento = t.TxtIdTesoreria.Text
+            End Using
+            ' A payment of the movement as Recálculo rewrites it, to four decimals.
+            Ejecuta("INSERT INTO VITesoreriaDetFin (IdDetTesoreria, IdTesoreria, IdDetFinan, IdFinan, ValorCuotaMProy, ValorCuotaMPais) VALUES (9777, " & movimiento & ", " & cuota & ", " & financiamiento & ", 38.9561, 0)")
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = movimiento
+            Using t As New FormVITesoreriaE2
+                t.Show()
+                t.ButtonEditar.PerformClick()
+                t.DGVParametros.CurrentCell = Filas(t.DGVParametros).Single().Cells("Valor")
+                GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t.DGVParametros, {New DataGridViewCellEventArgs(t.DGVParametros.CurrentCell.ColumnIndex, 0)})
+                t.txtSaldoPagar.Text = "10"
+                t.ButtonPagoNuevo.PerformClick()
+                Assert.Equal(2, Filas(t.DGVPagos).Count)
+            End Using
+            Assert.Equal(48.9561D, CDec(Ejecuta("SELECT TotalTesoreriaDetFinMP FROM VITesoreriaCab WHERE IdTesoreria = " & movimiento)))
         End Using
     End Sub
 
@@ -485,6 +520,39 @@ Public Class VentaInmobiliariaTests
                 End Using
             Next
             Assert.Equal({"Texto Norte", "Texto "}, vistas)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
+    ' Parámetros offers the data types its edit screen knows: a characteristic of the numeric one (Numerico) opens with the
+    ' Cantidad box alone, and the number typed there is saved on the product's row.
+    <Fact>
+    Public Sub Producto_CaracteristicaNumericaSeEdita()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Departamento"
+            Using p As New FormVIPArametrosB
+                p.Show()
+                p.TxtNombre.Text = "Superficie 77"
+                p.ComboTipoDato.SelectedIndex = p.ComboTipoDato.FindStringExact("Numerico")
+                p.ButtonGrabar.PerformClick()
+            End Using
+            Dim cajas As String = ""
+            d.AlVer = Sub(f)
+                          Dim e = TryCast(f, FormVIParametrosEdit)
+                          If e Is Nothing Then Return
+                          cajas = e.TxValorC.Visible & " " & e.TxtValor.Visible & " " & e.DTPValor.Visible
+                          e.TxValorC.Text = "85"
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            Using f = Producto(NuevoProducto("Depto 77A"))
+                Dim fila = Function() Filas(f.DGVParametros).Single(Function(r) CStr(r.Cells("Nombre").Value) = "Superficie 77")
+                f.ButtonEditar.PerformClick()
+                f.DGVParametros.CurrentCell = fila().Cells("Nombre")
+                f.ButtonEdit.PerformClick()
+                Assert.Equal("True False False Numerico 85", cajas & " " & fila().Cells("TipoDato").Value & " " & fila().Cells("Valor").Value)
+            End Using
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
