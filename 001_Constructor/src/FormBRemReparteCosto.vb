@@ -383,7 +383,7 @@ Partial Public Class FormBRemReparteCosto
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         If Val(TxtId.Text) = 0 Then MsgBox("Debe seleccionar Trabajador.") : Exit Sub
         If TxtCodigoArea.Text = "" Or TxtPartida.Text = "" Then MsgBox("Debe seleccionar Area y Partida.") : Exit Sub
-        If Val(TxtPorcejePorRepartir.Text) = 0 Then MsgBox("Debe ingresar Porcentaje.") : Exit Sub
+        If Numero(TxtPorcejePorRepartir.Text) = 0 Then MsgBox("Debe ingresar Porcentaje.") : Exit Sub
         TxtPorcejePorRepartir_LostFocus(sender, e)
         Try
             Abre_Coneccion(False)

@@ -34,8 +34,8 @@ Public Class FormBUbicacionesMultEP
         wIdEPCabeza = Val(VELTEVIK_varnum1 & "")
         wIdEPDetalle = Val(VELTEVIK_varnum2 & "")
         wIdAnalisis = Val(VELTEVIK_varnum3 & "")
-        wfactor = IIf(Val(VELTEVIK_varnum4 & "") = 0, 1, Val(VELTEVIK_varnum4 & ""))
-        wprecio = Val(VELTEVIK_varnum5 & "")
+        wfactor = IIf(VELTEVIK_varnum4 = 0, 1, VELTEVIK_varnum4)
+        wprecio = VELTEVIK_varnum5
         For Each Caja As TextBox In New TextBox() {TxtCodigoArea, TxtPartida, TxtIdRec, TxtUbicacion, TxtCantSaldo, TxtTotAvance}
             Caja.Enabled = False
         Next
@@ -87,8 +87,8 @@ Public Class FormBUbicacionesMultEP
         Dim Fila As Integer = DGVBuscar.CurrentCell.RowIndex
         wGrupoUbic = DGVBuscar.Item("GrupoUbic", Fila).Value & ""
         TxtUbicacion.Text = DGVBuscar.Item("Ubicacion", Fila).Value & ""
-        wCantAnterior = Val(DGVBuscar.Item("CantAnterior", Fila).Value & "")
-        TxtCantSaldo.Text = Val(DGVBuscar.Item("CantSaldo", Fila).Value & "")
+        wCantAnterior = CDbl(IIf(IsNumeric(DGVBuscar.Item("CantAnterior", Fila).Value), DGVBuscar.Item("CantAnterior", Fila).Value, 0))
+        TxtCantSaldo.Text = CDbl(IIf(IsNumeric(DGVBuscar.Item("CantSaldo", Fila).Value), DGVBuscar.Item("CantSaldo", Fila).Value, 0))
         TxtCantAvance.Text = TxtCantSaldo.Text
         Calcula_Total()
         ButtonGrabar.Enabled = True

@@ -157,13 +157,13 @@ Public Class EstadosPagoTests
         End Using
     End Sub
 
-    ' A line of location type Area with an analysis > Selec. Múltiple: 2 more at a location where earlier states paid 4 are
-    ' saved as its line screen reads them, Acumulado 6 and A Pagar 2 (2,000 at 1000). Its list (obrapresupubic_LlenarEP,
+    ' A line of location type Area with an analysis > Selec. Múltiple: 2 more at a location where earlier states paid 4,5 are
+    ' saved as its line screen reads them, Acumulado 6,5 and A Pagar 2 (2.001 at 1000,5). Its list (obrapresupubic_LlenarEP,
     ' plain in the stand-in) is given the location's row as the procedure answers it.
     <Fact>
     Public Sub SelecMultiple_GuardaAcumuladoYAPagar()
         Iniciar()
-        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPCabeza, TipoUbicacion, CodigoArea, Partida, IdDet, IdRec, IdAnalisis, Nombre, Precio, Factor) VALUES (7771, 7771, 'Area', 'A77', '000077', 7771, 'R77', 7771, 'Moldaje G77', 1000, 1)")
+        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPCabeza, TipoUbicacion, CodigoArea, Partida, IdDet, IdRec, IdAnalisis, Nombre, Precio, Factor) VALUES (7771, 7771, 'Area', 'A77', '000077', 7771, 'R77', 7771, 'Moldaje G77', 1000.5, 1)")
         Using d As New Dialogos
             d.AlVer = Sub(w)
                           Dim m = TryCast(w, FormBUbicacionesMultEP)
@@ -172,7 +172,7 @@ Public Class EstadosPagoTests
                           For Each c In {"GrupoUbic", "Ubicacion", "Cantidad", "CantAnterior", "CantSaldo", "Precio"}
                               lista.Columns.Add(c, If(c.StartsWith("Cant") OrElse c = "Precio", GetType(Decimal), GetType(String)))
                           Next
-                          lista.Rows.Add("P1", "Depto 101", 10D, 4D, 6D, 1000D)
+                          lista.Rows.Add("P1", "Depto 101", 10D, 4.5D, 5.5D, 1000.5D)
                           m.DGVBuscar.DataSource = lista
                           m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single().Cells("Ubicacion")
                           GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVBuscar, {EventArgs.Empty})
@@ -183,7 +183,7 @@ Public Class EstadosPagoTests
             Using l As New FormEEPagoEdit
                 l.Show()
                 l.ButtonSelecMultiple.PerformClick()
-                Assert.Equal({"6,0000", "4,0000", "2,0000", "2.000,00"}, {l.TxtCantAvance.Text, l.TxtCantAnterior.Text, l.TxtCantAcum.Text, l.TxtTotAcum.Text})
+                Assert.Equal({"6,5000", "4,5000", "2,0000", "2.001,00"}, {l.TxtCantAvance.Text, l.TxtCantAnterior.Text, l.TxtCantAcum.Text, l.TxtTotAcum.Text})
             End Using
             Assert.Equal({"FormBUbicacionesMultEP: Ubicaciones del Estado de Pago"}, d.Vistos)
         End Using

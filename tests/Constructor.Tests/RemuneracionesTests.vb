@@ -790,7 +790,8 @@ Public Class RemuneracionesTests
     End Sub
 
     ' Centralización a Costo: a worker's 7,5 HH spread 100 % is saved and shown as 7,50 spread, and the line clicked comes
-    ' back into the fields with its 7,50 (the hours read as the save reads them, not Val of the text, which stops at the comma).
+    ' back into the fields with its 7,50, and 0,5 % is saved too (the hours and percentage read as the save reads them, not
+    ' Val of the text, which stops at the comma).
     <Fact>
     Public Sub CentralizacionACosto_LeeLasHorasConDecimales()
         Iniciar()
@@ -811,6 +812,9 @@ Public Class RemuneracionesTests
                 f.DGVdetalle.CurrentCell = Filas(f.DGVdetalle).Single().Cells("recurso")
                 GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVdetalle, {EventArgs.Empty})
                 Assert.Equal({"7,50", "7,50"}, {f.TxtCantRepartido.Text, f.TxtCantidadPorRepartir.Text})
+                ' A percentage under 1 is a percentage too, not "Debe ingresar Porcentaje.".
+                f.TxtPorcejePorRepartir.Text = "0,5"
+                f.ButtonGrabar.PerformClick()
             End Using
             Assert.Empty(d.Vistos)
         End Using
