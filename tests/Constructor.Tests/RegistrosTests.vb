@@ -3,7 +3,8 @@ Imports Constructor
 ' How saves, output parameters and searches answer the screens (the database stand-in's rules, issue
 ' 24): amounts of any size, a save of a stored record, the numbers and codes a save answers, keys of 0,
 ' free-text searches, mode parameters and the "may delete" check; and (issue 35) the filters searches
-' are given under another name, by position, or over a document's lines, and (issue 58) a slip's dates and id.
+' are given under another name, by position, or over a document's lines, (issue 58) a slip's dates and id and
+' (issue 76) the works and result centres the pickers offer.
 Public Class RegistrosTests
 
     Private Shared Function Textos(ByVal g As DataGridView, ByVal col As String) As List(Of String)
@@ -153,6 +154,27 @@ Public Class RegistrosTests
                 Assert.Equal(New String() {"OBRA1"}, Textos(b.DGVBuscar, "Obra").ToArray())
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' The works and result centres pickers (Descarga Remuneraciones' work, Boletas de Garantía's centre) offer the active
+    ' ones alone: the 'Si' their calls write in is Activo (issue 76).
+    <Fact>
+    Public Sub Selectores_OfrecenObrasYCentrosActivos()
+        Iniciar()
+        Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, NombreObra, Activo) VALUES (@c, @e, 'OB76S', 'Obra 76 S', 'Si'), (@c, @e, 'OB76N', 'Obra 76 N', 'No')")
+        Ejecuta("INSERT INTO MCResultados (Cliente, Empresa, CResultado, Activo) VALUES (@c, @e, 'CR76S', 'Si'), (@c, @e, 'CR76N', 'No')")
+        Dim codigos = Function(c As ComboBox, col As String) CType(c.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(col))).Where(Function(x) x.Contains("76")).ToArray()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = ""
+            Using b As New FormBRemunera
+                b.Show()
+                Assert.Equal({"OB76S"}, codigos(b.ComboObra, "Obra"))
+            End Using
+            Using l As New FormBBoletaGarantia
+                l.Show()
+                Assert.Equal({"CR76S"}, codigos(l.ComboCResultado, "CResultado"))
+            End Using
         End Using
     End Sub
 
