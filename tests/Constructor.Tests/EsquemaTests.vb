@@ -254,12 +254,12 @@ Public Class EsquemaTests
         End Using
     End Sub
 
-    ' Notas de Venta: a resource saved as Recursos does, without a net rate, is picked for a line at
+    ' Notas de Venta: a resource to sell (Vendible) saved as Recursos does, without a net rate, is picked for a line at
     ' rate 0.
     <Fact>
     Public Sub RecursoSinTarifa_SeEligeEnUnaLinea()
         Iniciar()
-        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, TipoCosto, ConStock, Vigente) VALUES ('DEMO', 'EMP1', 9135, 'REC-T35', 'Arena gruesa', 'm3', 'MAT', '" & aTipoCosto(0) & "', 'Si', 'Si')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, TipoCosto, ConStock, Vigente, Vendible) VALUES ('DEMO', 'EMP1', 9135, 'REC-T35', 'Arena gruesa', 'm3', 'MAT', '" & aTipoCosto(0) & "', 'Si', 'Si', 'Si')")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0

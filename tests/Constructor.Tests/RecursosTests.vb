@@ -4,8 +4,9 @@ Imports Constructor
 ' Recursos, the menu entry that opens FormBRecursos: a resource saved by Nuevo (FormERecursos, its code
 ' box open, a class of the last level) is shown in its grid after Buscar by its code, and a double click
 ' on its row opens FormERecursos (the edit screen FormBRecursos opens for Chile), as a dialog, on it; its
-' Stock Crítico tab keeps the resources ticked with their stock, open orders and what is left to order. The other
-' countries' screen (FormERecursosM) reopens a resource with its SAT codes' descriptions.
+' Stock Crítico tab keeps the resources ticked with their stock, open orders and what is left to order; its Tipo Uso
+' lists the resources to buy or to sell. The other countries' screen (FormERecursosM) reopens a resource with its SAT
+' codes' descriptions.
 Public Class RecursosTests
 
     <Fact>
@@ -49,6 +50,43 @@ Public Class RecursosTests
                 Assert.Equal("REC-T01", codigo)
                 Assert.Equal("Cemento Especial 25 kg", nombre)
                 Assert.Equal(New String() {"FormERecursos"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ' Tipo Uso: of a resource saved to buy alone and one saved to sell alone (FormERecursos' Comprable and Vendible boxes),
+    ' Comprable lists the first and Vendible the second (issue 76).
+    <Fact>
+    Public Sub TipoUso_ListaLosComprablesOLosVendibles()
+        Iniciar()
+        Using d As New Dialogos
+            For Each compra In {True, False}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                Using r As New FormERecursos
+                    r.Show()
+                    r.TxtIdRec.Text = If(compra, "REC-C76", "REC-V76")
+                    r.TxtNombre.Text = If(compra, "Compra uso 76", "Venta uso 76")
+                    r.TxtUnidad.Text = "UN"
+                    r.TxtClase.Text = "0902001"
+                    r.CHKComprable.Checked = compra
+                    r.CHKVendible.Checked = Not compra
+                    r.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual6 = ""
+            VELTEVIK_LlaveActual8 = ""
+            Using b As New FormBRecursos
+                b.Show()
+                b.TxtNombre.Text = "uso 76"
+                Dim listados As New List(Of String)
+                For Each uso In {aComboTipoUsoRec(0), aComboTipoUsoRec(1)}
+                    b.ComboTipoUso.Text = uso
+                    b.ButtonBuscar.PerformClick()
+                    listados.Add(String.Join(", ", Sesion.Filas(b.DGVBuscar).Select(Function(f) CStr(f.Cells("Nombre").Value))))
+                Next
+                Assert.Equal({"Compra uso 76", "Venta uso 76"}, listados)
             End Using
         End Using
     End Sub

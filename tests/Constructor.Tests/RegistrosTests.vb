@@ -204,8 +204,7 @@ Public Class RegistrosTests
         End Using
     End Sub
 
-    ' Recursos opened for a purchase (TipoUso preset "Comprable", a mode of the search) lists the
-    ' resources.
+    ' Recursos opened for a purchase (TipoUso preset "Comprable") lists the resources to buy.
     <Fact>
     Public Sub Recursos_ParaComprar_ListaLosRecursos()
         Iniciar()
