@@ -14,7 +14,7 @@ Imports Constructor
 ' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
 ' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it. Despacho
-' de Documentos filters and numbers the dispatches.
+' de Documentos filters and numbers the dispatches. Dash Gestión Compras lists the dashboards of its dates.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -161,6 +161,34 @@ Public Class ComprasTests
             Using b As New FormBComprasGestionTodas
                 b.Show()
                 Assert.Contains(Filas(b.DGVBuscar), Function(r) CStr(r.Cells("Descripcion").Value) = "Dash 61" AndAlso CLng(r.Cells("IdAvance").Value) > 0)
+            End Using
+        End Using
+    End Sub
+
+    ' Dash Gestión Compras' list of a range a year back lists a dashboard dated then, not one dated today (issue 76).
+    <Fact>
+    Public Sub GestionCompras_ListaLosDashboardsDeSusFechas()
+        Iniciar()
+        Using d As New Dialogos
+            For Each fecha In {VELTEVIK_Fecha.AddYears(-1), VELTEVIK_Fecha}
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                Using f As New FormEComprasGestionTodas With {.xtipo = "Compras"}
+                    f.Show()
+                    f.TxtDesc.Text = "Dash 76 " & fecha.Year
+                    f.DTPFEmision.Value = fecha
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using b As New FormBComprasGestionTodas
+                b.Show()
+                b.TxtDescripcion.Text = "Dash 76"
+                b.DTPDesde.Value = VELTEVIK_Fecha.AddYears(-1).AddDays(-7)
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddYears(-1).AddDays(7)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"Dash 76 " & (VELTEVIK_Fecha.Year - 1)}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Descripcion").Value)).ToArray())
             End Using
         End Using
     End Sub

@@ -4,7 +4,7 @@ Imports Constructor
 ' tariffs come from order lines and are listed by machine; a consumption is checked against what
 ' the tariffs leave and listed by Maquinaria > Consumos; a liquidation is invoiced for its amount and
 ' Facturar then opens that invoice, which Documentos de Compra lists under the work; an invoiced liquidation is not
-' deleted.
+' deleted, and a machine's liquidations are listed by their date.
 Public Class MaquinariaTests
 
     ' A machine saved by Maquinaria (FormEMaqAdmin), with a tariff from an order line (FormEMaqTarifa).
@@ -313,6 +313,30 @@ Public Class MaquinariaTests
             Assert.Equal(VELTEVIK_Fecha.Date & " " & VELTEVIK_Fecha.Date & " 1", fechas)
             ' It carries the liquidation's 10 hours at 30.000: Neto, IVA and Total, and one line of that amount.
             Assert.Equal({300000.0, 57000.0, 357000.0, 300000.0}, montos)
+        End Using
+    End Sub
+
+    ' A machine's liquidations (FormBMaqLiquidacion) from June to August list the one dated July, not the one of March
+    ' (issue 76).
+    <Fact>
+    Public Sub Liquidaciones_SeListanPorSuFecha()
+        Iniciar()
+        OrdenDeHoras(7610, 10, 1000)
+        Using d As New Dialogos
+            Dim maq As Long = Maquina(d, 7610), ano As Integer = VELTEVIK_Fecha.Year - 1
+            Dim ids = {3, 7}.Select(Function(mes) Liquidacion(maq, 0, Sub(l)
+                                                                           l.DTPFecha.Value = New Date(ano, mes, 15)
+                                                                           l.ButtonGrabar.PerformClick()
+                                                                       End Sub)).ToList()
+            VELTEVIK_LlaveActual = maq
+            VELTEVIK_LlaveActual4 = VELTEVIK_Obra
+            Using b As New FormBMaqLiquidacion
+                b.Show()
+                b.DTPDesde.Value = New Date(ano, 6, 1)
+                b.DTPHasta.Value = New Date(ano, 8, 31)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({ids(1)}, Filas(b.DGVBuscar).Select(Function(r) CLng(r.Cells("IdMLiq").Value)).ToArray())
+            End Using
         End Using
     End Sub
 
