@@ -5,11 +5,12 @@
 '                                       a search of <Table> (as Buscar) whose rows also meet each
 '                                       comparison; a date compares by its day; an empty or 0
 '                                       argument compares nothing (the screen's "any")
-'   cabeza <Lines> <Header> <Key>: Name = HeaderCol, ..., comparisons
+'   cabeza <Lines> <Header> <Key> [todas]: Name = HeaderCol, ..., comparisons
 '                                       a search of the lines, each with its header's columns (those
 '                                       the line lacks or leaves NULL, and each Name = HeaderCol), so
 '                                       that the arguments select by the header's month, year and date
-'                                       (a column every line leaves NULL has the header's type)
+'                                       (a column every line leaves NULL has the header's type); todas:
+'                                       a header without lines is a row too, its lines' columns NULL
 '   concilia <Lines> <Header> <Key> <Reconciliation>: comparisons
 '                                       as cabeza, for one account; Conciliado is Si when the line's
 '                                       IdCCabeza is @IdCCabeza (the month's reconciliation); @ver
@@ -40,7 +41,7 @@ Partial Public Class Interprete
                 Dim lista = Comparaciones(resto, args)
                 resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, "buscar").Where(Function(f) Cumplen(f, lista)).ToList(), Nothing))
             Case "cabeza"
-                Dim u As Tabla = ConCabeza(t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza(3), resto)
+                Dim u As Tabla = ConCabeza(t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza(3), resto, cabeza.Contains("todas", StringComparer.OrdinalIgnoreCase))
                 Dim lista = Comparaciones(resto, args)
                 resp.Conjuntos.Add(Resultado(nombre, u, Filtra(u, args, nombre, "buscar").Where(Function(f) Cumplen(f, lista)).ToList(), Nothing))
             Case "concilia"
@@ -137,7 +138,7 @@ Partial Public Class Interprete
 
     ' The lines, each with its header's columns: those the line lacks or leaves NULL, and each
     ' "Name = HeaderCol" of the rule, in a table of their own that a search reads.
-    Private Function ConCabeza(ByVal lineas As Tabla, ByVal cabezas As Tabla, ByVal clave As String, ByVal resto As String) As Tabla
+    Private Function ConCabeza(ByVal lineas As Tabla, ByVal cabezas As Tabla, ByVal clave As String, ByVal resto As String, Optional ByVal todas As Boolean = False) As Tabla
         Dim u As New Tabla With {.Nombre = lineas.Nombre}
         For Each c In lineas.Columnas
             u.AgregaColumna(c, lineas.TipoDe(c))
@@ -165,6 +166,15 @@ Partial Public Class Interprete
                     fila(n(0)) = Campo(c, n(1))
                 Next
             End If
+            u.Filas.Add(fila)
+        Next
+        ' todas: each header no line names, as a row of its own (a payment contract without payment states).
+        Dim nombradas = lineas.Filas.Select(Function(l) Convert.ToString(Campo(l, clave), CultureInfo.InvariantCulture)).ToList()
+        For Each c In porClave.Where(Function(x) todas AndAlso Not nombradas.Contains(x.Key))
+            Dim fila = New Dictionary(Of String, Object)(c.Value, StringComparer.OrdinalIgnoreCase)
+            For Each n In nombres
+                fila(n(0)) = Campo(c.Value, n(1))
+            Next
             u.Filas.Add(fila)
         Next
         Return u

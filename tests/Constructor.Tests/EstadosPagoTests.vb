@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
 ' assignment (Actualizar); an advance reopens in its currency; contracts are listed within their dates, and a
-' deleted payment state takes its lines with it. Informe de Control EP lists the work's states.
+' deleted payment state takes its lines with it. Informe de Control EP lists the work's states, and its contracts without one.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -245,6 +245,27 @@ Public Class EstadosPagoTests
                 f.ButtonEditar.PerformClick()
             End Using
             Assert.Equal(ids(1), abierto)
+        End Using
+    End Sub
+
+    ' Informe de Control EP lists a contract without payment states as a row of its own, with no state, and Editar opens
+    ' the contract (issue 76).
+    <Fact>
+    Public Sub InformeControlEP_ListaLosContratosSinEstados()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 7611, 7611, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Using d As New Dialogos
+            Dim abierto As String = ""
+            d.AlVer = Sub(w) If TypeOf w Is FormEEPAdmin Then abierto = CType(w, FormEEPAdmin).TxtIdEPAdmin.Text
+            Using f As New FormInfEpControl
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim filas = f.DgvItem.Rows.Cast(Of UltraGridRow)().Where(Function(r) CStr(r.Cells("IDEpadmin").Value) = "7611").ToList()
+                Assert.Equal({""}, filas.Select(Function(r) r.Cells("IdEPCabeza").Value.ToString()))
+                f.DgvItem.ActiveRow = filas(0)
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal("7611", abierto)
         End Using
     End Sub
 
