@@ -7,7 +7,7 @@ Imports Constructor
 ' values typed in Ingreso Valores del Mes; then the month's values listed again, Proceso Cálculo with
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
-' Previred fields; a ficha's cargas and licences, each its own.
+' Previred fields; a ficha's cargas and licences, each its own; a contract's parameters keep a number or a text.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -521,6 +521,31 @@ Public Class RemuneracionesTests
                     Assert.Equal("1 1", Filas(f.DGVParam).Count & " " & Filas(f.DGVBuscarV).Count)
                 End Using
             Next
+        End Using
+    End Sub
+
+    ' A contract's parameters (FormERemContratoEdit, its Editar): a Numerico and a Texto value saved reopen as typed, not
+    ' only a date (issue 76).
+    <Fact>
+    Public Sub ContratoParametros_GuardanNumeroYTexto()
+        Iniciar()
+        Ejecuta("INSERT INTO RemContratoDetalleParam (Cliente, Empresa, IdContrato, IdContdet, IdParametro, Nombre, TipoDato) VALUES (@c, @e, 7612, 7612, 7612, 'Horas 76', 'Numerico'), (@c, @e, 7612, 7613, 7613, 'Jornada 76', 'Texto')")
+        Using d As New Dialogos
+            Dim leidos As New List(Of String)
+            For Each p In {New String() {"7612", aRemVarFormato(0), "45"}, New String() {"7613", aRemVarFormato(2), "Completa"}}
+                For Each grabar In {True, False}
+                    VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = p(0) : VELTEVIK_LlaveActual2 = "" : VELTEVIK_LlaveActual3 = p(1)
+                    VELTEVIK_LlaveActual4 = p(0) : VELTEVIK_LlaveActual5 = 7612
+                    Using f As New FormERemContratoEdit
+                        f.Show()
+                        Dim caja As TextBox = If(p(1) = aRemVarFormato(0), f.TxValorC, f.TxtValor)
+                        If Not grabar Then leidos.Add(caja.Text) : Continue For
+                        caja.Text = p(2)
+                        f.ButtonGrabar.PerformClick()
+                    End Using
+                Next
+            Next
+            Assert.Equal({"45", "Completa"}, leidos)
         End Using
     End Sub
 
