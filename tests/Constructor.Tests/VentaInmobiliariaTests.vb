@@ -6,6 +6,7 @@ Imports System.Reflection
 ' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
 ' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
 ' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71).
+' A project's additional parameters are those its Actualizar copies (issue 76).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -613,6 +614,32 @@ Public Class VentaInmobiliariaTests
                     Assert.Equal({"Depto " & u}, Filas(f.DGVContactos).Select(Function(r) CStr(r.Cells("NombreProd").Value)).ToArray())
                 End Using
             Next
+        End Using
+    End Sub
+
+    ' Proyectos > Parámetros Adic. (FormVIParametrosRecibeE) of the first of two projects: none on opening, Actualizar lists
+    ' the parameter of the use chosen (Contrato), and so does the screen reopened; the second project's lists none (issue 76).
+    <Fact>
+    Public Sub ParametrosAdicionales_ActualizarListaLosDelProyecto()
+        Iniciar()
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 7614, 'PRY7614', 'Edificio 7614'), (@c, @e, 7615, 'PRY7615', 'Edificio 7615')")
+        Ejecuta("exec TORVEREX_VIParametros_Grabar @IdParametro = 0, @Cliente = @c, @Empresa = @e, @Nombre = 'Altura 76', @TipoDato = 'Numerico', @Uso = 'Contrato'")
+        Using d As New Dialogos
+            Dim listados As New List(Of Integer)
+            d.AlVer = Sub(f)
+                          Dim p = TryCast(f, FormVIParametrosRecibeE)
+                          If p Is Nothing Then Return
+                          listados.Add(Filas(p.DGVBuscar).Count)
+                          If listados.Count = 1 Then p.ButtonActualizar.PerformClick() : listados.Add(Filas(p.DGVBuscar).Count)
+                      End Sub
+            For Each id In {7614, 7614, 7615}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = "Proyecto"
+                Using f As New FormVIProyectoE
+                    f.Show()
+                    f.ButtonParametrosAdic.PerformClick()
+                End Using
+            Next
+            Assert.Equal({0, 1, 1, 0}, listados)
         End Using
     End Sub
 
