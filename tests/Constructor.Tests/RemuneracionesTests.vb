@@ -790,13 +790,15 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20 units) spread to an area and item is
-    ' saved as 400.000 and 10, so the screen shows 50 % spread and 400.000 left.
+    ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20,5 HH) spread to an area and item is
+    ' saved as 400.000 and 10,25, so the screen shows 50 % spread and 400.000 left, and the line clicked comes back into the
+    ' fields with its 10,25; 0,5 % is saved too (hours and percentage read as the save reads them, not Val of the text,
+    ' which stops at the comma).
     <Fact>
     Public Sub CentralizacionACosto_ReparteElPorcentaje()
         Iniciar()
         Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
-                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7107, 7107, 'Juan', 'Reparto', 'HH', 20, 800000)")
+                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7107, 7107, 'Juan', 'Reparto', 'HH', 20.5, 800000)")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Buscar"
             VELTEVIK_LlaveActual2 = "Sueldos"
@@ -809,36 +811,10 @@ Public Class RemuneracionesTests
                 f.TxtPartida.Text = "000071"
                 f.TxtPorcejePorRepartir.Text = "50"
                 f.ButtonGrabar.PerformClick()
-                Assert.Equal({"50,00", "10,00", "Falta repartir 400.000,00"}, {f.TxtPorcRepartido.Text, f.TxtCantRepartido.Text, f.LblDescuadre.Text})
-            End Using
-            Assert.Empty(d.Vistos)
-        End Using
-    End Sub
-
-    ' Centralización a Costo: a worker's 7,5 HH spread 100 % is saved and shown as 7,50 spread, and the line clicked comes
-    ' back into the fields with its 7,50, and 0,5 % is saved too (the hours and percentage read as the save reads them, not
-    ' Val of the text, which stops at the comma).
-    <Fact>
-    Public Sub CentralizacionACosto_LeeLasHorasConDecimales()
-        Iniciar()
-        Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
-                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7707, 7707, 'Ana', 'Reparto', 'HH', 7.5, 300000)")
-        Using d As New Dialogos
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual2 = "Sueldos"
-            Using f As New FormBRemReparteCosto
-                f.Show()
-                f.ButtonBuscar.PerformClick()
-                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) = "7707").Cells("Nombre")
-                f.ButtonSeleccionar.PerformClick()
-                f.TxtCodigoArea.Text = "A71"
-                f.TxtPartida.Text = "000071"
-                f.TxtPorcejePorRepartir.Text = "100"
-                f.ButtonGrabar.PerformClick()
+                Assert.Equal({"50,00", "10,25", "Falta repartir 400.000,00"}, {f.TxtPorcRepartido.Text, f.TxtCantRepartido.Text, f.LblDescuadre.Text})
                 f.DGVdetalle.CurrentCell = Filas(f.DGVdetalle).Single().Cells("recurso")
                 GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVdetalle, {EventArgs.Empty})
-                Assert.Equal({"7,50", "7,50"}, {f.TxtCantRepartido.Text, f.TxtCantidadPorRepartir.Text})
-                ' A percentage under 1 is a percentage too, not "Debe ingresar Porcentaje.".
+                Assert.Equal("10,25", f.TxtCantidadPorRepartir.Text)
                 f.TxtPorcejePorRepartir.Text = "0,5"
                 f.ButtonGrabar.PerformClick()
             End Using

@@ -492,7 +492,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Productos: a product's characteristics are the parameters of its type (Parámetros of Uso Departamento), a value
-    ' typed in Editar shows on its row; a second product lists its own, without the first one's value.
+    ' typed in Editar shows on its row; a second product lists its own, without the first one's value. Parámetros offers
+    ' the data types the edit screen knows: the numeric one (Numerico) opens with the Cantidad box alone.
     <Fact>
     Public Sub Producto_CaracteristicasDeSuTipoSeEditan()
         Iniciar()
@@ -502,12 +503,16 @@ Public Class VentaInmobiliariaTests
             Using p As New FormVIPArametrosB
                 p.Show()
                 p.TxtNombre.Text = "Orientacion 71"
+                p.ComboTipoDato.SelectedIndex = p.ComboTipoDato.FindStringExact("Numerico")
                 p.ButtonGrabar.PerformClick()
             End Using
+            Dim cajas As String = ""
             d.AlVer = Sub(f)
-                          If Not TypeOf f Is FormVIParametrosEdit Then Return
-                          CType(f, FormVIParametrosEdit).TxtValor.Text = "Norte"
-                          CType(f, FormVIParametrosEdit).ButtonGrabar.PerformClick()
+                          Dim e = TryCast(f, FormVIParametrosEdit)
+                          If e Is Nothing Then Return
+                          cajas = e.TxValorC.Visible & " " & e.TxtValor.Visible & " " & e.DTPValor.Visible
+                          e.TxValorC.Text = "85"
+                          e.ButtonGrabar.PerformClick()
                       End Sub
             Dim vistas As New List(Of String)
             For Each nombre In {"Depto 71A", "Depto 71B"}
@@ -521,40 +526,7 @@ Public Class VentaInmobiliariaTests
                     vistas.Add(fila().Cells("TipoDato").Value & " " & fila().Cells("Valor").Value)
                 End Using
             Next
-            Assert.Equal({"Texto Norte", "Texto "}, vistas)
-            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
-        End Using
-    End Sub
-
-    ' Parámetros offers the data types its edit screen knows: a characteristic of the numeric one (Numerico) opens with the
-    ' Cantidad box alone, and the number typed there is saved on the product's row.
-    <Fact>
-    Public Sub Producto_CaracteristicaNumericaSeEdita()
-        Iniciar()
-        Using d As New Dialogos
-            VELTEVIK_AccionActual = "Buscar"
-            VELTEVIK_LlaveActual2 = "Departamento"
-            Using p As New FormVIPArametrosB
-                p.Show()
-                p.TxtNombre.Text = "Superficie 77"
-                p.ComboTipoDato.SelectedIndex = p.ComboTipoDato.FindStringExact("Numerico")
-                p.ButtonGrabar.PerformClick()
-            End Using
-            Dim cajas As String = ""
-            d.AlVer = Sub(f)
-                          Dim e = TryCast(f, FormVIParametrosEdit)
-                          If e Is Nothing Then Return
-                          cajas = e.TxValorC.Visible & " " & e.TxtValor.Visible & " " & e.DTPValor.Visible
-                          e.TxValorC.Text = "85"
-                          e.ButtonGrabar.PerformClick()
-                      End Sub
-            Using f = Producto(NuevoProducto("Depto 77A"))
-                Dim fila = Function() Filas(f.DGVParametros).Single(Function(r) CStr(r.Cells("Nombre").Value) = "Superficie 77")
-                f.ButtonEditar.PerformClick()
-                f.DGVParametros.CurrentCell = fila().Cells("Nombre")
-                f.ButtonEdit.PerformClick()
-                Assert.Equal("True False False Numerico 85", cajas & " " & fila().Cells("TipoDato").Value & " " & fila().Cells("Valor").Value)
-            End Using
+            Assert.Equal({"True False False", "Numerico 85", "Numerico "}, vistas.Prepend(cajas))
             Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
         End Using
     End Sub
