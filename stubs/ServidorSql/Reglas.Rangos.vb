@@ -173,9 +173,10 @@ Partial Public Class Interprete
             Copia(u, fila, Nothing, Almacen.UneTabla)
             u.Filas.Add(fila)
         Next
+        If Not todas Then Return u
         ' todas: each header no line names, as a row of its own (a payment contract without payment states).
-        Dim nombradas = lineas.Filas.Select(Function(l) Convert.ToString(Campo(l, clave), CultureInfo.InvariantCulture)).ToList()
-        For Each c In porClave.Where(Function(x) todas AndAlso Not nombradas.Contains(x.Key))
+        Dim nombradas As New HashSet(Of String)(lineas.Filas.Select(Function(l) Convert.ToString(Campo(l, clave), CultureInfo.InvariantCulture)))
+        For Each c In porClave.Where(Function(x) Not nombradas.Contains(x.Key))
             Dim fila = New Dictionary(Of String, Object)(c.Value, StringComparer.OrdinalIgnoreCase)
             For Each n In nombres
                 fila(n(0)) = Campo(c.Value, n(1))
