@@ -6,7 +6,7 @@
 '                                       record, period or code exists, and its state), and the values;
 '                                       names by containment, as a search's, a 0 a value
 '                                       (Col!=value: other values; Col|Col=value: either column's; value @Arg: the argument's; value
-'                                       with %: a LIKE pattern, in lista too; empty: none, as a column
+'                                       with %: a LIKE pattern, @Arg in it the argument's value, in lista too; empty: none, as a column
 '                                       never set); after the colon, columns answered on each row found;
 '                                       siempre: none found, one row of the procedure's defaults
 '   por <Arg>: value = rule; ...        the rule the argument's value picks (* = rule: any other value;
@@ -454,12 +454,13 @@ Partial Public Class Interprete
     End Function
 
     ' The row has each Col=value (Col!=value: has not; Col|Col=value: either column has it).
-    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books); an empty value is
+    ' A value @Arg is that argument's; a value with % is a LIKE pattern (Libro=LV%: the sales books; %@Texto%: holding the
+    ' argument's value, any when it is empty); an empty value is
     ' no value, which a column never set holds too (Col!=: the row holds one).
     Private Function Cumple(ByVal t As Tabla, ByVal f As Dictionary(Of String, Object), ByVal fijos As List(Of String()), ByVal args As List(Of Argumento)) As Boolean
         For Each k In fijos
             Dim col As String = k(0).TrimEnd("!"c)
-            Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(k(1)), ValorDe(k(1), args))
+            Dim v As Object = If(Not k(1).StartsWith("@") AndAlso k(1).Contains("%"), New Patron(Text.RegularExpressions.Regex.Replace(k(1), "@\w+", Function(m) Convert.ToString(ValorDe(m.Value, args), CultureInfo.InvariantCulture).Trim())), ValorDe(k(1), args))
             If col.Split("|"c).Any(Function(c) Valores.Iguales(If(Campo(f, c), If(k(1) = "", "", Nothing)), v, t.TipoDe(c))) = k(0).EndsWith("!") Then Return False
         Next
         Return True

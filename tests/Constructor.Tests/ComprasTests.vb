@@ -11,8 +11,8 @@ Imports Constructor
 ' Gestión Compras shows the classes the orders bought and, by class, their orders; a purchase plan lists the work
 ' budget's resources with what the orders bought and keeps what is typed to buy. Anticipos Proveedores finds an
 ' advance by its number, date, approval and reference, and its pending amount is the order's or contract's picked. The
-' lists of orders, requests, agreements, documents and blocked documents give those of their dates (and an order's
-' supplier and number). An order filled from the
+' lists of orders, requests, agreements, documents, dispatches and blocked documents give those of their dates (and an
+' order's supplier and number, a blocked document's supplier by part of its name). An order filled from the
 ' work budget takes what is left to order of each resource; a dollar order's line takes the order's rate.
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
 ' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it; the request
@@ -737,16 +737,17 @@ Public Class ComprasTests
     End Sub
 
     ' Solicitud de Recursos, Convenio de Compra, Documentos de Compra (by F.Emisión) and Bloqueo documento de compra's blocked
-    ' documents, June to August: each list gives July's record, not March's (issue 78).
+    ' documents, June to August: each list gives July's record, not March's (issue 78); so does Despacho de Documentos, by
+    ' F.Emisión and by F.Vence (issue 82).
     <Fact>
     Public Sub ListasDeCompra_SoloLasDeLasFechas()
         Iniciar()
         Dim ano As Integer = Year(VELTEVIK_Fecha)
         For Each m In {3, 7}
-            Dim v As String = "787" & m & ", 787" & m & ", '" & DateSerial(ano, m, 10).ToString("yyyy-MM-dd") & "')"
+            Dim dia As String = "'" & DateSerial(ano, m, 10).ToString("yyyy-MM-dd") & "'", v As String = "787" & m & ", 787" & m & ", " & dia & ")"
             Ejecuta("INSERT INTO compsrcabeza (Cliente, Empresa, Obra, IdSCabeza, NroSRObra, FEmision) VALUES (@c, @e, @o, " & v)
             Ejecuta("INSERT INTO compcccabeza (Cliente, Empresa, IdCCCabeza, NroCCObra, FEmision) VALUES (@c, @e, " & v)
-            Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, NroDoc, FechaDoc) VALUES (@c, @e, @o, " & v)
+            Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, NroDoc, FechaDoc, FechaVence) VALUES (@c, @e, @o, " & v.Replace(")", ", " & dia & ")"))
             Ejecuta("INSERT INTO ContBloqueoFactura (Cliente, Empresa, Id, NroDoc, FechaEmision) VALUES (@c, @e, " & v)
         Next
         Dim lista = Sub(desde As DateTimePicker, hasta As DateTimePicker, boton As Button, g As DataGridView, col As String)
@@ -774,6 +775,29 @@ Public Class ComprasTests
                 b.Show()
                 lista(b.DTPFechaIniBloqueados, b.DTPFechaFinBloqueados, b.BtnBuscarBloqueados, b.DGVBloqueados, "Id")
             End Using
+            Using f As New FormECompraDocDespacho
+                f.Show()
+                lista(f.DTPDesde, f.DTPHasta, f.ButtonBuscar, f.DGVBuscar, "IdCabeza")
+                f.DTPDesde.Value = DateSerial(ano, 1, 1) : f.DTPHasta.Value = DateSerial(ano, 12, 31)
+                lista(f.DTPDesdeV, f.DTPHastaV, f.ButtonBuscar, f.DGVBuscar, "IdCabeza")
+            End Using
+        End Using
+    End Sub
+
+    ' Bloqueo documento de compra: the blocked list finds a supplier by part of its name, as the book's list does; the other
+    ' supplier's document is left out (issue 82).
+    <Fact>
+    Public Sub BloqueoDocumentoCompra_BuscaElProveedorPorParte()
+        Iniciar()
+        Ejecuta("INSERT INTO ContBloqueoFactura (Cliente, Empresa, Id, NroDoc, FechaEmision, ProveedorBloqueo) VALUES (@c, @e, 8291, 8291, getdate(), 'Ferreteria Sur 82'), (@c, @e, 8292, 8292, getdate(), 'Ferreteria Norte 82')")
+        Using d As New Dialogos
+            Using f As New FormEContBloqueoFactura
+                f.Show()
+                f.txtProveedorBloqueados.Text = "sur"
+                f.BtnBuscarBloqueados.PerformClick()
+                Assert.Equal({"8291"}, Filas(f.DGVBloqueados).Select(Function(r) CStr(r.Cells("Id").Value)).Where(Function(i) i.StartsWith("829")))
+            End Using
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

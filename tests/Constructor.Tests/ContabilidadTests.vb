@@ -8,7 +8,8 @@ Imports Constructor
 ' compares what its own voucher adds. The book imports send each document of their file; Limitación de Tipo
 ' Movimiento stores the boxes ticked. Also Vouchers' Eliminar and Cuadratura, a closed month, favourite accounts, a
 ' book's import and the detractions' constancias. Activo Fijo's filters, a custom balance's Editar and Eliminar and
-' Parametros de Contabilizacion's document types; Activo Fijo's year, month and account lists; each book's types.
+' Parametros de Contabilizacion's document types; Activo Fijo's year, month and account lists; each book's types. Cuentas
+' Conciliables and Balances Personalizados list the session year's.
 Public Class ContabilidadTests
 
     ' Balance General and Libro Mayor: a voucher's Debe and Haber reach its accounts' balance rows, as
@@ -939,6 +940,33 @@ Public Class ContabilidadTests
             Using b As New FormBContEResultado
                 b.Show()
                 Assert.Empty(Filas(b.DGVBuscar))
+            End Using
+        End Using
+    End Sub
+
+    ' Cuentas Conciliables and Configurar Balances Personalizados list the session year's alone: an account and a layout of
+    ' the year before are left out (issue 82).
+    <Fact>
+    Public Sub CuentasConciliablesYBalances_SoloLosDelAno()
+        Iniciar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha)
+        Ejecuta("INSERT INTO mplancuenta (Cliente, Empresa, Ano, IdCtaCont, Cuenta, Nombre) VALUES (@c, @e, " & ano - 1 & ", 8211, '1101821', 'Caja 8211'), (@c, @e, " & ano & ", 8212, '1101822', 'Caja 8212')")
+        Ejecuta("INSERT INTO ContEResultadoCabeza (Cliente, Empresa, Ano, IdERCabeza, Nombre) VALUES (@c, @e, " & ano - 1 & ", 8211, 'ER 82 anterior')")
+        Using d As New Dialogos
+            Using f As New FormBCuentasConciliables
+                f.Show()
+                Assert.Equal({"1101822"}, Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("Cuenta").Value)).Where(Function(c) c.StartsWith("110182")))
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormEContEResulCabeza
+                f.Show()
+                f.TxtNombre.Text = "ER 82 del ano"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBContEResulCabeza
+                b.Show()
+                Assert.Equal({"ER 82 del ano"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("nombre").Value)).Where(Function(n) n.StartsWith("ER 82")))
             End Using
         End Using
     End Sub

@@ -10,7 +10,8 @@ Imports Constructor
 ' there is accepted into the work once, as the company's guide type. A new DTE book opens INGRESADO, two books open
 ' each its own and one is sent to the tax office with its track id, books and documents are listed by their filters, and
 ' Conciliación SII lists the suppliers' documents the service received, RECIBIDO once acknowledged. A document of
-' the other countries' screen reopens with its type, Peru's of a company set to Peru.
+' the other countries' screen reopens with its type, Peru's of a company set to Peru. A supplier's payment states are
+' those of its contracts.
 Public Class DteTests
 
     ' A sales document of the seeded client saved in FormDTEVentaDocE (the type chosen from the list, which
@@ -380,28 +381,55 @@ Public Class DteTests
     End Sub
 
     ' Emisión DTE (FormDTEVentaDocB), June to August: the guides' list gives July's guide, the others' list of a customer's
-    ' name July's invoice of that customer, not March's (issue 78).
+    ' name July's invoice of that customer, not March's (issue 78), and of a customer's RUT that customer's (issue 82).
     <Fact>
     Public Sub EmisionDTE_ListaPorTipoFechasYCliente()
         Iniciar()
         Dim ano As Integer = Year(VELTEVIK_Fecha)
-        For Each v In {"7841 52 7 Norte", "7842 33 7 Sur", "7843 33 3 Sur"}
+        For Each v In {"7841 52 7 Norte", "7842 33 7 Sur", "7843 33 3 Sur", "7844 33 7 Norte"}
             Dim w() As String = v.Split(" "c)
-            Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, FchEmis, RznSocRecep, Nombre) VALUES (@c, @e, @o, " & w(0) & ", '" & w(1) & "', '" &
-                    DateSerial(ano, CInt(w(2)), 10).ToString("yyyy-MM-dd") & "', 'Cliente " & w(3) & "', 'Tipo " & w(1) & "')")
+            Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, FchEmis, RutRecep, RznSocRecep, Nombre) VALUES (@c, @e, @o, " & w(0) & ", '" & w(1) & "', '" &
+                    DateSerial(ano, CInt(w(2)), 10).ToString("yyyy-MM-dd") & "', '7600000" & w(3).Length & "-" & w(3).Length & "', 'Cliente " & w(3) & "', 'Tipo " & w(1) & "')")
         Next
         Using d As New Dialogos
             VELTEVIK_LlaveActual2 = ""
-            For Each x In {New With {.Tipo = 2, .Nombre = "", .Id = "7841"}, New With {.Tipo = 1, .Nombre = "sur", .Id = "7842"}}
+            For Each x In {New With {.Tipo = 2, .Nombre = "", .Rut = "", .Id = "7841"}, New With {.Tipo = 1, .Nombre = "sur", .Rut = "", .Id = "7842"},
+                           New With {.Tipo = 1, .Nombre = "", .Rut = "76000005-5", .Id = "7844"}}
                 VELTEVIK_EmisionDTETipoGuia = x.Tipo
                 Using b As New FormDTEVentaDocB
                     b.Show()
                     b.DtpDesde.Value = DateSerial(ano, 6, 1) : b.DtpHasta.Value = DateSerial(ano, 8, 31)
                     b.TxtNombre.Text = x.Nombre
+                    b.TxtRut.Text = x.Rut
                     b.ButtonBuscar.PerformClick()
                     Assert.Equal({x.Id}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdDTECabeza").Value)).Where(Function(i) i.StartsWith("784")))
                 End Using
             Next
+        End Using
+    End Sub
+
+    ' Fact. Electrónica > a supplier's Estados de Pago (FormBDTEEPago, as FormBDTEContDoc opens it for the document's
+    ' supplier): the payment states of that supplier's contracts, not another supplier's (issue 82).
+    <Fact>
+    Public Sub EstadosDePagoDelProveedor_LosDeSusContratos()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 8251, 8251, 7, 'Proveedor 7', 'Peso', 'Aprobado'), (@c, @e, @o, 8252, 8252, 8, 'Proveedor 8', 'Peso', 'Aprobado')")
+        Using d As New Dialogos
+            For Each c In {8251, 8252}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = c : VELTEVIK_LlaveActual3 = c
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            For Each x In {New With {.IdPer = 7, .Contrato = "8251"}, New With {.IdPer = 8, .Contrato = "8252"}}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual3 = "" : VELTEVIK_LlaveActual4 = ""
+                Using b As New FormBDTEEPago With {.xidper = x.IdPer}
+                    b.Show()
+                    Assert.Equal({x.Contrato}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdEPAdmin").Value)).Where(Function(i) i.StartsWith("825")))
+                End Using
+            Next
+            Assert.Empty(d.Vistos)
         End Using
     End Sub
 

@@ -199,21 +199,27 @@ Public Class RecursosTests
     End Sub
 
     ' Recursos of a company in Mexico (FormERecursosM): a saleable resource saved with its SAT product and unit codes,
-    ' picked from their catalogs, reopens with the codes and their descriptions.
+    ' picked from their catalogs, reopens with the codes and their descriptions. A text typed in a catalog finds the rows
+    ' whose code or description holds it, not the others (issue 82).
     <Fact>
     Public Sub RecursoMexico_ReabreConLasDescripcionesSAT()
         Iniciar()
-        For Each orden In {"INSERT INTO MMX_CFDI_ClaveProdServ (Codigo, Descripcion) VALUES ('72144770', 'Casas 4770')", "INSERT INTO MMX_CFDI_ClaveUnidad (Codigo, Descripcion) VALUES ('U47', 'Unidad 4770')"}
+        For Each orden In {"INSERT INTO MMX_CFDI_ClaveProdServ (Codigo, Descripcion) VALUES ('72144770', 'Casas 4770'), ('72144771', 'Bodegas 4771')",
+                           "INSERT INTO MMX_CFDI_ClaveUnidad (Codigo, Descripcion) VALUES ('U47', 'Unidad 4770'), ('U48', 'Unidad 4771')"}
             Using c As New SqlClient.SqlConnection(VELTEVIK_ConexionAdm)
                 c.Open()
                 Dim cmd As New SqlClient.SqlCommand(orden, c)
                 cmd.ExecuteNonQuery()
             End Using
         Next
+        Dim hallados As New List(Of String)
         Using d As New Dialogos
             d.AlVer = Sub(w)
                           Dim b = TryCast(w, FormBProductosMX)
                           If b Is Nothing Then Return
+                          b.TxtBuscar.Text = If(b.MOD_LlaveActual = 98, "u47", "casas 47")
+                          b.ButtonBuscar.PerformClick()
+                          hallados.Add(String.Join(" ", Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Codigo").Value)).Where(Function(c) c.StartsWith("U4") OrElse c.StartsWith("7214477"))))
                           b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Codigo").Value) = If(b.MOD_LlaveActual = 98, "U47", "72144770")).Cells("Codigo")
                           b.ButtonSeleccionar.PerformClick()
                       End Sub
@@ -237,6 +243,7 @@ Public Class RecursosTests
                 Assert.Equal({"72144770 Casas 4770", "U47 Unidad 4770"}, {r.txtCodProducto.Text & " " & r.txtDesProduto.Text, r.txtCodUnidad.Text & " " & r.txtDesUnidad.Text})
             End Using
         End Using
+        Assert.Equal({"72144770", "U47"}, hallados)
     End Sub
 
 End Class

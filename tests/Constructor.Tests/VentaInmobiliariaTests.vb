@@ -7,7 +7,8 @@ Imports System.Reflection
 ' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
 ' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71), as
 ' the sales and reservations are (issue 78); a characteristic of the numeric type is edited as a number, and Tesorería's
-' total is its payments' sum as stored. A project's additional parameters are those its Actualizar copies (issue 76).
+' total is its payments' sum as stored. A project's additional parameters are those its Actualizar copies (issue 76). Products
+' are listed by type and prospects by project, name and interest (issue 82).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -32,14 +33,14 @@ Public Class VentaInmobiliariaTests
         Return f
     End Function
 
-    ' A product of type Departamento saved from Productos > Nuevo; its IdDocumento.
-    Private Shared Function NuevoProducto(ByVal nombre As String) As String
+    ' A product of type Departamento (or the one given) saved from Productos > Nuevo; its IdDocumento.
+    Private Shared Function NuevoProducto(ByVal nombre As String, Optional ByVal tipo As String = "Departamento") As String
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = "Producto"
         Using f As New FormVIProductosE
             f.Show()
-            f.ComboTipoProducto.Text = "Departamento"
+            f.ComboTipoProducto.Text = tipo
             f.TxtNombre.Text = nombre
             f.TxtClase.Text = "7700000"
             f.TxtUnidad.Text = "Un"
@@ -545,6 +546,47 @@ Public Class VentaInmobiliariaTests
                 End Using
             Next
             Assert.Equal({"MessageBoxForm: El registro esta en uso. No se puede eliminar. Está presente en un proyecto.", "MessageBoxForm: ¿ Esta seguro de Eliminar ?"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Productos lists the products of the type chosen (a Casa, not a Departamento); Seguimiento the prospects of the project,
+    ' name and interest given, each not the other's (issue 82).
+    <Fact>
+    Public Sub ProductosYSeguimiento_PorTipoProyectoYCliente()
+        Iniciar()
+        Ejecuta("INSERT INTO VIGlosas (Cliente, Empresa, Tipo, Codigo, Nombre) VALUES (@c, @e, 46, '82', 'Casa 82')")
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Using d As New Dialogos
+            NuevoProducto("Depto 82A")
+            NuevoProducto("Casa 82B", "Casa 82")
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual6 = ""
+            Using b As New FormVIproductosB
+                b.Show()
+                b.ComboTipoProducto.Text = "Casa 82"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"Casa 82B"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Nombre").Value)).Where(Function(n) n.EndsWith(" 82A") OrElse n.EndsWith(" 82B")))
+            End Using
+            For Each p In {"PA82 Prospecto A82 Casa", "PB82 Prospecto B82 Departamento"}
+                Dim w() As String = p.Split(" "c)
+                VELTEVIK_Proyecto = w(0) : VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0
+                Using f As New FormVISeguimientoE
+                    f.Show()
+                    f.TxtNombre.Text = w(1) & " " & w(2)
+                    f.TxtInterezadoEn.Text = w(3)
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_Proyecto = proyecto
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormVISeguimientoB
+                b.Show()
+                For Each x In {({"PB82", "", "", "Prospecto B82"}), ({"", "a82", "", "Prospecto A82"}), ({"", "", "casa", "Prospecto A82"})}
+                    b.ComboProyecto.Text = x(0) : b.TxtCliente.Text = x(1) : b.TextInteresado.Text = x(2)
+                    b.ButtonBuscar.PerformClick()
+                    Assert.Equal({x(3)}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Nombre").Value)).Where(Function(n) n.StartsWith("Prospecto") AndAlso n.EndsWith("82")))
+                Next
+            End Using
+            Assert.Equal({"MessageBoxForm: Grabado.", "MessageBoxForm: Grabado."}, d.Vistos)
         End Using
     End Sub
 
