@@ -254,6 +254,8 @@ Partial Public Class FormBRemReparteCosto
         Dim i As Integer = DGVBuscar.CurrentCell.RowIndex
         KeyBuscar = Val(DGVBuscar.Item("Id", i).Value & "")
         TxtId.Text = KeyBuscar
+        ' A worker picked starts a new line, as Grabar and Eliminar leave it: a line clicked before is not his.
+        TxtIddet.Text = 0
         TxtIdFicha.Text = DGVBuscar.Item("IdFicha", i).Value & ""
         TxtNombre.Text = DGVBuscar.Item("Nombre", i).Value & ""
         TxtApellidoP1.Text = DGVBuscar.Item("Apellido1", i).Value & ""

@@ -22,10 +22,7 @@ Partial Public Class Interprete
         Dim nuevas As New List(Of Dictionary(Of String, Object))
         If ep IsNot Nothing Then
             Dim mismo = Function(f As Dictionary(Of String, Object), col As String, v As Object) Valores.Iguales(Campo(f, col), v, "bigint")
-            Dim antes = Function(f As Dictionary(Of String, Object)) ANumero(Campo(f, "NroEP")) < ANumero(Campo(ep, "NroEP")) OrElse
-                            ANumero(Campo(f, "NroEP")) = ANumero(Campo(ep, "NroEP")) AndAlso ANumero(Campo(f, "IdEPCabeza")) < ANumero(Campo(ep, "IdEPCabeza"))
-            Dim anteriores = estados.Filas.Where(Function(f) mismo(f, "IdEPAdmin", Campo(ep, "IdEPAdmin")) AndAlso antes(f)).
-                OrderByDescending(Function(f) ANumero(Campo(f, "NroEP"))).ThenByDescending(Function(f) ANumero(Campo(f, "IdEPCabeza"))).ToList()
+            Dim anteriores = EstadosAnteriores(estados, ep)
             Dim propias = t.Filas.Where(Function(l) mismo(l, "IdEPCabeza", Campo(ep, "IdEPCabeza"))).ToList()
             For Each a In asignadas.Filas.Where(Function(x) mismo(x, "IdEPAdmin", Campo(ep, "IdEPAdmin"))).OrderBy(Function(x) ANumero(Campo(x, "Orden"))).ThenBy(Function(x) ANumero(Campo(x, "IdEPAdminDet"))).ToList()
                 If propias.Any(Function(l) mismo(l, "IdEPAdminDet", Campo(a, "IdEPAdminDet"))) Then Continue For
@@ -64,4 +61,24 @@ Partial Public Class Interprete
         End If
         resp.Conjuntos.Add(Resultado(nombre, t, nuevas, Nothing))
     End Sub
+
+    ' The payment states of ep's contract before it (a lower NroEP, or the same and a lower id), the latest first.
+    Private Function EstadosAnteriores(ByVal estados As Tabla, ByVal ep As Dictionary(Of String, Object)) As List(Of Dictionary(Of String, Object))
+        Dim antes = Function(f As Dictionary(Of String, Object)) ANumero(Campo(f, "NroEP")) < ANumero(Campo(ep, "NroEP")) OrElse
+                        ANumero(Campo(f, "NroEP")) = ANumero(Campo(ep, "NroEP")) AndAlso ANumero(Campo(f, "IdEPCabeza")) < ANumero(Campo(ep, "IdEPCabeza"))
+        Return estados.Filas.Where(Function(f) Valores.Iguales(Campo(f, "IdEPAdmin"), Campo(ep, "IdEPAdmin"), "bigint") AndAlso antes(f)).
+            OrderByDescending(Function(f) ANumero(Campo(f, "NroEP"))).ThenByDescending(Function(f) ANumero(Campo(f, "IdEPCabeza"))).ToList()
+    End Function
+
+    ' Issue 83 (LlenarEP, Reglas.Obra.vb): the IdEPDetalle of the lines <Lines> the contract's earlier payment states hold of
+    ' the same assignment line (IdEPAdminDet) as the line idEPDetalle.
+    Private Function LineasAnterioresEP(ByVal lineas As String, ByVal idEPDetalle As Object) As List(Of Object)
+        Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, lineas)
+        Dim linea = CabezaDe(lineas, "IdEPDetalle", idEPDetalle)
+        Dim ep = If(linea Is Nothing OrElse Valores.Vacio("IdEPAdminDet", Campo(linea, "IdEPAdminDet")), Nothing, CabezaDe("epcabeza", "IdEPCabeza", Campo(linea, "IdEPCabeza")))
+        If ep Is Nothing Then Return New List(Of Object)
+        Dim anteriores = EstadosAnteriores(Almacen.ObtenTabla(BaseDatos, "epcabeza"), ep)
+        Return t.Filas.Where(Function(l) Valores.Iguales(Campo(l, "IdEPAdminDet"), Campo(linea, "IdEPAdminDet"), "bigint") AndAlso
+                                 anteriores.Any(Function(e) Valores.Iguales(Campo(l, "IdEPCabeza"), Campo(e, "IdEPCabeza"), "bigint"))).Select(Function(l) Campo(l, "IdEPDetalle")).ToList()
+    End Function
 End Class

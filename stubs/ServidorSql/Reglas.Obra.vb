@@ -26,7 +26,9 @@
 '                     Cantidad its quantity by the resource's analysis quantity (@IdAnalisis, else the item's
 '                     line of @IdRec), CantConsumo what the work's several-location exits of the line and
 '                     resource gave there (with Headers, Lines and Key: what the lines of those documents gave,
-'                     a trato's for LlenarTrato), CantSaldo the rest, precio the price the arguments give
+'                     a trato's for LlenarTrato; with Key given, LlenarEP's @IdEPDetalle: CantAnterior, what the
+'                     lines of the contract's earlier payment states of the same assignment line paid there, their
+'                     CantAcum), CantSaldo the rest, precio the price the arguments give
 '                     (@Precio), else the resource's store price (preciobod), and TotalSaldo CantSaldo by precio
 '   recursoubic <Table>
 '                     TORVEREX_obrapresupareapartidarec_Editar: the resource's analysis line of the budget
@@ -174,18 +176,20 @@ Partial Public Class Interprete
             Return iguales(a, {"Cliente", "Empresa", "IdRec"}) AndAlso Valores.Iguales(Campo(a, "IdPpto"), Campo(linea, "idppto"), "bigint") AndAlso Valores.Iguales(Campo(a, "Partida"), Campo(linea, "partida"), "nvarchar")
         End Function)
         Dim porUnidad As Decimal = If(analisis Is Nothing, 0D, ANumero(Campo(analisis, "Cantidad")))
-        ' What the work's documents of the line and resource (several-location exits, tratos) gave at each location.
-        Dim salidas = Almacen.ObtenTabla(BaseDatos, docs(0)).Filas.Where(Function(c) iguales(c, {"Cliente", "Empresa", "Obra", "IdRec"}) AndAlso
-            Valores.Iguales(Campo(c, "IdDet"), v("IdDet"), "bigint")).Select(Function(c) Campo(c, docs(2))).ToList()
+        ' What the work's documents of the line and resource (several-location exits, tratos) gave at each location; with the
+        ' Key given (LlenarEP's @IdEPDetalle), what the contract's earlier payment states paid there (their CantAcum).
+        Dim ep As Boolean = Arg(args, docs(2)) IsNot Nothing
+        Dim salidas = If(ep, LineasAnterioresEP(docs(0), v(docs(2))), Almacen.ObtenTabla(BaseDatos, docs(0)).Filas.Where(Function(c) iguales(c, {"Cliente", "Empresa", "Obra", "IdRec"}) AndAlso
+            Valores.Iguales(Campo(c, "IdDet"), v("IdDet"), "bigint")).Select(Function(c) Campo(c, docs(2))).ToList())
         Dim dadas = Almacen.ObtenTabla(BaseDatos, docs(1)).Filas.Where(Function(l) salidas.Any(Function(s) Valores.Iguales(Campo(l, docs(2)), s, "bigint"))).ToList()
         Dim precios = PrecioEnObra(args.Where(Function(a) a.Nombre IsNot Nothing AndAlso {"Cliente", "Empresa", "Obra", "IdRec"}.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).ToList())
         Dim precio As Decimal = If(Arg(args, "Precio") IsNot Nothing, ANumero(v("Precio")), If(precios.Filas.Count = 0, 0D, ANumero(precios.Filas(0)(0))))
         For Each u In ubic.Filas.Where(Function(x) iguales(x, {"Cliente", "Empresa", "Obra"}) AndAlso Valores.Iguales(Campo(x, "IdDet"), v("IdDet"), "bigint") AndAlso
                                            (Valores.Vacio("GrupoUbic", v("GrupoUbic")) OrElse iguales(x, {"GrupoUbic"})))
             Dim f = New Dictionary(Of String, Object)(u, StringComparer.OrdinalIgnoreCase)
-            Dim consumo As Decimal = dadas.Where(Function(l) {"GrupoUbic", "Ubicacion"}.All(Function(n) Valores.Iguales(Campo(l, n), Campo(u, n), "nvarchar"))).Sum(Function(l) ANumero(Campo(l, "Cantidad")))
+            Dim consumo As Decimal = dadas.Where(Function(l) {"GrupoUbic", "Ubicacion"}.All(Function(n) Valores.Iguales(Campo(l, n), Campo(u, n), "nvarchar"))).Sum(Function(l) ANumero(Campo(l, If(ep, "CantAcum", "Cantidad"))))
             f("Cantidad") = ANumero(Campo(u, "Cantidad")) * porUnidad
-            f("CantConsumo") = consumo
+            f(If(ep, "CantAnterior", "CantConsumo")) = consumo
             f("CantSaldo") = CDec(f("Cantidad")) - consumo
             f("precio") = precio
             f("TotalSaldo") = CDec(f("CantSaldo")) * precio

@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' Administracion EP; its Asignación's Enviar ends with its message (the client's supplier-portal
 ' setting, admin_Cliente's CONTROL1, holds none: no invitation is sent) and leaves it waiting for approval
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
-' assignment (Actualizar) and its locations' advance from Selec. Múltiple as its line screen reads it; an advance reopens in its currency; contracts are listed within their dates, and a
+' assignment (Actualizar) and its locations' advance from Selec. Múltiple, which lists what earlier states paid at each, as its line screen reads it; an advance reopens in its currency; contracts are listed within their dates, and a
 ' deleted payment state takes its lines with it. Informe de Control EP lists the work's states, and its contracts without one.
 Public Class EstadosPagoTests
 
@@ -157,35 +157,56 @@ Public Class EstadosPagoTests
         End Using
     End Sub
 
-    ' A line of location type Area with an analysis > Selec. Múltiple: 2 more at a location where earlier states paid 4,5 are
-    ' saved as its line screen reads them, Acumulado 6,5 and A Pagar 2 (2.001 at 1000,5). Its list (obrapresupubic_LlenarEP,
-    ' plain in the stand-in) is given the location's row as the procedure answers it.
+    ' A line of location type Area with an analysis > Selec. Múltiple, in two payment states of its contract: the list gives
+    ' the budget line's two locations (5 and 3, by the resource's 2 a unit) with what earlier states paid at each and the rest;
+    ' 4,5 paid at Depto 101 in the first, the second lists them there (5,5 left), and 2 more are saved as the line screen
+    ' reads them, the earlier 4,5 counted once: Acumulado 6,5, Anterior 4,5, A Pagar 2 (2.001 at 1000,5), as the grid shows.
     <Fact>
-    Public Sub SelecMultiple_GuardaAcumuladoYAPagar()
+    Public Sub SelecMultiple_ListaLoAnteriorYGuardaAcumuladoYAPagar()
         Iniciar()
-        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPCabeza, TipoUbicacion, CodigoArea, Partida, IdDet, IdRec, IdAnalisis, Nombre, Precio, Factor) VALUES (7771, 7771, 'Area', 'A77', '000077', 7771, 'R77', 7771, 'Moldaje G77', 1000.5, 1)")
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 4831, 4831, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epadmindetalle (IdEPAdminDet, IdEPAdmin, TipoUbicacion, CodigoArea, Partida, IdDet, IdRec, IdAnalisis, Descripcion, UnidadEP, Precio, Factor, Orden) VALUES (4831, 4831, 'Area', 'A83', '000083', 4831, 'R83', 4831, 'Moldaje G83', 'm2', 1000.5, 1, 1)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion) VALUES (4831, 4831, 'A83', 'P', '000083', 'Muros')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad) VALUES (@c, @e, 4831, 4831, '000083', 'R83', 2)")
+        Ejecuta("INSERT INTO obrapresupubic (Cliente, Empresa, Obra, CodigoArea, Partida, IdDet, GrupoUbic, Ubicacion, Cantidad) VALUES (@c, @e, @o, 'A83', '000083', 4831, 'P1', 'Depto 101', 5), (@c, @e, @o, 'A83', '000083', 4831, 'P1', 'Depto 102', 3)")
         Using d As New Dialogos
-            d.AlVer = Sub(w)
-                          Dim m = TryCast(w, FormBUbicacionesMultEP)
-                          If m Is Nothing Then Return
-                          Dim lista As New DataTable
-                          For Each c In {"GrupoUbic", "Ubicacion", "Cantidad", "CantAnterior", "CantSaldo", "Precio"}
-                              lista.Columns.Add(c, If(c.StartsWith("Cant") OrElse c = "Precio", GetType(Decimal), GetType(String)))
-                          Next
-                          lista.Rows.Add("P1", "Depto 101", 10D, 4.5D, 5.5D, 1000.5D)
-                          m.DGVBuscar.DataSource = lista
-                          m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single().Cells("Ubicacion")
-                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVBuscar, {EventArgs.Empty})
-                          m.TxtCantAvance.Text = "2"
-                          m.ButtonGrabar.PerformClick()
-                      End Sub
-            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7771 : VELTEVIK_LlaveActual2 = 7771 : VELTEVIK_LlaveActual3 = 0 : VELTEVIK_LlaveActual4 = 0 : VELTEVIK_LlaveActual5 = 1
-            Using l As New FormEEPagoEdit
-                l.Show()
-                l.ButtonSelecMultiple.PerformClick()
-                Assert.Equal({"6,5000", "4,5000", "2,0000", "2.001,00"}, {l.TxtCantAvance.Text, l.TxtCantAnterior.Text, l.TxtCantAcum.Text, l.TxtTotAcum.Text})
-            End Using
-            Assert.Equal({"FormBUbicacionesMultEP: Ubicaciones del Estado de Pago"}, d.Vistos)
+            ' A new state of the contract with its lines (Actualizar), its line's Editar > Selec. Múltiple: the list, the
+            ' location paid, then the line screen's Acumulado, Anterior, A Pagar and its total, and the state's grid.
+            Dim pagar = Function(cantidad As String) As String()
+                            Dim vistos As New List(Of String)
+                            VELTEVIK_AccionActual = "Nuevo"
+                            VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 4831 : VELTEVIK_LlaveActual3 = 4831
+                            Using f As New FormEEPago
+                                f.Show()
+                                f.ButtonGrabar.PerformClick()
+                                f.ButtonActualizar.PerformClick()
+                                d.AlVer = Sub(w)
+                                              Dim l = TryCast(w, FormEEPagoEdit)
+                                              If l Is Nothing Then Return
+                                              Using d2 As New Dialogos
+                                                  d2.AlVer = Sub(w2)
+                                                                 Dim m = TryCast(w2, FormBUbicacionesMultEP)
+                                                                 If m Is Nothing Then Return
+                                                                 vistos.AddRange(Filas(m.DGVBuscar).Select(Function(r) String.Join(" ", {r.Cells("Ubicacion").Value, CDbl(r.Cells("Cantidad").Value), CDbl(r.Cells("CantAnterior").Value), CDbl(r.Cells("CantSaldo").Value)})))
+                                                                 m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).First().Cells("Ubicacion")
+                                                                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.DGVBuscar, {EventArgs.Empty})
+                                                                 m.TxtCantAvance.Text = cantidad
+                                                                 m.ButtonGrabar.PerformClick()
+                                                             End Sub
+                                                  l.ButtonSelecMultiple.PerformClick()
+                                              End Using
+                                              vistos.Add(String.Join(" ", {l.TxtCantAvance.Text, l.TxtCantAnterior.Text, l.TxtCantAcum.Text, l.TxtTotAcum.Text}))
+                                          End Sub
+                                f.Grilla.ActiveRow = f.Grilla.Rows(0)
+                                f.ButtonRecEditar.PerformClick()
+                                d.AlVer = Nothing
+                                vistos.Add(String.Join(" ", {"CantAvance", "CantAnterior", "CantAcum"}.Select(Function(n) CDbl(f.Grilla.Rows(0).Cells(n).Value))))
+                            End Using
+                            Return vistos.ToArray()
+                        End Function
+            Assert.Equal({"Depto 101 10 0 10", "Depto 102 6 0 6", "4,5000 0,0000 4,5000 4.502,25", "4,5 0 4,5"}, pagar("4,5"))
+            Assert.Equal({"Depto 101 10 4,5 5,5", "Depto 102 6 0 6", "6,5000 4,5000 2,0000 2.001,00", "6,5 4,5 2"}, pagar("2"))
+            Assert.Equal({"FormEEPagoEdit", "FormEEPagoEdit"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
         End Using
     End Sub
 

@@ -8,7 +8,7 @@ Imports Constructor
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
 ' Previred fields; a ficha's cargas and licences, each its own; Centralización a Costo's spread, its hours with decimals;
-' a contract's parameters keep a number or a text.
+' a contract's parameters, copied from the catalog of its use, keep a number or a text.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -495,10 +495,11 @@ Public Class RemuneracionesTests
     End Sub
 
     ' Fichas > the finiquito's Actualizar, on each of two fichas: its parameters and variables grids list its own contract's
-    ' (issue 69).
+    ' (issue 69), the parameter its Actualizar copies from the catalog of the finiquito's use (issue 83).
     <Fact>
     Public Sub FiniquitoParametros_SonLosDeSuContrato()
         Preparar()
+        Ejecuta("exec TORVEREX_RemParamContrato_Grabar @Cliente = @c, @Empresa = @e, @IdParametro = 0, @Nombre = 'Aviso 83', @TipoDato = 'Texto', @Uso = 'FiniquitoDesdeSistema'")
         Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
         Using d As New Dialogos
             For Each nficha In {"1", "2"}
@@ -525,28 +526,49 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' A contract's parameters (FormERemContratoEdit, its Editar): a Numerico and a Texto value saved reopen as typed, not
-    ' only a date (issue 76).
+    ' A file's contract (FormERemContrato, opened as the ficha's Nuevo opens it) of use Plazo 83: its Grabar, with Actualizar,
+    ' lists the two parameters of that use in the catalog (Nombre and TipoDato, as Parámetros Contratos saves them), not the
+    ' one of another use; each's Editar (FormERemContratoEdit) saves a Numerico and a Texto value, which the contract opened
+    ' again lists as typed as it opens (issues 76, 83).
     <Fact>
-    Public Sub ContratoParametros_GuardanNumeroYTexto()
+    Public Sub ContratoParametros_SeCopianDelCatalogoYGuardanSuValor()
         Iniciar()
-        Ejecuta("INSERT INTO RemContratoDetalleParam (Cliente, Empresa, IdContrato, IdContdet, IdParametro, Nombre, TipoDato) VALUES (@c, @e, 7612, 7612, 7612, 'Horas 76', 'Numerico'), (@c, @e, 7612, 7613, 7613, 'Jornada 76', 'Texto')")
+        For Each p In {"'Horas 83', 'Numerico', 'Plazo 83'", "'Jornada 83', 'Texto', 'Plazo 83'", "'Obra 83', 'Texto', 'Obra 83'"}
+            Ejecuta("exec TORVEREX_RemParamContrato_Grabar @Cliente = @c, @Empresa = @e, @IdParametro = 0, @Nombre = " & p.Split(","c)(0) & ", @TipoDato = " & p.Split(","c)(1) & ", @Uso = " & p.Split(","c)(2))
+        Next
+        Dim contrato = Function(clave As Long) As FormERemContrato
+                           VELTEVIK_AccionActual = If(clave = 0, "Nuevo", "Editar") : VELTEVIK_LlaveActual = clave : VELTEVIK_LlaveActual2 = "83"
+                           VELTEVIK_LlaveActual3 = "Ana Contrato" : VELTEVIK_LlaveActual4 = "" : VELTEVIK_LlaveActual5 = 0
+                           Dim c As New FormERemContrato
+                           c.Show()
+                           Return c
+                       End Function
+        Dim lista = Function(c As FormERemContrato) Filas(c.DGVParam).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("TipoDato").Value & " " & r.Cells("Valor").Value).ToArray()
+        Dim valores As New Dictionary(Of String, String) From {{"Horas 83", "45"}, {"Jornada 83", "Completa"}}
+        Dim id As Long
         Using d As New Dialogos
-            Dim leidos As New List(Of String)
-            For Each p In {New String() {"7612", aRemVarFormato(0), "45"}, New String() {"7613", aRemVarFormato(2), "Completa"}}
-                For Each grabar In {True, False}
-                    VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = p(0) : VELTEVIK_LlaveActual2 = "" : VELTEVIK_LlaveActual3 = p(1)
-                    VELTEVIK_LlaveActual4 = p(0) : VELTEVIK_LlaveActual5 = 7612
-                    Using f As New FormERemContratoEdit
-                        f.Show()
-                        Dim caja As TextBox = If(p(1) = aRemVarFormato(0), f.TxValorC, f.TxtValor)
-                        If Not grabar Then leidos.Add(caja.Text) : Continue For
-                        caja.Text = p(2)
-                        f.ButtonGrabar.PerformClick()
-                    End Using
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormERemContratoEdit)
+                          If f Is Nothing Then Return
+                          Dim caja As TextBox = If(f.txtTipoDato.Text = aRemVarFormato(0), f.TxValorC, f.TxtValor)
+                          caja.Text = valores(f.TxtDescripcion.Text)
+                          f.ButtonGrabar.PerformClick()
+                      End Sub
+            Using c = contrato(0)
+                c.CombotipoContrato.Text = "Plazo 83"
+                c.ButtonGrabar.PerformClick()
+                id = CLng(c.TxtIdContrato.Text)
+                Assert.Equal({"Horas 83 Numerico ", "Jornada 83 Texto "}, lista(c))
+                c.ButtonEditar.PerformClick()
+                For k As Integer = 0 To 1
+                    c.DGVParam.CurrentCell = Filas(c.DGVParam)(k).Cells("Nombre")
+                    c.ButtonEdit.PerformClick()
                 Next
-            Next
-            Assert.Equal({"45", "Completa"}, leidos)
+            End Using
+            Using c = contrato(id)
+                Assert.Equal({"Horas 83 Numerico 45", "Jornada 83 Texto Completa"}, lista(c))
+            End Using
+            Assert.Equal({"FormERemContratoEdit", "FormERemContratoEdit"}, d.Vistos.Select(Function(v) v.Split(":"c)(0)).ToArray())
         End Using
     End Sub
 
@@ -793,30 +815,45 @@ Public Class RemuneracionesTests
     ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20,5 HH) spread to an area and item is
     ' saved as 400.000 and 10,25, so the screen shows 50 % spread and 400.000 left, and the line clicked comes back into the
     ' fields with its 10,25; 0,5 % is saved too (hours and percentage read as the save reads them, not Val of the text,
-    ' which stops at the comma).
+    ' which stops at the comma). That line clicked again, another worker picked starts a line of his own (25 %), and the
+    ' first keeps his 0,5 % (issue 83).
     <Fact>
     Public Sub CentralizacionACosto_ReparteElPorcentaje()
         Iniciar()
-        Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
-                Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", 7107, 7107, 'Juan', 'Reparto', 'HH', 20.5, 800000)")
+        For Each t In {"7107, 7107, 'Juan', 'Reparto', 'HH', 20.5, 800000", "7108, 7108, 'Luis', 'Reparto', 'HH', 10, 600000"}
+            Ejecuta("INSERT INTO RemReparteCosto (Cliente, Empresa, Ano, Mes, Id, IdFicha, Nombre, Apellido1, Unidad, Cantidad, CostoEmpresa) VALUES (@c, @e, " &
+                    Year(VELTEVIK_Fecha) & ", " & Month(VELTEVIK_Fecha) & ", " & t & ")")
+        Next
+        Dim clic = Sub(g As DataGridView) GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {EventArgs.Empty})
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Buscar"
             VELTEVIK_LlaveActual2 = "Sueldos"
             Using f As New FormBRemReparteCosto
                 f.Show()
                 f.ButtonBuscar.PerformClick()
-                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) = "7107").Cells("Nombre")
-                f.ButtonSeleccionar.PerformClick()
+                Dim trabajador = Sub(id As String)
+                                     f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) = id).Cells("Nombre")
+                                     f.ButtonSeleccionar.PerformClick()
+                                 End Sub
+                trabajador("7107")
                 f.TxtCodigoArea.Text = "A71"
                 f.TxtPartida.Text = "000071"
                 f.TxtPorcejePorRepartir.Text = "50"
                 f.ButtonGrabar.PerformClick()
                 Assert.Equal({"50,00", "10,25", "Falta repartir 400.000,00"}, {f.TxtPorcRepartido.Text, f.TxtCantRepartido.Text, f.LblDescuadre.Text})
                 f.DGVdetalle.CurrentCell = Filas(f.DGVdetalle).Single().Cells("recurso")
-                GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVdetalle, {EventArgs.Empty})
+                clic(f.DGVdetalle)
                 Assert.Equal("10,25", f.TxtCantidadPorRepartir.Text)
                 f.TxtPorcejePorRepartir.Text = "0,5"
                 f.ButtonGrabar.PerformClick()
+                f.DGVdetalle.CurrentCell = Filas(f.DGVdetalle).Single().Cells("recurso")
+                clic(f.DGVdetalle)
+                trabajador("7108")
+                f.TxtPorcejePorRepartir.Text = "25"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal("25,00", f.TxtPorcRepartido.Text)
+                trabajador("7107")
+                Assert.Equal("0,50", f.TxtPorcRepartido.Text)
             End Using
             Assert.Empty(d.Vistos)
         End Using
