@@ -432,6 +432,35 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' Fact. Electrónica > a document's Pagos (FormDteVentaPagoB): of two payments, Eliminar removes the one clicked and the
+    ' other stays (the grid's IdDetalle1 and the delete's @IdDTEDetalle are the payment's IdDetalle; issue 81).
+    <Fact>
+    Public Sub Pagos_EliminarQuitaElElegido()
+        Iniciar()
+        Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, Folio, MntTotal) VALUES (@c, @e, @o, 8101, 33, 8101, 300)")
+        Dim monto As String = ""
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim p = TryCast(w, FormDTEVentaPagoE)
+                          If p Is Nothing Then w.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes)?.PerformClick() : Return
+                          p.TxtFormaPago.Text = "Transferencia"
+                          p.TxtMonto.Text = monto
+                          p.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 8101
+            Using b As New FormDteVentaPagoB
+                b.Show()
+                For Each monto In {"100", "200"}
+                    b.ButtonNuevoPago.PerformClick()
+                Next
+                b.DGVPago.CurrentCell = Filas(b.DGVPago).Single(Function(r) CDbl(r.Cells("MontoCredito").Value) = 200).Cells("MontoCredito")
+                b.ButtonEliminarPago.PerformClick()
+                Assert.Equal({100.0}, Filas(b.DGVPago).Select(Function(r) CDbl(r.Cells("MontoCredito").Value)).ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' Seguimiento Email's state list (FormSeguimientoEmailB, list 3 written in the exec) holds the entries saved in that
     ' list of the sales code tables (FormVentaGlosas), not another list's (issue 69).
     <Fact>
