@@ -213,6 +213,69 @@ Public Class EstadosPagoTests
         End Using
     End Sub
 
+    ' Estado de Pago > Facturar of two approved states: each without an invoice opens its invoicing (FormEEPFacturar), and
+    ' once invoiced opens its own invoice (compdoccabeza_Buscarep: the purchase document of Origen EPago and IdOrigen the
+    ' state; issue 81).
+    <Fact>
+    Public Sub Facturar_AbreLaFacturaDeSuEstado()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 8131, 8131, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epcabeza (Cliente, Empresa, Obra, IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado, Neto, Iva, TotalEP) VALUES (@c, @e, @o, 8131, 8131, 1, 'Aprobado', 'Aprobado', 1000, 190, 1190), (@c, @e, @o, 8132, 8131, 2, 'Aprobado', 'Aprobado', 2000, 380, 2380)")
+        Dim abiertos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormEEPFacturar), c = TryCast(w, FormECompraDoc)
+                          If f IsNot Nothing Then
+                              f.TxtNroDoc.Text = "8" & f.TxtTotal.Text
+                              abiertos.Add("Facturar " & f.TxtNroDoc.Text)
+                              f.ButtonGrabar.PerformClick()
+                          ElseIf c IsNot Nothing Then
+                              abiertos.Add("Factura " & c.TxtNroDoc.Text)
+                          End If
+                      End Sub
+            For Each id In {8131, 8132, 8131, 8132}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = 8131 : VELTEVIK_LlaveActual3 = 8131
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonFacturar.PerformClick()
+                End Using
+            Next
+        End Using
+        Assert.Equal({"Facturar 81190", "Facturar 82380", "Factura 81190", "Factura 82380"}, abiertos)
+    End Sub
+
+    ' Adelantos > Facturar of two advances of an approved contract: each without an invoice opens its invoicing
+    ' (FormEEPAdelantoFacturar), and once invoiced opens its own invoice (CompDocCabeza_buscarepadelanto: Origen EPAdelanto,
+    ' IdOrigen the advance; issue 81).
+    <Fact>
+    Public Sub Adelanto_FacturarAbreSuFactura()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobadoAdel) VALUES (@c, @e, @o, 8141, 8141, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epadelantos (IdEPAdelanto, IdEPAdmin, Descripcion, Neto, Moneda) VALUES (8141, 8141, 'Adelanto A', 1000, 'Peso'), (8142, 8141, 'Adelanto B', 2000, 'Peso')")
+        Dim abiertos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormEEPAdelantoFacturar), c = TryCast(w, FormECompraDoc)
+                          If f IsNot Nothing Then
+                              f.TxtNroDoc.Text = "8" & f.TxtNeto.Text
+                              abiertos.Add("Facturar " & f.TxtNroDoc.Text)
+                              f.ButtonGrabar.PerformClick()
+                          ElseIf c IsNot Nothing Then
+                              abiertos.Add("Factura " & c.TxtNroDoc.Text)
+                          End If
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8141
+            Using a As New FormEEPAdelanto
+                a.Show()
+                For Each id In {8141L, 8142L, 8141L, 8142L}
+                    a.DGVAdelantos.CurrentCell = Filas(a.DGVAdelantos).Single(Function(r) CLng(r.Cells("IdEPAdelanto").Value) = id).Cells("IdEPAdelanto")
+                    a.ButtonFacturar.PerformClick()
+                Next
+            End Using
+        End Using
+        Assert.Equal({"Facturar 81000", "Facturar 82000", "Factura 81000", "Factura 82000"}, abiertos)
+    End Sub
+
     ' Administracion EP lists the contracts issued within its dates alone.
     <Fact>
     Public Sub Contratos_SeListanPorSusFechas()
