@@ -286,6 +286,44 @@ Public Class DteTests
         Next
     End Sub
 
+    ' Aceptación y Rechazo: of a supplier's two invoices 33 received, ERM to Contabilidad books the first and then the
+    ' second (another number); the first re-sent is refused as booked already (ContLibroCabeza_BuscaNroDoc by the RUT,
+    ' type and number; issue 81).
+    <Fact>
+    Public Sub FacturaRecibida_SeContabilizaUnaVezPorNumero()
+        Iniciar()
+        Dim folio As Long = 8150000 + (DateTime.Now.Ticks \ 10000000) Mod 1000000
+        Dim fecha As String = VELTEVIK_Fecha.ToString("yyyy-MM-dd")
+        Dim dte = Function(n As Long) "<DTE><Documento><Encabezado><IdDoc><TipoDTE>33</TipoDTE><Folio>" & n & "</Folio><FchEmis>" & fecha &
+            "</FchEmis></IdDoc><Emisor><RUTEmisor>77000000-9</RUTEmisor><RznSoc>Proveedor Demo</RznSoc><GiroEmis>Aridos</GiroEmis></Emisor><Receptor><RUTRecep>76000000-0</RUTRecep></Receptor>" &
+            "<Totales><MntNeto>1000</MntNeto><IVA>190</IVA><MntTotal>1190</MntTotal></Totales></Encabezado></Documento></DTE>"
+        Dim entrada As String = IO.Path.Combine(Environment.GetEnvironmentVariable("CARPETA_DTE"), "DEMO_EMP1", "recepciones", "entrada")
+        IO.Directory.CreateDirectory(entrada)
+        Dim envios = {({"a", CStr(folio)}), ({"b", CStr(folio + 1)}), ({"c", CStr(folio)})}
+        For Each x In envios
+            IO.File.WriteAllText(IO.Path.Combine(entrada, "F" & folio & x(0) & ".xml"), "<EnvioDTE xmlns=""http://www.sii.cl/SiiDte""><SetDTE ID=""S" & folio & x(0) & """>" & dte(CLng(x(1))) & "</SetDTE></EnvioDTE>")
+        Next
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If d.Vistos.Last().Contains("Esta seguro") Then w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)?.PerformClick()
+            VELTEVIK_LlaveActual = 1
+            Using f As New FormBDTEContDoc
+                f.Show()
+                For Each n In {folio, folio + 1, folio}
+                    f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).First(Function(r) CStr(r.Cells("NroDoc").Value) = CStr(n)).Cells("NroDoc")
+                    f.ButtonReciboMerca.PerformClick()
+                    f.RadioContabilidad.Checked = True
+                    f.btngrabardoc.PerformClick()
+                    vistos.Add(d.Vistos.Last())
+                Next
+            End Using
+        End Using
+        For Each x In envios
+            IO.File.Delete(IO.Path.Combine(entrada, "F" & folio & x(0) & ".xml"))
+        Next
+        Assert.Equal({"MessageBoxForm: Documento Aceptado Correctamente", "MessageBoxForm: Documento Aceptado Correctamente", "MessageBoxForm: Documento ya se encuentra ingresado en Contabilidad"}, vistos)
+    End Sub
+
     ' Libros DTE: a book added from Nuevo is listed and opens (Editar) entered today and INGRESADO, whose
     ' Editar offers Enviar SII.
     <Fact>
