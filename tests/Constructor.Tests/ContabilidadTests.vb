@@ -791,6 +791,35 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' A book document line's Correlativo (FormEContDocEdit) brings the account of that number in the session's year:
+    ' number 8161 is Caja 8161 in this year and another account in the year before (mplancuenta_buscarcorrelativo by
+    ' the year; issue 81).
+    <Fact>
+    Public Sub LineaDeLibro_CorrelativoTraeLaCuentaDelAno()
+        Iniciar()
+        Dim sesion As Date = VELTEVIK_Fecha
+        Ejecuta("INSERT INTO mplancuenta (Cliente, Empresa, Ano, IdCtaCont, Cuenta, Nombre, Correlativo) VALUES (@c, @e, " & Year(sesion) - 1 & ", 8161, '1101861', 'Caja 8161 anterior', 8161), " &
+                "(@c, @e, " & Year(sesion) & ", 8162, '1101862', 'Caja 8161', 8161)")
+        Dim cuentas As New List(Of String)
+        Using d As New Dialogos
+            Try
+                For Each fecha In {sesion, sesion.AddYears(-1)}
+                    VELTEVIK_Fecha = fecha
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "Compras" : VELTEVIK_LlaveActual4 = ""
+                    Using l As New FormEContDocEdit
+                        l.Show()
+                        l.TxtCorrelativo.Text = "8161"
+                        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l.TxtCorrelativo, {EventArgs.Empty})
+                        cuentas.Add(l.TxtCuentaContable.Text & " " & l.TxtNombre.Text)
+                    End Using
+                Next
+            Finally
+                VELTEVIK_Fecha = sesion
+            End Try
+        End Using
+        Assert.Equal({"1101862 Caja 8161", "1101861 Caja 8161 anterior"}, cuentas)
+    End Sub
+
     ' Libros Auxiliares > Importar: a file's line imported into LC is a document of the Compras book with its
     ' amounts and an Afecto and an Exento line, and into LV a document of the Ventas book.
     <Fact>
