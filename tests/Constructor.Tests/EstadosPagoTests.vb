@@ -220,7 +220,7 @@ Public Class EstadosPagoTests
     Public Sub Facturar_AbreLaFacturaDeSuEstado()
         Iniciar()
         Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 8131, 8131, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
-        Ejecuta("INSERT INTO epcabeza (Cliente, Empresa, Obra, IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado, Neto, Iva, TotalEP) VALUES (@c, @e, @o, 8131, 8131, 1, 'Aprobado', 'Aprobado', 1000, 190, 1190), (@c, @e, @o, 8132, 8131, 2, 'Aprobado', 'Aprobado', 2000, 380, 2380)")
+        Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado, Neto, Iva, TotalEP) VALUES (8131, 8131, 1, 'Aprobado', 'Aprobado', 1000, 190, 1190), (8132, 8131, 2, 'Aprobado', 'Aprobado', 2000, 380, 2380)")
         Dim abiertos As New List(Of String)
         Using d As New Dialogos
             d.AlVer = Sub(w)
