@@ -61,7 +61,7 @@ Public Class FormBPresupuesto
     End Sub
     Private Sub DGVBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVBuscar.Click
         If DGVBuscar.Rows.Count = 0 Then Exit Sub
-        VerificaBotones(DGVBuscar("idPpto", DGVBuscar.CurrentCell.RowIndex).Value, DGVBuscar("Carpeta", DGVBuscar.CurrentCell.RowIndex).Value, DGVBuscar("NombrePpto", DGVBuscar.CurrentCell.RowIndex).Value)
+        VerificaBotones(DGVBuscar("IdPpto", DGVBuscar.CurrentCell.RowIndex).Value, DGVBuscar("Carpeta", DGVBuscar.CurrentCell.RowIndex).Value, DGVBuscar("NombrePpto", DGVBuscar.CurrentCell.RowIndex).Value)
     End Sub
     Private Sub DGVBuscar_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVBuscar.DoubleClick
         If DGVBuscar.Rows.Count = 0 Then Exit Sub
@@ -80,7 +80,7 @@ Public Class FormBPresupuesto
             If MOD_AccionActual = "Seleccionar" Then Editar("Seleccionar") Else Editar("Editar") 'El DobleClic Abre el ppto o lo selecciona
             XBuscadesde = 2
             Buscar()
-        ElseIf DGVBuscar("idPpto", DGVBuscar.CurrentCell.RowIndex).Value = "0" And DGVBuscar("Carpeta", DGVBuscar.CurrentCell.RowIndex).Value = "" Then 'Carpeta Raiz
+        ElseIf DGVBuscar("IdPpto", DGVBuscar.CurrentCell.RowIndex).Value = "0" And DGVBuscar("Carpeta", DGVBuscar.CurrentCell.RowIndex).Value = "" Then 'Carpeta Raiz
             VELTEVIK_LlaveActual2 = xCarpeta
             CboCarpeta.Enabled = False
             BtnMover.Enabled = False
@@ -322,7 +322,7 @@ Public Class FormBPresupuesto
 
     Private Sub BtnCCarpeta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCCarpeta.Click
         If DGVBuscar.Rows.Count > 0 Then
-            If DGVBuscar("idPpto", DGVBuscar.CurrentCell.RowIndex).Value <> "0" Then
+            If DGVBuscar("IdPpto", DGVBuscar.CurrentCell.RowIndex).Value <> "0" Then
                 BtnElimCarpeta.Enabled = False
                 BtnEditCarpeta.Enabled = False
             End If
@@ -533,7 +533,7 @@ Public Class FormBPresupuesto
         If DGVBuscar.Rows.Count > 0 Then
             ' Only folder rows (IdPpto "0") can be deleted. On a budget row the buttons are
             ' switched off instead.
-            If DGVBuscar("idPpto", DGVBuscar.CurrentCell.RowIndex).Value <> "0" Then
+            If DGVBuscar("IdPpto", DGVBuscar.CurrentCell.RowIndex).Value <> "0" Then
                 BtnElimCarpeta.Enabled = False
                 BtnEditCarpeta.Enabled = False
                 Exit Sub
@@ -625,7 +625,7 @@ Public Class FormBPresupuesto
     End Sub
     Private Sub BtnEditCarpeta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEditCarpeta.Click
         If DGVBuscar.Rows.Count = 0 Then Exit Sub
-        If DGVBuscar("idPpto", DGVBuscar.CurrentCell.RowIndex).Value <> "0" Then
+        If DGVBuscar("IdPpto", DGVBuscar.CurrentCell.RowIndex).Value <> "0" Then
             BtnElimCarpeta.Enabled = False
             BtnEditCarpeta.Enabled = False
         Else

@@ -613,9 +613,10 @@ Partial Public Class Interprete
             fila = t.NuevaFila()
             ' A declared Id... key of the table that the save does not pass is numbered, as an INSERT
             ' does (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that
-            ' Id; madjuntos: IdAdjunto; a PlanOK payment saved by its code: IdDetPago).
+            ' Id; madjuntos: IdAdjunto; a PlanOK payment saved by its code: IdDetPago), and so is one its
+            ' `numera` line numbers (issue 81: a budget folder's Carpeta).
             Dim propia = Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).ToList()
-            If propia.Count = 1 AndAlso Valores.EsId(propia(0)) AndAlso Not nombrados.Any(Function(a) String.Equals(a.Nombre, propia(0), StringComparison.OrdinalIgnoreCase)) Then
+            If propia.Count = 1 AndAlso (Valores.EsId(propia(0)) OrElse Almacen.NumeraTabla.ContainsKey(t.Nombre) AndAlso Almacen.NumeraTabla(t.Nombre).ContainsKey(propia(0))) AndAlso Not nombrados.Any(Function(a) String.Equals(a.Nombre, propia(0), StringComparison.OrdinalIgnoreCase)) Then
                 clave = propia(0)
                 numeradas.Add(clave)
             End If

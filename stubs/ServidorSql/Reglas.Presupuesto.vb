@@ -79,6 +79,18 @@ Partial Public Class Interprete
             Next
         Next
     End Sub
+    ' carpetas <Folders> in a rango's head: the folders of the arguments' client and company made inside the one @Carpeta
+    ' names (their CarpetaRaiz; empty: the root), each a row of its Carpeta with its Nombre as NombrePpto and IdPpto and
+    ' NroPpto 0, as FormBPresupuesto tells a folder from a budget (issue 81).
+    Private Function Carpetas(ByVal cabeza() As String, ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
+        Dim k As Integer = Array.FindIndex(cabeza, Function(w) w.Equals("carpetas", StringComparison.OrdinalIgnoreCase))
+        If k < 0 OrElse k + 1 >= cabeza.Length Then Return New List(Of Dictionary(Of String, Object))
+        Dim c As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(k + 1))
+        Return c.Filas.Where(Function(f) {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(Campo(f, n), Texto(args, n), c.TipoDe(n))) AndAlso
+                                 String.Equals(Convert.ToString(Campo(f, "CarpetaRaiz")).Trim(), Texto(args, "Carpeta"), StringComparison.OrdinalIgnoreCase)).
+            Select(Function(f) New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+                {"IdPpto", 0}, {"NroPpto", 0}, {"Carpeta", Campo(f, "Carpeta")}, {"NombrePpto", Campo(f, "Nombre")}}).ToList()
+    End Function
     ' iguala <Table> <Col> <ToArg> <FromArg> <By>[,<By>...]: Col = value, ...: each row the other arguments select whose Col
     ' is the ToArg's takes, from the last row of the same Bys whose Col is the FromArg's, the columns the values name (X = Y:
     ' that row's Y), then the values of arguments (@A*@B: of the row's own columns, as the values taken leave them): a budget's

@@ -1,10 +1,11 @@
 ' Stand-in for SQL Server (rules of issue 39, part F): searches by date ranges and years, voucher
 ' lines read with their header's columns, the bank reconciliation's lines, the next code of a tree,
 ' and the LIKE patterns of plain SQL. Their `regla` lines are in esquema.txt:
-'   rango <Table>: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, Col > 0, Col - Col <> 0, ...
+'   rango <Table> [carpetas <Folders>]: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, Col > 0, Col - Col <> 0, ...
 '                                       a search of <Table> (as Buscar) whose rows also meet each
 '                                       comparison; a date compares by its day; an empty or 0
-'                                       argument compares nothing (the screen's "any")
+'                                       argument compares nothing (the screen's "any"); carpetas: the
+'                                       folders inside @Carpeta first (Reglas.Presupuesto.vb)
 '   cabeza <Lines> <Header> <Key> [todas]: Name = HeaderCol, ..., comparisons
 '                                       a search of the lines, each with its header's columns (those
 '                                       the line lacks or leaves NULL, and each Name = HeaderCol), so
@@ -39,7 +40,7 @@ Partial Public Class Interprete
             Case "rango"
                 Renombra(t, args)
                 Dim lista = Comparaciones(resto, args)
-                resp.Conjuntos.Add(Resultado(nombre, t, Filtra(t, args, nombre, "buscar").Where(Function(f) Cumplen(f, lista)).ToList(), Nothing))
+                resp.Conjuntos.Add(Resultado(nombre, t, Carpetas(cabeza, args).Concat(Filtra(t, args, nombre, "buscar").Where(Function(f) Cumplen(f, lista))).ToList(), Nothing))
             Case "cabeza"
                 Dim u As Tabla = ConCabeza(t, Almacen.ObtenTabla(BaseDatos, cabeza(2)), cabeza(3), resto, cabeza.Contains("todas", StringComparer.OrdinalIgnoreCase))
                 Dim lista = Comparaciones(resto, args)

@@ -447,6 +447,42 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Presupuestos' folders (FormBPresupuesto): two made at the root are listed; Editar Carpeta renames the second alone and
+    ' Eliminar Carpeta removes the first alone (a new folder's Carpeta is numbered, the code the rename's @CodigoCarpeta
+    ' and the delete's @Carpeta name; issue 81).
+    <Fact>
+    Public Sub Carpetas_SeRenombranYEliminanPorSuCodigo()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If d.Vistos.Last().Contains("Desea eliminar") Then w.DialogResult = DialogResult.Yes
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                Dim carpetas = Function() Filas(b.DGVBuscar).Where(Function(r) CLng(r.Cells("IdPpto").Value) = 0).Select(Function(r) CStr(r.Cells("NombrePpto").Value)).ToArray()
+                Dim elige = Sub(nombre As String)
+                                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CLng(r.Cells("IdPpto").Value) = 0 AndAlso CStr(r.Cells("NombrePpto").Value) = nombre).Cells("NombrePpto")
+                                GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                            End Sub
+                For Each nombre In {"Carpeta 81A", "Carpeta 81B"}
+                    b.BtnCCarpeta.PerformClick()
+                    b.TxtNombreCarp.Text = nombre
+                    b.BtnCreaCarp.PerformClick()
+                Next
+                Assert.Equal({"Carpeta 81A", "Carpeta 81B"}, carpetas())
+                elige("Carpeta 81B")
+                b.BtnEditCarpeta.PerformClick()
+                b.TxtNombreCarp.Text = "Carpeta 81B renombrada"
+                b.BtnCreaCarp.PerformClick()
+                Assert.Equal({"Carpeta 81A", "Carpeta 81B renombrada"}, carpetas())
+                elige("Carpeta 81A")
+                b.BtnElimCarpeta.PerformClick()
+                Assert.Equal({"Carpeta 81B renombrada"}, carpetas())
+                elige("Carpeta 81B renombrada")
+                b.BtnElimCarpeta.PerformClick()
+            End Using
+        End Using
+    End Sub
+
     ' Ppto Pedido-Comprado-Recibido (FormGRecursosPpto) lists the analysis of the work's budget, not another's.
     <Fact>
     Public Sub RecursosPpto_SonLosDelPresupuestoDeLaObra()
