@@ -619,10 +619,13 @@ Partial Public Class Interprete
     End Function
 
     ' A rule's value: getdate(), the time; @Arg, that argument's; @A*@B, the product of those arguments' (an imported
-    ' line's total); else the text itself.
+    ' line's total); year(@Arg), month(@Arg): those of the argument's date (a crew day's month); else the text itself.
     Private Function ValorDe(ByVal lado As String, ByVal args As List(Of Argumento)) As Object
         If String.Equals(lado, "getdate()", StringComparison.OrdinalIgnoreCase) Then Return DateTime.Now
         If lado.StartsWith("@") AndAlso lado.Contains("*"c) Then Return lado.Split("*"c).Aggregate(1D, Function(p, x) p * ANumero(ValorDe(x, args)))
+        Dim fecha = Text.RegularExpressions.Regex.Match(lado, "^(year|month)\((@\w+)\)$", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Dim dia As Object = If(fecha.Success, Valores.Convierte(ValorDe(fecha.Groups(2).Value, args), "datetime"), Nothing)
+        If fecha.Success Then Return If(dia Is Nothing, Nothing, CObj(If(fecha.Groups(1).Value.ToLowerInvariant() = "year", CDate(dia).Year, CDate(dia).Month)))
         If Not lado.StartsWith("@") Then Return lado
         Dim a As Argumento = Arg(args, NombreDe(lado))
         Return If(a Is Nothing, Nothing, a.Valor)

@@ -1,7 +1,7 @@
 Imports Constructor
 
 ' Administracion: the company's settings saved by Decimales and Opciones are what the screens that use
-' them read back; Opciones' country is picked from the countries' list.
+' them read back; Opciones' country is picked from the countries' list; a country's flag is its own.
 Public Class AdministracionTests
 
     ' Decimales: the decimals given to a budget field are those an area's total shows.
@@ -148,6 +148,34 @@ Public Class AdministracionTests
                 Assert.Equal({"Peru", "Sol"}, {f.TxtPais.Text, f.cbmonedaPais.Text})
             End Using
             Assert.Equal({"FormBPais: "}, d.Vistos.Select(Function(v) v.Substring(0, v.IndexOf(" ") + 1)))
+        End Using
+    End Sub
+
+    ' A country's flag (FormECapturaImagen of Pais, which no menu opens) loaded for Peru is Peru's: reopened for Peru the
+    ' screen shows it, for Chile none (issue 82).
+    <Fact>
+    Public Sub Bandera_EsLaDelPaisQueLaGraba()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "BanderaG82.png")
+        Using b As New System.Drawing.Bitmap(4, 3)
+            b.Save(archivo, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using d As New Dialogos With {.Archivo = archivo}
+            Dim abre = Function(pais As String) As FormECapturaImagen
+                           VELTEVIK_LlaveActual = "Pais" : VELTEVIK_LlaveActual2 = pais
+                           Dim f As New FormECapturaImagen
+                           f.Show()
+                           Return f
+                       End Function
+            Using f = abre("PE")
+                f.ButtonCapturar.PerformClick()
+            End Using
+            Dim vistas = {"PE", "CL"}.Select(Function(p)
+                                                 Using f = abre(p)
+                                                     Return f.PictureFirmaDigital.Image IsNot Nothing
+                                                 End Using
+                                             End Function).ToArray()
+            Assert.Equal({True, False}, vistas)
         End Using
     End Sub
 

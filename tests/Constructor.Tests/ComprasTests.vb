@@ -17,8 +17,8 @@ Imports Constructor
 ' A resource request's lines are deleted, ordered for what is left, compared with what was quoted, bought and received,
 ' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it; the request
 ' and quote line pickers filter by the resource's class, and a quote's requester brings its own mail. Despacho
-' de Documentos filters and numbers the dispatches. An order links the sales note of the number typed. Dash Gestión
-' Compras lists the dashboards of its dates.
+' de Documentos filters and numbers the dispatches. An order links the sales note of the number typed, and its Desde NV
+' lists that note's lines. Dash Gestión Compras lists the dashboards of its dates.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -242,6 +242,40 @@ Public Class ComprasTests
                 GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtNumNV, {EventArgs.Empty})
                 Assert.Equal(id, f.txtIdNV.Text)
             End Using
+        End Using
+    End Sub
+
+    ' Orden de Compra > Desde NV (FormBCompraNVRecursosMultOC; the company's option OC desde NV shows it) of the second of
+    ' two sales notes' number lists that note's line, not the first's (issue 82).
+    <Fact>
+    Public Sub Orden_DesdeNVListaLasLineasDeLaNota()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids = {NuevaNotaVenta(), NuevaNotaVenta()}
+            Ejecuta("INSERT INTO Ventaocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Cantidad, Precio, SubTot, Saldo) VALUES (8271, " & ids(0) & ", 'R82', 'Linea G82', 2, 1000, 2000, 2), (8272, " & ids(1) & ", 'R82', 'Linea G82', 2, 1000, 2000, 2)")
+            Dim lineas As String() = Nothing
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBCompraNVRecursosMultOC)
+                          If b Is Nothing Then Return
+                          b.TxtNroNV.Text = CStr(Ejecuta("SELECT NroOCObra FROM Ventaoccabeza WHERE IdOCabeza = " & ids(1)))
+                          b.ButtonBuscar.PerformClick()
+                          lineas = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdODetalle").Value)).Where(Function(x) x.StartsWith("827")).ToArray()
+                      End Sub
+            Dim antes As Object = Ejecuta("SELECT OCdesdeNV FROM opciones WHERE Cliente = @c AND Empresa = @e")
+            Ejecuta("UPDATE opciones SET OCdesdeNV = 'Si' WHERE Cliente = @c AND Empresa = @e")
+            Try
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+                Using f As New FormECompraOC
+                    f.Show()
+                    f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtFormaPago.Text = "Contado"
+                    f.ButtonGrabar.PerformClick()
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonDesdeNV.PerformClick()
+                End Using
+            Finally
+                Ejecuta("UPDATE opciones SET OCdesdeNV = '" & If(IsDBNull(antes), "", CStr(antes)) & "' WHERE Cliente = @c AND Empresa = @e")
+            End Try
+            Assert.Equal({"8272"}, lineas)
         End Using
     End Sub
 

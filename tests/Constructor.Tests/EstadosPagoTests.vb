@@ -8,6 +8,7 @@ Imports Infragistics.Win.UltraWinGrid
 ' only where the work has approvers of assignments; a payment state takes its lines from its contract's
 ' assignment (Actualizar) and its locations' advance from Selec. Múltiple as its line screen reads it; an advance reopens in its currency; contracts are listed within their dates, and a
 ' deleted payment state takes its lines with it. Informe de Control EP lists the work's states, and its contracts without one.
+' A purchase invoice's line offers to invoice the work's payment states and advances.
 Public Class EstadosPagoTests
 
     <Fact>
@@ -298,6 +299,49 @@ Public Class EstadosPagoTests
                 f.ButtonEditar.PerformClick()
             End Using
             Assert.Equal("7611", abierto)
+        End Using
+    End Sub
+
+    ' Documentos de Compra: the line of an invoice of the contractor Segun E.Pago (FormECompraDocEdit1) offers the payment state
+    ' of the contractor's contract in the work, not that of its contract in another work; Segun Adelanto EP, the advance
+    ' likewise (issue 82).
+    <Fact>
+    Public Sub Factura_OfreceLosEstadosYAdelantosDeLaObra()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 8211, 8211, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado'), (@c, @e, 'OBRA2', 8212, 8212, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Using d As New Dialogos
+            For Each adm In {8211, 8212}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = adm : VELTEVIK_LlaveActual3 = adm
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = adm : VELTEVIK_LlaveActual3 = "Peso"
+                Using f As New FormEEPAdelantoEdit
+                    f.Show()
+                    f.TxtDescripcion.Text = "Adelanto G82"
+                    f.TxtNeto.Text = "10000"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim ofrecidos As New List(Of String)
+            d.AlVer = Sub(w)
+                          Dim l = TryCast(w, FormECompraDocEdit1)
+                          If l IsNot Nothing Then ofrecidos.Add(String.Join(",", Filas(l.DGVBuscar1).Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("IdEPAdmin"))).Where(Function(x) x.StartsWith("821"))))
+                      End Sub
+            For Each x In {New With {.Clase = "EP", .Nro = "82111"}, New With {.Clase = "AEP", .Nro = "82112"}}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+                Using f As New FormECompraDoc
+                    f.Show()
+                    f.ComboTipoDoc.Text = "Fac.Elect."
+                    f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = x.Nro : f.TxtFormaPago.Text = "Contado"
+                    If x.Clase = "EP" Then f.RadioButtonEP.Checked = True Else f.RadioButtonAEP.Checked = True
+                    f.ButtonGrabar.PerformClick()
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonRecNueva.PerformClick()
+                End Using
+            Next
+            Assert.Equal({"8211", "8211"}, ofrecidos)
         End Using
     End Sub
 

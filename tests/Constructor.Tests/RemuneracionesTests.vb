@@ -8,7 +8,8 @@ Imports Constructor
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
 ' Previred fields; a ficha's cargas and licences, each its own; Centralización a Costo's spread, its hours with decimals;
-' a contract's parameters keep a number or a text.
+' a contract's parameters keep a number or a text; IMSS reopens a month's row of its kind; a download's line reads its work's
+' budget figures.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -718,6 +719,32 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Descarga Remuneraciones' new line (FormERemuneraEdit) in a work whose item picked is refused (Partida Cerrada: area,
+    ' item and resource cleared) shows the budget figures of its own work's line, 11, not those of another work's, 22
+    ' (issue 82).
+    <Fact>
+    Public Sub DescargaRemuneraciones_LineaLeeElPresupuestoDeSuObra()
+        Iniciar()
+        Ejecuta("INSERT INTO mobras (Cliente, Empresa, Obra, IdPptoTrabajo) VALUES (@c, @e, 'OB8281', 8281)")
+        Ejecuta("INSERT INTO remuncabeza (Cliente, Empresa, Obra, IdRemun, NroDocObra) VALUES (@c, @e, 'OBRA2', 8282, 1), (@c, @e, 'OB8281', 8281, 1)")
+        Ejecuta("INSERT INTO remundetalle (IdRemunDet, IdRemun, CodigoArea, Partida, IdRec, CantPpto) VALUES (8282, 8282, 'A82', 'P82', 'R82', 22), (8281, 8281, 'A82', 'P82', 'R82', 11)")
+        Dim obra As String = VELTEVIK_Obra
+        VELTEVIK_Obra = "OB8281"
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 8281
+                Using l As New FormERemuneraEdit
+                    l.Show()
+                    l.ButtonAyudaAreaPartida.PerformClick()
+                    Assert.Equal("11,00", l.TxtCantPpto.Text)
+                End Using
+                Assert.Contains("MessageBoxForm: Partida Cerrada para consumos. No se puede imputar.", d.Vistos)
+            End Using
+        Finally
+            VELTEVIK_Obra = obra
+        End Try
+    End Sub
+
     ' Fichas > Cargas, as a ficha opens its carga: a carga saved from Nueva for each of two fichas (Nueva shows none);
     ' the second's Editar shows its own, and its Eliminar deletes it alone.
     <Fact>
@@ -819,6 +846,38 @@ Public Class RemuneracionesTests
                 f.ButtonGrabar.PerformClick()
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' IMSS (FormBRemIMSS): a month's rates saved from Nuevo (Tipo 1, as its save writes a new one) reopen from Editar with
+    ' their own Invalidez, not that of the month's row of Tipo 0 (issue 82).
+    <Fact>
+    Public Sub IMSS_EditarAbreLaFilaDeSuTipo()
+        Iniciar()
+        Ejecuta("INSERT INTO RemIMSS (Id, Cliente, Empresa, Tipo, Ano, Mes, Invalidez) VALUES (8261, @c, @e, 0, 2025, 8, 1)")
+        Using d As New Dialogos
+            Dim invalidez As String = Nothing
+            d.AlVer = Sub(f)
+                          Dim e = TryCast(f, FormERemIMSS)
+                          If e Is Nothing Then Return
+                          If e.ButtonGrabar.Enabled Then
+                              For Each t In {e.TxtInvalidez, e.TxtCesantia, e.TxtGastosMedicos, e.TxtCuotaFija, e.TxtExcedentes, e.TxtPrestaciones, e.TxtRetiro, e.TxtRiesgo, e.TxtInfonavit, e.TxtGuarderias}
+                                  t.Text = "3"
+                              Next
+                              e.ButtonGrabar.PerformClick()
+                          Else
+                              invalidez = e.TxtInvalidez.Text
+                          End If
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = 2025 : VELTEVIK_LlaveActual3 = 8
+            Using b As New FormBRemIMSS
+                b.Show()
+                b.ButtonNuevo.PerformClick()
+                b.ButtonBuscar.PerformClick()
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Id").Value) <> "8261").Cells("Id")
+                b.ButtonEditar.PerformClick()
+            End Using
+            Assert.Equal("3", invalidez)
         End Using
     End Sub
 

@@ -5,7 +5,7 @@ Imports Constructor
 ' worker lines show the worker's name and ficha; Resumen de Tratos sums the period's tratos; a location line saved is
 ' checked against its own budget's analysis and reopens with its balance; Selec. Multiple reads its own trato and work; the
 ' list finds a trato by area, resource and dates; Tratos Cuadrilla's trato offers each crew of the work once and reads
-' its resource's price in the work's budget.
+' its resource's price in the work's budget; Agregar Fichas offers the fichas of the day's month.
 Public Class TratosTests
 
     ' A trato with a location line of 10 x 1.500 and a worker line of 20 x 1.400: its screen shows each
@@ -177,6 +177,28 @@ Public Class TratosTests
                 Assert.Equal("G11", CStr(fila.Cells("Nficha").Value))
             End Using
             Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
+    ' Tratos Cuadrilla > Agregar Fichas (FormBTratoCuadrillaFichas) on a day of February lists the worker's ficha of February,
+    ' not his ficha of January (issue 82).
+    <Fact>
+    Public Sub Cuadrilla_AgregaLasFichasDelMesDelDia()
+        Iniciar()
+        Ejecuta("INSERT INTO RemFicha (IdFicha, Cliente, Empresa, Ano, Mes, NFicha, Rut, Apellido1, Nombres, Obra, Estado) VALUES (8251, @c, @e, 2026, 1, 'G82', '8.250.000-1', 'Soto', 'Juan', @o, 'Vigente'), (8252, @c, @e, 2026, 2, 'G82', '8.250.000-1', 'Soto', 'Juan', @o, 'Vigente')")
+        Using d As New Dialogos
+            Dim fichas As String() = Nothing
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBTratoCuadrillaFichas)
+                          If b IsNot Nothing Then fichas = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdFicha").Value)).Where(Function(x) x.StartsWith("825")).ToArray()
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            Using l As New FormETratoCuadrilla
+                l.Show()
+                l.DtpFecha.Value = New Date(2026, 2, 16)
+                l.Button2.PerformClick()
+            End Using
+            Assert.Equal({"8252"}, fichas)
         End Using
     End Sub
 

@@ -12,7 +12,7 @@ Imports System.Reflection
 ' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it, and
 ' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year; a
 ' document's Estado and Notas show its own, and those of a sales note made after one deleted too; a new quote takes the
-' company's next number.
+' company's next number, and the quotes are listed by their state.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -498,6 +498,29 @@ Public Class VentasTests
             Next
             Assert.NotEqual(0L, nros(0))
             Assert.Equal(nros(0) + 1, nros(1))
+        End Using
+    End Sub
+
+    ' Cotizaciones (FormVCotizacionB) of Estado Terminado list the quote terminated (its Terminar), not the other one
+    ' (issue 82).
+    <Fact>
+    Public Sub Cotizaciones_SeListanPorSuEstado()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String)
+            For Each terminada In {True, False}
+                Using f = CotizacionNueva()
+                    If terminada Then f.ButtonTerminar.PerformClick()
+                    ids.Add(f.TxtIdCotizacion.Text)
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
+            Using b As New FormVCotizacionB
+                b.Show()
+                b.ComboEstadoCot.Text = aEstadoDoc(2)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({ids(0)}, Filas(b.DGVBuscar).Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("IdCotizacion"))).Where(Function(x) ids.Contains(x)).ToArray())
+            End Using
         End Using
     End Sub
 
