@@ -485,6 +485,9 @@ Public Class FormERemContrato
     End Sub
 
 
+    ' While a value is saved and the list reloaded: the reload commits the cell again (Mono), which is not saved twice.
+    Private Grabando As Boolean
+
     ''' <summary>
     ''' Column index 8 is Valor2, by the order of the designer's AddRange (CodVar 0 through Valor2
     ''' 8). Adding or removing a column in the designer shifts this index. Reordering by the user
@@ -496,7 +499,8 @@ Public Class FormERemContrato
         If e.ColumnIndex = 8 Then
 
             If Not IsNothing(DGVBuscarV.CurrentCell) Then
-                If DGVBuscarV.CurrentCell.Selected = True Then
+                If DGVBuscarV.CurrentCell.Selected = True And Not Grabando Then
+                    Grabando = True
                     KeyBuscar2 = DGVBuscarV.Item("CodVar", DGVBuscarV.CurrentCell.RowIndex).Value
                     Try
                         Abre_Coneccion()
@@ -535,6 +539,7 @@ Public Class FormERemContrato
                     ' Reload after the save, successful or not. KeyBuscar2 puts the cursor back on
                     ' the same CodVar.
                     buscar()
+                    Grabando = False
                 End If
             End If
         End If

@@ -301,6 +301,9 @@ Partial Public Class FormERemFicha
         actualizarfiniquito()
     End Sub
 
+    ' While a value is saved and the list reloaded: the reload commits the cell again (Mono), which is not saved twice.
+    Private Grabando As Boolean
+
     Private Sub DGVBuscarV_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscarV.CellValueChanged
 
         ' Only edits in the column at index 8 are saved. The reload at the end runs even when the
@@ -308,7 +311,8 @@ Partial Public Class FormERemFicha
         ' stored value reappears.
         If e.ColumnIndex = 8 Then
             If IsNothing(DGVBuscarV.CurrentCell) = False Then
-                If DGVBuscarV.CurrentCell.Selected Then
+                If DGVBuscarV.CurrentCell.Selected And Not Grabando Then
+                    Grabando = True
 
                     ' KeyBuscar2 lets the reload at the end reselect this variable's row.
                     KeyBuscar2 = DGVBuscarV.Item("CodVar", DGVBuscarV.CurrentCell.RowIndex).Value
@@ -352,6 +356,7 @@ Partial Public Class FormERemFicha
                         End Try
                     End If
                     buscar_variableFiniquito()
+                    Grabando = False
 
                 End If
 

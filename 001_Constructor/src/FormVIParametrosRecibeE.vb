@@ -438,6 +438,9 @@ Public Class FormVIParametrosRecibeE
         Editar_Grilla()
     End Sub
 
+    ' While a value is saved and the list reloaded: the reload commits the cell again (Mono), which is not saved twice.
+    Private Grabando As Boolean
+
     Private Sub DGVBuscarV_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscarV.CellValueChanged
         ' Index 8 is Valor2, the ninth column in DGVBuscarV's designer order. ColumnIndex follows
         ' that order, not the display order the user can drag, so only adding or moving columns in
@@ -445,7 +448,8 @@ Public Class FormVIParametrosRecibeE
         If e.ColumnIndex = 8 Then
             If IsNothing(DGVBuscarV.CurrentCell) Then Exit Sub
 
-            If DGVBuscarV.CurrentCell.Selected Then
+            If DGVBuscarV.CurrentCell.Selected And Not Grabando Then
+                Grabando = True
                 ' The variable's code is kept so buscar can put the cursor back on this row after
                 ' the reload.
                 KeyBuscar2 = DGVBuscarV.Item("CodVar", DGVBuscarV.CurrentCell.RowIndex).Value
@@ -485,6 +489,7 @@ Public Class FormVIParametrosRecibeE
                 End Try
 
                 buscar()
+                Grabando = False
 
             End If
 

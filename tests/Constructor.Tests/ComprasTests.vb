@@ -18,7 +18,7 @@ Imports Constructor
 ' and go with it; a quote request's supplier prices its lines, which an order takes, and its mail sends it; the request
 ' and quote line pickers filter by the resource's class, and a quote's requester brings its own mail. Despacho
 ' de Documentos filters and numbers the dispatches. An order links the sales note of the number typed. Dash Gestión
-' Compras lists the dashboards of its dates.
+' Compras lists the dashboards of its dates. An order line's Rec. Recibidos lists that line's invoice lines (issue 81).
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -521,6 +521,44 @@ Public Class ComprasTests
                 f.ButtonRecEditar.PerformClick()
                 Assert.Equal({"E3861 100 600000 ", "E3862 50 400000 BOD61"}, lineas())
             End Using
+        End Using
+    End Sub
+
+    ' Orden de Compra > Rec. Recibidos of each of an order's two lines (E8101 100 x 6000, E8102 50 x 8000), both invoiced
+    ' from it (30 and 20): each lists its own line's invoice line alone, with the invoice's number (issue 81).
+    <Fact>
+    Public Sub OrdenRecibidos_SonLosDeSuLinea()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 8101, 'E8101', 'Cemento 81', 'SACO', 'No'), (@c, @e, 8102, 'E8102', 'Fierro 81', 'UN', 'No')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 8101, 8101, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (8101, 8101, 'E8101', 'Cemento 81', 'SACO', 1, 100, 6000, 6000, 0, 600000, ''), (8102, 8101, 'E8102', 'Fierro 81', 'UN', 1, 50, 8000, 8000, 0, 400000, '')")
+        Using d As New Dialogos
+            Dim linea As String = ""
+            Dim recibidos As New List(Of String)
+            d.AlVer = Sub(f)
+                          Dim b = TryCast(f, FormBComprasOCRecursos)
+                          If b IsNot Nothing Then
+                              b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(x) CStr(x.Cells("IdRec").Value) = linea).Cells("IdRec")
+                              b.ButtonSeleccionar.PerformClick()
+                          End If
+                          Dim r = TryCast(f, FormBCompraOCRecursosRecibidos)
+                          If r IsNot Nothing Then recibidos.Add(String.Join(" ", Filas(r.DGVBuscar).Select(Function(x) x.Cells("NroDoc").Value & ":" & CDbl(x.Cells("Cantidad").Value))))
+                      End Sub
+            Using f = NuevaFactura("81001")
+                For Each x In {({"E8101", "30"}), ({"E8102", "20"})}
+                    linea = x(0)
+                    LineaDeLaOrden(f, Sub(l) l.TxtCantidad.Text = x(1))
+                Next
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8101
+            Using o As New FormECompraOC
+                o.Show()
+                For Each id In {8101, 8102}
+                    o.DGVRecursos.CurrentCell = Filas(o.DGVRecursos).First(Function(x) CLng(x.Cells("IdODetalle").Value) = id).Cells("IdRec")
+                    o.ButtonRecRecibidos.PerformClick()
+                Next
+            End Using
+            Assert.Equal({"81001:30", "81001:20"}, recibidos.ToArray())
         End Using
     End Sub
 

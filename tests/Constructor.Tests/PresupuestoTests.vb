@@ -8,7 +8,8 @@ Imports Constructor
 ' item's code, of 6 characters, opens it from Abrir/Cerrar I.Partida. Estadísticas de Presupuestos counts a budget's
 ' areas, items and resources within its dates, and Ppto Pedido-Comprado-Recibido lists the work's budget alone.
 ' An item's start is sent to its approvers with its total. Importar Presupuesto adds a file's area and its items.
-' A progress report takes its lines from the work budget and keeps an area's advance.
+' A progress report takes its lines from the work budget and keeps an area's advance. A location group's picker shows
+' that group's locations (issue 81).
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -374,6 +375,33 @@ Public Class PresupuestoTests
             End Using
         End Using
         Assert.Equal("Q6962", obra)
+    End Sub
+
+    ' Ubicaciones of the session's work, two groups saved there (G81A with A81-PISO1, G81B with B81-PISO2): the locations
+    ' picker of each group (FormBUbicaciones, as a store exit's line opens it by its group) shows that group's alone (issue 81).
+    <Fact>
+    Public Sub UbicacionesDelGrupo_SonLasSuyas()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = VELTEVIK_Obra
+            Using g As New FormEGrupoUbicaciones
+                g.Show()
+                For Each u In {({"G81A", "A81", "PISO1"}), ({"G81B", "B81", "PISO2"})}
+                    g.ButtonNuevo.PerformClick()
+                    g.TxtGrupoUbic.Text = u(0) : g.TxtUbicacion1.Text = u(1) : g.TxtUbicacion2.Text = u(2)
+                    g.ButtonGrabar.PerformClick()
+                Next
+            End Using
+            Dim vistas As New List(Of String)
+            For Each grupo In {"G81A", "G81B"}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = grupo
+                Using b As New FormBUbicaciones
+                    b.Show()
+                    vistas.Add(String.Join(" ", b.TreeView1.Nodes.Cast(Of TreeNode)().SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)().Select(Function(h) n.Text & "-" & h.Text))))
+                End Using
+            Next
+            Assert.Equal({"A81 -PISO1", "B81 -PISO2"}, vistas.ToArray())
+        End Using
     End Sub
 
     ' A budget's new item gets a code of 6 characters (000001, its code box is closed) and, on an area's line,

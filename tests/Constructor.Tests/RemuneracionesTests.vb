@@ -8,7 +8,8 @@ Imports Constructor
 ' Revisión Cálculo, the payment list with its bank file, a file's loans loaded into the month, a
 ' preficha listed, a file's finiquito reopened (and kept from a new file) and the month's slips mailed; the fichas of a RUT and the
 ' Previred fields; a ficha's cargas and licences, each its own; Centralización a Costo's spread, its hours with decimals;
-' a contract's parameters keep a number or a text.
+' a contract's parameters keep a number or a text; a finiquito's variable takes a value typed only where its formula is No
+' (issue 81).
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -522,6 +523,55 @@ Public Class RemuneracionesTests
                     Assert.Equal("1 1", Filas(f.DGVParam).Count & " " & Filas(f.DGVBuscarV).Count)
                 End Using
             Next
+        End Using
+    End Sub
+
+    ' Fichas > the finiquito's variables: a value typed for a variable whose formula is No (DHX, added in Modelo de Cálculo >
+    ' Variables of the month) is saved and shown again by Actualizar; one typed for a variable of a formula (DLQ) is not, each
+    ' read by its own code and the month (issue 81). Saved once: the grid's reload, committing the cell again under Mono,
+    ' does not save it again and again.
+    <Fact>
+    Public Sub FiniquitoVariables_SeGrabaLaDeFormulaNo()
+        Preparar()
+        Dim ano As Integer = Year(VELTEVIK_Fecha), mes As Integer = Month(VELTEVIK_Fecha)
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual2 = ano : VELTEVIK_LlaveActual3 = mes
+            Using v As New FormBRemVariables
+                v.Show()
+                Dim tabla = CType(CType(v.DGVBuscar.DataSource, BindingSource).DataSource, DataTable)
+                For Each x In {({"DHX", "Horas extra", "No"}), ({"", "", ""})}
+                    Dim r As DataRow = tabla.NewRow()
+                    r("CodVar") = x(0) : r("Nombre") = x(1) : r("NAlias") = x(0) : r("Formula") = x(2)
+                    tabla.Rows.Add(r)
+                Next
+                v.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '1' AND Ano = " & ano & " AND Mes = " & mes)
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.Cheqfiniquito.Checked = True
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Dim contrato = Ejecuta("SELECT IdContrato FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Nficha = '1' AND tipoContrato = 'FiniquitoDesdeSistema'")
+            For Each codigo In {"DLQ", "DHX"}
+                Ejecuta("exec TORVEREX_RemContratoDetalleValorVar_Grabar @IdContDet = 0, @Codvar = '" & codigo & "', @Valor = 1, @IdContrato = " & contrato)
+            Next
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TabControlFicha.SelectedTab = f.tabFiniquito
+                f.ButtonActualizar2.PerformClick()
+                d.Vistos.Clear()
+                For Each codigo In {"DLQ", "DHX"}
+                    Escribe(f.DGVBuscarV, Filas(f.DGVBuscarV).First(Function(r) CStr(r.Cells("CodVar").Value) = codigo).Index, "Valor2", "81")
+                Next
+                f.ButtonActualizar2.PerformClick()
+                Assert.Equal({"DLQ 1", "DHX 81"}, Filas(f.DGVBuscarV).Where(Function(r) {"DLQ", "DHX"}.Contains(CStr(r.Cells("CodVar").Value))).
+                             Select(Function(r) r.Cells("CodVar").Value & " " & CDbl(r.Cells("Valor2").Value)).ToArray())
+                Assert.Empty(d.Vistos)
+            End Using
         End Using
     End Sub
 

@@ -7,7 +7,8 @@ Imports System.Reflection
 ' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
 ' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71), as
 ' the sales and reservations are (issue 78); a characteristic of the numeric type is edited as a number, and Tesorería's
-' total is its payments' sum as stored. A project's additional parameters are those its Actualizar copies (issue 76).
+' total is its payments' sum as stored. A project's additional parameters are those its Actualizar copies (issue 76). A
+' quote's contact is the one of its client's principal branch (issue 81).
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -740,6 +741,55 @@ Public Class VentaInmobiliariaTests
                 Assert.Equal({"plano6982.pdf"}, Filas(c.DGVAdjuntos).Select(Function(r) CStr(r.Cells("Archivo").Value)).ToArray())
                 Assert.Equal("22 50,00", c.TxtCuotas.Text & " " & c.TxtPago.Text)
             End Using
+        End Using
+    End Sub
+
+    ' Cotizaciones > Nuevo, the client's Rut typed: the contact shown is the one of the client's principal branch, for a
+    ' client whose principal branch is its first and for one whose principal is its second (each branch made in Personas
+    ' with a contact of its own; issue 81).
+    <Fact>
+    Public Sub Cotizacion_ContactoDeLaSucursalPrincipal()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Vigente, Cliente) VALUES (@c, @e, 8121, '81210000-9', 'Cliente 81A', 'Cliente 81A', 'Si', 'Si'), (@c, @e, 8122, '81220000-3', 'Cliente 81B', 'Cliente 81B', 'Si', 'Si')")
+        Using d As New Dialogos
+            For Each p In {({"8121", "Principal", "Ana 81", "Sucursal", "Berta 81"}), ({"8122", "Sucursal", "Carla 81", "Principal", "Dora 81"})}
+                For Each k In {1, 3}
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = p(0)
+                    Using s As New FormEPersonasDir
+                        s.Show()
+                        s.ComboTipoSucursal.Text = p(k) : s.TxtDescripcion.Text = p(k) & " " & p(k + 1) : s.TxtDireccion.Text = "Calle " & k
+                        s.ButtonGrabar.PerformClick()
+                    End Using
+                Next
+                ' Each branch's contact from Personas (FormEPersonasM), its branch chosen; each question answered in turn.
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = p(0)
+                Using e As New FormEPersonasM
+                    e.Show()
+                    For Each k In {1, 3}
+                        Dim respuestas As New Queue(Of String)({p(k + 1), "", "", "", "", "Si"})
+                        d.AlVer = Sub(w)
+                                      Dim caja = w.Controls.OfType(Of TextBox)().FirstOrDefault()
+                                      If caja Is Nothing Then Return
+                                      caja.Text = respuestas.Dequeue()
+                                      CType(w.AcceptButton, Button).PerformClick()
+                                  End Sub
+                        e.DGVSucursales.CurrentCell = Filas(e.DGVSucursales).First(Function(r) CStr(r.Cells("TipoSucursal").Value) = p(k)).Cells("Descripcion")
+                        e.ButtonConNueva.PerformClick()
+                    Next
+                End Using
+            Next
+            d.AlVer = Nothing
+            Dim contactos As New List(Of String)
+            For Each rut In {"81210000-9", "81220000-3"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Cotizacion"
+                Using c As New FormVICotizacionE
+                    c.Show()
+                    c.TxtRut.Text = rut
+                    GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c.TxtRut, {EventArgs.Empty})
+                    contactos.Add(c.TxtNombreContacto.Text)
+                End Using
+            Next
+            Assert.Equal({"Ana 81", "Dora 81"}, contactos.ToArray())
         End Using
     End Sub
 

@@ -12,7 +12,7 @@ Imports System.Reflection
 ' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it, and
 ' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year; a
 ' document's Estado and Notas show its own, and those of a sales note made after one deleted too; a new quote takes the
-' company's next number.
+' company's next number. A line's specific tax takes that tax's account (issue 81).
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -347,6 +347,41 @@ Public Class VentasTests
                 End Using
             Next
             Assert.Equal({"MessageBoxForm: Grabado Exitosamente", "MessageBoxForm: Cantidad supera a la ordenada en :-1"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Venta > Nuevo (por recursos) line of a factura with a recoverable specific tax: of two taxes saved in their screen
+    ' (FormEImpEspecifico, ILA81A and ILA81B), the line takes the account of the tax typed, not the other's (issue 81).
+    <Fact>
+    Public Sub VentaDocLinea_ImpuestoEspecificoTomaSuCuenta()
+        Iniciar()
+        Using d As New Dialogos
+            For Each x In {({"ILA81A", "2104481"}), ({"ILA81B", "2104482"})}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = ""
+                Using f As New FormEImpEspecifico
+                    f.Show()
+                    f.TxtCodigo.Text = x(0) : f.TxtNombre.Text = "Ila " & x(0) : f.TxtCuenta.Text = x(1) : f.TxtPorc.Text = "10"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Dim cuentas As New List(Of String)
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                GrabaDocumento(f, "Fac.Vta.Elect.", 1, "77000000-9", 8181)
+                For Each codigo In {"ILA81A", "ILA81B"}
+                    f.RadioButton2.Checked = True
+                    d.AlVer = Sub(w)
+                                  Dim l = TryCast(w, FormVentaDocEdit1)
+                                  If l Is Nothing Then Return
+                                  l.ComboConImpEspecifico.Text = "Si" : l.TxtImpuestoTipo.Text = codigo : l.ComboImpuestoRecupera.Text = "Si"
+                                  GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l.ComboImpuestoRecupera, {EventArgs.Empty})
+                                  cuentas.Add(l.TxtImpuestoCuenta.Text)
+                              End Sub
+                    f.ButtonLlenarOCMult.PerformClick()
+                Next
+            End Using
+            Assert.Equal({"2104481", "2104482"}, cuentas.ToArray())
         End Using
     End Sub
 
