@@ -2,7 +2,7 @@ Option Compare Text
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Fills a purchase order from pending lines of the site's sales orders (notas de venta): the rows
-''' selected in the grid are added as order lines that keep their IdNVDetalle. The caller passes
+''' selected in the grid are added as order lines that keep their IdNVDetalle (the sales note line, the list's IdODetalle). The caller passes
 ''' IdOCabeza in VELTEVIK_LlaveActual and the exchange rate in VELTEVIK_LlaveActual3.
 ''' </summary>
 Public Class FormBCompraNVRecursosMultOC
@@ -69,7 +69,7 @@ Public Class FormBCompraNVRecursosMultOC
                 Dim cmd As New SqlCommand("TORVEREX_compocdetalle_GrabarNV", Conn)
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.Parameters.Add("@IdOCabeza", SqlDbType.BigInt).Value = widocabeza
-                cmd.Parameters.Add("@IdNVDetalle", SqlDbType.BigInt).Value = Num(fila, "IdNVDetalle", 0)
+                cmd.Parameters.Add("@IdNVDetalle", SqlDbType.BigInt).Value = Num(fila, "IdODetalle", 0)
                 cmd.Parameters.Add("@IdRec", SqlDbType.VarChar, 20).Value = fila.Cells("IdRec").Value & ""
                 cmd.Parameters.Add("@Cantidad", SqlDbType.Money).Value = cant
                 cmd.Parameters.Add("@Precio", SqlDbType.Money).Value = prec

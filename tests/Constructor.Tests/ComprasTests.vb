@@ -246,7 +246,8 @@ Public Class ComprasTests
     End Sub
 
     ' Orden de Compra > Desde NV (FormBCompraNVRecursosMultOC; the company's option OC desde NV shows it) of the second of
-    ' two sales notes' number lists that note's line, not the first's (issue 82).
+    ' two sales notes' number lists that note's line, not the first's (issue 82), and Agregar adds it to the order keeping
+    ' that line's id (IdNVDetalle), the list's IdODetalle.
     <Fact>
     Public Sub Orden_DesdeNVListaLasLineasDeLaNota()
         Iniciar()
@@ -260,6 +261,9 @@ Public Class ComprasTests
                           b.TxtNroNV.Text = CStr(Ejecuta("SELECT NroOCObra FROM Ventaoccabeza WHERE IdOCabeza = " & ids(1)))
                           b.ButtonBuscar.PerformClick()
                           lineas = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdODetalle").Value)).Where(Function(x) x.StartsWith("827")).ToArray()
+                          b.DGVBuscar.ClearSelection()
+                          Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdODetalle").Value) = "8272").Selected = True
+                          b.ButtonAgregar.PerformClick()
                       End Sub
             Dim antes As Object = Ejecuta("SELECT OCdesdeNV FROM opciones WHERE Cliente = @c AND Empresa = @e")
             Ejecuta("UPDATE opciones SET OCdesdeNV = 'Si' WHERE Cliente = @c AND Empresa = @e")
@@ -276,6 +280,7 @@ Public Class ComprasTests
                 Ejecuta("UPDATE opciones SET OCdesdeNV = '" & If(IsDBNull(antes), "", CStr(antes)) & "' WHERE Cliente = @c AND Empresa = @e")
             End Try
             Assert.Equal({"8272"}, lineas)
+            Assert.Equal(1, CInt(Ejecuta("SELECT COUNT(*) FROM compocdetalle WHERE IdNVDetalle = 8272")))
         End Using
     End Sub
 
