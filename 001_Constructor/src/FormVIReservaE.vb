@@ -24,10 +24,13 @@ Public Class FormVIReservaE
         TxtMontoReserva.Text = "0"
         TxtMontoPie.Text = "0"
         ' The sale screen gives its total in Tag and its down payment and reservation amounts in
-        ' VELTEVIK_LlaveActual6 and VELTEVIK_LlaveActual7; they are the defaults of a reservation not yet saved.
+        ' VELTEVIK_LlaveActual6 and VELTEVIK_LlaveActual7; they are the defaults of a reservation not yet saved. Opened
+        ' by another screen (no Tag), those globals hold what an earlier screen left (a sales note's freight flag, True).
         TxtTotal.Text = Me.Tag & ""
-        If IsNumeric(VELTEVIK_LlaveActual6) Then TxtMontoPie.Text = VELTEVIK_LlaveActual6
-        If IsNumeric(VELTEVIK_LlaveActual7) Then TxtMontoReserva.Text = VELTEVIK_LlaveActual7
+        If Me.Tag IsNot Nothing Then
+            If IsNumeric(VELTEVIK_LlaveActual6) Then TxtMontoPie.Text = VELTEVIK_LlaveActual6
+            If IsNumeric(VELTEVIK_LlaveActual7) Then TxtMontoReserva.Text = VELTEVIK_LlaveActual7
+        End If
         Llena_Campos()
         ' Opened by another screen (Reservas > Editar), the total is read from the sale.
         If Me.Tag Is Nothing Then Llena_Total()

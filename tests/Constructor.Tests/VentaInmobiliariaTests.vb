@@ -646,7 +646,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Admin. Clientes and Busquedas > Reservas list, for June to August, the sales issued then of the session's project and
-    ' the reservations made then for them, not March's nor another project's (issue 78).
+    ' the reservations made then for them, not March's nor another project's (issue 78). A reservation opened so (without
+    ' the sale's total) saves its own amounts, not what another screen left in the sale's globals.
     <Fact>
     Public Sub VentasYReservas_DelProyectoEntreLasFechas()
         Iniciar()
@@ -655,7 +656,8 @@ Public Class VentaInmobiliariaTests
             For Each v In {"7811 P1 3", "7812 P1 7", "7813 PX78 7"}
                 Dim w() As String = v.Split(" "c), dia As Date = DateSerial(ano, CInt(w(2)), 10)
                 Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, FEmision, IdPer, Nombre) VALUES (@c, @e, " & w(0) & ", " & w(0) & ", '" & w(1) & "', '" & dia.ToString("yyyy-MM-dd") & "', 1, 'Proveedor Demo')")
-                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = w(0)
+                ' As a sales note's line dialog leaves it (its freight flag), not the sale's down payment.
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = w(0) : VELTEVIK_LlaveActual6 = True
                 Using r As New FormVIReservaE
                     r.Show()
                     r.DTPFechaReserva.Value = dia
