@@ -616,13 +616,14 @@ Partial Public Class Interprete
             ' Id; madjuntos: IdAdjunto; a PlanOK payment saved by its code: IdDetPago), and so is one its
             ' `numera` line numbers (issue 81: a budget folder's Carpeta).
             Dim propia = Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).ToList()
-            If propia.Count = 1 AndAlso (Valores.EsId(propia(0)) OrElse Almacen.NumeraTabla.ContainsKey(t.Nombre) AndAlso Almacen.NumeraTabla(t.Nombre).ContainsKey(propia(0))) AndAlso Not nombrados.Any(Function(a) String.Equals(a.Nombre, propia(0), StringComparison.OrdinalIgnoreCase)) Then
+            Dim numera As Dictionary(Of String, List(Of String)) = Nothing
+            Almacen.NumeraTabla.TryGetValue(t.Nombre, numera)
+            If propia.Count = 1 AndAlso (Valores.EsId(propia(0)) OrElse numera IsNot Nothing AndAlso numera.ContainsKey(propia(0))) AndAlso Not nombrados.Any(Function(a) String.Equals(a.Nombre, propia(0), StringComparison.OrdinalIgnoreCase)) Then
                 clave = propia(0)
                 numeradas.Add(clave)
             End If
             ' A column of the table's `numera` line given 0 or empty (issue 76: a new quote's NroCotObra).
-            Dim numera As Dictionary(Of String, List(Of String)) = Nothing
-            If Almacen.NumeraTabla.TryGetValue(t.Nombre, numera) Then numeradas.AddRange(nombrados.Where(Function(a) numera.ContainsKey(a.Nombre) AndAlso
+            If numera IsNot Nothing Then numeradas.AddRange(nombrados.Where(Function(a) numera.ContainsKey(a.Nombre) AndAlso
                 (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso Not numeradas.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).Select(Function(a) a.Nombre).ToList())
             ' Numbers the caller asks back.
             Dim nombres As Dictionary(Of String, String) = Nothing

@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
+﻿' Stand-in for SQL Server (the rules of purchases, stores and machinery that the forms of Reglas.vb
 ' can't state, as their callers show them):
 '   (an order line is a purchase order's, compocdetalle, or a sales note's, Ventaocdetalle: Facturan says
 '   which document lines hold it)
