@@ -44,6 +44,12 @@
 '   faltan <Table> <Col>,<Col>...       contparametros_ChequeaCuentas @Cliente, @Empresa, @Ano: one row, Respuesta
 '                                       the columns the row the arguments select leaves empty (all of them
 '                                       when none is selected); no row when it holds them all
+'   reversa <Header> <Key> <Lines> <LineKey> <NumberCol> <A>/<B>...: Col = @Arg, ...
+'                                       a voucher reversed (contmovtocabeza_reversa): the header the other
+'                                       arguments select, copied with the next Key, NumberCol numbered as a
+'                                       save numbers it and the values, and its lines with the next LineKey,
+'                                       each A/B pair's columns swapped in both (Debe and Haber); the
+'                                       output parameters 0 (done), 1 where no header is selected
 ' A voucher line is a contmovtodetalle row with its header contmovtocabeza (IdMovto), whose client,
 ' company, year (Ano) and month (Mes) it belongs to; a non-empty @CResultado selects the lines of that
 ' result centre. Reglas.vb's Regla hands these forms here.
@@ -100,6 +106,38 @@ Partial Public Class Interprete
                 Dim r As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Respuesta"}}}
                 If vacias.Count > 0 Then r.Filas.Add(New Object() {String.Join(", ", vacias)})
                 resp.Conjuntos.Add(r)
+            Case "reversa"
+                Renombra(t, args)
+                Dim clave As String = cabeza(2), lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3))
+                Dim pares = cabeza.Skip(6).Select(Function(w) w.Split("/"c)).Where(Function(p) p.Length = 2).ToList()
+                Dim invierte = Sub(f As Dictionary(Of String, Object))
+                                   For Each p In pares.Where(Function(x) f.ContainsKey(x(0)) OrElse f.ContainsKey(x(1)))
+                                       Dim a As Object = Campo(f, p(0))
+                                       f(p(0)) = Campo(f, p(1)) : f(p(1)) = a
+                                   Next
+                               End Sub
+                Dim dados = args.Where(Function(a) cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()
+                Dim nuevas As New List(Of Dictionary(Of String, Object))
+                For Each f In Selecciona(t, args, dados)
+                    Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
+                    cambios.ForEach(Sub(x) nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0))))
+                    nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+                    nueva(cabeza(5)) = Valores.Convierte(Siguiente(t, cabeza(5), args), t.TipoDe(cabeza(5)))
+                    invierte(nueva)
+                    For Each l In lineas.Filas.Where(Function(y) Valores.Iguales(Campo(y, clave), f(clave), lineas.TipoDe(clave))).ToList()
+                        Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                        copia(clave) = nueva(clave)
+                        copia(cabeza(4)) = Valores.Convierte(lineas.SiguienteNumero(cabeza(4)), lineas.TipoDe(cabeza(4)))
+                        invierte(copia)
+                        lineas.Filas.Add(copia)
+                    Next
+                    nuevas.Add(nueva)
+                Next
+                t.Filas.AddRange(nuevas)
+                resp.Conjuntos.Add(New Conjunto With {.Comando = CmdInsert, .Cuenta = nuevas.Count})
+                For Each a In args.Where(Function(x) x.Salida AndAlso x.Par IsNot Nothing)
+                    a.Par.Valor = If(nuevas.Count > 0, 0, 1)
+                Next
         End Select
     End Sub
 

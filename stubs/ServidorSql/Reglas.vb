@@ -32,7 +32,7 @@
 '                                       copies the selected rows with the next Key, and their lines
 '                                       (those whose LinesKey is the row's Key) with the next LineKey;
 '                                       the copies take the values (@Arg: the argument's, which then
-'                                       selects nothing)
+'                                       selects nothing; a value of Key: that, not the next number)
 '   copia <Source> a <Table>: Col = value, ...
 '                                       adds to <Table>, with the arguments and values, each row of
 '                                       <Source> they select (those naming its columns) that it does
@@ -43,9 +43,9 @@
 '                                       two arguments' dates, as lista's), with the terms
 '                                       over the group's rows (a plain column: the first row's
 '                                       value; A / B: two names set before it, A over B)
-'   copialineas <Lines> <Key> <FromArg> <LineKey>
-'                                       copies the lines of document FromArg to document Key, with
-'                                       the next LineKey
+'   copialineas <Lines> <Key>[,<Key>...] <FromArg>[,<FromArg>...] <LineKey> [Key=value...]
+'                                       copies the lines of document FromArg to document Key (a Key=value:
+'                                       that value), with the next LineKey
 '   anterior <Lines> <LineKey> <Header> <Key> <DateCol> <Col>[,<Col>...]
 '                                       copies to the Key document the lines of the one of its Cols
 '                                       dated last before its month, with the next LineKey
@@ -95,7 +95,7 @@
 ' Output parameters then come back with the row's column of their name (less Act or Out), else the
 ' key. Procedures that list users against options (admin_usuariosopciones_Buscar) are in code below;
 ' the accounting forms (balance, mayor, analisis, eresultado, pendientes, enorden, balancecr,
-' chequeaapertura, cuadratura, faltan) in Reglas.Contabilidad.vb.
+' chequeaapertura, cuadratura, faltan, reversa) in Reglas.Contabilidad.vb.
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -231,7 +231,8 @@ Partial Public Class Interprete
                 Dim comoValor = args.Where(Function(a) cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()
                 For Each f In Selecciona(t, args, comoValor)
                     Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
-                    nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+                    ' A Key the values give (a crew day's Fecha) takes that value, not the next number.
+                    If Not cambios.Any(Function(x) String.Equals(x(0), clave, StringComparison.OrdinalIgnoreCase)) Then nueva(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
                     For Each x In cambios
                         nueva(x(0)) = Valores.Convierte(ValorDe(x(1), args), t.TipoDe(x(0)))
                     Next
@@ -287,14 +288,22 @@ Partial Public Class Interprete
                 Next
                 resp.Conjuntos.Add(c)
             Case "copialineas"
-                ' copialineas <Lines> <Key> <FromArg> <LineKey>: the lines of the FromArg document, copied
-                ' to the Key document with new line numbers.
-                Dim hacia As Argumento = Arg(args, cabeza(2)), desde As Argumento = Arg(args, cabeza(3))
+                ' copialineas <Lines> <Key>[,<Key>...] <FromArg>[,<FromArg>...] <LineKey> [Key=value...]: the lines of
+                ' the FromArg document, copied to the Key document (a Key=value: that value, not the argument's) with
+                ' new line numbers; none where the last Key is empty on either side (0 before it is a value: the
+                ' master items' budget 0).
+                Dim claves() As String = cabeza(2).Split(","c), dados = Fijos(cabeza, 5)
+                Dim hacia = claves.Select(Function(k) If(dados.Any(Function(x) String.Equals(x(0), k, StringComparison.OrdinalIgnoreCase)),
+                    New Argumento With {.Valor = ValorDe(dados.First(Function(x) String.Equals(x(0), k, StringComparison.OrdinalIgnoreCase))(1), args)}, Arg(args, k))).ToList()
+                Dim desde = cabeza(3).Split(","c).Select(Function(k) Arg(args, k)).ToList()
+                Dim ultima As String = claves.Last()
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
-                If hacia IsNot Nothing AndAlso desde IsNot Nothing AndAlso Not Valores.Vacio(cabeza(2), desde.Valor) AndAlso Not Valores.Vacio(cabeza(2), hacia.Valor) Then
-                    For Each l In t.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(2)), desde.Valor, t.TipoDe(cabeza(2)))).ToList()
+                If hacia.Concat(desde).All(Function(a) a IsNot Nothing) AndAlso Not Valores.Vacio(ultima, desde.Last().Valor) AndAlso Not Valores.Vacio(ultima, hacia.Last().Valor) Then
+                    For Each l In t.Filas.Where(Function(y) claves.Select(Function(k, i) Valores.Iguales(Campo(y, k), desde(i).Valor, t.TipoDe(k))).All(Function(b) b)).ToList()
                         Dim copia = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
-                        copia(cabeza(2)) = Valores.Convierte(hacia.Valor, t.TipoDe(cabeza(2)))
+                        For i As Integer = 0 To claves.Length - 1
+                            copia(claves(i)) = Valores.Convierte(hacia(i).Valor, t.TipoDe(claves(i)))
+                        Next
                         copia(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
                         t.Filas.Add(copia)
                         nuevas.Add(copia)
@@ -422,7 +431,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
-            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan"
+            Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan", "reversa"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro", "importa"
                 ReglaCentraliza(nombre, cabeza, t, args, resp)

@@ -447,6 +447,43 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers > Reversa (FormBContMov) of the first of two vouchers, answered Yes: one new voucher, numbered after it, with
+    ' its lines' Debe and Haber swapped; the second is reversed by none (issue 86).
+    <Fact>
+    Public Sub Vouchers_ReversaInvierteElVoucherElegido()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String) From {Voucher(d, "1101001", "2101001", 861, "", 0), Voucher(d, "1101001", "2101001", 862, "", 0)}
+            Try
+                VELTEVIK_AccionActual = "Buscar"
+                Using b As New FormBContMov
+                    b.Show()
+                    Dim fila = Function(id As String) Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdMovto").Value) = id)
+                    Dim antes = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdMovto").Value)).ToList()
+                    b.DGVBuscar.CurrentCell = fila(ids(0)).Cells(1)
+                    d.AlVer = Sub(w) w.DialogResult = DialogResult.Yes
+                    b.Button2.PerformClick()
+                    b.ButtonBuscar.PerformClick()
+                    Dim nuevas = Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdMovto").Value)).Except(antes).ToList()
+                    ids.AddRange(nuevas)
+                    Assert.Equal(1, nuevas.Count)
+                    Assert.True(CLng(fila(nuevas(0)).Cells("NroMovto").Value) > CLng(fila(ids(1)).Cells("NroMovto").Value))
+                End Using
+                Assert.Contains("MessageBoxForm: La reversa del movimiento ha finalizado exitosamente", d.Vistos)
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = ids(2) : VELTEVIK_LlaveActual2 = "Editable"
+                Using v As New FormEContMov
+                    v.Show()
+                    Assert.Equal({"1101001 0 861", "2101001 861 0"}, Filas(v.DGVCuentas).Select(Function(r) r.Cells("Cuenta").Value & " " & CDbl(r.Cells("Debe").Value) & " " & CDbl(r.Cells("Haber").Value)).ToArray())
+                End Using
+            Finally
+                For Each id In ids
+                    Ejecuta("DELETE FROM contmovtodetalle WHERE IdMovto = " & id)
+                    Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = " & id)
+                Next
+            End Try
+        End Using
+    End Sub
+
     ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
     ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
     ' filter lists those alone.

@@ -427,6 +427,27 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Partidas > Duplicar (FormEPartidas) of the first of two master items: the copy, a new item, lists the first's two
+    ' analysis lines, each with an id of its own, not the second's (issue 86).
+    <Fact>
+    Public Sub Partida_DuplicarCopiaSuAnalisis()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Unidad, SumaVU, SumaPorc) VALUES (@c, @e, 0, 'P8641', 'Muro 86', 'm2', 0, 0), (@c, @e, 0, 'P8642', 'Losa 86', 'm3', 0, 0)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad) VALUES (@c, @e, 8641, 0, 'P8641', 'R8641', 2), (@c, @e, 8642, 0, 'P8641', 'R8642', 3), (@c, @e, 8643, 0, 'P8642', 'R8643', 4)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = "P8641" : VELTEVIK_LlaveActual2 = 0
+            Using f As New FormEPartidas
+                f.Show()
+                f.ButtonDuplicar.PerformClick()
+                Assert.NotEqual("P8641", f.TxtPartida.Text)
+                Dim lineas = Filas(f.DGVRecursos).Where(Function(r) CStr(r.Cells("IdRec").Value).StartsWith("R864")).ToList()
+                Assert.Equal({"R8641", "R8642"}, lineas.Select(Function(r) CStr(r.Cells("IdRec").Value)).ToArray())
+                Assert.DoesNotContain(lineas, Function(r) {"8641", "8642"}.Contains(CStr(r.Cells("IdAnalisis").Value)))
+            End Using
+            Assert.Contains("MessageBoxForm: La Partida ha sido duplicada.", d.Vistos)
+        End Using
+    End Sub
+
     ' Presupuesto > Presupuestos: a budget saved is listed (the list passes the session's user, which
     ' names no column of a budget, and a range of dates).
     <Fact>

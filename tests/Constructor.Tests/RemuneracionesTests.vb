@@ -623,6 +623,26 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' A contract's parameters (FormERemContrato): Limpiar of the first, answered Yes, empties its value; the row stays
+    ' listed, and the second keeps its value (issue 86).
+    <Fact>
+    Public Sub ContratoParametros_LimpiarVaciaElValorDelElegido()
+        Iniciar()
+        Ejecuta("INSERT INTO RemContratoDetalleParam (Cliente, Empresa, IdContrato, IdContdet, Nombre, TipoDato, Valor) VALUES (@c, @e, 8611, 8611, 'Horas 86', 'Numerico', '45'), (@c, @e, 8611, 8612, 'Turno 86', 'Texto', 'Noche')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8611 : VELTEVIK_LlaveActual2 = "86"
+            VELTEVIK_LlaveActual3 = "Ana Contrato" : VELTEVIK_LlaveActual4 = "" : VELTEVIK_LlaveActual5 = 0
+            Using c As New FormERemContrato
+                c.Show()
+                c.ButtonEditar.PerformClick()
+                c.DGVParam.CurrentCell = Filas(c.DGVParam)(0).Cells("Nombre")
+                d.AlVer = Sub(w) w.DialogResult = DialogResult.Yes
+                c.ButtonElim.PerformClick()
+                Assert.Equal({"Horas 86 ", "Turno 86 Noche"}, Filas(c.DGVParam).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("Valor").Value).ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' Enviar Liquidaciones de Sueldo por Email: each file's slip of the centre is mailed, its report given the
     ' centre as Emite Liquidaciones gives it.
     <Fact>

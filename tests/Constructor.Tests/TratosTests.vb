@@ -202,6 +202,32 @@ Public Class TratosTests
         End Using
     End Sub
 
+    ' Tratos Cuadrilla > Duplicar (FormETratoCuadrilla), answered Yes: the crew row of the day shown is copied to the day
+    ' given, with its crew, percentage, attendance and foreman, and the list shows that day; the row of another day is not
+    ' copied, and the day copied keeps its own (issue 86).
+    <Fact>
+    Public Sub Cuadrilla_DuplicarCopiaLasDelDia()
+        Iniciar()
+        Ejecuta("INSERT INTO TratoCuadrilla (Cliente, Empresa, Obra, IdTratero, Fecha, Apellido1, NumeroCuadrilla, Porcentaje, Asiste, Capataz, Estado) VALUES (@c, @e, @o, 8631, '2026-03-02', 'Soto', '3', 50, '1', 'Juan 86', '" & aEstadoRem(0) & "'), (@c, @e, @o, 8632, '2026-03-03', 'Pino', '4', 100, '1', 'Luis 86', '" & aEstadoRem(0) & "')")
+        Dim propias = Function(l As FormETratoCuadrilla) Filas(l.DGVBuscar).Where(Function(r) CStr(r.Cells("IdTratero").Value).StartsWith("863")).
+            Select(Function(r) r.Cells("IdTratero").Value & " " & r.Cells("Cuadrilla").Value & " " & CDbl(r.Cells("Porcentaje").Value) & " " & r.Cells("Asiste").Value & " " & r.Cells("Capataz").Value).ToArray()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using l As New FormETratoCuadrilla
+                l.Show()
+                l.DtpFecha.Value = New Date(2026, 3, 2)
+                l.ButtonBuscar.PerformClick()
+                l.DTPFechaDup.Value = New Date(2026, 3, 9)
+                d.AlVer = Sub(w) w.DialogResult = DialogResult.Yes
+                l.ButtonDuplicar.PerformClick()
+                Assert.Equal({"8631 3 50 1 Juan 86"}, propias(l))
+                l.DtpFecha.Value = New Date(2026, 3, 2)
+                l.ButtonBuscar.PerformClick()
+                Assert.Equal({"8631 3 50 1 Juan 86"}, propias(l))
+            End Using
+        End Using
+    End Sub
+
     ' Tratos > a location line saved from its screen (FormETratoEdit): its resource's approval is that of the analysis line
     ' of the work budget's item (not the master item's, pending, saved first), and reopened it shows what is left of its
     ' budget quantity, 10 less 4 given.

@@ -788,6 +788,25 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Cotizaciones (FormVICotizacionE): Limpiar of the first of its two parameters, answered Yes, empties its value; the
+    ' row stays listed, and the second keeps its value (issue 86).
+    <Fact>
+    Public Sub Cotizacion_LimpiarVaciaElValorDelParametro()
+        Iniciar()
+        Ejecuta("INSERT INTO VIParametrosRecibe (Cliente, Empresa, IdDesde, IdTipoDesde, IdContdet, Nombre, TipoDato, Valor) VALUES (@c, @e, 8621, 'Cotizacion', 8621, 'Vista 86', 'Texto', 'Mar'), (@c, @e, 8621, 'Cotizacion', 8622, 'Piso 86', 'Texto', '4')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8621 : VELTEVIK_LlaveActual2 = "Cotizacion"
+            Using c As New FormVICotizacionE
+                c.Show()
+                c.ButtonEditar.PerformClick()
+                c.DGVParametros.CurrentCell = Filas(c.DGVParametros)(0).Cells("Nombre")
+                d.AlVer = Sub(w) w.DialogResult = DialogResult.Yes
+                c.ButtonElim.PerformClick()
+                Assert.Equal({"Vista 86 ", "Piso 86 4"}, Filas(c.DGVParametros).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("Valor").Value).ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' Cotizaciones > Nuevo, the client's Rut typed: the contact shown is the one of the client's principal branch, for a
     ' client whose principal branch is its first and for one whose principal is its second (each branch made in Personas
     ' with a contact of its own; issue 81).
