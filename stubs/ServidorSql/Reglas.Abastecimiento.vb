@@ -47,6 +47,9 @@
 '                     purchase document lines kept in stock there (a credit note giving back): their amount over
 '                     their quantity in base units, or the last one's where the company's TipoPrecioBodega is
 '                     Ultima Compra; no row where none came in
+'   reparte <Lines> <Key> <QtyArg> <Amount>,... [Col=@Arg...]
+'                     one slot of a line split (TORVEREX_compdocdetalle_repartirgraba): the line copied with the
+'                     slot's quantity, its amounts in proportion, and the slot's values the caller passes
 '   dashclases <Header> <Detail>
 '                     AADash_GestiondeCostosTodasLasObras_Crea (Dash Gestión Compras): the header saved as `graba`
 '                     saves it, and its Detail rows, in place of those it held: a row per work and class of level 3
@@ -100,6 +103,8 @@ Partial Public Class Interprete
             Case "partidacompleta"
                 LineasPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args)
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+            Case "reparte"
+                RepartirLinea(nombre, cabeza, args, resp)
             Case "dashclases"
                 Dim cabezaDash = GrabaRegla(nombre, cabeza.Take(2).ToArray(), Almacen.ObtenTabla(BaseDatos, cabeza(1)), args, resp)
                 ClasesCompradas(cabezaDash, Almacen.ObtenTabla(BaseDatos, cabeza(2)), args)
@@ -108,6 +113,33 @@ Partial Public Class Interprete
         End Select
         Return True
     End Function
+
+    ' reparte <Lines> <Key> <QtyArg> <Amount>[,<Amount>...] [Col=@Arg...]: the line of the Key argument copied with the next
+    ' Key, its quantity (the column of the QtyArg's name) the argument's and each Amount in proportion to it (at the line's
+    ' price and discount), and each Col the argument's where the caller passes one not empty or 0: one slot of a purchase
+    ' document line split over areas and items (FormECompraDocRepartir) or sales notes (FormErepartirNotaVenta), issue 86.
+    Private Sub RepartirLinea(ByVal nombre As String, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1)), clave As String = cabeza(2)
+        Dim a As Argumento = Arg(args, clave), cantidad As Argumento = Arg(args, cabeza(3))
+        Dim linea = If(a Is Nothing OrElse cantidad Is Nothing OrElse Valores.Vacio(clave, a.Valor), Nothing, t.Filas.FirstOrDefault(Function(f) Valores.Iguales(Campo(f, clave), a.Valor, t.TipoDe(clave))))
+        Dim nuevas As New List(Of Dictionary(Of String, Object))
+        If linea IsNot Nothing Then
+            Dim copia = New Dictionary(Of String, Object)(linea, StringComparer.OrdinalIgnoreCase)
+            copia(clave) = Valores.Convierte(t.SiguienteNumero(clave), t.TipoDe(clave))
+            Dim antes As Decimal = ANumero(Campo(linea, cabeza(3))), ahora As Decimal = ANumero(cantidad.Valor)
+            copia(cabeza(3)) = Valores.Convierte(ahora, t.TipoDe(cabeza(3)))
+            For Each c In cabeza(4).Split(","c).Where(Function(x) Campo(linea, x) IsNot Nothing)
+                copia(c) = Valores.Convierte(If(antes = 0D, 0D, ANumero(Campo(linea, c)) * ahora / antes), t.TipoDe(c))
+            Next
+            For Each k In Fijos(cabeza, 5)
+                Dim v As Object = ValorDe(k(1), args)
+                If Not Valores.Vacio(k(0), v) AndAlso Not EsCero(v) Then copia(k(0)) = Valores.Convierte(v, t.TipoDe(k(0)))
+            Next
+            t.Filas.Add(copia)
+            nuevas.Add(copia)
+        End If
+        resp.Conjuntos.Add(Resultado(nombre, t, nuevas, clave))
+    End Sub
 
     ' The order line (of the table given) an argument names by its IdODetalle (Nothing when none).
     Private Function LineaDeOrden(ByVal a As Argumento, Optional ByVal origen As String = "compocdetalle") As Dictionary(Of String, Object)

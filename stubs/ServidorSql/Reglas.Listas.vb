@@ -15,6 +15,9 @@
 '       of the company's rows); the table's `une` lines are taken again on the joined row (a third
 '       table's row named by columns of both), and after the colon Col = <Table>.Col gives a column of the
 '       row or of the line under another name where the joined row holds none (both have a Nombre).
+'   marca <Table> <Key> <Search>: Col = value, ...
+'       the rows of <Table> whose Key the rule of procedure <Search> answers for the same arguments (less those the
+'       values take, which select nothing) take the values (@Arg: the argument's): what a list shows, marked all at once.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 
@@ -73,6 +76,25 @@ Partial Public Class Interprete
         Dim vista As Tabla = junta
         Return filas.Where(Function(f) Cumple(vista, f, fijas, args) AndAlso EnRango(f, rangos)).ToList()
     End Function
+
+    ' marca <Table> <Key> <Search>: Col = value, ...: Despacho de Documentos' Selec.Todos (issue 86) marks the documents its
+    ' list (TORVEREX_CompDocCabeza_buscarDespacho) shows for the same filters with the dispatch number and place.
+    Private Sub Marca(ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim dados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()
+        Dim suyos = args.Except(dados).Select(Function(a) New Argumento With {.Nombre = a.Nombre, .Valor = a.Valor, .Posicional = a.Posicional}).ToList()
+        Dim lista As New Respuesta, filas As New List(Of Dictionary(Of String, Object))
+        If Regla(cabeza(3), suyos, lista) AndAlso lista.Conjuntos.Count > 0 Then
+            Dim c As Conjunto = lista.Conjuntos.Last()
+            Dim i As Integer = c.Columnas.FindIndex(Function(x) String.Equals(x.Nombre, cabeza(2), StringComparison.OrdinalIgnoreCase))
+            If i >= 0 Then filas = t.Filas.Where(Function(f) c.Filas.Any(Function(r) Valores.Iguales(Campo(f, cabeza(2)), r(i), t.TipoDe(cabeza(2))))).ToList()
+        End If
+        For Each x In cambios
+            Dim v As Object = ValorDe(x(1), args)
+            t.AgregaColumna(x(0), If(v Is Nothing, "nvarchar", Valores.TipoDeValor(v)))
+            filas.ForEach(Sub(f) f(x(0)) = Valores.Convierte(v, t.TipoDe(x(0))))
+        Next
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = filas.Count})
+    End Sub
 
     ' Col=@From..@To words of a rule's head from the given position on (also agrupa's): the two arguments are the ends of
     ' the range, not columns; each range's column and its ends as dates.

@@ -72,6 +72,9 @@
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
+'   marca <Table> <Key> <Search>: Col = value, ...
+'                                       the rows another procedure's rule lists for the same arguments take
+'                                       the values (Reglas.Listas.vb)
 '   rango, cabeza, concilia, rama, apertura
 '                                       ranges, lines with their header, reconciliation, next code of a
 '                                       tree, the year's opening voucher: Reglas.Rangos.vb
@@ -346,17 +349,27 @@ Partial Public Class Interprete
                 End If
                 resp.Conjuntos.Add(Resultado(nombre, t, nuevas, cabeza(2)))
             Case "repite"
-                ' repite <Table> <Key> <TimesArg>: the selected row copied as many times as the
-                ' argument says, each copy with the next Key.
+                ' repite <Table> <Key> <TimesArg> [<MonthsArg> <DateCol>[,<DateCol>...]]: the selected row copied as
+                ' many times as the argument says, each copy with the next Key (and its dates that many months later
+                ' than the copy before: a sales note line's, by @Incremento, issue 86).
                 Renombra(t, args)
                 Dim veces As Argumento = Arg(args, cabeza(3))
                 Dim cuantas As Integer = If(veces Is Nothing, 0, CInt(ANumero(veces.Valor)))
                 If veces IsNot Nothing Then veces.Nombre = Nothing
+                Dim meses As Argumento = If(cabeza.Length > 5, Arg(args, cabeza(4)), Nothing)
+                Dim paso As Integer = If(meses Is Nothing, 0, CInt(ANumero(meses.Valor)))
+                If meses IsNot Nothing Then meses.Nombre = Nothing
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
                 For Each f In Selecciona(t, args, Nothing)
                     For k As Integer = 1 To cuantas
                         Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                         nueva(cabeza(2)) = Valores.Convierte(t.SiguienteNumero(cabeza(2)), t.TipoDe(cabeza(2)))
+                        For Each c In If(cabeza.Length > 5, cabeza(5).Split(","c), New String() {})
+                            Dim dia As Object = Valores.Convierte(Campo(f, c), "datetime")
+                            If dia Is Nothing Then Continue For
+                            Dim movido As Date = CDate(dia).AddMonths(k * paso)
+                            nueva(c) = If(TypeOf Campo(f, c) Is String, CObj(movido.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture)), Valores.Convierte(movido, t.TipoDe(c)))
+                        Next
                         t.Filas.Add(nueva)
                         nuevas.Add(nueva)
                     Next
@@ -395,6 +408,8 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(Resultado(nombre, t, filas, Nothing))
             Case "lista"
                 Lista(nombre, t, cabeza, cambios, args, resp)
+            Case "marca"
+                Marca(t, cabeza, cambios, args, resp)
             Case "borra"
                 ' borra <Table>: deletes the rows the arguments select (none when none selects), as
                 ' an Eliminar does for a name without its table apart (TORVEREX_MaqEliminaRecurso,
@@ -412,7 +427,13 @@ Partial Public Class Interprete
                     t.Filas.Remove(f)
                     Dim suyas As New List(Of Dictionary(Of String, Object)) From {f}
                     For Each w In lineas.Skip(1)
-                        suyas.AddRange(BorraLineas(w.Split(" "c), suyas, args))
+                        Dim mas = BorraLineas(w.Split(" "c), suyas, args)
+                        suyas.AddRange(mas)
+                        ' Lines of the table itself (a budget folder's subfolders, issue 86): theirs go too, down the tree.
+                        Do While mas.Count > 0 AndAlso String.Equals(w.Split(" "c)(0), t.Nombre, StringComparison.OrdinalIgnoreCase)
+                            mas = BorraLineas(w.Split(" "c), mas, args)
+                            suyas.AddRange(mas)
+                        Loop
                     Next
                     If h Is Nothing Then Continue For
                     For Each x In h.Filas.Where(Function(y) Valores.Iguales(Campo(y, cabeza(3)), Campo(f, cabeza(3)), h.TipoDe(cabeza(3))))

@@ -1236,4 +1236,68 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Despacho de Documentos > Selec.Todos (issue 86): the documents the list shows for its filters (an invoice's number) get
+    ' the dispatch number and place typed; the other invoice keeps none.
+    <Fact>
+    Public Sub DespachoDeDocumentos_SelecTodosMarcaLoListado()
+        Iniciar()
+        Using d As New Dialogos
+            Dim ids As New List(Of String)
+            For Each nro In {"86061", "86062"}
+                Using f = NuevaFactura(nro)
+                    ids.Add(f.TxtIdCabeza.Text)
+                End Using
+            Next
+            Using f As New FormECompraDocDespacho
+                f.Show()
+                f.ButtonNuevo.PerformClick()
+                f.TxtNroDespachoA.Text = "8606"
+                f.TxtUbicDoctoA.Text = "Archivo 86"
+                f.TxtNroDoc.Text = "86061"
+                f.ButtonSelecTodos.PerformClick()
+                f.TxtNroDoc.Text = ""
+                f.ComboDespacho.Text = ""
+                f.ButtonBuscar.PerformClick()
+                Dim marca = Function(id As String) String.Join(" ", Filas(f.DGVBuscar).Where(Function(r) CStr(r.Cells("IdCabeza").Value) = id).Select(Function(r) Convert.ToString(r.Cells("NroDespacho").Value) & " " & Convert.ToString(r.Cells("UbicDocto").Value)))
+                Assert.Equal({"8606 Archivo 86", " "}, {marca(ids(0)), marca(ids(1))})
+            End Using
+        End Using
+    End Sub
+
+    ' Doc. de Compra > Repartir linea (issue 86): the line picked (10 x 100) is split into its slots, 4 to area A2 item P2 and
+    ' 6 to A3 P3, each at the line's price, and is gone; the document's other line stays as it was.
+    <Fact>
+    Public Sub RepartirLinea_EnSusAreasYPartidas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using f = NuevaFactura("86071")
+                id = f.TxtIdCabeza.Text
+            End Using
+            Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Nombre, Factor, Cantidad, Precio, DescDet, SubTot, CodigoArea, Partida, IdDet) VALUES (8671, " & id & ", 'E8671', 'Arena 86', 1, 10, 100, 0, 1000, 'A1', 'P1', 8671), (8672, " & id & ", 'E8672', 'Grava 86', 1, 5, 200, 0, 1000, 'A1', 'P1', 8671)")
+            d.AlVer = Sub(w)
+                          Dim r = TryCast(w, FormECompraDocRepartir)
+                          If r Is Nothing Then Return
+                          For Each s In {({"A2", "P2", "8672", "4"}), ({"A3", "P3", "8673", "6"})}
+                              r.TxtCodigoAreaAct.Text = s(0) : r.TxtPartidaAct.Text = s(1) : r.TxtIdDetAct.Text = s(2) : r.TxtCantidadAct.Text = s(3)
+                              r.ButtonRepartir.PerformClick()
+                          Next
+                          r.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Dim lineas = Function(f As FormECompraDoc) Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("Cantidad").Value) & " " & CDbl(r.Cells("SubTot").Value) & " " & r.Cells("CodigoArea").Value & " " & r.Cells("Partida").Value & " " & r.Cells("IdDet").Value).OrderBy(Function(x) x).ToArray()
+            Using f As New FormECompraDoc
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E8671").Cells("IdRec")
+                f.ButtonRepartirLinea.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraDoc
+                f.Show()
+                Assert.Equal({"E8671 4 400 A2 P2 8672", "E8671 6 600 A3 P3 8673", "E8672 5 1000 A1 P1 8671"}, lineas(f))
+            End Using
+        End Using
+    End Sub
+
 End Class

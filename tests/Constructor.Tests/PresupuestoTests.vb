@@ -511,6 +511,52 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Presupuestos' folders (issue 86): Mover a lists each folder by its name and moves the budget clicked into the one
+    ' picked, which then lists it; Eliminar Carpeta takes the folders made inside it, and theirs, with it; the other stays.
+    <Fact>
+    Public Sub Carpetas_MoverAYEliminarConSusSubcarpetas()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using p = NuevoPresupuesto("Ppto 8681")
+                id = p.TxtIdPpto.Text
+            End Using
+            d.AlVer = Sub(w) If d.Vistos.Last().Contains("Desea eliminar") Then w.DialogResult = DialogResult.Yes
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                Dim clic = Sub(doble As Boolean, col As String, valor As String)
+                               b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells(col).Value) = valor).Cells("NombrePpto")
+                               GetType(Control).GetMethod(If(doble, "OnDoubleClick", "OnClick"), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                           End Sub
+                Dim nueva = Sub(nombre As String)
+                                b.BtnCCarpeta.PerformClick()
+                                b.TxtNombreCarp.Text = nombre
+                                b.BtnCreaCarp.PerformClick()
+                            End Sub
+                Dim nombres = Function() b.CboCarpeta.Items.Cast(Of DataRowView)().Select(Function(r) Convert.ToString(r("NombreMostrar"))).Where(Function(x) x.StartsWith("Carpeta 86")).ToArray()
+                nueva("Carpeta 86A")
+                nueva("Carpeta 86B")
+                clic(False, "NombrePpto", "Carpeta 86A")
+                nueva("Carpeta 86A1")
+                clic(True, "NombrePpto", "Carpeta 86A")
+                clic(False, "NombrePpto", "Carpeta 86A1")
+                nueva("Carpeta 86A11")
+                b.BtnSubirCarpeta.PerformClick()
+                Assert.Equal({"Carpeta 86A", "Carpeta 86B", "Carpeta 86A1", "Carpeta 86A11"}, nombres())
+                clic(False, "IdPpto", id)
+                b.CboCarpeta.SelectedIndex = Array.IndexOf(b.CboCarpeta.Items.Cast(Of DataRowView)().Select(Function(r) Convert.ToString(r("NombreMostrar"))).ToArray(), "Carpeta 86B")
+                b.BtnMover.PerformClick()
+                clic(False, "NombrePpto", "Carpeta 86A")
+                b.BtnElimCarpeta.PerformClick()
+                Assert.Equal({"Carpeta 86B"}, nombres())
+                clic(True, "NombrePpto", "Carpeta 86B")
+                Assert.Equal({id}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("IdPpto").Value)).ToArray())
+            End Using
+            Assert.Contains(d.Vistos, Function(x) x.EndsWith("El Presupuesto se movió a la carpeta Carpeta 86B"))
+        End Using
+    End Sub
+
     ' Ppto Pedido-Comprado-Recibido (FormGRecursosPpto) lists the analysis of the work's budget, not another's.
     <Fact>
     Public Sub RecursosPpto_SonLosDelPresupuestoDeLaObra()

@@ -873,4 +873,40 @@ Public Class VentasTests
         Assert.Equal({aEstadoDoc(0), "Crea"}, vistos)
     End Sub
 
+    ' Nota de Venta > Duplicar linea (issue 86): the line picked is copied Lineas times, each copy with a new id and its dates
+    ' Incremento months after the copy before; the note's other line stays alone.
+    <Fact>
+    Public Sub NotaVenta_DuplicaUnaLineaMesAMes()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nota = NuevaNotaVenta()
+            For Each codigo In {"R8651", "R8652"}
+                Using l = NuevaLinea(nota)
+                    l.DTPDesde.Value = New Date(2027, 1, 31)
+                    l.DTPHasta.Value = New Date(2027, 1, 31)
+                    l.TxtIdRec.Text = codigo
+                    l.TxtNombre.Text = "Arriendo " & codigo
+                    l.TxtCantidad.Text = "1"
+                    l.TxtPrecio.Text = "1000"
+                    l.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = nota
+            Using n As New FormVNotaVentaE
+                n.Show()
+                n.ButtonEditar.PerformClick()
+                n.DGVRecursos.CurrentCell = Filas(n.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = "R8651").Cells("IdRec")
+                n.btnduplicarln.PerformClick()
+                n.TxtIncremento.Text = "1"
+                n.TxtLineas.Text = "2"
+                n.BotonAceptarIncremento.PerformClick()
+                Dim lineas = Filas(n.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value & " " & r.Cells("Desde").Value & " " & r.Cells("IdODetalle").Value)).ToList()
+                Assert.Equal({"R8651 31-01-2027", "R8652 31-01-2027", "R8651 28-02-2027", "R8651 31-03-2027"}, lineas.Select(Function(x) x.Substring(0, x.LastIndexOf(" "c))))
+                Assert.Equal(4, lineas.Select(Function(x) x.Split(" "c).Last()).Distinct().Count())
+            End Using
+            Assert.Contains("MessageBoxForm: Lineas Duplicadas", d.Vistos)
+        End Using
+    End Sub
+
 End Class
