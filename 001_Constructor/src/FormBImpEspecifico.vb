@@ -66,7 +66,7 @@ Public Class FormBImpEspecifico
             VELTEVIK_varstr1 = DGVBuscar.Item("Tipo", Fila).Value & ""
             VELTEVIK_varstr2 = DGVBuscar.Item("Recupera", Fila).Value & ""
             VELTEVIK_varstr3 = DGVBuscar.Item("Cuenta", Fila).Value & ""
-            VELTEVIK_varnum1 = Val(DGVBuscar.Item("Porcentaje", Fila).Value & "")
+            VELTEVIK_varnum1 = If(IsNumeric(DGVBuscar.Item("Porcentaje", Fila).Value), CDbl(DGVBuscar.Item("Porcentaje", Fila).Value), 0)
             Me.Close()
         End If
     End Sub

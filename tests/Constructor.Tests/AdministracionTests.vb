@@ -179,4 +179,43 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' Administración > Impuestos (FormBImpEspecifico) and the tax screen the lines read a tax's account from
+    ' (FormEImpEspecifico, TORVEREX_mimpespecifico_Editar) share one table (issue 87 item 6): a tax made in the menu's screen
+    ' opens there with its account and percentage, one made there is picked in the menu's with its own.
+    <Fact>
+    Public Sub ImpuestoEspecifico_UnaTablaParaAmbasPantallas()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using f As New FormBImpEspecifico
+                f.Show()
+                f.TxtTipo.Text = "IE87A" : f.ComboRecupera.Text = "Si" : f.TxtPorcentaje.Text = "12,5" : f.TxtCuenta.Text = "2108701"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = ""
+            Using f As New FormEImpEspecifico
+                f.Show()
+                f.TxtCodigo.Text = "IE87B" : f.TxtNombre.Text = "Ila 87" : f.TxtCuenta.Text = "2108702" : f.TxtPorc.Text = "10"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Ver" : VELTEVIK_LlaveActual = "IE87A"
+            Using f As New FormEImpEspecifico
+                f.Show()
+                Assert.Equal("2108701 12,50 Si", f.TxtCuenta.Text & " " & f.TxtPorc.Text & " " & f.ComboRecuperaImp.Text)
+            End Using
+            Dim elegidos As New List(Of String)
+            For Each tipo In {"IE87A", "IE87B"}
+                VELTEVIK_AccionActual = "Seleccionar"
+                Using f As New FormBImpEspecifico
+                    f.Show()
+                    f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("Tipo").Value) = tipo).Cells("Tipo")
+                    f.ButtonSeleccionar.PerformClick()
+                End Using
+                elegidos.Add(VELTEVIK_varstr1 & " " & VELTEVIK_varstr2 & " " & VELTEVIK_varstr3 & " " & VELTEVIK_varnum1)
+            Next
+            Assert.Equal({"IE87A Si 2108701 12,5", "IE87B Si 2108702 10"}, elegidos.ToArray())
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class

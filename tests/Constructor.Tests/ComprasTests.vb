@@ -248,7 +248,7 @@ Public Class ComprasTests
 
     ' Orden de Compra > Desde NV (FormBCompraNVRecursosMultOC; the company's option OC desde NV shows it) of the second of
     ' two sales notes' number lists that note's line, not the first's (issue 82), and Agregar adds it to the order keeping
-    ' that line's id (IdNVDetalle), the list's IdODetalle.
+    ' that line's id (IdNVDetalle), the list's IdODetalle, and its balance as Cantidad (issue 87 item 7: they came 0).
     <Fact>
     Public Sub Orden_DesdeNVListaLasLineasDeLaNota()
         Iniciar()
@@ -281,7 +281,7 @@ Public Class ComprasTests
                 Ejecuta("UPDATE opciones SET OCdesdeNV = '" & If(IsDBNull(antes), "", CStr(antes)) & "' WHERE Cliente = @c AND Empresa = @e")
             End Try
             Assert.Equal({"8272"}, lineas)
-            Assert.Equal(1, CInt(Ejecuta("SELECT COUNT(*) FROM compocdetalle WHERE IdNVDetalle = 8272")))
+            Assert.Equal("1 2 2000", CStr(Ejecuta("SELECT COUNT(*) FROM compocdetalle WHERE IdNVDetalle = 8272")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compocdetalle WHERE IdNVDetalle = 8272")) & " " & CDbl(Ejecuta("SELECT SubTot FROM compocdetalle WHERE IdNVDetalle = 8272")))
         End Using
     End Sub
 
