@@ -91,6 +91,8 @@ Public Class Almacen
     ' record TORVEREX_CONTROL_ELIMINA is asked about, its table and key column.
     Public ModoProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Public ContieneProc As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+    ' Per procedure, the argument whose value names the column its rule's rows come ordered by (`orden`).
+    Public OrdenProc As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Public ControlTipo As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
     ' Per table, per column a save numbers, the columns whose rows it numbers among.
     Public NumeraTabla As New Dictionary(Of String, Dictionary(Of String, List(Of String)))(StringComparer.OrdinalIgnoreCase)
@@ -160,6 +162,8 @@ Public Class Almacen
 
     '                modo <Procedure>: param, ...             (parameters that are a mode or a flag: not matched)
     '                contiene <Procedure>: Col, ...           (free-text filters matched by containment)
+    '                orden <Procedure>: <Arg>                 (its rule's rows in the order of the column the argument
+    '                                                          names; Arg: a name, or a position as por's)
     '                control <Kind>: <Table>.Col [en <Holder>.Col Col=value...]
     '                                                         (what TORVEREX_CONTROL_ELIMINA's @Tipo names; en: its only holder)
     ' Types: nvarchar (default), int, bigint, smallint, tinyint, bit, decimal, money, float,
@@ -191,6 +195,8 @@ Public Class Almacen
                     Else
                         AliasTabla(cabeza(1)) = resto.Trim()
                     End If
+                Case "orden"
+                    OrdenProc(cabeza(1)) = resto.Trim()
                 Case "modo", "contiene"
                     Dim lista = resto.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToList()
                     If cabeza(0).ToLowerInvariant() = "modo" Then ModoProc(cabeza(1)) = lista Else ContieneProc(cabeza(1)) = lista

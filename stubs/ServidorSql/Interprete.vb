@@ -422,7 +422,10 @@ Partial Public Class Interprete
             If verbo = "importar" AndAlso Almacen.ColumnasProc.ContainsKey(nombre) Then clase = "buscar"
         End If
         ' A procedure the schema gives a rule (Reglas.vb) follows it, whatever its verb.
-        If Regla(nombre, args, resp) Then Return
+        If Regla(nombre, args, resp) Then
+            OrdenaPorArgumento(nombre, args, resp)
+            Return
+        End If
         If clase = "" Then
             ' Any other verb: an empty result, with the columns the schema lists for it (none listed:
             ' one unnamed column, as a result needs one for the caller to see a table).

@@ -575,27 +575,38 @@ Partial Public Class Interprete
     Private Function PrecioEnObra(ByVal args As List(Of Argumento)) As Conjunto
         Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = "Precio", .Tipo = "decimal"}}}
         Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim entradas = Compras(valor("Cliente"), valor("Empresa"), valor("Obra"), valor("IdRec"), True)
+        Dim opcion = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.LastOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), valor("Cliente"), "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), valor("Empresa"), "nvarchar"))
+        If Valores.Iguales(If(opcion Is Nothing, Nothing, Campo(opcion, "TipoPrecioBodega")), "Ultima Compra", "nvarchar") Then entradas = UltimaDe(entradas)
+        Dim total As Decimal = entradas.Sum(Function(x) x.Cantidad)
+        If total > 0D Then c.Filas.Add(New Object() {entradas.Sum(Function(x) x.Monto) / total})
+        Return c
+    End Function
+
+    ' The purchase document lines of the resource of a client's company (of the work, where one is given; kept in stock in a
+    ' store, enBodega), each by its document's date with its quantity in base units and its amount, a credit note's negative.
+    Private Function Compras(ByVal cliente As Object, ByVal empresa As Object, ByVal obra As Object, ByVal idRec As Object, ByVal enBodega As Boolean) As List(Of (Fecha As Date, Cantidad As Decimal, Monto As Decimal))
         Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
         Dim entradas As New List(Of (Fecha As Date, Cantidad As Decimal, Monto As Decimal))
         For Each l In Almacen.ObtenTabla(BaseDatos, "compdocdetalle").Filas
-            If Not Valores.Iguales(Campo(l, "ConStock"), "Si", "nvarchar") OrElse Valores.Vacio("Bodega", Campo(l, "Bodega")) OrElse
-               Valores.Vacio("IdRec", valor("IdRec")) OrElse Not Valores.Iguales(Campo(l, "IdRec"), valor("IdRec"), "nvarchar") Then Continue For
+            If enBodega AndAlso (Not Valores.Iguales(Campo(l, "ConStock"), "Si", "nvarchar") OrElse Valores.Vacio("Bodega", Campo(l, "Bodega"))) OrElse
+               Valores.Vacio("IdRec", idRec) OrElse Not Valores.Iguales(Campo(l, "IdRec"), idRec, "nvarchar") Then Continue For
             Dim doc = CabezaDe("compdoccabeza", "IdCabeza", Campo(l, "IdCabeza"))
-            If doc Is Nothing OrElse Not {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(doc, n), valor(n), "nvarchar")) Then Continue For
+            If doc Is Nothing OrElse Not Valores.Iguales(Campo(doc, "Cliente"), cliente, "nvarchar") OrElse Not Valores.Iguales(Campo(doc, "Empresa"), empresa, "nvarchar") OrElse
+               obra IsNot Nothing AndAlso Not Valores.Iguales(Campo(doc, "Obra"), obra, "nvarchar") Then Continue For
             Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
             Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
             Dim cantidad As Decimal = ANumero(Campo(l, "Cantidad"))
             Dim monto As Decimal = If(Campo(l, "SubTot") Is Nothing, cantidad * ANumero(Campo(l, "Precio")), ANumero(Campo(l, "SubTot")))
             entradas.Add((If(DiaDe(If(Campo(doc, "FechaDoc"), Campo(doc, "FEmision"))), Date.MinValue), signo * cantidad * FactorDe(Campo(l, "Factor")), signo * monto))
         Next
-        Dim opcion = Almacen.ObtenTabla(BaseDatos, "opciones").Filas.LastOrDefault(Function(o) Valores.Iguales(Campo(o, "Cliente"), valor("Cliente"), "nvarchar") AndAlso Valores.Iguales(Campo(o, "Empresa"), valor("Empresa"), "nvarchar"))
-        If Valores.Iguales(If(opcion Is Nothing, Nothing, Campo(opcion, "TipoPrecioBodega")), "Ultima Compra", "nvarchar") Then
-            ' OrderBy keeps the saved order of lines of the same date.
-            entradas = entradas.Where(Function(x) x.Cantidad > 0D).OrderBy(Function(x) x.Fecha).Reverse().Take(1).ToList()
-        End If
-        Dim total As Decimal = entradas.Sum(Function(x) x.Cantidad)
-        If total > 0D Then c.Filas.Add(New Object() {entradas.Sum(Function(x) x.Monto) / total})
-        Return c
+        Return entradas
+    End Function
+
+    ' The last purchase of those lines (Ultima Compra): the latest by date, a credit note left out; OrderBy keeps the saved
+    ' order of lines of the same date.
+    Private Function UltimaDe(ByVal entradas As List(Of (Fecha As Date, Cantidad As Decimal, Monto As Decimal))) As List(Of (Fecha As Date, Cantidad As Decimal, Monto As Decimal))
+        Return entradas.Where(Function(x) x.Cantidad > 0D).OrderBy(Function(x) x.Fecha).Reverse().Take(1).ToList()
     End Function
 
     ' TORVEREX_bodsalidacabeza_GrabarDetalle @cliente, @empresa, @IdBCabeza, @obra, @codigoarea, @partida, @iddet, @grupoubic,

@@ -2,7 +2,8 @@
 ' TORVEREX_obrapresup_SumaAreas (FormEPresupuesto.Suma after an area is saved or deleted). An item's
 ' own total from its analysis lines is a plain `suma` (TORVEREX_mpartidas_Suma). The `traepartida` form: a budget
 ' line that names an item its budget does not hold brings the item in (TORVEREX_obrapresupdet_Grabar). The `iguala` form:
-' rows that take columns of another row of the same table (a budget's prices from another budget's).
+' rows that take columns of another row of the same table (a budget's prices from another budget's). The `preciocompra`
+' form: a budget's prices from the last purchases (TORVEREX_obrapresup_ActualizarPreciosComp).
 Partial Public Class Interprete
 
     ' sumaareas <Budget> <Areas> <Lines>: each area of the selected budgets that has item lines (the
@@ -114,5 +115,30 @@ Partial Public Class Interprete
             hechas.Add(f)
         Next
         resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = hechas.Count})
+    End Sub
+
+    ' preciocompra <Analysis> <DevArg>: each analysis line of the budget @IdPpto whose resource the company has bought takes its
+    ' last purchase price (the latest purchase document's line of the resource, any work, as preciobod's Ultima Compra reads
+    ' it: amount over quantity in base units) as PUnitario, and ValorTotal = Cantidad by it, where that price differs from its
+    ' own by no more than the DevArg's percent of it; the others keep theirs.
+    Private Sub PreciosDeCompra(ByVal cabeza() As String, ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Renombra(t, args)
+        Dim desvio As Argumento = Arg(args, cabeza(2)), ppto As Argumento = Arg(args, "IdPpto")
+        Dim margen As Decimal = If(desvio Is Nothing, 0D, ANumero(desvio.Valor))
+        Dim hechas As Integer = 0
+        If ppto Is Nothing OrElse Valores.Vacio("IdPpto", ppto.Valor) Then
+            resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate})
+            Return
+        End If
+        For Each f In Filtra(t, args.Where(Function(a) a IsNot desvio).ToList())
+            Dim ultima = UltimaDe(Compras(Campo(f, "Cliente"), Campo(f, "Empresa"), Nothing, Campo(f, "IdRec"), False))
+            If ultima.Count = 0 Then Continue For
+            Dim compra As Decimal = ultima(0).Monto / ultima(0).Cantidad, propio As Decimal = ANumero(Campo(f, "PUnitario"))
+            If Math.Abs(compra - propio) > Math.Abs(propio) * margen / 100D Then Continue For
+            f("PUnitario") = Valores.Convierte(compra, t.TipoDe("PUnitario"))
+            f("ValorTotal") = Valores.Convierte(ANumero(Campo(f, "Cantidad")) * compra, t.TipoDe("ValorTotal"))
+            hechas += 1
+        Next
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = hechas})
     End Sub
 End Class

@@ -68,6 +68,8 @@
 '   iguala <Table> <Col> <ToArg> <FromArg> <By>,...: Col = value, ...
 '                                       the rows of the ToArg take columns of the FromArg's row of the
 '                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
+'   preciocompra <Analysis> <DevArg>    a budget's prices from its resources' last purchases, within DevArg
+'                                       percent of its own: Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
@@ -433,6 +435,7 @@ Partial Public Class Interprete
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
             Case "iguala" : Iguala(nombre, cabeza, cambios, t, args, resp)
+            Case "preciocompra" : PreciosDeCompra(cabeza, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)
             Case "formula" : GrabaFormula(nombre, t, cabeza, args, resp)
@@ -631,6 +634,21 @@ Partial Public Class Interprete
         Dim a As Argumento = Arg(args, NombreDe(lado))
         Return If(a Is Nothing, Nothing, a.Valor)
     End Function
+
+    ' orden <Procedure>: <Arg>: the rows the rule answered come in the order of the column the argument's value names (the
+    ' argument by name, or by position as por's); an empty value or a column the result lacks keeps their order.
+    Private Sub OrdenaPorArgumento(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim cual As String = Nothing, n As Integer
+        If Not Almacen.OrdenProc.TryGetValue(nombre, cual) OrElse resp.Conjuntos.Count = 0 Then Return
+        Dim a As Argumento = If(Integer.TryParse(cual, n), If(n >= 1 AndAlso n <= args.Count, args(n - 1), Nothing), Arg(args, cual))
+        Dim col As String = If(a Is Nothing, "", Convert.ToString(a.Valor, CultureInfo.InvariantCulture).Trim())
+        Dim c As Conjunto = resp.Conjuntos.Last()
+        Dim k As Integer = If(c.Columnas Is Nothing OrElse col = "", -1, c.Columnas.FindIndex(Function(x) String.Equals(x.Nombre, col, StringComparison.OrdinalIgnoreCase)))
+        If k < 0 Then Return
+        Dim filas = c.Filas.OrderBy(Function(f) f(k), Comparer(Of Object).Create(AddressOf Compara)).ToList()
+        c.Filas.Clear()
+        c.Filas.AddRange(filas)
+    End Sub
 
     ' A parameter the schema gives another column name in this table stands for that column.
     Private Sub Renombra(ByVal t As Tabla, ByVal args As List(Of Argumento))

@@ -568,6 +568,36 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Presupuesto > Utilidades, Act.Precio desde compra (issue 90 item 3) with 50 % allowed: a resource bought last at 120
+    ' (at 90 before) takes 120 for its 100 and its total by it; one bought at 200 for its 100 keeps its price.
+    <Fact>
+    Public Sub UtilidadPrecios_DesdeUltimaCompra()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using p = NuevoPresupuesto("Ppto compra 90")
+                id = p.TxtIdPpto.Text
+            End Using
+            Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Cantidad, PUnitario, ValorTotal) VALUES (9031, @c, @e, " & id & ", 'P9031', 'RQ901', 2, 100, 200), " &
+                    "(9032, @c, @e, " & id & ", 'P9031', 'RQ902', 1, 100, 100)")
+            Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 9031, 'FAC', 9031, '2026-03-01'), (@c, @e, @o, 9032, 'FAC', 9032, '2026-04-01')")
+            Ejecuta("INSERT INTO compdocdetalle (IdCabeza, IdDetalle, IdRec, Cantidad, Precio, SubTot) VALUES (9031, 9031, 'RQ901', 1, 90, 90), (9032, 9032, 'RQ901', 2, 120, 240), (9032, 9033, 'RQ902', 1, 200, 200)")
+            VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = ""
+            Using u As New FormUtilPresupuesto
+                u.Show()
+                u.TabControl1.SelectedTab = u.TabPage2
+                u.TxtDesviacion2.Text = "50"
+                u.ButtonGrabar2.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Proceso Terminado."}, d.Vistos.ToArray())
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = "P9031" : VELTEVIK_LlaveActual2 = id
+            Using f As New FormEPartidasSub
+                f.Show()
+                Assert.Equal("RQ901 120 240, RQ902 100 100", String.Join(", ", Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("PUnitario").Value) & " " & CDbl(r.Cells("ValorTotal").Value)).OrderBy(Function(y) y)))
+            End Using
+        End Using
+    End Sub
+
     ' Editar I.Partida, Grabar and Enviar: the start of an item whose work budget totals 240.180,00 is sent to its
     ' approvers with that amount.
     <Fact>

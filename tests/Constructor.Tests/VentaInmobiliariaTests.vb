@@ -402,6 +402,33 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
+    ' Dirección y Roles' Orden (issue 90 item 2): the project's sold units come ordered by the column chosen, NombreProd or
+    ' Ubicacion.
+    <Fact>
+    Public Sub DireccionRoles_OrdenaPorLaColumnaElegida()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 9020, 'PO90', 'Proyecto O90')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd) VALUES (@c, @e, 'PO90', 9020, 9021, 'O901'), (@c, @e, 'PO90', 9020, 9022, 'O902')")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre) VALUES (@c, @e, 9020, 9020, 'PO90', 1, '77000000-9', 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Ubicacion) VALUES ('Admin', 9020, 9021, 'O901', 'A-1', 'Q-20'), ('Admin', 9020, 9022, 'O902', 'Z-9', 'Q-10')")
+        VELTEVIK_Proyecto = "PO90"
+        Dim vistas As New List(Of String)
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual2 = "RolesDet"
+            Using f As New FormVIFacturacionDireccionRoles
+                f.Show()
+                For Each orden In {1, 0}
+                    f.ComboOrden.SelectedIndex = orden
+                    vistas.Add(f.ComboOrden.Text & ": " & String.Join(" ", Filas(f.DGVDetalle).Select(Function(r) r.Cells("Ubicacion").Value & "/" & r.Cells("NombreProd").Value)))
+                Next
+            End Using
+        End Using
+        VELTEVIK_Proyecto = proyecto
+        Assert.Equal({"NombreProd: Q-20/A-1 Q-10/Z-9", "Ubicacion: Q-10/Z-9 Q-20/A-1"}, vistas.ToArray())
+    End Sub
+
     ' Seguimiento Documentación: each sale of the project with each parameter of Parámetros > Documentación; a note typed
     ' in the grid is saved and listed again.
     <Fact>

@@ -131,6 +131,31 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' NV por Facturar (issue 90 item 1): each line shows its note's customer's RazonSocial, and the Cliente box, by part of
+    ' the name, lists that customer's notes alone.
+    <Fact>
+    Public Sub NVporFacturar_ClienteDeLaNota()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Cliente) VALUES (@c, @e, 9090, '9090-9', 'Beta G90', 'Cliente Beta G90', 'Si')")
+        Using d As New Dialogos
+            Dim ids = {NuevaNotaVenta(), NuevaNotaVenta("9090")}
+            Ejecuta("INSERT INTO Ventaocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Cantidad, Precio, SubTot, desde, Hasta) VALUES (9091, " & ids(0) &
+                    ", 'R90', 'Linea G90', 1, 100, 100, '2027-02-10', '2027-02-11'), (9092, " & ids(1) & ", 'R90', 'Linea G90', 1, 100, 100, '2027-02-10', '2027-02-11')")
+            Dim vistas As New List(Of String)
+            Using f As New FormVentaNVporFacturar
+                f.xdesde = "porfacturar"
+                f.Show()
+                f.DTPDesde.Value = New Date(2027, 2, 1) : f.DTPHasta.Value = New Date(2027, 2, 28)
+                For Each cliente In {"", "beta g90"}
+                    f.TxtRazonSocial.Text = cliente
+                    f.ButtonBuscar.PerformClick()
+                    vistas.Add(String.Join(", ", Listadas(f).Where(Function(r) Convert.ToString(r("IdRec")) = "R90").Select(Function(r) r("IdODetalle") & " " & Convert.ToString(r("RazonSocial")))))
+                Next
+            End Using
+            Assert.Equal({"9091 Proveedor Demo, 9092 Cliente Beta G90", "9092 Cliente Beta G90"}, vistas.ToArray())
+        End Using
+    End Sub
+
     ' Venta: the type list holds the sales books' types alone; a number is refused only when a document of the
     ' same type, number and client exists; the pending-guide warning comes for a client with a guide.
     <Fact>
