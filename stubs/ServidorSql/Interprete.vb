@@ -48,6 +48,8 @@ End Class
 
 Public Class Respuesta
     Public Conjuntos As New List(Of Conjunto)
+    ' The procedure's return status (RETURNSTATUS of an RPC; 0 unless a rule sets it: otraempresa).
+    Public Estado As Integer
 End Class
 
 Partial Public Class Interprete

@@ -111,4 +111,35 @@ Partial Public Class Interprete
         Return r
     End Function
 
+    ' otraempresa <Table> [+<Table>...] [<CodeCol> [<IdCol>...]]: TORVEREX_VIOpciones_duplicar_otrEmp (the import from another
+    ' company of FormOpciones, FormVIRecclasesEn, FormVIproductosB and FormVIProductosE): the rows of @ClienteOrigen's
+    ' @EmpresaOrigen copied to @ClienteDestino's @EmpresaDestino, those whose CodeCol the destination does not hold yet
+    ' (without one: all, where the destination holds no row of the table), each with the next IdCols; the return status 1
+    ' when it copied any, 0 when the destination already held them ("Datos ya existen importados.").
+    Private Sub OtraEmpresa(ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim de = Function(f As Dictionary(Of String, Object), lado As String) Valores.Iguales(Campo(f, "Cliente"), ValorArg(args, "Cliente" & lado), "nvarchar") AndAlso
+                                                                             Valores.Iguales(Campo(f, "Empresa"), ValorArg(args, "Empresa" & lado), "nvarchar")
+        Dim resto = cabeza.Skip(2).Where(Function(w) Not w.StartsWith("+")).ToArray()
+        Dim codigo As String = resto.FirstOrDefault()
+        ' A company imports nothing from itself.
+        Dim misma As Boolean = {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(ValorArg(args, n & "Origen"), ValorArg(args, n & "Destino"), "nvarchar"))
+        Dim copiadas As Integer = 0
+        For Each tabla In {t}.Concat(cabeza.Skip(2).Where(Function(w) w.StartsWith("+")).Select(Function(w) Almacen.ObtenTabla(BaseDatos, w.Substring(1))))
+            Dim destino = tabla.Filas.Where(Function(f) de(f, "Destino")).ToList()
+            For Each o In tabla.Filas.Where(Function(f) Not misma AndAlso de(f, "Origen")).ToList()
+                If If(codigo Is Nothing, destino.Count > 0, destino.Any(Function(f) Valores.Iguales(Campo(f, codigo), Campo(o, codigo), tabla.TipoDe(codigo)))) Then Continue For
+                Dim nueva = New Dictionary(Of String, Object)(o, StringComparer.OrdinalIgnoreCase)
+                nueva("Cliente") = Valores.Convierte(ValorArg(args, "ClienteDestino"), tabla.TipoDe("Cliente"))
+                nueva("Empresa") = Valores.Convierte(ValorArg(args, "EmpresaDestino"), tabla.TipoDe("Empresa"))
+                For Each id In resto.Skip(1)
+                    nueva(id) = Valores.Convierte(tabla.SiguienteNumero(id), tabla.TipoDe(id))
+                Next
+                tabla.Filas.Add(nueva)
+                copiadas += 1
+            Next
+        Next
+        resp.Estado = If(copiadas > 0, 1, 0)
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+    End Sub
+
 End Class

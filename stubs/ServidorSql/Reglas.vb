@@ -70,6 +70,8 @@
 '                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
+'   otraempresa <Table> [+<Table>...] [<CodeCol> [<IdCol>...]]
+'                                       another company's rows copied to this one (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 '   rango, cabeza, concilia, rama, apertura
@@ -422,6 +424,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
+            Case "otraempresa" : OtraEmpresa(t, cabeza, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro", "importa"

@@ -220,7 +220,7 @@ Public Class SesionTds
             End If
         Next
         If esRpc Then
-            w.B(&H79) : w.Entero(0)
+            w.B(&H79) : w.Entero(resp.Estado)
             For i As Integer = 0 To pars.Count - 1
                 If pars(i).Salida Then w.ValorRetorno(i, pars(i))
             Next

@@ -327,6 +327,63 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Importar de otra empresa (issue 88): Opciones, Familias Productos and Productos each copy from the company picked (EMP88A)
+    ' into the session's (EMP88B, without them) what they list, its options and level lengths, classes and products, and show
+    ' them; a second import finds them there.
+    <Fact>
+    Public Sub ImportarDeOtraEmpresa_CopiaLoQueListaCadaPantalla()
+        Iniciar()
+        Ejecuta("INSERT INTO mempresas (Cliente, Empresa, Nombre) VALUES (@c, 'EMP88A', 'Origen 88')")
+        Ejecuta("INSERT INTO opciones (Cliente, Empresa, ImpCotizacion, IVA, RETENCION, RetConstructora) VALUES (@c, 'EMP88A', 'Cotiza88', 19, 10, 0)")
+        Ejecuta("INSERT INTO VIOpciones (Cliente, Empresa, RecCantNiveles, RecCantNivel1, RecCantNivel2, RecCantNivel3) VALUES (@c, 'EMP88A', 3, 2, 2, 3)")
+        Ejecuta("INSERT INTO VImrecclases (Cliente, Empresa, Clase, Nombre, Cuenta) VALUES (@c, 'EMP88A', '8800000', 'Casas 88', '')")
+        Ejecuta("INSERT INTO ViMrecursos (Cliente, Empresa, IdDocumento, Idrec, Nombre, Vigente) VALUES (@c, 'EMP88A', 8801, '8801', 'Casa 88', 'Si')")
+        Dim empresa As String = VELTEVIK_Empresa
+        Dim importa = Sub(abre As Button, otra As Button, desde As Button)
+                          For k As Integer = 1 To 2
+                              abre.PerformClick()
+                              otra.PerformClick()
+                              desde.PerformClick()
+                          Next
+                      End Sub
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBEmpresas)
+                          If b Is Nothing Then Return
+                          GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b, {EventArgs.Empty})
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Empresa").Value) = "EMP88A").Cells("Empresa")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            Try
+                VELTEVIK_Empresa = "EMP88B"
+                VELTEVIK_AccionActual = "Editar"
+                Using f As New FormOpciones
+                    f.Show()
+                    f.TabControlOpc.SelectedTab = f.TabPage2
+                    importa(f.ButtonImportaOtraEmp, f.btnOtraEmpresa, f.btnImportaDesde)
+                    Assert.Equal("Cotiza88", f.TxtImpCotizacion.Text)
+                End Using
+                VELTEVIK_AccionActual = "Buscar"
+                Using f As New FormVIRecclasesEn
+                    f.Show()
+                    importa(f.ButtonImportaOtraEmp, f.btnOtraEmpresa, f.btnImportaDesde)
+                    Assert.Equal({"8800000/Casas 88"}, f.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text.Substring(0, 16)))
+                End Using
+                VELTEVIK_LlaveActual6 = ""
+                Using f As New FormVIproductosB
+                    f.Show()
+                    importa(f.ButtonImportaOtraEmp, f.btnOtraEmpresa, f.btnImportaDesde)
+                    Assert.Equal({"Casa 88"}, Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("Nombre").Value)))
+                End Using
+            Finally
+                VELTEVIK_Empresa = empresa
+                Ejecuta("DELETE FROM mempresas WHERE Cliente = @c AND Empresa = 'EMP88A'")
+            End Try
+            Assert.Equal(Enumerable.Repeat({"MessageBoxForm: Datos importados.", "MessageBoxForm: Datos ya existen importados."}, 3).SelectMany(Function(x) x),
+                         d.Vistos.Where(Function(v) v.Contains("importados")))
+        End Using
+    End Sub
+
     ' Admin. Clientes: a sale of a unit, saved with its Pie and Reserva, reopens with them; Editar > Grabar saves it
     ' again and its Reserva button opens the reservation.
     <Fact>
