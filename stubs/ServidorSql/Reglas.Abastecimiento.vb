@@ -51,14 +51,16 @@
 '                     AADash_GestiondeCostosTodasLasObras_Crea (Dash Gestión Compras): the header saved as `graba`
 '                     saves it, and its Detail rows, in place of those it held: a row per work and class of level 3
 '                     of the resources the company's order lines bought (obra, clase1..Clase3 and their names)
-'   partidacompleta <Lines>
+'   partidacompleta <Lines> [<ResourceArg>]
 '                     TORVEREX_bodsalidacabeza_GrabarDetalle (Salida en Partida Completa): the exit @IdBCabeza's
 '                     lines, in place of those it held: the resources of the budget line @iddet's item that its
 '                     Inicio de Partida approved (the item's analysis lines in the line's budget, EstadoAprobado
 '                     Aprobado), each with CantPpto its quantity by the line's, CantEntregado what the work's
 '                     other full-item exits of the line gave of it, CantSaldo the rest, Cantidad that rest or,
 '                     with @incluircstock No, what @bodega holds of it (the Kardex) where that is less, Precio
-'                     as preciobod, Total = Cantidad by Precio, Bodega @bodega; @Resp empty
+'                     as preciobod, Total = Cantidad by Precio, Bodega @bodega; @Resp empty. With <ResourceArg>
+'                     (TORVEREX_bodega_salida_GrabaDetalle): the line of that resource alone, its figures answered as
+'                     @Result 0 and the outputs <Col>Out; @Result 1 and @Resp the reason where it builds none
 Imports System.Globalization
 
 Partial Public Class Interprete
@@ -98,7 +100,11 @@ Partial Public Class Interprete
             Case "preciobod"
                 resp.Conjuntos.Add(PrecioEnObra(args))
             Case "partidacompleta"
-                LineasPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args)
+                If cabeza.Length > 2 Then
+                    LineaPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args, cabeza(2))
+                Else
+                    LineasPartidaCompleta(Almacen.ObtenTabla(BaseDatos, cabeza(1)), args)
+                End If
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
             Case "dashclases"
                 Dim cabezaDash = GrabaRegla(nombre, cabeza.Take(2).ToArray(), Almacen.ObtenTabla(BaseDatos, cabeza(1)), args, resp)
@@ -604,15 +610,17 @@ Partial Public Class Interprete
     ' analysis lines approved on FormEInicioPartida. With @incluircstock No (StockNegativo No Permitir, or Avisar answered
     ' No) a line gives no more than the store holds of its resource, less what the exit's lines before it took; the rest
     ' stays in its Saldo.
-    Private Sub LineasPartidaCompleta(ByVal lineas As Tabla, ByVal args As List(Of Argumento))
+    Private Function LineasPartidaCompleta(ByVal lineas As Tabla, ByVal args As List(Of Argumento), Optional ByVal recurso As String = Nothing) As List(Of Dictionary(Of String, Object))
         Dim valor = Function(n As String) If(Arg(args, n) Is Nothing, Nothing, Arg(args, n).Valor)
+        Dim hechas As New List(Of Dictionary(Of String, Object))
         Dim resp = Arg(args, "Resp")
         If resp IsNot Nothing AndAlso resp.Par IsNot Nothing Then resp.Par.Valor = ""
         Dim id As Object = valor("IdBCabeza")
         Dim linea = CabezaDe("obrapresupdet", "IdDet", valor("iddet"))
-        If Valores.Vacio("IdBCabeza", id) OrElse linea Is Nothing Then Return
+        If Valores.Vacio("IdBCabeza", id) OrElse linea Is Nothing Then Return hechas
         Dim iguales = Function(f As Dictionary(Of String, Object), cols() As String) cols.All(Function(n) Valores.Iguales(Campo(f, n), valor(n), "nvarchar"))
-        lineas.Filas.RemoveAll(Function(l) Valores.Iguales(Campo(l, "IdBCabeza"), id, "bigint"))
+        Dim delRecurso = Function(f As Dictionary(Of String, Object)) recurso Is Nothing OrElse Valores.Iguales(Campo(f, "IdRec"), recurso, "nvarchar")
+        lineas.Filas.RemoveAll(Function(l) Valores.Iguales(Campo(l, "IdBCabeza"), id, "bigint") AndAlso delRecurso(l))
         ' The lines of the work's other full-item exits of the same budget line.
         Dim otras = Almacen.ObtenTabla(BaseDatos, "bodsalidapcompcabeza").Filas.Where(Function(c) iguales(c, {"Cliente", "Empresa", "Obra"}) AndAlso
             Valores.Iguales(Campo(c, "IdDet"), valor("iddet"), "bigint") AndAlso Not Valores.Iguales(Campo(c, "IdBCabeza"), id, "bigint")).Select(Function(c) Campo(c, "IdBCabeza")).ToList()
@@ -622,7 +630,7 @@ Partial Public Class Interprete
         Dim stock As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
         For Each a In Almacen.ObtenTabla(BaseDatos, "obrapresupanalisis").Filas.ToList()
             If Not iguales(a, {"Cliente", "Empresa", "Partida"}) OrElse Not Valores.Iguales(Campo(a, "IdPpto"), Campo(linea, "IdPpto"), "bigint") OrElse
-               Not Valores.Iguales(Campo(a, "EstadoAprobado"), "Aprobado", "nvarchar") Then Continue For
+               Not Valores.Iguales(Campo(a, "EstadoAprobado"), "Aprobado", "nvarchar") OrElse Not delRecurso(a) Then Continue For
             Dim idRec As String = Convert.ToString(Campo(a, "IdRec"), CultureInfo.InvariantCulture).Trim()
             If Not stock.ContainsKey(idRec) Then
                 stock(idRec) = kardex.Where(Function(k) iguales(k, {"Cliente", "Empresa", "Obra", "Bodega"}) AndAlso Valores.Iguales(Campo(k, "IdRec"), idRec, "nvarchar")).
@@ -648,6 +656,33 @@ Partial Public Class Interprete
                 f(par.Key) = Valores.Convierte(par.Value, lineas.TipoDe(par.Key))
             Next
             lineas.Filas.Add(f)
+            hechas.Add(f)
         Next
+        Return hechas
+    End Function
+
+    ' TORVEREX_bodega_salida_GrabaDetalle (FormEBodSalidaPComp's Grabar of an exit made from a Salida Tipo, a line of the
+    ' template at a time): the line of the resource @IdRecApp that `partidacompleta` builds for the exit @IdBCabeza (in
+    ' place of the one it held), answered as @Result 0 and its @CantPptoOut, @CantEntregadoOut, @CantidadOut, @PrecioOut,
+    ' @TotalOut, @BodegaOut and @ComentarioOut (empty); @Result 1 and @Resp the reason where it builds none.
+    Private Sub LineaPartidaCompleta(ByVal lineas As Tabla, ByVal args As List(Of Argumento), ByVal argRecurso As String)
+        Dim recurso As String = Convert.ToString(ValorArg(args, argRecurso), CultureInfo.InvariantCulture).Trim()
+        Dim hechas = LineasPartidaCompleta(lineas, args, recurso)
+        Dim responde = Sub(n As String, v As Object)
+                           Dim a = Arg(args, n)
+                           If a IsNot Nothing AndAlso a.Par IsNot Nothing Then a.Par.Valor = v
+                       End Sub
+        If hechas.Count = 0 Then
+            responde("Result", 1)
+            responde("Resp", If(CabezaDe("obrapresupdet", "IdDet", ValorArg(args, "IdDet")) Is Nothing, "La salida no tiene partida.",
+                                "Recurso " & recurso & " no aprobado en inicio de partida."))
+            Return
+        End If
+        Dim f = hechas(0)
+        responde("Result", 0)
+        For Each n In {"CantPpto", "CantEntregado", "Cantidad", "Precio", "Total", "Bodega"}
+            responde(n & "Out", Campo(f, n))
+        Next
+        responde("ComentarioOut", If(Campo(f, "Comentario"), ""))
     End Sub
 End Class

@@ -276,6 +276,73 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' Salida en Partida Completa > Salida Tipo (issue 88; the first commit keeps the section hidden, shown here): a template
+    ' saved from an exit of an item (15 of E8820, 12 of E8821, all BOD88 held), picked on a new exit of the item after 100
+    ' and 4 more came in, lists those two lines, and Grabar saves each as the item's exit builds it: 5 of E8820 (its 20 less
+    ' the 15 given) and 4 of E8821 (18 left, 4 in stock), at the work's price; the first exit keeps its lines.
+    <Fact>
+    Public Sub SalidaTipo_GrabaSusRecursosComoLaPartida()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 8820, 8820, 'A8820', 'Muros')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (8821, 8820, 'A8820', 'P', 'P88201', 'Muro 88', 10)")
+        Ejecuta("INSERT INTO InicioPartida (Cliente, Empresa, IdPar, IdPpto, Partida, EstadoAprobado) VALUES (@c, @e, 8820, 8820, 'P88201', 'Aprobado')")
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, AsignaCosto) VALUES (@c, @e, 8820, 'P88201', 'Muro 88', 'Abierta')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad, EstadoAprobado) VALUES (@c, @e, 8820, 8820, 'P88201', 'E8820', 'Ladrillo 88', 'UN', 2, 'Aprobado'), (@c, @e, 8821, 8820, 'P88201', 'E8821', 'Mortero 88', 'M3', 3, 'Aprobado')")
+        Dim compra = Sub(id As Integer, ladrillos As Integer, mortero As Integer)
+                         Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, " & id & ", 'Fac.Elect.', " & id & ", '2026-03-02')")
+                         Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Cantidad, Factor, Precio, SubTot, ConStock, Bodega) VALUES (" & id & ", " & id & ", 'E8820', " & ladrillos & ", 1, 1000, " & ladrillos * 1000 & ", 'Si', 'BOD88'), (" & id + 1 & ", " & id & ", 'E8821', " & mortero & ", 1, 2000, " & mortero * 2000 & ", 'Si', 'BOD88')")
+                     End Sub
+        compra(8820, 15, 12)
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim r2 = TryCast(f, FormBAreaPartidaRec2)
+                          If r2 Is Nothing Then Return
+                          r2.ListBArea.SelectedValue = "A8820"
+                          r2.ListBpartida.SelectedValue = 8821L
+                          r2.ButtonSeleccionar2.PerformClick()
+                      End Sub
+            Dim graba = Sub(p As FormEBodSalidaPComp)
+                            p.TxtDigita.Text = "ADMIN"
+                            p.TxtIdRecibe.Text = "1"
+                            p.TxtBodega.Text = "BOD88"
+                            p.ButtonGrabar.PerformClick()
+                        End Sub
+            Dim primera As Long
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 8820 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                Using p = NuevaSalidaPartidaCompleta()
+                    graba(p)
+                    primera = CLng(p.TxtIdBCabeza.Text)
+                    For Each c As Control In {p.TxtllenaCampos, p.btnGrabarSalidaTipo, p.ComboTipoSalida, p.BtnTiposalidaSelecc}
+                        c.Visible = True
+                    Next
+                    p.TxtllenaCampos.PerformClick()
+                    p.btnGrabarSalidaTipo.PerformClick()
+                End Using
+                compra(8822, 100, 4)
+                Using p = NuevaSalidaPartidaCompleta()
+                    For Each c As Control In {p.ComboTipoSalida, p.BtnTiposalidaSelecc}
+                        c.Visible = True
+                    Next
+                    p.ComboTipoSalida.Text = "MURO 88"
+                    p.BtnTiposalidaSelecc.PerformClick()
+                    Assert.Equal({"E8820", "E8821"}, Filas(p.DGVRecursos).Select(Function(r) CStr(r.Cells("IdRec").Value)))
+                    graba(p)
+                    Assert.Equal({"5 1000 5000 BOD88", "4 2000 8000 BOD88"},
+                                 Filas(p.DGVRecursos).Select(Function(r) String.Join(" ", {CDbl(r.Cells("Cantidad").Value), CDbl(r.Cells("Precio").Value), CDbl(r.Cells("Total").Value), r.Cells("Bodega").Value})))
+                    Dim id As Long = CLng(p.TxtIdBCabeza.Text)
+                    For Each x In {({id, "E8820 5 E8821 4"}), ({primera, "E8820 15 E8821 12"})}
+                        Assert.Equal(CStr(x(1)), String.Join(" ", {"E8820", "E8821"}.Select(Function(r) r & " " & CDbl(Ejecuta("SELECT Cantidad FROM bodsalidapcompdetalle WHERE IdBCabeza = " & CLng(x(0)) & " AND IdRec = '" & r & "'")))))
+                    Next
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.Contains("MessageBoxForm: El Ingreso de Tipo de Salida ha finalizado exitosamente", d.Vistos)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("ERROR") OrElse v.Contains("Error"))
+        End Using
+    End Sub
+
     ' With 10 of E3830 in BOD1, a loan of 8 of it to a person and a transfer of 6 from OBRA9 to the work are what Devolucion
     ' Prestamos and Recepcion de otras obras list as pending; 5 given back leave 3 of the loan.
     <Fact>
