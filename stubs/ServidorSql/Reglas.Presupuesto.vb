@@ -2,8 +2,48 @@
 ' TORVEREX_obrapresup_SumaAreas (FormEPresupuesto.Suma after an area is saved or deleted). An item's
 ' own total from its analysis lines is a plain `suma` (TORVEREX_mpartidas_Suma). The `traepartida` form: a budget
 ' line that names an item its budget does not hold brings the item in (TORVEREX_obrapresupdet_Grabar). The `iguala` form:
-' rows that take columns of another row of the same table (a budget's prices from another budget's).
+' rows that take columns of another row of the same table (a budget's prices from another budget's). The `copiapartida`
+' form: an item copied with its analysis under a new code (TORVEREX_mpartidas1_Duplicar).
 Partial Public Class Interprete
+
+    ' copiapartida <Items> <Analysis> <ToArg> <FromArg> <CodeArg>: the item CodeArg of the budget FromArg (an <Items> row of
+    ' the arguments' client and company) copied into the budget ToArg under the next code its `numera` line gives there, with
+    ' its analysis lines (new IdAnalisis); the copy keeps SumaVU and SumaPorc, its Imprevistos, GastosGenerales and Utilidad
+    ' are 0 and its PUnitario the two sums, as FormEPartidasSub's Duplicar shows it; the output @PartidaAct is the new code
+    ' ("" where there is no such item).
+    Private Sub CopiaPartida(ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim items As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1)), analisis As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2))
+        Dim hacia As Object = ValorArg(args, cabeza(3)), desde As Object = ValorArg(args, cabeza(4)), codigo As Object = ValorArg(args, cabeza(5))
+        Dim de = Function(f As Dictionary(Of String, Object), ppto As Object, partida As Object) Valores.Iguales(Campo(f, "IdPpto"), ppto, "bigint") AndAlso
+            Valores.Iguales(Campo(f, "Partida"), partida, "nvarchar") AndAlso {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(Campo(f, n), ValorArg(args, n), "nvarchar"))
+        Dim item = items.Filas.LastOrDefault(Function(f) de(f, If(desde, 0), codigo))
+        Dim nuevo As String = ""
+        If item IsNot Nothing Then
+            Dim ancho As Integer = 0
+            Almacen.AnchoNumera.TryGetValue(items.Nombre & "|Partida", ancho)
+            Dim ambito As New List(Of Argumento) From {New Argumento With {.Nombre = "Cliente", .Valor = ValorArg(args, "Cliente")},
+                New Argumento With {.Nombre = "Empresa", .Valor = ValorArg(args, "Empresa")}, New Argumento With {.Nombre = "IdPpto", .Valor = If(hacia, 0)}}
+            nuevo = Siguiente(items, "Partida", ambito).ToString(Globalization.CultureInfo.InvariantCulture).PadLeft(ancho, "0"c)
+            Dim copia = New Dictionary(Of String, Object)(item, StringComparer.OrdinalIgnoreCase)
+            copia("IdPpto") = Valores.Convierte(If(hacia, 0), items.TipoDe("IdPpto"))
+            copia("Partida") = nuevo
+            For Each n In {"Imprevistos", "GastosGenerales", "Utilidad"}
+                copia(n) = Valores.Convierte(0, items.TipoDe(n))
+            Next
+            copia("PUnitario") = Valores.Convierte(ANumero(Campo(item, "SumaVU")) + ANumero(Campo(item, "SumaPorc")), items.TipoDe("PUnitario"))
+            items.Filas.Add(copia)
+            For Each l In analisis.Filas.Where(Function(f) de(f, If(desde, 0), codigo)).ToList()
+                Dim linea = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                linea("IdPpto") = Valores.Convierte(If(hacia, 0), analisis.TipoDe("IdPpto"))
+                linea("Partida") = nuevo
+                linea("IdAnalisis") = Valores.Convierte(analisis.SiguienteNumero("IdAnalisis"), analisis.TipoDe("IdAnalisis"))
+                analisis.Filas.Add(linea)
+            Next
+        End If
+        Dim salida = Arg(args, "PartidaAct")
+        If salida IsNot Nothing AndAlso salida.Par IsNot Nothing Then salida.Par.Valor = nuevo
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+    End Sub
 
     ' sumaareas <Budget> <Areas> <Lines>: each area of the selected budgets that has item lines (the
     ' lines of its IdPpto and CodigoArea) takes VUnitario = the lines' SubTotal summed and Total =

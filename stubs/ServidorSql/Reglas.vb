@@ -65,6 +65,8 @@
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
 '                                       budget line's locations and resource: Reglas.Obra.vb
+'   copiapartida <Items> <Analysis> <ToArg> <FromArg> <CodeArg>
+'                                       an item and its analysis copied under a new code: Reglas.Presupuesto.vb
 '   iguala <Table> <Col> <ToArg> <FromArg> <By>,...: Col = value, ...
 '                                       the rows of the ToArg take columns of the FromArg's row of the
 '                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
@@ -332,13 +334,20 @@ Partial Public Class Interprete
                 GrabaRegla(nombre, cabeza, t, args, resp, cambios)
             Case "duplica"
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
-                ' NewArg argument gives (Key), with the next Number; none when that code is empty.
+                ' NewArg argument gives (Key), with the next Number; none when that code is empty or its
+                ' company holds it already. An output NewArg sent without a value is given the next code, as
+                ' a new row's Key (TORVEREX_mrecursos_Duplicar2's @IdRecAct, issue 88).
                 Renombra(t, args)
                 Dim nuevo As Argumento = Arg(args, cabeza(3))
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
+                If nuevo IsNot Nothing AndAlso nuevo.SoloRespuesta() AndAlso nuevo.Par IsNot Nothing Then
+                    nuevo.Valor = Siguiente(t, cabeza(2), args).ToString(CultureInfo.InvariantCulture)
+                    nuevo.Par.Valor = nuevo.Valor
+                End If
                 If nuevo IsNot Nothing AndAlso Not Valores.Vacio(cabeza(2), nuevo.Valor) Then
                     nuevo.Nombre = Nothing
-                    For Each f In Selecciona(t, args, Nothing)
+                    For Each f In Selecciona(t, args, Nothing).Where(Function(x) Not t.Filas.Any(Function(y) Valores.Iguales(Campo(y, cabeza(2)), nuevo.Valor, t.TipoDe(cabeza(2))) AndAlso
+                                                                                                       {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(Campo(y, n), Campo(x, n), t.TipoDe(n))))).ToList()
                         Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                         nueva(cabeza(2)) = Valores.Convierte(nuevo.Valor, t.TipoDe(cabeza(2)))
                         If cabeza.Length > 4 AndAlso Not cabeza(4).Contains(">"c) AndAlso Not cabeza(4).StartsWith("-") Then nueva(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
@@ -435,6 +444,7 @@ Partial Public Class Interprete
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
+            Case "copiapartida" : CopiaPartida(cabeza, args, resp)
             Case "iguala" : Iguala(nombre, cabeza, cambios, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
             Case "folios", "folio" : Folios(nombre, t, cabeza, args, resp)

@@ -206,6 +206,45 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' An item's analysis (FormEPartidasSub, issue 88): Duplicar Recurso copies the line's resource (Placa 88) under a new
+    ' resource code, once, and the line onto it; Duplicar copies the item with its three lines into the master items (budget
+    ' 0, as the screen sends it) under a new code, which the screen reopens, its price the two sums (400 with the new line),
+    ' without contingencies and profit; the budget's item keeps its own (415).
+    <Fact>
+    Public Sub SubAnalisis_DuplicaRecursoYPartida()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase) VALUES (@c, @e, 8830, 'R8830', 'Perfil 88', 'ML', 'C1'), (@c, @e, 8831, 'R8831', 'Placa 88', 'UN', 'C1')")
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Unidad, SumaVU, SumaPorc, Imprevistos, GastosGenerales, Utilidad, PUnitario) VALUES (@c, @e, 8830, 'P8830', 'Tabique 88', 'm2', 300, 20, 10, 0, 5, 335)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Nombre, Unidad, Cantidad, PUnitario, ValorTotal) VALUES (@c, @e, 8830, 8830, 'P8830', 'R8830', 'Perfil 88', 'ML', 2, 100, 200), (@c, @e, 8831, 8830, 'P8830', 'R8831', 'Placa 88', 'UN', 1, 100, 100)")
+        Dim lineas = Function(f As FormEPartidasSub) Filas(f.DGVRecursos).Select(Function(r) CStr(r.Cells("Nombre").Value)).OrderBy(Function(n) n).ToArray()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "P8830"
+            VELTEVIK_LlaveActual2 = 8830
+            VELTEVIK_LlaveActual3 = 1
+            VELTEVIK_LlaveActual4 = ""
+            Using f As New FormEPartidasSub
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single(Function(r) CStr(r.Cells("IdRec").Value) = "R8831").Cells("IdRec")
+                f.ButtonDuplicaRec.PerformClick()
+                Dim nuevo As String = CStr(Filas(f.DGVRecursos).Single(Function(r) Not {"R8830", "R8831"}.Contains(CStr(r.Cells("IdRec").Value))).Cells("IdRec").Value)
+                Assert.Equal({"Perfil 88", "Placa 88", "Placa 88"}, lineas(f))
+                Assert.Equal("1 Placa 88", Ejecuta("SELECT count(*) FROM mrecursos WHERE IdRec = '" & nuevo & "'") & " " & Ejecuta("SELECT Nombre FROM mrecursos WHERE IdRec = '" & nuevo & "'"))
+                f.ButtonDuplicar.PerformClick()
+                Assert.Equal(6, f.TxtPartida.Text.Length)
+                Assert.NotEqual("P8830", f.TxtPartida.Text)
+                Assert.Equal({"0", "Tabique 88"}, {f.TxtIdPpto.Text, f.TxtNombre.Text})
+                Assert.Equal({400.0, 0.0, 0.0}, {f.TxtPUnitario, f.TxtImprevistos, f.TxtUtilidad}.Select(Function(x) CDbl(x.Text)))
+                Assert.Equal({"Perfil 88", "Placa 88", "Placa 88"}, lineas(f))
+            End Using
+            Assert.Equal(3, CInt(Ejecuta("SELECT count(*) FROM obrapresupanalisis WHERE IdPpto = 8830 AND Partida = 'P8830'")))
+            Assert.Equal(415.0, CDbl(Ejecuta("SELECT PUnitario FROM mpartidas WHERE IdPpto = 8830 AND Partida = 'P8830'")))
+            Assert.Contains("MessageBoxForm: La Partida ha sido duplicada.", d.Vistos)
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Exception"))
+        End Using
+    End Sub
+
     ' Beside an area without lines, an area of quantity 2 with item lines of 3 x 265 and 1 x 70: its
     ' price is their sum (865), its total 1730 (Editar reopens that area, not the first), the budget's
     ' sum its areas' totals, its net that plus 10% (1903) and its total the net plus 19% IVA (2264.57).
