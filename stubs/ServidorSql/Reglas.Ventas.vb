@@ -1,8 +1,61 @@
 ' Stand-in for SQL Server (the rule of the sales documents left to collect): the `porcobrar` form of a
 ' regla line, what Ventas > Documentos por Cobrar lists (FormVentaNVporFacturar's Buscar); and `agregalinea`,
-' a guide imported line by line (Fact.Electrónica > Importar Guías para Facturar).
+' a guide imported line by line (Fact.Electrónica > Importar Guías para Facturar); `ventadecotizacion`, a real-estate sale
+' made from a quote (Venta Inmob. > Admin. Clientes > Importar).
 
 Partial Public Class Interprete
+
+    ' ventadecotizacion <Sale> <Quote> <Lines> <Units>: TORVEREX_VIAdmin_ImportarCot @cliente, @empresa, @IdCot, @importCot,
+    ' @IdAdminAct OUTPUT, @NroAdminAct OUTPUT: a new sale (<Sale>: IdAdmin numbered, NroAdmin the next of its company, as
+    ' a new sale's save numbers them) of the quote @IdCot of the client and company: its project, customer, contact, branch,
+    ' address, phones and description, dated today, Pendiente and En digitacion as a new sale starts, Pie and Reserva 0; the
+    ' quote's product lines (<Lines> of Modulo Cotizacion and IdClave the quote) copied as the sale's (Modulo Admin, IdClave
+    ' the sale, new IdClaveDet), at the quote's price, or where @importCot is Actualiza at the project unit's current one
+    ' (<Units> of the client, company, project and CodProd), total the price less the line's discount (pdescuento %); the
+    ' sale's Total their total; the outputs the sale's id and number (0 and no sale where there is no such quote).
+    Private Sub VentaDeCotizacion(ByVal t As Tabla, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
+        Dim cotizaciones As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(2)), lineas As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(3)), unidades As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(4))
+        Dim propia = Function(f As Dictionary(Of String, Object)) {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(Campo(f, n), ValorArg(args, n), "nvarchar"))
+        Dim cot = cotizaciones.Filas.LastOrDefault(Function(f) propia(f) AndAlso Valores.Iguales(Campo(f, "IdCot"), ValorArg(args, "IdCot"), "bigint"))
+        Dim id As Long = 0, nro As Long = 0
+        If cot IsNot Nothing Then
+            Dim ambito As New List(Of Argumento) From {New Argumento With {.Nombre = "Cliente", .Valor = ValorArg(args, "Cliente")}, New Argumento With {.Nombre = "Empresa", .Valor = ValorArg(args, "Empresa")}}
+            id = Siguiente(t, "IdAdmin", ambito) : nro = Siguiente(t, "NroAdmin", ambito)
+            Dim venta = t.NuevaFila()
+            For Each par In New Dictionary(Of String, Object) From {{"Cliente", ValorArg(args, "Cliente")}, {"Empresa", ValorArg(args, "Empresa")}, {"IdAdmin", id}, {"NroAdmin", nro},
+                    {"FEmision", Date.Today}, {"Estado", "Pendiente"}, {"EstadoAprobado", "En digitacion"}, {"montoPie", 0D}, {"montoReserva", 0D}, {"Email", Campo(cot, "EMail")}}
+                t.AgregaColumna(par.Key, Valores.TipoDeValor(par.Value))
+                venta(par.Key) = Valores.Convierte(par.Value, t.TipoDe(par.Key))
+            Next
+            For Each n In {"CodProy", "IdPer", "Rut", "Nombre", "IdContacto", "NombreContacto", "Descripcion", "Direccion", "Comuna", "Provincia", "Celular", "Telefono", "Telefono2", "Sucursal", "TipoSucursal"}
+                venta(n) = Valores.Convierte(Campo(cot, n), t.TipoDe(n))
+            Next
+            Dim actualiza As Boolean = String.Equals(Convert.ToString(ValorArg(args, "importCot")).Trim(), "Actualiza", StringComparison.OrdinalIgnoreCase)
+            Dim total As Decimal = 0D
+            For Each l In lineas.Filas.Where(Function(f) Valores.Iguales(Campo(f, "Modulo"), "Cotizacion", "nvarchar") AndAlso Valores.Iguales(Campo(f, "IdClave"), Campo(cot, "IdCot"), "bigint")).ToList()
+                Dim linea = New Dictionary(Of String, Object)(l, StringComparer.OrdinalIgnoreCase)
+                linea("Modulo") = "Admin"
+                linea("IdClave") = Valores.Convierte(id, lineas.TipoDe("IdClave"))
+                linea("IdClaveDet") = Valores.Convierte(lineas.SiguienteNumero("IdClaveDet"), lineas.TipoDe("IdClaveDet"))
+                Dim unidad = unidades.Filas.LastOrDefault(Function(u) propia(u) AndAlso Valores.Iguales(Campo(u, "CodProy"), Campo(cot, "CodProy"), "nvarchar") AndAlso
+                                                              Valores.Iguales(Campo(u, "CodProd"), Campo(l, "CodProd"), "nvarchar"))
+                If actualiza AndAlso unidad IsNot Nothing Then
+                    Dim precio As Decimal = ANumero(Campo(unidad, "Precio"))
+                    linea("Precio") = Valores.Convierte(precio, lineas.TipoDe("Precio"))
+                    linea("total") = Valores.Convierte(precio - precio * ANumero(Campo(l, "pdescuento")) / 100D, lineas.TipoDe("total"))
+                End If
+                total += ANumero(Campo(linea, "total"))
+                lineas.Filas.Add(linea)
+            Next
+            venta("Total") = Valores.Convierte(total, t.TipoDe("Total"))
+            t.Filas.Add(venta)
+        End If
+        For Each x In {("IdAdminAct", id), ("NroAdminAct", nro)}
+            Dim a = Arg(args, x.Item1)
+            If a IsNot Nothing AndAlso a.Par IsNot Nothing Then a.Par.Valor = x.Item2
+        Next
+        resp.Conjuntos.Add(New Conjunto With {.Comando = CmdExec})
+    End Sub
 
     ' porcobrar <Docs> <Payments> <Key>=<PayKey> <PayCol>=<value> [words of lista]: Col = term, ...
     ' the documents of <Docs> the other words select as `lista` does (the arguments as a search, Col=value,

@@ -81,6 +81,8 @@
 '                                       tree, the year's opening voucher: Reglas.Rangos.vb
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
 '   porcobrar <Docs> <Payments> ...     sales documents left to collect: Reglas.Ventas.vb
+'   ventadecotizacion <Sale> <Quote> <Lines> <Units>
+'                                       a real-estate sale made from a quote: Reglas.Ventas.vb
 '   agregalinea <Header> <Key> <By> <Lines> <LineArgs> <SumProc> ...
 '                                       a line of a document imported line by line, its header made
 '                                       the first time: Reglas.Ventas.vb
@@ -456,6 +458,7 @@ Partial Public Class Interprete
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "porcobrar" : PorCobrar(nombre, t, cabeza, cambios, args, resp)
             Case "agregalinea" : AgregaLinea(nombre, t, cabeza, cambios, args, resp)
+            Case "ventadecotizacion" : VentaDeCotizacion(t, cabeza, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case "paridad" : Paridad(cabeza, args, resp)

@@ -384,6 +384,50 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Admin. Clientes > Importar (issue 88): a new sale is made from the quote picked, of two units, with its customer and
+    ' project, numbered as the next sale, which the screen shows: at the units' current prices (1.200 less the line's 10%,
+    ' 2.500) where the project obliges to update them, at the quote's (900, 2.000) where it does not check them; the quote
+    ' keeps its lines.
+    <Fact>
+    Public Sub Venta_ImportaLaCotizacionConSusProductos()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProyectoCab (Cliente, Empresa, CodProy, impCotizacion) VALUES (@c, @e, 'PQ88', 'Obliga a modificar precios actuales')")
+        Ejecuta("INSERT INTO VICotizCab (Cliente, Empresa, IdCot, CodProy, NroCot, FEmision, FVigencia, IdPer, Rut, Nombre, Estado) VALUES (@c, @e, 8840, 'PQ88', 8840, '2026-03-02', '2026-12-31', 1, '77000000-9', 'Proveedor Demo', 'Pendiente')")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, pdescuento, total) VALUES ('Cotizacion', 8840, 8840, 'U881', 'Depto 881', 1000, 10, 900), ('Cotizacion', 8840, 8841, 'U882', 'Depto 882', 2000, 0, 2000)")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio) VALUES (@c, @e, 'PQ88', 8840, 8840, 'U881', 'Depto 881', 1200), (@c, @e, 'PQ88', 8840, 8841, 'U882', 'Depto 882', 2500)")
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Dim ventas As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If d.Vistos.Last().Contains("Importar Cotizacion") Then w.DialogResult = DialogResult.Yes
+                          Dim b = TryCast(w, FormVICotizacionB)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCot").Value) = "8840").Cells("IdCot")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            Try
+                VELTEVIK_Proyecto = "PQ88"
+                For Each ajuste In {"Obliga a modificar precios actuales", "No chequea precios actuales"}
+                    Ejecuta("UPDATE VIProyectoCab SET impCotizacion = '" & ajuste & "' WHERE CodProy = 'PQ88'")
+                    VELTEVIK_AccionActual = "Nuevo"
+                    VELTEVIK_LlaveActual = 0
+                    Using f As New FormVIAdminE
+                        f.Show()
+                        f.ButtonImportar.PerformClick()
+                        ventas.Add(String.Join(" ", {f.TxtNroAdmin.Text, f.TxtCodProy.Text, f.TxtNombre.Text, CDbl(f.TxtTotal.Text).ToString()}.Concat(
+                                   Filas(f.DGVProductos).Select(Function(r) CStr(r.Cells("CodProd").Value) & " " & CDbl(r.Cells("total").Value)))))
+                    End Using
+                Next
+            Finally
+                VELTEVIK_Proyecto = proyecto
+            End Try
+            Dim nro As Long = CLng(ventas(0).Split(" "c)(0))
+            Assert.Equal({nro & " PQ88 Proveedor Demo 3580 U881 1080 U882 2500", nro + 1 & " PQ88 Proveedor Demo 2900 U881 900 U882 2000"}, ventas)
+            Assert.Equal(2, CInt(Ejecuta("SELECT count(*) FROM VIProductoDet WHERE Modulo = 'Cotizacion' AND IdClave = 8840")))
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("DBNull"))
+        End Using
+    End Sub
+
     ' Admin. Clientes: a sale of a unit, saved with its Pie and Reserva, reopens with them; Editar > Grabar saves it
     ' again and its Reserva button opens the reservation.
     <Fact>
