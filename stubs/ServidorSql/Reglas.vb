@@ -65,6 +65,8 @@
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
 '                                       budget line's locations and resource: Reglas.Obra.vb
+'   copiapartida <Items> <Analysis> <ToArg> <FromArg> <CodeArg>
+'                                       an item and its analysis copied under a new code: Reglas.Presupuesto.vb
 '   iguala <Table> <Col> <ToArg> <FromArg> <By>,...: Col = value, ...
 '                                       the rows of the ToArg take columns of the FromArg's row of the
 '                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
@@ -72,6 +74,8 @@
 '                                       percent of its own: Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
+'   otraempresa <Table> [+<Table>...] [<CodeCol> [<IdCol>...]]
+'                                       another company's rows copied to this one (Reglas.Registros.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 '   marca <Table> <Key> <Search>: Col = value, ...
@@ -82,6 +86,8 @@
 '                                       tree, the year's opening voucher: Reglas.Rangos.vb
 '   porrecibir <Lines> <Headers>        loans and transfers left to give back or receive: Reglas.Prestamos.vb
 '   porcobrar <Docs> <Payments> ...     sales documents left to collect: Reglas.Ventas.vb
+'   ventadecotizacion <Sale> <Quote> <Lines> <Units>
+'                                       a real-estate sale made from a quote: Reglas.Ventas.vb
 '   agregalinea <Header> <Key> <By> <Lines> <LineArgs> <SumProc> ...
 '                                       a line of a document imported line by line, its header made
 '                                       the first time: Reglas.Ventas.vb
@@ -344,13 +350,20 @@ Partial Public Class Interprete
                 GrabaRegla(nombre, cabeza, t, args, resp, cambios)
             Case "duplica"
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
-                ' NewArg argument gives (Key), with the next Number; none when that code is empty.
+                ' NewArg argument gives (Key), with the next Number; none when that code is empty or its
+                ' company holds it already. An output NewArg sent without a value is given the next code, as
+                ' a new row's Key (TORVEREX_mrecursos_Duplicar2's @IdRecAct, issue 88).
                 Renombra(t, args)
                 Dim nuevo As Argumento = Arg(args, cabeza(3))
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
+                If nuevo IsNot Nothing AndAlso nuevo.SoloRespuesta() AndAlso nuevo.Par IsNot Nothing Then
+                    nuevo.Valor = Siguiente(t, cabeza(2), args).ToString(CultureInfo.InvariantCulture)
+                    nuevo.Par.Valor = nuevo.Valor
+                End If
                 If nuevo IsNot Nothing AndAlso Not Valores.Vacio(cabeza(2), nuevo.Valor) Then
                     nuevo.Nombre = Nothing
-                    For Each f In Selecciona(t, args, Nothing)
+                    For Each f In Selecciona(t, args, Nothing).Where(Function(x) Not t.Filas.Any(Function(y) Valores.Iguales(Campo(y, cabeza(2)), nuevo.Valor, t.TipoDe(cabeza(2))) AndAlso
+                                                                                                       {"Cliente", "Empresa"}.All(Function(n) Valores.Iguales(Campo(y, n), Campo(x, n), t.TipoDe(n))))).ToList()
                         Dim nueva = New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)
                         nueva(cabeza(2)) = Valores.Convierte(nuevo.Valor, t.TipoDe(cabeza(2)))
                         If cabeza.Length > 4 AndAlso Not cabeza(4).Contains(">"c) AndAlso Not cabeza(4).StartsWith("-") Then nueva(cabeza(4)) = Valores.Convierte(t.SiguienteNumero(cabeza(4)), t.TipoDe(cabeza(4)))
@@ -454,6 +467,7 @@ Partial Public Class Interprete
                 resp.Conjuntos.Add(New Conjunto With {.Comando = CmdDelete, .Cuenta = filas.Count})
             Case "niveles"
                 Niveles(nombre, t, cabeza, cambios, args, resp)
+            Case "otraempresa" : OtraEmpresa(t, cabeza, args, resp)
             Case "balance", "mayor", "analisis", "eresultado", "pendientes", "enorden", "balancecr", "chequeaapertura", "cuadratura", "faltan", "reversa"
                 ReglaContable(cabeza, cambios, nombre, t, args, resp)
             Case "centraliza", "centralizames", "remcentraliza", "traslada", "trasladadte", "lineaslibro", "importa"
@@ -464,6 +478,7 @@ Partial Public Class Interprete
             ' Reglas.Documentos.vb, Reglas.Remuneraciones.vb).
             Case "sumaareas" : SumaAreas(nombre, t, cabeza, args, resp)
             Case "traepartida" : TraePartida(nombre, cabeza, t, args, resp)
+            Case "copiapartida" : CopiaPartida(cabeza, args, resp)
             Case "iguala" : Iguala(nombre, cabeza, cambios, t, args, resp)
             Case "preciocompra" : PreciosDeCompra(cabeza, t, args, resp)
             Case "fuera" : Fuera(nombre, t, cabeza, args, resp)
@@ -476,6 +491,7 @@ Partial Public Class Interprete
             Case "porrecibir" : PorRecibir(nombre, t, cabeza, args, resp)
             Case "porcobrar" : PorCobrar(nombre, t, cabeza, cambios, args, resp)
             Case "agregalinea" : AgregaLinea(nombre, t, cabeza, cambios, args, resp)
+            Case "ventadecotizacion" : VentaDeCotizacion(t, cabeza, args, resp)
             Case "traeoc" : TraeOrden(nombre, t, args, resp)
             Case "facturaliq" : FacturaLiquidacion(nombre, cabeza, t, args, resp)
             Case "paridad" : Paridad(cabeza, args, resp)

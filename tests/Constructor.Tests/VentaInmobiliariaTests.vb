@@ -327,6 +327,107 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Importar de otra empresa (issue 88): Opciones, Familias Productos and Productos each copy from the company picked (EMP88A)
+    ' into the session's (EMP88B, without them) what they list, its options and level lengths, classes and products, and show
+    ' them; a second import finds them there.
+    <Fact>
+    Public Sub ImportarDeOtraEmpresa_CopiaLoQueListaCadaPantalla()
+        Iniciar()
+        Ejecuta("INSERT INTO mempresas (Cliente, Empresa, Nombre) VALUES (@c, 'EMP88A', 'Origen 88')")
+        Ejecuta("INSERT INTO opciones (Cliente, Empresa, ImpCotizacion, IVA, RETENCION, RetConstructora) VALUES (@c, 'EMP88A', 'Cotiza88', 19, 10, 0)")
+        Ejecuta("INSERT INTO VIOpciones (Cliente, Empresa, RecCantNiveles, RecCantNivel1, RecCantNivel2, RecCantNivel3) VALUES (@c, 'EMP88A', 3, 2, 2, 3)")
+        Ejecuta("INSERT INTO VImrecclases (Cliente, Empresa, Clase, Nombre, Cuenta) VALUES (@c, 'EMP88A', '8800000', 'Casas 88', '')")
+        Ejecuta("INSERT INTO ViMrecursos (Cliente, Empresa, IdDocumento, Idrec, Nombre, Vigente) VALUES (@c, 'EMP88A', 8801, '8801', 'Casa 88', 'Si')")
+        Dim empresa As String = VELTEVIK_Empresa
+        Dim importa = Sub(abre As Button, otra As Button, desde As Button)
+                          For k As Integer = 1 To 2
+                              abre.PerformClick()
+                              otra.PerformClick()
+                              desde.PerformClick()
+                          Next
+                      End Sub
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBEmpresas)
+                          If b Is Nothing Then Return
+                          GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b, {EventArgs.Empty})
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("Empresa").Value) = "EMP88A").Cells("Empresa")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            Try
+                VELTEVIK_Empresa = "EMP88B"
+                VELTEVIK_AccionActual = "Editar"
+                Using f As New FormOpciones
+                    f.Show()
+                    f.TabControlOpc.SelectedTab = f.TabPage2
+                    importa(f.ButtonImportaOtraEmp, f.btnOtraEmpresa, f.btnImportaDesde)
+                    Assert.Equal("Cotiza88", f.TxtImpCotizacion.Text)
+                End Using
+                VELTEVIK_AccionActual = "Buscar"
+                Using f As New FormVIRecclasesEn
+                    f.Show()
+                    importa(f.ButtonImportaOtraEmp, f.btnOtraEmpresa, f.btnImportaDesde)
+                    Assert.Equal({"8800000/Casas 88"}, f.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text.Substring(0, 16)))
+                End Using
+                VELTEVIK_LlaveActual6 = ""
+                Using f As New FormVIproductosB
+                    f.Show()
+                    importa(f.ButtonImportaOtraEmp, f.btnOtraEmpresa, f.btnImportaDesde)
+                    Assert.Equal({"Casa 88"}, Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("Nombre").Value)))
+                End Using
+            Finally
+                VELTEVIK_Empresa = empresa
+                Ejecuta("DELETE FROM mempresas WHERE Cliente = @c AND Empresa = 'EMP88A'")
+            End Try
+            Assert.Equal(Enumerable.Repeat({"MessageBoxForm: Datos importados.", "MessageBoxForm: Datos ya existen importados."}, 3).SelectMany(Function(x) x),
+                         d.Vistos.Where(Function(v) v.Contains("importados")))
+        End Using
+    End Sub
+
+    ' Admin. Clientes > Importar (issue 88): a new sale is made from the quote picked, of two units, with its customer and
+    ' project, numbered as the next sale, which the screen shows: at the units' current prices (1.200 less the line's 10%,
+    ' 2.500) where the project obliges to update them, at the quote's (900, 2.000) where it does not check them; the quote
+    ' keeps its lines.
+    <Fact>
+    Public Sub Venta_ImportaLaCotizacionConSusProductos()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProyectoCab (Cliente, Empresa, CodProy, impCotizacion) VALUES (@c, @e, 'PQ88', 'Obliga a modificar precios actuales')")
+        Ejecuta("INSERT INTO VICotizCab (Cliente, Empresa, IdCot, CodProy, NroCot, FEmision, FVigencia, IdPer, Rut, Nombre, Estado) VALUES (@c, @e, 8840, 'PQ88', 8840, '2026-03-02', '2026-12-31', 1, '77000000-9', 'Proveedor Demo', 'Pendiente')")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, pdescuento, total) VALUES ('Cotizacion', 8840, 8840, 'U881', 'Depto 881', 1000, 10, 900), ('Cotizacion', 8840, 8841, 'U882', 'Depto 882', 2000, 0, 2000)")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio) VALUES (@c, @e, 'PQ88', 8840, 8840, 'U881', 'Depto 881', 1200), (@c, @e, 'PQ88', 8840, 8841, 'U882', 'Depto 882', 2500)")
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Dim ventas As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If d.Vistos.Last().Contains("Importar Cotizacion") Then w.DialogResult = DialogResult.Yes
+                          Dim b = TryCast(w, FormVICotizacionB)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdCot").Value) = "8840").Cells("IdCot")
+                          b.ButtonSeleccionar.PerformClick()
+                      End Sub
+            Try
+                VELTEVIK_Proyecto = "PQ88"
+                For Each ajuste In {"Obliga a modificar precios actuales", "No chequea precios actuales"}
+                    Ejecuta("UPDATE VIProyectoCab SET impCotizacion = '" & ajuste & "' WHERE CodProy = 'PQ88'")
+                    VELTEVIK_AccionActual = "Nuevo"
+                    VELTEVIK_LlaveActual = 0
+                    Using f As New FormVIAdminE
+                        f.Show()
+                        f.ButtonImportar.PerformClick()
+                        ventas.Add(String.Join(" ", {f.TxtNroAdmin.Text, f.TxtCodProy.Text, f.TxtNombre.Text, CDbl(f.TxtTotal.Text).ToString()}.Concat(
+                                   Filas(f.DGVProductos).Select(Function(r) CStr(r.Cells("CodProd").Value) & " " & CDbl(r.Cells("total").Value)))))
+                    End Using
+                Next
+            Finally
+                VELTEVIK_Proyecto = proyecto
+            End Try
+            Dim nro As Long = CLng(ventas(0).Split(" "c)(0))
+            Assert.Equal({nro & " PQ88 Proveedor Demo 3580 U881 1080 U882 2500", nro + 1 & " PQ88 Proveedor Demo 2900 U881 900 U882 2000"}, ventas)
+            Assert.Equal(2, CInt(Ejecuta("SELECT count(*) FROM VIProductoDet WHERE Modulo = 'Cotizacion' AND IdClave = 8840")))
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("DBNull"))
+        End Using
+    End Sub
+
     ' Admin. Clientes: a sale of a unit, saved with its Pie and Reserva, reopens with them; Editar > Grabar saves it
     ' again and its Reserva button opens the reservation.
     <Fact>
