@@ -153,7 +153,8 @@ Public Class Almacen
     '                siguiente <Procedure>: Name = <Table>.Col (answers Name: one more than the largest Col of the matching rows)
     '                copia <Table>: Col[=OtherCol], ... de <Other> por OtherCol[=Col], ...
     '                                                         (a save copies those columns from the last matching row of Other)
-    '                une <Table>: ... (as copia)              (a read takes those columns from the last matching row of Other)
+    '                une <Table>: ... (as copia)              (a read takes those columns from the last matching row of Other;
+    '                                                          por OtherCol='value': of Other's rows holding that value)
     '                calcula <Table>: Col = Col / Col         (a save that passes both works the column out;
     '                                 Col = A si Col=value sino B: each save, by the row's value)
     '                tabla|proc <Name>: Col type=value        (the column answers value where a row holds none)

@@ -667,7 +667,8 @@ Partial Public Class Interprete
             Dim otra As Tabla = Almacen.ObtenTabla(BaseDatos, c(0))
             Dim pares = c(2).Split(","c).Select(Function(x) x.Split("="c).Select(Function(y) y.Trim()).ToArray()).ToList()
             If Valores.Vacio(pares.Last().Last(), Campo(fila, pares.Last().Last())) Then Continue For
-            Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), Campo(fila, p(p.Length - 1)), otra.TipoDe(p(0)))))
+            ' OtherCol='value': Other's rows holding that value (an advance's invoice, Origen 'EPAdelanto').
+            Dim fuente = otra.Filas.LastOrDefault(Function(f) pares.All(Function(p) Valores.Iguales(Campo(f, p(0)), If(p.Last().StartsWith("'"), CObj(p.Last().Trim("'"c)), Campo(fila, p(p.Length - 1))), otra.TipoDe(p(0)))))
             If fuente Is Nothing Then Continue For
             For Each parte In c(1).Split(","c)
                 Dim p() As String = parte.Split("="c).Select(Function(y) y.Trim()).ToArray()

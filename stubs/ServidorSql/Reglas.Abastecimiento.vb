@@ -10,6 +10,13 @@
 '                     order class hold of it, a credit note giving back) and ValSaldo (the same of its amount)
 '   porfacturar <Lines>
 '                     SaldoFactura: the amount of the order line @IdGuia left to invoice
+'   afacturar <Lines> <Docs> <Key> <Nro> <Amount> Col=value... de <rule>
+'                     a document line's picker of what it invoices (FormECompraDocEdit1, FormECompraDocEdit1M,
+'                     FormVentaDocEdit1: a guide, payment state, advance or machine liquidation): the rule's rows,
+'                     each with IdCabeza its Key (the line keeps it as IdGuia), NroDoc its Nro and SaldoFactura its
+'                     Amount less what the Lines naming it as IdGuia took, in the Docs (by IdCabeza) that hold any
+'                     of the Col=value (the line's class), in the row's currency (SubTot over the document's
+'                     Cambio), a credit note (Operacion R) giving back
 '   verificaoc <Lines>
 '                     the order line @idguia against a document line being saved (@IdDetalle, 0 when new):
 '                     CantSaldo and TotSaldo, what would be left after it, PrecSaldo and PrecSaldo1, the
@@ -106,6 +113,46 @@ Partial Public Class Interprete
             Case Else
                 Return ReglaObra(nombre, cabeza, args, resp)
         End Select
+        Return True
+    End Function
+
+    Private Function AFacturar(ByVal nombre As String, ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+        Dim de As Integer = texto.IndexOf(" de ", StringComparison.OrdinalIgnoreCase)
+        Dim w() As String = texto.Substring(0, de).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+        Dim antes As Integer = resp.Conjuntos.Count
+        If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return False
+        Dim c As Conjunto = resp.Conjuntos(resp.Conjuntos.Count - 1)
+        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, w(1)), docs As Tabla = Almacen.ObtenTabla(BaseDatos, w(2))
+        Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
+        Dim clases = Fijos(w, 6)
+        ' A column's place in the answer (added, empty, where the rule's rows have none), of the type given.
+        Dim columna = Function(n As String, tipo As String) As Integer
+                          Dim i As Integer = c.Columnas.FindIndex(Function(x) String.Equals(x.Nombre, n, StringComparison.OrdinalIgnoreCase))
+                          If i < 0 Then
+                              c.Columnas.Add(New Columna With {.Nombre = n})
+                              For k As Integer = 0 To c.Filas.Count - 1
+                                  c.Filas(k) = c.Filas(k).Concat({Nothing}).ToArray()
+                              Next
+                              i = c.Columnas.Count - 1
+                          End If
+                          If tipo IsNot Nothing Then c.Columnas(i).Tipo = tipo
+                          Return i
+                      End Function
+        Dim clave As Integer = columna(w(3), Nothing), nro As Integer = columna(w(4), Nothing), monto As Integer = columna(w(5), Nothing)
+        Dim idCabeza As Integer = columna("IdCabeza", "bigint"), nroDoc As Integer = columna("NroDoc", "bigint"), saldo As Integer = columna("SaldoFactura", "money")
+        For Each fila In c.Filas
+            Dim id As Object = fila(clave), tomado As Decimal = 0D
+            For Each l In lineas.Filas.Where(Function(x) id IsNot Nothing AndAlso Not EsCero(id) AndAlso Valores.Iguales(Campo(x, "IdGuia"), id, "bigint"))
+                Dim doc = CabezaDe(w(2), "IdCabeza", Campo(l, "IdCabeza"))
+                If doc Is Nothing OrElse Not clases.Any(Function(k) Cumple(docs, doc, New List(Of String()) From {k}, args)) Then Continue For
+                Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
+                Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
+                tomado += signo * ANumero(Campo(l, "SubTot")) / FactorDe(Campo(doc, "Cambio"))
+            Next
+            fila(nroDoc) = fila(nro)
+            fila(idCabeza) = id
+            fila(saldo) = ANumero(fila(monto)) - tomado
+        Next
         Return True
     End Function
 

@@ -60,7 +60,7 @@
 '                                       then saves to <Lines> each Source row of the saved row's By, with its
 '                                       Keys and the Source row's columns
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
-'   partidacompleta, dashclases
+'   partidacompleta, dashclases, afacturar ... de <rule>
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
@@ -70,6 +70,7 @@
 '                                       same Bys (a budget's prices from another's): Reglas.Presupuesto.vb
 '   niveles <Table> <CodeCol>: Name = level NameCol, ...
 '                                       the classes of the last level (Reglas.Registros.vb)
+'   union <rule> || <rule>              the rows of both rules, under the first's columns
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 '   rango, cabeza, concilia, rama, apertura
@@ -101,7 +102,7 @@ Imports System.Globalization
 Partial Public Class Interprete
 
     ' True when the procedure has a rule and it answered.
-    Private Function Regla(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+    Private Function Regla(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta, Optional ByVal dada As String = Nothing) As Boolean
         If String.Equals(nombre, "TORVEREX_admin_usuariosopciones_Buscar", StringComparison.OrdinalIgnoreCase) Then
             Dim modo As String = If(args.Count > 1, Convert.ToString(args(1).Valor), "")
             If modo = "" OrElse String.Equals(modo, "GETUSUARIOS", StringComparison.OrdinalIgnoreCase) Then
@@ -109,8 +110,8 @@ Partial Public Class Interprete
                 Return True
             End If
         End If
-        Dim texto As String = Nothing
-        If Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
+        Dim texto As String = dada
+        If texto Is Nothing AndAlso Not Almacen.ReglasProc.TryGetValue(nombre, texto) Then Return False
         ' rehace <Table>; <rule>: the table is rebuilt first (Reglas.Abastecimiento.vb), then the rule (a por
         ' too).
         If texto.StartsWith("rehace ", StringComparison.OrdinalIgnoreCase) Then texto = Rehace(texto, args, resp)
@@ -128,6 +129,24 @@ Partial Public Class Interprete
             texto = caso(1).Trim()
         End If
         If texto = "" Then Return True
+        ' afacturar ... de <rule>: the rule's rows with what is left to invoice of each (Reglas.Abastecimiento.vb).
+        If texto.StartsWith("afacturar ", StringComparison.OrdinalIgnoreCase) Then Return AFacturar(nombre, texto, args, resp)
+        ' union <rule> || <rule>: the rows of both rules, each reading the arguments afresh, under the first's columns
+        ' (what invoiced a sales-note line: the electronic documents' lines and the sales documents').
+        If texto.StartsWith("union ", StringComparison.OrdinalIgnoreCase) Then
+            Dim c As Conjunto = Nothing
+            For Each parte In texto.Substring(6).Split(New String() {"||"}, StringSplitOptions.None)
+                Dim r As New Respuesta
+                Regla(nombre, args.Select(Function(a) New Argumento With {.Nombre = a.Nombre, .Valor = a.Valor, .Par = a.Par, .Salida = a.Salida, .Posicional = a.Posicional}).ToList(), r, parte.Trim())
+                If r.Conjuntos.Count = 0 Then Continue For
+                Dim otro As Conjunto = r.Conjuntos.Last()
+                If c Is Nothing Then c = otro : Continue For
+                Dim lugar = c.Columnas.Select(Function(x) otro.Columnas.FindIndex(Function(y) String.Equals(y.Nombre, x.Nombre, StringComparison.OrdinalIgnoreCase))).ToArray()
+                c.Filas.AddRange(otro.Filas.Select(Function(f) lugar.Select(Function(i) If(i < 0, Nothing, f(i))).ToArray()))
+            Next
+            If c IsNot Nothing Then resp.Conjuntos.Add(c)
+            Return True
+        End If
         Dim dos As Integer = texto.IndexOf(":"c)
         Dim cabeza() As String = If(dos >= 0, texto.Substring(0, dos), texto).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
         Dim cambios As List(Of String()) = Asignaciones(If(dos >= 0, texto.Substring(dos + 1), ""))

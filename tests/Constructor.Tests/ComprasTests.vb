@@ -602,6 +602,30 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Orden de Compra > Borrar of an order's two lines, the first invoiced (30 by an invoice of its class, Segun O.Compra): the
+    ' first is refused ("Registro con Compras") and stays, the second, with nothing bought, is deleted (issue 87).
+    <Fact>
+    Public Sub Orden_BorrarRehusaLaLineaComprada()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 8721001, 8721001, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Factor, Cantidad, Precio, SubTot) VALUES (8721001, 8721001, 'E8721', 'Cemento 87', 1, 100, 6000, 600000), (8722001, 8721001, 'E8722', 'Fierro 87', 1, 50, 8000, 400000)")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, ClaseDoc, Cambio) VALUES (@c, @e, @o, 8721001, 'Fac.Elect.', 87210, 'Segun O.Compra', 1)")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, IdRec, Factor, Cantidad, Precio, SubTot) VALUES (8721001, 8721001, 8721001, 'E8721', 1, 30, 6000, 180000)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8721001
+            Using o As New FormECompraOC
+                o.Show()
+                o.ButtonEditar.PerformClick()
+                For Each id In {8721001, 8722001}
+                    o.DGVRecursos.CurrentCell = Filas(o.DGVRecursos).First(Function(x) CLng(x.Cells("IdODetalle").Value) = id).Cells("IdRec")
+                    o.ButtonRecBorrar.PerformClick()
+                Next
+                Assert.Equal({"8721001 30 180000"}, Filas(o.DGVRecursos).Select(Function(x) x.Cells("IdODetalle").Value & " " & CDbl(x.Cells("CantCompra").Value) & " " & CDbl(x.Cells("TotalCompra").Value)).ToArray())
+            End Using
+            Assert.Equal("MessageBoxForm: Registro con Compras. Debe eliminarlas para continuar.", d.Vistos(0))
+        End Using
+    End Sub
+
     ' An invoice saved from Documentos de Compra and not yet sent holds no book year and month (its Enviar gives
     ' them); Despacho > Importación de Obra lists it in the month of its date, the session's, and not in another.
     <Fact>
@@ -943,6 +967,71 @@ Public Class ComprasTests
                                     Return CDbl(f.TxtMontoPendiente.Text)
                                 End Function
                 Assert.Equal({250.0, 300.0}, {pendiente(aTipoDocAnticipo(1)), pendiente(aTipoDocAnticipo(0))})
+            End Using
+        End Using
+    End Sub
+
+    ' Documentos de Compra: a line of an invoice of each class that invoices a document (FormECompraDocEdit1) picks what is left
+    ' of it: of the supplier's two guides (GDp.Compra) the first, 10.000 less the 4.000 an invoice of guides took, is offered
+    ' with the second and not the invoice, and so are a machine liquidation, a payment state and an advance of the work's
+    ' contract, each by its number and Neto (issue 87).
+    <Fact>
+    Public Sub FacturaLinea_TomaElSaldoDeLoQueFactura()
+        Iniciar()
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, IdPer, Moneda, Cambio, Neto, ClaseDoc) VALUES (@c, @e, @o, 8741001, 'GDp.Compra', 87410, 1, 'Peso', 1, 10000, ''), (@c, @e, @o, 8742001, 'GDp.Compra', 87420, 1, 'Peso', 1, 5000, ''), (@c, @e, @o, 8749001, 'Fac.Elect.', 87490, 1, 'Peso', 1, 4000, 'Segun G.Despacho')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, Cantidad, Precio, SubTot) VALUES (8749001, 8749001, 8741001, 1, 4000, 4000)")
+        Ejecuta("INSERT INTO MaqLiquidacion (Cliente, Empresa, Obra, IdMLiq, NumLiq, Neto, Moneda) VALUES (@c, @e, @o, 8741001, 5, 3000, 'Peso')")
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda) VALUES (@c, @e, @o, 8741001, 8741001, 1, '77000000-9', 'Proveedor Demo', 'Peso')")
+        Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Descripcion, Neto, Moneda) VALUES (8741001, 8741001, 3, 'EP G87', 7000, 'Peso')")
+        Ejecuta("INSERT INTO epadelantos (IdEPAdelanto, IdEPAdmin, Descripcion, Neto, Moneda) VALUES (8741001, 8741001, 'Adelanto G87', 2000, 'Peso')")
+        Dim lineas As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim l = TryCast(w, FormECompraDocEdit1)
+                          If l Is Nothing Then Return
+                          l.ButtonBuscar1.PerformClick()
+                          lineas.Add(String.Join(",", Filas(l.DGVBuscar1).Select(Function(r) CStr(r.Cells("IdCabeza").Value)).Where(Function(x) x.StartsWith("874"))))
+                          l.DGVBuscar1.CurrentCell = Filas(l.DGVBuscar1).First(Function(r) CStr(r.Cells("IdCabeza").Value) = "8741001").Cells("NroDoc")
+                          l.ButtonSeleccionar1.PerformClick()
+                          lineas.Add(String.Join(" ", l.TxtIdGuia.Text, l.TxtNroGuia.Text, l.TxtPrecioMoneda.Text, l.TxtNombre.Text))
+                      End Sub
+            For Each clase In {"GD", "Maq", "EP", "AEP"}
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+                Using f As New FormECompraDoc
+                    f.Show()
+                    f.ComboTipoDoc.Text = "Fac.Elect."
+                    f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "8740" & lineas.Count : f.TxtFormaPago.Text = "Contado"
+                    f.Controls.Find("RadioButton" & clase, True).OfType(Of RadioButton)().Single().Checked = True
+                    f.ButtonGrabar.PerformClick()
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonRecNueva.PerformClick()
+                End Using
+            Next
+        End Using
+        Assert.Equal({"8741001,8742001", "8741001 87410 6.000,00 Facturacion Guía de Despacho Nro.87410 Obra:OBRA1", "8741001", "8741001 5 3.000,00 Facturacion Liquidacion Maquinaria Nro.5 Obra:OBRA1",
+                      "8741001", "8741001 3 7.000,00 Facturacion Estado de Pago Nro.3 EP G87 Obra:OBRA1", "8741001", "8741001 8741001 2.000,00 Facturacion Anticipo a Contrato Nro.8741001 Obra:OBRA1"}, lineas)
+    End Sub
+
+    ' Anticipos Proveedores > a line's Nro.Doc (FormEDocAnticipoDet) picks the second of the supplier's two pending documents
+    ' in Documentos de Compra (Seleccionar: Suma less Pagado, 0 as nothing pays it): the line takes its id, number and total
+    ' (issue 87).
+    <Fact>
+    Public Sub AnticipoLinea_TomaElDocumentoElegido()
+        Iniciar()
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, IdPer, FechaDoc, EstadoDoc, Suma, Total) VALUES (@c, @e, @o, 8731001, 'Fac.Elect.', 87310, 1, getdate(), 'Pendiente', 1000, 1190), (@c, @e, @o, 8732001, 'Fac.Elect.', 87320, 1, getdate(), 'Pendiente', 2000, 2380)")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBCompraDoc)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar1.CurrentCell = Filas(b.DGVBuscar1).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 8732001).Cells("NroDoc")
+                          b.ButtonSeleccionar1.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 0
+            Using f As New FormEDocAnticipoDet
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Elect." : f.TxtIdPer.Text = "1"
+                f.ButtonAyudaNroDoc.PerformClick()
+                Assert.Equal({"8732001", "87320", "2380"}, {f.TxtIdCabeza.Text, f.TxtNroDoc.Text, f.TxtTotalDoc.Text})
             End Using
         End Using
     End Sub

@@ -1,4 +1,4 @@
-Imports Constructor
+﻿Imports Constructor
 Imports Infragistics.Win.UltraWinGrid
 
 ' Estados de Pago: the contract types are those of the formats Configura Contrato uploads, and a new
@@ -296,6 +296,30 @@ Public Class EstadosPagoTests
             End Using
         End Using
         Assert.Equal({"Facturar 81000", "Facturar 82000", "Factura 81000", "Factura 82000"}, abiertos)
+    End Sub
+
+    ' Adelantos > Eliminar of two advances of a contract not approved, the first with its invoice (as its Facturar saves it:
+    ' Origen EPAdelanto): the list shows the invoice's number and Neto as Facturado and refuses it; the second, with no
+    ' invoice (Facturado 0), is deleted (issue 87).
+    <Fact>
+    Public Sub Adelanto_EliminarRehusaElFacturado()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobadoAdel) VALUES (@c, @e, @o, 8711001, 8711001, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'En digitacion')")
+        Ejecuta("INSERT INTO epadelantos (IdEPAdelanto, IdEPAdmin, Descripcion, Neto, Moneda) VALUES (8711001, 8711001, 'Adelanto A', 1000, 'Peso'), (8712001, 8711001, 'Adelanto B', 2000, 'Peso')")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, Origen, IdOrigen, Neto, Total) VALUES (@c, @e, @o, 8711001, 'Fac.Elect.', 87110, 'EPAdelanto', 8711001, 1000, 1190)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8711001
+            Using a As New FormEEPAdelanto
+                a.Show()
+                a.ButtonEditar.PerformClick()
+                For Each id In {8711001L, 8712001L}
+                    a.DGVAdelantos.CurrentCell = Filas(a.DGVAdelantos).Single(Function(r) CLng(r.Cells("IdEPAdelanto").Value) = id).Cells("IdEPAdelanto")
+                    a.ButtonRecBorrar.PerformClick()
+                Next
+                Assert.Equal({"8711001 87110 1000"}, Filas(a.DGVAdelantos).Select(Function(r) r.Cells("IdEPAdelanto").Value & " " & r.Cells("NroDoc").Value & " " & CDbl(r.Cells("Facturado").Value)).ToArray())
+            End Using
+            Assert.Equal("MessageBoxForm: Adelanto con Factura. No se puede eliminar.", d.Vistos(0))
+        End Using
     End Sub
 
     ' Administracion EP lists the contracts issued within its dates alone.

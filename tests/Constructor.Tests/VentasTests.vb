@@ -1,4 +1,4 @@
-Imports Constructor
+﻿Imports Constructor
 Imports System.Reflection
 
 ' Ventas: a sales-note line rented for some days is listed to invoice when its days lie within the
@@ -347,6 +347,63 @@ Public Class VentasTests
                 End Using
             Next
             Assert.Equal({"MessageBoxForm: Grabado Exitosamente", "MessageBoxForm: Cantidad supera a la ordenada en :-1"}, d.Vistos)
+        End Using
+    End Sub
+
+    ' Venta, a line of a document of class Segun G.Despacho (FormVentaDocEdit1) offers the customer's two guides (GDp.Venta),
+    ' not the invoice itself, and picks the first with what is left of it: 10.000 less the 4.000 an invoice of guides took
+    ' (issue 87).
+    <Fact>
+    Public Sub VentaDocLinea_TomaElSaldoDeLaGuia()
+        Iniciar()
+        Ejecuta("INSERT INTO ventadoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, EsGuia, NroDoc, ClaseDoc, IdPer, Moneda, Cambio, Neto) VALUES (@c, @e, @o, 8751001, 'GDp.Venta', 'Si', 87510, '', 1, 'Peso', 1, 10000), " &
+                "(@c, @e, @o, 8752001, 'GDp.Venta', 'Si', 87520, '', 1, 'Peso', 1, 5000), (@c, @e, @o, 8759001, 'Fac.Vta.Elect.', 'No', 87590, 'Segun G.Despacho', 1, 'Peso', 1, 4000)")
+        Ejecuta("INSERT INTO ventadocdetalle (IdDetalle, IdCabeza, IdGuia, Cantidad, Precio, SubTot) VALUES (8759001, 8759001, 8751001, 1, 4000, 4000)")
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 8759001
+            Using f As New FormVentaDocEdit1
+                f.Show()
+                Assert.Equal({"8751001", "8752001"}, Filas(f.DGVBuscar1).Select(Function(r) CStr(r.Cells("IdCabeza").Value)).Where(Function(x) x.StartsWith("875")).ToArray())
+                f.DGVBuscar1.CurrentCell = Filas(f.DGVBuscar1).First(Function(r) CStr(r.Cells("IdCabeza").Value) = "8751001").Cells("NroDoc")
+                f.ButtonSeleccionar1.PerformClick()
+                Assert.Equal({"8751001", "6.000,00", "Facturacion Guía de Despacho Nro.87510 Obra:OBRA1"}, {f.TxtIdGuia.Text, f.TxtPrecioMoneda.Text, f.TxtNombre.Text})
+            End Using
+        End Using
+    End Sub
+
+    ' Notas de Venta > Rec. Recibidos of a note line invoiced by an electronic invoice (NV por Facturar's: class Segun N.Venta,
+    ' its line's idguia) and by a sales document (its line's IdODetalle): both are listed, not the electronic line of the
+    ' note's other line, each with its type, number and total, and Ver opens each in its screen (issue 87).
+    <Fact>
+    Public Sub NotaVentaRecibidos_SonLosDocumentosDeLaLinea()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nota = NuevaNotaVenta()
+            Ejecuta("INSERT INTO Ventaocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Cantidad, Precio, SubTot) VALUES (8761001, " & nota & ", 'PV-8761', 'Linea G87', 2, 1000, 2000), (8761002, " & nota & ", 'PV-8762', 'Linea G87', 2, 1000, 2000)")
+            Ejecuta("INSERT INTO FE_DocCabeza (Cliente, Empresa, Obra, IdDTECabeza, TipoDTE, Folio, FchEmis, MntTotal, ClaseDoc) VALUES (@c, @e, @o, 8761001, 33, 87610, '2026-03-10', 1190, 'Segun N.Venta')")
+            Ejecuta("INSERT INTO FE_DocDetalle (IdDTEDetalle, IdDTECabeza, idguia, NmbItem) VALUES (8761001, 8761001, 8761001, 'Linea G87'), (8761002, 8761001, 8761002, 'Linea G87')")
+            Ejecuta("INSERT INTO ventadoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc, Total, ClaseDoc, IdPer) VALUES (@c, @e, @o, 8761002, 'Factura', 87620, '2026-03-11', 2380, 'Segun N.Venta', 1)")
+            Ejecuta("INSERT INTO ventadocdetalle (IdDetalle, IdCabeza, IdODetalle, Nombre) VALUES (8761002, 8761002, 8761001, 'Linea G87')")
+            Dim vistos As New List(Of String)
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormVentaBRecursosFactruados)
+                          If b Is Nothing Then Return
+                          For Each r In Filas(b.DGVBuscar)
+                              vistos.Add(r.Cells("Tipodte").Value & " " & r.Cells("folio").Value & " " & CDbl(r.Cells("Total").Value))
+                              b.DGVBuscar.CurrentCell = r.Cells("folio")
+                              Using m As New Dialogos
+                                  GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {New DataGridViewCellEventArgs(0, r.Index)})
+                                  vistos.AddRange(m.Vistos.Select(Function(x) x.Split(":"c)(0)).Distinct())
+                              End Using
+                          Next
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = nota
+            Using n As New FormVNotaVentaE
+                n.Show()
+                n.DGVRecursos.CurrentCell = Filas(n.DGVRecursos).First(Function(r) CLng(r.Cells("IdODetalle").Value) = 8761001).Cells("IdRec")
+                n.ButtonRecRecibidos.PerformClick()
+            End Using
+            Assert.Equal({"33 87610 1190", "FormDTEVentaDocE", "0 87620 2380", "FormVentaDocE"}, vistos)
         End Using
     End Sub
 
