@@ -510,7 +510,7 @@ Public Class VentaInmobiliariaTests
         Iniciar()
         Dim proyecto As String = VELTEVIK_Proyecto
         Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 9020, 'PO90', 'Proyecto O90')")
-        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd) VALUES (@c, @e, 'PO90', 9020, 9021, 'O901'), (@c, @e, 'PO90', 9020, 9022, 'O902')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, Precio) VALUES (@c, @e, 'PO90', 9020, 9021, 'O901', 100), (@c, @e, 'PO90', 9020, 9022, 'O902', 100)")
         Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre) VALUES (@c, @e, 9020, 9020, 'PO90', 1, '77000000-9', 'Proveedor Demo')")
         Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Ubicacion) VALUES ('Admin', 9020, 9021, 'O901', 'A-1', 'Q-20'), ('Admin', 9020, 9022, 'O902', 'Z-9', 'Q-10')")
         VELTEVIK_Proyecto = "PO90"
