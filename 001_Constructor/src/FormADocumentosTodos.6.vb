@@ -42,7 +42,7 @@ Partial Public Class FormADocumentosTodos
                 ' its text is converted to Long.
                 Dim Llave As Long = (DGVBuscar("idadmin", DGVBuscar.CurrentCell.RowIndex).Value.ToString())
                 Dim LlaveOC As String = DGVBuscar("NroOCObra", DGVBuscar.CurrentCell.RowIndex).Value
-                Dim LlaveObra As String = DGVBuscar("obra", DGVBuscar.CurrentCell.RowIndex).Value
+                Dim LlaveObra As String = DGVBuscar("Obra", DGVBuscar.CurrentCell.RowIndex).Value
                 'Graba Estado y fecha de aprobacion
                 Try
                     Abre_Coneccion(False)

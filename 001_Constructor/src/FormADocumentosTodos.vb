@@ -98,7 +98,7 @@ Partial Public Class FormADocumentosTodos
         If ListBTipo.Text = "Producto" Then
             Buscar_Producto()
         End If
-        If ListBTipo.Text = "Nota de Venta" Then
+        If ListBTipo.Text = "Notas de Venta" Then
             Buscar_NV()
         End If
         ' Every search procedure must return a TipoDocApro column, or this lookup throws. When

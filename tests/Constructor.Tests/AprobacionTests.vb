@@ -119,4 +119,32 @@ Public Class AprobacionTests
         End Using
     End Sub
 
+    ' Aprobaciones > Documentos, Notas de Venta (issue 89): the list's entry lists the work's two notes sent for approval,
+    ' and Aprobar signs and approves the one chosen (its id read as idadmin, its work as Obra); the other still waits.
+    <Fact>
+    Public Sub NotasDeVenta_SeApruebaLaElegida()
+        Iniciar()
+        Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Nota de Venta', @Usuario1 = 'ADMIN'")
+        Try
+            For Each id In {8901, 8902}
+                Ejecuta("INSERT INTO Ventaoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, EstadoAprobado) VALUES (@c, @e, @o, " & id & ", " & id & ", 'Por Aprobar')")
+                Graba_Aprobadores(VELTEVIK_Obra, aTipoDocAprobadores(26), id, 0)
+            Next
+            Using d As New Dialogos
+                Using a As New FormADocumentosTodos
+                    a.Show()
+                    a.ListBTipo.SelectedItem = "Notas de Venta"
+                    Dim r = Filas(a.DGVBuscar).Where(Function(f) CLng(f.Cells("idadmin").Value) > 8900 AndAlso CLng(f.Cells("idadmin").Value) < 8903).ToList()
+                    Assert.Equal(2, r.Count)
+                    a.DGVBuscar.CurrentCell = r.Single(Function(f) CLng(f.Cells("idadmin").Value) = 8902).Cells("idadmin")
+                    a.ButtonAprobar.PerformClick()
+                End Using
+                Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("Exception"))
+            End Using
+        Finally
+            Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Nota de Venta'")
+        End Try
+        Assert.Equal("Por Aprobar Aprobado", Ejecuta("SELECT EstadoAprobado FROM Ventaoccabeza WHERE IdOCabeza = 8901") & " " & Ejecuta("SELECT EstadoAprobado FROM Ventaoccabeza WHERE IdOCabeza = 8902"))
+    End Sub
+
 End Class
