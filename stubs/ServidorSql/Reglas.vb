@@ -14,7 +14,8 @@
 '                                       without one)
 '   cuenta <Table> <Name> [sin <Col>] [Col=value...]
 '                                       one row, Name = how many rows its arguments (and the values)
-'                                       select, not counting those whose Col equals its argument
+'                                       select, not counting those whose Col equals its argument (a
+'                                       Name the procedure's line types bit: whether any is selected)
 '   suma <Header> <Lines> <Key>[=<LineKey>][,<Key>...]: Col = term [+|- term]..., ...
 '                                       sets the columns of the selected header rows, in order, from
 '                                       its lines (those with the header's Keys); a term is sum(Col) of
@@ -160,7 +161,10 @@ Partial Public Class Interprete
                 Dim fuera As Argumento = args.FirstOrDefault(Function(a) sin IsNot Nothing AndAlso String.Equals(a.Nombre, sin, StringComparison.OrdinalIgnoreCase))
                 Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 3), args)).ToList()
                 If fuera IsNot Nothing AndAlso Not Valores.Vacio(fuera.Nombre, fuera.Valor) Then filas = filas.Where(Function(f) Not Valores.Iguales(Campo(f, sin), fuera.Valor, t.TipoDe(sin))).ToList()
-                Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = cabeza(2), .Tipo = "int"}}}
+                ' A Name the procedure's line types bit: whether any row is selected (issue 89).
+                Dim cols As List(Of String()) = Nothing
+                Dim tipo As String = If(Almacen.ColumnasProc.TryGetValue(nombre, cols) AndAlso cols.Exists(Function(x) x(0) = cabeza(2) AndAlso x(1) = "bit"), "bit", "int")
+                Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = cabeza(2), .Tipo = tipo}}}
                 c.Filas.Add(New Object() {filas.Count})
                 resp.Conjuntos.Add(c)
             Case "suma"

@@ -663,6 +663,66 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Fichas > Nuevo (issue 89): a Rut without fichas is not asked; one with two earlier fichas asks whether to import
+    ' them, and the ficha double-clicked in the list of FormERemFichaHistorico (B89, the second) is the one imported.
+    <Fact>
+    Public Sub FichaNueva_RutConFichasAnterioresImportaLaElegida()
+        Preparar()
+        For Each x In {({"8911", "A89"}), ({"8912", "B89"})}
+            Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', 'CR89', '17089089-K', 2020, 1)")
+        Next
+        Using d As New Dialogos
+            ' Yes to the question, and to the import asked as the chosen row is double-clicked.
+            d.AlVer = Sub(w)
+                          Dim h = TryCast(w, FormERemFichaHistorico)
+                          If h Is Nothing Then
+                              w.DialogResult = DialogResult.Yes
+                              Return
+                          End If
+                          Dim c = Filas(h.dgvHistoricoFichas).Single(Function(r) CStr(r.Cells("NºFicha").Value) = "B89").Cells("NºFicha")
+                          h.dgvHistoricoFichas.CurrentCell = c
+                          Using si As New Dialogos With {.AlVer = Sub(m) m.DialogResult = DialogResult.Yes}
+                              GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(h.dgvHistoricoFichas, {New DataGridViewCellEventArgs(c.ColumnIndex, c.RowIndex)})
+                          End Using
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormERemFicha
+                f.Show()
+                For Each rut In {"17089000-1", "17089089-K"}
+                    f.TxtRut.Text = rut
+                    GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtRut, {EventArgs.Empty})
+                    If rut.EndsWith("1") Then Assert.Empty(d.Vistos)
+                Next
+                Assert.Equal("B89", f.TxtNficha.Text)
+            End Using
+            Assert.Contains(d.Vistos, Function(x) x.Contains("Rut con fichas anteriores"))
+        End Using
+    End Sub
+
+    ' FormERemFichaHistorico's finiquito list (issue 89): of the Rut's three fichas, the two ended by a finiquito, each
+    ' with its number and centre; Seleccionar opens the ficha of the row chosen (B8 of CR2, not C9 of CR2 nor A7).
+    <Fact>
+    Public Sub FichaHistorico_SeleccionarAbreLaFiniquitadaElegida()
+        Preparar()
+        For Each x In {({"8921", "A7", "CR1"}), ({"8922", "B8", "CR2"}), ({"8923", "C9", "CR2"})}
+            Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', '" & x(2) & "', '17089189-5', 2020, 1)")
+            If x(1) <> "C9" Then Ejecuta("INSERT INTO RemContratoCabeza (Cliente, Empresa, IdContrato, Nficha, cresultado, tipoContrato) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', '" & x(2) & "', 'FiniquitoDesdeSistema')")
+        Next
+        Dim abierta As String = Nothing
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If TypeOf w Is FormERemFicha Then abierta = CType(w, FormERemFicha).TxtNficha.Text
+            Using h As New FormERemFichaHistorico("17089189-5")
+                h.Show()
+                Dim r = Filas(h.dgvCausalesFiniquito)
+                Assert.Equal({"A7 CR1", "B8 CR2"}, r.Select(Function(f) f.Cells("Numero_ficha").Value & " " & f.Cells("centro_resultado").Value).OrderBy(Function(x) x).ToArray())
+                h.dgvCausalesFiniquito.CurrentCell = r.Single(Function(f) CStr(f.Cells("Numero_ficha").Value) = "B8").Cells("Numero_ficha")
+                h.btnSeleccionarFichaCausales.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("B8", abierta)
+    End Sub
+
     ' Abrir o Cerrar Mes > Editar Fichas Período, the month after the session's opened in Periodos: the session month's two
     ' fichas of the centre, selected and carried by Abrir, are the new period's, each with its own number and RUT.
     <Fact>
