@@ -15,6 +15,7 @@
 '       of the company's rows); the table's `une` lines are taken again on the joined row (a third
 '       table's row named by columns of both), and after the colon Col = <Table>.Col gives a column of the
 '       row or of the line under another name where the joined row holds none (both have a Nombre).
+'       A last word solo answers the procedure's columns alone (its `proc` line), not the tables' others too.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 
@@ -23,7 +24,8 @@ Partial Public Class Interprete
     Private Sub Lista(ByVal nombre As String, ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim junta As Tabla = Nothing
         Dim filas = ListaFilas(nombre, t, cabeza, cambios, args, junta)
-        resp.Conjuntos.Add(Resultado(nombre, junta, filas, Nothing))
+        ' solo: the procedure's columns alone, not the tables' others too (a grid that fills its width with them).
+        resp.Conjuntos.Add(If(cabeza.Last().Equals("solo", StringComparison.OrdinalIgnoreCase), Tabulado(nombre, filas), Resultado(nombre, junta, filas, Nothing)))
     End Sub
 
     ' The rows a lista answers (copies), and in junta the table they are read as.
