@@ -669,7 +669,7 @@ Public Class RemuneracionesTests
     Public Sub FichaNueva_RutConFichasAnterioresImportaLaElegida()
         Preparar()
         For Each x In {({"8911", "A89"}), ({"8912", "B89"})}
-            Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', 'CR89', '17089089-K', 2020, 1)")
+            Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', 'CR89', '17089089-2', 2020, 1)")
         Next
         Using d As New Dialogos
             ' Yes to the question, and to the import asked as the chosen row is double-clicked.
@@ -689,10 +689,10 @@ Public Class RemuneracionesTests
             VELTEVIK_LlaveActual = 0
             Using f As New FormERemFicha
                 f.Show()
-                For Each rut In {"17089000-1", "17089089-K"}
+                For Each rut In {"17089000-0", "17089089-2"}
                     f.TxtRut.Text = rut
                     GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtRut, {EventArgs.Empty})
-                    If rut.EndsWith("1") Then Assert.Empty(d.Vistos)
+                    If rut = "17089000-0" Then Assert.Empty(d.Vistos)
                 Next
                 Assert.Equal("B89", f.TxtNficha.Text)
             End Using
@@ -706,13 +706,13 @@ Public Class RemuneracionesTests
     Public Sub FichaHistorico_SeleccionarAbreLaFiniquitadaElegida()
         Preparar()
         For Each x In {({"8921", "A7", "CR1"}), ({"8922", "B8", "CR2"}), ({"8923", "C9", "CR2"})}
-            Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', '" & x(2) & "', '17089189-5', 2020, 1)")
+            Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', '" & x(2) & "', '17089189-9', 2020, 1)")
             If x(1) <> "C9" Then Ejecuta("INSERT INTO RemContratoCabeza (Cliente, Empresa, IdContrato, Nficha, cresultado, tipoContrato) VALUES (@c, @e, " & x(0) & ", '" & x(1) & "', '" & x(2) & "', 'FiniquitoDesdeSistema')")
         Next
         Dim abierta As String = Nothing
         Using d As New Dialogos
             d.AlVer = Sub(w) If TypeOf w Is FormERemFicha Then abierta = CType(w, FormERemFicha).TxtNficha.Text
-            Using h As New FormERemFichaHistorico("17089189-5")
+            Using h As New FormERemFichaHistorico("17089189-9")
                 h.Show()
                 Dim r = Filas(h.dgvCausalesFiniquito)
                 Assert.Equal({"A7 CR1", "B8 CR2"}, r.Select(Function(f) f.Cells("Numero_ficha").Value & " " & f.Cells("centro_resultado").Value).OrderBy(Function(x) x).ToArray())
