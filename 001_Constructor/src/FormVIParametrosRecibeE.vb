@@ -406,7 +406,7 @@ Public Class FormVIParametrosRecibeE
 
 
             Abre_Coneccion(False)
-            Dim miComando As New SqlCommand("TORVEREX_RemContratoDetalleParam_Limpiar", Conn)
+            Dim miComando As New SqlCommand("TORVEREX_VIParametrosRecibe_Limpiar", Conn)
             miComando.CommandType = CommandType.StoredProcedure
 
 

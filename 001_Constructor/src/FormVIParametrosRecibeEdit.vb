@@ -7,7 +7,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 
 ''' <summary>
-''' Edit window for one contract parameter value. Its keys come from the VELTEVIK_Llave globals at load,
+''' Edit window for one additional parameter value (VIParametrosRecibe). Its keys come from the VELTEVIK_Llave globals at load,
 ''' and the data type picks one of three inputs: aRemVarFormato(0) quantity, (1) date, (2) text.
 ''' </summary>
 Public Class FormVIParametrosRecibeEdit
@@ -63,7 +63,7 @@ Public Class FormVIParametrosRecibeEdit
         Try
 
             Abre_Coneccion(False)
-            Dim command = New SqlClient.SqlCommand("TORVEREX_RemContratoDetalleParam_Grabar", Conn)
+            Dim command = New SqlClient.SqlCommand("TORVEREX_VIParametrosRecibe_Grabar", Conn)
             command.CommandType = CommandType.StoredProcedure
             ' Val gives 0 for empty or non-numeric text.
             Dim parameter = New SqlClient.SqlParameter("@IdContDet", SqlDbType.BigInt) With {.Value = Val(TxtIdContdet.Text)}
@@ -170,7 +170,7 @@ Public Class FormVIParametrosRecibeEdit
 
             command = New SqlClient.SqlCommand
 
-            command.CommandText = String.Format("exec TORVEREX_RemContratoDetalleParam_Editar @IdContDet")
+            command.CommandText = String.Format("exec TORVEREX_VIParametrosRecibe_Editar @IdContDet")
             command.Parameters.Add(New SqlClient.SqlParameter("@IdContDet", SqlDbType.BigInt) With {.Value = Val(TxtIdContdet.Text)})
 
             command.Connection = Conn

@@ -807,6 +807,34 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Proyectos > Parámetros Adic. (FormVIParametrosRecibeE) of a project with two parameters: Editar (FormVIParametrosRecibeEdit)
+    ' saves the first's value, which the list shows, and Limpiar of the second empties its own; the other keeps its value (issue 86).
+    <Fact>
+    Public Sub ParametrosAdicionales_EditarYLimpiarElElegido()
+        Iniciar()
+        Ejecuta("INSERT INTO VIParametrosRecibe (Cliente, Empresa, IdContrato, Uso, IdContdet, IdParametro, Nombre, TipoDato, Valor) VALUES (@c, @e, 8691, 'Contrato', 8691, 8691, 'Frente 86', 'Texto', 'Norte'), (@c, @e, 8691, 'Contrato', 8692, 8692, 'Fondo 86', 'Texto', 'Sur')")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim e = TryCast(w, FormVIParametrosRecibeEdit)
+                          If e Is Nothing Then w.DialogResult = DialogResult.Yes : Return
+                          e.TxtValor.Text = "Oriente"
+                          e.ButtonGrabar.PerformClick()
+                      End Sub
+            ' As Proyectos > Editar's Parámetros Adic. opens it: the project's id, name, kind and type.
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8691 : VELTEVIK_LlaveActual2 = "Edificio 8691" : VELTEVIK_LlaveActual3 = "Proyecto" : VELTEVIK_LlaveActual4 = ""
+            Using p As New FormVIParametrosRecibeE
+                p.Show()
+                Dim lista = Function() String.Join(", ", Filas(p.DGVBuscar).Select(Function(r) r.Cells("Nombre").Value & " " & r.Cells("Valor").Value))
+                p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar)(0).Cells("Nombre")
+                p.ButtonEdit.PerformClick()
+                Assert.Equal("Frente 86 Oriente, Fondo 86 Sur", lista())
+                p.DGVBuscar.CurrentCell = Filas(p.DGVBuscar)(1).Cells("Nombre")
+                p.ButtonElim.PerformClick()
+                Assert.Equal("Frente 86 Oriente, Fondo 86 ", lista())
+            End Using
+        End Using
+    End Sub
+
     ' Cotizaciones > Nuevo, the client's Rut typed: the contact shown is the one of the client's principal branch, for a
     ' client whose principal branch is its first and for one whose principal is its second (each branch made in Personas
     ' with a contact of its own; issue 81).
