@@ -16,7 +16,7 @@
 '                     each with IdCabeza its Key (the line keeps it as IdGuia), NroDoc its Nro and SaldoFactura its
 '                     Amount less what the Lines naming it as IdGuia took, in the Docs (by IdCabeza) that hold any
 '                     of the Col=value (the line's class), in the row's currency (SubTot over the document's
-'                     Cambio), a credit note (Operacion R) giving back
+'                     Cambio), a credit note (Operacion R) giving back, the line @IdDetalle left out
 '   verificaoc <Lines>
 '                     the order line @idguia against a document line being saved (@IdDetalle, 0 when new):
 '                     CantSaldo and TotSaldo, what would be left after it, PrecSaldo and PrecSaldo1, the
@@ -157,6 +157,8 @@ Partial Public Class Interprete
         Dim de As Integer = texto.IndexOf(" de ", StringComparison.OrdinalIgnoreCase)
         Dim w() As String = texto.Substring(0, de).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
         Dim antes As Integer = resp.Conjuntos.Count
+        ' A line being saved (@IdDetalle: compdocdetalle_Verificar's, through `fila`) does not count against itself.
+        Dim salvo As Object = If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor)
         If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return False
         Dim c As Conjunto = resp.Conjuntos(resp.Conjuntos.Count - 1)
         Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, w(1)), docs As Tabla = Almacen.ObtenTabla(BaseDatos, w(2))
@@ -181,7 +183,8 @@ Partial Public Class Interprete
             Dim id As Object = fila(clave), tomado As Decimal = 0D
             For Each l In lineas.Filas.Where(Function(x) id IsNot Nothing AndAlso Not EsCero(id) AndAlso Valores.Iguales(Campo(x, "IdGuia"), id, "bigint"))
                 Dim doc = CabezaDe(w(2), "IdCabeza", Campo(l, "IdCabeza"))
-                If doc Is Nothing OrElse Not clases.Any(Function(k) Cumple(docs, doc, New List(Of String()) From {k}, args)) Then Continue For
+                If doc Is Nothing OrElse Not clases.Any(Function(k) Cumple(docs, doc, New List(Of String()) From {k}, args)) OrElse
+                   salvo IsNot Nothing AndAlso Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then Continue For
                 Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
                 Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
                 tomado += signo * ANumero(Campo(l, "SubTot")) / FactorDe(Campo(doc, "Cambio"))

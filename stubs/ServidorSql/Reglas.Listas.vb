@@ -18,6 +18,11 @@
 '   marca <Table> <Key> <Search>: Col = value, ...
 '       the rows of <Table> whose Key the rule of procedure <Search> answers for the same arguments (less those the
 '       values take, which select nothing) take the values (@Arg: the argument's): what a list shows, marked all at once.
+'   fila <Proc> <Col>=@Arg [<Arg>...] [: Name = term [+|- term]..., ...]
+'       the rows the rule of procedure <Proc> answers for the Args named (the others select nothing) whose Col
+'       holds @Arg's value, none where it is empty or 0: the row a screen picked from that list, read back by its
+'       id with the figures the list gave it (a document line's balance to invoice, issue 87); after the colon,
+'       columns worked out on it, a term a number, @Arg, a column or Col*Col (a rate of none counting 1)
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 
@@ -95,6 +100,42 @@ Partial Public Class Interprete
         Next
         resp.Conjuntos.Add(New Conjunto With {.Comando = CmdUpdate, .Cuenta = filas.Count})
     End Sub
+
+    ' fila <Proc> <Col>=@Arg [<Arg>...] [: Name = term [+|- term]..., ...] (see the top of this file).
+    Private Function FilaDeLista(ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+        Dim dos As Integer = texto.IndexOf(":"c)
+        Dim w() As String = If(dos < 0, texto, texto.Substring(0, dos)).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+        Dim k() As String = w(2).Split(New Char() {"="c}, 2)
+        Dim dado As Argumento = Arg(args, NombreDe(k(1)))
+        Dim suyos = w.Skip(3).Select(Function(n) Arg(args, n)).Where(Function(a) a IsNot Nothing).Select(Function(a) New Argumento With {.Nombre = a.Nombre, .Valor = a.Valor}).ToList()
+        Dim lista As New Respuesta
+        If Not Regla(w(1), suyos, lista) OrElse lista.Conjuntos.Count = 0 Then Return False
+        Dim c As Conjunto = lista.Conjuntos.Last()
+        Dim lugar = Function(n As String) c.Columnas.FindIndex(Function(x) String.Equals(x.Nombre, n, StringComparison.OrdinalIgnoreCase))
+        Dim i As Integer = lugar(k(0))
+        c.Filas.RemoveAll(Function(f) i < 0 OrElse dado Is Nothing OrElse Valores.Vacio(k(0), dado.Valor) OrElse EsCero(dado.Valor) OrElse
+                                      Not Valores.Iguales(f(i), dado.Valor, If(c.Columnas(i).Tipo, "nvarchar")))
+        ' A term is a number, @Arg, a column of the row or the product Col*Col (a rate of none counts 1).
+        For Each x In Asignaciones(If(dos < 0, "", texto.Substring(dos + 1)))
+            Dim terminos = Regex.Matches("+" & x(1).Replace(" ", ""), "([+-])([^+-]+)").Cast(Of Match)().ToList()
+            Dim j As Integer = lugar(x(0))
+            If j < 0 Then
+                c.Columnas.Add(New Columna With {.Nombre = x(0)})
+                j = c.Columnas.Count - 1
+            End If
+            c.Columnas(j).Tipo = "money"
+            For n As Integer = 0 To c.Filas.Count - 1
+                Dim f = c.Filas(n)
+                Dim valor = Function(t As String) If(t.StartsWith("@"), ANumero(ValorDe(t, args)), If(Valores.EsNumero(t), CDec(t), If(lugar(t) < 0, 0D, ANumero(f(lugar(t))))))
+                Dim suma As Decimal = terminos.Sum(Function(m) If(m.Groups(1).Value = "-", -1D, 1D) * m.Groups(2).Value.Split("*"c).Select(
+                    Function(t, p) If(p = 0, valor(t), FactorDe(valor(t)))).Aggregate(1D, Function(a, b) a * b))
+                c.Filas(n) = If(j < f.Length, f, f.Concat({Nothing}).ToArray())
+                c.Filas(n)(j) = suma
+            Next
+        Next
+        resp.Conjuntos.Add(c)
+        Return True
+    End Function
 
     ' Col=@From..@To words of a rule's head from the given position on (also agrupa's): the two arguments are the ends of
     ' the range, not columns; each range's column and its ends as dates.

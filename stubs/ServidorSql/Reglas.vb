@@ -77,6 +77,8 @@
 '   otraempresa <Table> [+<Table>...] [<CodeCol> [<IdCol>...]]
 '                                       another company's rows copied to this one (Reglas.Registros.vb)
 '   union <rule> || <rule>              the rows of both rules, under the first's columns
+'   fila <Proc> <Col>=@Arg [<Arg>...]  the row of procedure <Proc>'s list that @Arg names by its Col
+'                                       (Reglas.Listas.vb)
 '   lista <Table> [<Lines> <Key>] ...   a search with fixed values, date ranges and the value of a
 '                                       column never set, over a table or its lines (Reglas.Listas.vb)
 '   marca <Table> <Key> <Search>: Col = value, ...
@@ -142,6 +144,8 @@ Partial Public Class Interprete
         If texto = "" Then Return True
         ' afacturar ... de <rule>: the rule's rows with what is left to invoice of each (Reglas.Abastecimiento.vb).
         If texto.StartsWith("afacturar ", StringComparison.OrdinalIgnoreCase) Then Return AFacturar(nombre, texto, args, resp)
+        ' fila <Proc> <Col>=@Arg: the row of another procedure's list the argument names (Reglas.Listas.vb).
+        If texto.StartsWith("fila ", StringComparison.OrdinalIgnoreCase) Then Return FilaDeLista(texto, args, resp)
         ' union <rule> || <rule>: the rows of both rules, each reading the arguments afresh, under the first's columns
         ' (what invoiced a sales-note line: the electronic documents' lines and the sales documents').
         If texto.StartsWith("union ", StringComparison.OrdinalIgnoreCase) Then

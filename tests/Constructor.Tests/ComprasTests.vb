@@ -974,7 +974,8 @@ Public Class ComprasTests
     ' Documentos de Compra: a line of an invoice of each class that invoices a document (FormECompraDocEdit1) picks what is left
     ' of it: of the supplier's two guides (GDp.Compra) the first, 10.000 less the 4.000 an invoice of guides took, is offered
     ' with the second and not the invoice, and so are a machine liquidation, a payment state and an advance of the work's
-    ' contract, each by its number and Neto (issue 87).
+    ' contract, each by its number and Neto; its Grabar refuses 9.000 ("excede el saldo por facturar") and saves what is left
+    ' (issue 87).
     <Fact>
     Public Sub FacturaLinea_TomaElSaldoDeLoQueFactura()
         Iniciar()
@@ -984,7 +985,7 @@ Public Class ComprasTests
         Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda) VALUES (@c, @e, @o, 8741001, 8741001, 1, '77000000-9', 'Proveedor Demo', 'Peso')")
         Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Descripcion, Neto, Moneda) VALUES (8741001, 8741001, 3, 'EP G87', 7000, 'Peso')")
         Ejecuta("INSERT INTO epadelantos (IdEPAdelanto, IdEPAdmin, Descripcion, Neto, Moneda) VALUES (8741001, 8741001, 'Adelanto G87', 2000, 'Peso')")
-        Dim lineas As New List(Of String)
+        Dim lineas As New List(Of String), avisos As New List(Of String)
         Using d As New Dialogos
             d.AlVer = Sub(w)
                           Dim l = TryCast(w, FormECompraDocEdit1)
@@ -994,6 +995,11 @@ Public Class ComprasTests
                           l.DGVBuscar1.CurrentCell = Filas(l.DGVBuscar1).First(Function(r) CStr(r.Cells("IdCabeza").Value) = "8741001").Cells("NroDoc")
                           l.ButtonSeleccionar1.PerformClick()
                           lineas.Add(String.Join(" ", l.TxtIdGuia.Text, l.TxtNroGuia.Text, l.TxtPrecioMoneda.Text, l.TxtNombre.Text))
+                          Using m As New Dialogos
+                              l.TxtSubTot.Text = "9.000,00" : l.ButtonGrabar.PerformClick()
+                              l.ButtonSeleccionar1.PerformClick() : l.ButtonGrabar.PerformClick()
+                              avisos.Add(m.Vistos(0))
+                          End Using
                       End Sub
             For Each clase In {"GD", "Maq", "EP", "AEP"}
                 VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
@@ -1008,6 +1014,8 @@ Public Class ComprasTests
                 End Using
             Next
         End Using
+        Assert.Equal(Enumerable.Repeat("MessageBoxForm: El valor ingresado excede el saldo por facturar.", 4), avisos)
+        Assert.Equal(4000.0 + 6000 + 3000 + 7000 + 2000, CDbl(Ejecuta("SELECT SUM(SubTot) FROM compdocdetalle WHERE IdGuia = 8741001")))
         Assert.Equal({"8741001,8742001", "8741001 87410 6.000,00 Facturacion Guía de Despacho Nro.87410 Obra:OBRA1", "8741001", "8741001 5 3.000,00 Facturacion Liquidacion Maquinaria Nro.5 Obra:OBRA1",
                       "8741001", "8741001 3 7.000,00 Facturacion Estado de Pago Nro.3 EP G87 Obra:OBRA1", "8741001", "8741001 8741001 2.000,00 Facturacion Anticipo a Contrato Nro.8741001 Obra:OBRA1"}, lineas)
     End Sub

@@ -376,8 +376,8 @@ Public Class VentasTests
     End Sub
 
     ' Venta, a line of a document of class Segun G.Despacho (FormVentaDocEdit1) offers the customer's two guides (GDp.Venta),
-    ' not the invoice itself, and picks the first with what is left of it: 10.000 less the 4.000 an invoice of guides took
-    ' (issue 87).
+    ' not the invoice itself, and picks the first with what is left of it: 10.000 less the 4.000 an invoice of guides took;
+    ' its Grabar refuses 6.001 and saves 6.000 (issue 87).
     <Fact>
     Public Sub VentaDocLinea_TomaElSaldoDeLaGuia()
         Iniciar()
@@ -392,8 +392,12 @@ Public Class VentasTests
                 f.DGVBuscar1.CurrentCell = Filas(f.DGVBuscar1).First(Function(r) CStr(r.Cells("IdCabeza").Value) = "8751001").Cells("NroDoc")
                 f.ButtonSeleccionar1.PerformClick()
                 Assert.Equal({"8751001", "6.000,00", "Facturacion Guía de Despacho Nro.87510 Obra:OBRA1"}, {f.TxtIdGuia.Text, f.TxtPrecioMoneda.Text, f.TxtNombre.Text})
+                f.TxtSubTot.Text = "6.001,00" : f.ButtonGrabar.PerformClick()
+                f.ButtonSeleccionar1.PerformClick() : f.ButtonGrabar.PerformClick()
             End Using
+            Assert.Equal("MessageBoxForm: El valor ingresado excede el saldo por facturar.", d.Vistos(0))
         End Using
+        Assert.Equal(10000.0, CDbl(Ejecuta("SELECT SUM(SubTot) FROM ventadocdetalle WHERE IdGuia = 8751001")))
     End Sub
 
     ' Notas de Venta > Rec. Recibidos of a note line invoiced by an electronic invoice (NV por Facturar's: class Segun N.Venta,
