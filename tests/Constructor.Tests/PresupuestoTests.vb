@@ -550,6 +550,38 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' A budget picker (FormBPresupuesto as Utilidades' help buttons open it): Seleccionar on a folder's row hands on its
+    ' name and an empty ReparteNeto; a DBNull stopped the click, and Mono's Application.Exit asked "¿ Salir de E.R.P. ... ?".
+    <Fact>
+    Public Sub Seleccionar_UnaCarpetaEntregaSuNombre()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If d.Vistos.Last().Contains("Desea eliminar") Then w.DialogResult = DialogResult.Yes
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                b.BtnCCarpeta.PerformClick()
+                b.TxtNombreCarp.Text = "Carpeta hsal"
+                b.BtnCreaCarp.PerformClick()
+                Dim fila = Function(x As FormBPresupuesto) Filas(x.DGVBuscar).Single(Function(r) CStr(r.Cells("NombrePpto").Value) = "Carpeta hsal").Cells("NombrePpto")
+                Try
+                    VELTEVIK_AccionActual = "Seleccionar"
+                    VELTEVIK_varstr1 = ""
+                    Using s As New FormBPresupuesto
+                        s.Show()
+                        s.DGVBuscar.CurrentCell = fila(s)
+                        s.ButtonSeleccionar.PerformClick()
+                    End Using
+                    Assert.Equal({"Carpeta hsal", ""}, {VELTEVIK_varstr1, VELTEVIK_varstr2})
+                Finally
+                    b.DGVBuscar.CurrentCell = fila(b)
+                    GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                    b.BtnElimCarpeta.PerformClick()
+                End Try
+            End Using
+        End Using
+    End Sub
+
     ' Presupuestos' folders (issue 86): Mover a lists each folder by its name and moves the budget clicked into the one
     ' picked, which then lists it; Eliminar Carpeta takes the folders made inside it, and theirs, with it; the other stays.
     <Fact>
