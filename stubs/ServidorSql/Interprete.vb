@@ -44,6 +44,21 @@ Public Class Conjunto
             Next
         Next
     End Sub
+
+    ' The place of the column of that name, added where the rows have none (each row holding none in it); of the type
+    ' given, where one is.
+    Public Function Lugar(ByVal nombre As String, Optional ByVal tipo As String = Nothing) As Integer
+        Dim i As Integer = Columnas.FindIndex(Function(x) String.Equals(x.Nombre, nombre, StringComparison.OrdinalIgnoreCase))
+        If i < 0 Then
+            Columnas.Add(New Columna With {.Nombre = nombre})
+            For k As Integer = 0 To Filas.Count - 1
+                Filas(k) = Filas(k).Concat({Nothing}).ToArray()
+            Next
+            i = Columnas.Count - 1
+        End If
+        If tipo IsNot Nothing Then Columnas(i).Tipo = tipo
+        Return i
+    End Function
 End Class
 
 Public Class Respuesta

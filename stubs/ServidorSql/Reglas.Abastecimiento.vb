@@ -164,21 +164,8 @@ Partial Public Class Interprete
         Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, w(1)), docs As Tabla = Almacen.ObtenTabla(BaseDatos, w(2))
         Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
         Dim clases = Fijos(w, 6)
-        ' A column's place in the answer (added, empty, where the rule's rows have none), of the type given.
-        Dim columna = Function(n As String, tipo As String) As Integer
-                          Dim i As Integer = c.Columnas.FindIndex(Function(x) String.Equals(x.Nombre, n, StringComparison.OrdinalIgnoreCase))
-                          If i < 0 Then
-                              c.Columnas.Add(New Columna With {.Nombre = n})
-                              For k As Integer = 0 To c.Filas.Count - 1
-                                  c.Filas(k) = c.Filas(k).Concat({Nothing}).ToArray()
-                              Next
-                              i = c.Columnas.Count - 1
-                          End If
-                          If tipo IsNot Nothing Then c.Columnas(i).Tipo = tipo
-                          Return i
-                      End Function
-        Dim clave As Integer = columna(w(3), Nothing), nro As Integer = columna(w(4), Nothing), monto As Integer = columna(w(5), Nothing)
-        Dim idCabeza As Integer = columna("IdCabeza", "bigint"), nroDoc As Integer = columna("NroDoc", "bigint"), saldo As Integer = columna("SaldoFactura", "money")
+        Dim clave As Integer = c.Lugar(w(3)), nro As Integer = c.Lugar(w(4)), monto As Integer = c.Lugar(w(5))
+        Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), nroDoc As Integer = c.Lugar("NroDoc", "bigint"), saldo As Integer = c.Lugar("SaldoFactura", "money")
         For Each fila In c.Filas
             Dim id As Object = fila(clave), tomado As Decimal = 0D
             For Each l In lineas.Filas.Where(Function(x) id IsNot Nothing AndAlso Not EsCero(id) AndAlso Valores.Iguales(Campo(x, "IdGuia"), id, "bigint"))

@@ -120,19 +120,13 @@ Partial Public Class Interprete
         ' A term is a number, @Arg, a column of the row or the product Col*Col (a rate of none counts 1).
         For Each x In Asignaciones(If(dos < 0, "", texto.Substring(dos + 1)))
             Dim terminos = Regex.Matches("+" & x(1).Replace(" ", ""), "([+-])([^+-]+)").Cast(Of Match)().ToList()
-            Dim j As Integer = lugar(x(0))
-            If j < 0 Then
-                c.Columnas.Add(New Columna With {.Nombre = x(0)})
-                j = c.Columnas.Count - 1
-            End If
-            c.Columnas(j).Tipo = "money"
+            Dim j As Integer = c.Lugar(x(0), "money")
             For n As Integer = 0 To c.Filas.Count - 1
                 Dim f = c.Filas(n)
                 Dim valor = Function(t As String) If(t.StartsWith("@"), ANumero(ValorDe(t, args)), If(Valores.EsNumero(t), CDec(t), If(lugar(t) < 0, 0D, ANumero(f(lugar(t))))))
                 Dim suma As Decimal = terminos.Sum(Function(m) If(m.Groups(1).Value = "-", -1D, 1D) * m.Groups(2).Value.Split("*"c).Select(
                     Function(t, p) If(p = 0, valor(t), FactorDe(valor(t)))).Aggregate(1D, Function(a, b) a * b))
-                c.Filas(n) = If(j < f.Length, f, f.Concat({Nothing}).ToArray())
-                c.Filas(n)(j) = suma
+                f(j) = suma
             Next
         Next
         resp.Conjuntos.Add(c)
