@@ -20,6 +20,10 @@ Public Class VentasTests
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = nota
+        ' The line's use type (ComboTipoUso), which Notas de Venta leaves as the last screen set it: a DBNull an earlier
+        ' test's screen left there (a grid's empty cell) stopped the line's Load ("Conversion from type 'DBNull' to type
+        ' 'String'"), in runs where that test came first.
+        VELTEVIK_LlaveActual8 = ""
         Dim l As New FormVNotaVentaRECR
         l.Show()
         Return l
