@@ -17,6 +17,8 @@ Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
     Private Shared Function NuevaLinea(ByVal nota As String) As FormVNotaVentaRECR
+        ' As ButtonDesdeRec opens it: an earlier test's DBNull left in this key stopped the line's Load.
+        VELTEVIK_LlaveActual3 = "DesdeRecursos"
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = nota
