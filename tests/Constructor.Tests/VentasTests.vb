@@ -17,14 +17,13 @@ Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
     Private Shared Function NuevaLinea(ByVal nota As String) As FormVNotaVentaRECR
-        ' As ButtonDesdeRec opens it: an earlier test's DBNull left in this key stopped the line's Load.
-        VELTEVIK_LlaveActual3 = "DesdeRecursos"
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         VELTEVIK_LlaveActual2 = nota
-        ' The line's use type (ComboTipoUso), which Notas de Venta leaves as the last screen set it: a DBNull an earlier
-        ' test's screen left there (a grid's empty cell) stopped the line's Load ("Conversion from type 'DBNull' to type
-        ' 'String'"), in runs where that test came first.
+        ' The line's Load copies these two shared keys into text, so a DBNull an earlier test's screen left in either
+        ' (a grid's empty cell) stopped it ("Conversion from type 'DBNull' to type 'String'") in some class orders.
+        ' LlaveActual3 is what ButtonDesdeRec sets; the use type (LlaveActual8) Notas de Venta leaves as the last screen set it.
+        VELTEVIK_LlaveActual3 = "DesdeRecursos"
         VELTEVIK_LlaveActual8 = ""
         Dim l As New FormVNotaVentaRECR
         l.Show()
