@@ -16,7 +16,11 @@
 '                     each with IdCabeza its Key (the line keeps it as IdGuia), NroDoc its Nro and SaldoFactura its
 '                     Amount less what the Lines naming it as IdGuia took, in the Docs (by IdCabeza) that hold any
 '                     of the Col=value (the line's class), in the row's currency (SubTot over the document's
-'                     Cambio), a credit note (Operacion R) giving back, the line @IdDetalle left out
+'                     Cambio), a credit note (Operacion R) giving back, the line @IdDetalle left out; and the Neto of
+'                     a document of an Origen=value class naming it as IdOrigen with no such line (an advance's invoice)
+'   tomado <Lines> <Docs> <Key> Col=value... de <rule>
+'                     the rule's rows, each with Facturado what afacturar counts as taken of it, and the IdCabeza
+'                     (0 with none), TipoDoc and NroDoc of the last document that took any
 '   verificaoc <Lines>
 '                     the order line @idguia against a document line being saved (@IdDetalle, 0 when new):
 '                     CantSaldo and TotSaldo, what would be left after it, PrecSaldo and PrecSaldo1, the
@@ -161,26 +165,64 @@ Partial Public Class Interprete
         Dim salvo As Object = If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor)
         If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return False
         Dim c As Conjunto = resp.Conjuntos(resp.Conjuntos.Count - 1)
-        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, w(1)), docs As Tabla = Almacen.ObtenTabla(BaseDatos, w(2))
-        Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
-        Dim clases = Fijos(w, 6)
         Dim clave As Integer = c.Lugar(w(3)), nro As Integer = c.Lugar(w(4)), monto As Integer = c.Lugar(w(5))
         Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), nroDoc As Integer = c.Lugar("NroDoc", "bigint"), saldo As Integer = c.Lugar("SaldoFactura", "money")
         For Each fila In c.Filas
-            Dim id As Object = fila(clave), tomado As Decimal = 0D
-            For Each l In lineas.Filas.Where(Function(x) id IsNot Nothing AndAlso Not EsCero(id) AndAlso Valores.Iguales(Campo(x, "IdGuia"), id, "bigint"))
-                Dim doc = CabezaDe(w(2), "IdCabeza", Campo(l, "IdCabeza"))
-                If doc Is Nothing OrElse Not clases.Any(Function(k) Cumple(docs, doc, New List(Of String()) From {k}, args)) OrElse
-                   salvo IsNot Nothing AndAlso Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then Continue For
-                Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(doc, "TipoDoc"), "nvarchar"))
-                Dim signo As Decimal = If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D)
-                tomado += signo * ANumero(Campo(l, "SubTot")) / FactorDe(Campo(doc, "Cambio"))
-            Next
+            Dim id As Object = fila(clave)
             fila(nroDoc) = fila(nro)
             fila(idCabeza) = id
-            fila(saldo) = ANumero(fila(monto)) - tomado
+            fila(saldo) = ANumero(fila(monto)) - Tomado(w, id, salvo, args, Nothing)
         Next
         Return True
+    End Function
+
+    ' tomado <Lines> <Docs> <Key> Col=value... de <rule>: the rule's rows, each with Facturado, what the Docs took of it as
+    ' afacturar counts it, and IdCabeza, TipoDoc and NroDoc of the last document that took any (IdCabeza 0 with none):
+    ' Estado de Pago > Adelantos, an advance invoiced by its Facturar or taken by a purchase document's line.
+    Private Function TomadoPor(ByVal nombre As String, ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+        Dim de As Integer = texto.IndexOf(" de ", StringComparison.OrdinalIgnoreCase)
+        Dim w() As String = texto.Substring(0, de).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+        Dim antes As Integer = resp.Conjuntos.Count
+        If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return False
+        Dim c As Conjunto = resp.Conjuntos(resp.Conjuntos.Count - 1)
+        Dim clave As Integer = c.Lugar(w(3)), facturado As Integer = c.Lugar("Facturado", "money")
+        Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), tipoDoc As Integer = c.Lugar("TipoDoc"), nroDoc As Integer = c.Lugar("NroDoc", "bigint")
+        For Each fila In c.Filas
+            Dim doc As Dictionary(Of String, Object) = Nothing
+            fila(facturado) = Tomado(w, fila(clave), Nothing, args, doc)
+            fila(idCabeza) = If(doc Is Nothing, 0L, Campo(doc, "IdCabeza"))
+            If doc IsNot Nothing Then fila(tipoDoc) = Campo(doc, "TipoDoc") : fila(nroDoc) = Campo(doc, "NroDoc")
+        Next
+        Return True
+    End Function
+
+    ' What the Docs (w(2)) of the classes (w's Col=value) took of the row of Key id, in the row's currency: each of the Lines
+    ' (w(1)) naming it as IdGuia, its SubTot over its document's Cambio, but the line salvo; a document of an Origen class
+    ' naming it as IdOrigen and holding no such line (Adelantos > Facturar's invoice), its Neto so; a credit note (Operacion
+    ' R) giving back. doc: the last document that took any.
+    Private Function Tomado(ByVal w() As String, ByVal id As Object, ByVal salvo As Object, ByVal args As List(Of Argumento), ByRef doc As Dictionary(Of String, Object)) As Decimal
+        If id Is Nothing OrElse EsCero(id) Then Return 0D
+        Dim lineas As Tabla = Almacen.ObtenTabla(BaseDatos, w(1)), docs As Tabla = Almacen.ObtenTabla(BaseDatos, w(2))
+        Dim tipos As Tabla = Almacen.ObtenTabla(BaseDatos, "Admin_TipoDoc")
+        Dim clases = Fijos(w, 4), conLinea As New List(Of Object), total As Decimal = 0D, ultimo As Dictionary(Of String, Object) = Nothing
+        Dim deClase = Function(d As Dictionary(Of String, Object), origen As Boolean) clases.Any(Function(k) (Not origen OrElse k(0) = "Origen") AndAlso Cumple(docs, d, New List(Of String()) From {k}, args))
+        Dim suyo = Function(d As Dictionary(Of String, Object), monto As Object) As Decimal
+                       Dim tipo = tipos.Filas.FirstOrDefault(Function(x) Valores.Iguales(Campo(x, "TipoDoc"), Campo(d, "TipoDoc"), "nvarchar"))
+                       ultimo = d
+                       Return If(tipo IsNot Nothing AndAlso Valores.Iguales(Campo(tipo, "Operacion"), "R", "nvarchar"), -1D, 1D) * ANumero(monto) / FactorDe(Campo(d, "Cambio"))
+                   End Function
+        For Each l In lineas.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdGuia"), id, "bigint"))
+            Dim d = CabezaDe(w(2), "IdCabeza", Campo(l, "IdCabeza"))
+            If d Is Nothing OrElse Not deClase(d, False) Then Continue For
+            conLinea.Add(Campo(d, "IdCabeza"))
+            If salvo Is Nothing OrElse Not Valores.Iguales(Campo(l, "IdDetalle"), salvo, "bigint") Then total += suyo(d, Campo(l, "SubTot"))
+        Next
+        For Each d In docs.Filas.Where(Function(x) Valores.Iguales(Campo(x, "IdOrigen"), id, "bigint") AndAlso deClase(x, True) AndAlso
+                                           Not conLinea.Any(Function(k) Valores.Iguales(Campo(x, "IdCabeza"), k, "bigint"))).ToList()
+            total += suyo(d, Campo(d, "Neto"))
+        Next
+        doc = ultimo
+        Return total
     End Function
 
     ' The order line (of the table given) an argument names by its IdODetalle (Nothing when none).

@@ -61,7 +61,7 @@
 '                                       then saves to <Lines> each Source row of the saved row's By, with its
 '                                       Keys and the Source row's columns
 '   rehace <Table>; <rule>, saldooc, porfacturar, verificaoc, saldomaq, liquida, horometro, preciobod,
-'   partidacompleta, dashclases, afacturar ... de <rule>
+'   partidacompleta, dashclases, afacturar ... de <rule>, tomado ... de <rule>
 '                                       purchases, stores and machinery: Reglas.Abastecimiento.vb
 '   recursosppto, stockcritico, ubicaciones, recursoubic
 '                                       a budget's resources to order, the work's critical stock, a
@@ -145,6 +145,8 @@ Partial Public Class Interprete
         If texto = "" Then Return True
         ' afacturar ... de <rule>: the rule's rows with what is left to invoice of each (Reglas.Abastecimiento.vb).
         If texto.StartsWith("afacturar ", StringComparison.OrdinalIgnoreCase) Then Return AFacturar(nombre, texto, args, resp)
+        ' tomado ... de <rule>: the rule's rows with what took each and its last document (Reglas.Abastecimiento.vb).
+        If texto.StartsWith("tomado ", StringComparison.OrdinalIgnoreCase) Then Return TomadoPor(nombre, texto, args, resp)
         ' fila <Proc> <Col>=@Arg: the row of another procedure's list the argument names (Reglas.Listas.vb).
         If texto.StartsWith("fila ", StringComparison.OrdinalIgnoreCase) Then Return FilaDeLista(texto, args, resp)
         ' union <rule> || <rule>: the rows of both rules, each reading the arguments afresh, under the first's columns

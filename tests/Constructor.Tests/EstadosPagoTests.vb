@@ -322,6 +322,36 @@ Public Class EstadosPagoTests
         End Using
     End Sub
 
+    ' Adelantos of two advances of an approved contract, the first taken by a line of a purchase document Segun Adelanto EP
+    ' (200 of its 300): the list shows that document's number and 200 as Facturado (so Eliminar refuses it), and its
+    ' Facturar opens that document; the second, taken by none, shows 0 and its Facturar opens its invoicing (issue 93).
+    <Fact>
+    Public Sub Adelanto_TomadoPorUnaLineaMuestraSuDocumento()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobadoAdel) VALUES (@c, @e, @o, 9311001, 9311001, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epadelantos (IdEPAdelanto, IdEPAdmin, Descripcion, Neto, Moneda) VALUES (9311001, 9311001, 'Adelanto C', 300, 'Peso'), (9312001, 9311001, 'Adelanto A', 100, 'Peso')")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, IdPer, Moneda, Cambio, Neto, ClaseDoc) VALUES (@c, @e, @o, 9311001, 'Fac.Elect.', 93110, 1, 'Peso', 1, 200, 'Segun Adelanto EP')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, Cantidad, Precio, SubTot) VALUES (9311001, 9311001, 9311001, 1, 200, 200)")
+        Dim abiertos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormEEPAdelantoFacturar), c = TryCast(w, FormECompraDoc)
+                          If f IsNot Nothing Then abiertos.Add("Facturar " & f.TxtNeto.Text)
+                          If c IsNot Nothing Then abiertos.Add("Factura " & c.TxtNroDoc.Text)
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9311001
+            Using a As New FormEEPAdelanto
+                a.Show()
+                Assert.Equal({"9311001 93110 200", "9312001  0"}, Filas(a.DGVAdelantos).Select(Function(r) r.Cells("IdEPAdelanto").Value & " " & r.Cells("NroDoc").Value & " " & CDbl(r.Cells("Facturado").Value)).ToArray())
+                For Each id In {9311001L, 9312001L}
+                    a.DGVAdelantos.CurrentCell = Filas(a.DGVAdelantos).Single(Function(r) CLng(r.Cells("IdEPAdelanto").Value) = id).Cells("IdEPAdelanto")
+                    a.ButtonFacturar.PerformClick()
+                Next
+            End Using
+        End Using
+        Assert.Equal({"Factura 93110", "Facturar 100"}, abiertos)
+    End Sub
+
     ' Administracion EP lists the contracts issued within its dates alone.
     <Fact>
     Public Sub Contratos_SeListanPorSusFechas()
@@ -451,6 +481,45 @@ Public Class EstadosPagoTests
             Next
             Assert.Equal({"8211", "8211"}, ofrecidos)
         End Using
+    End Sub
+
+    ' Documentos de Compra: a line Segun Adelanto EP offers, of two advances of the work's contract, the one Adelantos >
+    ' Facturar invoiced (its invoice holds no line) with nothing left, and the other whole (issue 93).
+    <Fact>
+    Public Sub Factura_OfreceElAdelantoFacturadoSinSaldo()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobadoAdel) VALUES (@c, @e, @o, 9321001, 9321001, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epadelantos (IdEPAdelanto, IdEPAdmin, Descripcion, Neto, Moneda) VALUES (9321001, 9321001, 'Adelanto A', 100, 'Peso'), (9322001, 9321001, 'Adelanto C', 300, 'Peso')")
+        Dim ofrecidos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormEEPAdelantoFacturar), l = TryCast(w, FormECompraDocEdit1)
+                          If f IsNot Nothing Then
+                              f.TxtNroDoc.Text = "93210"
+                              f.ButtonGrabar.PerformClick()
+                          ElseIf l IsNot Nothing Then
+                              l.ButtonBuscar1.PerformClick()
+                              ofrecidos.AddRange(Filas(l.DGVBuscar1).Where(Function(r) CStr(r.Cells("IdCabeza").Value).StartsWith("932")).Select(Function(r) CStr(r.Cells("IdCabeza").Value) & " " & CDbl(r.Cells("SaldoFactura").Value)))
+                          End If
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9321001
+            Using a As New FormEEPAdelanto
+                a.Show()
+                a.DGVAdelantos.CurrentCell = Filas(a.DGVAdelantos).Single(Function(r) CLng(r.Cells("IdEPAdelanto").Value) = 9321001).Cells("IdEPAdelanto")
+                a.ButtonFacturar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormECompraDoc
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Elect."
+                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "93211" : f.TxtFormaPago.Text = "Contado"
+                f.RadioButtonAEP.Checked = True
+                f.ButtonGrabar.PerformClick()
+                f.ButtonEditar.PerformClick()
+                f.ButtonRecNueva.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"9321001 0", "9322001 300"}, ofrecidos)
     End Sub
 
 End Class

@@ -448,6 +448,29 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Partidas: a search leaves the versions grid empty (the screen asks for those of an empty code), and a double click on
+    ' either of two items lists its own versions alone (issue 93).
+    <Fact>
+    Public Sub Partidas_VersionesSonLasDeLaPartidaElegida()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Unidad) VALUES (@c, @e, 0, 'P9331', 'Muro 93', 'm2'), (@c, @e, 9331, 'P9331', 'Muro 93', 'm2'), (@c, @e, 0, 'P9332', 'Losa 93', 'm3'), (@c, @e, 9332, 'P9332', 'Losa 93', 'm3')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
+            Using b As New FormBPartidas
+                b.Show()
+                b.TxtNombre.Text = " 93"
+                b.ButtonBuscar.PerformClick()
+                Dim vistos As New List(Of String) From {String.Join(",", Textos(b.DGVBuscar1, "IdPpto"))}
+                For Each codigo In {"P9331", "P9332"}
+                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = codigo).Cells("Partida")
+                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                    vistos.Add(String.Join(",", Textos(b.DGVBuscar1, "IdPpto")))
+                Next
+                Assert.Equal({"", "0,9331", "0,9332"}, vistos)
+            End Using
+        End Using
+    End Sub
+
     ' Presupuesto > Presupuestos: a budget saved is listed (the list passes the session's user, which
     ' names no column of a budget, and a range of dates).
     <Fact>
