@@ -158,13 +158,11 @@ Partial Public Class Interprete
         resp.Conjuntos.Add(Resultado(nombre, t, nuevas, clave))
     End Sub
     Private Function AFacturar(ByVal nombre As String, ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
-        Dim de As Integer = texto.IndexOf(" de ", StringComparison.OrdinalIgnoreCase)
-        Dim w() As String = texto.Substring(0, de).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
-        Dim antes As Integer = resp.Conjuntos.Count
         ' A line being saved (@IdDetalle: compdocdetalle_Verificar's, through `fila`) does not count against itself.
         Dim salvo As Object = If(Arg(args, "IdDetalle") Is Nothing, Nothing, Arg(args, "IdDetalle").Valor)
-        If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return False
-        Dim c As Conjunto = resp.Conjuntos(resp.Conjuntos.Count - 1)
+        Dim w() As String = Nothing
+        Dim c As Conjunto = RespuestaDe(nombre, texto, args, resp, w)
+        If c Is Nothing Then Return False
         Dim clave As Integer = c.Lugar(w(3)), nro As Integer = c.Lugar(w(4)), monto As Integer = c.Lugar(w(5))
         Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), nroDoc As Integer = c.Lugar("NroDoc", "bigint"), saldo As Integer = c.Lugar("SaldoFactura", "money")
         For Each fila In c.Filas
@@ -180,11 +178,9 @@ Partial Public Class Interprete
     ' afacturar counts it, and IdCabeza, TipoDoc and NroDoc of the last document that took any (IdCabeza 0 with none):
     ' Estado de Pago > Adelantos, an advance invoiced by its Facturar or taken by a purchase document's line.
     Private Function TomadoPor(ByVal nombre As String, ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
-        Dim de As Integer = texto.IndexOf(" de ", StringComparison.OrdinalIgnoreCase)
-        Dim w() As String = texto.Substring(0, de).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
-        Dim antes As Integer = resp.Conjuntos.Count
-        If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return False
-        Dim c As Conjunto = resp.Conjuntos(resp.Conjuntos.Count - 1)
+        Dim w() As String = Nothing
+        Dim c As Conjunto = RespuestaDe(nombre, texto, args, resp, w)
+        If c Is Nothing Then Return False
         Dim clave As Integer = c.Lugar(w(3)), facturado As Integer = c.Lugar("Facturado", "money")
         Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), tipoDoc As Integer = c.Lugar("TipoDoc"), nroDoc As Integer = c.Lugar("NroDoc", "bigint")
         For Each fila In c.Filas
@@ -194,6 +190,15 @@ Partial Public Class Interprete
             If doc IsNot Nothing Then fila(tipoDoc) = Campo(doc, "TipoDoc") : fila(nroDoc) = Campo(doc, "NroDoc")
         Next
         Return True
+    End Function
+
+    ' <form> <words...> de <rule> (afacturar, tomado): the rule's answer, Nothing where it gives none; w: the words before " de ".
+    Private Function RespuestaDe(ByVal nombre As String, ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta, ByRef w() As String) As Conjunto
+        Dim de As Integer = texto.IndexOf(" de ", StringComparison.OrdinalIgnoreCase)
+        w = texto.Substring(0, de).Split(New Char() {" "c, ChrW(9)}, StringSplitOptions.RemoveEmptyEntries)
+        Dim antes As Integer = resp.Conjuntos.Count
+        If Not Regla(nombre, args, resp, texto.Substring(de + 4).Trim()) OrElse resp.Conjuntos.Count = antes Then Return Nothing
+        Return resp.Conjuntos(resp.Conjuntos.Count - 1)
     End Function
 
     ' What the Docs (w(2)) of the classes (w's Col=value) took of the row of Key id, in the row's currency: each of the Lines
