@@ -133,9 +133,7 @@ Partial Public Class Interprete
         ' any other value; none: the plain answer).
         If texto.StartsWith("por ", StringComparison.OrdinalIgnoreCase) Then
             Dim dos1 As Integer = texto.IndexOf(":"c)
-            Dim cual As String = texto.Substring(4, dos1 - 4).Trim(), n As Integer
-            Dim elegido As Argumento = If(Integer.TryParse(cual, n), If(n >= 1 AndAlso n <= args.Count, args(n - 1), Nothing), Arg(args, cual))
-            Dim valor As String = If(elegido Is Nothing, "", Convert.ToString(elegido.Valor, CultureInfo.InvariantCulture).Trim())
+            Dim valor As String = TextoDeArg(args, texto.Substring(4, dos1 - 4).Trim())
             Dim casos = texto.Substring(dos1 + 1).Split(";"c).Select(Function(x) x.Split(New Char() {"="c}, 2)).Where(Function(x) x.Length = 2)
             Dim caso = casos.FirstOrDefault(Function(x) String.Equals(x(0).Trim(), valor, StringComparison.OrdinalIgnoreCase))
             If caso Is Nothing Then caso = casos.FirstOrDefault(Function(x) x(0).Trim() = "*")
@@ -575,6 +573,14 @@ Partial Public Class Interprete
         Return args.FirstOrDefault(Function(a) a.Nombre IsNot Nothing AndAlso String.Equals(a.Nombre, nombre, StringComparison.OrdinalIgnoreCase))
     End Function
 
+    ' The value, as trimmed text, of the argument a `por` or `orden` line names: by its name, or by its position for a
+    ' value the caller passes without one; empty where there is none.
+    Private Function TextoDeArg(ByVal args As List(Of Argumento), ByVal cual As String) As String
+        Dim n As Integer
+        Dim a As Argumento = If(Integer.TryParse(cual, n), If(n >= 1 AndAlso n <= args.Count, args(n - 1), Nothing), Arg(args, cual))
+        Return If(a Is Nothing, "", Convert.ToString(a.Valor, CultureInfo.InvariantCulture).Trim())
+    End Function
+
     ' The column an assignment sets: its name, or for @param(3 Col, 4 Col) the one the argument's
     ' number picks (Nothing when it picks none).
     Private Function ColumnaDe(ByVal lado As String, ByVal args As List(Of Argumento)) As String
@@ -713,10 +719,9 @@ Partial Public Class Interprete
     ' orden <Procedure>: <Arg>: the rows the rule answered come in the order of the column the argument's value names (the
     ' argument by name, or by position as por's); an empty value or a column the result lacks keeps their order.
     Private Sub OrdenaPorArgumento(ByVal nombre As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
-        Dim cual As String = Nothing, n As Integer
+        Dim cual As String = Nothing
         If Not Almacen.OrdenProc.TryGetValue(nombre, cual) OrElse resp.Conjuntos.Count = 0 Then Return
-        Dim a As Argumento = If(Integer.TryParse(cual, n), If(n >= 1 AndAlso n <= args.Count, args(n - 1), Nothing), Arg(args, cual))
-        Dim col As String = If(a Is Nothing, "", Convert.ToString(a.Valor, CultureInfo.InvariantCulture).Trim())
+        Dim col As String = TextoDeArg(args, cual)
         Dim c As Conjunto = resp.Conjuntos.Last()
         Dim k As Integer = If(c.Columnas Is Nothing OrElse col = "", -1, c.Columnas.FindIndex(Function(x) String.Equals(x.Nombre, col, StringComparison.OrdinalIgnoreCase)))
         If k < 0 Then Return
