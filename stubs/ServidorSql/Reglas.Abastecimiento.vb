@@ -176,16 +176,25 @@ Partial Public Class Interprete
 
     ' tomado <Lines> <Docs> <Key> Col=value... de <rule>: the rule's rows, each with Facturado, what the Docs took of it as
     ' afacturar counts it, and IdCabeza, TipoDoc and NroDoc of the last document that took any (IdCabeza 0 with none):
-    ' Estado de Pago > Adelantos, an advance invoiced by its Facturar or taken by a purchase document's line.
+    ' Estado de Pago > Adelantos, an advance invoiced by its Facturar or taken by a purchase document's line. A word pair
+    ' guarda <Table>.<Col> keeps Facturado in that column of the Table's row of the Key too (a payment state's TotalFacturado).
     Private Function TomadoPor(ByVal nombre As String, ByVal texto As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
         Dim w() As String = Nothing
         Dim c As Conjunto = RespuestaDe(nombre, texto, args, resp, w)
         If c Is Nothing Then Return False
         Dim clave As Integer = c.Lugar(w(3)), facturado As Integer = c.Lugar("Facturado", "money")
         Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), tipoDoc As Integer = c.Lugar("TipoDoc"), nroDoc As Integer = c.Lugar("NroDoc", "bigint")
+        Dim guarda As Integer = Array.FindIndex(w, Function(x) x.Equals("guarda", StringComparison.OrdinalIgnoreCase))
+        Dim destino() As String = If(guarda > 0, w(guarda + 1).Split("."c), Nothing)
         For Each fila In c.Filas
             Dim doc As Dictionary(Of String, Object) = Nothing
             fila(facturado) = Tomado(w, fila(clave), Nothing, args, doc)
+            If destino IsNot Nothing Then
+                Dim d As Tabla = Almacen.ObtenTabla(BaseDatos, destino(0)), id As Object = fila(clave)
+                For Each f In d.Filas.Where(Function(x) Valores.Iguales(Campo(x, w(3)), id, d.TipoDe(w(3))))
+                    f(destino(1)) = Valores.Convierte(fila(facturado), d.TipoDe(destino(1)))
+                Next
+            End If
             fila(idCabeza) = If(doc Is Nothing, 0L, Campo(doc, "IdCabeza"))
             If doc IsNot Nothing Then fila(tipoDoc) = Campo(doc, "TipoDoc") : fila(nroDoc) = Campo(doc, "NroDoc")
         Next

@@ -185,6 +185,9 @@ Partial Public Class Interprete
                 Renombra(t, args)
                 Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
+                ' una <Col>[,<Col>...]: the first row of each value of the columns (an item once, whatever budgets hold it).
+                Dim una As Integer = Array.FindIndex(cabeza, Function(w) w.Equals("una", StringComparison.OrdinalIgnoreCase))
+                If una > 0 Then filas = filas.GroupBy(Function(f) String.Join(ChrW(1), cabeza(una + 1).Split(","c).Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd()))).Select(Function(g) g.First()).ToList()
                 ' siempre: a row even where none is found, of the procedure's defaults (`proc` Col type=value).
                 If filas.Count = 0 AndAlso cabeza.Contains("siempre", StringComparer.OrdinalIgnoreCase) Then filas.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))

@@ -266,6 +266,51 @@ Public Class EstadosPagoTests
         Assert.Equal({"Facturar 81190", "Facturar 82380", "Factura 81190", "Factura 82380"}, abiertos)
     End Sub
 
+    ' Estado de Pago > Facturar of two approved states, the first with no invoice (its invoicing saves one of 1190), the second
+    ' taken by a line of a purchase document Segun E.Pago (200 of its 2000), which Facturar opens: Total Facturado shows what
+    ' took each, and once unapproved Editar and Eliminar refuse both (issue 96).
+    <Fact>
+    Public Sub Facturar_TomadoPorUnaLineaAbreSuDocumentoYLoSuma()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 9621, 9621, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado, Neto, Iva, TotalEP) VALUES (9621, 9621, 1, 'Aprobado', 'Aprobado', 1000, 190, 1190), (9622, 9621, 2, 'Aprobado', 'Aprobado', 2000, 380, 2380)")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, IdPer, Moneda, Cambio, Neto, ClaseDoc) VALUES (@c, @e, @o, 9622001, 'Fac.Elect.', 96220, 1, 'Peso', 1, 200, 'Segun E.Pago')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdGuia, Cantidad, Precio, SubTot) VALUES (9622001, 9622001, 9622, 1, 200, 200)")
+        Dim abiertos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormEEPFacturar), c = TryCast(w, FormECompraDoc)
+                          If f IsNot Nothing Then
+                              f.TxtNroDoc.Text = "9" & f.TxtTotal.Text
+                              abiertos.Add("Facturar " & f.TxtNroDoc.Text)
+                              f.ButtonGrabar.PerformClick()
+                          ElseIf c IsNot Nothing Then
+                              abiertos.Add("Factura " & c.TxtNroDoc.Text)
+                          End If
+                      End Sub
+            For Each id In {9621, 9622}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = 9621 : VELTEVIK_LlaveActual3 = 9621
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonFacturar.PerformClick()
+                    abiertos.Add(CDbl(f.TxtTotalFacturado.Text).ToString())
+                End Using
+            Next
+            Ejecuta("UPDATE epcabeza SET EstadoAprobado = 'En digitacion' WHERE IdEPAdmin = 9621")
+            d.Vistos.Clear()
+            For Each id In {9621, 9622}
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id : VELTEVIK_LlaveActual2 = 9621 : VELTEVIK_LlaveActual3 = 9621
+                Using f As New FormEEPago
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonEliminar.PerformClick()
+                End Using
+            Next
+            Assert.Equal(Enumerable.Repeat("MessageBoxForm: Documento Facturado. Debe eliminar Factura para continuar.", 4), d.Vistos)
+        End Using
+        Assert.Equal({"Facturar 91190", "1000", "Factura 96220", "200"}, abiertos)
+    End Sub
+
     ' Adelantos > Facturar of two advances of an approved contract: each without an invoice opens its invoicing
     ' (FormEEPAdelantoFacturar), and once invoiced opens its own invoice (CompDocCabeza_buscarepadelanto: Origen EPAdelanto,
     ' IdOrigen the advance; issue 81).
@@ -481,6 +526,44 @@ Public Class EstadosPagoTests
             Next
             Assert.Equal({"8211", "8211"}, ofrecidos)
         End Using
+    End Sub
+
+    ' Documentos de Compra: a line Segun E.Pago offers, of two approved payment states of the work's contract, the one Estado
+    ' de Pago > Facturar invoiced (its invoice holds no line) with nothing left, and the other whole (issue 96).
+    <Fact>
+    Public Sub Factura_OfreceElEstadoFacturadoSinSaldo()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, EstadoAprobado) VALUES (@c, @e, @o, 9611, 9611, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Aprobado')")
+        Ejecuta("INSERT INTO epcabeza (IdEPCabeza, IdEPAdmin, NroEP, Estado, EstadoAprobado, Neto, Iva, TotalEP) VALUES (9611, 9611, 1, 'Aprobado', 'Aprobado', 1000, 190, 1190), (9612, 9611, 2, 'Aprobado', 'Aprobado', 2000, 380, 2380)")
+        Dim ofrecidos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim f = TryCast(w, FormEEPFacturar), l = TryCast(w, FormECompraDocEdit1)
+                          If f IsNot Nothing Then
+                              f.TxtNroDoc.Text = "96110"
+                              f.ButtonGrabar.PerformClick()
+                          ElseIf l IsNot Nothing Then
+                              l.ButtonBuscar1.PerformClick()
+                              ofrecidos.AddRange(Filas(l.DGVBuscar1).Where(Function(r) CStr(r.Cells("IdCabeza").Value).StartsWith("961")).Select(Function(r) CStr(r.Cells("IdCabeza").Value) & " " & CDbl(r.Cells("SaldoFactura").Value)))
+                          End If
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9611 : VELTEVIK_LlaveActual2 = 9611 : VELTEVIK_LlaveActual3 = 9611
+            Using f As New FormEEPago
+                f.Show()
+                f.ButtonFacturar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormECompraDoc
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Elect."
+                f.TxtIdPer.Text = "1" : f.TxtRut.Text = "77000000-9" : f.TxtNroDoc.Text = "96111" : f.TxtFormaPago.Text = "Contado"
+                f.RadioButtonEP.Checked = True
+                f.ButtonGrabar.PerformClick()
+                f.ButtonEditar.PerformClick()
+                f.ButtonRecNueva.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"9611 0", "9612 2000"}, ofrecidos)
     End Sub
 
     ' Documentos de Compra: a line Segun Adelanto EP offers, of two advances of the work's contract, the one Adelantos >

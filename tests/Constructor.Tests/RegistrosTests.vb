@@ -471,6 +471,34 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Mantenedor Partidas, opened as its button does: two items in two budgets each are listed once each (so are they in
+    ' Partidas: issue 96), the versions grid is empty, and a double click on either lists its own versions alone.
+    <Fact>
+    Public Sub Partidas_CadaPartidaSeListaUnaVez()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Unidad) VALUES (@c, @e, 0, 'P9631', 'Muro 96', 'm2'), (@c, @e, 9631, 'P9631', 'Muro 96', 'm2'), (@c, @e, 0, 'P9632', 'Losa 96', 'm3'), (@c, @e, 9632, 'P9632', 'Losa 96', 'm3')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
+            Using b As New FormBPartidasMantenedor
+                b.Show()
+                Dim vistos As New List(Of String) From {String.Join(",", Textos(b.DGVBuscar, "Partida").Where(Function(x) x.StartsWith("P963"))), String.Join(",", Textos(b.DGVBuscar1, "IdPpto"))}
+                For Each codigo In {"P9631", "P9632"}
+                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = codigo).Cells("Partida")
+                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                    vistos.Add(String.Join(",", Textos(b.DGVBuscar1, "IdPpto")))
+                Next
+                Assert.Equal({"P9631,P9632", "", "0,9631", "0,9632"}, vistos)
+            End Using
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
+            Using b As New FormBPartidas
+                b.Show()
+                b.TxtNombre.Text = " 96"
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"P9631", "P9632"}, Textos(b.DGVBuscar, "Partida"))
+            End Using
+        End Using
+    End Sub
+
     ' Presupuesto > Presupuestos: a budget saved is listed (the list passes the session's user, which
     ' names no column of a budget, and a range of dates).
     <Fact>
