@@ -186,11 +186,12 @@ Partial Public Class Interprete
         Dim idCabeza As Integer = c.Lugar("IdCabeza", "bigint"), tipoDoc As Integer = c.Lugar("TipoDoc"), nroDoc As Integer = c.Lugar("NroDoc", "bigint")
         Dim guarda As Integer = Array.FindIndex(w, Function(x) x.Equals("guarda", StringComparison.OrdinalIgnoreCase))
         Dim destino() As String = If(guarda > 0, w(guarda + 1).Split("."c), Nothing)
+        Dim d As Tabla = If(destino Is Nothing, Nothing, Almacen.ObtenTabla(BaseDatos, destino(0)))
         For Each fila In c.Filas
             Dim doc As Dictionary(Of String, Object) = Nothing
             fila(facturado) = Tomado(w, fila(clave), Nothing, args, doc)
-            If destino IsNot Nothing Then
-                Dim d As Tabla = Almacen.ObtenTabla(BaseDatos, destino(0)), id As Object = fila(clave)
+            If d IsNot Nothing Then
+                Dim id As Object = fila(clave)
                 For Each f In d.Filas.Where(Function(x) Valores.Iguales(Campo(x, w(3)), id, d.TipoDe(w(3))))
                     f(destino(1)) = Valores.Convierte(fila(facturado), d.TipoDe(destino(1)))
                 Next

@@ -187,7 +187,7 @@ Partial Public Class Interprete
                 If cambios.Count > 0 Then filas = filas.Select(Function(f) Responde(t, f, cambios, args)).ToList()
                 ' una <Col>[,<Col>...]: the first row of each value of the columns (an item once, whatever budgets hold it).
                 Dim una As Integer = Array.FindIndex(cabeza, Function(w) w.Equals("una", StringComparison.OrdinalIgnoreCase))
-                If una > 0 Then filas = filas.GroupBy(Function(f) String.Join(ChrW(1), cabeza(una + 1).Split(","c).Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd()))).Select(Function(g) g.First()).ToList()
+                If una > 0 Then filas = filas.GroupBy(Function(f) ClaveDeFila(f, cabeza(una + 1).Split(","c))).Select(Function(g) g.First()).ToList()
                 ' siempre: a row even where none is found, of the procedure's defaults (`proc` Col type=value).
                 If filas.Count = 0 AndAlso cabeza.Contains("siempre", StringComparer.OrdinalIgnoreCase) Then filas.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
                 resp.Conjuntos.Add(Resultado(nombre, t, Une(t, filas), Nothing))
@@ -308,7 +308,7 @@ Partial Public Class Interprete
                 Dim libres = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso EsTextoLibre(a.Nombre) AndAlso t.TieneColumna(a.Nombre) AndAlso TypeOf a.Valor Is String).ToList()
                 Dim filas = If(args.Any(Function(a) a.Nombre IsNot Nothing AndAlso Not a.SoloRespuesta()), Selecciona(t, args, libres), t.Filas.ToList()).
                     Where(Function(f) libres.All(Function(a) Contiene(Campo(f, a.Nombre), a.Valor)) AndAlso EnRango(f, rangos)).ToList()
-                For Each g In filas.GroupBy(Function(f) String.Join(ChrW(1), grupo.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd())))
+                For Each g In filas.GroupBy(Function(f) ClaveDeFila(f, grupo))
                     Dim primera = g.First()
                     Dim fila As New List(Of Object)
                     For Each n In grupo
@@ -574,6 +574,11 @@ Partial Public Class Interprete
 
     Private Function Arg(ByVal args As List(Of Argumento), ByVal nombre As String) As Argumento
         Return args.FirstOrDefault(Function(a) a.Nombre IsNot Nothing AndAlso String.Equals(a.Nombre, nombre, StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    ' A row's group in `agrupa` and `una`: the values of the columns, as text without regard to case or trailing spaces.
+    Private Function ClaveDeFila(ByVal f As Dictionary(Of String, Object), ByVal columnas As IEnumerable(Of String)) As String
+        Return String.Join(ChrW(1), columnas.Select(Function(n) Convert.ToString(Campo(f, n), CultureInfo.InvariantCulture).ToUpperInvariant().TrimEnd()))
     End Function
 
     ' The value, as trimmed text, of the argument a `por` or `orden` line names: by its name, or by its position for a
