@@ -471,11 +471,12 @@ Partial Public Class Interprete
                 ' Col holds a deleted row's get 0 back (a machine liquidation's consumptions); borra <Table> [con
                 ' <Lines>[,<Lines>...] <Key>[=<LineKey>][,<Key>...] [Col=value...]]...: the Lines rows whose LineKey holds a deleted
                 ' row's Key (and those values) go with it (a voucher's lines), or an earlier con's deleted line's (a
-                ' payment state's lines' locations, by the line's IdEPDetalle). A key of 0 deletes none, as an Eliminar.
+                ' payment state's lines' locations, by the line's IdEPDetalle). A key of 0 deletes none, as an Eliminar;
+                ' borra <Table> Col=value...: of those, the rows that hold them (a budget of 0 is the master items').
                 Dim lineas() As String = String.Join(" ", cabeza).Split(New String() {" con "}, StringSplitOptions.None)
                 cabeza = lineas(0).Split(" "c)
                 Renombra(t, args)
-                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "elimina")).ToList()
+                Dim filas = Selecciona(t, args, Nothing).Intersect(Filtra(t, args, Nothing, "elimina")).Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()
                 Dim h As Tabla = If(cabeza.Length < 4, Nothing, Almacen.ObtenTabla(BaseDatos, cabeza(2)))
                 For Each f In filas
                     t.Filas.Remove(f)

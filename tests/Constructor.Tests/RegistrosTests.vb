@@ -499,6 +499,62 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Issue 99: budget 0 is the master items' own. A version's resources and sub-items are its budget's
+    ' and item's alone, for @0 as for another, and none before an item is picked (Presupuesto > Partidas;
+    ' the Mantenedor writes the budget into its exec).
+    <Fact>
+    Public Sub Partidas_CadaVersionMuestraSusRecursosYSubPartidas()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Vigente) VALUES (@c, @e, 0, 'P9901', 'Muro 99', 'Si'), (@c, @e, 9901, 'P9901', 'Muro 99', 'Si'), (@c, @e, 9902, 'P9901', 'Muro 99', 'Si')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec) VALUES (@c, @e, 9900, 0, 'P9901', 'R9900'), (@c, @e, 9901, 9901, 'P9901', 'R9901'), (@c, @e, 9902, 9902, 'P9901', 'R9902')")
+        Ejecuta("INSERT INTO ObraPrespSubAnalisis (IdDet, IdPpto, Partida, CodigoPU) VALUES (9900, 0, 'P9901', 'S9900'), (9901, 9901, 'P9901', 'S9901'), (9902, 9902, 'P9901', 'S9902')")
+        Dim doble = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Using d As New Dialogos
+            For Each b As Form In {New FormBPartida2, New FormBPartidasMantenedor}
+                VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
+                Using b
+                    b.Show()
+                    Dim partidas = CType(b.Controls.Find("DGVBuscar", True)(0), DataGridView), versiones = CType(b.Controls.Find("DGVBuscar1", True)(0), DataGridView)
+                    Dim lineas = Function() String.Join(",", Textos(CType(b.Controls.Find("DGVRecursos", True)(0), DataGridView), "IdRec")) & "/" & String.Join(",", Textos(CType(b.Controls.Find("DGVPartidas", True)(0), DataGridView), "CodigoPU"))
+                    Dim vistos As New List(Of String) From {lineas()}
+                    partidas.CurrentCell = Filas(partidas).First(Function(r) CStr(r.Cells("Partida").Value) = "P9901").Cells("Partida")
+                    doble.Invoke(partidas, {EventArgs.Empty})
+                    For Each idppto In {"0", "9901"}
+                        versiones.CurrentCell = Filas(versiones).First(Function(r) Convert.ToString(r.Cells("IdPpto").Value) = idppto).Cells("IdPpto")
+                        doble.Invoke(versiones, {EventArgs.Empty})
+                        vistos.Add(lineas())
+                    Next
+                    Assert.Equal({"/", "R9900/S9900", "R9901/S9901"}, vistos)
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ' Issue 99: Mantenedor Partidas > Eliminar of an item's budget-0 version deletes that row alone; the
+    ' item's other versions stay and it is still listed.
+    <Fact>
+    Public Sub Partidas_EliminarLaVersionMaestraDejaLasOtras()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre) VALUES (@c, @e, 0, 'P9911', 'Muro 99'), (@c, @e, 9911, 'P9911', 'Muro 99'), (@c, @e, 9912, 'P9911', 'Muro 99')")
+        Dim doble = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
+            Using b As New FormBPartidasMantenedor
+                b.Show()
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = "P9911").Cells("Partida")
+                doble.Invoke(b.DGVBuscar, {EventArgs.Empty})
+                b.DGVBuscar1.CurrentCell = Filas(b.DGVBuscar1).First(Function(r) Convert.ToString(r.Cells("IdPpto").Value) = "0").Cells("IdPpto")
+                b.Button1.PerformClick()
+                b.ButtonBuscar.PerformClick()
+                Assert.Contains("P9911", Textos(b.DGVBuscar, "Partida"))
+                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = "P9911").Cells("Partida")
+                doble.Invoke(b.DGVBuscar, {EventArgs.Empty})
+                Assert.Equal({"9911", "9912"}, Textos(b.DGVBuscar1, "IdPpto"))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' Presupuesto > Presupuestos: a budget saved is listed (the list passes the session's user, which
     ' names no column of a budget, and a range of dates).
     <Fact>
