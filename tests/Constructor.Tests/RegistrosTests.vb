@@ -11,6 +11,12 @@ Public Class RegistrosTests
         Return Filas(g).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
     End Function
 
+    ' A double click on the grid's row whose column holds the value, as the user picks an item or a version.
+    Private Shared Sub DobleClic(ByVal g As DataGridView, ByVal col As String, ByVal valor As String)
+        g.CurrentCell = Filas(g).First(Function(r) Convert.ToString(r.Cells(col).Value) = valor).Cells(col)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {EventArgs.Empty})
+    End Sub
+
     ' Remuneraciones > Impuesto Único: brackets up to 850000 and 1890000 are saved and listed.
     <Fact>
     Public Sub ImpuestoUnico_GrabaYListaMontosGrandes()
@@ -462,8 +468,7 @@ Public Class RegistrosTests
                 b.ButtonBuscar.PerformClick()
                 Dim vistos As New List(Of String) From {String.Join(",", Textos(b.DGVBuscar1, "IdPpto"))}
                 For Each codigo In {"P9331", "P9332"}
-                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = codigo).Cells("Partida")
-                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                    DobleClic(b.DGVBuscar, "Partida", codigo)
                     vistos.Add(String.Join(",", Textos(b.DGVBuscar1, "IdPpto")))
                 Next
                 Assert.Equal({"", "0,9331", "0,9332"}, vistos)
@@ -483,8 +488,7 @@ Public Class RegistrosTests
                 b.Show()
                 Dim vistos As New List(Of String) From {String.Join(",", Textos(b.DGVBuscar, "Partida").Where(Function(x) x.StartsWith("P963"))), String.Join(",", Textos(b.DGVBuscar1, "IdPpto"))}
                 For Each codigo In {"P9631", "P9632"}
-                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = codigo).Cells("Partida")
-                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                    DobleClic(b.DGVBuscar, "Partida", codigo)
                     vistos.Add(String.Join(",", Textos(b.DGVBuscar1, "IdPpto")))
                 Next
                 Assert.Equal({"P9631,P9632", "", "0,9631", "0,9632"}, vistos)
@@ -508,7 +512,6 @@ Public Class RegistrosTests
         Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Vigente) VALUES (@c, @e, 0, 'P9901', 'Muro 99', 'Si'), (@c, @e, 9901, 'P9901', 'Muro 99', 'Si'), (@c, @e, 9902, 'P9901', 'Muro 99', 'Si')")
         Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec) VALUES (@c, @e, 9900, 0, 'P9901', 'R9900'), (@c, @e, 9901, 9901, 'P9901', 'R9901'), (@c, @e, 9902, 9902, 'P9901', 'R9902')")
         Ejecuta("INSERT INTO ObraPrespSubAnalisis (IdDet, IdPpto, Partida, CodigoPU) VALUES (9900, 0, 'P9901', 'S9900'), (9901, 9901, 'P9901', 'S9901'), (9902, 9902, 'P9901', 'S9902')")
-        Dim doble = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Using d As New Dialogos
             For Each b As Form In {New FormBPartida2, New FormBPartidasMantenedor}
                 VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
@@ -517,11 +520,9 @@ Public Class RegistrosTests
                     Dim partidas = CType(b.Controls.Find("DGVBuscar", True)(0), DataGridView), versiones = CType(b.Controls.Find("DGVBuscar1", True)(0), DataGridView)
                     Dim lineas = Function() String.Join(",", Textos(CType(b.Controls.Find("DGVRecursos", True)(0), DataGridView), "IdRec")) & "/" & String.Join(",", Textos(CType(b.Controls.Find("DGVPartidas", True)(0), DataGridView), "CodigoPU"))
                     Dim vistos As New List(Of String) From {lineas()}
-                    partidas.CurrentCell = Filas(partidas).First(Function(r) CStr(r.Cells("Partida").Value) = "P9901").Cells("Partida")
-                    doble.Invoke(partidas, {EventArgs.Empty})
+                    DobleClic(partidas, "Partida", "P9901")
                     For Each idppto In {"0", "9901"}
-                        versiones.CurrentCell = Filas(versiones).First(Function(r) Convert.ToString(r.Cells("IdPpto").Value) = idppto).Cells("IdPpto")
-                        doble.Invoke(versiones, {EventArgs.Empty})
+                        DobleClic(versiones, "IdPpto", idppto)
                         vistos.Add(lineas())
                     Next
                     Assert.Equal({"/", "R9900/S9900", "R9901/S9901"}, vistos)
@@ -536,19 +537,16 @@ Public Class RegistrosTests
     Public Sub Partidas_EliminarLaVersionMaestraDejaLasOtras()
         Iniciar()
         Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre) VALUES (@c, @e, 0, 'P9911', 'Muro 99'), (@c, @e, 9911, 'P9911', 'Muro 99'), (@c, @e, 9912, 'P9911', 'Muro 99')")
-        Dim doble = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = ""
             Using b As New FormBPartidasMantenedor
                 b.Show()
-                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = "P9911").Cells("Partida")
-                doble.Invoke(b.DGVBuscar, {EventArgs.Empty})
+                DobleClic(b.DGVBuscar, "Partida", "P9911")
                 b.DGVBuscar1.CurrentCell = Filas(b.DGVBuscar1).First(Function(r) Convert.ToString(r.Cells("IdPpto").Value) = "0").Cells("IdPpto")
                 b.Button1.PerformClick()
                 b.ButtonBuscar.PerformClick()
                 Assert.Contains("P9911", Textos(b.DGVBuscar, "Partida"))
-                b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Partida").Value) = "P9911").Cells("Partida")
-                doble.Invoke(b.DGVBuscar, {EventArgs.Empty})
+                DobleClic(b.DGVBuscar, "Partida", "P9911")
                 Assert.Equal({"9911", "9912"}, Textos(b.DGVBuscar1, "IdPpto"))
             End Using
             Assert.Empty(d.Vistos)
