@@ -635,8 +635,8 @@ Partial Public Class ClaseFacturador
 
             Dim cadena As String = ""
 
-            ' Fields are joined with commas and closed with ",;", so a glosa containing a comma
-            ' would shift the fields after it. Example: A,B,T,N,F,M with aprobacion 0 and idenvio
+            ' Fields are joined with commas and closed with ",;"; commas in a glosa are turned
+            ' into spaces so the fields after it keep their place. Example: A,B,T,N,F,M with aprobacion 0 and idenvio
             ' E gives "A,B,T,N,F,M,0,DTE Recibido OK,E,;". Any aprobacion other than 0, 1 or 2
             ' leaves cadena empty, and it is still sent.
             If aprobacion = 0 Then
@@ -646,9 +646,9 @@ Partial Public Class ClaseFacturador
             ElseIf aprobacion = 1 Then
                 ' An empty glosa is replaced by "DTE Reparado" here and by "DTE rechazado" for
                 ' aprobacion 2.
-                cadena = rutemisor & "," & rutreceptor & "," & tipodte & "," & folio & "," & fechaemis & "," & mnttotal & ",1," & IIf(glosaaprobacion = "", "DTE Reparado", glosaaprobacion) & "," & idenvio & ",;"
+                cadena = rutemisor & "," & rutreceptor & "," & tipodte & "," & folio & "," & fechaemis & "," & mnttotal & ",1," & IIf(glosaaprobacion = "", "DTE Reparado", Replace(glosaaprobacion, ",", " ")) & "," & idenvio & ",;"
             ElseIf aprobacion = 2 Then
-                cadena = rutemisor & "," & rutreceptor & "," & tipodte & "," & folio & "," & fechaemis & "," & mnttotal & ",2," & IIf(glosaaprobacion = "", "DTE rechazado", glosaaprobacion) & "," & idenvio & ",;"
+                cadena = rutemisor & "," & rutreceptor & "," & tipodte & "," & folio & "," & fechaemis & "," & mnttotal & ",2," & IIf(glosaaprobacion = "", "DTE rechazado", Replace(glosaaprobacion, ",", " ")) & "," & idenvio & ",;"
             End If
 
             rdte = tws.generaRespuestaAprobComercial(rutreceptor, cadena, idregistro, VELTEVIK_Usuario)
@@ -740,6 +740,8 @@ Partial Public Class ClaseFacturador
                 ' therefore means the procedure answered without a folio.
                 obtenerfolio = IIf(System.DBNull.Value.Equals(lectorSQL.Item("FolioCreado")), "0", lectorSQL.Item("FolioCreado").ToString)
             Else
+                lectorSQL.Close()
+                Call Cierra_Coneccion()
                 Throw New Exception("No se encontro Folios Disponibles")
             End If
             lectorSQL.Close()
@@ -798,10 +800,10 @@ Partial Public Class ClaseFacturador
             Cierra_Coneccion()
 
         Catch ex As Exception
-            ' Errors here are shown in a message box and not rethrown, so the caller carries on as
-            ' if the update had run.
+            ' Errors here are shown in a message box and then rethrown, so the caller learns the
+            ' update did not run.
             MsgBox(ex.ToString)
-            Exit Sub
+            Throw New Exception(ex.Message)
         End Try
     End Sub
 
