@@ -67,9 +67,9 @@ Partial Public Class ClaseFacturador
             ' The amount in the other currency is TpoCambio times MntTotal. A null TpoCambio
             ' counts as 1 and a null MntTotal as 0. For example, 950.5 × 100 gives 95050.
             totdolares = IIf(DBNull.Value.Equals(rs2.Item("TpoCambio")) = True, 1, rs2.Item("TpoCambio")) * IIf(DBNull.Value.Equals(rs2.Item("MntTotal")) = True, 0, rs2.Item("MntTotal"))
-            ' "N0" rounds to a whole number and adds the current culture's group separators. Under
-            ' en-US, 95050.4 becomes "95,050".
-            totdolares = CDbl(totdolares).ToString("N0")
+            ' The amount is written in the invariant culture, keeping its decimals and with no group
+            ' separators. For example, 95050.4 becomes "95050.4".
+            totdolares = CDbl(totdolares).ToString(Globalization.CultureInfo.InvariantCulture)
             Abre_Coneccion(False)
             Dim com2 As New SqlCommand
             com2.CommandText = "SELECT TipoMonedaPredet FROM Opciones WHERE Cliente=@Cliente and Empresa=@Empresa"
@@ -225,10 +225,10 @@ Partial Public Class ClaseFacturador
                 wdteDocEncabezadotransporteAduana.CodPtoDesemb = IIf(DBNull.Value.Equals(rs2.Item("CodPtoDesemb")) = True, "0", rs2.Item("CodPtoDesemb"))
                 wdteDocEncabezadotransporteAduana.TotBultos = IIf(DBNull.Value.Equals(rs2.Item("TotBultos")) = True, "", rs2.Item("TotBultos").ToString.Trim.ToUpper)
 
-                ' PesoBruto is emitted only when positive and is rounded with "N0". For example,
-                ' 1234.6 becomes "1,235" under en-US.
+                ' PesoBruto is emitted only when positive and is rounded with "F0". For example,
+                ' 1234.6 becomes "1235".
                 If Val(IIf(DBNull.Value.Equals(rs2.Item("PesoBruto")) = True, 0, rs2.Item("PesoBruto"))) > 0 Then
-                    wdteDocEncabezadotransporteAduana.PesoBruto = CDbl(IIf(DBNull.Value.Equals(rs2.Item("PesoBruto")) = True, 0, rs2.Item("PesoBruto"))).ToString("N0")
+                    wdteDocEncabezadotransporteAduana.PesoBruto = CDbl(IIf(DBNull.Value.Equals(rs2.Item("PesoBruto")) = True, 0, rs2.Item("PesoBruto"))).ToString("F0")
                     wdteDocEncabezadotransporteAduana.PesoBrutoSpecified = True
                 Else
                     wdteDocEncabezadotransporteAduana.PesoBrutoSpecified = False
@@ -334,7 +334,7 @@ Partial Public Class ClaseFacturador
                     wdteDocEncabezadoTotales.TpoMoneda = TipMonType.DOLARAUST
                 Case "DOLARCAN"
                     wdteDocEncabezadoTotales.TpoMoneda = TipMonType.DOLARCAN
-                Case "DDOLARHK"
+                Case "DOLARHK", "DDOLARHK"
                     wdteDocEncabezadoTotales.TpoMoneda = TipMonType.DOLARHK
                 Case "DOLARNZ"
                     wdteDocEncabezadoTotales.TpoMoneda = TipMonType.DOLARNZ
@@ -428,7 +428,7 @@ Partial Public Class ClaseFacturador
                 wdteDocEncabezadoOtramoneda.TpoMoneda = TipMonType.DOLARAUST
             Case "DOLARCAN"
                 wdteDocEncabezadoOtramoneda.TpoMoneda = TipMonType.DOLARCAN
-            Case "DDOLARHK"
+            Case "DOLARHK", "DDOLARHK"
                 wdteDocEncabezadoOtramoneda.TpoMoneda = TipMonType.DOLARHK
             Case "DOLARNZ"
                 wdteDocEncabezadoOtramoneda.TpoMoneda = TipMonType.DOLARNZ
@@ -608,7 +608,7 @@ Partial Public Class ClaseFacturador
         ' version is set next.
         Dim xeDocE As New DTEDefType
         xeDocE.Item = wdteDoc
-        xeDocE.version = Convert.ToDecimal("1,0")
+        xeDocE.version = Convert.ToDecimal("1.0", Globalization.CultureInfo.InvariantCulture)
 
         Dim strDTEE As String = ""
 
