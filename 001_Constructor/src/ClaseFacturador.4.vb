@@ -20,9 +20,8 @@ Partial Public Class ClaseFacturador
     Public Shared Function remplazacaracter2(cadena As String) As String
         Dim retorno As String = ""
 
-        ' The bare "&" is replaced before "&amp;", so the order of these two calls determines what
-        ' an encoded ampersand becomes.
-        retorno = cadena.Replace("á", "a").Replace("Á", "A").Replace("é", "e").Replace("É", "E").Replace("í", "i").Replace("Í", "I").Replace("ó", "o").Replace("Ó", "O").Replace("ú", "u").Replace("Ú", "U").Replace("ñ", "n").Replace("Ñ", "N").Replace("°", "o").Replace("º", "o").Replace("?", "").Replace("&", "Y").Replace("&amp;", "Y")
+        ' "&amp;" is replaced before the bare "&", so an encoded ampersand becomes a single "Y".
+        retorno = cadena.Replace("á", "a").Replace("Á", "A").Replace("é", "e").Replace("É", "E").Replace("í", "i").Replace("Í", "I").Replace("ó", "o").Replace("Ó", "O").Replace("ú", "u").Replace("Ú", "U").Replace("ñ", "n").Replace("Ñ", "N").Replace("°", "o").Replace("º", "o").Replace("?", "").Replace("&amp;", "Y").Replace("&", "Y")
         Return retorno
     End Function
 
@@ -127,7 +126,7 @@ Partial Public Class ClaseFacturador
         Dim urlws As String = ""
         Try
             tablaempresa = TORVEREX_ObtenerParametrosEmpresa()
-            If Not tablaempresa Is Nothing And tablaempresa.Rows.Count > 0 Then
+            If Not tablaempresa Is Nothing AndAlso tablaempresa.Rows.Count > 0 Then
                 ' If the parameter table has several rows, the values from the last row are the
                 ' ones used for the call.
                 For Each fila As DataRow In tablaempresa.Rows
@@ -169,7 +168,7 @@ Partial Public Class ClaseFacturador
         Dim urlws As String = ""
         Try
             tablaempresa = TORVEREX_ObtenerParametrosEmpresa()
-            If Not tablaempresa Is Nothing And tablaempresa.Rows.Count > 0 Then
+            If Not tablaempresa Is Nothing AndAlso tablaempresa.Rows.Count > 0 Then
                 For Each fila As DataRow In tablaempresa.Rows
                     cliente = fila("cliente").ToString()
                     empresa = fila("empresa").ToString()
@@ -206,7 +205,7 @@ Partial Public Class ClaseFacturador
         Dim urlws As String = ""
         Try
             tablaempresa = TORVEREX_ObtenerParametrosEmpresa()
-            If Not tablaempresa Is Nothing And tablaempresa.Rows.Count > 0 Then
+            If Not tablaempresa Is Nothing AndAlso tablaempresa.Rows.Count > 0 Then
                 For Each fila As DataRow In tablaempresa.Rows
                     cliente = fila("cliente").ToString()
                     empresa = fila("empresa").ToString()
@@ -248,19 +247,23 @@ Partial Public Class ClaseFacturador
         sqloComando.Parameters.AddWithValue("@foliodte", foliodte)
         sqloComando.Parameters.AddWithValue("@idcabeza", idcabeza)
         sqloComando.Connection = Conn
-        Dim ReadOT As SqlDataReader = sqloComando.ExecuteReader()
+        Dim ReadOT As SqlDataReader = Nothing
         Dim encontrada As Boolean = False
-        ' Existence of any row returned by the procedure is the whole answer. The row's columns
-        ' are not read.
-        If (ReadOT.Read) Then
-            encontrada = True
-        Else
-            encontrada = False
-        End If
-        ' The reader is closed before the shared connection is released. If ExecuteReader throws,
-        ' neither step runs.
-        ReadOT.Close()
-        Cierra_Coneccion()
+        Try
+            ReadOT = sqloComando.ExecuteReader()
+            ' Existence of any row returned by the procedure is the whole answer. The row's columns
+            ' are not read.
+            If (ReadOT.Read) Then
+                encontrada = True
+            Else
+                encontrada = False
+            End If
+        Finally
+            ' The reader is closed before the shared connection is released. If ExecuteReader throws,
+            ' the connection is still released.
+            If ReadOT IsNot Nothing Then ReadOT.Close()
+            Cierra_Coneccion()
+        End Try
         Return encontrada
     End Function
 
@@ -278,7 +281,7 @@ Partial Public Class ClaseFacturador
         Dim urlws As String = ""
         Try
             tablaempresa = TORVEREX_ObtenerParametrosEmpresa()
-            If Not tablaempresa Is Nothing And tablaempresa.Rows.Count > 0 Then
+            If Not tablaempresa Is Nothing AndAlso tablaempresa.Rows.Count > 0 Then
                 For Each fila As DataRow In tablaempresa.Rows
                     cliente = fila("cliente").ToString()
                     empresa = fila("empresa").ToString()
@@ -333,13 +336,16 @@ Partial Public Class ClaseFacturador
                     comando.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
                     comando.Parameters.AddWithValue("@idcabezadte", idcabezadte)
                     comando.Connection = Conn
-                    Dim reader As SqlDataReader
-                    reader = comando.ExecuteReader
-                    If reader.Read Then
-                        track2 = IIf(DBNull.Value.Equals(reader("TRACKID")), "", reader("TRACKID"))
-                    End If
-                    reader.Close()
-                    Cierra_Coneccion()
+                    Dim reader As SqlDataReader = Nothing
+                    Try
+                        reader = comando.ExecuteReader
+                        If reader.Read Then
+                            track2 = IIf(DBNull.Value.Equals(reader("TRACKID")), "", reader("TRACKID"))
+                        End If
+                    Finally
+                        If reader IsNot Nothing Then reader.Close()
+                        Cierra_Coneccion()
+                    End Try
                     ' A rejection is recorded only when the track id stored on the local header
                     ' matches the one the service returned, so a rejection reported under another
                     ' track id leaves this header unchanged. The service value was upper-cased
@@ -373,7 +379,7 @@ Partial Public Class ClaseFacturador
         Dim urlws As String = ""
         Try
             tablaempresa = TORVEREX_ObtenerParametrosEmpresa()
-            If Not tablaempresa Is Nothing And tablaempresa.Rows.Count > 0 Then
+            If Not tablaempresa Is Nothing AndAlso tablaempresa.Rows.Count > 0 Then
                 For Each fila As DataRow In tablaempresa.Rows
                     cliente = fila("cliente").ToString()
                     empresa = fila("empresa").ToString()
@@ -430,21 +436,27 @@ Partial Public Class ClaseFacturador
 
         Dim fstr As New FileStream(pathaec, FileMode.Open, FileAccess.Read)
         Dim lng As Long
-        lng = fstr.Length
+        Dim data() As Byte = Nothing
+        Try
+            lng = fstr.Length
+            If lng > 0 Then
+                ' The whole file is read into one array sized to the stream length and sent to the
+                ' service as the content for the re-assignment request.
+                ReDim data(lng - 1)
+                fstr.Read(data, 0, lng)
+            End If
+        Finally
+            fstr.Close()
+            fstr.Dispose()
+        End Try
         ' A zero-length file makes the method return without calling the service and without
         ' raising an error. An empty pathaec, which is the default, fails when the stream is
         ' opened, before any company data is read.
         If lng > 0 Then
-            ' The whole file is read into one array sized to the stream length and sent to the
-            ' service as the content for the re-assignment request.
-            Dim data(lng - 1) As Byte
-            fstr.Read(data, 0, lng)
-            fstr.Close()
-            fstr.Dispose()
 
             Try
                 tablaempresa = TORVEREX_ObtenerParametrosEmpresa()
-                If Not tablaempresa Is Nothing And tablaempresa.Rows.Count > 0 Then
+                If Not tablaempresa Is Nothing AndAlso tablaempresa.Rows.Count > 0 Then
                     For Each fila As DataRow In tablaempresa.Rows
                         cliente = fila("cliente").ToString()
                         empresa = fila("empresa").ToString()
