@@ -24,7 +24,7 @@ Partial Public Class ClaseFacturador
             ' If several emitter rows come back, the loop leaves the values of the last row. An
             ' empty result raises the exception below.
             tablaemisor = DTE_DAOObtenerEmisor()
-            If tablaemisor IsNot Nothing And tablaemisor.Rows.Count > 0 Then
+            If tablaemisor IsNot Nothing AndAlso tablaemisor.Rows.Count > 0 Then
                 For Each filaemisor As DataRow In tablaemisor.Rows
                     rut = IIf(DBNull.Value.Equals(filaemisor("RUT")), "", filaemisor("RUT").ToString.ToUpper)
                     rutenvia = IIf(DBNull.Value.Equals(filaemisor("RUT_ENVIA")), "", filaemisor("RUT_ENVIA").ToString.ToUpper)
@@ -265,6 +265,7 @@ Partial Public Class ClaseFacturador
             End If
 
         Catch ex As Exception
+            If Conn IsNot Nothing Then Conn.Close()
             Throw New Exception(ex.Message)
         End Try
 
