@@ -15,7 +15,7 @@ Partial Public Class ClaseFacturador
         Dim dtemisor As New DataTable
         Try
             dtemisor = DTE_DAOObtenerEmisor()
-            If Not (dtemisor Is Nothing) And dtemisor.Rows.Count > 0 Then
+            If Not (dtemisor Is Nothing) AndAlso dtemisor.Rows.Count > 0 Then
                 ' If several issuer rows come back, the last row's values win. A null column
                 ' becomes an empty string.
                 For Each R As DataRow In dtemisor.Rows
@@ -300,6 +300,9 @@ Partial Public Class ClaseFacturador
             End If
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then
+                Cierra_Coneccion()
+            End If
             Throw New Exception(ex.Message)
         End Try
 
