@@ -162,11 +162,13 @@ Partial Public Class ClaseFacturador
 
             ConnAct.Connection = Conn
             ConnAct.ExecuteNonQuery()
-            Cierra_Coneccion()
         Catch ex As Exception
-            ' Failures are shown in a message box and not rethrown, so callers cannot tell the
+            ' Failures are shown in a message box and then rethrown, so callers can tell the
             ' update did not happen.
             MsgBox(ex.ToString)
+            Throw
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -182,9 +184,11 @@ Partial Public Class ClaseFacturador
             ConnAct.CommandText = String.Format("update fe_librocabeza set idmaster ='" & idlbrmaestro.ToString & "' where idlbrcabeza = " & idlbrcabeza.ToString)
             ConnAct.Connection = Conn
             ConnAct.ExecuteNonQuery()
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Throw
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
