@@ -54,7 +54,8 @@ Partial Public Class ClaseFacturador
         ' CommandTimeout is in seconds, so 15000 s is 250 minutes.
         miComando.CommandTimeout = 15000
         miComando.Connection = Conn
-        Dim lector As SqlClient.SqlDataReader
+        Dim lector As SqlClient.SqlDataReader = Nothing
+        Try
         lector = miComando.ExecuteReader
 
         If lector.HasRows Then
@@ -66,8 +67,10 @@ Partial Public Class ClaseFacturador
                 End If
             End If
         End If
-        lector.Close()
-        Cierra_Coneccion()
+        Finally
+            If lector IsNot Nothing Then lector.Close()
+            Cierra_Coneccion()
+        End Try
 
         Return valido
     End Function
@@ -159,7 +162,7 @@ Partial Public Class ClaseFacturador
         Dim resp As Boolean = False
         Dim dt As New DataTable
         dt = ClaseFacturador.TORVEREX_ObtenerParametrosEmpresa
-        If dt.Rows.Count > 0 Then
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
             resp = True
         End If
         Return resp
@@ -360,7 +363,7 @@ Partial Public Class ClaseFacturador
             Else
                 Throw New Exception("No se enconraron datos de Empresa")
             End If
-            Dim stream As New FileStream(path, FileMode.Open, FileAccess.Read)
+            Using stream As New FileStream(path, FileMode.Open, FileAccess.Read)
             Dim total As Long = stream.Length
             ' An empty certificate file uploads nothing and shows no message. The method returns
             ' without error.
@@ -391,6 +394,7 @@ Partial Public Class ClaseFacturador
                     Throw New Exception(res.Mensaje)
                 End If
             End If
+            End Using
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
