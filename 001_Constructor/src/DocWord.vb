@@ -171,9 +171,9 @@ Public Class DocWord
                                 Valor = FormatNumber(miDt.Rows(0)(columns.ColumnName), 2, , , True)
                             Else
 
-                                ' The value's text is parsed with the invariant culture, so a dot
-                                ' is read as the decimal separator.
-                                Valor = IIf(IsDBNull(miDt.Rows(0)(columns.ColumnName)), "", Convert.ToDecimal(miDt.Rows(0)(columns.ColumnName).ToString(), System.Globalization.CultureInfo.InvariantCulture))
+                                ' The value's text is parsed with the current culture, the same
+                                ' one that wrote it, so its decimal separator is read correctly.
+                                Valor = IIf(IsDBNull(miDt.Rows(0)(columns.ColumnName)), "", Convert.ToDecimal(miDt.Rows(0)(columns.ColumnName).ToString(), System.Globalization.CultureInfo.CurrentCulture))
                             End If
                             ' Whole numbers get group separators and no decimals, except
                             ' DiasVacCorri, which keeps two.
@@ -259,7 +259,7 @@ Public Class DocWord
                 CadenaVariables &= "#" & columns.ColumnName & "#" & Chr(13)
             Next
             ' Drops the trailing mark. With no columns the length is 0, so this throws and the
-            ' empty catch ends without a file or a message.
+            ' catch shows the message without producing a file.
             CadenaVariables = CadenaVariables.Substring(0, CadenaVariables.Length - 1)
 
             wrdApp = New Microsoft.Office.Interop.Word.ApplicationClass
@@ -275,7 +275,7 @@ Public Class DocWord
             wrdApp.ActiveDocument.SaveAs(ArchivoVariable)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         Finally
             wrdApp = Nothing
             wrdDoc = Nothing
@@ -394,6 +394,7 @@ Public Class DocWord
                 System.IO.Directory.CreateDirectory(DirectorioActivo & "\Archivos Salida")
 
             End If
+            wrdApp.ActiveDocument.SaveAs(DirectorioActivo & "\Archivos Salida\" & MiArchivo)
             If ForzarCierre Then
                 wrdApp.ActiveDocument.Close()
                 wrdApp.Quit()
