@@ -103,12 +103,12 @@ Public Class DocusPrev
             If regimen_prev = "AFP" And tipo_trabajador <> 2 And dias_trabajados > 0 And renta_imponible = 0 And cot_obligatoria > 0 Then
                 Return " Regimen Previsional(11) = AFP, Tipo de trabajador (12) <> 2, días trabajados (13) > 0, RI AFP(26) = 0, Cotizaciones Obligatorias(28) > 0"
             End If
-            If regimen_prev = "INP" And renta_imponible > 0 Then
-                Return " Regimen Previsional(11) = INP > 0, RI AFP(26) >0"
+            If regimen_prev = "AFP" And tipo_trabajador <> 2 And dias_trabajados > 0 And renta_imponible = 0 And cot_trab_pesado > 0 Then
+                Return " Regimen Previsional(11) = AFP, Tipo de trabajador(12) <> 2, días trabajadores (13) > 0, RI AFP(26) = 0, Cotización Trabajo Pesado (39) > 0"
             End If
         Else
-            If regimen_prev = "AFP" And tipo_trabajador <> 2 And dias_trabajados > 0 And renta_imponible = 0 And cot_trab_pesado < 0 Then
-                Return " Regimen Previsional(11) = AFP, Tipo de trabajador(12) <> 2, días trabajadores (13) > 0, RI AFP(26) = 0, Cotización Trabajo Pesado (39) > 0"
+            If regimen_prev = "INP" And renta_imponible > 0 Then
+                Return " Regimen Previsional(11) = INP > 0, RI AFP(26) >0"
             End If
             If regimen_prev = "AFP" And tipo_trabajador = 2 And dias_trabajados > 0 And renta_imponible > 0 Then
                 Return " Regimen Previsional (11) = AFP, Tipo de trabajador (12) = 2, días trabajados (13) > 0, RI AFP = 0"
@@ -180,7 +180,7 @@ Public Class DocusPrev
         ' converts it to a number.
         If acc_trabajo_isl = 0 And cod_mutual = "00" And cot_acc_trabajo_mut > 0 Then
             Return " Cotización Acc. Del Trabajo A ISL = 0, Código Mutual(96) = 0, Cotiz. Acc. Trabajo (Mutual)(98) > 0"
-        ElseIf cod_mutual < 0 Then
+        ElseIf Not IsNumeric(cod_mutual) OrElse CDbl(cod_mutual) < 0 Then
             Return " Datos no numéricos, monto negativo"
         End If
         Return Nothing
