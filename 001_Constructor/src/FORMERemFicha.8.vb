@@ -41,12 +41,14 @@ Partial Public Class FormERemFicha
             Dim Lectura_eliminar_remficha As SqlDataReader
             ' The procedure is run only for its effect; no rows are read.
             Lectura_eliminar_remficha = Comando_eliminar_remficha.ExecuteReader()
+            Lectura_eliminar_remficha.Close()
             Cierra_Coneccion()
 
             ' The form closes only if no exception was raised.
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.Message.ToString)
         End Try
     End Sub
@@ -73,6 +75,8 @@ Partial Public Class FormERemFicha
     Private Function Chequea_existerut() As Boolean
         Abre_Coneccion(False)
         Chequea_existerut = False
+        Dim Lectura_persona As SqlDataReader = Nothing
+        Try
         Dim cmddatos8 As New SqlCommand()
         ' The third argument is passed as an empty literal, so the lookup goes by client, company
         ' and RUT.
@@ -83,7 +87,6 @@ Partial Public Class FormERemFicha
         cmddatos8.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
         cmddatos8.Parameters.AddWithValue("@Rut", TxtRut.Text & "")
         cmddatos8.Connection = Conn
-        Dim Lectura_persona As SqlDataReader
         Lectura_persona = cmddatos8.ExecuteReader()
         If Lectura_persona.Read Then
             TxtIdPer.Text = IIf(DBNull.Value.Equals(Lectura_persona("IdPer")), "", Lectura_persona("IdPer"))
@@ -110,8 +113,10 @@ Partial Public Class FormERemFicha
             TxtNombre.Text = ""
             Chequea_existerut = False
         End If
-        Lectura_persona.Close()
-        Cierra_Coneccion()
+        Finally
+            If Lectura_persona IsNot Nothing Then Lectura_persona.Close()
+            Cierra_Coneccion()
+        End Try
     End Function
 
     Private Sub ButtonAyudaPersona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaPersona.Click
@@ -209,6 +214,8 @@ Partial Public Class FormERemFicha
     Private Sub ButtonAyudaIsapre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaIsapre.Click
         Dim f As New FormBIsapre
         VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         f.ShowDialog()
         TxtIsapre.Text = VELTEVIK_varstr1
@@ -219,6 +226,7 @@ Partial Public Class FormERemFicha
     Private Sub ButtonAyudaCajaComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCajaComp.Click
         Dim f As New FormBGlosasRut
         VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr2 = ""
         VELTEVIK_LlaveActual = 3
         VELTEVIK_AccionActual = "Seleccionar"
         f.ShowDialog()
