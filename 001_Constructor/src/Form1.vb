@@ -6,6 +6,7 @@ Public Class Form1
     Public KeyBuscar As Long
     Public KeyBuscar1 As Long
     Public XIdTipodesde As String
+    Private GrabarOk As Boolean
 
     Private Sub FormVIProductosE_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -118,12 +119,13 @@ Public Class Form1
 
     Private Sub Llena_Campos()
         Dim ds As New DataSet
-        Dim dr As SqlClient.SqlDataReader
+        Dim dr As SqlClient.SqlDataReader = Nothing
         Dim cmd As SqlClient.SqlCommand
 
         ' With no id there is nothing to read, so the fields keep the values set by Inicia_campos.
         If Val(TxtIdDocumento.Text) <> 0 Then
             Call Abre_Coneccion(False)
+            Try
             cmd = New SqlClient.SqlCommand
             cmd.CommandText = "exec TORVEREX_ViMrecursos_editar @Cliente, @Empresa, @IdDocumento"
             cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -147,8 +149,10 @@ Public Class Form1
                 TxtEstadoAprobado.Text = IIf(System.DBNull.Value.Equals(dr.Item("EstadoAprobado")), "", dr.Item("EstadoAprobado"))
 
             End If
-            dr.Close()
-            Call Cierra_Coneccion()
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                Call Cierra_Coneccion()
+            End Try
         Else
             DGVParametros.Refresh()
         End If
@@ -157,6 +161,7 @@ Public Class Form1
 
     Private Sub Grabar()
         Dim param03, param04, param05, param55, param06, param31, param07 As SqlClient.SqlParameter
+        GrabarOk = False
         Try
             Call Abre_Coneccion(False)
 
@@ -219,17 +224,18 @@ Public Class Form1
             cmd.Parameters.Add(paramcc1)
 
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
+            GrabarOk = True
             Call Cierra_Coneccion()
-
-            ' actualizar runs here, while TxtIdDocumento still holds the id from before this save.
-            Call actualizar()
 
             ' The output parameters carry the stored document id and code. Llena_Campos then
             ' reloads every field from the database, so the form shows what was saved, not what
             ' was typed.
             TxtIdDocumento.Text = paramc1.Value ' Traer el codigo nuevo que se actualizo en la BD
             TxtCodigo.Text = paramcc1.Value
+
+            ' actualizar runs here, once TxtIdDocumento holds the id of the stored product.
+            Call actualizar()
 
             Call Llena_Campos()
             Call Activa_Campos(3)
@@ -266,8 +272,10 @@ Public Class Form1
         If True01 = True Then
             Call Grabar()
         End If
-        ' This note is written whether or not the checks above passed or Grabar succeeded.
-        Call Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Graba", "Graba Productos Nº" & TxtCodigo.Text)
+        ' This note is written only when the checks above passed and Grabar succeeded.
+        If True01 = True AndAlso GrabarOk Then
+            Call Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Graba", "Graba Productos Nº" & TxtCodigo.Text)
+        End If
     End Sub
 
     Private Sub ButtonNuevo_Click(sender As Object, e As EventArgs) Handles ButtonNuevo.Click
@@ -371,12 +379,15 @@ Public Class Form1
         da.SelectCommand.Parameters.AddWithValue("@Uso", IIf(TxtTipoProducto.Text <> "", TxtTipoProducto.Text, ""))
         Dim bs As New BindingSource()
         Dim dts As New DataTable()
-        da.Fill(dts)
+        Try
+            da.Fill(dts)
+        Finally
+            Call Cierra_Coneccion()
+        End Try
         bs.DataSource = dts
         ' The grid is bound straight to the table. It is rebound through bs only when a row has to
         ' be found again.
         DGVParametros.DataSource = bs.DataSource
-        Call Cierra_Coneccion()
         'Para el reposicionamiento
         If KeyBuscar <> 0 Then
             Dim pos As Integer
@@ -485,6 +496,7 @@ Public Class Form1
             Call Graba_Estados(XIdTipodesde, Val(TxtIdDocumento.Text), "Estado", TxtEstado.Text)
         End If
         Call Grabar()
+        If Not GrabarOk Then Exit Sub
         Call Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Enviar", "Envia Mail Aprobadores Productos Nº" & TxtCodigo.Text)
         MsgBox("Proceso terminado.")
     End Sub
@@ -508,7 +520,7 @@ Public Class Form1
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Call Grabar()
-                Call Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & TxtCodigo.Text)
+                If GrabarOk Then Call Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & TxtCodigo.Text)
             End If
         End If
     End Sub
