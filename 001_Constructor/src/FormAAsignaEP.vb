@@ -125,10 +125,13 @@ Public Class FormAAsignaEP
                     ' The procedure is run only for its effect; no rows are read before the
                     ' connection is closed.
                     Dim drb As SqlDataReader = Queryb.ExecuteReader()
+                    drb.Close()
                     Cierra_Coneccion()
                     Buscar()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
+                    Exit Sub
                 End Try
 
                 ' This runs after the Try block and uses the values kept before the refresh. The
@@ -245,7 +248,11 @@ Public Class FormAAsignaEP
         Da = New SqlDataAdapter(StrSql, Conn)
         Da.SelectCommand.Parameters.AddWithValue("@cliente", "" & VELTEVIK_Cliente)
         Da.SelectCommand.Parameters.AddWithValue("@empresa", "" & VELTEVIK_Empresa)
-        Da.Fill(Ds, "obras")
+        Try
+            Da.Fill(Ds, "obras")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
         Me.ComboObra.DataSource = Ds.Tables("obras")
         Me.ComboObra.DisplayMember = "Obra"
         Me.ComboObra.ValueMember = "Obra"
