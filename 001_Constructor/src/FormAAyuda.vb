@@ -31,8 +31,10 @@ Public Class FormAAyuda
         If IsNothing(DGVBuscar.CurrentCell) = False Then
             If DGVBuscar.CurrentCell.Selected Then
                 ' "urlw" is the grid column name; its data comes from the "url" field.
-                Xurl = DGVBuscar.Item("urlw", DGVBuscar.CurrentCell.RowIndex).Value
-                Process.Start(Xurl)
+                Xurl = Convert.ToString(DGVBuscar.Item("urlw", DGVBuscar.CurrentCell.RowIndex).Value)
+                If Xurl <> "" Then
+                    Process.Start(Xurl)
+                End If
                 Me.Close()
             End If
         End If
