@@ -138,6 +138,7 @@ Public Class FormABodega
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
 
         ' This uses the values captured before the refresh, not the grid's current row.
@@ -294,6 +295,7 @@ Public Class FormABodega
         KeyBuscar = DGVBuscar("IdBCabeza", DGVBuscar.CurrentCell.RowIndex).Value
 
         NuevaFormE.ShowDialog()
+        NuevaFormE.Dispose()
 
         ' Reloads after the dialog closes so edits and status changes are shown.
         Buscar()
