@@ -282,10 +282,13 @@ Partial Public Class FormADocumentosTodos
         da.SelectCommand.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
         Dim bs As New BindingSource
         Dim dt As New DataTable
-        ' Fill is not wrapped in Try here, so a query error propagates to the caller.
-        da.Fill(dt)
-        bs.DataSource = dt
-        Cierra_Coneccion()
+        ' Fill has no Catch here, so a query error propagates to the caller.
+        Try
+            da.Fill(dt)
+            bs.DataSource = dt
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         DGVBuscar.DataSource = bs.DataSource
         DGVBuscar.Refresh()
@@ -318,9 +321,12 @@ Partial Public Class FormADocumentosTodos
         Dim bs As New BindingSource
         Dim dt As New DataTable
         ' As in Buscar_liqMaquinaria, Fill errors propagate to the caller.
-        da.Fill(dt)
-        bs.DataSource = dt
-        Cierra_Coneccion()
+        Try
+            da.Fill(dt)
+            bs.DataSource = dt
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         DGVBuscar.DataSource = bs.DataSource
         DGVBuscar.Refresh()
