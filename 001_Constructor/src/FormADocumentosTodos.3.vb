@@ -153,6 +153,7 @@ Partial Public Class FormADocumentosTodos
         Buscar_OC()
       Catch ex As Exception
         MsgBox(ex.ToString)
+        Exit Sub
       End Try
 
       ' Actualiza Estado de transacción 
@@ -183,7 +184,7 @@ Partial Public Class FormADocumentosTodos
     Dim DR1 As SqlDataReader
     DR1 = miComando.ExecuteReader()
     If DR1.Read Then
-      VTempIdPpto = IIf(DBNull.Value.Equals(DR1("idppto")), "", DR1("idppto"))
+      VTempIdPpto = IIf(DBNull.Value.Equals(DR1("idppto")), 0, DR1("idppto"))
     Else
       ' With no item row, 0 is used as the budget id for the second query.
       VTempIdPpto = 0
@@ -280,6 +281,7 @@ Partial Public Class FormADocumentosTodos
 
       Catch ex As Exception
         MsgBox(ex.ToString)
+        Exit Sub
       End Try
 
       ' Actualiza Estado de transacción 
@@ -373,6 +375,7 @@ Partial Public Class FormADocumentosTodos
         llenar_sr()
       Catch ex As Exception
         MsgBox(ex.ToString)
+        Exit Sub
       End Try
       ' Actualiza Estado de transacción 
       Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, Obra, "S.Recursos", VIdSRCabeza, aEstadoAprobado(2), VTipoDoc, NroSrObra)
