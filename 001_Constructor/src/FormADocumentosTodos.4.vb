@@ -125,12 +125,12 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As System.Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
 
                 End Try
 
-                ' Runs after the Try whether or not the save succeeded. A failed save is only
-                ' shown in a message box, and the status change, email and portal steps still go
-                ' ahead.
+                ' Runs only after the save succeeded. A failed save is shown in a message box and
+                ' the method stops before the status change, email and portal steps.
                 Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, vcodobra, "S.Cotizacion", nrodoc, aEstadoAprobado(2), "S.Cotizacion", nrocompra)
                 Envia_Email_Aprobadores(vcodobra, "S.Cotizacion", "S.Cotizacion", nrocompra, nrodoc)
                 ' Only quotation requests are published to the supplier portal. The other two
@@ -257,6 +257,7 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As System.Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
 
                 End Try
                 ' The form type stays "Doc.Compra" while the approver type follows the book. That
@@ -365,6 +366,7 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As System.Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
 
                 End Try
 
