@@ -120,6 +120,7 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
                 End Try
 
                 ' Id is text in this method, hence CLng here. The other two approval methods
@@ -227,6 +228,7 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
                 End Try
 
                 ' Retentions and advances pass the contract number as the last argument, where
@@ -334,6 +336,7 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
                 End Try
 
                 Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, Obra, "Adelantos Est Pago", Id, aEstadoAprobado(2), "Adelantos Est Pago", nrocont)
