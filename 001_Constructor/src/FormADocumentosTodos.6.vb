@@ -95,6 +95,7 @@ Partial Public Class FormADocumentosTodos
                     Buscar_NV()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
                 End Try
 
                 Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, LlaveObra, "Nota de Venta", Llave, aEstadoAprobado(2), "Nota de Venta", LlaveOC)
