@@ -121,9 +121,10 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As Exception
                     MsgBox(ex.ToString())
+                    Return
                 End Try
-                ' This sits after the Try, so the status change and email run even when the
-                ' procedure call raised an error. The status value is taken from index 2 of
+                ' This sits after the Try, so the status change and email run only when the
+                ' procedure call succeeded. The status value is taken from index 2 of
                 ' aEstadoAprobado.
                 Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, lObra, "Asignacion EP", lID, aEstadoAprobado(2), "Asignacion EP", lNumero)
                 Envia_Email_Aprobadores(lObra, "Asignacion EP", "Asignacion EP", lNumero, lID)
@@ -232,10 +233,11 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As Exception
                     MsgBox(ex.ToString())
+                    Return
                 End Try
 
-                ' This runs even if the procedure call above raised an error, since it lies
-                ' outside the Try.
+                ' This lies outside the Try and runs only when the procedure call above
+                ' succeeded.
                 Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, lObra, "Salida Bodega", lID, aEstadoAprobado(2), "Salida Bodega", lNumero)
                 Envia_Email_Aprobadores(lObra, "Salida Bodega", "Salida Bodega", lNumero, lID)
             End If
@@ -343,11 +345,12 @@ Partial Public Class FormADocumentosTodos
 
                 Catch ex As Exception
                     MsgBox(ex.ToString())
+                    Return
                 End Try
 
                 ' The obra for the status change comes from VELTEVIK_Obra, while the email below uses
-                ' ComboObra.Text. Neither is taken from the selected row. Both calls run even if
-                ' the save raised an error.
+                ' ComboObra.Text. Neither is taken from the selected row. Both calls run only when
+                ' the save succeeded.
                 Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Libro Cont.", lID, aEstadoAprobado(2), "Libro Cont.", lNumero)
                 Envia_Email_Aprobadores(ComboObra.Text, "Libro Cont.", "Libro Cont.", lNumero, lID)
             End If
