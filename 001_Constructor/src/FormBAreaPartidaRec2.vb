@@ -93,6 +93,10 @@ Public Class FormBAreaPartidaRec2
         Call Llena_Partidas(1)
 
     End Sub
+    Private Sub ListBpartida_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBpartida.SelectedIndexChanged
+        ' Resources listed for another item no longer apply.
+        ListBRecurso.DataSource = Nothing
+    End Sub
     Private Sub ButtonConsultarRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConsultarRec2.Click
         ' The panel is shown before the selection check, so its previous list stays visible when
         ' the check fails.
@@ -116,8 +120,8 @@ Public Class FormBAreaPartidaRec2
             If ListBpartida.SelectedValue <> 0 Then
                 xcodpartida = ListBpartida.SelectedValue.ToString
                 xpartida = BuscaCodigo_Partida(MOD_LlaveActualZ1, ListBpartida.SelectedValue.ToString)
-                ' An empty item code means a title row was chosen; the message is shown but the
-                ' dialog still closes, handing back the area with an empty item code.
+                ' An empty item code means a title row was chosen; the message is shown and the
+                ' dialog stays open.
                 If xpartida <> "" Then
                     If ListBRecurso.SelectedValue <> 0 Then
                         ' xIdRec and VELTEVIK_varnum2 change only when a resource is selected;
@@ -127,6 +131,7 @@ Public Class FormBAreaPartidaRec2
                     End If
                 Else
                     MsgBox("Seleccionó un Título debe seleccionar Partida")
+                    Exit Sub
                 End If
             End If
 
