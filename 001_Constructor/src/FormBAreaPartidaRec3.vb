@@ -25,7 +25,7 @@ Public Class FormBAreaPartidaRec3
         Dim Sql As String
         Dim Ds As New DataSet
         Sql = "EXEC TORVEREX_obrapresupareapartidarec_BuscarAreas @Cliente, @Empresa, @Llave"
-        ' Any failure here is swallowed and leaves the lists as they were, including a failure
+        ' Any failure here is reported and leaves the lists as they were, including a failure
         ' while filling the item list.
         Try
             Abre_Coneccion(False)
@@ -42,7 +42,9 @@ Public Class FormBAreaPartidaRec3
             ' code.
             Llena_Partidas(0)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+        Finally
+            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
         End Try
     End Sub
     Private Sub Llena_Partidas(ByVal n As Long)
@@ -50,6 +52,8 @@ Public Class FormBAreaPartidaRec3
         Dim Sql As String
         Dim Ds As New DataSet
         Sql = "EXEC TORVEREX_obrapresupareapartidarec_Buscarpartida @Cliente, @Empresa, @Llave, @Area, @Partida"
+        ListBRecurso.DataSource = Nothing
+        If ListBArea.SelectedValue Is Nothing Then Exit Sub
         Abre_Coneccion(False)
         Da = New SqlDataAdapter(Sql, Conn)
         Da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
@@ -114,7 +118,7 @@ Public Class FormBAreaPartidaRec3
                 xIdDet = ListBpartida.SelectedValue.ToString
                 xpartida = BuscaCodigo_Partida(MOD_LlaveActual, ListBpartida.SelectedValue.ToString)
                 ' An empty code marks the chosen row as a heading. After the message the form
-                ' still closes, returning the area with an empty item code.
+                ' stays open so that an item can be chosen.
                 If xpartida <> "" Then
                     If ListBRecurso.SelectedValue <> 0 Then
                         xIdRec = BuscaCodigo_Recurso(MOD_LlaveActual, ListBRecurso.SelectedValue.ToString)
@@ -122,6 +126,7 @@ Public Class FormBAreaPartidaRec3
                     End If
                 Else
                     MsgBox("Seleccionó un Título debe seleccionar Partida")
+                    Exit Sub
                 End If
             End If
             ' The results reach the caller only through these shared variables. VELTEVIK_varnum2
