@@ -61,7 +61,9 @@ Public Class FormBBienServicio
         Dim Bfuente As BindingSource
 
 
+        Dta = Nothing
         ModuloConstructor.Abre_Coneccion(False)
+        Try
 
         ' Null vigencia is mapped to a placeholder date so undated rows match, as do rows whose
         ' end date is still ahead; undated rows show "Vigente".
@@ -73,7 +75,10 @@ Public Class FormBBienServicio
         Bfuente.DataSource = TablaF
         DGVBuscar.DataSource = Bfuente.DataSource
 
-        ModuloConstructor.Cierra_Coneccion()
+        Finally
+            If Dta IsNot Nothing Then Dta.Dispose()
+            ModuloConstructor.Cierra_Coneccion()
+        End Try
 
     End Sub
 
