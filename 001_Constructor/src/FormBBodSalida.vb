@@ -225,6 +225,8 @@ Public Class FormBBodSalida
 
         F.CrystalReportViewer1.ReportSource = Rp
         F.ShowDialog()
+        Rp.Close()
+        Rp.Dispose()
 
     End Sub
 

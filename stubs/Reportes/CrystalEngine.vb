@@ -106,6 +106,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _parametros.Clear()
         End Sub
 
+        ''' <summary>
+        ''' Drops what the report was given, as Close does; nothing else is held.
+        ''' </summary>
+        Public Sub Dispose()
+            Close()
+        End Sub
+
         Friend Sub ExportarA(ByVal archivo As String)
             File.WriteAllBytes(archivo, PdfTexto.Documento(Titulo, Contenido()))
         End Sub
