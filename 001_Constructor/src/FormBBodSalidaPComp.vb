@@ -240,6 +240,9 @@ Public Class FormBBodSalidaPComp
 
         FormI.ShowDialog()
 
+        Rpt.Close()
+        Rpt.Dispose()
+
 
     End Sub
 
