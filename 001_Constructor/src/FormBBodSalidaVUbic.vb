@@ -208,7 +208,7 @@ Public Class FormBBodSalidaVUbic
         DGVBuscar.DataSource = BindingSrc.DataSource
         DGVBuscar.Refresh()
 
-        If KeyBuscar <> 0 Then
+        If KeyBuscar <> 0 AndAlso BindingSrc.DataSource IsNot Nothing Then
 
             Dim indice As Integer
 
@@ -279,6 +279,10 @@ Public Class FormBBodSalidaVUbic
         frm.CrystalReportViewer1.ReportSource = Rep_Objeto
 
         frm.ShowDialog()
+
+        frm.Dispose()
+        Rep_Objeto.Close()
+        Rep_Objeto.Dispose()
 
     End Sub
 
