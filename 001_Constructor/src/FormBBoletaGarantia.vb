@@ -25,6 +25,7 @@ Public Class FormBBoletaGarantia
         Dim DS As New DataSet
         sql = "select Nombre from mglosas1 where tipo=1 and cliente=@cliente and empresa=@empresa"
         Abre_Coneccion(False)
+        Try
         Dim DA1 As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter(sql, Conn)
         DA1.SelectCommand.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
         DA1.SelectCommand.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
@@ -46,7 +47,9 @@ Public Class FormBBoletaGarantia
         ComboBancoEmisor.DataSource = DT
         ComboBancoEmisor.DisplayMember = "Nombre"
         ComboBancoEmisor.ValueMember = "CodNombre"
-        Cierra_Coneccion()
+        Finally
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub Iniciar_Campos()
@@ -54,12 +57,12 @@ Public Class FormBBoletaGarantia
 
         Llena_Banco()
         Abre_Coneccion(False)
+        Try
         Dim DA As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("exec TORVEREX_mcresultados_buscar2 @cliente,@empresa,'Si',''", Conn)
         DA.SelectCommand.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
         DA.SelectCommand.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
         DA.Fill(dts, "Glosas")
         Dim DT As DataTable
-        Try
             DT = New DataTable
             DT.Columns.Add("CResultado")
             DT.Columns.Add("codCResultado")
@@ -234,6 +237,8 @@ Public Class FormBBoletaGarantia
 
         Fi.CrystalReportViewer1.ReportSource = myreport
         Fi.ShowDialog()
+        myreport.Close()
+        myreport.Dispose()
     End Sub
 
     ''' <summary>
