@@ -105,8 +105,8 @@ Public Class FormBCentralizaCuenta
             Dim da As New SqlDataAdapter(Cadena_SQL, Conn)
             da.SelectCommand.Parameters.AddWithValue("@pais", VELTEVIK_Pais & "")
             ' SelectedItem(0) reads the first column of the selected DataRowView. With nothing
-            ' selected it throws, the outer Catch closes the connection, and the concept combo
-            ' keeps its old contents.
+            ' selected it throws, the outer Catch closes the connection, clears the concept combo
+            ' and blocks adding.
             da.SelectCommand.Parameters.AddWithValue("@tipoDoc", LbTipoDoc.SelectedItem(0).ToString)
             da.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente & "")
             da.SelectCommand.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa & "")
@@ -143,6 +143,9 @@ Public Class FormBCentralizaCuenta
 
             Cierra_Coneccion()
         Catch ex As Exception
+            btnAgregar.Enabled = False
+            ComboConceptos.DataSource = Nothing
+            ComboConceptos.Enabled = False
             Cierra_Coneccion()
         End Try
     End Sub
@@ -256,7 +259,7 @@ Public Class FormBCentralizaCuenta
 
 
     ''' <summary>
-    ''' Errors are swallowed here, so after a failed load the grid keeps its previous rows.
+    ''' Errors are swallowed here; after a failed load the grid is cleared.
     ''' </summary>
     Private Sub CargaGrilla()
         Try
@@ -278,6 +281,7 @@ Public Class FormBCentralizaCuenta
             DGVBuscar.Refresh()
             Cierra_Coneccion()
         Catch ex As Exception
+            DGVBuscar.DataSource = Nothing
             Cierra_Coneccion()
         End Try
 
@@ -297,9 +301,9 @@ Public Class FormBCentralizaCuenta
                     Comando.Parameters.AddWithValue("@cuenta", DGVBuscar.CurrentRow.Cells("nroCuenta").Value & "")
                     Comando.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente & "")
                     Comando.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa & "")
-                    ' This check uses the current calendar year, while the grid and the account
-                    ' list use the year of VELTEVIK_Fecha.
-                    Comando.Parameters.AddWithValue("@anio", CShort(DateTime.Now.Year))
+                    ' Like the grid and the account list, this check uses the year of
+                    ' VELTEVIK_Fecha.
+                    Comando.Parameters.AddWithValue("@anio", CShort(Year(VELTEVIK_Fecha)))
                     Comando.Connection = Conn
                     Dim Dr As SqlDataReader
 
@@ -309,6 +313,8 @@ Public Class FormBCentralizaCuenta
                             ' A DBNull name becomes "NO", and "NO" counts as invalid, so an
                             ' account whose name is literally "NO" is rejected too.
                             siexiste = IIf(System.DBNull.Value.Equals(Dr.Item("Nombre")) = True, "NO", Dr.Item("Nombre"))
+                            Dr.Close()
+                            Cierra_Coneccion()
                             If siexiste <> "NO" Then
                                 Try
                                     Abre_Coneccion(False)
@@ -367,9 +373,12 @@ Public Class FormBCentralizaCuenta
                                 MessageBox.Show("Cuenta inválida")
                             End If
                         End If
+                        Dr.Close()
                     End With
                 Catch ex As Exception
                     MessageBox.Show("Error al procesar")
+                Finally
+                    Cierra_Coneccion()
                 End Try
 
 
