@@ -3,13 +3,14 @@ Imports System.Data.OleDb
 Public Class FormBCompraCC
     Public MOD_AccionActual As String
     Public KeyBuscar As Long
+    Private BusquedaFallida As Boolean
 
     ''' <summary>
-    ''' Runs again whenever the form regains focus, such as after the edit dialog closes, so changes
+    ''' Runs again whenever the form regains focus after a successful search, such as after the edit dialog closes, so changes
     ''' appear and KeyBuscar keeps the edited row in view.
     ''' </summary>
     Private Sub FormBCompraCC_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Buscar()
+        If Not BusquedaFallida Then Buscar()
     End Sub
 
 
@@ -116,7 +117,9 @@ Public Class FormBCompraCC
         Try
             sql_adp.Fill(tbl)
             bs.DataSource = tbl
+            BusquedaFallida = False
         Catch ex As Exception
+            BusquedaFallida = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
