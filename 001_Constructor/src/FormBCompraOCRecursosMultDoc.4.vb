@@ -12,7 +12,7 @@ Partial Public Class FormBCompraOCRecursosMultDoc
     ''' </summary>
     Private Function Verifica_Montos() As Boolean
         Verifica_Montos = True
-        Dim SQLValida As SqlDataReader
+        Dim SQLValida As SqlDataReader = Nothing
         Dim SQLcomm5 As SqlCommand
         Try
             Call Abre_Coneccion(False)
@@ -117,6 +117,9 @@ Partial Public Class FormBCompraOCRecursosMultDoc
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            If SQLValida IsNot Nothing AndAlso Not SQLValida.IsClosed Then SQLValida.Close()
+            Call Cierra_Coneccion()
+            Verifica_Montos = False
         End Try
     End Function
 
@@ -299,6 +302,7 @@ Partial Public Class FormBCompraOCRecursosMultDoc
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Call Cierra_Coneccion()
         End Try
     End Sub
 
@@ -320,7 +324,7 @@ Partial Public Class FormBCompraOCRecursosMultDoc
         TxtFactor.Text = VELTEVIK_varnum1
         ' The quantity already entered is converted into packaging units. For example, 120 units
         ' with a factor of 12 become 10.00000. A quantity of 0 is left as is and skips Calcula.
-        If TxtCantidad.Text <> 0 Then
+        If TxtCantidad.Text <> 0 And CDbl(TxtFactor.Text) <> 0 Then
             TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
             ' Five decimals keep fractional packaging quantities from losing precision.
             TxtCantidad.Text = (CDbl(TxtCantidad.Text)).ToString("N5")
@@ -347,6 +351,7 @@ Partial Public Class FormBCompraOCRecursosMultDoc
         Else
             MsgBox("Debe seleccionar Recurso.")
         End If
+        FmRecurso.Dispose()
     End Sub
 
     ''' <summary>
