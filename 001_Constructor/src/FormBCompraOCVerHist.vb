@@ -24,10 +24,10 @@ Public Class FormBCompraOCVerHist
       Dim cmd As New SqlCommand(sentt, Conn)
       cmd.Parameters.AddWithValue("@Cliente", CStr(VELTEVIK_Cliente))
       cmd.Parameters.AddWithValue("@Empresa", CStr(VELTEVIK_Empresa))
-      ' Dates are sent as strings in the current culture's format, covering five years back
+      ' Dates are sent as strings in the unambiguous yyyyMMdd format, covering five years back
       ' through today.
-      cmd.Parameters.AddWithValue("@Desde", CStr(DateAdd(DateInterval.Year, -5, Date.Today)))
-      cmd.Parameters.AddWithValue("@Hasta", CStr(Date.Today))
+      cmd.Parameters.AddWithValue("@Desde", DateAdd(DateInterval.Year, -5, Date.Today).ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture))
+      cmd.Parameters.AddWithValue("@Hasta", Date.Today.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture))
       cmd.Parameters.AddWithValue("@IdRec", xidrec)
       Dim da As New SqlDataAdapter(cmd)
       Dim dt As New DataTable
