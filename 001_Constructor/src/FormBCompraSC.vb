@@ -143,7 +143,7 @@ Public Class FormBCompraSC
         DGVBuscar.DataSource = Bs.DataSource
         DGVBuscar.Refresh()
 
-        If KeyBuscar <> 0 Then
+        If KeyBuscar <> 0 AndAlso Bs.DataSource IsNot Nothing Then
             ' Find returns -1 when the row is no longer in the filtered result, so scrolling is
             ' skipped.
             Dim index As Integer = Bs.Find("IdSCotCabeza", KeyBuscar)
@@ -288,11 +288,15 @@ Public Class FormBCompraSC
         Adp = New SqlClient.SqlDataAdapter(sSql, Conn)
         Adp.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         Adp.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
-        Adp.Fill(Ds, NameTable)
+        Try
+            Adp.Fill(Ds, NameTable)
 
-        Me.ComboObra.DataSource = Ds.Tables(NameTable)
-        Me.ComboObra.DisplayMember = "Obra"
-        Me.ComboObra.ValueMember = "Obra"
+            Me.ComboObra.DataSource = Ds.Tables(NameTable)
+            Me.ComboObra.DisplayMember = "Obra"
+            Me.ComboObra.ValueMember = "Obra"
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
 
         Cierra_Coneccion()
 
