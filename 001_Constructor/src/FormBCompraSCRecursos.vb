@@ -11,8 +11,8 @@ Public Class FormBCompraSCRecursos
     Public widper As Long
 
     ''' <summary>
-    ''' Runs each time the window regains focus, e.g. after the class lookup closes, so values
-    ''' filled in there filter the grid without pressing Buscar.
+    ''' Runs each time the window regains focus, e.g. after the class lookup closes, refreshing
+    ''' the grid without pressing Buscar.
     ''' </summary>
     Private Sub FormBCompraSCRecursos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Buscar()
@@ -65,11 +65,14 @@ Public Class FormBCompraSCRecursos
         Dim da As New SqlClient.SqlDataAdapter(cmd)
         Dim bs As New BindingSource
         Dim dt As New DataTable
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            Cierra_Coneccion()
+        End Try
         bs.DataSource = dt
         DGVBuscar.DataSource = bs.DataSource
 
-        Cierra_Coneccion()
 
         If KeyBuscar <> "" Then
             Dim i As Integer
@@ -137,6 +140,7 @@ Public Class FormBCompraSCRecursos
 
         TxtClase.Text = VELTEVIK_varstr1
         TxtNombreClase.Text = VELTEVIK_varstr2
+        Buscar()
     End Sub
 
     Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
