@@ -193,6 +193,9 @@ Public Class FormBCompraSR
 
         CrystalReportViewer.CrystalReportViewer1.ReportSource = MyReport
         CrystalReportViewer.ShowDialog()
+        CrystalReportViewer.Dispose()
+        MyReport.Close()
+        MyReport.Dispose()
     End Sub
 
     Private Sub Inicia_campos()
