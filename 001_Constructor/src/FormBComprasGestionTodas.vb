@@ -129,7 +129,7 @@ Public Class FormBComprasGestionTodas
 
         ' Rebinding through bs2 lets its Position pick the row. Find gives -1 when the row is
         ' gone, so the grid scrolls only on a match.
-        If KeyBuscar <> 0 Then
+        If KeyBuscar <> 0 AndAlso dt2.Columns.Contains("IdAvance") Then
             Dim pos2 As Integer = bs2.Find("IdAvance", KeyBuscar)
             bs2.Position = pos2
             DGVBuscar.DataSource = bs2
