@@ -74,11 +74,12 @@ Public Class FormBContDoc
         Chequea_Descuadrados()
 
         Buscar()
-        ' Runs after Inicia_Usuario, so this line sets the final state of ButtonNuevo.
+        ' Runs after Inicia_Usuario, so the permission check is applied again when the period allows new documents.
         If VELTEVIK_EstadoPeriodo = aEstadoPeriodo(1) Then
             ButtonNuevo.Enabled = False
         Else
             ButtonNuevo.Enabled = True
+            Inicia_Usuario()
         End If
     End Sub
 
@@ -312,6 +313,8 @@ Public Class FormBContDoc
 
         FormImp.CrystalReportViewer1.ReportSource = rptDocument
         FormImp.ShowDialog()
+        rptDocument.Close()
+        rptDocument.Dispose()
 
 
     End Sub
@@ -538,6 +541,7 @@ Public Class FormBContDoc
 
                 SetATipoDoc(dtParDoc, tipoDocumento, objTipoDoc)
                 If objTipoDoc.ZCDTE = "Si" And objTipoDoc.ZLibro = "LC" Then  'Si es DTE y es Documento Electronico, tiene archivo XML
+                    ge = ""
                     ' With Option Compare Text, ZCReferencia "no" also matches "No". Each of the
                     ' three flag combinations sets its own ge code, and ge is then used both in
                     ' the reception lookup and in the file name.
@@ -550,6 +554,7 @@ Public Class FormBContDoc
                     If objTipoDoc.ZLibro = "LC" And objTipoDoc.ZCReferencia = "no" And objTipoDoc.ZCDTE = "Si" And objTipoDoc.ZIva = "Si" And objTipoDoc.ZConRetencion = "Si" And objTipoDoc.ZEsLiquidacion = "No" Then
                         ge = "46"
                     End If
+                    If ge = "" Then Continue For
                     Dim dte As DataTable
 
                     dte = ClaseFacturador.DTE_DAOObtenerRecepciones("Aceptado", ge, nroDocumento, rutEmisor, "", "")
@@ -639,6 +644,8 @@ Public Class FormBContDoc
             dt.Columns.Remove(dt.Columns(0).ColumnName)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
         Cierra_Coneccion()
 
@@ -743,6 +750,7 @@ Public Class FormBContDoc
 
     Private Sub ButonCombiarMes_Click(sender As System.Object, e As System.EventArgs) Handles ButonCombiarMes.Click
         ' Centralized documents cannot be moved; the centralization must be undone first.
+        If IsNothing(DGVBuscar.CurrentCell) Then Exit Sub
         If DGVBuscar.Item("EstadoCont", DGVBuscar.CurrentCell.RowIndex).Value <> "Centralizado" Then
             PanelCambioMes.Visible = True
         Else
@@ -799,7 +807,7 @@ Public Class FormBContDoc
             Dim sempresa As New SqlParameter("@empresa", SqlDbType.VarChar, 10)
             sempresa.Value = VELTEVIK_Empresa
             com.Parameters.Add(sempresa)
-            Dim sTIPOLIBRO As New SqlParameter("@TIPOLIBRO", SqlDbType.VarChar, 10)
+            Dim sTIPOLIBRO As New SqlParameter("@TIPOLIBRO", SqlDbType.VarChar)
             sTIPOLIBRO.Value = wtipolibro
             com.Parameters.Add(sTIPOLIBRO)
 
@@ -879,7 +887,7 @@ Public Class FormBContDoc
 
     Private Sub DGVBuscar_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVBuscar.CellFormatting
         If e.ColumnIndex = 22 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If e.Value IsNot Nothing AndAlso Not IsDBNull(e.Value) AndAlso e.Value.ToString <> "" Then
                 ' Chile shows whole numbers. Other countries use VELTEVIK_DecimalesMoneda decimals,
                 ' e.g. 1234.5 with "N2" gives 1,234.50. The separators follow the current culture.
                 e.Value = IIf(VELTEVIK_Pais.ToString = "Chile", CDbl(e.Value).ToString("N0"), CDbl(e.Value).ToString("N" & VELTEVIK_DecimalesMoneda))
