@@ -41,13 +41,13 @@ Public Class FormBContDocLibroVentas
 
         Buscar()
 
-        ' This runs after Inicia_Usuario, so it replaces whatever state the permission check gave
+        ' This runs after Inicia_Usuario, so an open period still follows the permission check for
         ' ButtonNuevo.
         If VELTEVIK_EstadoPeriodo = aEstadoPeriodo(1) Then
             'No permitir  Nuevo si el Periodo esta Cerrado
             ButtonNuevo.Enabled = False
         Else
-            ButtonNuevo.Enabled = True
+            ButtonNuevo.Enabled = Valida_Usuario("H26", 2)
         End If
 
         ' booPeriodoLAuxiliar blocks Nuevo, Importar and Exportar with a "Periodo Cerrado"
@@ -154,10 +154,12 @@ Public Class FormBContDocLibroVentas
         Dim MyBindingSource As New BindingSource
         Dim MyTable As New DataTable
 
-        MyDataAdapter.Fill(MyTable)
-        MyBindingSource.DataSource = MyTable
-
-        Cierra_Coneccion()
+        Try
+            MyDataAdapter.Fill(MyTable)
+            MyBindingSource.DataSource = MyTable
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         DGVBuscar.DataSource = MyBindingSource.DataSource
         DGVBuscar.Refresh()
@@ -778,6 +780,8 @@ Public Class FormBContDocLibroVentas
 
         f.CrystalReportViewer1.ReportSource = rpt
         f.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
