@@ -243,6 +243,9 @@ Public Class FormBContDocM
         formr.CrystalReportViewer1.ReportSource = rptdocument
 
         formr.ShowDialog()
+        rptdocument.Close()
+        rptdocument.Dispose()
+        formr.Dispose()
 
     End Sub
 
@@ -507,6 +510,7 @@ Public Class FormBContDocM
         For Each row As DataGridViewRow In DGVBuscar.Rows
             Dim seleccionado As Boolean = Convert.ToBoolean(row.Cells("Sel").Value)
             If seleccionado Then
+                coddocumento = ""
 
                 Dim tipoDocumento As String = row.Cells("Tipodoc").Value.ToString
                 Dim numeroDoc As String = row.Cells("Nrodoc").Value.ToString
@@ -537,6 +541,7 @@ Public Class FormBContDocM
 
                     End If
 
+                    If coddocumento = "" Then Continue For
                     dtcomprobante = ClaseFacturador.DTE_DAOObtenerRecepciones("Aceptado", coddocumento, numeroDoc, rutDoc, "", "")
 
                     If dtcomprobante.Rows.Count > 0 Then
@@ -646,6 +651,8 @@ Public Class FormBContDocM
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
         Cierra_Coneccion()
 
@@ -774,7 +781,7 @@ Public Class FormBContDocM
 
     Private Sub ButtonGrabarNro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabarNro.Click
 
-        If CbAno.Text = " " Then
+        If CbAno.Text.Trim() = "" Then
             MsgBox("Debe seleccionar Año")
             Exit Sub
         End If
@@ -863,7 +870,9 @@ Public Class FormBContDocM
         ' Withheld amount = round((Total + Detraccion) * percentage / 100) to whole units. For
         ' example, 1000 + 0 at 12 gives 120. Math.Round without digits rounds halves to even, so
         ' 12.5 becomes 12.
-        txtTotal.Text = Math.Round(((DGVBuscar.CurrentRow.Cells("Total").Value + DGVBuscar.CurrentRow.Cells("Detraccion").Value) * VELTEVIK_BISE_PORC) / 100)
+        Dim fila As DataGridViewRow = FilaLibroPaso()
+        If fila Is Nothing Then Exit Sub
+        txtTotal.Text = Math.Round(((fila.Cells("Total").Value + fila.Cells("Detraccion").Value) * VELTEVIK_BISE_PORC) / 100)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -906,6 +915,7 @@ Public Class FormBContDocM
         Catch ex As Exception
             MessageBox.Show("Error al procesar")
         End Try
+        Cierra_Coneccion()
 
         '''''''''''''''''''''''''''''''
         '''CENTRALIZA
@@ -916,7 +926,7 @@ Public Class FormBContDocM
             cmd = New SqlCommand()
             cmd.CommandText = "EXEC TORVEREX_contlibrocabeza_centralizarSimplificado @idlibro,@tipodoc,@estadocont,@estadoaprobado"
             cmd.Parameters.AddWithValue("@idlibro", VELTEVIK_IdLibroPaso)
-            cmd.Parameters.AddWithValue("@tipodoc", Convert.ToString(DGVBuscar.CurrentRow.Cells("tipoDoc").Value))
+            cmd.Parameters.AddWithValue("@tipodoc", Convert.ToString(FilaLibroPaso().Cells("tipoDoc").Value))
             ' Re-posts with index 1 of aEstadoCont and index 2 of aEstadoAprobado, the same values
             ' offered in the filter combos.
             cmd.Parameters.AddWithValue("@estadocont", aEstadoCont(1))
@@ -935,8 +945,16 @@ Public Class FormBContDocM
         Catch ex As Exception
             MessageBox.Show("Error al procesar, intentarlo nuevamente")
         End Try
+        Cierra_Coneccion()
         Buscar()
     End Sub
+
+    Private Function FilaLibroPaso() As DataGridViewRow
+        For Each fila As DataGridViewRow In DGVBuscar.Rows
+            If Convert.ToString(fila.Cells("IdLibroCabeza").Value) = VELTEVIK_IdLibroPaso Then Return fila
+        Next
+        Return Nothing
+    End Function
 
     Private Sub DGVBuscar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
         Dim colname As String = DGVBuscar.Columns(e.ColumnIndex).Name
@@ -982,14 +1000,15 @@ Public Class FormBContDocM
 
         ' The typed percentage may be lower than the rate of the chosen good or service, but not
         ' higher.
-        If Convert.ToDouble(CDec(txtDetrae.Text)) > CDbl(VELTEVIK_BISE_PORC) Then
+        If IsNumeric(txtDetrae.Text) AndAlso Convert.ToDouble(CDec(txtDetrae.Text)) > CDbl(VELTEVIK_BISE_PORC) Then
             MessageBox.Show("Porcentaje de destraccion no puede ser mayor al establecido por la SUNAT.")
         Else
             Try
                 ' Same formula as the picker, but with the typed percentage. The result is rounded
                 ' to a whole unit before formatting, so 10% of 1,050 shows as 105.00 with two
                 ' currency decimals.
-                txtTotal.Text = Math.Round(((DGVBuscar.CurrentRow.Cells("Total").Value + DGVBuscar.CurrentRow.Cells("Detraccion").Value) * CDec(txtDetrae.Text)) / 100)
+                Dim fila As DataGridViewRow = FilaLibroPaso()
+                txtTotal.Text = Math.Round(((fila.Cells("Total").Value + fila.Cells("Detraccion").Value) * CDec(txtDetrae.Text)) / 100)
                 txtTotal.Text = CDbl(txtTotal.Text).ToString("N" & VELTEVIK_DecimalesMoneda)
             Catch ex As Exception
                 MsgBox("NO")
