@@ -36,6 +36,7 @@ Public Class FormBContEResulCabeza
                 KeyBuscar = DGVBuscar.Item("IdERCabeza", _
                 DGVBuscar.CurrentCell.RowIndex).Value
                 f.ShowDialog()
+                f.Dispose()
             End If
         End If
     End Sub
@@ -61,6 +62,7 @@ Public Class FormBContEResulCabeza
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = 0
         f.ShowDialog()
+        f.Dispose()
     End Sub
     Private Sub Editar(ByVal Param As String)
         Dim f As New FormBContEResultado
@@ -75,6 +77,7 @@ Public Class FormBContEResulCabeza
                     KeyBuscar = DGVBuscar.Item("IdERCabeza", _
                     DGVBuscar.CurrentCell.RowIndex).Value
                     f.ShowDialog()
+                    f.Dispose()
                 Else
                     If Param = "Seleccionar" Then
                         ' In selection mode the chosen id and name are handed back through these
@@ -114,7 +117,7 @@ Public Class FormBContEResulCabeza
 
         DGVBuscar.DataSource = bs.DataSource
         DGVBuscar.Refresh()
-        If KeyBuscar <> "" Then
+        If KeyBuscar <> "" AndAlso bs.DataSource IsNot Nothing Then
             Dim Indice As Integer
             ' Find returns -1 when the key is gone, so scrolling is skipped then.
             Indice = bs.Find("IdERcabeza", KeyBuscar)
