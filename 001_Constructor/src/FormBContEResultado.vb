@@ -10,13 +10,18 @@ Public Class FormBContEResultado
     Public MOD_AccionActual As String
     Public KeyBuscar As String
     Public xIdERCabeza As Int64
+    Private ErrorBuscar As Boolean
 
     ''' <summary>
     ''' This also fires when a modal child form closes, which reloads the grid after Nuevo, Insertar
     ''' or Editar without an explicit call.
     ''' </summary>
     Private Sub FormBContEResultado_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Buscar()
+        If ErrorBuscar Then
+            ErrorBuscar = False
+        Else
+            Buscar()
+        End If
     End Sub
     Private Sub FormBContEResultado_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ClearMemory()
@@ -106,6 +111,7 @@ Public Class FormBContEResultado
             DA.Fill(DT)
             BS.DataSource = DT
         Catch ex As Exception
+            ErrorBuscar = True
             MsgBox(ex.ToString)
         End Try
 
@@ -189,6 +195,7 @@ Public Class FormBContEResultado
                     Cierra_Coneccion()
                     Buscar()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
@@ -224,6 +231,7 @@ Public Class FormBContEResultado
                     KeyBuscar = DGVBuscar.Item("IdER", DGVBuscar.CurrentCell.RowIndex).Value
                     Buscar()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
@@ -255,6 +263,7 @@ Public Class FormBContEResultado
                     KeyBuscar = DGVBuscar.Item("IdER", DGVBuscar.CurrentCell.RowIndex).Value
                     Buscar()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
