@@ -14,6 +14,7 @@ Public Class FormBContMov
     Public MOD_EstadoPeriodo As String
     Public KeyBuscar As Long
     Public widper As Long
+    Private errorBuscar As Boolean
     Public Shared sIdMovto As String
     Private Shared tIdMovto As String
     ''' <summary>
@@ -34,8 +35,13 @@ Public Class FormBContMov
     '--- Activate
     '----------------------------------------------------------------------------------
     Private Sub FormBContMov_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        ' Runs on every activation, so the grid reloads when the user comes back from the editor
+        ' Runs on every activation except the one that follows a failed search's message, so the
+        ' grid reloads when the user comes back from the editor
         ' windows. KeyBuscar then restores the voucher that was being edited.
+        If errorBuscar Then
+            errorBuscar = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
     '----------------------------------------------------------------------------------
@@ -61,9 +67,9 @@ Public Class FormBContMov
         ' Filters must be filled before Buscar reads them, and descuadre needs the rows Buscar
         ' loads.
         Inicia_campos()
-        Inicia_Usuario()
         Buscar()
         ButtonNuevo.Enabled = True
+        Inicia_Usuario()
         descuadre()
     End Sub
     '----------------------------------------------------------------------------------
@@ -72,7 +78,7 @@ Public Class FormBContMov
     Public Function OpenSubForm(ByVal form As Form) As Boolean
         For Each frm As Form In Application.OpenForms
             If frm.Name = form.Name Then
-                form.Activate()
+                frm.Activate()
                 Return False
             End If
         Next
@@ -205,6 +211,7 @@ Public Class FormBContMov
             dad.Fill(dt)
             bs.DataSource = dt
         Catch ex As Exception
+            errorBuscar = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
@@ -273,6 +280,9 @@ Public Class FormBContMov
         frm.CrystalReportViewer1.ReportSource = cryRpt
         ' Modal, so the report stays loaded until the viewer closes.
         frm.ShowDialog()
+        frm.Dispose()
+        cryRpt.Close()
+        cryRpt.Dispose()
     End Sub
     '-----------------------------------------------------------------------------
     '--- CARGA VALORES INICIALES
@@ -455,7 +465,7 @@ Public Class FormBContMov
             Parameter7.Direction = ParameterDirection.Output
             myCommand.Parameters.Add(Parameter7)
 
-            myCommand.ExecuteReader()
+            myCommand.ExecuteNonQuery()
 
             rTemp = Int32.Parse(CStr(myCommand.Parameters("@Result").Value))
 
