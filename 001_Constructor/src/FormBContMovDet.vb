@@ -117,19 +117,22 @@ Public Class FormBContMovDet
         MiComando.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
         MiComando.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         MiComando.Parameters.AddWithValue("@Rut", TxtRut.Text)
-        MiComando.Parameters.AddWithValue("@TipoDoc", TxtTipoDoc.Text)
+        MiComando.Parameters.AddWithValue("@TipoDoc", VELTEVIK_varstr4)
         MiComando.Parameters.AddWithValue("@NroDoc", VELTEVIK_varnum2)
         MiComando.Connection = Conn
 
         rd = MiComando.ExecuteReader
 
-        ' With no matching header, VELTEVIK_varstr1 and VELTEVIK_varstr2 keep their previous values; null
+        ' With no matching header, VELTEVIK_varstr1 and VELTEVIK_varstr2 become empty strings; null
         ' dates become empty strings.
         If rd.Read() Then
 
             VELTEVIK_varstr1 = IIf(DBNull.Value.Equals(rd("FechaDoc")) = True, "", rd("FechaDoc"))
             VELTEVIK_varstr2 = IIf(DBNull.Value.Equals(rd("FechaVence")) = True, "", rd("FechaVence"))
 
+        Else
+            VELTEVIK_varstr1 = ""
+            VELTEVIK_varstr2 = ""
         End If
         rd.Close()
         Cierra_Coneccion()
