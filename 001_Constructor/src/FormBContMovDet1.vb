@@ -72,7 +72,7 @@ Public Class FormBContMovDet1
                     Busca_Fecha()
 
                     ' Relies on Busca_Fecha having just set VELTEVIK_varnum6; if that lookup returns no
-                    ' row, VELTEVIK_varnum6 and the other results keep whatever they held before.
+                    ' row, VELTEVIK_varnum6 and the other results are reset to empty values.
                     VELTEVIK_varstr5 = Llena_CRESULTADO1(CLng(VELTEVIK_varnum6))
 
                     Close()
@@ -143,15 +143,25 @@ Public Class FormBContMovDet1
                           "@Cliente, @Empresa, @Rut, @TipoDoc, @NroDoc, 0"
         cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
         cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-        ' Rut and TipoDoc come from the keys passed in by the calling screen, not from the picked
+        ' Rut comes from the key passed in by the calling screen; TipoDoc comes from the picked
         ' row.
         cmd.Parameters.AddWithValue("@Rut", TxtRut.Text)
-        cmd.Parameters.AddWithValue("@TipoDoc", TxtTipoDoc.Text)
+        cmd.Parameters.AddWithValue("@TipoDoc", VELTEVIK_varstr1)
         cmd.Parameters.AddWithValue("@NroDoc", VELTEVIK_varnum3)
 
         cmd.Connection = Conn
 
-        Dim resultSet As SqlDataReader = cmd.ExecuteReader()
+        VELTEVIK_varstr2 = ""
+        VELTEVIK_varnum4 = 0
+        VELTEVIK_varnum5 = 0
+        VELTEVIK_varnum6 = 0
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varstr4 = ""
+
+        Dim resultSet As SqlDataReader = Nothing
+
+        Try
+            resultSet = cmd.ExecuteReader()
 
         If resultSet.Read() Then
 
@@ -164,9 +174,11 @@ Public Class FormBContMovDet1
 
         End If
 
-        resultSet.Close()
+        Finally
+            If resultSet IsNot Nothing Then resultSet.Close()
 
-        Cierra_Coneccion()
+            Cierra_Coneccion()
+        End Try
 
     End Sub
 
