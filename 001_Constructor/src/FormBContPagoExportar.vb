@@ -208,6 +208,7 @@ Public Class FormBContPagoExportar
             Cierra_Coneccion()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.Message.ToString)
         Finally
             Cursor = Cursors.Default
