@@ -178,6 +178,9 @@ Public Class FormBContTraspasaCResultado
         Rform.CrystalReportViewer1.ReportSource = miinforme
         ' The viewer is modal, so the report document stays in use until it is closed.
         Rform.ShowDialog()
+        Rform.Dispose()
+        miinforme.Close()
+        miinforme.Dispose()
 
     End Sub
 
@@ -199,6 +202,8 @@ Public Class FormBContTraspasaCResultado
     Private Sub Carga_Cuenta()
         If TxtCuenta.Text <> "" Then
             Call Abre_Coneccion(False)
+            Dim ElReader As SqlClient.SqlDataReader = Nothing
+            Try
             Dim micmd As New SqlClient.SqlCommand
             micmd.CommandText = String.Format("exec TORVEREX_mplancuenta_editar @Cliente,@Empresa,@Ano,@Cuenta")
             micmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -207,7 +212,7 @@ Public Class FormBContTraspasaCResultado
             micmd.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
             micmd.Parameters.AddWithValue("@Cuenta", TxtCuenta.Text)
             micmd.Connection = Conn
-            Dim ElReader As SqlClient.SqlDataReader = micmd.ExecuteReader()
+            ElReader = micmd.ExecuteReader()
             If ElReader.Read = True Then
                 TxtNombreCuenta.Text = IIf(DBNull.Value.Equals(ElReader("Nombre")), "", ElReader("Nombre"))
                 widctacont = IIf(DBNull.Value.Equals(ElReader("idctacont")), "", ElReader("idctacont"))
@@ -215,8 +220,12 @@ Public Class FormBContTraspasaCResultado
                 TxtNombreCuenta.Text = ""
                 widctacont = 0
             End If
-            ElReader.Close()
-            Call Cierra_Coneccion()
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            Finally
+                If ElReader IsNot Nothing Then ElReader.Close()
+                Call Cierra_Coneccion()
+            End Try
         End If
     End Sub
     Private Sub ButtonAyudaRut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaRut.Click
