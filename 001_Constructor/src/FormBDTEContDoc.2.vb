@@ -163,6 +163,10 @@ Partial Public Class FormBDTEContDoc
                             End If
                         End If
                     Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                        cb_anook.Text = Microsoft.VisualBasic.Year(CDate(msgFecha))
+                        cb_mesok.Text = Microsoft.VisualBasic.Month(CDate(msgFecha))
+                        Exit Sub
 
                     End Try
                     ' For documents on or after this cutoff the booking date is the earlier of
