@@ -288,6 +288,7 @@ Partial Public Class FormBDTEContDoc
             consulta.Parameters.Add(param101)
 
             Dim lector1 As SqlDataReader = consulta.ExecuteReader
+            lector1.Close()
 
             Cierra_Coneccion()
             GrabarPersona = param101.Value.ToString
@@ -436,12 +437,13 @@ Partial Public Class FormBDTEContDoc
                     End Try
                 End If
                 Try
-                    ' Any exception from this call is discarded, so the panel still closes and
-                    ' success is reported even when it fails. By this point the claim above has
-                    ' already been registered for types 33, 34 and 43.
+                    ' A failure in this call is reported and stops before the panel closes. By
+                    ' this point the claim above has already been registered for types 33, 34
+                    ' and 43.
                     ClaseFacturador.DTE_Aprobacioncomercial(rutorigen, vrut, fchdte, vTipodte, vNumerodoc, 2, txtmtvrchz.Text, MntTotal, XIDENTIFICADOR, vid)
                 Catch ex As Exception
-
+                    MsgBox("No es posible Rechazar Documento: " + ex.Message)
+                    Exit Sub
                 End Try
                 PanelRchz.Visible = False
                 MsgBox("Documento Rechazado Correctamente")
