@@ -181,7 +181,7 @@ Partial Public Class FormBDTEContDoc
     Private Sub GENERALOG(ByVal Lineas As List(Of String))
 
         Try
-            Dim popath As String = System.IO.Path.GetDirectoryName(VELTEVIK_RutaTemporales & "\")
+            Dim popath As String = System.IO.Path.GetDirectoryName(VELTEVIK_RutaAuxiliares & "\")
             'crear la carpeta si no existe
             If System.IO.Directory.Exists(popath) = False Then System.IO.Directory.CreateDirectory(popath)
             ' The timestamp has one-second resolution. Append is False, so a second run within the
