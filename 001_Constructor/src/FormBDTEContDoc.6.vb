@@ -46,7 +46,6 @@ Partial Public Class FormBDTEContDoc
                 Comando.Parameters.Add(ParamRut)
 
                 Comando.ExecuteReader()
-                Cierra_Coneccion()
 
             Catch ex As Exception
                 MsgBox("Error al Grabar en Nuevo Destino:" _
@@ -54,10 +53,12 @@ Partial Public Class FormBDTEContDoc
                 ' Leaving here keeps the panel open and skips the confirmation when the procedure
                 ' fails.
                 Exit Sub
+            Finally
+                Cierra_Coneccion()
             End Try
+            PanelCambioObra.Visible = False
+            MsgBox("Documento cambiado de Destino:")
         End If
-        PanelCambioObra.Visible = False
-        MsgBox("Documento cambiado de Destino:")
     End Sub
 
     Private Sub BtnCancelar_Click(sender As System.Object, e As System.EventArgs) Handles BtnCancelar.Click
@@ -72,13 +73,13 @@ Partial Public Class FormBDTEContDoc
         Dim Comando As SqlCommand
         Dim DtsCambio As SqlDataReader
 
-        wFecha = DateTime.Today.ToString("dd-MM-yyyy")
+        wFecha = DateTime.Today
         Abre_Coneccion(False)
         Comando = New SqlCommand()
         Comando.CommandText = "TORVEREX_calculacambiomoneda_seleccionar @cliente, @empresa, 'Peso', @fecha"
         Comando.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
         Comando.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
-        Comando.Parameters.AddWithValue("@fecha", CStr(wFecha))
+        Comando.Parameters.AddWithValue("@fecha", wFecha.ToString("dd-MM-yyyy"))
         Comando.Connection = Conn
         DtsCambio = Comando.ExecuteReader()
         If DtsCambio.Read Then
