@@ -149,7 +149,7 @@ Public Class FormBDTEEPago
         DGVBuscar.DataSource = Bs.DataSource
         DGVBuscar.Refresh()
 
-        If KeyBuscar <> 0 Then
+        If KeyBuscar <> 0 AndAlso Bs.DataSource IsNot Nothing Then
 
             ' Find returns -1 when the row is gone, for example when the edited statement no
             ' longer matches the filters. The grid is then not scrolled.
@@ -282,16 +282,18 @@ Public Class FormBDTEEPago
         query = "exec TORVEREX_mobras_buscar @cliente, @empresa, '', '', 'Si'"
 
         Abre_Coneccion(False)
-        da = New SqlDataAdapter(query, Conn)
-        da.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
-        da.SelectCommand.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
-        da.Fill(DS, "obras")
+        Try
+            da = New SqlDataAdapter(query, Conn)
+            da.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
+            da.SelectCommand.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
+            da.Fill(DS, "obras")
 
-        ComboObra1.DataSource = DS.Tables("obras")
-        ComboObra1.DisplayMember = "Obra"
-        ComboObra1.ValueMember = "Obra"
-
-        Cierra_Coneccion()
+            ComboObra1.DataSource = DS.Tables("obras")
+            ComboObra1.DisplayMember = "Obra"
+            ComboObra1.ValueMember = "Obra"
+        Finally
+            Cierra_Coneccion()
+        End Try
 
     End Sub
 
