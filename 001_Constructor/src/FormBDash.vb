@@ -6,13 +6,14 @@ Option Compare Text
 Public Class FormBDash
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    Private MostrandoError As Boolean
 
     ''' <summary>
     ''' Runs on every activation, including when a modal edit form closes, so the list is re-queried
     ''' and repositioned on KeyBuscar.
     ''' </summary>
     Private Sub FormBObras_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Buscar()
+        If Not MostrandoError Then Buscar()
     End Sub
 
     Private Sub FormBObras_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -88,6 +89,7 @@ Public Class FormBDash
         VELTEVIK_LlaveActual = ""
 
         F_FormularioEditar.ShowDialog()
+        F_FormularioEditar.Dispose()
     End Sub
 
     ''' <summary>
@@ -109,6 +111,7 @@ Public Class FormBDash
 
             End If
         End If
+        F_FormularioEditar.Dispose()
     End Sub
 
     Private Sub Buscar()
@@ -137,7 +140,9 @@ Public Class FormBDash
             BindingSource1.DataSource = Data_Set
 
         Catch ex As Exception
+            MostrandoError = True
             MsgBox(ex.ToString)
+            MostrandoError = False
         End Try
 
         Cierra_Coneccion()
