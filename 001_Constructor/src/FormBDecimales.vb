@@ -118,7 +118,7 @@ Public Class FormBDecimales
     Private Sub ButtonAyuda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
         Dim F As New FormAAyuda
 
-        VELTEVIK_LlaveActual = "FormERemValorConstantes"
+        VELTEVIK_LlaveActual = "FormBDecimales"
         F.Show()
     End Sub
 
