@@ -222,6 +222,9 @@ Public Class FormBDocAnticipo
         Forminformes.CrystalReportViewer1.ReportSource = Cryrpt
         Forminformes.ShowDialog()
 
+        Cryrpt.Close()
+        Cryrpt.Dispose()
+
     End Sub
 
     Private Sub Inicia_campos()
