@@ -163,6 +163,7 @@ Public Class FormBEPAdmin
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            myBindingSource.DataSource = tblBuscar
         End Try
 
         Cierra_Coneccion()
@@ -172,7 +173,7 @@ Public Class FormBEPAdmin
 
         ' KeyBuscar is nonzero only after Editar. Find returns -1 when the row is gone, and the
         ' scroll is skipped in that case.
-        If KeyBuscar <> 0 Then
+        If KeyBuscar <> 0 AndAlso tblBuscar.Columns.Contains("IdEPAdmin") Then
             Dim index As Integer = myBindingSource.Find("IdEPAdmin", KeyBuscar)
             myBindingSource.Position = index
             ' The grid is rebound to the BindingSource instead of the bare table so that setting
@@ -291,6 +292,7 @@ Public Class FormBEPAdmin
         sql = "exec TORVEREX_mobras_buscar @cliente,@empresa,'','','Si'"
 
         Call Abre_Coneccion(False)
+        Try
         adapt = New SqlDataAdapter(sql, Conn)
         adapt.SelectCommand.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
         adapt.SelectCommand.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
@@ -298,7 +300,9 @@ Public Class FormBEPAdmin
         ComboObra1.DataSource = ds.Tables("obras")
         ComboObra1.DisplayMember = "Obra"
         ComboObra1.ValueMember = "Obra"
+        Finally
         Call Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub ButtonAyuda_Click(sender As Object, e As EventArgs) Handles ButtonAyuda.Click
