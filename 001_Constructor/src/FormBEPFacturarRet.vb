@@ -45,7 +45,7 @@ Public Class FormBEPFacturarRet
     Private Sub Nuevo()
         Dim Tabla_Nueva As New FormEEPFacturarRet
         ' The shared values must be set before ShowDialog, since the opened form reads them.
-        VELTEVIK_AccionActual = "Editar"
+        VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual = Val(TxtIdEPAdmin.text)
         VELTEVIK_LlaveActual2=TxtMoneda.Text
 
