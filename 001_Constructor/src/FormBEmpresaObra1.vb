@@ -116,6 +116,7 @@ Public Class FormBEmpresaObra1
                                 cmd.ExecuteReader()
                                 Cierra_Coneccion()
                             Catch ex As Exception
+                                MsgBox(ex.ToString)
                             End Try
                         End If
                     End If
