@@ -24,6 +24,7 @@ Public Class FormBEncargados
         Abre_Coneccion(False) 'abre coneccion con el servidor 
 
         Dim dq As New SqlClient.SqlDataAdapter("exec TORVEREX_BuscaPersonaEncargada @Cliente,@Empresa,@Anio,@Mes,@Obra", Conn) 'adaptador para pasar resultado 
+        Try
         ' A Nothing value would leave the parameter unsent, so a missing client, company or work
         ' site goes as an empty string.
         dq.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
@@ -39,14 +40,19 @@ Public Class FormBEncargados
         ' IdPer.
         DGVBuscar.DataSource = bs.DataSource
 
-        Cierra_Coneccion()
+        Finally
+            Cierra_Coneccion()
+            dq.Dispose()
+        End Try
 
     End Sub
 
     Private Sub Seleccionar()
+        If DGVBuscar.CurrentCell Is Nothing Then Exit Sub
         ' IdPer is a hidden column.
         VELTEVIK_idper = DGVBuscar.Item("IdPer", DGVBuscar.CurrentCell.RowIndex).Value
         VELTEVIK_nomper = DGVBuscar.Item("Nombre", DGVBuscar.CurrentCell.RowIndex).Value
+        Me.Close()
     End Sub
 
     Private Sub DGVBuscar_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellContentDoubleClick
