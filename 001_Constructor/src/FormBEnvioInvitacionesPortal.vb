@@ -16,14 +16,17 @@ Public Class FormBEnvioInvitacionesPortal
         da.SelectCommand.Parameters.AddWithValue("@Nombre", txtFiltroNombre.Text)
         Dim bs As New BindingSource
         Dim dt As New DataTable
+        Dim Cargado As Boolean = False
 
         ' If the query fails, the error is only shown. The grid then gets an empty table and the
         ' connection is still closed.
         Try
             da.Fill(dt)
             bs.DataSource = dt
+            Cargado = True
         Catch ex As Exception
             MsgBox(ex.ToString)
+            bs.DataSource = dt
         End Try
 
         Cierra_Coneccion()
@@ -33,7 +36,7 @@ Public Class FormBEnvioInvitacionesPortal
 
         ' Option Compare Text and VB string rules treat an unset KeyBuscar as equal to "", so
         ' without a remembered key the grid is not repositioned.
-        If KeyBuscar <> "" Then
+        If Cargado AndAlso KeyBuscar <> "" Then
             Dim ival As Integer = bs.Find("IdLlave", KeyBuscar)
             bs.Position = ival
             ' Rebinding through the BindingSource makes the grid's current row follow bs.Position.
@@ -43,7 +46,7 @@ Public Class FormBEnvioInvitacionesPortal
             If ival >= 0 Then DGVBuscar.FirstDisplayedScrollingRowIndex = ival
         End If
 
-        ButtonEditar.Enabled = True
+        ButtonEditar.Enabled = Cargado
     End Sub
 
     Private Sub IniciaCampos()
@@ -95,7 +98,7 @@ Public Class FormBEnvioInvitacionesPortal
         If Not IsNothing(DGVBuscar.CurrentCell) Then
             ' Nothing happens unless the current cell is also selected.
             If DGVBuscar.CurrentCell.Selected Then
-                If Param = "Editar" Then
+                If Param = "Editar" OrElse Param = "Seleccionar" Then
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual = DGVBuscar("IdLlave", DGVBuscar.CurrentCell.RowIndex).Value
 
