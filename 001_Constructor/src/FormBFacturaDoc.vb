@@ -337,15 +337,16 @@ Public Class FormBFacturaDoc
                 CambioAMonedaEmp = IIf(DBNull.Value.Equals(oReader("CombioAMonedaEmp")), "", oReader("CombioAMonedaEmp"))
             Else
                 TxtCambio.Text = 1
+                parDoc = 1
+                CambioAMonedaEmp = 0
             End If
             oReader.Close()
             Cierra_Coneccion()
             ' A negative CambioAMonedaEmp forces a rate of 1. Otherwise parDoc is shown with five
             ' decimals, e.g. 912.3456789 becomes 912.34568 in the culture's separators. The text
-            ' is read back later with CDbl, so "1,00000" means 1 only where comma is the decimal
-            ' separator.
+            ' is read back later with CDbl in the same culture.
             If Val(CambioAMonedaEmp) < 0 Then
-                TxtCambio.Text = "1,00000"
+                TxtCambio.Text = CDbl(1).ToString("N5")
             Else
                 TxtCambio.Text = CDbl(parDoc)
 
@@ -393,11 +394,9 @@ Public Class FormBFacturaDoc
             oParam.Value = 33 'factura
             oComd.Parameters.Add(oParam)
 
-            ' Value.ToString includes the time. With a size of 10, SqlClient sends only the first
-            ' 10 characters, so the date comes through whole only where the culture's short date
-            ' is exactly 10 characters long.
+            ' Only the short date in the current culture is sent, without the time.
             oParam = New SqlParameter("@FchEmis", SqlDbType.VarChar, 10)
-            oParam.Value = DTPFechaDoc.Value.ToString
+            oParam.Value = DTPFechaDoc.Value.ToShortDateString
             oComd.Parameters.Add(oParam)
 
             oParam = New SqlParameter("@IndNoRebaja", SqlDbType.Int)
@@ -434,7 +433,7 @@ Public Class FormBFacturaDoc
 
 
             oParam = New SqlParameter("@FchVenc", SqlDbType.VarChar, 10)
-            oParam.Value = DTPFechaDoc.Value.ToString
+            oParam.Value = DTPFechaDoc.Value.ToShortDateString
             oComd.Parameters.Add(oParam)
 
             oParam = New SqlParameter("@sucursal", SqlDbType.VarChar, 20)
@@ -822,7 +821,7 @@ Public Class FormBFacturaDoc
                 Exit Sub
             End If
 
-            If TxtMoneda.Text <> VELTEVIK_Moneda And TxtCambio.Text = "1" Then
+            If TxtMoneda.Text <> VELTEVIK_Moneda And (IsNumeric(TxtCambio.Text) AndAlso CDbl(TxtCambio.Text) = 1) Then
                 MsgBox("Atención, Tasa de Cambio es igual 1 debe chequear")
             End If
 
@@ -989,9 +988,6 @@ Public Class FormBFacturaDoc
                                                 iRow.Cells(24).Value)
 
                                 End If
-                                ' cantdocsfact counts distinct keys, so the final message reports
-                                ' invoices, not selected guides.
-                                cantdocsfact = cantdocsfact + 1
 
                             Else
                                 ' Sixteen values are passed here. Cell 24 fills both nroref and
@@ -1012,16 +1008,14 @@ Public Class FormBFacturaDoc
                                             iRow.Cells(23).Value, 'nroref 
                                             iRow.Cells(24).Value,
                                             iRow.Cells(24).Value)
-
-                                cantdocsfact = cantdocsfact + 1
                             End If
 
 
                         Else 'existe el registro
                             ' Merge example: 100000 already stored under the key plus 50000 in
                             ' this row's cell 9 gives 150000.
-                            Dim vfilarep As Object = wdt.Compute("SUM(valorMonto)", "llave='" & wllave & "'")
-                            wdt.Rows(wdt.Rows.Count - 1).Item("valorMonto") = CDbl(iRow.Cells(9).Value) + CType(vfilarep, Double)
+                            Dim vfilarep As Object = wdt.Compute("SUM(valorMonto)", "llave='" & wllave.Replace("'", "''") & "'")
+                            wdt.DefaultView(wdt.DefaultView.Find(wllave)).Row.Item("valorMonto") = CDbl(iRow.Cells(9).Value) + CType(vfilarep, Double)
 
                         End If
 
@@ -1095,7 +1089,7 @@ Public Class FormBFacturaDoc
                     Dim idfact As Integer = 0
                     Dim esFactura As Boolean = True
                     ' Lines are matched to their invoice by the key text.
-                    Dim rowsdet() As DataRow = ddt1.Select("llave = '" & rowm("llave").ToString & "'")
+                    Dim rowsdet() As DataRow = ddt1.Select("llave = '" & rowm("llave").ToString.Replace("'", "''") & "'")
 
                     ' Groups over 15 lines are written only for the two client codes tested here:
                     ' the header plus the first 15 lines, with no reference record. For any other
@@ -1104,8 +1098,9 @@ Public Class FormBFacturaDoc
                         If VELTEVIK_Cliente = "MIROTOR" Or VELTEVIK_Cliente = "PRISARIX" Then
                             Dim i As Integer = 1
                             idfact = GrabarCabeza(rowm)
+                            If idfact <> 0 Then cantdocsfact = cantdocsfact + 1
                             For Each rowd As DataRow In rowsdet
-                                If i <= 15 Then
+                                If i <= 15 And idfact <> 0 Then
                                     Me.GrabarDetalle(rowd, idfact)
                                 End If
                                 i = i + 1
@@ -1114,12 +1109,15 @@ Public Class FormBFacturaDoc
                     Else
                         ' The header goes first because its output id links the reference and the
                         ' lines. If GrabarCabeza fails, it shows the error and returns 0, and the
-                        ' calls below still run with id 0.
+                        ' calls below are skipped.
                         idfact = GrabarCabeza(rowm)
-                        Me.GuardaReferecnias(rowm, idfact)
-                        For Each rowd As DataRow In rowsdet
-                            Me.GrabarDetalle(rowd, idfact)
-                        Next
+                        If idfact <> 0 Then
+                            cantdocsfact = cantdocsfact + 1
+                            Me.GuardaReferecnias(rowm, idfact)
+                            For Each rowd As DataRow In rowsdet
+                                Me.GrabarDetalle(rowd, idfact)
+                            Next
+                        End If
                     End If
 
                 Next
