@@ -85,8 +85,8 @@ Public Class FormBGestionNV
                 CMD.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente).SqlDbType = SqlDbType.VarChar
                 CMD.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa).SqlDbType = SqlDbType.VarChar
                 CMD.Parameters.AddWithValue("@Obra", VELTEVIK_Obra).SqlDbType = SqlDbType.VarChar
-                CMD.Parameters.AddWithValue("@Desde", DTPFEmision.Value.ToString("dd-MM-yyyy")).SqlDbType = SqlDbType.Date
-                CMD.Parameters.AddWithValue("@Hasta", DateTimePicker2.Value.ToString("dd-MM-yyyy")).SqlDbType = SqlDbType.Date
+                CMD.Parameters.AddWithValue("@Desde", DTPFEmision.Value.Date).SqlDbType = SqlDbType.Date
+                CMD.Parameters.AddWithValue("@Hasta", DateTimePicker2.Value.Date).SqlDbType = SqlDbType.Date
                 CMD.Parameters.AddWithValue("@Nivel", nivel).SqlDbType = SqlDbType.Int
                 Dim DA As New SqlDataAdapter(CMD)
                 ' On any error the message is shown, the connection is closed, and an empty table
@@ -133,6 +133,8 @@ Public Class FormBGestionNV
 
             End With
         Loop
+
+        If e.Layout.Bands.Count < 2 Then Return
 
         col = e.Layout.Bands(1).Columns.GetEnumerator()
         Do While col.MoveNext
@@ -221,17 +223,20 @@ Public Class FormBGestionNV
                 ' Machinery documents are looked up by Idm, while the other branches use Id.
                 KeyBuscar = CLng(Grilla1.ActiveRow.Cells("Idm").Value)
                 verMovmaq.ShowDialog()
+                verMovmaq.Dispose()
 
             ElseIf Grilla1.ActiveRow.Cells("TipoDoc").Value = "Salida Bodega" Then
                 Dim VERBODSAL As New FormEBodSalida
                 VELTEVIK_LlaveActual = Grilla1.ActiveRow.Cells("Id").Value
                 KeyBuscar = CLng(Grilla1.ActiveRow.Cells("Id").Value)
                 VERBODSAL.ShowDialog()
+                VERBODSAL.Dispose()
             Else
                 Dim VERCOMPRADOC As New FormECompraDoc
                 VELTEVIK_LlaveActual = Grilla1.ActiveRow.Cells("Id").Value
                 KeyBuscar = CLng(Grilla1.ActiveRow.Cells("Id").Value)
                 VERCOMPRADOC.ShowDialog()
+                VERCOMPRADOC.Dispose()
             End If
         Catch ex As Exception
 

@@ -183,7 +183,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Friend ReadOnly Property Count As Integer
+        Public ReadOnly Property Count As Integer
             Get
                 Return Items.Count
             End Get
