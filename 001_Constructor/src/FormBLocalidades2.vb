@@ -106,6 +106,7 @@ Public Class FormBLocalidades2
 
         ' Only leaf nodes can be deleted. A root leaf is a city with no communes and is deleted
         ' with an empty commune.
+        If IsNothing(TreeView1.SelectedNode) = True Then Exit Sub
         If TreeView1.SelectedNode.GetNodeCount(True) = 0 Then
             Nodo = TreeView1.SelectedNode
             If IsNothing(Nodo) = True Then Exit Sub
@@ -128,10 +129,10 @@ Public Class FormBLocalidades2
             Dim prmEmpresa As New SqlParameter("@empresa", SqlDbType.VarChar, 10)
             prmEmpresa.Value = VELTEVIK_Empresa
             cmd.Parameters.Add(prmEmpresa)
-            Dim prmTipoAdmin As New SqlParameter("@ciudad", SqlDbType.VarChar, 10)
+            Dim prmTipoAdmin As New SqlParameter("@ciudad", SqlDbType.VarChar, 20)
             prmTipoAdmin.Value = TxtCiudad.Text
             cmd.Parameters.Add(prmTipoAdmin)
-            Dim prmGlosa As New SqlParameter("@comuna", SqlDbType.VarChar, 10)
+            Dim prmGlosa As New SqlParameter("@comuna", SqlDbType.VarChar, 20)
             prmGlosa.Value = TxtComuna.Text
             cmd.Parameters.Add(prmGlosa)
             Try
@@ -249,6 +250,8 @@ Public Class FormBLocalidades2
                     Else
                         ' When the commune has no province row, the form stays open and nothing is
                         ' handed back.
+                        dtrProvincia.Close()
+                        Cierra_Coneccion()
                         Exit Sub
                     End If
 
@@ -443,6 +446,8 @@ Public Class FormBLocalidades2
         If dtrPais.Read Then
             wCodPais = dtrPais("CodPais")
         Else
+            dtrPais.Close()
+            Cierra_Coneccion()
             Exit Sub
         End If
 
