@@ -9,11 +9,16 @@ Public Class FormBMaq
     Public MOD_AccionActual As String
     Public xdesde As String
     Public KeyBuscar As Long
+    Private ErrorBuscar As Boolean
 
     ''' <summary>
     ''' Runs every time the form regains focus, so the list reloads after the modal editor closes.
     ''' </summary>
     Private Sub FormBMaq_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        If ErrorBuscar Then
+            ErrorBuscar = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
     Private Sub FormBMaq_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -129,6 +134,7 @@ Public Class FormBMaq
             AdapterComp.Fill(DTComp)
             DSComp.DataSource = DTComp
         Catch ex As Exception
+            ErrorBuscar = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
