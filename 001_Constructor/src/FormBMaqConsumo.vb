@@ -246,6 +246,9 @@ Public Class FormBMaqConsumo
 
         Frm.CrystalReportViewer1.ReportSource = Rpt
         Frm.ShowDialog()
+        Frm.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
 
