@@ -11,11 +11,16 @@ Public Class FormBNotificaciones
     Public MOD_AccionActual As String
     Public KeyBuscar As String  'Utilizado para Activar el Row del Valor buscado en el grid
     Public MOD_LlaveActual, MOD_LlaveActual2 As Object
+    Private BuscarFallo As Boolean  'Evita recargar al volver el foco tras un error de busqueda
 
     '..........................................................................................
     Private Sub FormBNotificaciones_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Reloads the grid every time the form regains focus, which is how the list picks up
-        ' changes after FormENotificaciones closes.
+        ' Reloads the grid every time the form regains focus, except right after a failed search,
+        ' which is how the list picks up changes after FormENotificaciones closes.
+        If BuscarFallo Then
+            BuscarFallo = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
     '..........................................................................................
@@ -125,10 +130,12 @@ Public Class FormBNotificaciones
         Dim ds As New BindingSource
         Dim dt As New DataTable
         ' If the fill fails, the error is shown and the grid is bound to an empty table.
+        ds.DataSource = dt
         Try
             da.Fill(dt)
-            ds.DataSource = dt
         Catch ex As Exception
+            KeyBuscar = ""
+            BuscarFallo = True
             MsgBox(ex.ToString)
         End Try
 
