@@ -99,6 +99,7 @@ Public Class FormBObraBodegas
         Else
             MsgBox(VELTEVIK_AliasBodega & " Central. No tiene " & VELTEVIK_NombreCR & " especifica(o).")
         End If
+        FO.Dispose()
     End Sub
 
     Private Sub ButtonAyuda_Click(sender As Object, e As EventArgs) Handles ButtonAyuda.Click
