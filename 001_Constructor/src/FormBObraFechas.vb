@@ -29,9 +29,9 @@ Public Class FormBObraFechas
         ' grid stays empty.
         Llena_Campos()
         MOD_idAux = 0
-        ' Index 3 is "2018" in the designer's list 2015–2030. The month index is the month number
+        ' The year starts at the current year. The month index is the month number
         ' minus one, so in March Month(Now) = 3 gives index 2, "Marzo".
-        cmbAnio.SelectedIndex = 3
+        cmbAnio.Text = Year(Now).ToString
         cmbMes.SelectedIndex = Month(Now) - 1
     End Sub
     Private Sub Llena_Campos()
@@ -283,6 +283,7 @@ Public Class FormBObraFechas
     Private Sub lbxObras_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbxObras.SelectedIndexChanged
         Buscar()
         Limpia()
+        ButtonGrabar.Text = "Grabar"
     End Sub
     ''' <summary>
     ''' Loads the highlighted grid row into the entry fields and switches ButtonGrabar to update
