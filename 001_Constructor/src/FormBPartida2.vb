@@ -12,6 +12,7 @@ Public Class FormBPartida2
     Public xPartida As String
     Public xDescripcion As String
     Public xUnidad As String
+    Private wPartidaBuscada As String = ""
 
     'MOD_AccionActual = Acción
     '"Seleccionar" = buscando desde que se llamó
@@ -180,6 +181,7 @@ Public Class FormBPartida2
         ' A blank box is sent as an empty string, never as NULL. Both branches of IIf give the
         ' same value.
         da.SelectCommand.Parameters.AddWithValue("@Partida", IIf(TxtPartida.Text <> "", TxtPartida.Text, ""))
+        wPartidaBuscada = TxtPartida.Text
         da.SelectCommand.Parameters.AddWithValue("@Nombre", IIf(TxtNombre.Text <> "", TxtNombre.Text, ""))
         da.SelectCommand.Parameters.AddWithValue("@Grupo", IIf(TxtGrupo.Text <> "", TxtGrupo.Text, ""))
         da.SelectCommand.Parameters.AddWithValue("@NombreGrupo", IIf(TxtNombreGrupo.Text <> "", TxtNombreGrupo.Text, ""))
@@ -299,7 +301,7 @@ Public Class FormBPartida2
         x.SetParameterValue("@Cliente", VELTEVIK_Cliente)
         x.SetParameterValue("@empresa", VELTEVIK_Empresa)
 
-        x.SetParameterValue("@partida", TxtPartida.Text)
+        x.SetParameterValue("@partida", wPartidaBuscada)
         x.SetParameterValue("@nombre", TxtNombre.Text)
         x.SetParameterValue("@grupo", TxtGrupo.Text)
         x.SetParameterValue("@nombregrupo", TxtNombreGrupo.Text)
@@ -308,6 +310,8 @@ Public Class FormBPartida2
 
         Frm.CrystalReportViewer1.ReportSource = x
         Frm.ShowDialog()
+        x.Close()
+        x.Dispose()
 
     End Sub
 
