@@ -4,12 +4,19 @@ Partial Public Class FormBPartidas
     Public MOD_AccionActual As String
     Public wpartida As String
     Public KeyBuscar As String
+    Private MOD_OmitirActivado As Boolean
+    Private MOD_FilaPartida As Integer = -1
 
     ''' <summary>
     ''' Runs on every activation, including when an edit or new-item dialog closes, so the list
     ''' shows saved changes and KeyBuscar brings the edited item back into view.
     ''' </summary>
     Private Sub FormBPartidas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        ' The activation that follows closing an error box does not search again.
+        If MOD_OmitirActivado Then
+            MOD_OmitirActivado = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
 
@@ -53,6 +60,16 @@ Partial Public Class FormBPartidas
 
     Private Sub DGVBuscar_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.DoubleClick
         Call Editar("Versiones")
+    End Sub
+
+    Private Sub DGVBuscar_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVBuscar.CurrentCellChanged
+        ' A different item row empties the budgets grid, which showed another item's budgets.
+        If DGVBuscar.CurrentCellAddress.Y <> MOD_FilaPartida Then
+            MOD_FilaPartida = DGVBuscar.CurrentCellAddress.Y
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar.Enabled = False
+            ButtonSeleccionar.Enabled = False
+        End If
     End Sub
 
     Private Sub DGVBuscar1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVBuscar1.Click
@@ -154,6 +171,7 @@ Partial Public Class FormBPartidas
             Fill_DataAdapter.Fill(Fill_Table)
             Fill_BindingSource.DataSource = Fill_Table
         Catch ex As Exception
+            MOD_OmitirActivado = True
             MsgBox(ex.ToString)
         End Try
 
@@ -199,6 +217,7 @@ Partial Public Class FormBPartidas
         Try
             BD_DataAdapter.Fill(BD_DataSet, "Partidas")
         Catch ex As Exception
+            MOD_OmitirActivado = True
             MsgBox(ex.ToString)
         End Try
 
@@ -252,6 +271,9 @@ Partial Public Class FormBPartidas
 
         MyInformes.CrystalReportViewer1.ReportSource = MyReporte
         MyInformes.ShowDialog()
+        MyInformes.Dispose()
+        MyReporte.Close()
+        MyReporte.Dispose()
     End Sub
 
     Private Sub Inicia_campos()
