@@ -276,6 +276,8 @@ Public Class FormBPartidasMantenedor
 
         NuevoF.CrystalReportViewer1.ReportSource = rpt
         NuevoF.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
@@ -337,10 +339,13 @@ Public Class FormBPartidasMantenedor
         adapter.SelectCommand.Parameters.AddWithValue("@partida", TxtPartida2.Text)
         Dim bs As New BindingSource
         Dim table As New DataTable
-        adapter.Fill(table)
+        Try
+            adapter.Fill(table)
+        Finally
+            Cierra_Coneccion()
+        End Try
         bs.DataSource = table
         DGVRecursos.DataSource = bs.DataSource
-        Cierra_Coneccion()
 
 
         ' KeyBuscar2 is a Long, so comparing with Nothing means comparing with 0. Load sets it to
@@ -397,7 +402,9 @@ Public Class FormBPartidasMantenedor
             cmd.Parameters.AddWithValue("@partida", TxtPartida2.Text)
 
             cmd.Connection = Conn
-            Dim reader As SqlDataReader = cmd.ExecuteReader()
+            Dim reader As SqlDataReader = Nothing
+            Try
+            reader = cmd.ExecuteReader()
 
             ' Only the first returned row is read.
             If reader.Read Then
@@ -437,9 +444,10 @@ Public Class FormBPartidasMantenedor
                     TxtPUnitario.Text = CDbl(TxtPUnitario.Text).ToString("N2")
                 End If
             End If
-            reader.Close()
-
-            Cierra_Coneccion()
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Sub
 
@@ -463,8 +471,8 @@ Public Class FormBPartidasMantenedor
         Dim adapter As New SqlDataAdapter("exec TORVEREX_ObraPrespSubAnalisis_Buscar @idppto, @partida, @cliente, @empresa", Conn)
         adapter.SelectCommand.Parameters.AddWithValue("@idppto", txtIdPpto.Text)
         adapter.SelectCommand.Parameters.AddWithValue("@partida", TxtPartida2.Text)
-        adapter.SelectCommand.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
-        adapter.SelectCommand.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
+        adapter.SelectCommand.Parameters.AddWithValue("@cliente", If(XCliente, ""))
+        adapter.SelectCommand.Parameters.AddWithValue("@empresa", If(XEmpresa, ""))
         Dim bs As New BindingSource
         Dim table As New DataTable
         adapter.Fill(table)
@@ -516,9 +524,10 @@ Public Class FormBPartidasMantenedor
 
             cmd.ExecuteReader()
 
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
         VELTEVIK_LlaveActual = ""
     End Sub
