@@ -6,6 +6,7 @@ Public Class FormBPerfiles
 
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    Private OmitirActivado As Boolean
 
     ''' <summary>
     ''' Runs each time the screen regains focus, such as after the FormEPerfiles dialog closes, so
@@ -15,6 +16,10 @@ Public Class FormBPerfiles
         '---------------------------------------------------
         'Activated
         '---------------------------------------------------
+        If OmitirActivado Then
+            OmitirActivado = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
 
@@ -118,6 +123,7 @@ Public Class FormBPerfiles
             da.Fill(dt)
             bs.DataSource = dt
         Catch ex As Exception
+            OmitirActivado = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
