@@ -246,6 +246,9 @@ Public Class FormBPersonas
 
         f.CrystalReportViewer1.ReportSource = R
         f.ShowDialog()
+        f.Dispose()
+        R.Close()
+        R.Dispose()
 
     End Sub
 
