@@ -9,6 +9,7 @@ Public Class FormBPersonasSucursal
     ' Declaracion de variables Publicas del Formulario
     Public MOD_AccionActual As String
     Public MOD_LlaveActual As String
+    Private MOD_ErrorCarga As Boolean
 
     ''' <summary>
     ''' Runs again whenever the form regains focus, so the grid picks up changes made in the modal
@@ -16,6 +17,11 @@ Public Class FormBPersonasSucursal
     ''' </summary>
     Private Sub FormBContactos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Recarga los datos de la grilla
+        ' After a failed load, the activation that follows the error message does not reload.
+        If MOD_ErrorCarga Then
+            MOD_ErrorCarga = False
+            Exit Sub
+        End If
         Llena_Datos()
 
     End Sub
@@ -62,6 +68,7 @@ Public Class FormBPersonasSucursal
             ' still closed below.
             da.Fill(rs, "Contactos")
         Catch ex As Exception
+            MOD_ErrorCarga = True
             MsgBox(ex.ToString)
         End Try
 
@@ -131,6 +138,9 @@ Public Class FormBPersonasSucursal
         ' Si se selecciono algun dato de la grilla.
         If IsNothing(DGVBuscar.CurrentCell) = False Then
             VELTEVIK_LlaveActual = DGVBuscar("IdPer", DGVBuscar.CurrentCell.RowIndex).Value
+        Else
+            ' With no branch listed, the person whose branches these are.
+            VELTEVIK_LlaveActual = Me.TxtIdPer.Text
         End If
 
         ' Dato adicional como descripcion de la Llave
