@@ -233,7 +233,11 @@ Public Class FormBPresupuestoAreaPartida
         If IsNothing(oNodo) Then Exit Sub
         ' A root node prints its own area. An item node prints its parent's area.
         If IsNothing(oNodo.Parent) Then
-            Me.TxtCodigoArea.Text = Mid(oNodo.Text, 1, 20)
+            If MOD_desde <> "" And MOD_desde <> "Cerrar_Ini" Then
+                Me.TxtCodigoArea.Text = oNodo.Text.Split("/")(0).ToString.Trim
+            Else
+                Me.TxtCodigoArea.Text = Mid(oNodo.Text, 1, 20)
+            End If
             Me.TxtPartida.Text = ""
         Else
             Me.TxtCodigoArea.Text = Mid(oNodo.Parent.Text, 1, 20)
@@ -377,6 +381,7 @@ Public Class FormBPresupuestoAreaPartida
             Rst2.Close()
             Cierra_Coneccion()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
