@@ -276,6 +276,8 @@ Public Class FormBRecursos
         _Reporte.SetParameterValue("@tipocosto", Me.ComboTipoCosto.Text)
         FCrystal.CrystalReportViewer1.ReportSource = _Reporte
         FCrystal.ShowDialog()
+        _Reporte.Close()
+        _Reporte.Dispose()
     End Sub
     Private Sub Inicia_campos()
         TxtNombre.Text = ""
@@ -353,9 +355,9 @@ Public Class FormBRecursos
         da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
         da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
         da.Fill(ds, "Clase")
-        ListBClaseN1.DataSource = ds.Tables("Clase")
         ListBClaseN1.DisplayMember = "Nombre"
         ListBClaseN1.ValueMember = "Clase"
+        ListBClaseN1.DataSource = ds.Tables("Clase")
         Cierra_Coneccion()
     End Sub
     Private Sub Llena_ClaseN2()
@@ -370,9 +372,9 @@ Public Class FormBRecursos
         da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
         da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
         da.Fill(ds, "clase")
-        ListBClaseN2.DataSource = ds.Tables("Clase")
         ListBClaseN2.DisplayMember = "Nombre"
         ListBClaseN2.ValueMember = "Clase"
+        ListBClaseN2.DataSource = ds.Tables("Clase")
         Cierra_Coneccion()
     End Sub
     Private Sub Llena_ClaseN3()
@@ -565,6 +567,7 @@ Public Class FormBRecursos
             End Select
 
         Catch ex As Exception
+            MessageBox.Show("Problemas al actualizar valor, intenta nuevamente " & ex.ToString)
         End Try
 
     End Sub
@@ -641,7 +644,9 @@ Public Class FormBRecursos
             BuscarStockCritico()
 
         Catch ex As Exception
-
+            Cierra_Coneccion()
+            MsgBox("Ocurrio un error al quitar recurso. " & ex.ToString)
+            BuscarStockCritico()
         End Try
     End Sub
 
