@@ -13,6 +13,7 @@ Public Class FormBRecursosBodega
     ''' back to that row. A value of 0 means no repositioning.
     ''' </summary>
     Public KeyBuscar As Long
+    Private wSaldo As Double
 
     Private Sub FormBRecursosBodega_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -208,6 +209,7 @@ Public Class FormBRecursosBodega
                 TxtCantidad1.Text = CDbl(TxtCantidad1.Text).ToString("N2")
                 TxtPrecio1.Text = CDbl(TxtPrecio1.Text).ToString("N0")
                 TxtTotal1.Text = CDbl(TxtTotal1.Text).ToString("N2")
+                wSaldo = CDbl(TxtCantidad1.Text)
             Else
                 MsgBox("Debe seleccionar Recurso.")
             End If
@@ -247,7 +249,7 @@ Public Class FormBRecursosBodega
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
 
         ' This is a numeric comparison, so "0.00" also counts as no quantity.
-        If TxtCantidad1.Text = 0 Then
+        If TxtCantidad1.Text = "" OrElse TxtCantidad1.Text = 0 Then
             MsgBox("Debe especificar cantidad.")
             Exit Sub
         End If
@@ -323,7 +325,12 @@ Public Class FormBRecursosBodega
             Comando.Parameters.Add(PPrecio)
 
             Dim PTotal As New SqlParameter("@Total", SqlDbType.Money)
-            PTotal.Value = CDbl(TxtTotal1.Text)
+            ' The row's total is kept for its whole saldo; a lower quantity is valued at the price shown.
+            If CDbl(TxtCantidad1.Text) = wSaldo Then
+                PTotal.Value = CDbl(TxtTotal1.Text)
+            Else
+                PTotal.Value = CDbl(TxtCantidad1.Text) * CDbl(TxtPrecio1.Text)
+            End If
             Comando.Parameters.Add(PTotal)
 
             Dim PComentario As New SqlParameter("@Comentario", SqlDbType.VarChar, 100)
@@ -363,12 +370,12 @@ Public Class FormBRecursosBodega
             PIdBDetActual.Direction = ParameterDirection.Output
             Comando.Parameters.Add(PIdBDetActual)
 
-            Comando.ExecuteReader()
-
-            Cierra_Coneccion()
+            Comando.ExecuteNonQuery()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
     End Sub
