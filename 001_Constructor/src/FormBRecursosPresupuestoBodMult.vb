@@ -38,11 +38,11 @@ Public Class FormBRecursosPresupuestoBodMult
         '#########################################################
         TxtIdBCabeza1.Text = VELTEVIK_LlaveActual
         xtipobod = VELTEVIK_LlaveActual2
-        TxtObra.Text = VELTEVIK_Obra
 
         ' Inicia_campos must run after xtipobod is set, since it uses it to hide the area and
         ' budget item fields.
         Inicia_campos()
+        TxtObra.Text = VELTEVIK_Obra
         Buscar()
     End Sub
 
@@ -182,7 +182,11 @@ Public Class FormBRecursosPresupuestoBodMult
             MsgBox("Debe especificar Bodega.")
             Exit Sub
         End If
-        Grabar()
+        Try
+            Grabar()
+        Catch ex As Exception
+            Exit Sub
+        End Try
         ' The panel stays locked until Seleccionar re-enables it for another resource.
         PanelGrabar.Enabled = False
         Buscar()
@@ -279,6 +283,7 @@ Public Class FormBRecursosPresupuestoBodMult
 
         Catch ex As Exception
             MsgBox(ex.ToString, 0, Nothing)
+            Throw
 
         End Try
     End Sub
@@ -319,7 +324,9 @@ Public Class FormBRecursosPresupuestoBodMult
     End Sub
 
     Private Sub TxtCantidad1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad1.LostFocus
-        TxtCantidad1.Text = CDbl(TxtCantidad1.Text).ToString("N2")
+        Dim cantidad As Double
+        If Not Double.TryParse(TxtCantidad1.Text, cantidad) Then cantidad = 0
+        TxtCantidad1.Text = cantidad.ToString("N2")
         TxtPrecio1.Text = CDbl(TxtPrecio1.Text).ToString("N2")
         ' Cantidad 2.5 and Precio 1,200.00 give a SubTotal of 3,000.00; the total stays 0 until
         ' the quantity field loses focus.
@@ -342,7 +349,7 @@ Public Class FormBRecursosPresupuestoBodMult
         Lee.Connection = Conn
         Dim registro As SqlDataReader = Lee.ExecuteReader()
         If registro.Read Then
-            X1 = IIf(System.DBNull.Value.Equals(registro.Item("IdPptoTrabajo")), "", registro.Item("IdPptoTrabajo"))
+            X1 = IIf(System.DBNull.Value.Equals(registro.Item("IdPptoTrabajo")), 0, registro.Item("IdPptoTrabajo"))
             registro.Close()
             Cierra_Coneccion()
         Else
