@@ -98,7 +98,7 @@ Public Class FormBRecursosPresupuestoOC
         da.SelectCommand.Parameters.AddWithValue("@constock", IIf(ComboConStock.Text <> "", ComboConStock.Text, ""))
         da.SelectCommand.Parameters.AddWithValue("@tipocosto", IIf(ComboTipoCosto.Text <> "", ComboTipoCosto.Text, ""))
         ' The date goes to the server as text in the current culture's format.
-        da.SelectCommand.Parameters.AddWithValue("@fechaact", IIf(DTPFechaAct.Value <> "", CStr(DTPFechaAct.Value), ""))
+        da.SelectCommand.Parameters.AddWithValue("@fechaact", CStr(DTPFechaAct.Value))
         da.SelectCommand.Parameters.AddWithValue("@ultimo", "")
         Dim bs As New BindingSource
         Dim dt As New DataTable
@@ -178,6 +178,9 @@ Public Class FormBRecursosPresupuestoOC
 
         PrintFORM.CrystalReportViewer1.ReportSource = miReporte
         PrintFORM.ShowDialog()
+        PrintFORM.Dispose()
+        miReporte.Close()
+        miReporte.Dispose()
 
     End Sub
 
