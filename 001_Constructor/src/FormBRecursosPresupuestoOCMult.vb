@@ -180,17 +180,17 @@ Public Class FormBRecursosPresupuestoOCMult
     ''' </summary>
     Private Sub Buscar()
         Dim comando As String
-        comando = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", TxtIdRecB.Text, "") & "%'"
+        comando = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", TxtIdRecB.Text.Replace("'", "''"), "") & "%'"
 
-        comando = comando & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", TxtNombreB.Text, "") & "%'"
+        comando = comando & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", TxtNombreB.Text.Replace("'", "''"), "") & "%'"
 
-        comando = comando & " and Clase like '%" & IIf(TxtClaseB.Text <> "", TxtClaseB.Text, "") & "%'"
+        comando = comando & " and Clase like '%" & IIf(TxtClaseB.Text <> "", TxtClaseB.Text.Replace("'", "''"), "") & "%'"
 
-        comando = comando & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", TxtNombreClaseB.Text, "") & "%'"
+        comando = comando & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", TxtNombreClaseB.Text.Replace("'", "''"), "") & "%'"
 
-        comando = comando & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", ComboConStockB.Text, "") & "%'"
+        comando = comando & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", ComboConStockB.Text.Replace("'", "''"), "") & "%'"
 
-        comando = comando & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", ComboTipoCostoB.Text, "") & "%'"
+        comando = comando & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", ComboTipoCostoB.Text.Replace("'", "''"), "") & "%'"
 
         ' Option Compare Text makes these comparisons case-insensitive. "Positivo" means a
         ' remaining balance of at least 1, so 0.5 is listed under "Negativo".
@@ -431,6 +431,7 @@ Public Class FormBRecursosPresupuestoOCMult
                 xcantmax = DGVBuscar.Item("CantSaldoPedido", DGVBuscar.CurrentCell.RowIndex).Value
                 ' An agreed price from Verif_RecConvenio takes precedence. A zero result falls
                 ' back to the budget unit price.
+                TxtNotas.Text = ""
                 TxtPrecio.Text = Verif_RecConvenio(TxtIdRec.Text)
                 If Val(TxtPrecio.Text) = 0 Then
                     TxtPrecio.Text = DGVBuscar.Item("PUnitario", DGVBuscar.CurrentCell.RowIndex).Value
@@ -440,7 +441,6 @@ Public Class FormBRecursosPresupuestoOCMult
 
                 TxtDescDet.Text = 0
                 TxtSubTot.Text = CDbl(TxtCantidad.Text) * CDbl(TxtPrecio.Text)
-                TxtNotas.Text = ""
 
                 KeyBuscar = DGVBuscar.Item("IdRec", DGVBuscar.CurrentCell.RowIndex).Value
 
@@ -451,7 +451,7 @@ Public Class FormBRecursosPresupuestoOCMult
                 If CDbl(TxtCantidad.Text) - Math.Round(CDbl(TxtCantidad.Text), 0) > 0 And CDbl(TxtCantidad.Text) - Math.Round(CDbl(TxtCantidad.Text), 0) < 0.5 Then
                     TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text) + 1, 0)).ToString("N2")
                 Else
-                    TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text), 0)).ToString("N2")
+                    TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text), 0, MidpointRounding.AwayFromZero)).ToString("N2")
                 End If
 
                 TxtCantidad.Text = CDbl(TxtCantidad.Text).ToString("N2")
@@ -568,6 +568,9 @@ Public Class FormBRecursosPresupuestoOCMult
 
                 If CDbl(TxtCantidad.Text) <> 0 Then
                     Grabar()
+                    If Val(TxtIdODetalle.Text) = 0 Then
+                        Exit Sub
+                    End If
 
                     ' The grid is updated in memory so the balance filter in Buscar reflects the
                     ' new line without reloading. CantPedido grows by quantity × factor, and the
@@ -682,6 +685,7 @@ Public Class FormBRecursosPresupuestoOCMult
             TxtIdODetalle.Text = par15.Value
 
         Catch ex As Exception
+            TxtIdODetalle.Text = 0
             MsgBox(ex.ToString)
         End Try
 
@@ -712,7 +716,7 @@ Public Class FormBRecursosPresupuestoOCMult
             If CDbl(TxtCantidad.Text) - Math.Round(CDbl(TxtCantidad.Text), 0) > 0 And CDbl(TxtCantidad.Text) - Math.Round(CDbl(TxtCantidad.Text), 0) < 0.5 Then
                 TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text) + 1, 0)).ToString("N2")
             Else
-                TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text), 0)).ToString("N2")
+                TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text), 0, MidpointRounding.AwayFromZero)).ToString("N2")
             End If
             Calcula()
         End If
@@ -737,6 +741,11 @@ Public Class FormBRecursosPresupuestoOCMult
     End Sub
 
     Private Sub ButtonInfRecxActiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfRecxActiv.Click
+
+        If IsNothing(DGVBuscar.CurrentCell) Then
+            MsgBox("Debe seleccionar registro.")
+            Exit Sub
+        End If
 
         Dim cr As New ReportDocument
         Dim form As New FormInformes
