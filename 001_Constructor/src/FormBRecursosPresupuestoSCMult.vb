@@ -8,6 +8,7 @@ Public Class FormBRecursosPresupuestoSCMult
 
     Private Tabla As New DataTable("tabla")
     Private Vista As New DataView
+    Private GrabadoOk As Boolean
 
     Private Sub FormBRecursosPresupuestoSCMult_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
     End Sub
@@ -54,12 +55,12 @@ Public Class FormBRecursosPresupuestoSCMult
 
         ' Single quotes are doubled for the RowFilter syntax. An empty field becomes LIKE '%%',
         ' which applies no restriction on that column.
-        strsql = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", TxtIdRecB.Text.Replace("'", "''"), "") & "%'"
-        strsql = strsql & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", TxtNombreB.Text.Replace("'", "''"), "") & "%'"
-        strsql = strsql & " and Clase like '%" & IIf(TxtClaseB.Text <> "", TxtClaseB.Text.Replace("'", "''"), "") & "%'"
-        strsql = strsql & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", TxtNombreClaseB.Text.Replace("'", "''"), "") & "%'"
-        strsql = strsql & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", ComboConStockB.Text.Replace("'", "''"), "") & "%'"
-        strsql = strsql & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", ComboTipoCostoB.Text.Replace("'", "''"), "") & "%'"
+        strsql = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", EscaparLike(TxtIdRecB.Text), "") & "%'"
+        strsql = strsql & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", EscaparLike(TxtNombreB.Text), "") & "%'"
+        strsql = strsql & " and Clase like '%" & IIf(TxtClaseB.Text <> "", EscaparLike(TxtClaseB.Text), "") & "%'"
+        strsql = strsql & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", EscaparLike(TxtNombreClaseB.Text), "") & "%'"
+        strsql = strsql & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", EscaparLike(ComboConStockB.Text), "") & "%'"
+        strsql = strsql & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", EscaparLike(ComboTipoCostoB.Text), "") & "%'"
 
         ' "Pendiente" keeps rows with at least one unit left to quote. "Cotizado" keeps rows with
         ' less than one. So a balance of 0.4 counts as quoted.
@@ -75,6 +76,21 @@ Public Class FormBRecursosPresupuestoSCMult
         Tabla.Select(strsql)
         DGVBuscar.Refresh()
     End Sub
+
+    Private Function EscaparLike(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In s
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
 
     Private Sub Llenar()
         Abre_Coneccion(False)
@@ -272,7 +288,7 @@ Public Class FormBRecursosPresupuestoSCMult
                     (CDbl(TxtCantidad.Text) - System.Math.Round(CDbl(TxtCantidad.Text), 0) < 0.5)) Then
                     TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text) + 1, 0).ToString("N2")
                 Else
-                    TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text), 0).ToString("N2")
+                    TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text), 0, MidpointRounding.AwayFromZero).ToString("N2")
                 End If
 
             Else
@@ -290,6 +306,7 @@ Public Class FormBRecursosPresupuestoSCMult
         ' Zero quantities are refused before anything is saved.
         If CDbl(TxtCantidad.Text) <> 0 Then
             Grabar()
+            If Not GrabadoOk Then Exit Sub
             PanelGrabar.Enabled = False
             ' The grid is updated in memory instead of reloaded. CantCotizado grows by quantity ×
             ' factor, which is in base units. The balance is then Cantidad minus CantCotizado.
@@ -307,6 +324,7 @@ Public Class FormBRecursosPresupuestoSCMult
     End Sub
 
     Private Sub Grabar()
+        GrabadoOk = False
         Try
 
             Abre_Coneccion(False)
@@ -360,8 +378,10 @@ Public Class FormBRecursosPresupuestoSCMult
             Cierra_Coneccion()
 
             TxtIdSCotDetalle.Text = Param_IdSCotDetalleAct.Value
+            GrabadoOk = True
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -377,6 +397,7 @@ Public Class FormBRecursosPresupuestoSCMult
         VELTEVIK_LlaveActual = TxtIdRec.Text
         VELTEVIK_AccionActual = "Seleccionar"
         f.ShowDialog()
+        If VELTEVIK_varnum1 = 0 Then Exit Sub
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
 
@@ -391,7 +412,7 @@ Public Class FormBRecursosPresupuestoSCMult
                 (CDbl(TxtCantidad.Text) - System.Math.Round(CDbl(TxtCantidad.Text), 0) < 0.5)) Then
                 TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text) + 1, 0).ToString("N2")
             Else
-                TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text), 0).ToString("N2")
+                TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text), 0, MidpointRounding.AwayFromZero).ToString("N2")
             End If
         End If
 
@@ -410,6 +431,10 @@ Public Class FormBRecursosPresupuestoSCMult
     End Sub
 
     Private Sub ButtonInfRecxActiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfRecxActiv.Click
+        If IsNothing(DGVBuscar.CurrentCell) Then
+            MsgBox("Debe seleccionar Recurso.")
+            Exit Sub
+        End If
 
         Dim myReportDocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim fInformes As New FormInformes
