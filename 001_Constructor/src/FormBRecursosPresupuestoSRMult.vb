@@ -20,6 +20,8 @@ Public Class FormBRecursosPresupuestoSRMult
 
     Dim Tabla As New DataTable("tabla")
     Dim Vista As New DataView
+    Dim xFilaSel As DataRow
+    Dim xGrabado As Boolean
 
     Private Sub FormBRecursosPresupuestoSRMult_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
@@ -131,11 +133,12 @@ Public Class FormBRecursosPresupuestoSRMult
                 Tabla.Rows.Add(New Object() {dr("IdPpto"), dr("NroPpto"), dr("NombrePpto"), dr("Clase"), dr("NombreClase"), dr("IdRec"), dr("Nombre"), dr("Unidad"), dr("TipoCosto"), dr("PUnitario"), dr("FechaAct"), dr("ConStock"), dr("Cantidad"), dr("Vunitario"), dr("PrecioPedido"), dr("CantPedido"), dr("TotalPedido"), dr("CantSaldoPedido"), dr("TotalSaldoPedido"), dr("PrecioCotizado"), dr("CantCotizado"), dr("TotalCotizado"), dr("CantSaldoCotizado"), dr("TotalSaldoCotizado"), dr("PrecioCompra"), dr("CantCompra"), dr("TotalCompra"), dr("CantSaldoCompra"), dr("TotalSaldoCompra"), dr("PrecioRecibido"), dr("CantRecibido"), dr("TotalRecibido"), dr("CantSaldoRecibido"), dr("TotalSaldoRecibido"), dr("PUCompra")})
             End While
         Catch ex As Exception
-            ' Loading stops at the first failing row, and rows already added are still shown.
+            ' Loading stops at the first failing row, and rows already added are discarded.
+            Tabla.Rows.Clear()
             MsgBox(ex.ToString)
-            MsgBox(dr("IdRec"))
+        Finally
+            Cierra_Coneccion()
         End Try
-        Cierra_Coneccion()
 
         ' MOSTRAR REGISTROS EN PANTALLA --------------------------------------------------------------
         Vista = New DataView(Tabla)
@@ -151,12 +154,12 @@ Public Class FormBRecursosPresupuestoSRMult
         Dim wfiltro As String
         ' Each filter goes into a LIKE pattern. An empty box yields '%%' and does not narrow the
         ' list.
-        wfiltro = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", TxtIdRecB.Text, "") & "%'"
-        wfiltro = wfiltro & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", TxtNombreB.Text, "") & "%'"
-        wfiltro = wfiltro & " and Clase like '%" & IIf(TxtClaseB.Text <> "", TxtClaseB.Text, "") & "%'"
-        wfiltro = wfiltro & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", TxtNombreClaseB.Text, "") & "%'"
-        wfiltro = wfiltro & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", ComboConStockB.Text, "") & "%'"
-        wfiltro = wfiltro & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", ComboTipoCostoB.Text, "") & "%'"
+        wfiltro = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", Replace(TxtIdRecB.Text, "'", "''"), "") & "%'"
+        wfiltro = wfiltro & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", Replace(TxtNombreB.Text, "'", "''"), "") & "%'"
+        wfiltro = wfiltro & " and Clase like '%" & IIf(TxtClaseB.Text <> "", Replace(TxtClaseB.Text, "'", "''"), "") & "%'"
+        wfiltro = wfiltro & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", Replace(TxtNombreClaseB.Text, "'", "''"), "") & "%'"
+        wfiltro = wfiltro & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", Replace(ComboConStockB.Text, "'", "''"), "") & "%'"
+        wfiltro = wfiltro & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", Replace(ComboTipoCostoB.Text, "'", "''"), "") & "%'"
         ' "Positivo" means at least 1 unit still to request. A balance of 0.5 counts as
         ' "Negativo".
         If ComboSaldoB.Text = "Positivo" Then
@@ -220,6 +223,9 @@ Public Class FormBRecursosPresupuestoSRMult
 
         miInforme.CrystalReportViewer1.ReportSource = myReporte
         miInforme.ShowDialog()
+        miInforme.Dispose()
+        myReporte.Close()
+        myReporte.Dispose()
     End Sub
 
     Private Sub Inicia_campos()
@@ -305,6 +311,7 @@ Public Class FormBRecursosPresupuestoSRMult
                 ' ComboEstadoLinea is hidden, so every saved line gets the first state.
                 ComboEstadoLinea.Text = aEstadoLinea(0)
                 KeyBuscar = DGVBuscar("IdRec", DGVBuscar.CurrentCell.RowIndex).Value
+                xFilaSel = CType(DGVBuscar.Rows(DGVBuscar.CurrentCell.RowIndex).DataBoundItem, DataRowView).Row
                 PanelGrabar.Enabled = True
 
                 ' Rounded to two decimals to match the N2 grid format.
@@ -335,13 +342,14 @@ Public Class FormBRecursosPresupuestoSRMult
             Else
                 ' GRABAR REGISTRO ------------------------------------------------------
                 Grabar()
+                If Not xGrabado Then Exit Sub
                 ' ACTUALIZAR GRID ------------------------------------------------------
-                DGVBuscar("CantPedido", DGVBuscar.CurrentCell.RowIndex).Value = DGVBuscar("CantPedido", DGVBuscar.CurrentCell.RowIndex).Value + (CDbl(TxtCantidad.Text) * CDbl(TxtFactor.Text))
+                xFilaSel("CantPedido") = xFilaSel("CantPedido") + (CDbl(TxtCantidad.Text) * CDbl(TxtFactor.Text))
                 ' This runs after CantPedido has already grown by quantity times factor, so the
                 ' balance includes this request. Example: Cantidad 500 and CantPedido 400, plus 9
                 ' x 12, gives CantPedido 508 and a balance of -8. A later selection reads this
                 ' updated balance without reloading.
-                DGVBuscar("CantSaldoPedido", DGVBuscar.CurrentCell.RowIndex).Value = DGVBuscar("Cantidad", DGVBuscar.CurrentCell.RowIndex).Value - DGVBuscar("CantPedido", DGVBuscar.CurrentCell.RowIndex).Value
+                xFilaSel("CantSaldoPedido") = xFilaSel("Cantidad") - xFilaSel("CantPedido")
                 ' DESBLOQUEAR REGISTRO ----------------------------------------------------------------------------
                 Actualiza_Estados("S.Recursos", CLng(TxtIdSDetalle.Text))
                 ' A further save requires selecting a row again.
@@ -353,6 +361,7 @@ Public Class FormBRecursosPresupuestoSRMult
     End Sub
 
     Private Sub Grabar()
+        xGrabado = False
         Try
             ' GRABAR EN BASE DE DATOS ---------------------------------------------------------------------
             Abre_Coneccion(False)
@@ -408,10 +417,11 @@ Public Class FormBRecursosPresupuestoSRMult
 
             ' The returned id is what ButtonGrabar_Click passes to Actualiza_Estados.
             TxtIdSDetalle.Text = prmIdSDetalleAct.Value
+            xGrabado = True
 
         Catch ex As Exception
-            ' Errors are only shown and not rethrown, so ButtonGrabar_Click goes on to its grid
-            ' update either way.
+            ' Errors are only shown and not rethrown. ButtonGrabar_Click checks xGrabado before
+            ' its grid update.
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -435,14 +445,17 @@ Public Class FormBRecursosPresupuestoSRMult
         MyPage.ShowDialog()
 
         ' RECEPTOR DE VARIABLES --------------------------------------------------
+        ' Closing the lookup without a choice leaves the factor at 0 and keeps the current values.
+        If VELTEVIK_varnum1 = 0 Then Exit Sub
+        Dim wFactorAnt As Double = CDbl(TxtFactor.Text)
 
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
-        ' The factor is the number of base units per packaging unit. The quantity below is divided
-        ' by it, and the save multiplies it back.
+        ' The factor is the number of base units per packaging unit. The quantity below is converted
+        ' from the previous factor to this one, and the save multiplies it back.
         TxtFactor.Text = VELTEVIK_varnum1
 
         If CDbl(TxtCantidad.Text) <> 0 Then
-            TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
+            TxtCantidad.Text = CDbl(TxtCantidad.Text) * wFactorAnt / CDbl(TxtFactor.Text)
 
             ' After converting to packaging units, any positive fractional part rounds up to a
             ' whole package. Fractions under .5 take Round(x + 1), and the rest round away from
@@ -521,6 +534,9 @@ Public Class FormBRecursosPresupuestoSRMult
 
         miInforme.CrystalReportViewer1.ReportSource = myReporte
         miInforme.ShowDialog()
+        miInforme.Dispose()
+        myReporte.Close()
+        myReporte.Dispose()
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
