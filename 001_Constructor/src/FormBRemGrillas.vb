@@ -6,11 +6,16 @@ Public Class FormBRemGrillas
     Public xtipoGrilla As String
     Public xtipoAcceso As String
     Public xuso As String
+    Private xErrorBuscar As Boolean
     ''' <summary>
     ''' Runs on every activation, so the list reloads when a modal dialog closes and KeyBuscar
     ''' brings the edited row back into view.
     ''' </summary>
     Private Sub FormBRemGrillas_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If xErrorBuscar Then
+            xErrorBuscar = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
     ''' <summary>
@@ -120,6 +125,7 @@ Public Class FormBRemGrillas
                 command.Fill(dt)
                 bsource1.DataSource = dt
             Catch ex As Exception
+                xErrorBuscar = True
                 MsgBox(ex.ToString)
             End Try
             Cierra_Coneccion()
@@ -154,6 +160,7 @@ Public Class FormBRemGrillas
                 command.Fill(dt)
                 bsource1.DataSource = dt
             Catch ex As Exception
+                xErrorBuscar = True
                 MsgBox(ex.ToString)
             End Try
             Cierra_Coneccion()
@@ -200,9 +207,9 @@ Public Class FormBRemGrillas
         Else
             'MODO BUSCAR
             ButtonSeleccionar.Visible = True
-            ButtonEditar.Visible = True
-            ButtonNuevaCarga.Visible = True
-            ButtonEliminar.Visible = True
+            ButtonEditar.Visible = (xtipoGrilla <> "VerInformes")
+            ButtonNuevaCarga.Visible = (xtipoGrilla <> "VerInformes")
+            ButtonEliminar.Visible = (xtipoGrilla <> "VerInformes")
         End If
     End Sub
     Private Sub Inicia_Usuario()
@@ -292,7 +299,7 @@ Public Class FormBRemGrillas
     ''' </summary>
     Private Function chequea_Grilla() As Boolean
         Abre_Coneccion(False)
-        Dim reader As SqlDataReader
+        Dim reader As SqlDataReader = Nothing
         Dim existe As Boolean
         Dim command As SqlCommand
 
@@ -302,13 +309,19 @@ Public Class FormBRemGrillas
         command.Parameters.AddWithValue("@mes", DateAndTime.Month(VELTEVIK_Fecha))
         command.Parameters.AddWithValue("@ano", DateAndTime.Year(VELTEVIK_Fecha))
         command.Connection = Conn
-        reader = command.ExecuteReader()
-        If reader.Read() Then
+        Try
+            reader = command.ExecuteReader()
+            If reader.Read() Then
+                existe = True
+            Else
+                existe = False
+            End If
+            reader.Close()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            If reader IsNot Nothing Then reader.Close()
             existe = True
-        Else
-            existe = False
-        End If
-        reader.Close()
+        End Try
         Cierra_Coneccion()
         chequea_Grilla = existe
     End Function
