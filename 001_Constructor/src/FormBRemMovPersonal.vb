@@ -9,12 +9,17 @@ Public Class FormBRemMovPersonal
     ''' </summary>
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    Private MostrandoError As Boolean
 
     ''' <summary>
     ''' Runs the search again each time the form regains focus, including when the modal edit dialog
     ''' closes, so saved changes appear and KeyBuscar can reposition the list.
     ''' </summary>
     Private Sub FormBRemMovPersonal_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If MostrandoError Then
+            MostrandoError = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
 
@@ -60,7 +65,7 @@ Public Class FormBRemMovPersonal
     Private Sub Editar(ByVal Param As String)
         Dim i As New FormERemMovPersonal
         If Not IsNothing(DGVBuscar.CurrentCell) Then
-            If DGVBuscar.CurrentCell.Selected Then
+            If DGVBuscar.CurrentCell.Selected AndAlso Param = "Editar" Then
                 If Param = "Editar" Then
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual = DGVBuscar.Item("IdMovP", DGVBuscar.CurrentCell.RowIndex).Value
@@ -95,10 +100,9 @@ Public Class FormBRemMovPersonal
         ' Appending "" turns Nothing into an empty string before it is sent.
         DataAdapter.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         DataAdapter.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        ' Year and month text is compared as a number, so both must hold numeric text when the
-        ' search runs.
-        DataAdapter.SelectCommand.Parameters.AddWithValue("@Ano", CStr(IIf(TxtAno.Text <> 0, TxtAno.Text, 0)))
-        DataAdapter.SelectCommand.Parameters.AddWithValue("@Mes", CStr(IIf(ComboMes.Text <> 0, ComboMes.Text, 0)))
+        ' Year and month text is read as a number; text that is empty or not numeric is sent as 0.
+        DataAdapter.SelectCommand.Parameters.AddWithValue("@Ano", CStr(Val(TxtAno.Text)))
+        DataAdapter.SelectCommand.Parameters.AddWithValue("@Mes", CStr(Val(ComboMes.Text)))
         DataAdapter.SelectCommand.Parameters.AddWithValue("@Apellido1", CStr(IIf(TxtApellido1.Text <> "", TxtApellido1.Text, "")))
         DataAdapter.SelectCommand.Parameters.AddWithValue("@Apellido2", CStr(IIf(TxtApellido2.Text <> "", TxtApellido2.Text, "")))
         DataAdapter.SelectCommand.Parameters.AddWithValue("@Nombres", CStr(IIf(TxtNombres.Text <> "", TxtNombres.Text, "")))
@@ -109,6 +113,7 @@ Public Class FormBRemMovPersonal
             DataAdapter.Fill(DTBuscar)
             SBuscar.DataSource = DTBuscar
         Catch ex As Exception
+            MostrandoError = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
