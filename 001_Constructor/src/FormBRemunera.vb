@@ -5,11 +5,17 @@ Public Class FormBRemunera
     Public MOD_AccionActual As String
     Public MOD_Desde As String
     Public KeyBuscar As Long
+    Private OmitirActivated As Boolean
     ''' <summary>
-    ''' Runs again each time the form regains focus, so closing the edit dialog reloads the grid,
+    ''' Runs again each time the form regains focus, except right after a failed search's message
+    ''' box, so closing the edit dialog reloads the grid,
     ''' and KeyBuscar brings back the edited row.
     ''' </summary>
     Private Sub FormBRemunera_Activated(sender As System.Object, e As System.EventArgs) Handles Me.Activated
+        If OmitirActivated Then
+            OmitirActivated = False
+            Exit Sub
+        End If
         Call Buscar()
     End Sub
 
@@ -129,6 +135,7 @@ Public Class FormBRemunera
             da.Fill(dt)
             bs.DataSource = dt
         Catch ex As Exception
+            OmitirActivated = True
             MsgBox(ex.ToString)
         End Try
 
@@ -197,6 +204,8 @@ Public Class FormBRemunera
 
         ' Show the Form and thus the CrystalReportViewer. 
         Form_Informes.ShowDialog()
+        ReportDoc.Close()
+        ReportDoc.Dispose()
 
     End Sub
 
@@ -277,13 +286,15 @@ Public Class FormBRemunera
         da = New SqlDataAdapter(cSQL, Conn)
         da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        da.Fill(dt, "obras")
-        ' ComboObra
-        ComboObra.DataSource = dt.Tables("obras")
-        ComboObra.DisplayMember = "Obra"
-        ComboObra.ValueMember = "Obra"
-
-        Call Cierra_Coneccion()
+        Try
+            da.Fill(dt, "obras")
+            ' ComboObra
+            ComboObra.DataSource = dt.Tables("obras")
+            ComboObra.DisplayMember = "Obra"
+            ComboObra.ValueMember = "Obra"
+        Finally
+            Call Cierra_Coneccion()
+        End Try
 
     End Sub
 
