@@ -53,15 +53,15 @@ Public Class FormBTipoDocCont
             MyCommand.Parameters.AddWithValue("@empresa", "" & VELTEVIK_Empresa)
             MyCommand.Parameters.AddWithValue("@tipodoc", TxtTipoDocB.Text)
             Dim MyAdapter As New SqlDataAdapter(MyCommand)
-            MyAdapter.Fill(MyDS, "Glosas")
             Try
+                MyAdapter.Fill(MyDS, "Glosas")
                 DGVGlosa.DataSource = MyDS.Tables("Glosas")
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
             Call Cierra_Coneccion()
         Else
-            DGVGlosa.DataSource = ""
+            DGVGlosa.DataSource = Nothing
         End If
 
         DGVGlosa.Refresh()
