@@ -7,6 +7,7 @@ Public Class FormBTransportista
     Public MOD_LlaveActual As String
     Public KeyBuscar As Long
     Public KeyBuscar1 As Long
+    Private OmitirActivated As Boolean
 
     ''' <summary>
     ''' This runs again whenever the form regains focus, for example after the FormETrasportista
@@ -14,6 +15,10 @@ Public Class FormBTransportista
     ''' </summary>
     Private Sub FormBTransportista_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
+        If OmitirActivated Then
+            OmitirActivated = False
+            Exit Sub
+        End If
         Call Buscar()
 
     End Sub
@@ -71,7 +76,7 @@ Public Class FormBTransportista
             Consulta_sql = "exec TORVEREX_mpercontactosTransportista_Buscar '" & VELTEVIK_Cliente & "','" & VELTEVIK_Empresa & "'" & "," & 0
         Else
             Consulta_sql = "exec TORVEREX_mpercontactosTransportista_Buscar '" & VELTEVIK_Cliente & "','" & VELTEVIK_Empresa & "'"
-            Consulta_sql = Consulta_sql & ",'" & IIf(VELTEVIK_LlaveActual <> 0, VELTEVIK_LlaveActual, 0) & "'"
+            Consulta_sql = Consulta_sql & ",'" & IIf(IsNumeric(VELTEVIK_LlaveActual) AndAlso VELTEVIK_LlaveActual <> 0, VELTEVIK_LlaveActual, 0) & "'"
         End If
 
         Consulta_sql = Consulta_sql & ",@Patente"
@@ -87,6 +92,7 @@ Public Class FormBTransportista
 
         Catch ex As Exception
 
+            OmitirActivated = True
             MsgBox(ex.ToString)
 
         End Try
@@ -177,6 +183,7 @@ Public Class FormBTransportista
         KeyBuscar1 = DGVBuscar.Item("IdTransportista", DGVBuscar.CurrentCell.RowIndex).Value
 
         Fcontactos.ShowDialog()
+        Fcontactos.Dispose()
 
     End Sub
     Private Sub ButtonConBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConBorrar.Click
@@ -217,6 +224,7 @@ Public Class FormBTransportista
                 Buscar()
 
             Catch ex As Exception
+                If Conn.State <> System.Data.ConnectionState.Closed Then Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
 
