@@ -9,12 +9,17 @@ Public Class FormBTrato
     Public MOD_AccionActual As String
     Public KeyBuscar As Long
     Public xdesde As String
+    Private OmitirActivacion As Boolean
 
     ''' <summary>
-    ''' Runs on every activation, including when an edit dialog closes, so the grid is reloaded and
-    ''' KeyBuscar puts the cursor back on the edited row.
+    ''' Runs on every activation except the one that follows closing the error box, including when an
+    ''' edit dialog closes, so the grid is reloaded and KeyBuscar puts the cursor back on the edited row.
     ''' </summary>
     Private Sub FormBTrato_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If OmitirActivacion Then
+            OmitirActivacion = False
+            Return
+        End If
         Buscar()
     End Sub
 
@@ -116,6 +121,8 @@ Public Class FormBTrato
                 End If
             End If
         End If
+        F.Dispose()
+        F2.Dispose()
     End Sub
 
     Private Sub Buscar()
@@ -148,12 +155,13 @@ Public Class FormBTrato
             da.Fill(dt)
             bs.DataSource = dt
         Catch ex As Exception
+            OmitirActivacion = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
         DGVBuscar.DataSource = bs.DataSource
         DGVBuscar.Refresh()
-        If KeyBuscar <> 0 Then
+        If KeyBuscar <> 0 AndAlso bs.DataSource IsNot Nothing Then
             ' Find returns -1 when the id is absent. The row is then left unpositioned and the
             ' grid is not scrolled.
             Key = bs.Find("IdTCabeza", KeyBuscar)
