@@ -4,12 +4,17 @@ Public Class FormBTratoResumen
 
     Public MOD_AccionActual As String
     Public KeyBuscar As Long
+    Private mBuscarFallo As Boolean
 
     ''' <summary>
-    ''' Runs on every reactivation, so the grid reloads and repositions after the edit or new dialog
-    ''' closes.
+    ''' Runs on every reactivation except the one that follows a failed search's error box, so the
+    ''' grid reloads and repositions after the edit or new dialog closes.
     ''' </summary>
     Private Sub FormBTratoResumen_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If mBuscarFallo Then
+            mBuscarFallo = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
 
@@ -71,6 +76,7 @@ Public Class FormBTratoResumen
         ' Key zero tells the edit form to create a record.
         VELTEVIK_LlaveActual = 0
         mTrobras.ShowDialog()
+        mTrobras.Dispose()
     End Sub
     Private Sub Editar(ByVal Param As String)
         Dim mTrobras As New FormETratoResumen
@@ -94,6 +100,7 @@ Public Class FormBTratoResumen
                 End If
             End If
         End If
+        mTrobras.Dispose()
     End Sub
     Private Sub Buscar()
 
@@ -121,6 +128,7 @@ Public Class FormBTratoResumen
             DAPBuscar.Fill(DTBuscar)
             BSP.DataSource = DTBuscar
         Catch exc As Exception
+            mBuscarFallo = True
             MsgBox(exc.ToString)
         End Try
 
