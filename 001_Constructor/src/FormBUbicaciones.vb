@@ -50,8 +50,8 @@ Public Class FormBUbicaciones
             ' Rebuilds the code as the parent's four-character area, a dash and up to 15
             ' characters of the node. For example, "A001" and "PISO2" give "A001-PISO2".
             TxtUbicacion.Text = Mid$(myNode.Parent.Text, 1, 4) & "-" & Mid$(myNode.Text, 1, 15)
-            TxtUbicacion1.Text = Mid$(myNode.Text, 1, 4)
-            TxtUbicacion2.Text = Mid$(myNode.Text, 6, 15)
+            TxtUbicacion1.Text = Mid$(myNode.Parent.Text, 1, 4)
+            TxtUbicacion2.Text = Mid$(myNode.Text, 1, 15)
             ' The caller reads the result here after the form closes.
             VELTEVIK_varstr1 = TxtUbicacion.Text
             Me.Close()
@@ -67,7 +67,9 @@ Public Class FormBUbicaciones
         SqlCmd.Parameters.AddWithValue("@Llave", If(MOD_LlaveActual, ""))
         SqlCmd.Connection = Conn
 
-        Dim dr As SqlClient.SqlDataReader = SqlCmd.ExecuteReader()
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Try
+        dr = SqlCmd.ExecuteReader()
 
         Dim abuscar As String = ""
         ' Starts at -1 so the first area added gets index 0.
@@ -87,9 +89,11 @@ Public Class FormBUbicaciones
             ' "A001" and the child "PISO2".
             TreeView1.Nodes(wz).Nodes.Add(Mid$(dr("Ubicacion"), 6, 15))
         Loop
+        Finally
         TreeView1.EndUpdate()
-        dr.Close()
+        If dr IsNot Nothing Then dr.Close()
         Cierra_Coneccion()
+        End Try
     End Sub
     Private Sub Inicia_campos()
         TxtGrupoUbic.Text = ""
