@@ -21,11 +21,15 @@ Public Class FormBUbicacionesMult
 
     Public wcantitadUbicaciones As Long
 
+    Private wActivado As Boolean
+
     ''' <summary>
-    ''' Activated also fires right after Load on first show, so the grid is queried twice on opening
-    ''' and again whenever the form regains focus.
+    ''' Activated also fires right after Load on first show, so the grid is queried twice on opening;
+    ''' later activations do not query it again.
     ''' </summary>
     Private Sub FormBUbicacionesMult_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If wActivado Then Exit Sub
+        wActivado = True
         Buscar()
     End Sub
 
@@ -182,7 +186,7 @@ Public Class FormBUbicacionesMult
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
 
         ' The text is converted to a number for this comparison, so "0.0000" counts as zero.
-        If TxtCantidad.Text = 0 Then
+        If Not IsNumeric(TxtCantidad.Text) OrElse CDbl(TxtCantidad.Text) = 0 Then
             MsgBox("Debe especificar cantidad.")
             Exit Sub
         End If
@@ -321,7 +325,7 @@ Public Class FormBUbicacionesMult
     Private Sub calcular_total()
         ' Both texts are converted to numbers; price 12.50 and quantity 4.0000 store "50" without
         ' formatting.
-        TxtTotal.Text = TxtPrecio.Text * TxtCantidad.Text
+        If IsNumeric(TxtCantidad.Text) Then TxtTotal.Text = TxtPrecio.Text * TxtCantidad.Text
     End Sub
 
     Private Sub TxtCantidad_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad.LostFocus
@@ -418,6 +422,8 @@ Public Class FormBUbicacionesMult
                             ' quantity. Example: limit 3 with 3 recorded is refused.
                             If wcantinicio <= IIf(DBNull.Value.Equals(rs2!Cantidad) = True, 0, rs2!Cantidad) Then
                                 MsgBox("Consumo sobrepasa cantidad permitida en Inicio de 1ºPartida.")
+                                rs2.Close()
+                                Cierra_Coneccion()
                                 Return False
                             End If
                         End If
