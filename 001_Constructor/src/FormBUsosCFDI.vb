@@ -86,10 +86,13 @@ Public Class FormBUsosCFDI
         Dim da As New SqlClient.SqlDataAdapter(strSQL, Conn)
         Dim bs As New BindingSource()
         Dim dt As New DataTable
-        da.Fill(dt)
-        bs.DataSource = dt
-        DGVBuscar.DataSource = bs.DataSource
-        Cierra_Coneccion()
+        Try
+            da.Fill(dt)
+            bs.DataSource = dt
+            DGVBuscar.DataSource = bs.DataSource
+        Finally
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub ButtonAyuda_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAyuda.Click
