@@ -70,6 +70,9 @@ Partial Public Class FormCotizacionVentaRECR
             Else
                 ' With no rate row for this currency and date, the rate shown is 1.
                 TxtCambio.Text = 1
+                dr.Close()
+                Cierra_Coneccion()
+                Exit Sub
             End If
 
             ' A SqlDataReader keeps its connection busy until it is closed, so it is closed before
@@ -84,6 +87,8 @@ Partial Public Class FormCotizacionVentaRECR
                 ' This literal uses a comma as its decimal separator.
                 TxtCambio.Text = "1,00000"
                 Exit Sub
+            ElseIf CStr(parDoc) = "" Then
+                TxtCambio.Text = 1
             Else
                 TxtCambio.Text = CDbl(parDoc)
                 ' Formats the rate with five decimals and culture group separators, so 3.5 shows
