@@ -135,7 +135,7 @@ Partial Public Class FormCotizacionVentaRECR
     Private Sub Llena_Campos()
         Dim dt As New DataSet
         Dim Comando As SqlClient.SqlCommand
-        Dim Lector As SqlClient.SqlDataReader
+        Dim Lector As SqlClient.SqlDataReader = Nothing
 
         txtCotDetalle.Text = MOD_LlaveActual
 
@@ -144,6 +144,7 @@ Partial Public Class FormCotizacionVentaRECR
         If Val(txtCotDetalle.Text) = 0 Then Exit Sub
 
         Abre_Coneccion(False)
+        Try
 
         Comando = New SqlClient.SqlCommand
         Comando.CommandText = String.Format("exec TORVEREX_VentaCotizacionDetalle_editar @IdCotDetalle")
@@ -152,7 +153,7 @@ Partial Public Class FormCotizacionVentaRECR
 
         Lector = Comando.ExecuteReader
         If Lector.Read Then
-            CheckSeñalInfor.Checked = IIf(DBNull.Value.Equals(Lector("señalInformativa") = "Si"), True, False)
+            CheckSeñalInfor.Checked = (Lector("señalInformativa").ToString = "Si")
             ComboTipo.Text = IIf(DBNull.Value.Equals(Lector("tipo")), "", Lector("tipo"))
             TxtIdRec.Text = IIf(DBNull.Value.Equals(Lector("IdRec")), 0, Lector("IdRec"))
             TxtNombre.Text = IIf(DBNull.Value.Equals(Lector("Nombre")), "", Lector("Nombre"))
@@ -195,15 +196,14 @@ Partial Public Class FormCotizacionVentaRECR
         If IsNumeric(TxtAncho.Text) Then TxtAncho.Text = CDbl(TxtAncho.Text).ToString("N2")
         If IsNumeric(TxtAlto.Text) Then TxtAlto.Text = CDbl(TxtAlto.Text).ToString("N2")
         If IsNumeric(TxtDiametro.Text) Then TxtDiametro.Text = CDbl(TxtDiametro.Text).ToString("N2")
+        ' The converted cost is taken before the cost is rounded by N0 below. Both boxes must
+        ' hold numbers here, or CDbl throws.
+        TxtCostoMoneda.Text = (CDbl(TxtCosto.Text) * CDbl(TxtCambio.Text)).ToString("N0")
         If IsNumeric(TxtCosto.Text) Then TxtCosto.Text = CDbl(TxtCosto.Text).ToString("N0")
         If IsNumeric(TxtPrecio.Text) Then TxtPrecio.Text = CDbl(TxtPrecio.Text).ToString("N0")
         If IsNumeric(TxtDescDet.Text) Then TxtDescDet.Text = CDbl(TxtDescDet.Text).ToString("N0")
         If IsNumeric(TxtSubTot.Text) Then TxtSubTot.Text = CDbl(TxtSubTot.Text).ToString("N0")
 
-        ' Cost and rate are read back from display text, so the cost has already been rounded by
-        ' N0 above; a cost of 12.4 shows as 12 and, at a rate of 800, gives 9,600 rather than
-        ' 9,920. Both boxes must hold numbers here, or CDbl throws.
-        TxtCostoMoneda.Text = (CDbl(TxtCosto.Text) * CDbl(TxtCambio.Text)).ToString("N0")
         If IsNumeric(TxtPorcMargen1.Text) Then TxtPorcMargen1.Text = CDbl(TxtPorcMargen1.Text).ToString("N2")
         If IsNumeric(TxtMargen1.Text) Then TxtMargen1.Text = CDbl(TxtMargen1.Text).ToString("N0")
         If IsNumeric(TxtPorcMargen2.Text) Then TxtPorcMargen2.Text = CDbl(TxtPorcMargen2.Text).ToString("N2")
@@ -212,8 +212,10 @@ Partial Public Class FormCotizacionVentaRECR
         ' The reader and connection stay open until after these two calls.
         nombrePresupAreaPartida()
         BuscarRecursoSeñalInfo()
-        Lector.Close()
+        Finally
+        If Lector IsNot Nothing Then Lector.Close()
         Cierra_Coneccion()
+        End Try
 
     End Sub
 
