@@ -103,7 +103,7 @@ Partial Public Class FormCotizacionVentaRECR
 
         ' With no supplier price row, the cost falls back to 0.
         If dr.Read() Then
-            TxtCosto.Text = IIf(DBNull.Value.Equals(dr.Item("Precio")), "", dr.Item("Precio"))
+            TxtCosto.Text = IIf(DBNull.Value.Equals(dr.Item("Precio")), 0, dr.Item("Precio"))
         Else
             TxtCosto.Text = 0
         End If
@@ -152,9 +152,11 @@ Partial Public Class FormCotizacionVentaRECR
                     PanelAreaPartida.Visible = True
                 End If
                 dr.Close()
+                Cierra_Coneccion()
             End If
         Catch ex As Exception
             MsgBox("Error al buscar Ppto., Area, Partida" & ex.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -203,7 +205,7 @@ Partial Public Class FormCotizacionVentaRECR
 
     Private Sub TxtDiametro_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiametro.LostFocus
         ' A zero diameter skips the area and price recalculation.
-        If CDbl(TxtDiametro.Text) = 0 Then
+        If IsNumeric(TxtDiametro.Text) AndAlso CDbl(TxtDiametro.Text) = 0 Then
         Else
             CalculaArea()
             Calcula()
@@ -215,9 +217,9 @@ Partial Public Class FormCotizacionVentaRECR
         Calcula()
     End Sub
     Private Sub TxtAncho_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAncho.LostFocus
-        ' Width only triggers a recalculation when both width and height are non-zero, and Calcula
-        ' is not run from here.
-        If CDbl(TxtAncho.Text) <> 0 And CDbl(TxtAlto.Text) <> 0 Then
+        ' Width only triggers a recalculation when both width and height are non-zero or either
+        ' is not a number, and Calcula is not run from here.
+        If Not IsNumeric(TxtAncho.Text) OrElse Not IsNumeric(TxtAlto.Text) OrElse (CDbl(TxtAncho.Text) <> 0 And CDbl(TxtAlto.Text) <> 0) Then
             CalculaDimension()
         End If
 
@@ -307,7 +309,7 @@ Partial Public Class FormCotizacionVentaRECR
 
             ElseIf CDbl(TxtCostoMoneda.Text) <> 0 And CDbl(TxtMargen1.Text) = 0 Then
 
-                TxtMargen2.Text = ((CDbl(TxtCostoMoneda.Text) * CDbl(TxtPorcMargen1.Text) / 100) + CDbl(TxtCostoMoneda.Text)).ToString("N0")
+                TxtMargen2.Text = ((CDbl(TxtCostoMoneda.Text) * CDbl(TxtPorcMargen2.Text) / 100) + CDbl(TxtCostoMoneda.Text)).ToString("N0")
                 TxtPrecio.Text = TxtMargen2.Text
 
             End If
@@ -317,8 +319,8 @@ Partial Public Class FormCotizacionVentaRECR
         End Try
     End Sub
     Private Sub TxtCosto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCosto.LostFocus
-        If IsNumeric(TxtCostoMoneda.Text) = False Then
-            TxtCostoMoneda.Text = 0
+        If IsNumeric(TxtCosto.Text) = False Then
+            TxtCosto.Text = 0
         End If
         ' This recomputes the converted cost from TxtCosto and TxtCambio, then reruns both margins
         ' and Calcula so the price follows an edited cost.
