@@ -54,6 +54,7 @@ Public Class FormDTELibrosEdit
         mcomando.Parameters.AddWithValue("@idcabeza", xidcabezalbr)
         mcomando.Connection = Conn
         Dim dr As SqlDataReader = mcomando.ExecuteReader()
+        Try
         ' If the header is not found, the fields keep their previous text. txtmes then still shows
         ' VELTEVIK_LlaveActual.
         If (dr.Read()) Then
@@ -61,11 +62,17 @@ Public Class FormDTELibrosEdit
             txttipolibro.Text = IIf(System.DBNull.Value.Equals(dr.Item("Tipo")), "", dr.Item("Tipo"))
             txtano.Text = IIf(System.DBNull.Value.Equals(dr.Item("ano")), "", dr.Item("ano"))
             txtmes.Text = IIf(System.DBNull.Value.Equals(dr.Item("mes")), "", dr.Item("mes"))
-            txtingreso.Text = Convert.ToDateTime(IIf(System.DBNull.Value.Equals(dr.Item("Fingreso")), "", dr.Item("Fingreso"))).ToString("dd-MM-yyyy")
+            If System.DBNull.Value.Equals(dr.Item("Fingreso")) Then
+                txtingreso.Text = ""
+            Else
+                txtingreso.Text = Convert.ToDateTime(dr.Item("Fingreso")).ToString("dd-MM-yyyy")
+            End If
             txtestado.Text = IIf(System.DBNull.Value.Equals(dr.Item("EstadoSII")), "", dr.Item("EstadoSII"))
         End If
+        Finally
         dr.Close()
         Cierra_Coneccion()
+        End Try
 
     End Sub
 
@@ -224,6 +231,7 @@ Public Class FormDTELibrosEdit
             ElseIf txtoperacion.Text = "Guia" Then
 
 
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         Catch ex As Exception
@@ -279,6 +287,7 @@ Public Class FormDTELibrosEdit
 
             If xmldoc.SelectSingleNode("RECEPCIONDTE/TRACKID") Is Nothing Then
                 MsgBox("Error al Recibir Respuesta: " & xmldoc.OuterXml)
+                Exit Sub
 
             Else
                 Dim strtrackId = xmldoc.SelectSingleNode("RECEPCIONDTE/TRACKID").InnerText
@@ -343,7 +352,7 @@ Public Class FormDTELibrosEdit
         Dim Resp As Integer
         If Not IsNothing(DGVDetalle.CurrentCell) Then
             If DGVDetalle.CurrentCell.Selected Then
-                KeyBuscar = DGVDetalle.Item("idLBRDetalle", DGVDetalle.CurrentCell.RowIndex).Value
+                KeyBuscar1 = DGVDetalle.Item("idLBRDetalle", DGVDetalle.CurrentCell.RowIndex).Value
                 Resp = MsgBox("¿ Esta seguro de Eliminar documento ?", MsgBoxStyle.YesNo)
                 ' Answering No leaves the document in the ledger.
                 If Resp = vbNo Then Exit Sub
@@ -467,6 +476,10 @@ Public Class FormDTELibrosEdit
 
         Catch ex As Exception
             MsgBox("Error al Imprimir :" & ex.Message)
+        Finally
+            rDoc.Close()
+            rDoc.Dispose()
+            FormVistaPreviaRep.Dispose()
         End Try
 
 
@@ -498,6 +511,8 @@ Public Class FormDTELibrosEdit
                 comando.ExecuteReader()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
+                Exit Sub
             End Try
             Cierra_Coneccion()
             MsgBox("Libro Eliminado")
