@@ -81,9 +81,13 @@ Public Class FormDTEOpciones
             txtpuertoentrante.Text = resp("ESTADODTE_PORT_POP").ToString
 
             ' IIf evaluates both branches, and the stored string is converted to Boolean, so only
-            ' "True" or "False" loads. Any other text throws, and the catch below then leaves the
-            ' password and certificate fields empty.
-            Chk_ssl.Checked = IIf(resp("ESTADODTE_TLS/SSL").ToString <> "", resp("ESTADODTE_TLS/SSL").ToString, False)
+            ' "True" or "False" loads. A missing key or any other text leaves the box unchecked
+            ' and the remaining fields still load.
+            Try
+                Chk_ssl.Checked = IIf(resp("ESTADODTE_TLS/SSL").ToString <> "", resp("ESTADODTE_TLS/SSL").ToString, False)
+            Catch exSsl As Exception
+                Chk_ssl.Checked = False
+            End Try
 
             TxtClaveSaliente.Text = resp("ESTADODTE_PASSWORD").ToString
 
@@ -112,14 +116,14 @@ Public Class FormDTEOpciones
             ClaseFacturador.DTE_ActualizarConfiguracion(TxtCorreoSaliente.Text, TxtSMTPSaliente.Text, txtpuertosaliente.Text, _
                                 TxtPOPEntrante.Text, txtpuertoentrante.Text, CStr(Chk_ssl.Checked), TxtClaveSaliente.Text)
 
+            ' Reloads only after a successful update, so a failed update keeps the user's edits.
+            Llena_Campos()
+
+            Activa_Campos(3)
+
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        ' Reloads even when the update failed, so the form shows the stored values and the user's
-        ' unsaved edits are lost.
-        Llena_Campos()
-
-        Activa_Campos(3)
 
     End Sub
 
