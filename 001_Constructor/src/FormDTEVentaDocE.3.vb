@@ -330,6 +330,7 @@ Partial Public Class FormDTEVentaDocE
                 If Not VELTEVIK_Pais.ToUpper.ToString = "CHILE" Or (VELTEVIK_Cliente.ToUpper.ToString = "TORVEREX" And VELTEVIK_Empresa.ToUpper.ToString <> "TORVEREX") Then
                     If Not TORVEREX_ValidaCuentasCentralizacion(widlibrocabeza, Year(VELTEVIK_Fecha)) Then
                         MsgBox("Documento sin Configuracion de centralización.")
+                        Cierra_Coneccion()
                         Return (0)
                     End If
                     comando1 = New SqlCommand("TORVEREX_contlibrocabeza_centralizarM", Conn)
@@ -373,6 +374,7 @@ Partial Public Class FormDTEVentaDocE
             Return (widlibrocabeza)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
             Return (0)
         End Try
 
@@ -426,6 +428,7 @@ Partial Public Class FormDTEVentaDocE
                 MsgBox("Documento sin Configuracion de centralización.")
                 ' Missing configuration leaves before the retention update and the approver
                 ' e-mail.
+                Cierra_Coneccion()
                 Exit Sub
             End If
             comando1a = New SqlCommand("TORVEREX_contlibrocabeza_centralizarM", Conn)
