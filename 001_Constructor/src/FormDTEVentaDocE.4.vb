@@ -10,7 +10,7 @@ Partial Public Class FormDTEVentaDocE
     Private Sub GrabarFact(ByVal TxtIdDetalle As String, ByVal txtidguia As String, ByVal TxtIdRec As String,
                            ByVal TxtNombre As String,
                            ByVal xnotas As String,
-                           ByVal txtCantidad As Integer, ByVal TxtUniEmbalaje As Integer,
+                           ByVal txtCantidad As Integer, ByVal TxtUniEmbalaje As String,
                            ByVal TxtPrecio As Double, ByVal TxtPrecioMoneda As Integer,
                            ByVal wcambio As Double,
                            ByVal TxtDescDet As String, ByVal txtdescvalor As Double, ByVal TxtSubTot As Double,
@@ -122,8 +122,7 @@ Partial Public Class FormDTEVentaDocE
 
             ' SqlClient fills the output parameter @IdDTEDetalleAct only after the reader returned
             ' here is closed, so read p104 only after that close.
-            cmd.ExecuteReader()
-            Cierra_Coneccion()
+            cmd.ExecuteReader().Close()
             ' TxtIdDetalle is passed ByVal, so the id stored here stays inside this method and the
             ' caller does not see it.
             TxtIdDetalle = p104.Value
@@ -131,6 +130,8 @@ Partial Public Class FormDTEVentaDocE
             ' A failure on one line only shows the message. GrabarDetNV then carries on with the
             ' next row, and lines saved before it remain saved.
             MsgBox(x.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
     ''' <summary>
@@ -211,13 +212,13 @@ Partial Public Class FormDTEVentaDocE
         ' them makes CStr or CInt throw here, outside any Try, and rows already sent are not
         ' undone. An empty table makes no calls.
         For item = 0 To dtsDetalleNV.Tables(0).Rows.Count - 1
-            ' Cantidad is passed both as the quantity and as TxtUniEmbalaje, so @unmditem receives
-            ' the quantity. Currency, exchange rate, discount amount, tax rate and tax value are
+            ' Cantidad is passed as the quantity and UniEmbalaje as TxtUniEmbalaje, so @unmditem
+            ' receives the packing unit. Currency, exchange rate, discount amount, tax rate and tax value are
             ' sent as 0. "No" makes @indexe 0, and "" makes @impuestotipo 0 through Val. The
             ' detail id "0" goes to @IdDTEDetalle on every call.
             GrabarFact(CStr(0), CStr(dtsDetalleNV.Tables(0).Rows(item)("IDODetalle")), CStr(dtsDetalleNV.Tables(0).Rows(item)("IdRec")),
                        CStr(dtsDetalleNV.Tables(0).Rows(item)("Nombre")), CStr(dtsDetalleNV.Tables(0).Rows(item)("Notas")),
-                       CInt(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), CInt(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), Convert.ToDouble(dtsDetalleNV.Tables(0).Rows(item)("Precio")), 0, 0, CStr(dtsDetalleNV.Tables(0).Rows(item)("DescDet")), 0, CDbl(dtsDetalleNV.Tables(0).Rows(item)("SubTot")), 0, 0, "No", "", CDbl(dtsDetalleNV.Tables(0).Rows(item)("ValorFlete")))
+                       CInt(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), CStr(dtsDetalleNV.Tables(0).Rows(item)("UniEmbalaje")), Convert.ToDouble(dtsDetalleNV.Tables(0).Rows(item)("Precio")), 0, 0, CStr(dtsDetalleNV.Tables(0).Rows(item)("DescDet")), 0, CDbl(dtsDetalleNV.Tables(0).Rows(item)("SubTot")), 0, 0, "No", "", CDbl(dtsDetalleNV.Tables(0).Rows(item)("ValorFlete")))
         Next item
     End Function
     ''' <summary>
@@ -282,11 +283,11 @@ Partial Public Class FormDTEVentaDocE
 
         dtsDetalleFactu.Tables.Add(dttDetalleFactu)
 
+        Dim rdr1 As SqlClient.SqlDataReader = Nothing
         Try
             Abre_Coneccion(False)
 
             Dim CMD1 As New SqlClient.SqlCommand
-            Dim rdr1 As SqlClient.SqlDataReader
             CMD1.CommandText = "exec TORVEREX_Ventaocdetalle_buscar @Cliente, @Empresa, @IdOCabeza"
             ' Concatenating with "" turns Nothing into "" and passes every value as text.
             ' AddWithValue then sends it as NVarChar.
@@ -303,21 +304,21 @@ Partial Public Class FormDTEVentaDocE
             ' of the row just added.
             While rdr1.Read()
                 dtsDetalleFactu.Tables(0).Rows.Add()
-                ' A NULL becomes "", which fits the String columns. For an Int32 or Double column
-                ' such as Cantidad or Precio the table cannot store "" and throws. The Catch then
+                ' A NULL becomes "" in the String columns and stays DBNull in the Int32 and Double
+                ' columns. On any other error the Catch
                 ' ends the load, and the rows added so far stay in the set, including the partly
                 ' filled one.
-                dtsDetalleFactu.Tables(0).Rows(contador)("IDODetalle") = IIf(DBNull.Value.Equals(rdr1("IDODetalle")), "", rdr1("IDODetalle"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("IdRec") = IIf(DBNull.Value.Equals(rdr1("IdRec")), "", rdr1("IdRec"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("IDODetalle") = IIf(DBNull.Value.Equals(rdr1("IDODetalle")), DBNull.Value, rdr1("IDODetalle"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("IdRec") = IIf(DBNull.Value.Equals(rdr1("IdRec")), DBNull.Value, rdr1("IdRec"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("Nombre") = IIf(DBNull.Value.Equals(rdr1("Nombre")), "", rdr1("Nombre"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("Unidad") = IIf(DBNull.Value.Equals(rdr1("Unidad")), "", rdr1("Unidad"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("UniEmbalaje") = IIf(DBNull.Value.Equals(rdr1("UniEmbalaje")), "", rdr1("UniEmbalaje"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("Cantidad") = IIf(DBNull.Value.Equals(rdr1("Cantidad")), "", rdr1("Cantidad"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("Precio") = IIf(DBNull.Value.Equals(rdr1("Precio")), "", rdr1("Precio"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("SubTot") = IIf(DBNull.Value.Equals(rdr1("SubTot")), "", rdr1("SubTot"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("DescDet") = IIf(DBNull.Value.Equals(rdr1("DescDet")), "", rdr1("DescDet"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("CantCompra") = IIf(DBNull.Value.Equals(rdr1("CantCompra")), "", rdr1("CantCompra"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("TotalCompra") = IIf(DBNull.Value.Equals(rdr1("TotalCompra")), "", rdr1("TotalCompra"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("Cantidad") = IIf(DBNull.Value.Equals(rdr1("Cantidad")), DBNull.Value, rdr1("Cantidad"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("Precio") = IIf(DBNull.Value.Equals(rdr1("Precio")), DBNull.Value, rdr1("Precio"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("SubTot") = IIf(DBNull.Value.Equals(rdr1("SubTot")), DBNull.Value, rdr1("SubTot"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("DescDet") = IIf(DBNull.Value.Equals(rdr1("DescDet")), DBNull.Value, rdr1("DescDet"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("CantCompra") = IIf(DBNull.Value.Equals(rdr1("CantCompra")), DBNull.Value, rdr1("CantCompra"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("TotalCompra") = IIf(DBNull.Value.Equals(rdr1("TotalCompra")), DBNull.Value, rdr1("TotalCompra"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("Notas") = IIf(DBNull.Value.Equals(rdr1("notas")), "", rdr1("notas"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("Habitacion") = IIf(DBNull.Value.Equals(rdr1("Habitacion")), "", rdr1("Habitacion"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("desde") = IIf(DBNull.Value.Equals(rdr1("desde")), "", rdr1("desde"))
@@ -328,16 +329,17 @@ Partial Public Class FormDTEVentaDocE
                 dtsDetalleFactu.Tables(0).Rows(contador)("FFacturacion") = IIf(DBNull.Value.Equals(rdr1("FFacturacion")), "", rdr1("FFacturacion"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("EstadoLinea") = IIf(DBNull.Value.Equals(rdr1("EstadoLinea")), "", rdr1("EstadoLinea"))
                 dtsDetalleFactu.Tables(0).Rows(contador)("ModoOC") = IIf(DBNull.Value.Equals(rdr1("ModoOC")), "", rdr1("ModoOC"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("ValorFlete") = IIf(DBNull.Value.Equals(rdr1("ValorFlete")), "", rdr1("ValorFlete"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("FleteUnitario") = IIf(DBNull.Value.Equals(rdr1("FleteUnitario")), "", rdr1("FleteUnitario"))
-                dtsDetalleFactu.Tables(0).Rows(contador)("Saldo") = IIf(DBNull.Value.Equals(rdr1("Saldo")), "", rdr1("Saldo"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("ValorFlete") = IIf(DBNull.Value.Equals(rdr1("ValorFlete")), DBNull.Value, rdr1("ValorFlete"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("FleteUnitario") = IIf(DBNull.Value.Equals(rdr1("FleteUnitario")), DBNull.Value, rdr1("FleteUnitario"))
+                dtsDetalleFactu.Tables(0).Rows(contador)("Saldo") = IIf(DBNull.Value.Equals(rdr1("Saldo")), DBNull.Value, rdr1("Saldo"))
                 contador = contador + 1
             End While
-            rdr1.Close()
-            Cierra_Coneccion()
             Llena_DetalleFactu = dtsDetalleFactu
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If rdr1 IsNot Nothing Then rdr1.Close()
+            Cierra_Coneccion()
         End Try
         ' This assignment also runs after the Catch, so callers always get a DataSet. After a
         ' failure it holds only the rows read before the error.
