@@ -201,6 +201,7 @@ Partial Public Class FormDTEVentaDocEEdit
 
         Catch ex As Exception
             ' On failure the form stays open with its values, so the user can retry.
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -382,18 +383,22 @@ Partial Public Class FormDTEVentaDocEEdit
         End If
         ' This runs even after a failed calculation, and it forces the price back to two decimals
         ' whatever the country formatting.
-        TxtAvance.Text = CDbl(TxtAvance.Text).ToString("N2")
-        TxtRetencionFacturada.Text = CDbl(TxtRetencionFacturada.Text).ToString("N2")
-        TxtRetencionNoFacturada.Text = CDbl(TxtRetencionNoFacturada.Text).ToString("N2")
-        TxtPrecio.Text = CDbl(TxtPrecio.Text).ToString("N2")
-        TxtSubTot.Text = CDbl(TxtSubTot.Text).ToString("N2")
-        ' A zero TxtPrecioImp means the tax-inclusive price is derived from TxtPrecio; otherwise
-        ' TxtPrecio is derived back from TxtPrecioImp.
-        If TxtPrecioImp.Text = 0 Then
-            TxtPrecioImp.Text = MontoConIGV(TxtPrecio.Text, 0, 1, 0)
-        Else
-            TxtPrecio.Text = MontoConIGV(TxtPrecioImp.Text, 0, 2, 0)
-        End If
+        Try
+            TxtAvance.Text = CDbl(TxtAvance.Text).ToString("N2")
+            TxtRetencionFacturada.Text = CDbl(TxtRetencionFacturada.Text).ToString("N2")
+            TxtRetencionNoFacturada.Text = CDbl(TxtRetencionNoFacturada.Text).ToString("N2")
+            TxtPrecio.Text = CDbl(TxtPrecio.Text).ToString("N2")
+            TxtSubTot.Text = CDbl(TxtSubTot.Text).ToString("N2")
+            ' A zero TxtPrecioImp means the tax-inclusive price is derived from TxtPrecio; otherwise
+            ' TxtPrecio is derived back from TxtPrecioImp.
+            If TxtPrecioImp.Text = 0 Then
+                TxtPrecioImp.Text = MontoConIGV(TxtPrecio.Text, 0, 1, 0)
+            Else
+                TxtPrecio.Text = MontoConIGV(TxtPrecioImp.Text, 0, 2, 0)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
 
     End Sub
 
