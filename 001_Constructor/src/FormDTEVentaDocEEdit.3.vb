@@ -129,17 +129,25 @@ Partial Public Class FormDTEVentaDocEEdit
         ' Inicia_camposB.
         Select Case Me.CBBTipoRetencion.SelectedIndex
             Case 0
-                ' Text is converted to numbers implicitly, so both boxes must hold numeric text.
+                ' Text that is empty or not numeric counts as 0.
                 ' The amount is a percentage of the progress, e.g. 5 and 40 give 2. Only the box
                 ' matching the type is filled; the other is set to 0.
-                Me.TxtRetencionFacturada.Text = Me.TxtPorcRetencion.Text * Me.TxtAvance.Text / 100
+                Me.TxtRetencionFacturada.Text = ValorNumerico(Me.TxtPorcRetencion.Text) * ValorNumerico(Me.TxtAvance.Text) / 100
                 Me.TxtRetencionNoFacturada.Text = 0
 
             Case 1
-                Me.TxtRetencionNoFacturada.Text = Me.TxtPorcRetencion.Text * Me.TxtAvance.Text / 100
+                Me.TxtRetencionNoFacturada.Text = ValorNumerico(Me.TxtPorcRetencion.Text) * ValorNumerico(Me.TxtAvance.Text) / 100
                 Me.TxtRetencionFacturada.Text = 0
         End Select
     End Sub
+
+    Private Function ValorNumerico(ByVal texto As String) As Double
+        Dim n As Double
+        If Double.TryParse(texto, n) Then
+            Return n
+        End If
+        Return 0
+    End Function
 
     Private Sub Inicia_UsuarioB()
         ' Without this permission, creating a resource from here is not allowed.
