@@ -157,7 +157,7 @@ Partial Public Class FormDTEVentaDocEEditM
                 Or westadodte = aEstadoDTE(4) Or widlibrocabeza <> 0 Then
                 If widlibrocabeza = 0 And westadodte = aEstadoDTE(1) Then
                     MsgBox("Documento En Espera Verificacion de SII. Acceso limitado a edicion.")
-                ElseIf widlibrocabeza = 0 And westadodte = aEstadoDTE(2) Or westadodte = aEstadoDTE(4) Then
+                ElseIf widlibrocabeza = 0 And (westadodte = aEstadoDTE(2) Or westadodte = aEstadoDTE(4)) Then
                     MsgBox("Documento Enviado al SII. Acceso limitado a edicion.")
                 ElseIf widlibrocabeza <> 0 Then
                     MsgBox("Documento centralizado. Acceso limitado a edicion.")
