@@ -98,7 +98,7 @@ Partial Public Class FormDTEVentaDocEEditM
                 txtmtotal.Text = CDbl(txtmtotal.Text).ToString("N" & wDecimalesMoneda)
             End If
             If IsNumeric(tasaImp.Text) Then
-                txtvalImp.Text = CDbl(txtvalImp.Text).ToString("N" & VELTEVIK_DecimalesMoneda)
+                tasaImp.Text = CDbl(tasaImp.Text).ToString("N" & VELTEVIK_DecimalesMoneda)
             End If
         End If
         ' The reader is closed before the connection is released, because the connection cannot
@@ -141,11 +141,11 @@ Partial Public Class FormDTEVentaDocEEditM
             ' to the type checks in INICIA_SEGUNDOC and ButtonGrabar_Click.
             If IIf(System.DBNull.Value.Equals(dr("TpoMoneda2")), "", dr("TpoMoneda2")) = VELTEVIK_Moneda Then
                 lbl_preciopesos.Visible = False
-                TxtPrecio.Text = False
+                TxtPrecio.Enabled = False
                 LabelMoneda.Text = "Precio $"
             Else
                 lbl_preciopesos.Visible = True
-                TxtPrecio.Text = True
+                TxtPrecio.Enabled = True
                 LabelMoneda.Text = "Precio (" + IIf(System.DBNull.Value.Equals(dr("TpoMoneda2")), "", dr("TpoMoneda2")) + ")"
             End If
             ' When Llena_Campos runs later, it reformats this text with VELTEVIK_DecimalesMoneda.
