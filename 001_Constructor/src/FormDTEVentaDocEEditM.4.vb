@@ -162,19 +162,19 @@ Partial Public Class FormDTEVentaDocEEditM
             cmd.Parameters.Add(ParamMotOpeGra)
 
             Dim ParamTipoImpSec As New SqlParameter("@ImpuestoTipo2", SqlDbType.VarChar, 50)
-            ParamTipoImpSec.Value = Me.ComboImpuesto.Text
+            ParamTipoImpSec.Value = Me.cmbEspecifico2.Text
             cmd.Parameters.Add(ParamTipoImpSec)
 
             Dim ParamTasaImpSec As New SqlParameter("@ImpuestoPorc2", SqlDbType.Decimal)
             ParamTasaImpSec.Precision = 18
             ParamTasaImpSec.Scale = 5
-            ParamTasaImpSec.Value = CDec(Me.tasaImp.Text)
+            ParamTasaImpSec.Value = CDec(If(Me.txtTasaEspec2.Text <> "", Me.txtTasaEspec2.Text, 0))
             cmd.Parameters.Add(ParamTasaImpSec)
 
             Dim ParamValorImpSec As New SqlParameter("@ImpuestoValor2", SqlDbType.Decimal)
             ParamValorImpSec.Precision = 18
             ParamValorImpSec.Scale = 5
-            ParamValorImpSec.Value = CDec(Me.txtValEspec2.Text)
+            ParamValorImpSec.Value = CDec(If(Me.txtValEspec2.Text <> "", Me.txtValEspec2.Text, 0))
             cmd.Parameters.Add(ParamValorImpSec)
 
             Dim ParamTipoPrecio As New SqlParameter("@tipoPrecio", SqlDbType.VarChar, 20)
@@ -186,7 +186,7 @@ Partial Public Class FormDTEVentaDocEEditM
             ParamIdAuto.Direction = ParameterDirection.Output
             cmd.Parameters.Add(ParamIdAuto)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
             Call Cierra_Coneccion()
             ' The id returned by the procedure is written back, so a later save of this form sends
             ' that id in @IdDTEDetalle.
@@ -307,7 +307,7 @@ Partial Public Class FormDTEVentaDocEEditM
             ' The discount is rounded to VELTEVIK_DecimalesMoneda before it is subtracted, and the
             ' subtotal is formatted with wDecimalesMoneda. Example: 3 × 100 − 30 = 270.
             Me.TxtSubTot.Text = CDec((Convert.ToDouble(CDec(Me.TxtCantidad.Text) * CDec(Me.TxtPrecio.Text))) - CDec(Me.txtdescvalor.Text).ToString("N" & VELTEVIK_DecimalesMoneda)).ToString("N" & wDecimalesMoneda)
-            If ComboImpuesto.SelectedValue > 0 Then
+            If ComboLineaExenta.Text = "Si" Then
                 Me.txtvalImp.Text = "0"
                 Me.tasaImp.Text = "0"
                 Me.txtmtotal.Text = CDec(Me.TxtSubTot.Text)
