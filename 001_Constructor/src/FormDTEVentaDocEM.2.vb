@@ -343,6 +343,7 @@ Partial Public Class FormDTEVentaDocEM
         txtrutsolicita.Enabled = True
 
 
+        LblNeto.Enabled = True
         TxtNeto.Enabled = True
         txtcredconst.Enabled = True
 
@@ -375,7 +376,7 @@ Partial Public Class FormDTEVentaDocEM
 
             ElseIf ComboTipoDoc.SelectedValue.ToString.Trim() = "34" Or ComboTipoDoc.SelectedValue.ToString.Trim() = "CFACE-75" Then
                 ' These types disable the net and construction-credit fields. LblNeto is disabled
-                ' here but is not re-enabled in the reset above.
+                ' here and re-enabled in the reset above.
                 Traslado.Enabled = False
                 LblNeto.Enabled = False
                 TxtNeto.Enabled = False
