@@ -221,7 +221,11 @@ Partial Public Class FormDTEVentaDocEM
         End With
         Dim lee As SqlDataReader = Comando.ExecuteReader()
 
-        If lee.Read = True Then
+        Dim hayDetalle As Boolean = lee.Read
+        lee.Close()
+        Cierra_Coneccion()
+
+        If hayDetalle = True Then
             Return (True)
         Else
             Return (False)
