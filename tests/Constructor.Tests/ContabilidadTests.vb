@@ -484,6 +484,24 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers (FormBContMov) for a user whose option H1 denies Crear: Nuevo stays disabled.
+    <Fact>
+    Public Sub Vouchers_SinPermisoDeCrearNoOfreceNuevo()
+        Iniciar()
+        Using d As New Dialogos
+            Ejecuta("UPDATE admin_usuariosopciones SET Crear = 'Denegado' WHERE Cliente = @c AND Usuario = 'ADMIN' AND Opcion = 'H1'")
+            Try
+                VELTEVIK_AccionActual = "Buscar"
+                Using b As New FormBContMov
+                    b.Show()
+                    Assert.False(b.ButtonNuevo.Enabled)
+                End Using
+            Finally
+                Ejecuta("UPDATE admin_usuariosopciones SET Crear = 'Permitido' WHERE Cliente = @c AND Usuario = 'ADMIN' AND Opcion = 'H1'")
+            End Try
+        End Using
+    End Sub
+
     ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
     ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
     ' filter lists those alone.
