@@ -327,6 +327,50 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Libros Auxiliares > Otras compras (a book name longer than ten characters): Centralizar of the list posts the
+    ' month's pending document of that book.
+    <Fact>
+    Public Sub LibroAuxiliar_OtrasComprasCentralizaElMes()
+        Iniciar()
+        Ejecuta("delete from maprobaciones where Cliente = @c and Empresa = @e and TipoDoc = 'Libros Contables'")
+        Using d As New Dialogos
+            ParametrosAnuales()
+            Try
+                Dim id As String
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Otras compras"
+                Using f As New FormEContDoc2
+                    f.Show()
+                    f.ComboTipoDoc.Text = "Otro Doc.Compra"
+                    f.TxtNroDoc.Text = 4491
+                    f.TxtIdPer.Text = "1"
+                    f.TxtRut.Text = "77000000-9"
+                    f.ButtonGrabar.PerformClick()
+                    d.AlVer = Sub(w)
+                                  Dim l = TryCast(w, FormEContDocEdit)
+                                  If l Is Nothing Then Return
+                                  l.ComboTipoTotal.Text = "Afecto"
+                                  l.TxtCuentaContable.Text = "5104401"
+                                  l.TxtValor.Text = 700
+                                  l.ButtonGrabar.PerformClick()
+                              End Sub
+                    f.ButtonRecNueva.PerformClick()
+                    d.AlVer = Nothing
+                    id = f.TxtIdLibroCabeza.Text
+                End Using
+                VELTEVIK_AccionActual = "Buscar" : VELTEVIK_LlaveActual = "Otras compras"
+                Using b As New FormBContDoc
+                    b.Show()
+                    d.AlVer = Sub(w) w.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes)?.PerformClick()
+                    b.ButtonCentralizar.PerformClick()
+                    d.AlVer = Nothing
+                    Assert.Equal("Centralizado", CStr(Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("IdLibroCabeza").Value) = id).Cells("EstadoCont").Value))
+                End Using
+            Finally
+                Ejecuta("delete from contparametros where Cliente = @c and Empresa = @e and Ano = " & Year(VELTEVIK_Fecha))
+            End Try
+        End Using
+    End Sub
+
     ' Libros Auxiliares > Compras: Centralizar in a year without Parámetros Anuales is refused, and makes no voucher
     ' whose VAT and supplier lines would carry no account.
     <Fact>
