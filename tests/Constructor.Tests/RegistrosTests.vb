@@ -163,6 +163,22 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Avance de obra (FormBObraFechas): a line saved without touching the year goes under the current year, not 2018.
+    <Fact>
+    Public Sub ObraFechas_GrabaEnElAnioEnCurso()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_OpcionObra = 1
+            Using f As New FormBObraFechas
+                f.Show()
+                f.lbxObras.SelectedIndex = 0
+                f.txtAvFisicoProy.Text = "10"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal({CStr(Year(Now))}, Textos(f.DGVGlosa, "Anio").ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' The works and result centres pickers (Descarga Remuneraciones' work, Boletas de Garantía's centre) offer the active
     ' ones alone: the 'Si' their calls write in is Activo (issue 76).
     <Fact>
