@@ -412,6 +412,27 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' With 10 of E3850 in BOD1, Devolucion Prestamos of 2 of a loan of 5 at 1.000 (Total 5.000) saves the Total of the 2.
+    <Fact>
+    Public Sub PrestamoDevueltoEnParte_GuardaElTotalDeLoDevuelto()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 3850, 'E3850', 'Andamio', 'UN', 'Si')")
+        Ejecuta("INSERT INTO bodsalidacabeza (Cliente, Empresa, Obra, IdBCabeza, TipoBod, NroBodObra, IdRecibe, ObraDestino) VALUES (@c, @e, @o, 3850, 'Prestamo Personas', 391, 3850, ''), (@c, @e, @o, 3852, 'Devolucion Prestamo', 392, 3850, ''), (@c, @e, @o, 3853, 'Devolucion Bodega', 393, 0, '')")
+        Ejecuta("INSERT INTO bodsalidadetalle (Cliente, Empresa, Obra, IdBDetalle, IdBCabeza, IdRec, Cantidad, Precio, Total, Bodega) VALUES (@c, @e, @o, 3850, 3850, 'E3850', 5, 1000, 5000, 'BOD1'), (@c, @e, @o, 3853, 3853, 'E3850', 10, 1000, 10000, 'BOD1')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 3852 : VELTEVIK_LlaveActual2 = "3850" : VELTEVIK_LlaveActual3 = aTipoBod(8) : VELTEVIK_LlaveActual4 = ""
+            Using f As New FormBRecursosBodega
+                f.Show()
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "E3850").Cells("IdRec")
+                f.ButtonSeleccionar.PerformClick()
+                f.TxtCantidad1.Text = "2"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal(2000.0, CDbl(Ejecuta("SELECT Total FROM bodsalidadetalle WHERE IdBCabeza = 3852")))
+    End Sub
+
     ' Salida en Varias Ubicaciones of 2 of E6130 a unit of its item's line, 10 of it in T1-D101 (3), T1-D102 (4) and
     ' T2-D201 (3): the header reopens with its recipient, area, item and resource; Selec. Multiple names them, lists the
     ' sectors once each and the sector's locations with what each budgets (6, 8), consumed and has left at the store's
