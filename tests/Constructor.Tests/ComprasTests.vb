@@ -945,6 +945,21 @@ Public Class ComprasTests
         Assert.Equal("E6120 50 5500", CStr(Ejecuta("SELECT IdRec FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compocdetalle WHERE IdOCabeza = 6121")) & " " & CDbl(Ejecuta("SELECT Precio FROM compocdetalle WHERE IdOCabeza = 6121")))
     End Sub
 
+    ' Recursos del presupuesto (FormBRecursosPresupuestoOC, the cost center's picker) lists the budget's resources on opening.
+    <Fact>
+    Public Sub RecursosDelPresupuesto_SeListanAlAbrir()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 6125, 'E6125', 'Fierro 6125', 'KG')")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 6125, 6125, 'P6125', 'E6125', 2, 6000)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6125
+            Using f As New FormBRecursosPresupuestoOC
+                f.Show()
+                Assert.Contains("E6125", Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("IdRec").Value)))
+            End Using
+        End Using
+    End Sub
+
     ' Anticipos Proveedores: the Monto Pendiente of an advance is the Total of the order or contract picked, the second of two.
     <Fact>
     Public Sub Anticipo_MontoPendienteDelDocumentoElegido()
