@@ -960,6 +960,36 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Solicitud de Recursos > Llenar desde Ppto (FormBRecursosPresupuestoSRMult): the 24 KG of E6136 left to request are
+    ' 2 boxes of 12 once the box is picked, and still 2 when it is picked again.
+    <Fact>
+    Public Sub SolicitudDesdePresupuesto_EmbalajeElegidoDosVeces()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock, Vigente) VALUES (@c, @e, 6136, 'E6136', 'Clavo 6136', 'KG', 'Si', 'Si')")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 6136, 6136, 'A6136', 'Casas', 1)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6136, 6136, 'A6136', 'P', 'P6136', 'Radier', 1)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 6136, 6136, 'P6136', 'E6136', 24, 1000)")
+        Ejecuta("INSERT INTO mrecunidades (Cliente, Empresa, IdRec, UniEmbalaje, Factor, Precio) VALUES (@c, @e, 'E6136', 'CAJA', 12, 12000)")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim u = TryCast(w, FormBUniEmbalaje)
+                          If u Is Nothing Then Return
+                          u.DGVBuscar.CurrentCell = Filas(u.DGVBuscar).First().Cells("UniEmbalaje")
+                          u.ButtonSeleccionar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6136 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "FP"
+            Using m As New FormBRecursosPresupuestoSRMult
+                m.Show()
+                m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6136").Cells("IdRec")
+                m.ButtonSeleccionar.PerformClick()
+                For Each vez In {1, 2}
+                    m.ButtonAyudaUniEmbalaje.PerformClick()
+                    Assert.Equal("2 12", CDbl(m.TxtCantidad.Text) & " " & CDbl(m.TxtFactor.Text))
+                Next
+            End Using
+        End Using
+    End Sub
+
     ' Anticipos Proveedores: the Monto Pendiente of an advance is the Total of the order or contract picked, the second of two.
     <Fact>
     Public Sub Anticipo_MontoPendienteDelDocumentoElegido()
