@@ -714,6 +714,26 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' A quotation line of cost 12,4 on a header whose currency is at 800 the day: reopened, its converted cost is
+    ' 12,4 x 800 = 9.920, not that of the cost rounded first (9.600).
+    <Fact>
+    Public Sub CotizacionLinea_CostoConDecimalesSeConvierteSinRedondear()
+        Iniciar()
+        Ejecuta("INSERT INTO mconversionmoneda (Cliente, Empresa, Moneda, Fecha, ValorPesos) VALUES (@c, @e, 'Dolar 102', '" & VELTEVIK_Fecha.ToString("yyyy-MM-dd") & "', 800)")
+        Ejecuta("INSERT INTO VentaCotizacioncabeza (Cliente, Empresa, Obra, IdCotizacion, IdPer, RUT, Moneda, Cambio) VALUES (@c, @e, @o, 10201, 1, '77000000-9', 'Dolar 102', 800)")
+        Ejecuta("INSERT INTO VentaCotizacionDetalle (IdCotDetalle, IdCotizacion, IdRec, Nombre, Cantidad, Costo, tipo, señalInformativa) VALUES (10202, 10201, '101', 'Cemento', 1, 12.4, '', 'No')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 10202
+            VELTEVIK_LlaveActual2 = 10201
+            VELTEVIK_LlaveActual8 = ""
+            Using l As New FormCotizacionVentaRECR
+                l.Show()
+                Assert.Equal("9.920", l.TxtCostoMoneda.Text)
+            End Using
+        End Using
+    End Sub
+
     ' The line screens of a sales note (FormVNotaVentaRECR) and of a quotation (FormCotizacionVentaRECR) read their own
     ' header, the second of two, and show its currency (issue 69).
     <Fact>
