@@ -191,6 +191,31 @@ Public Class BodegaTests
         End Using
     End Sub
 
+    ' The area picker (FormBAreaPartidaRec3) on a title row: Seleccionar asks for an item, hands nothing back and stays
+    ' open, so that the item can then be picked.
+    <Fact>
+    Public Sub AreaPartida_UnTituloNoSeDevuelve()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 4630, 4630, 'A4630', 'Fundaciones')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (4630, 4630, 'A4630', 'T', '', 'Obra gruesa', 0), (4631, 4630, 'A4630', 'P', 'P4630', 'Hormigon H25', 4)")
+        Using d As New Dialogos
+            VELTEVIK_varstr1 = "" : VELTEVIK_varstr2 = ""
+            VELTEVIK_LlaveActual = 4630
+            Using r3 As New FormBAreaPartidaRec3
+                r3.Show()
+                r3.ListBArea.SelectedValue = "A4630"
+                r3.ListBpartida.SelectedValue = 4630L
+                r3.ButtonSeleccionar2.PerformClick()
+                Assert.False(r3.IsDisposed)
+                Assert.Equal("", VELTEVIK_varstr1)
+                r3.ListBpartida.SelectedValue = 4631L
+                r3.ButtonSeleccionar2.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Seleccionó un Título debe seleccionar Partida"}, d.Vistos)
+        End Using
+        Assert.Equal("A4630 P4630", VELTEVIK_varstr1 & " " & VELTEVIK_varstr2)
+    End Sub
+
     ' Salida en Partida Completa of an item of the work budget: the item is opened for costs on Abrir/Cerrar
     ' I.Partida (FormBPresupuestoAreaPartida, which shows the state set and then offers to close it), its start
     ' is sent (FormEInicioPartida) and approved (FormAInicioPartida); the exit then keeps the item picked, shows
