@@ -434,10 +434,9 @@ Partial Public Class ClaseFacturador
         Dim urlws As String = ""
 
 
-        Dim fstr As New FileStream(pathaec, FileMode.Open, FileAccess.Read)
         Dim lng As Long
         Dim data() As Byte = Nothing
-        Try
+        Using fstr As New FileStream(pathaec, FileMode.Open, FileAccess.Read)
             lng = fstr.Length
             If lng > 0 Then
                 ' The whole file is read into one array sized to the stream length and sent to the
@@ -445,10 +444,7 @@ Partial Public Class ClaseFacturador
                 ReDim data(lng - 1)
                 fstr.Read(data, 0, lng)
             End If
-        Finally
-            fstr.Close()
-            fstr.Dispose()
-        End Try
+        End Using
         ' A zero-length file makes the method return without calling the service and without
         ' raising an error. An empty pathaec, which is the default, fails when the stream is
         ' opened, before any company data is read.

@@ -265,7 +265,7 @@ Partial Public Class ClaseFacturador
             End If
 
         Catch ex As Exception
-            If Conn IsNot Nothing Then Conn.Close()
+            If Conn IsNot Nothing Then Cierra_Coneccion()
             Throw New Exception(ex.Message)
         End Try
 

@@ -300,9 +300,7 @@ Partial Public Class ClaseFacturador
             End If
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then
-                Cierra_Coneccion()
-            End If
+            If Conn IsNot Nothing Then Cierra_Coneccion()
             Throw New Exception(ex.Message)
         End Try
 

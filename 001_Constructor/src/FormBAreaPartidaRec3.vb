@@ -44,7 +44,7 @@ Public Class FormBAreaPartidaRec3
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
         End Try
     End Sub
     Private Sub Llena_Partidas(ByVal n As Long)

@@ -224,7 +224,7 @@ Public Class FormBTransportista
                 Buscar()
 
             Catch ex As Exception
-                If Conn.State <> System.Data.ConnectionState.Closed Then Cierra_Coneccion()
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
 

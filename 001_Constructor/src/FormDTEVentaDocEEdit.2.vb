@@ -201,7 +201,7 @@ Partial Public Class FormDTEVentaDocEEdit
 
         Catch ex As Exception
             ' On failure the form stays open with its values, so the user can retry.
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            If Conn IsNot Nothing Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
