@@ -73,6 +73,7 @@ Partial Public Class FormDTEVentaDocEM
 
             Me.Close()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -148,6 +149,7 @@ Partial Public Class FormDTEVentaDocEM
                 End If
                 Suma()
                 Llena_Campos()
+                Llena_Detalle()
             Else
                 MsgBox("Debe seleccionar un registro.")
             End If
@@ -198,6 +200,7 @@ Partial Public Class FormDTEVentaDocEM
                 ' even after a failure.
                 Try
                     cmd.ExecuteReader()
+                    WModif_Detalle = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -290,11 +293,14 @@ Partial Public Class FormDTEVentaDocEM
 
     Private Sub ButtonAyudaPersona_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAyudaPersona.Click
         Dim obj As New FormBPersonas
-        ' Cleared so a cancelled dialog leaves id 0 and an empty RUT. VELTEVIK_varstr3, 4 and 8 are not
-        ' cleared and keep their previous values.
+        ' Cleared so a cancelled dialog leaves id 0 and an empty RUT, name, business line and
+        ' payment form.
         VELTEVIK_varnum1 = 0
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varstr4 = ""
+        VELTEVIK_varstr8 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         VELTEVIK_LlaveActual = "Cliente"
         VELTEVIK_LlaveActual3 = TxtRut.Text
@@ -395,6 +401,8 @@ Partial Public Class FormDTEVentaDocEM
         TxtRut.Text = ChequeaRut(TxtRut.Text)
 
         Abre_Coneccion()
+        Dim leer As SqlDataReader = Nothing
+        Try
         Dim comando As New SqlClient.SqlCommand
 
         comando.CommandText = String.Format("exec TORVEREX_mpersonas_editar @Cliente,@Empresa,'',@Rut")
@@ -402,7 +410,7 @@ Partial Public Class FormDTEVentaDocEM
         comando.Parameters.AddWithValue("@Empresa", Convert.ToString(VELTEVIK_Empresa))
         comando.Parameters.AddWithValue("@Rut", TxtRut.Text)
         comando.Connection = Conn
-        Dim leer As SqlDataReader = comando.ExecuteReader()
+        leer = comando.ExecuteReader()
         If leer.Read = True Then
             ' Null columns become empty text.
             TxtIdPer.Text = IIf(DBNull.Value.Equals(leer("IdPer")) = True, "", leer("IdPer"))
@@ -420,24 +428,27 @@ Partial Public Class FormDTEVentaDocEM
             TxtFormaPago.Text = ""
 
         End If
-        leer.Close()
-        Cierra_Coneccion()
+        Finally
+            If leer IsNot Nothing Then leer.Close()
+            Cierra_Coneccion()
+        End Try
 
 
         If txtgiro.Text = "" Then
             MsgBox("Debe Agregar Giro haciendo clic en ayuda de Rut")
         End If
-        ' For TORVEREX this replaces the payment form just read from the database with one built
-        ' from VELTEVIK_varstr3, not from the row above. For other clients the database value stays.
+        ' For TORVEREX the payment form just read from the database is reformatted from that
+        ' value. For other clients the database value stays.
         If VELTEVIK_Cliente = "TORVEREX" Then
-            If Len(VELTEVIK_varstr3) = 11 Then
-                If VELTEVIK_varstr3.Substring(9, 2) = "00" Then
+            Dim lFormaPago As String = TxtFormaPago.Text
+            If Len(lFormaPago) = 11 Then
+                If lFormaPago.Substring(9, 2) = "00" Then
                     TxtFormaPago.Text = "Contado"
                 Else
-                    TxtFormaPago.Text = "Credito a " + VELTEVIK_varstr3.Substring(9, 2)
+                    TxtFormaPago.Text = "Credito a " + lFormaPago.Substring(9, 2)
                 End If
             Else
-                TxtFormaPago.Text = VELTEVIK_varstr3
+                TxtFormaPago.Text = lFormaPago
             End If
         Else
         End If
@@ -477,6 +488,7 @@ Partial Public Class FormDTEVentaDocEM
             comando.ExecuteReader()
             Cierra_Coneccion()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
