@@ -1708,6 +1708,8 @@ Partial Public Class FormDTEVentaDocE
     Private Sub ComboTipoDoc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboTipoDoc.SelectedIndexChanged
         ' Runs on every type change, before the reference checks below.
         Inicia_campos2()
+        ' With no type chosen (the list just filled, or cleared) there is nothing to check.
+        If IsNothing(ComboTipoDoc.SelectedValue) Then Exit Sub
 
         Try
             ' For types "07" and "08" on an unsaved document, only one reference row is allowed
@@ -1734,7 +1736,7 @@ Partial Public Class FormDTEVentaDocE
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1888,6 +1890,7 @@ Partial Public Class FormDTEVentaDocE
                 COmm.Parameters.Add(param1)
                 Try
                     COmm.ExecuteReader()
+                    WModif_Detalle = True
                 Catch s As Exception
                     MsgBox(s.ToString)
                 End Try

@@ -105,6 +105,8 @@ Partial Public Class FormDTEVentaDocEM
     Private Sub ComboTipoDoc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboTipoDoc.SelectedIndexChanged
         ' Runs on every type change, before the reference checks below.
         Inicia_campos2()
+        ' With no type chosen (the list just filled, or cleared) there is nothing to check.
+        If IsNothing(ComboTipoDoc.SelectedValue) Then Exit Sub
 
         Try
             ' For types "07" and "08" on an unsaved document, only one reference row is allowed
@@ -131,7 +133,7 @@ Partial Public Class FormDTEVentaDocEM
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -155,9 +157,10 @@ Partial Public Class FormDTEVentaDocEM
                     WModif_Detalle = False
                 End If
 
-                ' Totals and fields are reloaded whether or not anything changed.
+                ' Totals, fields and lines are reloaded whether or not anything changed.
                 Suma()
                 Llena_Campos()
+                Llena_Detalle()
             Else
                 MsgBox("Debe seleccionar un registro.")
             End If
@@ -285,6 +288,7 @@ Partial Public Class FormDTEVentaDocEM
                 COmm.Parameters.Add(param1)
                 Try
                     COmm.ExecuteReader()
+                    WModif_Detalle = True
                 Catch s As Exception
                     MsgBox(s.ToString)
                 End Try
