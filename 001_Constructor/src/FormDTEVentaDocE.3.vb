@@ -2099,17 +2099,23 @@ Partial Public Class FormDTEVentaDocE
         Dim cmd As SqlCommand, reader As SqlDataReader, query As String, DTE_IdMensaje As String, existe As String
         existe = ""
         Abre_Coneccion()
-        cmd = New SqlCommand
-        cmd.CommandText = String.Format("exec TORVEREX_FEVentadoccabeza_Editar '" & Replace(VELTEVIK_Cliente, "'", "''") & "','" & Replace(VELTEVIK_Empresa, "'", "''") & "','" & Replace(VELTEVIK_IdLibroCabeza, "'", "''") & "'")
-        cmd.Connection = Conn
-        reader = cmd.ExecuteReader
-        If reader.Read Then
-            ' A null TRACKID becomes an empty string, which stops the check below because there is
-            ' nothing to query.
-            existe = IIf(IsDBNull(reader("TRACKID")), "", reader("TRACKID"))
-        End If
-        reader.Close()
-        Cierra_Coneccion()
+        Try
+            cmd = New SqlCommand
+            cmd.CommandText = String.Format("exec TORVEREX_FEVentadoccabeza_Editar '" & Replace(VELTEVIK_Cliente, "'", "''") & "','" & Replace(VELTEVIK_Empresa, "'", "''") & "','" & Replace(VELTEVIK_IdLibroCabeza, "'", "''") & "'")
+            cmd.Connection = Conn
+            reader = cmd.ExecuteReader
+            If reader.Read Then
+                ' A null TRACKID becomes an empty string, which stops the check below because there is
+                ' nothing to query.
+                existe = IIf(IsDBNull(reader("TRACKID")), "", reader("TRACKID"))
+            End If
+            reader.Close()
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Throw
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         If existe = "" Then
             Me.Cursor = Cursors.Default
@@ -2298,6 +2304,7 @@ Partial Public Class FormDTEVentaDocE
                 cmd2.Parameters.Add(par8)
                 Try
                     cmd2.ExecuteReader()
+                    WModif_ref = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -2381,7 +2388,8 @@ Partial Public Class FormDTEVentaDocE
 
     ''' <summary>
     ''' Sets the exchange rate for the chosen currency on the document date. An empty currency
-    ''' becomes "Peso" with rate 1. If no rate row exists for that date, the rate is also 1.
+    ''' becomes "Peso" with rate 1. If no rate row exists for that date, or its value is null, the
+    ''' rate is also 1.
     ''' </summary>
     Private Sub calcularcambio()
         If TxtMoneda.Text <> "" Then
@@ -2393,7 +2401,7 @@ Partial Public Class FormDTEVentaDocE
             cmd3.Connection = Conn
             reader3 = cmd3.ExecuteReader
             If reader3.Read Then
-                TxtCambio.Text = IIf(IsDBNull(reader3("ValorPesos")), "", reader3("ValorPesos"))
+                TxtCambio.Text = IIf(IsDBNull(reader3("ValorPesos")), 1, reader3("ValorPesos"))
             Else
                 TxtCambio.Text = 1
             End If
