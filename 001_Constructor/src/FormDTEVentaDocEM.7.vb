@@ -101,11 +101,12 @@ Partial Public Class FormDTEVentaDocEM
     ''' </summary>
     Private Function Chequea_Cuentas(ByVal vidDTEcabeza As Long) As String
         Dim myCommand As SqlCommand
-        Dim myreader As SqlDataReader
+        Dim myreader As SqlDataReader = Nothing
 
         Dim vmensajedev As String = ""
 
         Abre_Coneccion(False)
+        Try
         myCommand = New SqlCommand
         myCommand.CommandText = String.Format("exec TORVEREX_FEVentadocdetalle_ChequeaCuentas " & vidDTEcabeza)
         myCommand.Connection = Conn
@@ -128,7 +129,10 @@ Partial Public Class FormDTEVentaDocEM
         End If
         myreader.Close()
 
-        Cierra_Coneccion()
+        Finally
+            If myreader IsNot Nothing AndAlso Not myreader.IsClosed Then myreader.Close()
+            Cierra_Coneccion()
+        End Try
 
         Return vmensajedev
     End Function
