@@ -175,8 +175,9 @@ Partial Public Class FormEAvancePpto
             Cmd.Parameters.Add(PAR12)
 
             ' A command's output parameters are filled only once its reader is closed, so PAR11
-            ' and PAR12 are read after Cierra_Coneccion, not before.
+            ' and PAR12 are read after Dr.Close, not before.
             Dr = Cmd.ExecuteReader
+            Dr.Close()
 
             Cierra_Coneccion()
 
