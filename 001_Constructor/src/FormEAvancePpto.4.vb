@@ -28,7 +28,7 @@ Partial Public Class FormEAvancePpto
         'Recupera Llave Maxima
         Dim LlaveMax As Long
         If Rs.Read Then
-            LlaveMax = IIf(DBNull.Value.Equals(Rs("IdPpto")), "", Rs("IdPpto"))  'Recupera Llave Maxima
+            LlaveMax = IIf(DBNull.Value.Equals(Rs("IdPpto")), 0, Rs("IdPpto"))  'Recupera Llave Maxima
             ' The reader is closed before the connection, and both are closed before the user
             ' check runs.
             Rs.Close()
@@ -65,7 +65,7 @@ Partial Public Class FormEAvancePpto
         'Recupera Llave Maxima
         Dim LlaveMax As Long
         If Rs.Read Then
-            LlaveMax = IIf(DBNull.Value.Equals(Rs("IdPptoTrabajo")), "", Rs("IdPptoTrabajo"))  'Recupera Llave Maxima
+            LlaveMax = IIf(DBNull.Value.Equals(Rs("IdPptoTrabajo")), 0, Rs("IdPptoTrabajo"))  'Recupera Llave Maxima
             Rs.Close()
             Cierra_Coneccion()
         Else
@@ -97,8 +97,10 @@ Partial Public Class FormEAvancePpto
             Cmm.ExecuteNonQuery()
             Cierra_Coneccion()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         MsgBox("Ultimo Avance Recuperado.")
@@ -197,6 +199,7 @@ Partial Public Class FormEAvancePpto
             Cierra_Coneccion()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.Message.ToString)
         Finally
             Me.Cursor = Cursors.Default
