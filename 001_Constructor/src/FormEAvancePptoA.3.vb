@@ -307,10 +307,10 @@ Partial Public Class FormEAvancePptoA
             sFiltro = sFiltro & " and Partida like '%" & IIf(ListBPartida.SelectedValue <> "", ListBPartida.SelectedValue, "") & "%'"
         End If
         If TxtBIdRec.Text <> "" Then
-            sFiltro = sFiltro & " and IdRec like '%" & IIf(TxtBIdRec.Text <> "", TxtBIdRec.Text, "") & "%'"
+            sFiltro = sFiltro & " and IdRec like '%" & IIf(TxtBIdRec.Text <> "", Escapa_Like(TxtBIdRec.Text), "") & "%'"
         End If
         If TxtBNombreRec.Text <> "" Then
-            sFiltro = sFiltro & " and NombreRec like '%" & IIf(TxtBNombreRec.Text <> "", TxtBNombreRec.Text, "") & "%'"
+            sFiltro = sFiltro & " and NombreRec like '%" & IIf(TxtBNombreRec.Text <> "", Escapa_Like(TxtBNombreRec.Text), "") & "%'"
         End If
         ' Each checked cost type adds its own AND clause, so checking two of them at once leaves
         ' no matching rows. The aTipoCosto index does not follow the checkbox order: CheckMaterial
@@ -369,6 +369,25 @@ Partial Public Class FormEAvancePptoA
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Returns the text ready to sit inside a quoted LIKE pattern of a DataView filter: quotes are
+    ''' doubled and wildcard and bracket characters are enclosed in brackets.
+    ''' </summary>
+    Private Function Escapa_Like(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In s
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString
+    End Function
 
 #End Region
 
