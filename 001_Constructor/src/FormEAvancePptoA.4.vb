@@ -27,6 +27,7 @@ Partial Public Class FormEAvancePptoA
         sSQL = sSQL & "," & IIf(CheckConsumoMenos.Checked, CheckConsumoMenos.Checked, 0)
         sSQL = sSQL & "," & IIf(CheckGastoGen.Checked, CheckGastoGen.Checked, 0)
         Abre_Coneccion()
+        Try
         comando = New SqlClient.SqlCommand
         comando.CommandText = sSQL
         ' When no item is selected, an empty string is sent in place of the filter.
@@ -65,7 +66,11 @@ Partial Public Class FormEAvancePptoA
         If IsNumeric(TxtSumaCostoEsperadoE.Text) Then TxtSumaCostoEsperadoE.Text = CDbl(TxtSumaCostoEsperadoE.Text).ToString("N0")
         If IsNumeric(TxtSumaDiferenciaEx.Text) Then TxtSumaDiferenciaEx.Text = CDbl(TxtSumaDiferenciaEx.Text).ToString("N0")
 
-        Cierra_Coneccion()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
+        End Try
     End Sub
 
 
@@ -153,6 +158,7 @@ Partial Public Class FormEAvancePptoA
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            Cierra_Coneccion()
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -227,10 +233,10 @@ Partial Public Class FormEAvancePptoA
             Dim parametro12 As New SqlClient.SqlParameter("@NroAvanceAct", SqlDbType.BigInt)
             parametro12.Direction = ParameterDirection.Output
             cm.Parameters.Add(parametro12)
-            cm.ExecuteReader()
+            cm.ExecuteReader().Close()
             Cierra_Coneccion()
             ' Output parameters filled by ExecuteReader can only be read after the reader is
-            ' closed. Cierra_Coneccion closes it, so these reads must stay after that call.
+            ' closed, so these reads must stay after that call.
             TxtIdAvance.Text = parametro11.Value
             TxtNroAvance.Text = parametro12.Value
 
@@ -252,6 +258,7 @@ Partial Public Class FormEAvancePptoA
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            Cierra_Coneccion()
             Me.Cursor = Cursors.Default
         End Try
 
@@ -284,6 +291,8 @@ Partial Public Class FormEAvancePptoA
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -330,6 +339,10 @@ Partial Public Class FormEAvancePptoA
             crinforme.Load(VELTEVIK_RutaInformes & "\Inf_AvanceAEResultadoP.rpt")
         ElseIf ComboInformes.Text = "E.Resultado Recurso" Then
             crinforme.Load(VELTEVIK_RutaInformes & "\Inf_AvanceAEResultadoR.rpt")
+        Else
+            crinforme.Dispose()
+            MsgBox("Debe seleccionar un informe.")
+            Exit Sub
         End If
 
         Dim tabla As CrystalDecisions.CrystalReports.Engine.Table
@@ -372,6 +385,8 @@ Partial Public Class FormEAvancePptoA
 
         formulario.CrystalReportViewer1.ReportSource = crinforme
         formulario.ShowDialog()
+        crinforme.Close()
+        crinforme.Dispose()
     End Sub
 
     Private Sub ButtonDocGasto_Click(sender As Object, e As EventArgs) Handles ButtonDocGasto.Click
