@@ -136,9 +136,9 @@ Partial Public Class FormEAvancePptoA
 
         If (DGVRecursos.RowCount > 0) Then
             For Each tabla1 As DataRow In tabla.Rows
-                ' Matches on area, line item and resource only, so every row of that resource in
-                ' the line item receives the same progress.
-                If tabla1.Item("CodigoArea").ToString = ZAREA And tabla1.Item("Partida").ToString = ZPARTIDA And tabla1.Item("Idrec").ToString = ZIDREC Then
+                ' Matches on all five keys, so only the edited resource row receives the
+                ' progress.
+                If tabla1.Item("CodigoArea").ToString = ZAREA And tabla1.Item("Partida").ToString = ZPARTIDA And CDbl(tabla1.Item("IDDET").ToString) = ZIDDET And tabla1.Item("Idrec").ToString = ZIDREC And CDbl(tabla1.Item("IDANALISIS").ToString) = ZIDANALISIS Then
                     tabla1.Item("CantEjecArea") = CDbl(DGVRecursos.Item("CantEjecPartida", DGVRecursos.CurrentCell.RowIndex).Value) / CDbl(tabla1.Item("CantPartida").ToString)
                     tabla1.Item("CantEjecPartida") = CDbl(DGVRecursos.Item("CantEjecPartida", DGVRecursos.CurrentCell.RowIndex).Value)
                     tabla1.Item("AvanceManual") = "A"
