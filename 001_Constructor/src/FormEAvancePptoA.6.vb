@@ -180,7 +180,7 @@ Partial Public Class FormEAvancePptoA
     ''' area.
     ''' </summary>
     Private Sub ButtonAvanceArea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAvanceArea.Click
-        If ListBArea.SelectedValue.ToString = "" Then MsgBox("Debe Selecionar un Area") : Exit Sub
+        If ListBArea.SelectedValue Is Nothing OrElse ListBArea.SelectedValue.ToString = "" Then MsgBox("Debe Selecionar un Area") : Exit Sub
         ZAREA = ListBArea.SelectedValue.ToString
         ' Clearing partida, detail, resource and analysis, together with ZTIPO "AREA", marks the
         ' save as applying to the whole area, not to a single item.
@@ -192,7 +192,7 @@ Partial Public Class FormEAvancePptoA
         ' The text is converted to a number for this comparison, so "0" and "00" both count as no
         ' quantity. ZAREA and the other shared values have already been overwritten when this
         ' check exits.
-        If TxtCantAAreaToda.Text = 0 Then MsgBox("Debe llenar Cantidad de Avance.") : Exit Sub
+        If Not IsNumeric(TxtCantAAreaToda.Text) OrElse TxtCantAAreaToda.Text = 0 Then MsgBox("Debe llenar Cantidad de Avance.") : Exit Sub
         ' The quantity is copied into shared state because the save reads it from there, not from
         ' the text box.
         ZcantAvance = TxtCantAAreaToda.Text
