@@ -60,12 +60,14 @@ Public Class FormEAvancePptoAreaPartida
             xstrsql0 = "TORVEREX_obraavancedet_GrabarAvanceManual"
         End If
 
+        Dim cmd As SqlClient.SqlCommand = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
+
         Try
 
             Abre_Coneccion(False)
 
-            Dim cmd As New SqlClient.SqlCommand(xstrsql0, Conn)
-            Dim dr As SqlClient.SqlDataReader
+            cmd = New SqlClient.SqlCommand(xstrsql0, Conn)
             Dim param0 As SqlClient.SqlParameter
             Dim param0a As SqlClient.SqlParameter
             Dim param0b As SqlClient.SqlParameter
@@ -113,6 +115,7 @@ Public Class FormEAvancePptoAreaPartida
             cmd.Parameters.Add(param3)
 
             dr = cmd.ExecuteReader()
+            dr.Close()
 
             Cierra_Coneccion()
 
@@ -122,8 +125,12 @@ Public Class FormEAvancePptoAreaPartida
 
         Catch ex As Exception
 
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly)
 
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
 
     End Sub
