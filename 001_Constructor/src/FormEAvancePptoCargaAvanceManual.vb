@@ -44,6 +44,7 @@ Public Class FormEAvancePptoCargaAvanceManual
         Dim NHora As String
 
         'Controla informacion de la fecha
+        If ListBArea.SelectedValue Is Nothing OrElse IsDBNull(ListBArea.SelectedValue) Then Exit Sub
         NFec = FormatDateTime(ListBArea.SelectedValue, DateFormat.ShortDate)
         ' Date and time both come from the one selected value and are sent as strings in the
         ' current culture's short formats, not as a date parameter.
@@ -65,7 +66,11 @@ Public Class FormEAvancePptoCargaAvanceManual
         command.Connection = Conn
 
 
-        command.ExecuteNonQuery()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         ' The window closes only if the call succeeds; an error leaves it open.
         Close()
