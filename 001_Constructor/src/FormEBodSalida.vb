@@ -10,6 +10,7 @@ Public Class FormEBodSalida
     Public MOD_LlaveActual As Object
     Public KeyBuscar As Long
     Public WModif_Detalle As Boolean
+    Private WGrabado As Boolean
 
     ''' <summary>
     ''' This reloads the lines each time the form regains focus, so lines written by a modal
@@ -280,6 +281,7 @@ Public Class FormEBodSalida
 
     Private Sub Grabar()
 
+        WGrabado = False
         Try
 
             Call Abre_Coneccion(False)
@@ -342,10 +344,12 @@ Public Class FormEBodSalida
             TxtIdBCabeza.Text = par13.Value
             TxtNroBodObra.Text = par14.Value
             Call Activa_Campos(3)
+            WGrabado = True
 
 
         Catch ex As Exception
 
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
 
         End Try
@@ -396,6 +400,9 @@ Public Class FormEBodSalida
             ' Grabar runs before the state and note calls, so a new document already has its
             ' assigned id when they record it.
             Call Grabar()
+            If Not WGrabado Then
+                Exit Sub
+            End If
 
             If MOD_AccionActual = "Nuevo" Then
                 Call Graba_Estados(xTipoBod, Val(TxtIdBCabeza.Text), "Estado", TxtEstado.Text)
@@ -590,12 +597,14 @@ Public Class FormEBodSalida
                 Dim par8 As SqlParameter = New SqlParameter("@IdBDetalle", SqlDbType.BigInt)
                 par8.Value = DGVRecursos.Item("IdBDetalle", DGVRecursos.CurrentCell.RowIndex).Value
                 cmd.Parameters.Add(par8)
-                ' A failed delete is only reported; the note, reload and approval reset below
-                ' still run.
+                ' A failed delete is reported and ends here; the note, reload and approval reset
+                ' below run only after a delete.
                 Try
                     cmd.ExecuteReader()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Call Cierra_Coneccion()
+                    Exit Sub
                 End Try
                 Call Cierra_Coneccion()
                 If WModif_Detalle Then
@@ -656,7 +665,7 @@ Public Class FormEBodSalida
         Dim f As New FormEAdjuntos
         Dim xTipoUsr As String = ""
 
-        ' Type 11 has no branch here, so it passes an empty code to Valida_Usuario.
+        ' A type with no branch here passes an empty code to Valida_Usuario.
         If xTipoBod = aTipoBod(0) Then
             xTipoUsr = "F1"
         ElseIf xTipoBod = aTipoBod(1) Then
@@ -679,6 +688,8 @@ Public Class FormEBodSalida
             xTipoUsr = "F7"
         ElseIf xTipoBod = aTipoBod(10) Then
             xTipoUsr = "F8"
+        ElseIf xTipoBod = aTipoBod(11) Then
+            xTipoUsr = "F5"
         End If
 
         VELTEVIK_AccionActual = "Editar"
@@ -792,6 +803,7 @@ Public Class FormEBodSalida
         ElseIf xTipoBod = aTipoBod(9) Or xTipoBod = aTipoBod(10) Then
             mrpt.Load(VELTEVIK_RutaInformes + "\Imp_BodSalidaTransferencia.rpt")
         Else
+            mrpt.Dispose()
             Exit Sub
         End If
 
@@ -817,6 +829,8 @@ Public Class FormEBodSalida
         mrpt.SetParameterValue("@IdBCabeza", TxtIdBCabeza.Text)
         xForm.CrystalReportViewer1.ReportSource = mrpt
         xForm.ShowDialog()
+        mrpt.Close()
+        mrpt.Dispose()
 
     End Sub
 

@@ -162,6 +162,7 @@ Public Class FormEBodSalidaEdit
             TxtIdBDetalle.Text = pAct.Value & ""
             Close()
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
