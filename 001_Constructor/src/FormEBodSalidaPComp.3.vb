@@ -108,6 +108,7 @@ Partial Public Class FormEBodSalidaPComp
             TxtNroBodObra.Text = prmNroBodObraAct.Value
             Activa_Campos(3)
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -273,6 +274,7 @@ Partial Public Class FormEBodSalidaPComp
                 ' use the id it returns.
                 If Val(TxtIdBCabeza.Text) = 0 Then
                     Grabar()
+                    If Val(TxtIdBCabeza.Text) = 0 Then Exit Sub
                     MsgBox("Atencion. Solo trae recursos previamente aprobados en inicio de partida.")
                     If Not rbTipoPartida.Checked = True Then
                         ' Without the budget-item type, the stored procedure builds the detail.
@@ -418,6 +420,8 @@ Partial Public Class FormEBodSalidaPComp
                     ' and Cantidad 3, the save is refused. When no row is returned, it passes.
                     If WCantUbic <= IIf(IsDBNull(readerDetSalida.Item("Cantidad")), 0, readerDetSalida.Item("Cantidad")) Then
                         MsgBox("Consumo sobrepasa cantidad permitida en Inicio de 1ºPartida.")
+                        readerDetSalida.Close()
+                        Cierra_Coneccion()
                         Return False
                     End If
                 End If
@@ -560,12 +564,14 @@ Partial Public Class FormEBodSalidaPComp
                 prmIdBDetalle.Value = DGVRecursos("IdBDetalle", DGVRecursos.CurrentCell.RowIndex).Value
                 Cmd.Parameters.Add(prmIdBDetalle)
 
-                ' A failed delete shows the error, but the connection is still closed and the grid
-                ' still reloaded.
+                ' A failed delete shows the error, closes the connection and ends here, so no note
+                ' is written and the grid is not reloaded.
                 Try
                     Dim dr As SqlDataReader = Cmd.ExecuteReader()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Call Cierra_Coneccion()
+                    Exit Sub
                 End Try
                 Call Cierra_Coneccion()
 
