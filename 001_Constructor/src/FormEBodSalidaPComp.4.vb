@@ -138,7 +138,7 @@ Partial Public Class FormEBodSalidaPComp
 
         rs = Cmd.ExecuteReader()
         If rs.Read Then
-            wppto = IIf(IsDBNull(rs("IdPptoTrabajo")), "", rs("IdPptoTrabajo"))
+            wppto = IIf(IsDBNull(rs("IdPptoTrabajo")), 0, rs("IdPptoTrabajo"))
             rs.Close()
             Cierra_Coneccion()
         Else
@@ -327,6 +327,8 @@ Partial Public Class FormEBodSalidaPComp
         'carga formulario de reporte
         FormularioImpresion.CrystalReportViewer1.ReportSource = myReportDocument
         FormularioImpresion.ShowDialog()
+        myReportDocument.Close()
+        myReportDocument.Dispose()
     End Sub
 
 #End Region
@@ -468,7 +470,7 @@ Partial Public Class FormEBodSalidaPComp
             spResult.Direction = ParameterDirection.Output
             cmd.Parameters.Add(spResult)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
             ' @Result of 0 is treated as success for both insert and update. Any other value is
             ' reported as a failure.
             iResultadoOK = Integer.Parse(cmd.Parameters("@Result").Value)
