@@ -147,7 +147,7 @@ Partial Public Class FormEBodSalidaPComp
             prmComentarioOut.Direction = ParameterDirection.Output
             cmd.Parameters.Add(prmComentarioOut)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
 
             'Para recibir los parametros de salida
             IntResTrans = Integer.Parse(cmd.Parameters("@Result").Value)
