@@ -68,7 +68,7 @@ Public Class FormEBodSalidaPCompEdit
 
     Private Sub Llena_Campos()
 
-        Dim wreaderl As SqlDataReader
+        Dim wreaderl As SqlDataReader = Nothing
         Dim wcommandl As SqlCommand
         Dim wDataSet As DataSet = New DataSet
 
@@ -78,6 +78,7 @@ Public Class FormEBodSalidaPCompEdit
         If Val(TxtIdBDetalle.Text) <> 0 Then
 
             Call Abre_Coneccion(False)
+            Try
             wcommandl = New SqlCommand()
             wcommandl.CommandText = "exec TORVEREX_bodsalidapcompdetalle_editar @IdBDetalle"
             wcommandl.Parameters.Add("@IdBDetalle", SqlDbType.BigInt).Value = CLng(Val(TxtIdBDetalle.Text))
@@ -90,12 +91,12 @@ Public Class FormEBodSalidaPCompEdit
                 TxtIdAnalisis.Text = IIf(System.DBNull.Value.Equals(wreaderl("IdAnalisis")) = True, "", wreaderl("IdAnalisis"))
                 TxtNombre.Text = IIf(System.DBNull.Value.Equals(wreaderl("Nombre")) = True, "", wreaderl("Nombre"))
                 TxtUnidad.Text = IIf(System.DBNull.Value.Equals(wreaderl("Unidad")) = True, "", wreaderl("Unidad"))
-                TxtCantPpto.Text = IIf(System.DBNull.Value.Equals(wreaderl("CantPpto")) = True, "", wreaderl("CantPpto"))
-                TxtCantEntregado.Text = IIf(System.DBNull.Value.Equals(wreaderl("CantEntregado")) = True, "", wreaderl("CantEntregado"))
-                TxtCantSaldo.Text = IIf(System.DBNull.Value.Equals(wreaderl("CantSaldo")) = True, "", wreaderl("CantSaldo"))
-                TxtCantidad.Text = IIf(System.DBNull.Value.Equals(wreaderl("Cantidad")) = True, "", wreaderl("Cantidad"))
-                TxtPrecio.Text = IIf(System.DBNull.Value.Equals(wreaderl("Precio")) = True, "", wreaderl("Precio"))
-                TxtTotal.Text = IIf(System.DBNull.Value.Equals(wreaderl("Total")) = True, "", wreaderl("Total"))
+                TxtCantPpto.Text = IIf(System.DBNull.Value.Equals(wreaderl("CantPpto")) = True, 0, wreaderl("CantPpto"))
+                TxtCantEntregado.Text = IIf(System.DBNull.Value.Equals(wreaderl("CantEntregado")) = True, 0, wreaderl("CantEntregado"))
+                TxtCantSaldo.Text = IIf(System.DBNull.Value.Equals(wreaderl("CantSaldo")) = True, 0, wreaderl("CantSaldo"))
+                TxtCantidad.Text = IIf(System.DBNull.Value.Equals(wreaderl("Cantidad")) = True, 0, wreaderl("Cantidad"))
+                TxtPrecio.Text = IIf(System.DBNull.Value.Equals(wreaderl("Precio")) = True, 0, wreaderl("Precio"))
+                TxtTotal.Text = IIf(System.DBNull.Value.Equals(wreaderl("Total")) = True, 0, wreaderl("Total"))
                 TxtComentario.Text = IIf(System.DBNull.Value.Equals(wreaderl("Comentario")) = True, "", wreaderl("Comentario"))
                 TxtBodega.Text = IIf(System.DBNull.Value.Equals(wreaderl("Bodega")) = True, "", wreaderl("Bodega"))
 
@@ -113,8 +114,10 @@ Public Class FormEBodSalidaPCompEdit
 
             End If
 
-            wreaderl.Close()
+            Finally
+            If wreaderl IsNot Nothing Then wreaderl.Close()
             Call Cierra_Coneccion()
+            End Try
 
         End If
 
@@ -210,8 +213,7 @@ Public Class FormEBodSalidaPCompEdit
             ' The output id is read only after execution and before Close. The form closes only
             ' when the call does not throw; otherwise the message is shown and the form stays open
             ' for a retry.
-            wcommand.ExecuteReader()
-            Call Cierra_Coneccion()
+            wcommand.ExecuteNonQuery()
 
             TxtIdBDetalle.Text = p15.Value
 
@@ -219,6 +221,8 @@ Public Class FormEBodSalidaPCompEdit
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Call Cierra_Coneccion()
         End Try
 
     End Sub
@@ -307,8 +311,8 @@ Public Class FormEBodSalidaPCompEdit
     Private Sub TxtPrecio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPrecio.LostFocus
 
         ' This runs only on leaving the price box, which is editable only when the EditaPrecBod
-        ' option is "Si". It writes the total without the N4 formatting used by Calcula.
-        TxtTotal.Text = CDbl(TxtCantidad.Text) * CDbl(TxtPrecio.Text)
+        ' option is "Si". Calcula reports non-numeric text in a message.
+        Calcula()
 
     End Sub
 End Class
