@@ -8,6 +8,7 @@ Public Class FormEBodSalidaVUbic
     Public MOD_LlaveActual
     Public KeyBuscar As Long, WModif_Detalle As Boolean
     Private wppto&
+    Private wGrabado As Boolean
 
     ''' <summary>
     ''' The detail grid is reloaded each time the form is activated, including when a modal line
@@ -231,6 +232,7 @@ Public Class FormEBodSalidaVUbic
         End If
     End Sub
     Private Sub Grabar()
+        wGrabado = False
         Try
             Abre_Coneccion(False)
             Dim cmd As New SqlCommand("TORVEREX_bodsalidavubiccabeza_Grabar", Conn)
@@ -300,7 +302,7 @@ Public Class FormEBodSalidaVUbic
             P92.Direction = ParameterDirection.Output
             cmd.Parameters.Add(P92)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
 
             Cierra_Coneccion()
 
@@ -309,7 +311,9 @@ Public Class FormEBodSalidaVUbic
             TxtIdBCabeza.Text = P91.Value
             TxtNroBodObra.Text = P92.Value
             Activa_Campos(3)
+            wGrabado = True
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -362,6 +366,7 @@ Public Class FormEBodSalidaVUbic
         ' NroBodObra it returns. Switching to "Editar" makes later saves log "Modifica" instead.
         If wok = True Then
             Grabar()
+            If Not wGrabado Then Exit Sub
             If MOD_AccionActual = "Nuevo" Then
                 Graba_Estados(LblTipoBod.Text, Val(TxtIdBCabeza.Text), "Estado", TxtEstado.Text)
                 Graba_Notas(LblTipoBod.Text, Val(TxtIdBCabeza.Text), "Crea", "Crea " & LblTipoBod.Text & " Nº" & TxtNroBodObra.Text & " Obra:" & TxtObra.Text)
@@ -402,6 +407,7 @@ Public Class FormEBodSalidaVUbic
         End If
         dtr1.Close()
         If wppto = 0 Then
+            Cierra_Coneccion()
             MsgBox("No encontro presupuesto de trabajo en Obra.")
             Return False
         End If
@@ -548,6 +554,7 @@ Public Class FormEBodSalidaVUbic
                     Graba_Notas(LblTipoBod.Text, Val(TxtIdBCabeza.Text), "Modif.Rec.", "Modifica Ubicacion de " & LblTipoBod.Text & " Nº" & TxtNroBodObra.Text & " Obra:" & TxtObra.Text)
                     WModif_Detalle = False
                 End If
+                Suma()
             Else
                 MsgBox("Debe seleccionar un registro.")
             End If
@@ -572,6 +579,8 @@ Public Class FormEBodSalidaVUbic
                     cmd1.ExecuteReader()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
+                    Exit Sub
                 End Try
                 Cierra_Coneccion()
                 If WModif_Detalle = True Then
@@ -707,7 +716,7 @@ Public Class FormEBodSalidaVUbic
         If dtr.Read Then
             ' The work budget id is kept in the field wppto. The picker receives it through
             ' VELTEVIK_LlaveActual, and the name lookups below use it.
-            wppto = IIf(DBNull.Value.Equals(dtr("IdPptoTrabajo")), "", dtr("IdPptoTrabajo"))
+            wppto = IIf(DBNull.Value.Equals(dtr("IdPptoTrabajo")), 0, dtr("IdPptoTrabajo"))
             dtr.Close()
             Cierra_Coneccion()
         Else
@@ -872,6 +881,8 @@ Public Class FormEBodSalidaVUbic
 
         MI.CrystalReportViewer1.ReportSource = INF
         MI.ShowDialog()
+        INF.Close()
+        INF.Dispose()
 
     End Sub
 
@@ -892,8 +903,8 @@ Public Class FormEBodSalidaVUbic
         cm.Connection = Conn
         dtr = cm.ExecuteReader()
         If dtr.Read Then
-            TxtCantTotal.Text = IIf(DBNull.Value.Equals(dtr("Cantidad")), "", dtr("Cantidad"))
-            TxtValorTotal.Text = IIf(DBNull.Value.Equals(dtr("Total")), "", dtr("Total"))
+            TxtCantTotal.Text = IIf(DBNull.Value.Equals(dtr("Cantidad")), "0", dtr("Cantidad"))
+            TxtValorTotal.Text = IIf(DBNull.Value.Equals(dtr("Total")), "0", dtr("Total"))
         Else
             TxtCantTotal.Text = 0
             TxtValorTotal.Text = 0
