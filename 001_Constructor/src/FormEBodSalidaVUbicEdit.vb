@@ -72,6 +72,7 @@ Public Class FormEBodSalidaVUbicEdit
         cmd.Connection = Conn
 
 
+        Try
         dr = cmd.ExecuteReader
 
 
@@ -79,14 +80,14 @@ Public Class FormEBodSalidaVUbicEdit
 
             TxtGrupoUbic.Text = IIf(System.DBNull.Value.Equals(dr("GrupoUbic")) = True, "", dr("GrupoUbic"))
             TxtUbicacion.Text = IIf(System.DBNull.Value.Equals(dr("Ubicacion")) = True, "", dr("Ubicacion"))
-            TxtCantPpto.Text = IIf(System.DBNull.Value.Equals(dr("CantPpto")) = True, "", dr("CantPpto"))
-            TxtCantEntregado.Text = IIf(System.DBNull.Value.Equals(dr("CantEntregado")) = True, "", dr("CantEntregado"))
-            TxtCantSaldo.Text = IIf(System.DBNull.Value.Equals(dr("CantSaldo")) = True, "", dr("CantSaldo"))
-            TxtCantidad.Text = IIf(System.DBNull.Value.Equals(dr("Cantidad")) = True, "", dr("Cantidad"))
-            TxtPrecio.Text = IIf(System.DBNull.Value.Equals(dr("Precio")) = True, "", dr("Precio"))
-            TxtTotal.Text = IIf(System.DBNull.Value.Equals(dr("Total")) = True, "", dr("Total"))
+            TxtCantPpto.Text = IIf(System.DBNull.Value.Equals(dr("CantPpto")) = True, 0, dr("CantPpto"))
+            TxtCantEntregado.Text = IIf(System.DBNull.Value.Equals(dr("CantEntregado")) = True, 0, dr("CantEntregado"))
+            TxtCantSaldo.Text = IIf(System.DBNull.Value.Equals(dr("CantSaldo")) = True, 0, dr("CantSaldo"))
+            TxtCantidad.Text = IIf(System.DBNull.Value.Equals(dr("Cantidad")) = True, 0, dr("Cantidad"))
+            TxtPrecio.Text = IIf(System.DBNull.Value.Equals(dr("Precio")) = True, 0, dr("Precio"))
+            TxtTotal.Text = IIf(System.DBNull.Value.Equals(dr("Total")) = True, 0, dr("Total"))
 
-            ' These lines assume every numeric field came back non-null. Quantities show 4
+            ' Null numeric fields were read as 0 above. Quantities show 4
             ' decimals, price and total show 2.
             TxtCantPpto.Text = CDbl(TxtCantPpto.Text).ToString("N4")
             TxtCantEntregado.Text = CDbl(TxtCantEntregado.Text).ToString("N4")
@@ -97,8 +98,10 @@ Public Class FormEBodSalidaVUbicEdit
 
         End If
 
-        dr.Close()
-        Cierra_Coneccion()
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            Cierra_Coneccion()
+        End Try
     End Sub
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         ' Both boxes must hold numeric text, or CDbl throws before any check runs. The limit is
@@ -184,6 +187,7 @@ Public Class FormEBodSalidaVUbicEdit
         Catch ex As Exception
 
             ' On any error the form stays open, so the user can retry the save.
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
 
         End Try
@@ -249,8 +253,7 @@ Public Class FormEBodSalidaVUbicEdit
         f.Show()
     End Sub
     Private Sub TxtPrecio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPrecio.LostFocus
-        ' Unlike Calcula, this writes the product unformatted and without a Try, so non-numeric
-        ' text raises an unhandled error.
-        TxtTotal.Text = CDbl(TxtCantidad.Text) * CDbl(TxtPrecio.Text)
+        ' Calcula writes the formatted product and reports non-numeric text in a message.
+        Calcula()
     End Sub
 End Class
