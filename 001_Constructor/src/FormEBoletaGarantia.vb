@@ -39,9 +39,9 @@ Public Class FormEBoletaGarantia
             ButtonGrabar.Enabled = False
 
         End If
-        ' This runs after both branches, so this check alone decides whether Eliminar is enabled,
-        ' for new and existing records alike.
-        ButtonEliminar.Enabled = Valida_Usuario("H45", 4)
+        ' This runs after both branches. Eliminar is enabled only for an existing record and only
+        ' when this check passes.
+        ButtonEliminar.Enabled = IdBoletaGarantia <> 0 AndAlso Valida_Usuario("H45", 4)
         ' This must run after Iniciar_Campos. The combos then already hold their lists, which a
         ' DropDownList needs before it can show a matching text, and the loaded dates replace the
         ' Date.Now defaults.
@@ -54,10 +54,12 @@ Public Class FormEBoletaGarantia
         If IdBoletaGarantia = 0 Then Exit Sub
 
         Abre_Coneccion(False)
+        Dim rs As SqlDataReader = Nothing
+        Try
         Dim cms As SqlCommand = New SqlCommand
         cms.CommandText = String.Format("exec ContBoletaGarantia_Editar '" & IdBoletaGarantia & "'")
         cms.Connection = Conn
-        Dim rs As SqlDataReader = cms.ExecuteReader
+        rs = cms.ExecuteReader
 
 
         ' Only the first row returned is used; with no row the fields keep what Iniciar_Campos and
@@ -78,8 +80,10 @@ Public Class FormEBoletaGarantia
             ComboCResultado.Text = IIf(DBNull.Value.Equals(rs("c_resultado")), "", rs("c_resultado"))
 
         End If
-        rs.Close()
+        Finally
+        If rs IsNot Nothing Then rs.Close()
         Cierra_Coneccion()
+        End Try
 
     End Sub
 
@@ -145,7 +149,8 @@ Public Class FormEBoletaGarantia
             Llenar_CResultado()
 
         Catch ex As Exception
-
+            Cierra_Coneccion()
+            MsgBox(ex.ToString)
         End Try
 
 
@@ -199,12 +204,17 @@ Public Class FormEBoletaGarantia
 
     ''' <summary>
     ''' Checks run in order and stop at the first empty field, so one message shows per attempt.
-    ''' Only these four text boxes are checked.
+    ''' Only these five text boxes are checked.
     ''' </summary>
     Function Validaciones() As Boolean
 
         If Me.txtMonto.Text = String.Empty Then
             MessageBox.Show(" Debe ingresar un valor en el campo: Monto", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End If
+
+        If Me.TxtUF.Text = String.Empty Then
+            MessageBox.Show(" Debe ingresar un valor en el campo: Monto UF", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
 
@@ -298,11 +308,13 @@ Public Class FormEBoletaGarantia
             cmd.Parameters.Add(_IdBoleta)
 
             Dim rs As SqlDataReader = cmd.ExecuteReader
-            Cierra_Coneccion()
+            rs.Close()
 
             MsgBox("Grabado Exitosamente")
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -454,6 +466,7 @@ Public Class FormEBoletaGarantia
         VELTEVIK_varnum1 = 0
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr4 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         VELTEVIK_LlaveActual = "Cliente"
         VELTEVIK_LlaveActual3 = Me.txtRutBeneficiario.Text
