@@ -90,6 +90,7 @@ Public Class FormECapturaImagen
                 Call Cierra_Coneccion()
             End If
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -97,14 +98,14 @@ Public Class FormECapturaImagen
     Private Function Grabar() As Boolean
         Try
             Call Abre_Coneccion(False)
-            Dim fs As New FileStream(Me.wArchivoImagen, FileMode.Open)
+            Dim fs As New FileStream(Me.wArchivoImagen, FileMode.Open, FileAccess.Read)
             Dim fi As New FileInfo(Me.wArchivoImagen)
 
             Dim Tamano As Long = fi.Length
             ' Convert.ToInt32 throws OverflowException for files over Int32.MaxValue bytes. The
             ' Catch below reports it and Grabar returns False.
             Dim numBytes As Long = Convert.ToInt32(Tamano)
-            Dim dato(numBytes) As Byte
+            Dim dato(numBytes - 1) As Byte
             fs.Read(dato, 0, numBytes)
             fs.Close()
             If Me.wmodulo = "Usuario" Then
@@ -165,6 +166,7 @@ Public Class FormECapturaImagen
             ' A wmodulo other than the three known values saves nothing but still returns True.
             Return True
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
             Return False
         End Try
@@ -177,6 +179,7 @@ Public Class FormECapturaImagen
             ' the database lacks.
             If Grabar() Then
                 ' Image.FromFile keeps the file locked until the image is disposed.
+                If PictureFirmaDigital.Image IsNot Nothing Then PictureFirmaDigital.Image.Dispose()
                 PictureFirmaDigital.Image = Image.FromFile(ofdArchivo.FileName)
             End If
         End If
@@ -226,6 +229,8 @@ Public Class FormECapturaImagen
                 cmd.Parameters.Add(prm3)
 
                 cmd.ExecuteReader()
+                Call Cierra_Coneccion()
+            Else
                 Call Cierra_Coneccion()
             End If
             PictureFirmaDigital.Image = Nothing
