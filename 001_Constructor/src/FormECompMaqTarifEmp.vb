@@ -67,10 +67,11 @@ Public Class FormECompMaqTarifEmp
                 "co.Desde2,co.Hasta2,co.Pu2,co.Desde3,co.Hasta3,co.Pu3,co.Desde4,co.Hasta4,co.Pu4,co.Diasmes,co.Observaciones " & _
                 "from CompOCMaqTarifaEmp co  inner join mrecursos mr on co.IdRec = mr.IdRec where co.Nomina = @nomina" & _
                                     " and co.Cliente = mr.cliente and co.empresa = mr.empresa " & _
-                                    "and co.empresa = @empresa and co.cliente = @empresa"
+                                    "and co.empresa = @empresa and co.cliente = @cliente"
             Dim da As New SqlDataAdapter(strstring, Conn)
             da.SelectCommand.Parameters.AddWithValue("@nomina", ComboBoxNomina.Text)
             da.SelectCommand.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
+            da.SelectCommand.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
             Dim ds As DataTable
             ds = New DataTable
 
@@ -222,10 +223,10 @@ Public Class FormECompMaqTarifEmp
         VELTEVIK_LlaveActual = 52
         VELTEVIK_AccionActual = "Seleccionar"
         frmA.ShowDialog()
-        ' Llena_Nóminas rebinds the combo right after this assignment, which may include a payroll
+        ' Llena_Nóminas rebinds the combo right before this assignment, which may include a payroll
         ' group added in the dialog.
-        ComboBoxNomina.Text = VELTEVIK_varstr1
         Llena_Nóminas()
+        ComboBoxNomina.Text = VELTEVIK_varstr1
     End Sub
 
     Private Sub ComboBoxNomina_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxNomina.SelectedValueChanged
@@ -296,7 +297,7 @@ Public Class FormECompMaqTarifEmp
             cm.Parameters.Add(p7)
 
             Dim p8 As New SqlParameter("@PUSinOperador1", SqlDbType.Float)
-            p8.Value = txtsinop1.Text
+            p8.Value = TxtPUSinOperador.Text
             cm.Parameters.Add(p8)
 
             Dim p9 As New SqlParameter("@HoraExtra", SqlDbType.Float)
@@ -316,7 +317,7 @@ Public Class FormECompMaqTarifEmp
             cm.Parameters.Add(p12)
 
             Dim p13 As New SqlParameter("@PUSinOperador", SqlDbType.Float)
-            p13.Value = TxtPUSinOperador.Text
+            p13.Value = txtsinop1.Text
             cm.Parameters.Add(p13)
 
             Dim p14 As New SqlParameter("@Desde1", SqlDbType.Float)

@@ -66,13 +66,14 @@ Public Class FormEmaqTarifasEmp
 
             Dim strSql As String
             strSql = "select co.Id,'Editar' as Editar ,mr.IdRec, mr.nombre + ' - ' + mr.unidad as 'Descripcion Recurso',co.TipoMinimo,co.DiasParaMin,co.PeriodoFac,co.PUSinOperador1,co.HoraExtra,co.CantMinimo,co.CantMin2T,co.CantMin3T,co.PUSinOperador,co.Desde1,co.Hasta1,co.Pu1,co.Desde2,co.Hasta2,co.Pu2,co.Desde3,co.Hasta3,co.Pu3,co.Desde4,co.Hasta4,co.Pu4,co.Diasmes,co.Observaciones from CompOCMaqTarifaEmp co " & _
-                     " inner join mrecursos mr on co.IdRec = mr.IdRec where co.Nomina = @Nomina and co.Cliente = mr.cliente and co.empresa = mr.empresa and co.empresa = @Empresa and co.cliente = @Empresa"
+                     " inner join mrecursos mr on co.IdRec = mr.IdRec where co.Nomina = @Nomina and co.Cliente = mr.cliente and co.empresa = mr.empresa and co.empresa = @Empresa and co.cliente = @Cliente"
 
             Dim oDataAdapter As New SqlClient.SqlDataAdapter(strSql, Conn)
             ' Appending "" turns a Nothing text into an empty string, so the parameter always has
             ' a value.
             oDataAdapter.SelectCommand.Parameters.AddWithValue("@Nomina", ComboBoxNomina.Text & "")
             oDataAdapter.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
+            oDataAdapter.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
             Dim dt As New DataTable
             ' A failed Fill is only shown to the user. The grid is then bound to the empty table
             ' and Panel1 is still enabled.
@@ -287,7 +288,7 @@ Public Class FormEmaqTarifasEmp
             p7.Value = ComboPeriodoFac.Text
             oComm.Parameters.Add(p7)
             Dim p8 As New SqlParameter("@PUSinOperador1", SqlDbType.Float)
-            p8.Value = txtsinop1.Text
+            p8.Value = TxtPUSinOperador.Text
             oComm.Parameters.Add(p8)
             Dim p9 As New SqlParameter("@HoraExtra", SqlDbType.Float)
             p9.Value = txtHExtra.Text
@@ -302,7 +303,7 @@ Public Class FormEmaqTarifasEmp
             p12.Value = TxtCantMin3T.Text
             oComm.Parameters.Add(p12)
             Dim p13 As New SqlParameter("@PUSinOperador", SqlDbType.Float)
-            p13.Value = TxtPUSinOperador.Text
+            p13.Value = txtsinop1.Text
             oComm.Parameters.Add(p13)
             Dim p14 As New SqlParameter("@Desde1", SqlDbType.Float)
             p14.Value = txtdesde1.Text
