@@ -11,6 +11,8 @@ Public Class FormECompraCC
     ''' </summary>
     Dim parDoc = ""
     Dim CambioAMonedaEmp = ""
+    ' True when the last Grabar call saved the header.
+    Dim GrabarOk As Boolean = False
 
     ''' <summary>
     ''' Runs on each activation, including when a modal line dialog closes, so the grid shows lines
@@ -201,8 +203,8 @@ Public Class FormECompraCC
             ComboTipoCC.Text = IIf(DBNull.Value.Equals(dr2("TipoCC")), "", dr2("TipoCC"))
             ' Numeric values are reformatted with two decimals and the current culture's group
             ' separators, e.g. 1234.5 becomes 1,234.50 in en-US; non-numeric text becomes 0. The
-            ' rate is cut to two decimals here, while a currency choice shows five.
-            TxtCambio.Text = IIf(IsNumeric(TxtCambio.Text), CDbl(TxtCambio.Text).ToString("N2"), 0)
+            ' rate uses five decimals instead, as a currency choice shows.
+            TxtCambio.Text = IIf(IsNumeric(TxtCambio.Text), CDbl(TxtCambio.Text).ToString("N5"), 0)
             TxtSuma.Text = IIf(IsNumeric(TxtSuma.Text), CDbl(TxtSuma.Text).ToString("N2"), 0)
             TxtNeto.Text = IIf(IsNumeric(TxtNeto.Text), CDbl(TxtNeto.Text).ToString("N2"), 0)
             TxtExento.Text = IIf(IsNumeric(TxtExento.Text), CDbl(TxtExento.Text).ToString("N2"), 0)
@@ -263,10 +265,11 @@ Public Class FormECompraCC
 
     ''' <summary>
     ''' Saves the header from the text boxes in one stored procedure call. Errors are shown in a
-    ''' message and not rethrown, so callers go on with their next step; on failure the key, number
-    ''' and screen mode stay unchanged.
+    ''' message and not rethrown; GrabarOk tells callers whether the save went through; on failure
+    ''' the key, number and screen mode stay unchanged.
     ''' </summary>
     Private Sub Grabar()
+        GrabarOk = False
         Try
             Abre_Coneccion(False)
 
@@ -312,8 +315,10 @@ Public Class FormECompraCC
             TxtNroCCObra.Text = _NroCCObraAct.Value
 
             Activa_Campos(3)
+            GrabarOk = True
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -345,6 +350,7 @@ Public Class FormECompraCC
             End If
 
             Grabar()  'Graba al final para que totales no pierdan nueva linea.
+            If Not GrabarOk Then Exit Sub
 
             ' The state and creation note use the key that Grabar just wrote back, so they must
             ' stay after it; switching to "Editar" makes the next save log "Modifica" instead of
@@ -503,13 +509,15 @@ Public Class FormECompraCC
                 Dim cmd10 As New SqlCommand("TORVEREX_compccdetalle_Eliminar", Conn)
                 cmd10.CommandType = CommandType.StoredProcedure
                 Dim _IdCCDetalle As New SqlParameter("@IdCCDetalle", SqlDbType.BigInt) : _IdCCDetalle.Value = DGVRecursos.Item("IdCCDetalle", DGVRecursos.CurrentCell.RowIndex).Value : cmd10.Parameters.Add(_IdCCDetalle)
-                ' A failed delete is only shown; the note, the recount and the reload below still
-                ' run.
+                ' A failed delete is shown and ends here; the note, the recount and the reload
+                ' below run only after a delete.
                 Try
                     Dim dr5 As SqlDataReader
                     dr5 = cmd10.ExecuteReader()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
+                    Exit Sub
                 End Try
                 Cierra_Coneccion()
 
@@ -678,12 +686,13 @@ Public Class FormECompraCC
             Dim dr As SqlDataReader
             dr = cmd.ExecuteReader()
             If dr.Read() Then
-                ' parDoc and CambioAMonedaEmp are form fields, so when no row comes back they keep
-                ' the values of the previous currency lookup and the check below uses those.
-                parDoc = IIf(DBNull.Value.Equals(dr("parDoc")), "", dr("parDoc"))
+                ' A null parDoc is read as a rate of 1; when no row comes back both fields are
+                ' reset so the check below never uses the previous currency lookup.
+                parDoc = IIf(DBNull.Value.Equals(dr("parDoc")), "1", dr("parDoc"))
                 CambioAMonedaEmp = IIf(DBNull.Value.Equals(dr("CombioAMonedaEmp")), "", dr("CombioAMonedaEmp"))
             Else
                 TxtCambio.Text = 1
+                parDoc = "1" : CambioAMonedaEmp = ""
             End If
             dr.Close()
             Cierra_Coneccion()
@@ -691,7 +700,7 @@ Public Class FormECompraCC
             ' A negative CambioAMonedaEmp fixes the rate at 1; otherwise parDoc becomes the rate,
             ' shown with five decimals, e.g. 950.5 becomes 950.50000.
             If Val(CambioAMonedaEmp) < 0 Then
-                TxtCambio.Text = "1,00000"
+                TxtCambio.Text = CDbl(1).ToString("N5")
             Else
                 TxtCambio.Text = CDbl(parDoc)
                 TxtCambio.Text = CDbl(TxtCambio.Text).ToString("N5")
@@ -805,6 +814,8 @@ Public Class FormECompraCC
 
             _Visor.CrystalReportViewer1.ReportSource = _Reporte
             _Visor.ShowDialog()
+            _Reporte.Close()
+            _Reporte.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
