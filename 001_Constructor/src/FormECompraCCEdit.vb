@@ -99,13 +99,13 @@ Public Class FormECompraCCEdit
                     Me.TxtUnidad.Text = IIf(DBNull.Value.Equals(MRow.Item("Unidad")) = True, "", MRow.Item("Unidad"))
                     Me.TxtUniEmbalaje.Text = IIf(DBNull.Value.Equals(MRow.Item("UniEmbalaje")) = True, "", MRow.Item("UniEmbalaje"))
                     Me.TxtFactor.Text = IIf(DBNull.Value.Equals(MRow.Item("Factor")) = True, "", MRow.Item("Factor"))
-                    Me.TxtCantidad.Text = IIf(DBNull.Value.Equals(MRow.Item("Cantidad")) = True, "", MRow.Item("Cantidad"))
-                    Me.TxtPrecioPesos.Text = IIf(DBNull.Value.Equals(MRow.Item("PrecioPesos")) = True, "", MRow.Item("PrecioPesos"))
-                    Me.TxtPrecio.Text = IIf(DBNull.Value.Equals(MRow.Item("Precio")) = True, "", MRow.Item("Precio"))
-                    Me.TxtDescDet.Text = IIf(DBNull.Value.Equals(MRow.Item("DescDet")) = True, "", MRow.Item("DescDet"))
-                    Me.TxtSubTot.Text = IIf(DBNull.Value.Equals(MRow.Item("SubTot")) = True, "", MRow.Item("SubTot"))
-                    Me.TxtCantCompra.Text = IIf(DBNull.Value.Equals(MRow.Item("CantCompra")) = True, "", MRow.Item("CantCompra"))
-                    Me.TxtTotalCompra.Text = IIf(DBNull.Value.Equals(MRow.Item("TotalCompra")) = True, "", MRow.Item("TotalCompra"))
+                    Me.TxtCantidad.Text = IIf(DBNull.Value.Equals(MRow.Item("Cantidad")) = True, 0, MRow.Item("Cantidad"))
+                    Me.TxtPrecioPesos.Text = IIf(DBNull.Value.Equals(MRow.Item("PrecioPesos")) = True, 0, MRow.Item("PrecioPesos"))
+                    Me.TxtPrecio.Text = IIf(DBNull.Value.Equals(MRow.Item("Precio")) = True, 0, MRow.Item("Precio"))
+                    Me.TxtDescDet.Text = IIf(DBNull.Value.Equals(MRow.Item("DescDet")) = True, 0, MRow.Item("DescDet"))
+                    Me.TxtSubTot.Text = IIf(DBNull.Value.Equals(MRow.Item("SubTot")) = True, 0, MRow.Item("SubTot"))
+                    Me.TxtCantCompra.Text = IIf(DBNull.Value.Equals(MRow.Item("CantCompra")) = True, 0, MRow.Item("CantCompra"))
+                    Me.TxtTotalCompra.Text = IIf(DBNull.Value.Equals(MRow.Item("TotalCompra")) = True, 0, MRow.Item("TotalCompra"))
 
                     Me.TxtNotas.Text = IIf(DBNull.Value.Equals(MRow.Item("Notas")) = True, "", MRow.Item("Notas"))
                     Me.ComboEstadoLinea.Text = IIf(DBNull.Value.Equals(MRow.Item("EstadoLinea")) = True, "", MRow.Item("EstadoLinea"))
@@ -243,6 +243,7 @@ Public Class FormECompraCCEdit
 
         Catch ex As Exception
             ' Any failure, including opening the connection, shows the full exception text.
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -320,7 +321,7 @@ Public Class FormECompraCCEdit
             MRow = .ExecuteReader
             If MRow.Read Then
                 Dim wpptotrabajo As Long
-                wpptotrabajo = IIf(DBNull.Value.Equals(MRow.Item("IdPptoTrabajo")) = True, "", MRow.Item("IdPptoTrabajo"))
+                wpptotrabajo = IIf(DBNull.Value.Equals(MRow.Item("IdPptoTrabajo")) = True, 0, MRow.Item("IdPptoTrabajo"))
                 ' The reader and connection are closed before the dialog opens, so they are not
                 ' held while the user picks.
                 MRow.Close()
@@ -380,6 +381,8 @@ Public Class FormECompraCCEdit
                         Me.TxtUniEmbalaje.Text = Me.TxtUnidad.Text
                         Me.TxtFactor.Text = 1
                     End If
+                Else
+                    Me.TxtNombre.Text = ""
                 End If
                 With Me
                     MRow.Close()
