@@ -20,6 +20,7 @@ Partial Public Class FormECompraDoc
         ' Val returns 0 for empty or non-numeric text, so a form with no header id loads nothing.
         If Val(TxtIdCabeza.Text) = 0 Then Exit Sub
 
+        Dim DatoReader As SqlDataReader = Nothing
         Try
 
             Abre_Coneccion(False)
@@ -30,7 +31,7 @@ Partial Public Class FormECompraDoc
             CmDato.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
             CmDato.Parameters.AddWithValue("@IdCabeza", TxtIdCabeza.Text)
             CmDato.Connection = Conn
-            Dim DatoReader As SqlDataReader = CmDato.ExecuteReader()
+            DatoReader = CmDato.ExecuteReader()
 
             If DatoReader.Read Then
 
@@ -182,6 +183,8 @@ Partial Public Class FormECompraDoc
 
             ' Any failure in loading is shown with its full exception text instead of being
             ' rethrown.
+            If DatoReader IsNot Nothing AndAlso Not DatoReader.IsClosed Then DatoReader.Close()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -202,7 +205,12 @@ Partial Public Class FormECompraDoc
         DgvAdapter.SelectCommand.Parameters.AddWithValue("@IdCabeza", TxtIdCabeza.Text)
         Dim BindSource As New BindingSource
         Dim TablaDetalle As New DataTable
-        DgvAdapter.Fill(TablaDetalle)
+        Try
+            DgvAdapter.Fill(TablaDetalle)
+        Catch
+            Cierra_Coneccion()
+            Throw
+        End Try
         BindSource.DataSource = TablaDetalle
         ' The grid is bound first to the plain table, so when no line is searched no BindingSource
         ' position drives the current row.
