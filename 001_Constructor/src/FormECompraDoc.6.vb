@@ -298,6 +298,7 @@ Partial Public Class FormECompraDoc
         VELTEVIK_varnum1 = 0
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
 
         VELTEVIK_AccionActual = "Seleccionar"
         VELTEVIK_LlaveActual = ""
@@ -418,7 +419,7 @@ Partial Public Class FormECompraDoc
 
         ' Left-pads the RUT with zeros to 10 characters, taking at most eight zeros from the
         ' source string. For example, "123456" becomes "0000123456".
-        TxtRut.Text = Mid("00000000", 1, 10 - Len(TxtRut.Text)) & TxtRut.Text
+        TxtRut.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut.Text))) & TxtRut.Text
 
 
         'Cruza para detectar nombre de cliente
