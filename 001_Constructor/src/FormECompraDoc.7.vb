@@ -83,6 +83,7 @@ Partial Public Class FormECompraDoc
 
         oStandardReport.CargaParametros(aParam)
         oStandardReport.ShowDialog()
+        oStandardReport.Dispose()
 
         If ComboTipoDoc.Text = aTipoDoc(3) Then
             Abre_Coneccion(False)
@@ -130,6 +131,9 @@ Partial Public Class FormECompraDoc
                 xs.SetParameterValue("@TotalPalabras", xtotalpalabras)
                 xFormImpr.CrystalReportViewer1.ReportSource = xs
                 xFormImpr.ShowDialog()
+                xs.Close()
+                xs.Dispose()
+                xFormImpr.Dispose()
             End If
         End If
 
