@@ -5,7 +5,7 @@ Partial Public Class FormECompraDoc
 
     Private Sub btn_dtevalidaver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_dtevalidaver.Click
 
-        If (Val(TxtIdDTECabeza.Text = 0)) Then
+        If (Val(TxtIdDTECabeza.Text) = 0) Then
             MsgBox("No es posible Validar Documento. Debe Grabar")
             Exit Sub
 
@@ -63,7 +63,7 @@ Partial Public Class FormECompraDoc
         Dim aFolio As String = ""
         Dim iIdTipoDoc As Long
 
-        If Val(TxtIdDTECabeza.Text = 0) Then
+        If Val(TxtIdDTECabeza.Text) = 0 Then
             MsgBox("No es posible Validar Documento. Debe Enviar para Aprobacion")
             Exit Sub
         End If
@@ -140,6 +140,7 @@ Partial Public Class FormECompraDoc
                 Call Cierra_Coneccion()
 
             Catch ex As Exception
+                Call Cierra_Coneccion()
                 MsgBox(ex.ToString)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -548,12 +549,18 @@ Partial Public Class FormECompraDoc
             If dr("Folio") <> Val(Me.TxtNroDoc.Text) Or dr("ESTADOSII") <> Me.TxtEstadoDTE.Text Then
                 Me.TxtNroDoc.Text = dr("Folio")
                 Me.TxtEstadoDTE.Text = dr("ESTADOSII")
+                dr.Close()
+                Call Cierra_Coneccion()
                 GRABAR_CAMPO("NroDoc", Me.TxtNroDoc.Text, TxtIdCabeza.Text)
                 Return False
             Else
+                dr.Close()
+                Call Cierra_Coneccion()
                 Return True
             End If
         Else
+            dr.Close()
+            Call Cierra_Coneccion()
             Return False
 
         End If
@@ -589,7 +596,7 @@ Partial Public Class FormECompraDoc
             dt = ClaseFacturador.DTE_DAOObtenerRecepciones("", xtipodocto, xnrodocto, xrut, "", "")
 
             ' When several received documents match, the id of the last row is used.
-            If Not dt Is Nothing And dt.Rows.Count > 0 Then
+            If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                 For Each dw As DataRow In dt.Rows
                     aDocumentoId = dw("id").ToString
                 Next
