@@ -48,9 +48,11 @@ Partial Public Class FormECompraDoc
         Dim drC As SqlDataReader = cmdC.ExecuteReader
         If drC.Read Then
             ' When no document references this header, @valores stays NULL, ToString gives an
-            ' empty string, and the label keeps its current text.
+            ' empty string, and the label is cleared.
             If Not (drC("NroDoc").ToString = "") Then
                 LabelNCr.Text = "Doct. con Nota de Crédito: " & drC("NroDoc")
+            Else
+                LabelNCr.Text = ""
             End If
         Else
             LabelNCr.Text = ""
@@ -81,10 +83,12 @@ Partial Public Class FormECompraDoc
             cmdGrabarAnoMes.Parameters.Add(parMes)
 
             Dim drBoleta As SqlDataReader = cmdGrabarAnoMes.ExecuteReader
+            drBoleta.Close()
 
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -115,6 +119,10 @@ Partial Public Class FormECompraDoc
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
+            ElseIf Not IsNumeric(parDoc) OrElse Not IsNumeric(CambioAMonedaEmp) Then
+                TxtParidad.Text = ""
+                TxtCambio.Text = ""
+                TxtCambioAMonedaEmp.Text = ""
             Else
                 ' Each rate goes through text and is then reformatted to its own precision: 8
                 ' decimals for the rate, 6 for the parity and 10 for the company-currency rate.
@@ -159,8 +167,10 @@ Partial Public Class FormECompraDoc
         odr.Close()
         Cierra_Coneccion()
 
-        TxtCambioAMonedaEmp.Text = CambioAMonedaEmp
-        TxtCambioAMonedaEmp.Text = CDbl(TxtCambioAMonedaEmp.Text).ToString("N10")
+        If IsNumeric(CambioAMonedaEmp) Then
+            TxtCambioAMonedaEmp.Text = CambioAMonedaEmp
+            TxtCambioAMonedaEmp.Text = CDbl(TxtCambioAMonedaEmp.Text).ToString("N10")
+        End If
 
     End Sub
     Private Sub BtnParidadAceptar_Click(sender As System.Object, e As System.EventArgs) Handles BtnParidadAceptar.Click
