@@ -125,6 +125,8 @@ Public Class FormECompraDocCta
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            FormImpresion.Dispose()
         End Try
 
     End Sub
