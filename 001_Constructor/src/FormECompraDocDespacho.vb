@@ -82,15 +82,20 @@ Public Class FormECompraDocDespacho
         ' Abre conecció SQLServer.
         '
         Abre_Coneccion(False)
-        ' Construye objeto Sql
-        cmd = New SqlCommand()
-        cmd.CommandText = String.Format(cSQLString)
-        cmd.Connection = Conn
-        Agrega_Parametros_Filtro(cmd)
-        cmd.Parameters.AddWithValue("@NroDespachoA", Val(TxtNroDespachoA.Text))
-        cmd.Parameters.AddWithValue("@UbicDocto", TxtUbicDoctoA.Text)
-        cmd.ExecuteNonQuery()                           ' Ejecuta Transaccion
-        Cierra_Coneccion()
+        Try
+            ' Construye objeto Sql
+            cmd = New SqlCommand()
+            cmd.CommandText = String.Format(cSQLString)
+            cmd.Connection = Conn
+            Agrega_Parametros_Filtro(cmd)
+            cmd.Parameters.AddWithValue("@NroDespachoA", Val(TxtNroDespachoA.Text))
+            cmd.Parameters.AddWithValue("@UbicDocto", TxtUbicDoctoA.Text)
+            cmd.ExecuteNonQuery()                           ' Ejecuta Transaccion
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
+        End Try
         '
         Buscar()
     End Sub
@@ -160,6 +165,7 @@ Public Class FormECompraDocDespacho
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
 
                 End Try
 
@@ -182,17 +188,24 @@ Public Class FormECompraDocDespacho
 
 
         Abre_Coneccion(False)
-        Dim Cmd = New SqlCommand()
-        Cmd.CommandText = String.Format("exec TORVEREX_CompDocCabeza_BuscarUltDespacho '" & VELTEVIK_Cliente & "','" & VELTEVIK_Empresa & "','" & VELTEVIK_Obra & "'")
-        Cmd.Connection = Conn
-        Dim objReader As SqlDataReader = Cmd.ExecuteReader
-        If objReader.Read Then
-            ' A null NroDespacho from the procedure shows as 0. When no row comes back, the box
-            ' keeps its previous value.
-            TxtNroDespachoA.Text = IIf(DBNull.Value.Equals(objReader("NroDespacho")), 0, objReader("NroDespacho"))
-        End If
-        objReader.Close()
-        Cierra_Coneccion()
+        Try
+            Dim Cmd = New SqlCommand()
+            Cmd.CommandText = "exec TORVEREX_CompDocCabeza_BuscarUltDespacho @Cliente,@Empresa,@Obra"
+            Cmd.Connection = Conn
+            Cmd.Parameters.AddWithValue("@Cliente", "" & VELTEVIK_Cliente)
+            Cmd.Parameters.AddWithValue("@Empresa", "" & VELTEVIK_Empresa)
+            Cmd.Parameters.AddWithValue("@Obra", "" & VELTEVIK_Obra)
+            Using objReader As SqlDataReader = Cmd.ExecuteReader
+                If objReader.Read Then
+                    ' A null NroDespacho from the procedure shows as 0. When no row comes back, the box
+                    ' keeps its previous value.
+                    TxtNroDespachoA.Text = IIf(DBNull.Value.Equals(objReader("NroDespacho")), 0, objReader("NroDespacho"))
+                End If
+                objReader.Close()
+            End Using
+        Finally
+            Cierra_Coneccion()
+        End Try
 
     End Sub
 
@@ -291,6 +304,9 @@ Public Class FormECompraDocDespacho
 
         fmrInfo.CrystalReportViewer1.ReportSource = reporte
         fmrInfo.ShowDialog()
+        reporte.Close()
+        reporte.Dispose()
+        fmrInfo.Dispose()
 
 
     End Sub
@@ -476,6 +492,9 @@ Public Class FormECompraDocDespacho
 
         fmrInfo.CrystalReportViewer1.ReportSource = reporte
         fmrInfo.ShowDialog()
+        reporte.Close()
+        reporte.Dispose()
+        fmrInfo.Dispose()
     End Sub
 
     Private Sub ButtonExportarExcel_Click(sender As Object, e As EventArgs) Handles ButtonExportarExcel.Click
@@ -677,11 +696,13 @@ Public Class FormECompraDocDespacho
             objXLApp.Quit()
             objXLWb = Nothing
             objXLApp = Nothing
-            Cierra_Coneccion()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
-
+        Finally
+            If objXLWb IsNot Nothing Then objXLWb.Close(SaveChanges:=False)
+            If objXLApp IsNot Nothing Then objXLApp.Quit()
+            Cierra_Coneccion()
         End Try
     End Sub
 
