@@ -14,9 +14,9 @@ Partial Public Class FormECompraDocEdit
     Private Function Verifica_Montos() As Boolean
         Dim wok As Boolean
         wok = True
+        Dim rs As SqlDataReader = Nothing
         Try
             Call Abre_Coneccion(False)
-            Dim rs As SqlDataReader
             Dim cm As New SqlCommand("TORVEREX_compdocdetalle_Verificar", Conn)
             cm.CommandType = CommandType.StoredProcedure
             Dim p1 As New SqlParameter("@IdDetalle", Data.SqlDbType.BigInt)
@@ -90,6 +90,9 @@ Partial Public Class FormECompraDocEdit
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            If rs IsNot Nothing Then rs.Close()
+            Call Cierra_Coneccion()
+            wok = False
         End Try
         Return wok
     End Function
@@ -231,7 +234,7 @@ Partial Public Class FormECompraDocEdit
             p51.Direction = ParameterDirection.Output
             cm.Parameters.Add(p51)
 
-            cm.ExecuteReader()
+            cm.ExecuteNonQuery()
             Call Cierra_Coneccion()
 
             ' Coming from a dispatch note, the form stays open after saving so more lines can be
@@ -244,6 +247,7 @@ Partial Public Class FormECompraDocEdit
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Call Cierra_Coneccion()
         End Try
     End Sub
 
@@ -259,7 +263,8 @@ Partial Public Class FormECompraDocEdit
 
     ''' <summary>
     ''' The shared VELTEVIK_ variables are reset before the dialog opens. A cancelled dialog therefore
-    ''' writes an empty unit and factor 0, not values left over from an earlier lookup.
+    ''' returns factor 0, not values left over from an earlier lookup, and the current unit and
+    ''' factor are kept.
     ''' </summary>
     Private Sub ButtonAyudaUniEmbalaje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaUniEmbalaje.Click
         Dim f As New FormBUniEmbalaje
@@ -269,11 +274,13 @@ Partial Public Class FormECompraDocEdit
         VELTEVIK_LlaveActual = Me.TxtIdRec.Text
         VELTEVIK_AccionActual = "Seleccionar"
         f.ShowDialog()
-        Me.TxtUniEmbalaje.Text = VELTEVIK_varstr1
-        ' Changing the factor changes the minimum quantity and minimum price, so Calcula runs
-        ' again.
-        Me.TxtFactor.Text = VELTEVIK_varnum1
-        Call Calcula()
+        If VELTEVIK_varnum1 <> 0 Then
+            Me.TxtUniEmbalaje.Text = VELTEVIK_varstr1
+            ' Changing the factor changes the minimum quantity and minimum price, so Calcula runs
+            ' again.
+            Me.TxtFactor.Text = VELTEVIK_varnum1
+            Call Calcula()
+        End If
     End Sub
 
 
@@ -354,8 +361,8 @@ Partial Public Class FormECompraDocEdit
             ' Price per base unit, e.g. 2,000 / 12 gives 166.67.
             Me.TxtPrecMinimo.Text = (CType(Me.TxtPrecio.Text, Double) / CType(Me.TxtFactor.Text, Double)).ToString("N2")
             ' A recoverable tax ("Si") stays out of the cost; otherwise the tax value is added.
-            ' TxtImpuestoValor is used as it stands, because it is only set when a tax is picked.
-            Me.TxtTotalCosto.Text = CType(Me.TxtSubTot.Text, Double) + IIf(Me.ComboImpuestoRecupera.Text = "Si", 0, CType(Me.TxtImpuestoValor.Text, Double))
+            ' TxtImpuestoValor is only set when a tax is picked; while it is empty it counts as 0.
+            Me.TxtTotalCosto.Text = CType(Me.TxtSubTot.Text, Double) + If(Me.ComboImpuestoRecupera.Text = "Si" OrElse Me.TxtImpuestoValor.Text = "", 0.0, CType(Me.TxtImpuestoValor.Text, Double))
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
