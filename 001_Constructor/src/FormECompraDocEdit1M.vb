@@ -128,12 +128,12 @@ Partial Public Class FormECompraDocEdit1M
         TxtCantMinima.Text = 0
         TxtPrecMinimo.Text = 0
 
-        ' Items are cleared before adding so repeated calls don't duplicate entries; index 0 makes
-        ' "Si" the default.
+        ' Items are cleared before adding so repeated calls don't duplicate entries; the index
+        ' follows the class, as the Text set above does.
         ComboConStock.Items.Clear()
         ComboConStock.Items.Add("Si")
         ComboConStock.Items.Add("No")
-        ComboConStock.SelectedIndex = 0
+        ComboConStock.SelectedIndex = If(wclasedoc = aClaseDoc(0) Or wclasedoc = aClaseDoc(3), 0, 1)
 
         ' Index 1 makes "No" the default.
 
