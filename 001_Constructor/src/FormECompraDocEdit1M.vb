@@ -397,6 +397,7 @@ Partial Public Class FormECompraDocEdit1M
         Comando.Connection = Conn
         Dim RegCos As SqlClient.SqlDataReader
         RegCos = Comando.ExecuteReader
+        Try
         If RegCos.Read Then
             TxtIdRec.Text = IIf(System.DBNull.Value.Equals(RegCos("IdRec")), "", RegCos("IdRec"))
             TxtIdGuia.Text = IIf(System.DBNull.Value.Equals(RegCos("IdGuia")), "", RegCos("IdGuia"))
@@ -452,16 +453,11 @@ Partial Public Class FormECompraDocEdit1M
             End If
             If VELTEVIK_Pais = "Chile" Then
                 If IsNumeric(TxtSubTot.Text) Then
-                    ' CInt rounds halves to even (1234.5 to 1234, 1235.5 to 1236), and N2 then
-                    ' shows ".00". Only LCG guides keep real decimals. IIf evaluates both
-                    ' branches, so the Integer conversion always runs, and a subtotal above
-                    ' 2,147,483,647 throws OverflowException even for guides. objTipoDoc must
-                    ' already be set here.
+                    ' The subtotal keeps its decimals and is shown with two.
                     TxtSubTot.Text = CType(TxtSubTot.Text, Double).ToString("N2")
                 End If
                 If IsNumeric(TxtImpuestoValor.Text) Then
-                    ' Same rounding and overflow rule as the subtotal: outside LCG guides the tax
-                    ' amount is shown as a whole number.
+                    ' Same as the subtotal.
                     TxtImpuestoValor.Text = CType(TxtImpuestoValor.Text, Double).ToString("N2")
                 End If
             Else
@@ -496,14 +492,16 @@ Partial Public Class FormECompraDocEdit1M
 
 
             'guardo cantidad inicial y precio inicial
-            xcant_ini = CDbl(TxtCantidad.Text)
-            xvalor_ini = CDbl(TxtSubTot.Text)
+            xcant_ini = If(IsNumeric(TxtCantidad.Text), CDbl(TxtCantidad.Text), 0)
+            xvalor_ini = If(IsNumeric(TxtSubTot.Text), CDbl(TxtSubTot.Text), 0)
 
         End If
+        Finally
         ' The reader must be closed before the same connection runs another command or is closed.
         RegCos.Close()
 
         Call Cierra_Coneccion()
+        End Try
 
     End Sub
 
