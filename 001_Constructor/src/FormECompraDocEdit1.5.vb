@@ -164,15 +164,15 @@ Partial Public Class FormECompraDocEdit1
 
 
     ''' <summary>
-    ''' Returns False only when the stored procedure gives no row or a balance exceeds the
-    ''' tolerance.
+    ''' Returns False when the stored procedure gives no row, a balance exceeds the
+    ''' tolerance, or the check cannot be completed.
     ''' </summary>
     Private Function Verifica_Montos() As Boolean
         Verifica_Montos = True
 
+        Dim ldrDocDetalle As SqlDataReader = Nothing
         Try
             Abre_Coneccion(False)
-            Dim ldrDocDetalle As SqlDataReader
             Dim cmd As New SqlCommand("TORVEREX_compdocdetalle_Verificar", Conn)
             cmd.CommandType = CommandType.StoredProcedure
             Dim par1 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
@@ -197,9 +197,9 @@ Partial Public Class FormECompraDocEdit1
             par6.Value = CDbl(TxtDescDet.Text)
             cmd.Parameters.Add(par6)
             Dim par7 As New SqlParameter("@subtot", SqlDbType.Money)
-            ' Non-guide documents send a whole subtotal. CInt rounds half to even, so 1234.5 is
+            ' Non-guide documents send a whole subtotal. CLng rounds half to even, so 1234.5 is
             ' sent as 1234 and 1235.5 as 1236.
-            par7.Value = IIf(objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si", CDbl(TxtSubTot.Text), CInt(TxtSubTot.Text))
+            par7.Value = IIf(objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si", CDbl(TxtSubTot.Text), CLng(TxtSubTot.Text))
             cmd.Parameters.Add(par7)
             Dim par8 As New SqlParameter("@tipodoc", SqlDbType.VarChar, 20)
             par8.Value = wtipodoc
@@ -250,10 +250,12 @@ Partial Public Class FormECompraDocEdit1
                 MsgBox("Error. No encontro Datos del documento.")
                 Verifica_Montos = False
             End If
-            ldrDocDetalle.Close()
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Verifica_Montos = False
+        Finally
+            If ldrDocDetalle IsNot Nothing Then ldrDocDetalle.Close()
+            Cierra_Coneccion()
         End Try
 
     End Function
