@@ -52,8 +52,8 @@ Partial Public Class FormECompraDocEdit1
             Dim par12 As New SqlParameter("@subtot", SqlDbType.Money)
             If VELTEVIK_Pais = "Chile" Then
                 ' In Chile the subtotal goes out as a whole number unless the document is an LCG
-                ' guide. CInt rounds half to even, so 10.5 is sent as 10 and 11.5 as 12.
-                par12.Value = IIf(objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si", CDbl(TxtSubTot.Text), CInt(TxtSubTot.Text))
+                ' guide. CLng rounds half to even, so 10.5 is sent as 10 and 11.5 as 12.
+                par12.Value = IIf(objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si", CDbl(TxtSubTot.Text), CLng(TxtSubTot.Text))
             Else
                 par12.Value = CDbl(TxtSubTot.Text)
             End If
@@ -92,9 +92,13 @@ Partial Public Class FormECompraDocEdit1
             par21.Value = CDbl(TxtImpuestoPorc.Text)
             cm_Grabar.Parameters.Add(par21)
             Dim par22 As New SqlParameter("@impuestovalor", SqlDbType.Money)
-            ' This has no country check, so the tax value is rounded to a whole number for every
-            ' country unless the document is an LCG guide.
-            par22.Value = IIf(objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si", CDbl(TxtImpuestoValor.Text), CInt(TxtImpuestoValor.Text))
+            ' In Chile the tax value is rounded to a whole number unless the document is an LCG
+            ' guide.
+            If VELTEVIK_Pais = "Chile" Then
+                par22.Value = IIf(objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si", CDbl(TxtImpuestoValor.Text), CLng(TxtImpuestoValor.Text))
+            Else
+                par22.Value = CDbl(TxtImpuestoValor.Text)
+            End If
             cm_Grabar.Parameters.Add(par22)
             Dim par214 As New SqlParameter("@impuestocuenta", SqlDbType.VarChar, 20)
             par214.Value = TxtImpuestoCuenta.Text
@@ -313,10 +317,10 @@ Partial Public Class FormECompraDocEdit1
         TxtImpuestoPorc.Text = VELTEVIK_varnum1.ToString("N2")
         If objTipoDoc.ZLibro = "LCG" And objTipoDoc.ZEsGuia = "Si" Then
             ' Tax value = percent × subtotal / 100. For example, 19% of 14,250 gives 2,707.50.
-            ' Outside LCG guides the subtotal is first rounded to an integer by CInt.
+            ' Outside LCG guides the subtotal is first rounded to an integer by CLng.
             TxtImpuestoValor.Text = (CDbl(TxtImpuestoPorc.Text) * CDbl(TxtSubTot.Text) / 100).ToString("N2")
         Else
-            TxtImpuestoValor.Text = (CDbl(TxtImpuestoPorc.Text) * CInt(TxtSubTot.Text) / 100).ToString("N2")
+            TxtImpuestoValor.Text = (CDbl(TxtImpuestoPorc.Text) * CLng(TxtSubTot.Text) / 100).ToString("N2")
         End If
         TxtImpuestoCuenta.Text = VELTEVIK_varstr3
 
@@ -358,7 +362,7 @@ Partial Public Class FormECompraDocEdit1
         ' The work's budget id is needed to look up areas and budget items. Without a matching
         ' work the selection is abandoned.
         If (drecita.Read = True) Then
-            wIdPpto = IIf(DBNull.Value.Equals(drecita.Item("IdPptoTrabajo")), "", drecita.Item("IdPptoTrabajo"))
+            wIdPpto = IIf(DBNull.Value.Equals(drecita.Item("IdPptoTrabajo")), 0, drecita.Item("IdPptoTrabajo"))
             drecita.Close()
             Cierra_Coneccion()
         Else
@@ -462,9 +466,9 @@ Partial Public Class FormECompraDocEdit1
             End If
         End If
 
-        ' Non-numeric text counts as having a specific tax. CInt rounding means a value of 0.4
-        ' reads as 0 and shows "No".
-        If IsNumeric(TxtImpuestoValor.Text) AndAlso CInt(TxtImpuestoValor.Text) = 0 Then
+        ' Non-numeric text counts as having a specific tax. Only an exact zero shows "No"; any
+        ' nonzero value, such as 0.4, shows "Si".
+        If IsNumeric(TxtImpuestoValor.Text) AndAlso CDec(TxtImpuestoValor.Text) = 0 Then
             ComboConImpEspecifico.Text = "No"
         Else
             ComboConImpEspecifico.Text = "Si"
