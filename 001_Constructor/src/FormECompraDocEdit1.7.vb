@@ -74,12 +74,16 @@ Partial Public Class FormECompraDocEdit1
         Dim table As DataTable = New DataTable()
         Try
 
-            ' On a failed fill the error is only shown. The grid then gets an empty table and the
-            ' edit button is still enabled.
+            ' On a failed fill the error is shown, the grid is cleared and the edit button is
+            ' disabled.
             dataAdapter.Fill(table)
             bindingSource.DataSource = table
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         Cierra_Coneccion()
         ' The grid is first bound to the bare table. It is rebound to the BindingSource only when
@@ -132,6 +136,10 @@ Partial Public Class FormECompraDocEdit1
             bindingSource.DataSource = table
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         Cierra_Coneccion()
         DGVBuscar1.DataSource = bindingSource.DataSource
@@ -205,6 +213,10 @@ Partial Public Class FormECompraDocEdit1
             bindingSource.DataSource = table
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         Cierra_Coneccion()
         DGVBuscar1.DataSource = bindingSource.DataSource
@@ -256,6 +268,10 @@ Partial Public Class FormECompraDocEdit1
             bindingSource.DataSource = table
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         Cierra_Coneccion()
         DGVBuscar1.DataSource = bindingSource.DataSource
@@ -307,6 +323,10 @@ Partial Public Class FormECompraDocEdit1
             bindingSource.DataSource = table
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         Cierra_Coneccion()
         DGVBuscar1.DataSource = bindingSource.DataSource
@@ -484,6 +504,8 @@ Partial Public Class FormECompraDocEdit1
         Else
 
             Abre_Coneccion(False)
+            Dim lector As SqlDataReader = Nothing
+            Try
             Dim Comando As New SqlCommand
             Comando.CommandText = "exec TORVEREX_Documentos_PorFacturar @Cliente,@Empresa,@Obra,@IdGuia,@ClaseDoc"
             Comando.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
@@ -492,7 +514,7 @@ Partial Public Class FormECompraDocEdit1
             Comando.Parameters.AddWithValue("@IdGuia", TxtIdGuia.Text)
             Comando.Parameters.AddWithValue("@ClaseDoc", wclasedoc & "")
             Comando.Connection = Conn
-            Dim lector As SqlDataReader = Comando.ExecuteReader
+            lector = Comando.ExecuteReader
             Dim vResultado As Boolean
             If lector.Read Then
                 ' Passes when the open balance plus xvalor_ini still covers the subtotal converted
@@ -510,9 +532,11 @@ Partial Public Class FormECompraDocEdit1
                 ' fails.
                 vResultado = False
             End If
-            lector.Close()
-            Cierra_Coneccion()
             Return vResultado
+            Finally
+                If lector IsNot Nothing Then lector.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Function
     ''' <summary>
