@@ -141,12 +141,12 @@ Partial Public Class FormECompraDocEdit1M
 
     End Sub
     Private Function Verifica_Montos() As Boolean
-        ' The result starts as True; only a failed tolerance check or a missing row sets it to
-        ' False.
+        ' The result starts as True; a failed tolerance check, a missing row or an error sets it
+        ' to False.
         Verifica_Montos = True
+        Dim dr As SqlClient.SqlDataReader = Nothing
         Try
             Abre_Coneccion(False)
-            Dim dr As SqlClient.SqlDataReader
             Dim cmd As New SqlClient.SqlCommand("TORVEREX_compdocdetalle_Verificar", Conn)
             cmd.CommandType = CommandType.StoredProcedure
             Dim parIdDetalle As New SqlClient.SqlParameter("@IdDetalle", SqlDbType.BigInt)
@@ -224,10 +224,12 @@ Partial Public Class FormECompraDocEdit1M
                 MsgBox("Error. No encontro Datos del documento.")
                 Verifica_Montos = False
             End If
-            dr.Close()
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Verifica_Montos = False
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            Cierra_Coneccion()
         End Try
     End Function
 End Class
