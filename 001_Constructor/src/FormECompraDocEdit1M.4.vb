@@ -355,7 +355,7 @@ Partial Public Class FormECompraDocEdit1M
         cmd7.Connection = Conn
         Dim dr7 As SqlDataReader = cmd7.ExecuteReader()
         If dr7.Read() Then
-            widppto = IIf(DBNull.Value.Equals(dr7("IdPptoTrabajo")), "", dr7("IdPptoTrabajo"))
+            widppto = IIf(DBNull.Value.Equals(dr7("IdPptoTrabajo")), 0, dr7("IdPptoTrabajo"))
             dr7.Close()
             ' The connection is closed on both paths before any dialog opens or the early exit.
             Cierra_Coneccion()
@@ -434,10 +434,10 @@ Partial Public Class FormECompraDocEdit1M
                 PanelAreaPartida.Visible = True
             End If
         End If
-        ' IsNumeric keeps empty text from reaching CInt. CInt rounds to even, so 0.4 and 0.5 both
-        ' count as zero and hide both tax panels, while 0.6 shows them. Non-numeric text falls to
+        ' IsNumeric keeps empty text from reaching CDec. Only an exact zero hides both tax panels;
+        ' any nonzero value, such as 0.4, shows them. Non-numeric text falls to
         ' the Else and shows them.
-        If IsNumeric(TxtImpuestoValor.Text) AndAlso CInt(TxtImpuestoValor.Text) = 0 Then
+        If IsNumeric(TxtImpuestoValor.Text) AndAlso CDec(TxtImpuestoValor.Text) = 0 Then
             ComboConImpEspecifico.Text = "No"
             PanelImpuesto.Visible = False
             ComboImpuesto2.Text = "No"
