@@ -78,12 +78,16 @@ Partial Public Class FormECompraDocEdit1M
         Dim dt As New DataTable
         '
         Try
-            ' If the fill fails, the error is shown and the grid is bound to an empty table. The
-            ' edit button is still enabled below.
+            ' If the fill fails, the error is shown, the grid is cleared and the edit button is
+            ' disabled.
             da.Fill(dt)
             bs.DataSource = dt
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         '
         Cierra_Coneccion()
@@ -147,6 +151,10 @@ Partial Public Class FormECompraDocEdit1M
             bs.DataSource = dt
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         '
         Cierra_Coneccion()
@@ -274,6 +282,10 @@ Partial Public Class FormECompraDocEdit1M
             bs.DataSource = dt
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         '
         Cierra_Coneccion()
@@ -332,6 +344,10 @@ Partial Public Class FormECompraDocEdit1M
             bs.DataSource = dt
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         '
         Cierra_Coneccion()
@@ -390,6 +406,10 @@ Partial Public Class FormECompraDocEdit1M
             bs.DataSource = dt
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            DGVBuscar1.DataSource = Nothing
+            ButtonEditar1.Enabled = False
+            Exit Sub
         End Try
         '
         Cierra_Coneccion()
@@ -559,6 +579,7 @@ Partial Public Class FormECompraDocEdit1M
         comando.Parameters.AddWithValue("@ClaseDoc", If(wclasedoc, ""))
         comando.Connection = Conn
         Dim rd As SqlClient.SqlDataReader = comando.ExecuteReader()
+        Try
         '
         If rd.Read() Then
             ' The line subtotal is in local currency, so it is divided by wcambio to get back to
@@ -575,6 +596,10 @@ Partial Public Class FormECompraDocEdit1M
             ' When the procedure returns no row for the chosen document, the line is rejected.
             Return False
         End If
+        Finally
+            rd.Close()
+            Cierra_Coneccion()
+        End Try
     End Function
 
 End Class
