@@ -13,31 +13,31 @@ Partial Public Class FormECompraDocM
     Private Sub TraspasaTotalesGT(ByVal opcion As Integer)
         Select Case opcion
             Case 0
-                txtTotalGT.Text = CType(TxtNeto.Text, Decimal) + CType(TxtIva.Text, Decimal).ToString("N2")
+                txtTotalGT.Text = (CType(TxtNeto.Text, Decimal) + CType(TxtIva.Text, Decimal)).ToString("N2")
                 txtEspecificoGT.Text = CType(TxtEspecifico.Text, Decimal).ToString("N2")
                 txtExentoGT.Text = CType(TxtExento.Text, Decimal).ToString("N2")
                 txtNetoGT.Text = CType(TxtNeto.Text, Decimal).ToString("N2")
                 txtIVAGT.Text = CType(TxtIva.Text, Decimal).ToString("N2")
                 txtIVARetGT.Text = CType(TxtIvaRet.Text, Decimal).ToString("N2")
                 txtRetImpRentGT.Text = CType(TxtRetImpRent.Text, Decimal).ToString("N2")
-                txtApagar.Text = txtAPagarGT.Text
+                txtAPagarGT.Text = txtApagar.Text
 
             Case 1
                 ' A non-numeric to-pay value in the pop-up falls back to 0 here instead of raising
                 ' a conversion error.
                 TxtTotal.Text = If(IsNumeric(txtAPagarGT.Text), CType(txtAPagarGT.Text, Decimal).ToString("N2"), 0)
-                TxtEspecifico.Text = If(IsNumeric(TxtEspecifico.Text), CType(txtEspecificoGT.Text, Decimal).ToString("N2"), 0)
-                TxtExento.Text = If(IsNumeric(TxtExento.Text), CType(txtExentoGT.Text, Decimal).ToString("N2"), 0)
-                TxtNeto.Text = If(IsNumeric(TxtNeto.Text), CType(txtNetoGT.Text, Decimal).ToString("N2"), 0)
-                TxtIva.Text = If(IsNumeric(TxtIva.Text), CType(txtIVAGT.Text, Decimal).ToString("N2"), 0)
-                TxtIvaRet.Text = If(IsNumeric(TxtIvaRet.Text), CType(txtIVARetGT.Text, Decimal).ToString("N2"), 0)
-                TxtRetImpRent.Text = If(IsNumeric(TxtRetImpRent.Text), CType(txtRetImpRentGT.Text, Decimal).ToString("N2"), 0)
-                TxtRetImpRentaDet.Text = If(IsNumeric(TxtRetImpRent.Text), CType(txtRetImpRentGT.Text, Decimal).ToString("N2"), 0)
+                TxtEspecifico.Text = If(IsNumeric(txtEspecificoGT.Text), CType(txtEspecificoGT.Text, Decimal).ToString("N2"), 0)
+                TxtExento.Text = If(IsNumeric(txtExentoGT.Text), CType(txtExentoGT.Text, Decimal).ToString("N2"), 0)
+                TxtNeto.Text = If(IsNumeric(txtNetoGT.Text), CType(txtNetoGT.Text, Decimal).ToString("N2"), 0)
+                TxtIva.Text = If(IsNumeric(txtIVAGT.Text), CType(txtIVAGT.Text, Decimal).ToString("N2"), 0)
+                TxtIvaRet.Text = If(IsNumeric(txtIVARetGT.Text), CType(txtIVARetGT.Text, Decimal).ToString("N2"), 0)
+                TxtRetImpRent.Text = If(IsNumeric(txtRetImpRentGT.Text), CType(txtRetImpRentGT.Text, Decimal).ToString("N2"), 0)
+                TxtRetImpRentaDet.Text = If(IsNumeric(txtRetImpRentGT.Text), CType(txtRetImpRentGT.Text, Decimal).ToString("N2"), 0)
                 txtApagar.Text = txtAPagarGT.Text
 
                 ' The header sum is the to-pay amount less the income-tax withholding. For
                 ' example, 1,150.00 to pay with 50.00 withheld gives 1,100.00.
-                If IsNumeric(txtNetoGT.Text) And IsNumeric(TxtExento.Text) Then
+                If IsNumeric(txtAPagarGT.Text) And IsNumeric(txtRetImpRentGT.Text) Then
                     TxtSumasCab.Text = CType(CType(txtAPagarGT.Text, Decimal).ToString("N2") - CType(txtRetImpRentGT.Text, Decimal).ToString("N2"), Decimal).ToString("N2")
                 End If
         End Select
