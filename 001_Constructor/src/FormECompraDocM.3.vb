@@ -453,7 +453,7 @@ Partial Public Class FormECompraDocM
             PanelOtrosTributos.Visible = False
         End If
 
-        If VELTEVIK_Visible_AliasDoc_OtrosTributos = "SI" Then
+        If VELTEVIK_Visible_AliasDoc_OtrosTributo2 = "SI" Then
             AliasDoc_OtrosTributos2_B.Text = VELTEVIK_AliasDoc_OtrosTributo2
             ' Both branches hide this panel, so only the caption assignment depends on the flag
             ' above.
