@@ -56,11 +56,16 @@ Partial Public Class FormECompraDocM
         Dim Lec_Recursos As SqlDataReader
         ' Conn must already be open here, which is why Abre_Coneccion runs first.
         Lec_Recursos = Consulta.ExecuteReader
-        If Lec_Recursos.Read = True Then
-            Return True
-        Else
-            Return False
-        End If
+        Try
+            If Lec_Recursos.Read = True Then
+                Return True
+            Else
+                Return False
+            End If
+        Finally
+            Lec_Recursos.Close()
+            Cierra_Coneccion()
+        End Try
 
     End Function
 
