@@ -9,6 +9,7 @@ Partial Public Class FormECompraDocM
 
         ' Val returns 0 for empty or non-numeric text, so an unsaved document loads nothing.
         If Val(TxtIdCabeza.Text) = 0 Then Exit Sub
+        Dim Dr As SqlDataReader = Nothing
 
         Try
             Abre_Coneccion(False)
@@ -23,7 +24,7 @@ Partial Public Class FormECompraDocM
             Cmd.Parameters.AddWithValue("@IdCabeza", TxtIdCabeza.Text)
             Cmd.Connection = Conn
 
-            Dim Dr As SqlDataReader = Cmd.ExecuteReader
+            Dr = Cmd.ExecuteReader
             ' When no row comes back, the header controls keep their previous values, but every
             ' step after this If still runs.
             If Dr.Read Then
@@ -160,7 +161,7 @@ Partial Public Class FormECompraDocM
 
                 ' This is computed from the raw database text, before the N2 formatting below is
                 ' applied. For example, a Total of 1190 with RetImpRenta 100 gives 1090.
-                txtApagar.Text = CDec(TxtTotal.Text) - CDec(TxtRetImpRent.Text)
+                txtApagar.Text = CDec(TxtTotal.Text) - ADecimal(TxtRetImpRent.Text)
 
                 If IsNumeric(txtApagar.Text) Then txtApagar.Text = CDec(txtApagar.Text).ToString("N2")
                 If IsNumeric(TxtNeto.Text) Then TxtNeto.Text = CDec(TxtNeto.Text).ToString("N2")
@@ -224,7 +225,7 @@ Partial Public Class FormECompraDocM
             ' SubTotal is not read from the header row. It is rebuilt here as Neto + Exento +
             ' Exento2 + Especifico + Especifico2, after the detail loads. Iva, IvaRet and the
             ' other taxes are left out. For example, 1,000.00 + 250.00 + 0 + 0 + 0 gives 1,250.00.
-            TxtSubTotal.Text = CDec(TxtNeto.Text) + CDec(TxtExento.Text) + CDec(TxtExento2.Text) + CDec(TxtEspecifico.Text) + CDec(TxtEspecifico2.Text)
+            TxtSubTotal.Text = ADecimal(TxtNeto.Text) + ADecimal(TxtExento.Text) + ADecimal(TxtExento2.Text) + ADecimal(TxtEspecifico.Text) + ADecimal(TxtEspecifico2.Text)
             TxtSubTotal.Text = CDec(TxtSubTotal.Text).ToString("N2")
 
             ' This runs last, so the comparison sees the recomputed SubTotal and the loaded
@@ -235,9 +236,18 @@ Partial Public Class FormECompraDocM
             ' Any failure shows the full exception text. Controls already filled keep their new
             ' values.
             MsgBox(ex.ToString)
+            If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then
+                Dr.Close()
+                Cierra_Coneccion()
+            End If
         End Try
 
     End Sub
+
+    Private Function ADecimal(ByVal Texto As String) As Decimal
+        If IsNumeric(Texto) Then Return CDec(Texto)
+        Return 0
+    End Function
 #End Region
 
 End Class
