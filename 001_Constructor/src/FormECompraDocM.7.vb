@@ -219,15 +219,16 @@ Partial Public Class FormECompraDocM
             ' Output parameters on a SqlDataReader command get their values only once the reader
             ' is closed. Any read of P_IdCabezaAct must stay after this point, never between
             ' ExecuteReader and the reader's end.
-            Cmd.ExecuteReader()
+            Cmd.ExecuteReader().Close()
             Cierra_Coneccion()
             ' The returned id goes back into TxtIdCabeza, which the next call to Grabar sends as
             ' @IdCabeza. Later saves of this form therefore carry the id the procedure chose.
             TxtIdCabeza.Text = P_IdCabezaAct.Value ' AQui se modifica 
             Activa_Campos(3)
         Catch ex As Exception
-            ' An exception anywhere above skips Cierra_Coneccion, the id write-back and
-            ' Activa_Campos. TxtIdCabeza keeps the value it had before the save was tried.
+            ' An exception anywhere above skips the id write-back and Activa_Campos; the
+            ' connection is closed here. TxtIdCabeza keeps the value it had before the save was tried.
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
