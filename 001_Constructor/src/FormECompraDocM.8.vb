@@ -31,9 +31,9 @@ Partial Public Class FormECompraDocM
             Reader.Close()
             Call Cierra_Coneccion()
 
-            ' A negative company-currency rate from the procedure means no rate applies, so the
-            ' fields are cleared and the panel opens for a manual parity.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' A missing or negative company-currency rate from the procedure means no rate
+            ' applies, so the fields are cleared and the panel opens for a manual parity.
+            If CStr(CambioAMonedaEmp) = "" OrElse Val(CambioAMonedaEmp) < 0 Then
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -82,7 +82,7 @@ Partial Public Class FormECompraDocM
         Call Cierra_Coneccion()
 
         TxtCambioAMonedaEmp.Text = CambioAMonedaEmp
-        TxtCambioAMonedaEmp.Text = CDbl(TxtCambioAMonedaEmp.Text).ToString("N10")
+        If IsNumeric(TxtCambioAMonedaEmp.Text) Then TxtCambioAMonedaEmp.Text = CDbl(TxtCambioAMonedaEmp.Text).ToString("N10")
     End Sub
     'Asignar paridad Cambio manual
     Private Sub BtnParidadAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnParidadAceptar.Click
