@@ -14,6 +14,7 @@ Partial Public Class FormECompraDocM
     Private Sub Calcula_TotalesDETALLE(ByVal n As Integer)
         ' Non-numeric entries become 0 so the CDbl conversions below cannot throw on them.
         If IsNumeric(TxtSumasCab.Text) = False Then TxtSumasCab.Text = 0
+        If IsNumeric(TxtSumaDet.Text) = False Then TxtSumaDet.Text = 0
         If IsNumeric(TxtAnticipos.Text) = False Then TxtAnticipos.Text = 0
         If IsNumeric(TxtNeto.Text) = False Then TxtNeto.Text = 0
         If IsNumeric(TxtExento.Text) = False Then TxtExento.Text = 0
@@ -262,6 +263,12 @@ Partial Public Class FormECompraDocM
                 pantalla.ShowDialog()
             End If
         End If
+        pantallaHO.Dispose()
+        myReportHO.Close()
+        myReportHO.Dispose()
+        pantalla.Dispose()
+        myReport.Close()
+        myReport.Dispose()
 
     End Sub
 
