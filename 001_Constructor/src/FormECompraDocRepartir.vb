@@ -194,7 +194,7 @@ Public Class FormECompraDocRepartir
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         ' Saving requires the whole line quantity to be assigned. This check still applies when
         ' the button was left enabled.
-        If Val(TxtSaldo.Text) <> 0 Then
+        If CDbl(TxtSaldo.Text) <> 0 Then
             MsgBox("Saldo debe ser igual a 0")
             Exit Sub
         End If
@@ -203,10 +203,12 @@ Public Class FormECompraDocRepartir
     End Sub
     Private Sub Grabar()
         Dim comm3 As SqlClient.SqlCommand
+        Dim tr As SqlClient.SqlTransaction = Nothing
 
         Try
 
             Abre_Coneccion(False)
+            tr = Conn.BeginTransaction()
 
             ' Non-numeric slot amounts are set to 0 so the comparisons below treat them as empty
             ' and skip them.
@@ -259,6 +261,7 @@ Public Class FormECompraDocRepartir
                 '
                 Dim par56 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdDet", SqlDbType.BigInt)
                 par56.Value = Val(TxtIdDet1.Text)
+                cm5.Transaction = tr
                 cm5.Parameters.Add(par56)
                 '
                 cm5.ExecuteNonQuery()
@@ -288,6 +291,7 @@ Public Class FormECompraDocRepartir
                 '
                 Dim par56 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdDet", SqlDbType.BigInt)
                 par56.Value = Val(TxtIdDet2.Text)
+                cm5.Transaction = tr
                 cm5.Parameters.Add(par56)
                 '
                 cm5.ExecuteNonQuery()
@@ -317,6 +321,7 @@ Public Class FormECompraDocRepartir
                 '
                 Dim par56 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdDet", SqlDbType.BigInt)
                 par56.Value = Val(TxtIdDet3.Text)
+                cm5.Transaction = tr
                 cm5.Parameters.Add(par56)
                 '
                 cm5.ExecuteNonQuery()
@@ -346,6 +351,7 @@ Public Class FormECompraDocRepartir
                 '
                 Dim par56 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdDet", SqlDbType.BigInt)
                 par56.Value = Val(TxtIdDet4.Text)
+                cm5.Transaction = tr
                 cm5.Parameters.Add(par56)
                 '
                 cm5.ExecuteNonQuery()
@@ -375,6 +381,7 @@ Public Class FormECompraDocRepartir
                 '
                 Dim par56 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdDet", SqlDbType.BigInt)
                 par56.Value = Val(TxtIdDet5.Text)
+                cm5.Transaction = tr
                 cm5.Parameters.Add(par56)
                 '
                 cm5.ExecuteNonQuery()
@@ -404,6 +411,7 @@ Public Class FormECompraDocRepartir
                 '
                 Dim par56 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdDet", SqlDbType.BigInt)
                 par56.Value = Val(TxtIdDet6.Text)
+                cm5.Transaction = tr
                 cm5.Parameters.Add(par56)
                 '
                 cm5.ExecuteNonQuery()
@@ -415,12 +423,15 @@ Public Class FormECompraDocRepartir
             comm3.CommandText = String.Format("exec TORVEREX_compdocdetalle_repartirborra @IdDetalle")
             comm3.Parameters.AddWithValue("@IdDetalle", TxtIdDetalle.Text)
             comm3.Connection = Conn
+            comm3.Transaction = tr
             comm3.ExecuteNonQuery()
+            tr.Commit()
             Cierra_Coneccion()
             ' Closing the form raises FormClosing, which calls ClearMemory.
             Me.Close()
 
         Catch ex As Exception
+            If tr IsNot Nothing AndAlso tr.Connection IsNot Nothing Then tr.Rollback()
             MsgBox(ex.ToString)
         End Try
 

@@ -143,6 +143,18 @@ Public Class Almacen
         Return deLaBase.Values.ToList()
     End Function
 
+    ' A copy of the rows of every table of a database (a transaction's start), and putting it back (its rollback).
+    Public Function CopiaFilas(ByVal baseDatos As String) As Dictionary(Of Tabla, List(Of Dictionary(Of String, Object)))
+        Return Tablas(baseDatos).ToDictionary(Function(t) t, Function(t) t.Filas.Select(Function(f) New Dictionary(Of String, Object)(f, StringComparer.OrdinalIgnoreCase)).ToList())
+    End Function
+
+    Public Sub RestauraFilas(ByVal copia As Dictionary(Of Tabla, List(Of Dictionary(Of String, Object))))
+        For Each t In copia.Keys
+            t.Filas.Clear()
+            t.Filas.AddRange(copia(t))
+        Next
+    End Sub
+
     ' Schema lines:  tabla <Name>: Col [type], Col [type]...
     '                proc <Procedure>: Col [type], ...
     '                clave <Table>: Col, Col=param, ...       (the key a save finds its row by; Col=param: the

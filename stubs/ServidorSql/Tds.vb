@@ -1,6 +1,6 @@
 ' Stand-in for SQL Server (the wire): one client connection speaking TDS 7.4 as Mono's
 ' System.Data.SqlClient speaks it: PRELOGIN (no encryption), LOGIN7, SQL batch, RPC (sp_executesql
-' and procedures by name), attention; answers with COLMETADATA, ROW, DONE/DONEPROC/DONEINPROC,
+' and procedures by name), attention, transaction manager (begin, commit, rollback); answers with COLMETADATA, ROW, DONE/DONEPROC/DONEINPROC,
 ' RETURNSTATUS, RETURNVALUE and ERROR.
 Imports System.IO
 Imports System.Net.Sockets
@@ -12,6 +12,7 @@ Public Class SesionTds
     Private Const PaqueteLote As Byte = &H1
     Private Const PaqueteRpc As Byte = &H3
     Private Const PaqueteAtencion As Byte = &H6
+    Private Const PaqueteTransaccion As Byte = &HE
     Private Const PaqueteRespuesta As Byte = &H4
 
     Private Shared ReadOnly Colacion() As Byte = {&H9, &H4, &HD0, &H0, &H34}   ' Latin1_General_CI_AS
@@ -21,11 +22,15 @@ Public Class SesionTds
     Private Red As NetworkStream
     Private TamPaquete As Integer = 4096
     Private Interprete As Interprete
+    Private Almacen As Almacen
+    ' The rows of the database when this connection's transaction began, for its rollback.
+    Private Copia As Dictionary(Of Tabla, List(Of Dictionary(Of String, Object)))
 
     Public Sub New(ByVal conexion As TcpClient, ByVal almacen As Almacen)
         Me.Conexion = conexion
         Red = conexion.GetStream()
         Interprete = New Interprete(almacen)
+        Me.Almacen = almacen
     End Sub
 
     Public Sub Atiende()
@@ -63,6 +68,8 @@ Public Class SesionTds
                 Envia(Lote(datos))
             Case PaqueteRpc
                 Envia(Rpc(datos))
+            Case PaqueteTransaccion
+                Envia(Transaccion(datos))
             Case PaqueteAtencion
                 Dim w As New Escritor
                 w.Done(&HFD, &H20, 0, 0)
@@ -195,6 +202,31 @@ Public Class SesionTds
             resp = Interprete.EjecutaProc(nombre, pars)
         End If
         Return Escribe(resp, True, pars)
+    End Function
+
+    ' Transaction manager request (SqlConnection.BeginTransaction, SqlTransaction.Commit and Rollback): a begin
+    ' keeps a copy of the database's rows, a rollback puts it back, a commit drops it; each answers its
+    ' ENVCHANGE (8 begin, 9 commit, 10 rollback, with the transaction's descriptor) and DONE.
+    Private Function Transaccion(ByVal d() As Byte) As Escritor
+        Dim pedido As Integer = BitConverter.ToUInt16(d, BitConverter.ToInt32(d, 0))
+        Dim w As New Escritor
+        SyncLock Almacen
+            Select Case pedido
+                Case 5
+                    Copia = Almacen.CopiaFilas(Interprete.BaseDatos)
+                    w.EnvTransaccion(8, 1, 0)
+                Case 7, 8
+                    If pedido = 8 AndAlso Copia IsNot Nothing Then Almacen.RestauraFilas(Copia)
+                    Copia = Nothing
+                    w.EnvTransaccion(If(pedido = 7, 9, 10), 0, 1)
+                Case Else
+                    w.ErrorSql("Pedido de transaccion no soportado: " & pedido)
+                    w.Done(&HFD, &H2, 0, 0)
+                    Return w
+            End Select
+        End SyncLock
+        w.Done(&HFD, 0, 0, 0)
+        Return w
     End Function
 
     Private Function Escribe(ByVal resp As Respuesta, ByVal esRpc As Boolean, ByVal pars As List(Of Parametro)) As Escritor
@@ -452,6 +484,15 @@ Public Class Escritor
         B(&HE3)
         Corto(1 + 1 + nuevo.Length * 2 + 1 + viejo.Length * 2)
         B(tipo) : BVarchar(nuevo) : BVarchar(viejo)
+    End Sub
+
+    ' ENVCHANGE of a transaction: its new and old descriptor, 8 bytes each, none where 0.
+    Public Sub EnvTransaccion(ByVal tipo As Integer, ByVal nuevo As Long, ByVal viejo As Long)
+        B(&HE3)
+        Corto(3 + If(nuevo = 0, 0, 8) + If(viejo = 0, 0, 8))
+        B(tipo)
+        B(If(nuevo = 0, 0, 8)) : If nuevo <> 0 Then Lng(nuevo)
+        B(If(viejo = 0, 0, 8)) : If viejo <> 0 Then Lng(viejo)
     End Sub
 
     Public Sub Done(ByVal token As Integer, ByVal estado As Integer, ByVal comando As Integer, ByVal cuenta As Long)
