@@ -121,6 +121,8 @@ Partial Public Class FormECompraOC
 
     Private Sub Activa_OCdesdeNV()
 
+        Dim dr As SqlDataReader = Nothing
+
         Try
 
             Abre_Coneccion(False)
@@ -132,7 +134,7 @@ Partial Public Class FormECompraOC
             cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
             cmd.Connection = Conn
 
-            Dim dr As SqlDataReader = cmd.ExecuteReader
+            dr = cmd.ExecuteReader
 
             If dr.Read Then
                 ' A null column gives "" and a missing options row gives "No". Both hide
@@ -148,6 +150,9 @@ Partial Public Class FormECompraOC
             Cierra_Coneccion()
 
         Catch ex As Exception
+
+            If dr IsNot Nothing Then dr.Close()
+            Cierra_Coneccion()
 
         End Try
 
