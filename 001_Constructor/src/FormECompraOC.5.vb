@@ -138,6 +138,7 @@ Partial Public Class FormECompraOC
 
             Dim Dr As SqlDataReader
             Dr = Cmd.ExecuteReader
+            Dr.Close()
             Cierra_Coneccion()
 
             ' SqlClient fills output parameters only once the returned reader is closed, so these
@@ -147,6 +148,7 @@ Partial Public Class FormECompraOC
             TxtNroOCObra.Text = Prm36.Value
             Activa_Campos(3)
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -194,7 +196,7 @@ Partial Public Class FormECompraOC
             MsgBox("Debe agregar Moneda.")
             WOK = False
         End If
-        If IsNumeric(Val(TxtCambio.Text)) = False Then
+        If IsNumeric(TxtCambio.Text) = False Then
             MsgBox("Debe agregar Cambio de moneda valido.")
             WOK = False
         Else
@@ -220,10 +222,11 @@ Partial Public Class FormECompraOC
                 If Mid(ComboModoOC.Text, 1, 2) = "FP" Then
                     Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
                 Else
-                    Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+                    Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
                 End If
             End If
             Grabar()
+            If Val(TxtIdOCabeza.Text) = 0 Then Exit Sub
             ' The supplier's stored payment terms are updated only when they differ from the form
             ' and the user confirms.
             If TxtFormaPago.Text <> Lee_FormaPago() Then
@@ -261,6 +264,7 @@ Partial Public Class FormECompraOC
         ButtonAprobado.Enabled = False
         ' The header must be saved before the detail copy, so the new id exists for @IdOCabeza.
         Grabar()
+        If Val(TxtIdOCabeza.Text) = 0 Then Exit Sub
         Graba_Estados("O.Compra", Val(TxtIdOCabeza.Text), "Estado", TxtEstadoOC.Text)
         Graba_Notas("O.Compra", Val(TxtIdOCabeza.Text), "Crea", "Crea Orden de Compra Nº" & TxtNroOCObra.Text & " Obra:" & TxtObra.Text)
 
@@ -276,6 +280,7 @@ Partial Public Class FormECompraOC
             Cmd.Parameters.Add(Prm2)
             Dim Dr As SqlDataReader
             Dr = Cmd.ExecuteReader
+            Dr.Close()
             Cierra_Coneccion()
             ' The copy's totals and lines are reloaded from the database after the lines are
             ' duplicated.
@@ -355,6 +360,7 @@ Partial Public Class FormECompraOC
             Cmd.Parameters.Add(Prm5)
             Dim Dr As SqlDataReader
             Dr = Cmd.ExecuteReader
+            Dr.Close()
             Cierra_Coneccion()
             ' The note uses the id still shown in the form, after the order has been deleted. The
             ' form then closes.
@@ -423,7 +429,7 @@ Partial Public Class FormECompraOC
         If Mid(ComboModoOC.Text, 1, 2) = "FP" Then
             Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
         Else
-            Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+            Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
         End If
     End Sub
 
@@ -462,7 +468,7 @@ Partial Public Class FormECompraOC
                 If Mid(ComboModoOC.Text, 1, 2) = "FP" Then
                     Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
                 Else
-                    Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+                    Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
                 End If
             Else
                 MsgBox("Debe seleccionar un registro.")
