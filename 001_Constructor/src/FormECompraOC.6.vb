@@ -44,6 +44,8 @@ Partial Public Class FormECompraOC
                         Lector = Comando.ExecuteReader()
                     Catch Ex As Exception
                         MsgBox(Ex.ToString)
+                        Cierra_Coneccion()
+                        Exit Sub
                     End Try
                     Cierra_Coneccion()
 
@@ -70,7 +72,7 @@ Partial Public Class FormECompraOC
                     If Mid(Me.ComboModoOC.Text, 1, 2) = "FP" Then
                         Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
                     Else
-                        Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+                        Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
                     End If
                 End If
             Else
@@ -302,7 +304,7 @@ Partial Public Class FormECompraOC
                 ' In Chile the RUT is left-padded with zeros toward 10 characters, at most eight
                 ' zeros. For example, "1234567-8" (9 characters) becomes "01234567-8". A
                 ' 10-character value stays unchanged.
-                Me.TxtRut.Text = Mid("00000000", 1, 10 - Len(TxtRut.Text)) & TxtRut.Text
+                Me.TxtRut.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut.Text))) & TxtRut.Text
             End If
             Abre_Coneccion(False)
             Dim Comando As New SqlCommand
