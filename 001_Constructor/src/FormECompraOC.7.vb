@@ -112,7 +112,7 @@ Partial Public Class FormECompraOC
         If dr.Read Then
             ' The obra's work budget id is required. If the obra is not found, the routine exits
             ' before the dialog opens, leaving lines and approval unchanged.
-            xId = IIf(System.DBNull.Value.Equals(dr.Item("IdPptoTrabajo")), "", dr.Item("IdPptoTrabajo"))
+            xId = IIf(System.DBNull.Value.Equals(dr.Item("IdPptoTrabajo")), 0, dr.Item("IdPptoTrabajo"))
             dr.Close()
             Call Cierra_Coneccion()
         Else
@@ -148,7 +148,7 @@ Partial Public Class FormECompraOC
             ' approval dialog, aTipoDocAprobadores(18).
             Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
         Else
-            Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+            Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
         End If
 
 
@@ -182,7 +182,7 @@ Partial Public Class FormECompraOC
         If Mid(ComboModoOC.Text, 1, 2) = "FP" Then
             Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
         Else
-            Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+            Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
         End If
 
     End Sub
@@ -216,7 +216,7 @@ Partial Public Class FormECompraOC
         If Mid(ComboModoOC.Text, 1, 2) = "FP" Then
             Borra_Aprobadores(aTipoDocAprobadores(18), Val(TxtIdOCabeza.Text))
         Else
-            Borra_Aprobadores("Orden de Compra", Val(TxtIdOCabeza.Text))
+            Borra_Aprobadores("O.Compra", Val(TxtIdOCabeza.Text))
         End If
 
     End Sub
@@ -342,6 +342,8 @@ Partial Public Class FormECompraOC
             cmd_compoccabeza_Grabar.ExecuteReader()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Call Cierra_Coneccion()
+            Exit Sub
         End Try
         Call Cierra_Coneccion()
 
@@ -418,7 +420,7 @@ Partial Public Class FormECompraOC
                 cm.Connection = Conn
                 dr = cm.ExecuteReader
                 If dr.Read = True Then
-                    xIdSCotDetalle = IIf(System.DBNull.Value.Equals(dr.Item("IdSCotDetalle")), "", dr.Item("IdSCotDetalle"))
+                    xIdSCotDetalle = IIf(System.DBNull.Value.Equals(dr.Item("IdSCotDetalle")), 0, dr.Item("IdSCotDetalle"))
                 Else
                     xIdSCotDetalle = 0
                 End If
@@ -431,7 +433,7 @@ Partial Public Class FormECompraOC
                 cm.Connection = Conn
                 dr = cm.ExecuteReader
                 If dr.Read = True Then
-                    xIdSCotCabeza = IIf(System.DBNull.Value.Equals(dr.Item("IdSCotCabeza")), "", dr.Item("IdSCotCabeza"))
+                    xIdSCotCabeza = IIf(System.DBNull.Value.Equals(dr.Item("IdSCotCabeza")), 0, dr.Item("IdSCotCabeza"))
                     xFlag = True
                 Else
                     MsgBox("No encontro Cotización.")
@@ -496,6 +498,9 @@ Partial Public Class FormECompraOC
 
             myForm.CrystalReportViewer1.ReportSource = myReporte
             myForm.ShowDialog()
+            myForm.Dispose()
+            myReporte.Close()
+            myReporte.Dispose()
 
             'Llama informes opcionales 
             If Cant_Cotizados(xIdSCotCabeza) > 4 Then
@@ -543,6 +548,9 @@ Partial Public Class FormECompraOC
 
                 myForm_ext.CrystalReportViewer1.ReportSource = myReporte_ext
                 myForm_ext.ShowDialog()
+                myForm_ext.Dispose()
+                myReporte_ext.Close()
+                myReporte_ext.Dispose()
 
                 'Llama informe opcional 2
                 If Cant_Cotizados(xIdSCotCabeza) > 8 Then
@@ -589,6 +597,9 @@ Partial Public Class FormECompraOC
 
                     myForm_ext2.CrystalReportViewer1.ReportSource = myReporte_ext2
                     myForm_ext2.ShowDialog()
+                    myForm_ext2.Dispose()
+                    myReporte_ext2.Close()
+                    myReporte_ext2.Dispose()
                 End If
             End If
         Else
@@ -616,7 +627,7 @@ Partial Public Class FormECompraOC
         cm.Connection = Conn
         dr = cm.ExecuteReader
         If dr.Read = True Then
-            xCant = IIf(System.DBNull.Value.Equals(dr.Item("Cantidad")), "", dr.Item("Cantidad"))
+            xCant = IIf(System.DBNull.Value.Equals(dr.Item("Cantidad")), 0, dr.Item("Cantidad"))
         Else
             xCant = 0
         End If

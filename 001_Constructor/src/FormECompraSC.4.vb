@@ -291,7 +291,7 @@ Partial Public Class FormECompraSC
         rdrAux = sqlCmd.ExecuteReader()
 
         If rdrAux.Read() Then
-            vIdPptoTrabajo = IIf(System.DBNull.Value.Equals(rdrAux.Item("IdPptoTrabajo")), "", rdrAux.Item("IdPptoTrabajo"))
+            vIdPptoTrabajo = IIf(System.DBNull.Value.Equals(rdrAux.Item("IdPptoTrabajo")), 0, rdrAux.Item("IdPptoTrabajo"))
             rdrAux.Close()
             Cierra_Coneccion()
         Else
@@ -386,7 +386,7 @@ Partial Public Class FormECompraSC
         rdrAux = sqlCmd.ExecuteReader()
 
         If rdrAux.Read() Then
-            Cant = IIf(System.DBNull.Value.Equals(rdrAux.Item("Cantidad")), "", rdrAux.Item("Cantidad"))
+            Cant = IIf(System.DBNull.Value.Equals(rdrAux.Item("Cantidad")), 0, rdrAux.Item("Cantidad"))
         Else
             Cant = 0
         End If
