@@ -257,7 +257,7 @@ Partial Public Class FormECompraOC
             If Not FlagInvitacion Then
                 ' Chr(13) puts the supplier name on its own line after the contact name in the
                 ' invitation text.
-                EL_Ente_Invitado = IIf(DBNull.Value.Equals(TxtAtencion.Text), TxtNombre.Text.Trim.ToUpper, TxtAtencion.Text.Trim.ToUpper & Chr(13) & " de " & TxtNombre.Text.Trim.ToUpper)
+                EL_Ente_Invitado = IIf(TxtAtencion.Text.Trim = "", TxtNombre.Text.Trim.ToUpper, TxtAtencion.Text.Trim.ToUpper & Chr(13) & " de " & TxtNombre.Text.Trim.ToUpper)
                 FlagInvitacion = INVITACIONPORTAL(TxtRut.Text, TxtIdPer.Text, 1, "Empresa", "EmpDesdeOC", EL_Ente_Invitado)
             End If
 
@@ -341,7 +341,7 @@ Partial Public Class FormECompraOC
                 ' An order line that is not found leaves 0, so the second lookup finds nothing and
                 ' the "not found" message appears.
                 If LineaLeida.Read Then
-                    IdSCotDetalle = IIf(DBNull.Value.Equals(LineaLeida.Item("IdSCotDetalle")), "", LineaLeida.Item("IdSCotDetalle"))
+                    IdSCotDetalle = IIf(DBNull.Value.Equals(LineaLeida.Item("IdSCotDetalle")), 0, LineaLeida.Item("IdSCotDetalle"))
                 Else
                     IdSCotDetalle = 0
                 End If
@@ -353,7 +353,7 @@ Partial Public Class FormECompraOC
                 LineaLeida = ComLinea.ExecuteReader
 
                 If LineaLeida.Read Then
-                    IdSCotCabeza = IIf(DBNull.Value.Equals(LineaLeida.Item("IdSCotCabeza")), "", LineaLeida.Item("IdSCotCabeza"))
+                    IdSCotCabeza = IIf(DBNull.Value.Equals(LineaLeida.Item("IdSCotCabeza")), 0, LineaLeida.Item("IdSCotCabeza"))
                     Existe = True
                 Else
                     MsgBox("No encontro Cotización.")
