@@ -120,8 +120,8 @@ Partial Public Class FormECompraOC
 
                 Dim parameter2 As New SqlParameter("@HoraExtra", SqlDbType.Decimal)
                 parameter2.Value = txtHExtra.Text
-                parameter.Precision = 18
-                parameter.Scale = 4
+                parameter2.Precision = 18
+                parameter2.Scale = 4
                 cmd.Parameters.Add(parameter2)
 
 
@@ -135,7 +135,7 @@ Partial Public Class FormECompraOC
 
 
             Catch ex As Exception
-
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         End If
@@ -187,6 +187,7 @@ Partial Public Class FormECompraOC
             Cierra_Coneccion()
         Catch ex1 As Exception
             MsgBox(ex1.Message.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -208,7 +209,7 @@ Partial Public Class FormECompraOC
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message.ToString)
         End Try
     End Sub
 
@@ -341,9 +342,8 @@ Partial Public Class FormECompraOC
             Cierra_Coneccion()
 
             ' A negative value stops the calculation and asks for the parity by hand. The fields
-            ' are cleared so no earlier rate stays shown. Val of an empty value is 0, so an empty
-            ' result does not open the panel.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' are cleared so no earlier rate stays shown. An empty result also opens the panel.
+            If Val(CambioAMonedaEmp) < 0 OrElse Convert.ToString(parDoc) = "" OrElse Convert.ToString(CambioAMonedaEmp) = "" Then
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 'Se muestra el panerl y se detiene el proceso . Se reactiva al aceptar el ingreso de paridad
@@ -376,6 +376,10 @@ Partial Public Class FormECompraOC
         ' The company rate is the typed parity divided by parEmpresa from the last calcularcambio.
         ' parEmpresa must be numeric and nonzero. For example, a parity of 30 with parEmpresa 15
         ' gives 2.00000000.
+        If Convert.ToString(parEmpresa) = "" Then
+            MessageBox.Show("No existe paridad de la empresa")
+            Exit Sub
+        End If
         TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")   ''Si cambio=15 y paridad 0,01890= 0,000284
         TxtCambio.Text = (CDbl(TxtParidad.Text)).ToString("N8")
 
@@ -420,7 +424,8 @@ Partial Public Class FormECompraOC
             Abre_Coneccion(False)
 
             Dim cmd As New SqlCommand()
-            cmd.CommandText = "exec TORVEREX_VentaOCCabeza_buscar @Cliente,@Empresa,@Obra,'01/01/2000','01/01/2022','','','Pendiente','','',@NumNV,''"
+            cmd.CommandText = "exec TORVEREX_VentaOCCabeza_buscar @Cliente,@Empresa,@Obra,'01/01/2000',@Hasta,'','','Pendiente','','',@NumNV,''"
+            cmd.Parameters.AddWithValue("@Hasta", "01/01/" & CStr(Date.Today.Year + 1))
             cmd.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
             cmd.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
             cmd.Parameters.AddWithValue("@Obra", If(VELTEVIK_Obra, ""))
@@ -528,6 +533,9 @@ Partial Public Class FormECompraOC
             ' Token is a public field, so it stays readable after this call.
             Token = IIf(System.DBNull.Value.Equals(dr("TOKENDESESION")), "", dr("TOKENDESESION"))
         End If
+        dr.Close()
+
+        Cierra_Coneccion()
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs)

@@ -466,9 +466,9 @@ Partial Public Class FormECompraSC
             rdrAux.Close()
             Cierra_Coneccion()
 
-            ' A negative CambioAMonedaEmp fixes the rate at 1. Otherwise parDoc is shown with five
-            ' decimals and culture separators, so 950.5 becomes "950.50000" under en-US.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' A negative CambioAMonedaEmp or an empty parDoc fixes the rate at 1. Otherwise parDoc is
+            ' shown with five decimals and culture separators, so 950.5 becomes "950.50000" under en-US.
+            If Val(CambioAMonedaEmp) < 0 OrElse Convert.ToString(parDoc) = "" Then
                 TxtCambio.Text = "1,00000"
             Else
                 TxtCambio.Text = CDbl(parDoc)
