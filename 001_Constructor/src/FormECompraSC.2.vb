@@ -38,7 +38,7 @@ Partial Public Class FormECompraSC
         Dim dtContactos As DataTable
 
         dtContactos = BuscarSolicitante()
-        If dtContactos.Rows.Count > 0 Then
+        If dtContactos IsNot Nothing AndAlso dtContactos.Rows.Count > 0 Then
             ' Each pass overwrites the e-mail, so with several matches the last row's address is
             ' kept.
             For i = 0 To dtContactos.Rows.Count - 1
