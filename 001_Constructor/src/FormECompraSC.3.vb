@@ -5,12 +5,15 @@ Imports System.Data.SqlClient
 Partial Public Class FormECompraSC
     Inherits System.Windows.Forms.Form
 
+    Private W_Grabado As Boolean
+
     ''' <summary>
     ''' Saves the header through TORVEREX_compsccabeza_Grabar for both new and existing requests, then
-    ''' copies the returned id and number onto the form. Errors are only shown in a message box.
+    ''' copies the returned id and number onto the form. Errors are shown in a message box and leave W_Grabado False.
     ''' </summary>
     Private Sub Grabar()
 
+        W_Grabado = False
         Try
 
             Abre_Coneccion(False)
@@ -107,6 +110,7 @@ Partial Public Class FormECompraSC
             TxtNroCotObra.Text = PNroCotObraAct.Value
 
             Activa_Campos(3)
+            W_Grabado = True
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -141,7 +145,7 @@ Partial Public Class FormECompraSC
         If TxtMoneda.Text <> VELTEVIK_Moneda Then
             ' When the currency differs from VELTEVIK_Moneda, an exchange rate of exactly 1 is
             ' rejected.
-            If TxtCambio.Text = 1 Then
+            If Not IsNumeric(TxtCambio.Text) OrElse CDbl(TxtCambio.Text) = 1 Then
                 MsgBox("Debe Llenar Cambio ditinto de 1.")
                 Exit Sub
             End If
@@ -161,6 +165,7 @@ Partial Public Class FormECompraSC
             End If
 
             Grabar()
+            If Not W_Grabado Then Exit Sub
 
             ' The first save of a new request logs its initial state and a creation note, then
             ' switches to Editar so later saves log Modifica. This relies on Grabar having already
@@ -318,9 +323,11 @@ Partial Public Class FormECompraSC
                 End If
             Else
                 MsgBox("Debe seleccionar un registro.")
+                Exit Sub
             End If
         Else
             MsgBox("Debe seleccionar un registro.")
+            Exit Sub
         End If
 
         If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
@@ -363,6 +370,8 @@ Partial Public Class FormECompraSC
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
+                    Exit Sub
                 End Try
 
                 Cierra_Coneccion()
@@ -558,6 +567,7 @@ Partial Public Class FormECompraSC
         ' Grabar comes after both state changes above so that the approval state and document
         ' state are stored together with the header.
         Grabar()
+        If Not W_Grabado Then Exit Sub
 
         Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Envia", "Envia Mail Aprobadores Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
         MOD_AccionActual = "Editar"

@@ -119,7 +119,7 @@ Partial Public Class FormECompraSC
             If VELTEVIK_varstr1 <> TxtEstadoAprobado.Text Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Grabar()
-                Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
+                If W_Grabado Then Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
             End If
         Else
             TxtEstadoAprobado.Text = CHEQUEA_ESTADOAPROBADO(VELTEVIK_Cliente, VELTEVIK_Empresa, "S.Cotizacion", TxtIdSCotCabeza.Text)
@@ -417,7 +417,7 @@ Partial Public Class FormECompraSC
         ' The new state is saved before the note is written, so the note always describes a stored
         ' state.
         Grabar()
-        Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Termina", "Termina Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
+        If W_Grabado Then Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Termina", "Termina Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
     End Sub
 
     Private Sub ButtonAyudaMoneda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaMoneda.Click
