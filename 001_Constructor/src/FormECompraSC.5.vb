@@ -219,6 +219,8 @@ Partial Public Class FormECompraSC
             ' The session token is read only when the procedure returns a row.
             Token = IIf(DBNull.Value.Equals(Dr("TOKENDESESION")), "", Dr("TOKENDESESION"))
         End If
+        Dr.Close()
+        Cierra_Coneccion()
     End Sub
     Private Sub btnBuscarProveedorPriririx_Click(sender As Object, e As EventArgs) Handles btnBuscarProveedorPriririx.Click
         MostrarToken()
