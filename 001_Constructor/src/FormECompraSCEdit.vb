@@ -5,6 +5,7 @@ Public Class FormECompraSCEdit
     Public MOD_AccionActual As String
     Public MOD_LlaveActual As Object
     Public MOD_LlaveActual2 As Object
+    Private MOD_Grabado As Boolean
 
     Private Sub FormECompraSCEdit_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -86,17 +87,18 @@ Public Class FormECompraSCEdit
             MsgBox("Debe agregar Unidad de embalaje Valida.")
             Exit Sub
         End If
-        If Val(TxtCantidad.Text) = 0 Then
+        If Not IsNumeric(TxtCantidad.Text) OrElse CDbl(TxtCantidad.Text) = 0 Then
             MsgBox("Debe agregar Cantidad valida distinta de 0.")
             Exit Sub
         End If
         Grabar()
         ' This runs after Grabar, which may have replaced TxtIdSCotDetalle with the key from the
         ' output parameter.
-        Actualiza_Estados("S.Cotizacion", Val(TxtIdSCotDetalle.Text))
+        If MOD_Grabado Then Actualiza_Estados("S.Cotizacion", Val(TxtIdSCotDetalle.Text))
     End Sub
 
     Private Sub Grabar()
+        MOD_Grabado = False
         Try
             Abre_Coneccion(False)
             Dim command As New SqlClient.SqlCommand("TORVEREX_compscdetalle_Grabar", Conn)
@@ -129,17 +131,19 @@ Public Class FormECompraSCEdit
             Dim Param_idsdetalle As New SqlClient.SqlParameter("@idsdetalle", SqlDbType.BigInt)
             Param_idsdetalle.Value = Val(TxtIdSDetalle.Text)
             command.Parameters.Add(Param_idsdetalle)
-            ' Output parameter values become available only after the reader from ExecuteReader is
-            ' closed, so param8 is read after the connection step.
+            ' ExecuteNonQuery runs the procedure to completion, so param8 holds the output key
+            ' once it returns.
             Dim param8 As New SqlClient.SqlParameter("@IdSCotDetalleAct", SqlDbType.BigInt)
             param8.Direction = ParameterDirection.Output
             command.Parameters.Add(param8)
-            command.ExecuteReader()
+            command.ExecuteNonQuery()
             Cierra_Coneccion()
             TxtIdSCotDetalle.Text = param8.Value
+            MOD_Grabado = True
             ' Closing the form raises FormClosing, which calls ClearMemory.
             Me.Close()
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -164,12 +168,14 @@ Public Class FormECompraSCEdit
         VELTEVIK_LlaveActual = TxtIdRec.Text
         VELTEVIK_AccionActual = "Seleccionar"
         miform.ShowDialog()
+        Dim pFactorAnt As Double = 1
+        If IsNumeric(TxtFactor.Text) AndAlso CDbl(TxtFactor.Text) <> 0 Then pFactorAnt = CDbl(TxtFactor.Text)
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
-        If CDbl(TxtCantidad.Text) <> 0 Then
-            ' The quantity is converted to the new unit, e.g. 100 with a new factor of 10 becomes
-            ' 10.00.
-            TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
+        If CDbl(TxtCantidad.Text) <> 0 AndAlso CDbl(TxtFactor.Text) <> 0 Then
+            ' The quantity is converted to the new unit, e.g. 100 with an old factor of 1 and a new
+            ' factor of 10 becomes 10.00.
+            TxtCantidad.Text = CDbl(TxtCantidad.Text) * pFactorAnt / CDbl(TxtFactor.Text)
             TxtCantidad.Text = CDbl(TxtCantidad.Text).ToString("N2")
             MsgBox("ATENCION. Cantidad ha sido reemplazada segun nueva unidad.")
         End If
@@ -214,7 +220,7 @@ Public Class FormECompraSCEdit
         command.Connection = Conn
         Dim reader As SqlClient.SqlDataReader = command.ExecuteReader()
         If reader.Read Then
-            pIdPptoTrabajo = IIf(System.DBNull.Value.Equals(reader("IdPptoTrabajo")), "", reader("IdPptoTrabajo"))
+            pIdPptoTrabajo = IIf(System.DBNull.Value.Equals(reader("IdPptoTrabajo")), 0, reader("IdPptoTrabajo"))
             reader.Close()
             Cierra_Coneccion()
         Else
@@ -275,6 +281,9 @@ Public Class FormECompraSCEdit
                 If Verif_RecConvenio(TxtIdRec.Text) <> 0 Then
                     TxtNotas.Text = "Recurso con convenio"
                 End If
+            Else
+                TxtNombre.Text = ""
+                TxtUnidad.Text = ""
             End If
             reader.Close()
             Cierra_Coneccion()

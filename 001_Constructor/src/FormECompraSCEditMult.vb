@@ -176,13 +176,14 @@ Public Class FormECompraSCEditMult
 
         VELTEVIK_AccionActual = "Seleccionar"
         F.ShowDialog()
+        Dim xFactorAnt As Double = If(IsNumeric(TxtFactor.Text) AndAlso CDbl(TxtFactor.Text) <> 0, CDbl(TxtFactor.Text), 1)
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
 
-        If CDbl(TxtCantidad.Text) <> 0 Then
-            ' Quantity is re-expressed in the new packing unit. For example, 24 with a new factor
-            ' of 12 becomes 2.00.
-            TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
+        If CDbl(TxtCantidad.Text) <> 0 AndAlso CDbl(TxtFactor.Text) <> 0 Then
+            ' Quantity is re-expressed in the new packing unit. For example, 24 with an old factor
+            ' of 1 and a new factor of 12 becomes 2.00.
+            TxtCantidad.Text = CDbl(TxtCantidad.Text) * xFactorAnt / CDbl(TxtFactor.Text)
             TxtCantidad.Text = CDbl(TxtCantidad.Text).ToString("N2")
             MsgBox("ATENCION. Cantidad ha sido reemplazada segun nueva unidad.")
         End If
@@ -464,8 +465,8 @@ Public Class FormECompraSCEditMult
     End Sub
 
     ''' <summary>
-    ''' A save needs a code, a name, a packing unit and a quantity that is not zero. Val reads only
-    ''' the leading number, so text that does not start with a digit counts as 0 and is rejected.
+    ''' A save needs a code, a name, a packing unit and a quantity that is not zero. Text that is
+    ''' not a number under the current culture is rejected.
     ''' </summary>
     Private Sub ButtonGrabar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
 
@@ -479,7 +480,7 @@ Public Class FormECompraSCEditMult
             Exit Sub
         End If
 
-        If Val(TxtCantidad.Text) = 0 Then
+        If Not IsNumeric(TxtCantidad.Text) OrElse CDbl(TxtCantidad.Text) = 0 Then
             MsgBox("Debe agregar Cantidad valida distinta de 0.")
             Exit Sub
         End If
