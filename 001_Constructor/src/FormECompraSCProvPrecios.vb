@@ -10,6 +10,7 @@ Public Class FormECompraSCProvPrecios
     Public MOD_AccionActual As String
     Public KeyBuscar As Long
     Public WModif_Detalle As Boolean
+    Private WGraboPrecio As Boolean
 
     Private Sub FormECompraSCProvPrecios_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -99,8 +100,7 @@ Public Class FormECompraSCProvPrecios
         End If
         Dr.Close()
 
-        ' Any failure loading the grid is swallowed with no message, and the previous rows stay
-        ' bound.
+        ' Any failure loading the grid is shown in a message, and the previous rows stay bound.
         Try
             Dim Da As New SqlDataAdapter("exec TORVEREX_compscdetalleprov_buscar @IdSCotCabeza, @IdSCotCabezaProv", Conn)
             Da.SelectCommand.Parameters.AddWithValue("@IdSCotCabeza", TxtIdSCotCabeza.Text)
@@ -124,6 +124,8 @@ Public Class FormECompraSCProvPrecios
 
 
         Catch ex As Exception
+
+            MsgBox(ex.ToString)
 
         End Try
 
@@ -244,6 +246,7 @@ Public Class FormECompraSCProvPrecios
 
     Private Sub GuardarPrice()
         'aqui guardamos el precio en la solicitud de compra
+        WGraboPrecio = False
         Try
             Abre_Coneccion(False)
 
@@ -293,6 +296,7 @@ Public Class FormECompraSCProvPrecios
             cmd.Parameters.Add(parmt10)
 
             cmd.ExecuteReader()
+            WGraboPrecio = True
 
             Cierra_Coneccion()
 
@@ -328,7 +332,7 @@ Public Class FormECompraSCProvPrecios
             Call Calculo()
             Call GuardarPrice()
             'Aquí guardar todo
-            If WModif_Detalle Then
+            If WModif_Detalle AndAlso WGraboPrecio Then
                 Call Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Modif.Rec.", "Modifica Precios de Recursos Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
                 WModif_Detalle = False
             End If
@@ -361,7 +365,7 @@ Public Class FormECompraSCProvPrecios
         ' sums.
         Call GuardarPrice()
         'Aquí guardar todo
-        If WModif_Detalle Then
+        If WModif_Detalle AndAlso WGraboPrecio Then
             Call Graba_Notas("S.Cotizacion", Val(TxtIdSCotCabeza.Text), "Modif.Rec.", "Modifica Precios de Recursos Solicitud de Cotizacion Nº" & TxtNroCotObra.Text & " Obra:" & TxtObra.Text)
             WModif_Detalle = False
         End If
