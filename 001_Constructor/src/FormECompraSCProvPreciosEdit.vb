@@ -60,6 +60,7 @@ Public Class FormECompraSCProvPreciosEdit
         If Val(TxtIdSCotCabezaProv.Text) <> 0 Then
 
             Abre_Coneccion(False)
+            Try
 
             C_Sql = New Data.SqlClient.SqlCommand
             C_Sql.CommandText = String.Format("exec TORVEREX_compscdetalleprov_editar @IdSCotDetalleProv")
@@ -68,18 +69,19 @@ Public Class FormECompraSCProvPreciosEdit
             Dr = C_Sql.ExecuteReader
 
             If Dr.Read Then
-                TxtPrecio.Text = IIf((System.DBNull.Value.Equals(Dr("Precio"))), "", (Dr("Precio")))
-                TxtDescDet.Text = IIf((System.DBNull.Value.Equals(Dr("DescDet"))), "", (Dr("DescDet")))
-                TxtSubTot.Text = IIf((System.DBNull.Value.Equals(Dr("SubTot"))), "", (Dr("SubTot")))
+                TxtPrecio.Text = IIf((System.DBNull.Value.Equals(Dr("Precio"))), 0, (Dr("Precio")))
+                TxtDescDet.Text = IIf((System.DBNull.Value.Equals(Dr("DescDet"))), 0, (Dr("DescDet")))
+                TxtSubTot.Text = IIf((System.DBNull.Value.Equals(Dr("SubTot"))), 0, (Dr("SubTot")))
 
                 TxtPrecio.Text = CDbl(TxtPrecio.Text).ToString("N2")
                 TxtDescDet.Text = CDbl(TxtDescDet.Text).ToString("N2")
                 TxtSubTot.Text = CDbl(TxtSubTot.Text).ToString("N2")
 
             End If
-            Dr.Close()
-
-            Cierra_Coneccion()
+            Finally
+                If Dr IsNot Nothing Then Dr.Close()
+                Cierra_Coneccion()
+            End Try
         End If
 
         calcula()
@@ -90,9 +92,9 @@ Public Class FormECompraSCProvPreciosEdit
 
         ' The subtotal is recomputed here so the saved value follows the current price, quantity
         ' and discount text.
-        TxtSubTot.Text = ((CDbl(TxtPrecio.Text) * CDbl(TxtCantidad.Text)) - (CDbl(TxtPrecio.Text) * CDbl(TxtCantidad.Text) * CDbl(TxtDescDet.Text) / 100)).ToString("N2")
 
         Try
+            TxtSubTot.Text = ((CDbl(TxtPrecio.Text) * CDbl(TxtCantidad.Text)) - (CDbl(TxtPrecio.Text) * CDbl(TxtCantidad.Text) * CDbl(TxtDescDet.Text) / 100)).ToString("N2")
 
             Abre_Coneccion(False)
 
@@ -131,7 +133,7 @@ Public Class FormECompraSCProvPreciosEdit
             C_idscotdetalleprovact.Direction = ParameterDirection.Output
             cmd.Parameters.Add(C_idscotdetalleprovact)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
 
             Cierra_Coneccion()
 
@@ -141,6 +143,7 @@ Public Class FormECompraSCProvPreciosEdit
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
