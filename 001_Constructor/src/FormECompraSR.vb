@@ -59,7 +59,7 @@ Public Class FormECompraSR
             ' stamps that Id on every line. Grabar also switches to view mode, and Llena_Campos
             ' then reloads what was written.
             Grabar()
-            GrabarDetalleDestoSC()
+            If Val(TxtIdSCabeza.Text) <> 0 Then GrabarDetalleDestoSC()
             TablaRecurso2.Clear()
         End If
         Llena_Campos()
@@ -364,8 +364,11 @@ Public Class FormECompraSR
 
             ' The output values are read only after Cierra_Coneccion. SqlClient fills output
             ' parameters once the reader returned here is closed.
-            Cmd.ExecuteReader()
-            Cierra_Coneccion()
+            Try
+                Cmd.ExecuteReader()
+            Finally
+                Cierra_Coneccion()
+            End Try
 
             'coloca el Id 
             TxtIdSCabeza.Text = xidscabeza.Value
@@ -407,6 +410,7 @@ Public Class FormECompraSR
                 End If
             End If
             Grabar()
+            If Val(TxtIdSCabeza.Text) = 0 Then Exit Sub
 
             ' The state record and the "Crea" note use the Id Grabar just returned. Switching to
             ' "Editar" makes later saves write "Modifica" instead.
@@ -635,7 +639,8 @@ Public Class FormECompraSR
                         Cmd.ExecuteReader()
                     Catch ex As Exception
                         MsgBox(ex.ToString)
-
+                        Cierra_Coneccion()
+                        Exit Sub
                     End Try
 
                     Cierra_Coneccion()
@@ -858,7 +863,7 @@ Public Class FormECompraSR
 
 
         If Dr.Read Then
-            IdPptoTrabajo = IIf(DBNull.Value.Equals(Dr("IdPptoTrabajo")) = True, "", Dr("IdPptoTrabajo"))
+            IdPptoTrabajo = IIf(DBNull.Value.Equals(Dr("IdPptoTrabajo")) = True, 0, Dr("IdPptoTrabajo"))
             Dr.Close()
             Cierra_Coneccion()
         Else
@@ -966,7 +971,7 @@ Public Class FormECompraSR
                 VELTEVIK_AccionActual = "Editar"
                 VELTEVIK_LlaveActual = DGVRecursos("IdRec", DGVRecursos.CurrentCell.RowIndex).Value
                 VELTEVIK_LlaveActual2 = "OC"
-                KeyBuscar = DGVRecursos("IdRec", DGVRecursos.CurrentCell.RowIndex).Value
+                KeyBuscar = DGVRecursos("IdSDetalle", DGVRecursos.CurrentCell.RowIndex).Value
                 OForm.ShowDialog()
 
             Else
@@ -1003,7 +1008,8 @@ Public Class FormECompraSR
             Cmd.ExecuteReader()
         Catch ex As Exception
             MsgBox(ex.ToString)
-
+            Cierra_Coneccion()
+            Exit Sub
         End Try
         Cierra_Coneccion()
 
@@ -1158,8 +1164,11 @@ Public Class FormECompraSR
                 Prm.Value = Apedir
                 Cmd.Parameters.Add(Prm)
 
-                Cmd.ExecuteReader()
-                Cierra_Coneccion()
+                Try
+                    Cmd.ExecuteReader()
+                Finally
+                    Cierra_Coneccion()
+                End Try
             Next
 
         Catch ex As Exception
