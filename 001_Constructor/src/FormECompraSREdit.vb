@@ -197,7 +197,7 @@ Public Class FormECompraSREdit
             pmtro9.Direction = ParameterDirection.Output
             cmConsulta.Parameters.Add(pmtro9)
 
-            cmConsulta.ExecuteReader()
+            cmConsulta.ExecuteNonQuery()
             Call Cierra_Coneccion()
 
             TxtIdSDetalle.Text = pmtro9.Value
@@ -306,13 +306,16 @@ Public Class FormECompraSREdit
 
         formMant.ShowDialog()
 
+        If VELTEVIK_varstr1 = "" Or VELTEVIK_varnum1 = 0 Then Exit Sub
+        Dim xfactorant As Double = If(IsNumeric(TxtFactor.Text), CDbl(TxtFactor.Text), 0)
+        If xfactorant = 0 Then xfactorant = 1
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
         'debe convertir Cantidades si las habia ingresado
         If TxtCantidad.Text <> 0 Then
-            ' Converts the typed quantity into the new packing unit. Example: 12 with a new factor
-            ' of 4 becomes 3.00.
-            TxtCantidad.Text = TxtCantidad.Text / TxtFactor.Text
+            ' Converts the typed quantity into the new packing unit. Example: 12 with an old factor
+            ' of 1 and a new factor of 4 becomes 3.00.
+            TxtCantidad.Text = TxtCantidad.Text * xfactorant / TxtFactor.Text
             TxtCantidad.Text = CDbl(TxtCantidad.Text).ToString("N2")
             MsgBox("ATENCION. Cantidad ha sido reemplazada segun nueva unidad.")
         End If
@@ -429,6 +432,9 @@ Public Class FormECompraSREdit
                     TxtUniEmbalaje.Text = TxtUnidad.Text
                     TxtFactor.Text = 1
                 End If
+            Else
+                TxtNombre.Text = ""
+                TxtUnidad.Text = ""
             End If
             drConsulta.Close()
 
