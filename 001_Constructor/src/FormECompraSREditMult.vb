@@ -27,6 +27,7 @@ Public Class FormECompraSREditMult
     ''' </summary>
     Public KeyBuscar As String
     Public XDesdeRecVenta As String
+    Private xGrabado As Boolean
 
     Private Sub FormECompraSREditMult_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     End Sub
@@ -55,6 +56,7 @@ Public Class FormECompraSREditMult
         ComboTipoUsoB.Text = VELTEVIK_LlaveActual8
         Inicia_Usuario()
         TxtIdSDetalle.Text = VELTEVIK_LlaveActual ''nuevo agregado
+        Llena_Campos()
         ' Seleccionar works only when the form was opened to pick a resource. Inicia_camposB also
         ' hides the button otherwise.
         If MOD_AccionActual = "Seleccionar" Then
@@ -174,11 +176,14 @@ Public Class FormECompraSREditMult
 
         Grabar()
         ' Grabar never clears TxtIdSDetalle, so the id passed here is still the line just saved.
-        Actualiza_Estados("S.Recursos", Val(TxtIdSDetalle.Text))
+        If xGrabado Then
+            Actualiza_Estados("S.Recursos", Val(TxtIdSDetalle.Text))
+        End If
 
     End Sub
 
     Private Sub Grabar()
+        xGrabado = False
         Try
             ''''''''''''''''''''''''''''''''''''''''''''''''
             'Rutina que Graba los datos según la Accion
@@ -225,12 +230,15 @@ Public Class FormECompraSREditMult
             SQLCmd.ExecuteReader()
             Cierra_Coneccion()
             MsgBox("Recurso grabado exitósamente")
+            xGrabado = True
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
 
-        ' These resets run after the Try, so they happen whether or not the save succeeded.
+        ' These resets run after the Try, and only when the save succeeded.
         TxtIdRec.Text = ""
         TxtNombre.Text = ""
         TxtUnidad.Text = ""
@@ -340,14 +348,15 @@ Public Class FormECompraSREditMult
 
         DefForm.ShowDialog()
 
+        Dim xFactorAnt As Double = If(IsNumeric(TxtFactor.Text) AndAlso CDbl(TxtFactor.Text) <> 0, CDbl(TxtFactor.Text), 1)
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
 
-        If CDbl(TxtCantidad.Text) <> 0 Then
+        If CDbl(TxtCantidad.Text) <> 0 AndAlso CDbl(TxtFactor.Text) <> 0 Then
 
-            ' The quantity is converted to the new packaging unit. For example, 24 with factor 12
-            ' becomes 2.00.
-            TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
+            ' The quantity is converted to the new packaging unit. For example, 24 with an old
+            ' factor of 1 and a new factor of 12 becomes 2.00.
+            TxtCantidad.Text = CDbl(TxtCantidad.Text) * xFactorAnt / CDbl(TxtFactor.Text)
             TxtCantidad.Text = CDbl(TxtCantidad.Text).ToString("N2")
             MsgBox("ATENCION. Cantidad ha sido reemplazada segun nueva unidad.")
 
@@ -571,6 +580,8 @@ Public Class FormECompraSREditMult
 
         DefI.CrystalReportViewer1.ReportSource = xReport
         DefI.ShowDialog()
+        xReport.Close()
+        xReport.Dispose()
 
     End Sub
 
