@@ -124,6 +124,7 @@ Public Class FormEComprasGestionTodas
 
 
             Catch ex As Exception
+                Call Cierra_Coneccion()
                 MsgBox(ex.Message.ToString)
 
             End Try
@@ -266,18 +267,19 @@ Public Class FormEComprasGestionTodas
             Command.Parameters.Add(par24)
 
 
-            Command.ExecuteReader()
+            Command.ExecuteNonQuery()
             Call Cierra_Coneccion()
 
 
-            ' This is read after the connection is closed because SqlClient fills output
-            ' parameters only once the returned reader is closed.
+            ' This is read after the command has run because SqlClient fills output
+            ' parameters only once all returned results have been processed.
             XIdAvance = par24.Value
             Me.Activa_Campos(3)
             Me.Llena_Campos()
 
         Catch myerror As Exception
             MsgBox(myerror.ToString())
+            Exit Sub
         End Try
         MsgBox("Grabado Exitosamente.")
 
@@ -310,6 +312,7 @@ Public Class FormEComprasGestionTodas
     Private Sub ButtonNuevo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
         TxtDesc.Text = ""
         xiddash = ""
+        XIdAvance = 0
         Me.Inicia_campos()
         Me.Llena_Campos()
         Me.Activa_Campos(1)
