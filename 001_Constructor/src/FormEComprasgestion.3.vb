@@ -148,6 +148,11 @@ Partial Public Class FormEComprasgestion
     Private Sub ButtonInfRecxActiv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonInfRecxActiv.Click
         Dim IdPpto As Long
 
+        If IsNothing(DGVRecursos.CurrentCell) Then
+            MsgBox("Debe serleccionar recurso")
+            Exit Sub
+        End If
+
         Abre_Coneccion(False)
         ' Looks up the project to get its budget id. With no matching row it shows a message and
         ' stops before the report is built.
@@ -158,7 +163,7 @@ Partial Public Class FormEComprasgestion
         Dim drCb As SqlClient.SqlDataReader = cmdb.ExecuteReader()
         If drCb.Read Then
             ' Reads IdPptoTrabajo from the project row. ButtonVerPptoO reads IdPpto instead.
-            IdPpto = IIf(DBNull.Value.Equals(drCb.Item("IdPptoTrabajo")), "", drCb.Item("IdPptoTrabajo"))
+            IdPpto = IIf(DBNull.Value.Equals(drCb.Item("IdPptoTrabajo")), 0, drCb.Item("IdPptoTrabajo"))
             drCb.Close()
             Cierra_Coneccion()
         Else
@@ -203,6 +208,8 @@ Partial Public Class FormEComprasgestion
 
         formvis.CrystalReportViewer1.ReportSource = formr
         formvis.ShowDialog()
+        formr.Close()
+        formr.Dispose()
     End Sub
 
     Private Sub ButtonVerPptoO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonVerPptoO.Click
@@ -216,7 +223,7 @@ Partial Public Class FormEComprasgestion
         Dim drCb As SqlClient.SqlDataReader = cmdb.ExecuteReader()
         If drCb.Read Then
             ' This button opens the budget in IdPpto. ButtonVerPptoW opens IdPptoTrabajo.
-            IdPpto = IIf(DBNull.Value.Equals(drCb.Item("IdPpto")), "", drCb.Item("IdPpto"))
+            IdPpto = IIf(DBNull.Value.Equals(drCb.Item("IdPpto")), 0, drCb.Item("IdPpto"))
             drCb.Close()
             Cierra_Coneccion()
         Else
@@ -248,7 +255,7 @@ Partial Public Class FormEComprasgestion
         cmdb.Parameters.AddWithValue("@obra", If(VELTEVIK_Obra, ""))
         Dim drCb As SqlClient.SqlDataReader = cmdb.ExecuteReader()
         If drCb.Read Then
-            IdPpto = IIf(DBNull.Value.Equals(drCb.Item("IdPptoTrabajo")), "", drCb.Item("IdPptoTrabajo"))
+            IdPpto = IIf(DBNull.Value.Equals(drCb.Item("IdPptoTrabajo")), 0, drCb.Item("IdPptoTrabajo"))
             drCb.Close()
             Cierra_Coneccion()
         Else
