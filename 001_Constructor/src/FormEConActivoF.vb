@@ -478,9 +478,9 @@ Public Class FormEConActivoF
                             cmd2.CommandType = CommandType.StoredProcedure
 
                             Dim parprov5 As SqlParameter = New SqlParameter("@factor", SqlDbType.Money)
-                            ' Val only treats a period as the decimal point, so input such as
-                            ' "1,5" passes IsNumeric but is sent as 1.
-                            parprov5.Value = Val(value1)
+                            ' CDec reads the input with the current culture, so input such as
+                            ' "1,5" is converted the same way IsNumeric accepted it.
+                            parprov5.Value = CDec(value1)
                             cmd2.Parameters.Add(parprov5)
 
                             Dim pardd25 As SqlParameter = New SqlParameter("@IdAct", SqlDbType.VarChar, 20)
@@ -498,6 +498,7 @@ Public Class FormEConActivoF
             End If
             Buscar()
         Catch ex As Exception
+            MsgBox(ex.ToString)
         End Try
 
     End Sub
