@@ -96,21 +96,21 @@ Public Class FormEConActivoFEdit
 
     ''' <summary>
     ''' Recomputes every derived figure from the fields on screen and writes each back with two
-    ''' decimals. Initial value, FactorCM and both life fields are converted directly and must hold
-    ''' numbers; additions and opening depreciation go through Val and read 0 when empty. Nothing
-    ''' here is saved.
+    ''' decimals. Initial value, FactorCM and both life fields read 0 when they are not numeric;
+    ''' additions and opening depreciation go through Val and read 0 when empty. Nothing here is
+    ''' saved.
     ''' </summary>
     Private Sub aplicaCalculos()
         'Calculamos correcion monetaria
         'dvalorInicial + (PAS_Val(TxtAltas.Text)) = solo para tener la corrección monetaria de valor inicial + cualquier alta que se haya hecho 
-        Dim dvalorinicial As Double = CType(txtValorInicial.Text, Double)
+        Dim dvalorinicial As Double = If(IsNumeric(txtValorInicial.Text), CType(txtValorInicial.Text, Double), 0)
         Dim dAltas As Double = Val(txtAltas.Text)
-        Dim dFactorcm As Decimal = txtFactorCM.Text
+        Dim dFactorcm As Decimal = If(IsNumeric(txtFactorCM.Text), CType(txtFactorCM.Text, Decimal), 0)
         ' This stays 0, so the new value computed below always equals the current value.
         Dim dcorrecMone As Double = 0
         Dim dDeprecApert As Double = Val(txtDepreciacionApert.Text)
-        Dim iVidaUtilCons As Integer = txtVidaUtilConsumida.Text
-        Dim iVidaUtilAsig As Integer = txtVidaUtilAsig.Text
+        Dim iVidaUtilCons As Integer = If(IsNumeric(txtVidaUtilConsumida.Text), CType(txtVidaUtilConsumida.Text, Integer), 0)
+        Dim iVidaUtilAsig As Integer = If(IsNumeric(txtVidaUtilAsig.Text), CType(txtVidaUtilAsig.Text, Integer), 0)
         Dim dDeprecEjercicioAnterior As Double = Val(txtDeprecEjercicio.Text)
 
         ' FactorCM is a percentage applied to the initial value plus additions, rounded to 3
@@ -260,6 +260,7 @@ Public Class FormEConActivoFEdit
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
