@@ -19,6 +19,7 @@ Partial Public Class FormEContDoc2
         CmdDoc.Parameters.AddWithValue("@IdLibroCabeza", TxtIdLibroCabeza.Text)
         CmdDoc.Connection = Conn
         Dim DtReader As SqlDataReader = CmdDoc.ExecuteReader
+        Try
         If DtReader.Read Then
             TxtNroCorr.Text = IIf(DBNull.Value.Equals(DtReader.Item("NroCorr")), "", DtReader("NroCorr"))
             ComboTipoDoc.Text = IIf(DBNull.Value.Equals(DtReader.Item("TipoDoc")), "", DtReader("TipoDoc"))
@@ -26,7 +27,7 @@ Partial Public Class FormEContDoc2
             ' If the date is null, the text "01/01/1900" is converted to a Date. Day and month are
             ' both 01, so the culture's day/month order makes no difference.
             DTPFechaDoc.Value = IIf(DBNull.Value.Equals(DtReader.Item("FechaDoc")), "01/01/1900", DtReader("FechaDoc"))
-            TxtTotalDoc.Text = IIf(DBNull.Value.Equals(DtReader.Item("TotalDoc")), "", DtReader("TotalDoc"))
+            TxtTotalDoc.Text = IIf(DBNull.Value.Equals(DtReader.Item("TotalDoc")), "0", DtReader("TotalDoc"))
             DTPFechaVence.Value = IIf(DBNull.Value.Equals(DtReader.Item("FechaVence")), "01/01/1900", DtReader("FechaVence"))
             DTPFEmision.Value = IIf(DBNull.Value.Equals(DtReader.Item("FEmision")), "01/01/1900", DtReader("FEmision"))
             DTPFechaPago.Value = IIf(DBNull.Value.Equals(DtReader.Item("FechaPago")), "01/01/1900", DtReader("FechaPago"))
@@ -97,10 +98,12 @@ Partial Public Class FormEContDoc2
             SetATipoDoc(dtParDoc, ComboTipoDoc.Text, objTipoDoc)
 
         End If
+        Finally
         ' The reader is closed before the connection is released and before Llena_Detalle reuses
         ' Conn, because a SqlConnection allows only one open reader by default.
         DtReader.Close()
         Cierra_Coneccion()
+        End Try
         ' Totals, detail lines, the reference button and the VAT sum are refreshed even when the
         ' procedure returned no row.
         Chequea_Total()
