@@ -6,12 +6,15 @@ Imports System.Data.SqlClient
 Partial Public Class FormEContDoc2
     Inherits System.Windows.Forms.Form
 
+    Private wGrabarCompletado As Boolean
+
     ''' <summary>
     ''' Sends every header and tax field to the save procedure and reads back the record id and
     ''' sequence number it assigns. Text fields read with Val become 0 when empty, but those read
     ''' with CDbl throw on empty text; the error is only shown and nothing is saved.
     ''' </summary>
     Private Sub Grabar()
+        wGrabarCompletado = False
         Try
             Dim cm As SqlCommand
             Dim prm1 As SqlParameter
@@ -233,7 +236,9 @@ Partial Public Class FormEContDoc2
             ' another parameter after it would change what this line reads; the id uses its own
             ' reference for the same reason.
             TxtNroCorr.Text = prm1.Value
+            wGrabarCompletado = True
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -317,6 +322,9 @@ Partial Public Class FormEContDoc2
         If wGrabar Then
             Call Chequea_Total()
             Call Grabar()
+            If Not wGrabarCompletado Then
+                Exit Sub
+            End If
             ' States, approvers and the creation note use the id returned by Grabar, so they have
             ' to run after it.
             If MOD_AccionActual = "Nuevo" Then
@@ -479,6 +487,7 @@ Partial Public Class FormEContDoc2
                 ' open.
                 Me.Close()
             Catch ex As Exception
+                Call Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         End If

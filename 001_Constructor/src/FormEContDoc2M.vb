@@ -200,12 +200,15 @@ Partial Public Class FormEContDoc2M
         SumaIvas()
     End Sub
 
+    Private wGrabarCompletado As Boolean
+
     ''' <summary>
     ''' Sends every header and tax field to the save procedure and reads back the record id and
     ''' sequence number it assigns. Text fields read with Val become 0 when empty, but those read
     ''' with CDbl throw on empty text; the error is only shown and nothing is saved.
     ''' </summary>
     Private Sub Grabar()
+        wGrabarCompletado = False
         Try
             Dim cm As SqlCommand
             Dim prm1 As SqlParameter
@@ -443,7 +446,9 @@ Partial Public Class FormEContDoc2M
             ' another parameter after it would change what this line reads; the id uses its own
             ' reference for the same reason.
             TxtNroCorr.Text = prm1.Value
+            wGrabarCompletado = True
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
