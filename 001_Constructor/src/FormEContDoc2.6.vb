@@ -15,7 +15,7 @@ Partial Public Class FormEContDoc2
         Cmd.Connection = Conn
         Dim rd As SqlClient.SqlDataReader = Cmd.ExecuteReader()
         If rd.Read Then
-            vId = IIf(System.DBNull.Value.Equals(rd.Item("IdMovto")) = True, "", rd.Item("IdMovto"))
+            vId = IIf(System.DBNull.Value.Equals(rd.Item("IdMovto")) = True, 0, rd.Item("IdMovto"))
         Else
             MsgBox("Documento sin centralizacion")
             ' Without a ledger movement, a document still marked with another state, and not
@@ -80,6 +80,7 @@ Partial Public Class FormEContDoc2
             ' A non-recoverable VAT amount above zero always needs a reason before posting.
             If (CDbl(txtIvaNRMonto.Text.Trim) > 0 And ComboMotivoNorecuperaIva.Text = "") Then
                 MessageBox.Show("Debe seleccionar Motivo de Iva No Recuperable", "Iva No Recuperable mayor a Cero", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Activa_Campos(3) 'recupera uso normal
                 Exit Sub
             End If
 
@@ -88,11 +89,13 @@ Partial Public Class FormEContDoc2
                 ' VAT. It must equal TxtIva, e.g. 1,000 + 200 + 0 = 1,200.
                 If CDbl(TxtTotalIva.Text.Trim) <> CDbl(TxtIva.Text.Trim) Then
                     MessageBox.Show("Distribución de I.V.A", "no cuadra con Total de I.V.A.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Activa_Campos(3) 'recupera uso normal
                     Exit Sub
                 Else
                     If (Val(txtIvaNRMonto.Text.Trim) > 0) Then
                         If (ComboMotivoNorecuperaIva.Text.Trim = "") Then
                             MessageBox.Show("Valores son distintos. Revise los datos!", "Valores de Total Iva", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Activa_Campos(3) 'recupera uso normal
                             Exit Sub
                         End If
                     End If
@@ -114,6 +117,7 @@ Partial Public Class FormEContDoc2
                             Else
                                 TxtEstadoAprobado.Text = aEstadoAprobado(1) 'pendiente
                                 MsgBox("Documento Pendiente de aprobar. Debe aprobar para centralizar")
+                                Activa_Campos(3) 'recupera uso normal
                                 Exit Sub
                             End If
                         End If
