@@ -158,7 +158,7 @@ Partial Public Class FormEContDoc2
         Try
             dtDTE = ClaseFacturador.DTE_DAOObtenerRecepciones("", tipodocA, tDoc, rutA, estado, fechaInicio)
 
-            If Not dtDTE Is Nothing And dtDTE.Rows.Count > 0 Then
+            If Not dtDTE Is Nothing AndAlso dtDTE.Rows.Count > 0 Then
                 ' If several receptions match, the last row's id is the one that is used.
                 For Each dr In dtDTE.Rows
                     id_doc_dte = dr("id").ToString
@@ -213,20 +213,27 @@ Partial Public Class FormEContDoc2
         Dim idCabeza As Long
 
         Abre_Coneccion(False)
-        Dim myCommand As New SqlCommand()
-        myCommand.CommandText = String.Format("Select * from compdoccabeza where idlibrocabeza=@IdLibroCabeza")
-        myCommand.Parameters.Add("@IdLibroCabeza", SqlDbType.BigInt).Value = Val(TxtIdLibroCabeza.Text)
-        myCommand.Connection = Conn
-        Dim m_resul As SqlDataReader = myCommand.ExecuteReader
-        If m_resul.Read Then
-            ' IIf evaluates both branches; a DBNull id gives "0", which converts to Long 0, the
-            ' same as no matching row.
-            idCabeza = IIf(System.DBNull.Value.Equals(m_resul!IdCabeza), "0", m_resul!IdCabeza)
-        Else
-            idCabeza = 0
-        End If
-        m_resul.Close()
-        Cierra_Coneccion()
+        Dim m_resul As SqlDataReader = Nothing
+        Try
+            Dim myCommand As New SqlCommand()
+            myCommand.CommandText = String.Format("Select * from compdoccabeza where idlibrocabeza=@IdLibroCabeza")
+            myCommand.Parameters.Add("@IdLibroCabeza", SqlDbType.BigInt).Value = Val(TxtIdLibroCabeza.Text)
+            myCommand.Connection = Conn
+            m_resul = myCommand.ExecuteReader
+            If m_resul.Read Then
+                ' IIf evaluates both branches; a DBNull id gives "0", which converts to Long 0, the
+                ' same as no matching row.
+                idCabeza = IIf(System.DBNull.Value.Equals(m_resul!IdCabeza), "0", m_resul!IdCabeza)
+            Else
+                idCabeza = 0
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        Finally
+            If m_resul IsNot Nothing Then m_resul.Close()
+            Cierra_Coneccion()
+        End Try
 
         ' Zero means no purchase header points at this ledger entry.
         If idCabeza <> 0 Then
