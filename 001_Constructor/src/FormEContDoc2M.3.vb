@@ -78,8 +78,7 @@ Partial Public Class FormEContDoc2M
 
         Else
             Me.Size = New System.Drawing.Size(1091, 693)
-            PictureBox4.Location = New System.Drawing.Point(1404, 674)
-            PictureBox4.Location = New System.Drawing.Point(0, 1091)
+            PictureBox4.Location = New System.Drawing.Point(0, 605)
             Panel45.Visible = False
         End If
 
