@@ -7,6 +7,7 @@ Partial Public Class FormEContDoc2M
 
     Private Sub ISR()
         If VELTEVIK_Pais = "Guatemala" Then
+            Dim rdr As SqlDataReader = Nothing
             Try
                 ' Option Compare Text makes these checks case-insensitive, so "s" or "SI" also
                 ' turn the withholding on. Any other value zeroes both withholding boxes.
@@ -25,7 +26,7 @@ Partial Public Class FormEContDoc2M
                     COMANDO.Parameters.AddWithValue("@Neto", CDec(txtNetoPie.Text))
                     COMANDO.Parameters.AddWithValue("@TipoDoc", ComboTipoDoc.Text)
                     COMANDO.Connection = Conn
-                    Dim rdr As SqlDataReader = COMANDO.ExecuteReader()
+                    rdr = COMANDO.ExecuteReader()
 
 
                     If rdr.Read() Then
@@ -46,6 +47,8 @@ Partial Public Class FormEContDoc2M
                     txtRetImpRentaPie.Text = 0
                 End If
             Catch ex As Exception
+                If rdr IsNot Nothing AndAlso Not rdr.IsClosed Then rdr.Close()
+                If Conn IsNot Nothing AndAlso Conn.State <> System.Data.ConnectionState.Closed Then Call Cierra_Coneccion()
                 MsgBox(ex.ToString)
                 txtRetImpRenta.Text = 0
                 txtRetImpRentaPie.Text = 0
