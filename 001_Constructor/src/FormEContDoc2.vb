@@ -124,6 +124,7 @@ Partial Public Class FormEContDoc2
         VELTEVIK_LlaveActual3 = wtipolibro
         VELTEVIK_LlaveActual4 = TxtDescripcion.Text
         frm.ShowDialog()
+        frm.Dispose()
         If WModif_Detalle = True Then
             Graba_Notas("Libro Cont.", Val(TxtIdLibroCabeza.Text), "Modif.Rec.", "Modifica Recursos de " + ComboTipoDoc.Text + " Nº" + TxtNroDoc.Text + " NroCorr:" + TxtNroCorr.Text)
             WModif_Detalle = False

@@ -84,6 +84,9 @@ Partial Public Class FormEContDoc2M
         If xOk Then
             Chequea_Total()
             Grabar()
+            If Not wGrabarCompletado Then
+                Exit Sub
+            End If
             ' Status, approvers and the creation note are keyed by VELTEVIK_LlaveActual as it stands
             ' after Grabar, so they must stay after it.
             If MOD_AccionActual = "Nuevo" Then
@@ -245,6 +248,7 @@ Partial Public Class FormEContDoc2M
             Graba_Notas("Libro Cont.", Val(VELTEVIK_LlaveActual), "Elimina", "Elimina " + ComboTipoDoc.Text + " Nº" + TxtNroDoc.Text + " NroCorr:" + TxtNroCorr.Text)
             Me.Close()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -294,11 +298,11 @@ Partial Public Class FormEContDoc2M
     Private Sub Nueva_Linea()
 
         ' VELTEVIK_LlaveActual is shared with the detail form and set to 0 below for the new line, so
-        ' the header key is kept here and restored at 338.
+        ' the header key is kept here and restored after the dialog.
         VELTEVIK_LLAVEPASO = VELTEVIK_LlaveActual
 
 
-        Dim frm As New Form
+        Dim frm As Form
         ' Option Compare Text makes "=" on strings case-insensitive, so the upper-cased value
         ' still matches "Chile". The same holds for every text comparison in this file.
         If VELTEVIK_Pais.ToUpper = "Chile" Then
@@ -315,6 +319,7 @@ Partial Public Class FormEContDoc2M
         VELTEVIK_LlaveActual3 = wtipolibro
         VELTEVIK_LlaveActual4 = Me.TxtDescripcion.Text
         frm.ShowDialog()
+        frm.Dispose()
 
         ' A note is written only when WModif_Detalle is True. The flag is cleared so the next line
         ' starts unset.
@@ -323,10 +328,10 @@ Partial Public Class FormEContDoc2M
             WModif_Detalle = False
         End If
 
+        ' The header key is restored before Suma and Llena_Campos, so the totals and fields use this header.
+        VELTEVIK_LlaveActual = VELTEVIK_LLAVEPASO
         Suma()
         Calcula_Totales()
-        ' The header key is restored before Llena_Campos, so the fields reload for this header.
-        VELTEVIK_LlaveActual = VELTEVIK_LLAVEPASO
         Llena_Campos()
         Ivas()
         SumaIvas()
@@ -352,6 +357,7 @@ Partial Public Class FormEContDoc2M
 
         Dim dr As SqlClient.SqlDataReader
         dr = cmd.ExecuteReader
+        Try
 
         If dr.Read() Then
             If wtipolibro = "Compras" Or wtipolibro = "Ventas" Then
@@ -381,8 +387,10 @@ Partial Public Class FormEContDoc2M
                 Me.txtTotalPie.Text = CDec(txtSumaPie.Text).ToString("N" + VELTEVIK_DecimalesMoneda)
             End If
         End If
+        Finally
         dr.Close()
         Cierra_Coneccion()
+        End Try
         ' The warning labels show whenever the two IVA boxes differ. Both must hold numbers, since
         ' CDbl throws on empty text.
         If CDbl(TxtTotalIva.Text.Trim) <> CDbl(TxtIva.Text.Trim) Then
