@@ -139,7 +139,7 @@ Partial Public Class FormEContDoc2M
         Me.Cursor = Cursors.WaitCursor
         Try
             dt = ClaseFacturador.DTE_DAOObtenerRecepciones("", Tipodte, ND, RutE, "", "")
-            If Not dt Is Nothing And dt.Rows.Count > 0 Then
+            If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
 
                 ' If several receipts match the type, number and tax ID, the id from the last row
                 ' is the one opened.
@@ -314,12 +314,12 @@ Partial Public Class FormEContDoc2M
 
         End If
 sale:
-        ' This test decides TxtNroDoc.Enabled no matter which branch ran above. The number is
-        ' locked only for LC types that have both retention and the "Si" ZCDTE flag.
+        ' For LC types with retention this test decides TxtNroDoc.Enabled; other types keep the value
+        ' set above. Such LC types are locked only when they also have the "Si" ZCDTE flag.
         If objTipoDoc.ZConRetencion = "Si" And objTipoDoc.ZCDTE = "Si" And objTipoDoc.ZLibro = "LC" Then
             TxtNroDoc.Enabled = False
 
-        Else
+        ElseIf objTipoDoc.ZConRetencion = "Si" And objTipoDoc.ZLibro = "LC" Then
             TxtNroDoc.Enabled = True
         End If
         ' The numeric-alias setting unlocks the number field even when the document type would
