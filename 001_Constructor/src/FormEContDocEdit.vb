@@ -147,7 +147,7 @@ Public Class FormEContDocEdit
 
             ' With ExecuteReader, output parameters are filled only once the reader is done. Keep
             ' the read of @IdLibroDetalleAct after Cierra_Coneccion.
-            sp1.ExecuteReader()
+            sp1.ExecuteReader().Close()
 
             Cierra_Coneccion()
 
