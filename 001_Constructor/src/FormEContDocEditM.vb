@@ -136,7 +136,9 @@ Public Class FormEContDocEditM
                     ' shows the message.
                     TxtValor.Text = CDbl(TxtValor.Text).ToString("N5")
 
+                    Dim wTipoTotalLeido As String = ComboTipoTotal.Text
                     ComboBienServ.Text = IIf(IsDBNull(drd1.Item("BienServicio")) = True, "", drd1.Item("BienServicio"))
+                    ComboTipoTotal.Text = wTipoTotalLeido
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
@@ -205,7 +207,7 @@ Public Class FormEContDocEditM
             par3.Direction = ParameterDirection.Output
             CMD1.Parameters.Add(par3)
 
-            CMD1.ExecuteReader()
+            CMD1.ExecuteNonQuery()
             Cierra_Coneccion()
             TxtIdLibroDetalle.Text = par3.Value
             ' The form closes only when the procedure returns without error. On an exception the
