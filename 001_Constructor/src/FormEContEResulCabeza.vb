@@ -87,18 +87,19 @@ Public Class FormEContEResulCabeza
             par_IdERCabezaAct.Direction = Data.ParameterDirection.Output
             sp.Parameters.Add(par_IdERCabezaAct)
 
-            TxtIdERCabeza.Text = par_IdERCabezaAct.Value
-
             Dim dr As SqlDataReader
             dr = sp.ExecuteReader
+            dr.Close()
 
-            Cierra_Coneccion()
+            TxtIdERCabeza.Text = par_IdERCabezaAct.Value
 
             ' Closing raises FormClosing, which calls ClearMemory.
             Me.Close()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -147,11 +148,14 @@ Public Class FormEContEResulCabeza
 
             Dim dr As SqlDataReader
             dr = sp6.ExecuteReader
+            dr.Close()
 
             Me.Close()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
