@@ -119,8 +119,9 @@ Public Class FormEContEResultado
             Dim objcommand As New SqlCommand()
             ' Ano and Orden are placed into the text in the stored procedure's positional order.
             ' Val turns an empty Orden into 0.
-            strsql = String.Format("exec TORVEREX_contEResultado_Grabar " & "@Cliente,@Empresa," & xIdERcabeza & "," & xIdER & "," & TxtAno.Text & ",@TipoLinea,@CuentaContable,@Descripcion," & Val(TxtOrden.Text))
+            strsql = String.Format("exec TORVEREX_contEResultado_Grabar " & "@Cliente,@Empresa," & xIdERcabeza & "," & xIdER & ",@Ano,@TipoLinea,@CuentaContable,@Descripcion," & Val(TxtOrden.Text))
             objcommand.CommandText = strsql
+            objcommand.Parameters.AddWithValue("@Ano", TxtAno.Text)
             objcommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             objcommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
             objcommand.Parameters.AddWithValue("@TipoLinea", ComboTipoLinea.Text)
@@ -133,6 +134,7 @@ Public Class FormEContEResultado
             ' and the form stays open.
             Me.Close()
         Catch exc As Exception
+            Cierra_Coneccion()
             MsgBox(exc.ToString)
         End Try
     End Sub
@@ -195,7 +197,7 @@ Public Class FormEContEResultado
                 MsgBox("Cuenta No existe.")
                 TxtDescripcion.Text = ""
                 TxtCorrelativo.Text = 0
-                TxtCuentaContable.Text = 0
+                TxtCuentaContable.Text = ""
             End If
             objReader.Close()
             Cierra_Coneccion()
