@@ -16,8 +16,8 @@ Partial Public Class FormEContMov
 
     Private Sub FormEContMov_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Dim wdebe As Double
-        Dim whaber As Double
+        Dim wdebe As Decimal
+        Dim whaber As Decimal
 
         '06.08.2012 Se bloquea el traspaso de vouchers Si estan descuadrados no deja pasar a contmovtodetalle
 
@@ -29,8 +29,8 @@ Partial Public Class FormEContMov
 
             For Each fila As DataGridViewRow In DGVCuentas.Rows
                 ' Empty (DBNull) Debe or Haber cells count as 0 in the sum.
-                wdebe += IIf(DBNull.Value.Equals(fila.Cells("Debe").Value), 0, fila.Cells("Debe").Value)
-                whaber += IIf(DBNull.Value.Equals(fila.Cells("Haber").Value), 0, fila.Cells("Haber").Value)
+                wdebe += CDec(IIf(DBNull.Value.Equals(fila.Cells("Debe").Value), 0, fila.Cells("Debe").Value))
+                whaber += CDec(IIf(DBNull.Value.Equals(fila.Cells("Haber").Value), 0, fila.Cells("Haber").Value))
             Next
 
             ' Any nonzero difference, however small, cancels the close, because the sums are
