@@ -9,6 +9,7 @@ Partial Public Class FormEContMov
 
     Private Sub Grabar()
         Abre_Coneccion(False)
+        Try
         Dim Cmd As New SqlCommand("TORVEREX_contmovtocabeza_Grabar", Conn)
         Cmd.CommandType = CommandType.StoredProcedure
 
@@ -92,6 +93,10 @@ Partial Public Class FormEContMov
         Cierra_Coneccion()
         TxtIdMovto.Text = Parf.Value
         TxtNroMovto.Text = Parg.Value
+        Catch ex As Exception
+            Cierra_Coneccion()
+            Throw
+        End Try
 
         If MOD_AccionActual = "Nuevo" Then
             Activa_Campos(2)
@@ -122,7 +127,12 @@ Partial Public Class FormEContMov
         End If
 
         If WGraba = True Then
-            Grabar()
+            Try
+                Grabar()
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+                Exit Sub
+            End Try
             ' Runs after the save, so unequal debit and credit totals only warn and never stop it.
             Chequea_Total()
 
