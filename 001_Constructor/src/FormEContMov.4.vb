@@ -57,6 +57,8 @@ Partial Public Class FormEContMov
 
         f.CrystalReportViewer1.ReportSource = Reporte
         f.ShowDialog()
+        Reporte.Close()
+        Reporte.Dispose()
     End Sub
 
     Private Sub ButtonInfAnalisis_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfAnalisis.Click
@@ -68,6 +70,7 @@ Partial Public Class FormEContMov
                 Dim f As New FormInformes
                 If DTPFechaInicio.Value > DTPFechaFin.Value Then
                     MessageBox.Show("La Fecha de Inicio no puede ser mayor a la Fecha de Fin", "Analisis de Cuentas", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Reporte.Dispose()
                     Exit Sub
                 End If
 
@@ -103,12 +106,12 @@ Partial Public Class FormEContMov
 
                 ' The year comes from VELTEVIK_Fecha, not from the voucher date.
                 Reporte.SetParameterValue("@Ano", Year(VELTEVIK_Fecha))
-                ' A cell whose Value is Nothing, such as the new-row placeholder, makes ToString
-                ' throw. DBNull gives an empty string instead.
-                Reporte.SetParameterValue("@Cuenta", Me.DGVCuentas.Item("Cuenta", Me.DGVCuentas.CurrentCell.RowIndex).Value.ToString.Trim)
+                ' A cell whose Value is Nothing, such as the new-row placeholder, or DBNull gives
+                ' an empty string.
+                Reporte.SetParameterValue("@Cuenta", Convert.ToString(Me.DGVCuentas.Item("Cuenta", Me.DGVCuentas.CurrentCell.RowIndex).Value).Trim)
                 Reporte.SetParameterValue("@Tipo", "Solo pendientes")
                 Reporte.SetParameterValue("@Clasificador", "")
-                Reporte.SetParameterValue("@Rut", Me.DGVCuentas.Item("Rut", Me.DGVCuentas.CurrentCell.RowIndex).Value.ToString.Trim)
+                Reporte.SetParameterValue("@Rut", Convert.ToString(Me.DGVCuentas.Item("Rut", Me.DGVCuentas.CurrentCell.RowIndex).Value).Trim)
                 Reporte.SetParameterValue("@Orden", "Fecha Emision")
                 Reporte.SetParameterValue("@Mes", 0)
                 Reporte.SetParameterValue("@Cuenta1", "")
@@ -123,6 +126,8 @@ Partial Public Class FormEContMov
 
                 f.CrystalReportViewer1.ReportSource = Reporte
                 f.ShowDialog()
+                Reporte.Close()
+                Reporte.Dispose()
             Else
                 MsgBox("Debe seleccionar un registro.")
             End If
@@ -160,11 +165,11 @@ Partial Public Class FormEContMov
         Me.TxtNroMovto.Text = 0
         Me.TxtEstadoCont.Text = aEstadoCont(0)
         Me.TxtTipoDigitacion.Text = aTipoDigitacion(0)
-        ' Grabar runs outside the Try, so its exceptions are not caught here. Whatever it saves is
-        ' already done if the procedure below then fails.
-        Grabar()
 
         Try
+            ' A failed Grabar is reported by the Catch and the procedure below does not run.
+            ' Whatever Grabar saves is already done if the procedure below then fails.
+            Grabar()
             Abre_Coneccion(False)
             Dim cmd As New SqlCommand("TORVEREX_contmovtocabeza_Duplicar", Conn)
             cmd.CommandType = CommandType.StoredProcedure
@@ -179,7 +184,7 @@ Partial Public Class FormEContMov
             IdMovtoAntSql.Value = idMovto
             cmd.Parameters.Add(IdMovtoAntSql)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteReader().Close()
 
             Cierra_Coneccion()
             Chequea_Total()
@@ -188,6 +193,7 @@ Partial Public Class FormEContMov
             Graba_Notas("Movto Cont.", CLng(Val(TxtIdMovto.Text)), "Crea", "Crea " & Me.ComboTipoMovto.Text & " Nº" & Me.TxtNroMovto.Text)
             Llena_Campos()
         Catch ex As Exception
+            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -334,7 +340,8 @@ Partial Public Class FormEContMov
                 PanelEditarNro.Visible = True
                 Abre_Coneccion(False)
                 Dim cmd As New SqlCommand
-                Dim dr As SqlDataReader
+                Dim dr As SqlDataReader = Nothing
+                Try
                 ' ahora comparar
                 Dim FullCadena As String = String.Format("Select c.RazonSocial from contmovtodetalle a inner join mpersonas c on a.IdPer = c.IdPer  where a.Idmovto = @IdMovto and a.IdmovtoDet <> @IdMovtoDet")
                 cmd.CommandText = FullCadena
@@ -350,8 +357,10 @@ Partial Public Class FormEContMov
                 Else
                     txtpagador.Text = ""
                 End If
-                dr.Close()
-                Cierra_Coneccion()
+                Finally
+                    If dr IsNot Nothing Then dr.Close()
+                    Cierra_Coneccion()
+                End Try
             Else
                 MsgBox("Debe seleccionar un registro.")
             End If
