@@ -225,6 +225,8 @@ Partial Public Class FormEContPagoM
 
         form.CrystalReportViewer1.ReportSource = objrep
         form.ShowDialog()
+        objrep.Close()
+        objrep.Dispose()
     End Sub
     '-----------------------------------------------------------
 
