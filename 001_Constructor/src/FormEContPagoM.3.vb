@@ -354,11 +354,10 @@ Partial Public Class FormEContPagoM
         parEmpresa.Value = VELTEVIK_Empresa
         Comando.Parameters.Add(parEmpresa)
         Dim parAno As New SqlParameter("@ano", SqlDbType.Int)
-        parAno.Value = Val(TxtAno.Text)
+        parAno.Value = Year(DTPFecha.Value)
         Comando.Parameters.Add(parAno)
         Dim parMes As New SqlParameter("@mes", SqlDbType.Int)
-        ' The month comes from the date picker, but the year comes from TxtAno, not from the
-        ' picked date.
+        ' The month and the year both come from the date picker, so they belong to the same date.
         parMes.Value = Month(DTPFecha.Value)
         Comando.Parameters.Add(parMes)
         Dim parTipoMovto As New SqlParameter("@TipoMovto", SqlDbType.VarChar, 20)
@@ -408,6 +407,7 @@ Partial Public Class FormEContPagoM
 
         Dim Reader As SqlDataReader
         Reader = Comando.ExecuteReader()
+        Reader.Close()
         Cierra_Coneccion()
         ' TxtIdMovto must be updated before ButtonGrabar_Click records approvers and notes,
         ' because those read it right after Grabar returns.
@@ -435,14 +435,18 @@ Partial Public Class FormEContPagoM
             xOk = False
         End If
 
-        ' Only the month is compared, so a date in the same month of another year gets no warning,
-        ' and a differing month only warns and still saves.
-        If Month(DTPFecha.Value) <> Month(VELTEVIK_Fecha) Then
+        ' Month and year are compared; a differing period only warns and still saves.
+        If Month(DTPFecha.Value) <> Month(VELTEVIK_Fecha) Or Year(DTPFecha.Value) <> Year(VELTEVIK_Fecha) Then
             MsgBox("Atencion. Esta grabando movimiento en otro periodo distinto del actual,")
         End If
 
         If xOk Then
-            Grabar()
+            Try
+                Grabar()
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             Chequea_Total()
             If MOD_AccionActual = "Nuevo" Then
                 ' This runs only when creating, so approvers are recorded once per voucher, using
