@@ -113,7 +113,7 @@ Partial Public Class FormEContPagoM
 
         f.ShowDialog()
 
-        ' WModif_Detalle is never set True in this form. It is reset after the note so that a
+        ' WModif_Detalle is set True when the form loads and when a line is deleted. It is reset after the note so that a
         ' later edit is logged only if it is flagged again.
         If WModif_Detalle Then
             Graba_Notas("Movto Cont.", Val(TxtIdMovto.Text), "Modif.Rec.", "Modifica Recursos de " & ComboTipoMovto.Text & " Nº" & TxtNroMovto.Text)
@@ -201,6 +201,7 @@ Partial Public Class FormEContPagoM
 
         Try
             Comando.ExecuteReader()
+            WModif_Detalle = True
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -363,6 +364,8 @@ Partial Public Class FormEContPagoM
         f.CrystalReportViewer1.ReportSource = rs
 
         f.ShowDialog()
+        rs.Close()
+        rs.Dispose()
 
     End Sub
 
