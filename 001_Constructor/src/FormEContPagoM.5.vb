@@ -109,7 +109,7 @@ Partial Public Class FormEContPagoM
             PmIdMovtoDetAct.Direction = ParameterDirection.Output
             MiCommand.Parameters.Add(PmIdMovtoDetAct)
 
-            MiCommand.ExecuteReader()
+            MiCommand.ExecuteNonQuery()
             Cierra_Coneccion()
 
             ' The output parameter is read only after the call returns; it is Nothing if the
@@ -117,6 +117,7 @@ Partial Public Class FormEContPagoM
             xidmovtodet = PmIdMovtoDetAct.Value
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
             xidmovtodet = 0
         End Try
@@ -321,32 +322,38 @@ Partial Public Class FormEContPagoM
         ' widctacont1 untouched.
         If Val(TxtCorrelativo1.Text) = 0 Then Exit Sub
 
-        Abre_Coneccion(False)
+        Dim reader As SqlDataReader = Nothing
+        Try
+            Abre_Coneccion(False)
 
-        Dim Cmd As New SqlCommand
-        Cmd.CommandText = "exec TORVEREX_mplancuenta_buscarcorrelativo @Cliente,@Empresa,@Ano,@Correlativo"
-        Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
-        Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-        Cmd.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
-        Cmd.Parameters.AddWithValue("@Correlativo", TxtCorrelativo1.Text)
-        Cmd.Connection = Conn
+            Dim Cmd As New SqlCommand
+            Cmd.CommandText = "exec TORVEREX_mplancuenta_buscarcorrelativo @Cliente,@Empresa,@Ano,@Correlativo"
+            Cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+            Cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+            Cmd.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
+            Cmd.Parameters.AddWithValue("@Correlativo", TxtCorrelativo1.Text)
+            Cmd.Connection = Conn
 
-        Dim reader As SqlDataReader = Cmd.ExecuteReader
+            reader = Cmd.ExecuteReader
 
-        ' Only the first returned row is used. When none is found, both boxes are cleared and
-        ' widctacont1 becomes 0.
-        If reader.Read() Then
+            ' Only the first returned row is used. When none is found, both boxes are cleared and
+            ' widctacont1 becomes 0.
+            If reader.Read() Then
 
-            TxtNombreCuenta1.Text = IIf(DBNull.Value.Equals(reader.Item("Nombre")), "", reader.Item("Nombre"))
-            TxtCuenta1.Text = IIf(DBNull.Value.Equals(reader.Item("Cuenta")), "", reader.Item("Cuenta"))
-            widctacont1 = IIf(DBNull.Value.Equals(reader.Item("idctacont")), "", reader.Item("idctacont"))
-        Else
-            TxtNombreCuenta1.Text = ""
-            TxtCuenta1.Text = ""
-            widctacont1 = 0
-        End If
-        reader.Close()
-        Cierra_Coneccion()
+                TxtNombreCuenta1.Text = IIf(DBNull.Value.Equals(reader.Item("Nombre")), "", reader.Item("Nombre"))
+                TxtCuenta1.Text = IIf(DBNull.Value.Equals(reader.Item("Cuenta")), "", reader.Item("Cuenta"))
+                widctacont1 = IIf(DBNull.Value.Equals(reader.Item("idctacont")), "", reader.Item("idctacont"))
+            Else
+                TxtNombreCuenta1.Text = ""
+                TxtCuenta1.Text = ""
+                widctacont1 = 0
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            Cierra_Coneccion()
+        End Try
 
     End Sub
 
@@ -494,12 +501,13 @@ Partial Public Class FormEContPagoM
                     PmIdMovtoDetAct.Direction = ParameterDirection.Output
                     MiCommand.Parameters.Add(PmIdMovtoDetAct)
 
-                    MiCommand.ExecuteReader()
+                    MiCommand.ExecuteNonQuery()
                     Cierra_Coneccion()
 
                     xidmovtodet = PmIdMovtoDetAct.Value
 
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                     xidmovtodet = 0
                 End Try
@@ -558,14 +566,15 @@ Partial Public Class FormEContPagoM
                 ' A failed delete shows the error and the loop continues with the next marked row.
                 Try
                     Cmd.ExecuteReader()
+                    WModif_Detalle = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
 
                 Cierra_Coneccion()
 
-                ' WModif_Detalle is reset after the first note, so one batch writes at most one
-                ' note. The note is written even if that row's delete failed.
+                ' A deleted row sets WModif_Detalle, so it gets its note; the flag is reset after
+                ' the note.
                 If WModif_Detalle Then
                     Graba_Notas("Movto Cont.", CLng(Val(TxtIdMovto.Text)), "Modif.Cta.", "Modifica Cuentas de " & ComboTipoMovto.Text & " Nº" & TxtNroMovto.Text)
                     WModif_Detalle = False
@@ -586,7 +595,7 @@ Partial Public Class FormEContPagoM
 
         If DGVBuscar.RowCount > 0 Then
             For Each row As DataGridViewRow In DGVBuscar.Rows
-                If CBool(row.Cells("Sel").Value.ToString) = True Then
+                If Convert.ToBoolean(row.Cells("Sel").Value) = True Then
                     row.DefaultCellStyle.BackColor = System.Drawing.Color.Tomato
                 End If
             Next
