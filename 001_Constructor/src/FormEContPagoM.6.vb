@@ -338,6 +338,8 @@ Partial Public Class FormEContPagoM
 
         myForm.CrystalReportViewer1.ReportSource = objRecibo
         myForm.ShowDialog()
+        objRecibo.Close()
+        objRecibo.Dispose()
 
       Else
         MsgBox("Debe seleccionar un registro.")
@@ -416,6 +418,8 @@ Partial Public Class FormEContPagoM
           objRecibo.SetParameterValue("Cruzar", chkCruzado.Checked)
           myForm.CrystalReportViewer1.ReportSource = objRecibo
           myForm.ShowDialog()
+          objRecibo.Close()
+          objRecibo.Dispose()
 
         Else
           imprimir(False)
