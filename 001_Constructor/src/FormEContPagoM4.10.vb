@@ -175,6 +175,7 @@ Partial Public Class FormEContPagoM4
             Dim index As Integer = 0
             Dim lenght As Integer = 0
             lenght = UBound(ArrayPago)
+            validador = False
             For index = 0 To lenght
 
                 If ArrayPago(index).Equals(item.codigo_pago) Then
@@ -302,9 +303,10 @@ Partial Public Class FormEContPagoM4
 
             ' The procedure is run through ExecuteReader, and its result rows are not read.
             cmd.ExecuteReader()
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Function
 
