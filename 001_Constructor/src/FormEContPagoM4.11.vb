@@ -214,7 +214,7 @@ Partial Public Class FormEContPagoM4
                         cmd1.Parameters.Add(ParamHaber1)
 
                         Dim ParamIdLibroRef1 As SqlClient.SqlParameter = New SqlClient.SqlParameter("@IdLibroRef", SqlDbType.BigInt)
-                        ParamIdLibroRef1.Value = 0
+                        ParamIdLibroRef1.Value = YIdLibroRefh
                         cmd1.Parameters.Add(ParamIdLibroRef1)
 
                         'Parametro recupera el identity que se inserto
@@ -243,6 +243,7 @@ Partial Public Class FormEContPagoM4
                         Cierra_Coneccion()
 
                     Catch ex As Exception
+                        Cierra_Coneccion()
                         MsgBox(ex.ToString)
                         ' A failed row leaves no detail id behind in xidmovtodet.
                         xidmovtodet = 0
@@ -278,7 +279,7 @@ Partial Public Class FormEContPagoM4
             ' Only the first matching row is used.
             If registro.Read Then
                 TxtNombre.Text = IIf(DBNull.Value.Equals(registro("Nombre")) = True, "", registro("Nombre"))
-                TxtNombre.Text = IIf(DBNull.Value.Equals(registro("RazonSocial")) = True, "", registro("RazonSocial"))
+                TxtNombre.Text = IIf(DBNull.Value.Equals(registro("RazonSocial")) = True, TxtNombre.Text, registro("RazonSocial"))
             Else
                 MsgBox("Persona No existe.")
                 TxtNombre.Text = ""
