@@ -10,9 +10,8 @@ Partial Public Class FormEContPagoM4
         Dim dlg As New SaveFileDialog()
         dlg.Filter = "Archivo de Texto|*.txt"
         dlg.Title = "Guardar Archivo de Texto"
-        ' If the dialog is cancelled, FileName is empty, File.Open throws, and the Catch shows the
-        ' error message.
-        dlg.ShowDialog()
+        ' If the dialog is cancelled, the sub returns without creating a file.
+        If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Try
             ' FileMode.Create replaces any existing file. The file already exists before any data
             ' is read, so the no-data branch leaves it empty.
@@ -215,26 +214,31 @@ Partial Public Class FormEContPagoM4
         If cuenta <> "" Then
             Abre_Coneccion(False)
             Dim Coman_Linea As New SqlClient.SqlCommand
-            Dim dtreaderr As SqlClient.SqlDataReader
+            Dim dtreaderr As SqlClient.SqlDataReader = Nothing
 
-            Coman_Linea.CommandText = String.Format("exec TORVEREX_mplancuenta_editar @Cliente,@Empresa," & Year(VELTEVIK_Fecha) & ",@Cuenta")
-            Coman_Linea.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
-            Coman_Linea.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-            Coman_Linea.Parameters.AddWithValue("@Cuenta", cuenta)
-            Coman_Linea.Connection = Conn
-            dtreaderr = Coman_Linea.ExecuteReader
-            If dtreaderr.Read Then
-                If IIf(DBNull.Value.Equals(dtreaderr.Item("cdocumento")), "", dtreaderr.Item("cdocumento").ToString) = "Si" Then
-                    Carga_Cuenta = True
+            Try
+                Coman_Linea.CommandText = String.Format("exec TORVEREX_mplancuenta_editar @Cliente,@Empresa," & Year(VELTEVIK_Fecha) & ",@Cuenta")
+                Coman_Linea.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+                Coman_Linea.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+                Coman_Linea.Parameters.AddWithValue("@Cuenta", cuenta)
+                Coman_Linea.Connection = Conn
+                dtreaderr = Coman_Linea.ExecuteReader
+                If dtreaderr.Read Then
+                    If IIf(DBNull.Value.Equals(dtreaderr.Item("cdocumento")), "", dtreaderr.Item("cdocumento").ToString) = "Si" Then
+                        Carga_Cuenta = True
+                    End If
+                Else
+                    Carga_Cuenta = False
                 End If
-            Else
-                Carga_Cuenta = False
-            End If
-            dtreaderr.Close()
-            Cierra_Coneccion()
+            Finally
+                If dtreaderr IsNot Nothing Then dtreaderr.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Function
     Private Function Valida_Pago(ByVal TipoDoc As String, ByVal NroDoc As String, ByVal Rut As String, ByVal IdMovtoDet As String, ByVal Fecha As String) As Boolean
+        Dim dtreaderr As SqlClient.SqlDataReader = Nothing
+        Dim conAbierta As Boolean = False
         Try
             ' Accounts that do not track documents are accepted without a balance check.
             If Not Carga_Cuenta(TxtCuenta.Text) Then
@@ -246,9 +250,9 @@ Partial Public Class FormEContPagoM4
             ' option accepts it.
             Dim ValidaVou As String = Lee_Opciones("ValidaVouchers")
             Abre_Coneccion(False)
+            conAbierta = True
 
             Dim Coman_Linea As New SqlClient.SqlCommand
-            Dim dtreaderr As SqlClient.SqlDataReader
 
             ' Val turns the document and line numbers into numbers: "12ab" becomes 12, and
             ' non-numeric text becomes 0. Fecha must parse as a date for Year.
@@ -261,7 +265,7 @@ Partial Public Class FormEContPagoM4
             Coman_Linea.Connection = Conn
             dtreaderr = Coman_Linea.ExecuteReader
             Dim saldo As Double
-            ' If no row comes back, or an exception reaches the empty Catch, the function returns
+            ' If no row comes back, or an exception reaches the Catch, the function returns
             ' False.
             If dtreaderr.Read Then
                 ' A DBNull Mensaje gives "" here, so it passes this test and reaches the balance
@@ -292,8 +296,8 @@ Partial Public Class FormEContPagoM4
                             If ValidaVou = "Total" Then
                                 MsgBox(dtreaderr.Item("Mensaje").ToString, MsgBoxStyle.Information, "")
                                 Valida_Pago = False
-                            ElseIf ValidaVou = "Parcial" And saldo = 0 Then
-                                If (MsgBox("Documento no existe. ¿ Continuar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No) Then
+                            ElseIf ValidaVou = "Parcial" Then
+                                If (MsgBox(dtreaderr.Item("Mensaje").ToString & ". ¿ Continuar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No) Then
                                     Valida_Pago = False
                                 Else
                                     Valida_Pago = True
@@ -310,7 +314,10 @@ Partial Public Class FormEContPagoM4
             End If
             dtreaderr.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            If dtreaderr IsNot Nothing Then dtreaderr.Close()
+            If conAbierta Then Cierra_Coneccion()
         End Try
 
     End Function
