@@ -79,6 +79,9 @@ Partial Public Class FormEContPagoM4
         ' ShowDialog blocks until the viewer is closed.
         Forma.CrystalReportViewer1.ReportSource = myReporte
         Forma.ShowDialog()
+        Forma.Dispose()
+        myReporte.Close()
+        myReporte.Dispose()
 
     End Sub
 
