@@ -22,12 +22,11 @@ Partial Public Class FormEContPagoM4
         dt.Parameters.Add(par12)
 
         Dim par2 As New SqlParameter("@ano", SqlDbType.Int)
-        par2.Value = Val(TxtAno.Text)
+        par2.Value = Year(DTPFecha.Value)
         dt.Parameters.Add(par2)
 
         Dim par3 As New SqlParameter("@mes", SqlDbType.Int)
-        ' The month comes from the date picker, while the year comes from TxtAno. The two are not
-        ' tied together.
+        ' The month and the year both come from the date picker, so they belong to the same date.
         par3.Value = Month(DTPFecha.Value)
         dt.Parameters.Add(par3)
 
@@ -83,13 +82,12 @@ Partial Public Class FormEContPagoM4
         par11a.Direction = ParameterDirection.Output
         dt.Parameters.Add(par11a)
 
-        ' Any failure of the save procedure reaches the caller with this duplicate Tipo Movto
-        ' message and the original exception is dropped. Grabar has no handler of its own, so
-        ' ButtonGrabar_Click stops before Chequea_Total and the notes.
+        ' Any failure of the save procedure reaches the caller with its original exception.
+        ' ButtonGrabar_Click shows its message and stops before Chequea_Total and the notes.
         Try
             dr = dt.ExecuteReader()
         Catch ex As Exception
-            Throw New Exception("No se puede actualizar, Tipo Movto ya existe para el N° Movto asociado")
+            Throw
         End Try
 
         Cierra_Coneccion()
@@ -125,16 +123,20 @@ Partial Public Class FormEContPagoM4
             Wvalido = False
         End If
 
-        ' This is only a warning and the save continues. Only months are compared, not years. For
-        ' example, a date of March 2023 against a system date of March 2024 gives no warning.
-        If Month(DTPFecha.Value) <> Month(VELTEVIK_Fecha) Then
+        ' This is only a warning and the save continues. Both month and year are compared.
+        If Month(DTPFecha.Value) <> Month(VELTEVIK_Fecha) Or Year(DTPFecha.Value) <> Year(VELTEVIK_Fecha) Then
             MsgBox("Atencion. Esta grabando movimiento en otro periodo distinto del actual,")
         End If
 
         ' The save runs before the notes so they use the IdMovto and NroMovto the procedure just
         ' returned. Approvers are recorded only for a new voucher.
         If Wvalido = True Then 'Aca controla los datos que necesito para grabar
-            Grabar()
+            Try
+                Grabar()
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             Chequea_Total()
             If MOD_AccionActual = "Nuevo" Then
                 Graba_Aprobadores("", "Movto Cont.", Val(TxtIdMovto.Text), 0)
@@ -346,6 +348,7 @@ Partial Public Class FormEContPagoM4
             dt.Parameters.Add(par1)
 
             dr = dt.ExecuteReader()
+            WModif_Detalle = True
             Cierra_Coneccion()
 
             ' This id is read from the grid's current row a second time. The grid must not be
@@ -380,8 +383,7 @@ Partial Public Class FormEContPagoM4
             MsgBox(ex.ToString)
         End Try
 
-        ' The flag is checked here as well, so a change recorded by the detail dialog still gets
-        ' its note.
+        ' A deleted line sets the flag above, so the deletion gets its note.
         If WModif_Detalle = True Then
             Graba_Notas("Movto Cont.", Val(TxtIdMovto.Text), "Modif.Cta.", "Modifica Cuentas de " & ComboTipoMovto.Text & " Nº" & TxtNroMovto.Text)
             WModif_Detalle = False
@@ -508,6 +510,9 @@ Partial Public Class FormEContPagoM4
 
         Info.CrystalReportViewer1.ReportSource = WReport
         Info.ShowDialog()
+
+        WReport.Close()
+        WReport.Dispose()
 
     End Sub
 
