@@ -53,6 +53,7 @@ Partial Public Class FormEContPagoM4
             ' assignment on the line above.
             CHEQUEA_LINEA = PARAMETRO_resultado.Value
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
             ' Any exception, including having no current row in DGVBuscar, makes the result "Si".
             ' Callers cannot tell a failure apart from a "Si" returned by the procedure.
@@ -88,6 +89,7 @@ Partial Public Class FormEContPagoM4
             Cierra_Coneccion()
             xidmovtodet = PARAMETRO_xnewxidmovtodet.Value
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
             xidmovtodet = 0
         End Try
