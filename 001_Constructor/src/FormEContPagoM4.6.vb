@@ -142,6 +142,7 @@ Partial Public Class FormEContPagoM4
                     xidmovtodet = param18.Value
 
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString, MsgBoxStyle.OkOnly)
                     xidmovtodet = 0
 
@@ -214,6 +215,7 @@ Partial Public Class FormEContPagoM4
                     param1 = ReadOCta.Parameters.Add("@IdMovtoDet", System.Data.SqlDbType.BigInt)
                     param1.Value = Row.Cells("IdMovtoDet").Value.ToString
                     ReadOCta.ExecuteReader()
+                    WModif_Detalle = True
                     Cierra_Coneccion()
 
                     ' The id comes from the grid row, not from the deletion command.
@@ -236,8 +238,8 @@ Partial Public Class FormEContPagoM4
                     MsgBox(ex.ToString, MsgBoxStyle.OkOnly)
                 End Try
 
-                ' The note is written after the Try, even if the deletion failed. The flag is
-                ' reset on the first pass, so a click writes at most one note.
+                ' A deleted row sets the flag, so its note is written after the Try. The flag is
+                ' reset after the note.
                 If WModif_Detalle = True Then
                     Graba_Notas("Movto Cont.", Val(TxtIdMovto.Text), "Modif.Cta.", "Modifica Cuentas de " + ComboTipoMovto.Text + " Nº" + TxtNroMovto.Text)
                     WModif_Detalle = False
@@ -258,7 +260,7 @@ Partial Public Class FormEContPagoM4
     Private Sub aplicarcolor()
         If DGVBuscar.RowCount > 0 Then
             For Each Row As Windows.Forms.DataGridViewRow In DGVBuscar.Rows
-                If CBool(Row.Cells("Sel").Value.ToString) = True Then
+                If Convert.ToBoolean(Row.Cells("Sel").Value) = True Then
                     Row.DefaultCellStyle.BackColor = Color.Tomato
                 End If
             Next
@@ -483,6 +485,8 @@ Partial Public Class FormEContPagoM4
 
         oDatosInfo.CrystalReportViewer1.ReportSource = Informe
         oDatosInfo.ShowDialog()
+        Informe.Close()
+        Informe.Dispose()
 
     End Sub
 
