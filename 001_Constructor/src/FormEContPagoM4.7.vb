@@ -133,6 +133,7 @@ Partial Public Class FormEContPagoM4
                 Dim dg As New FormEContDoc2
                 VELTEVIK_LlaveActual2 = TipoDocto
                 dg.ShowDialog()
+                dg.Dispose()
             End If
         End If
     End Sub
@@ -144,6 +145,8 @@ Partial Public Class FormEContPagoM4
                 Dim f As New FormInformes
                 If DTPFechaInicioVou.Value > DTPFechaFinVou.Value Then
                     MessageBox.Show("La Fecha de Inicio no puede ser mayor a la Fecha de Fin", "Analisis de Cuentas", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    f.Dispose()
+                    crInforme.Dispose()
                     Exit Sub
                 End If
 
@@ -199,6 +202,9 @@ Partial Public Class FormEContPagoM4
                 crInforme.SetParameterValue("@NroDoc", 0)
                 f.CrystalReportViewer1.ReportSource = crInforme
                 f.ShowDialog()
+                f.Dispose()
+                crInforme.Close()
+                crInforme.Dispose()
             Else
                 MsgBox("Debe seleccionar un registro.")
                 Exit Sub
