@@ -293,9 +293,9 @@ Partial Public Class FormEContPagoM
             dr2.Close()
 
             Dim cmd3 As New SqlClient.SqlCommand
-            ' Math.Round rounds halves to even, so 1234.5 is sent as 1234 and 1235.5 as 1236. The
-            ' words come from this rounded value.
-            cmd3.CommandText = String.Format("exec TORVEREX_totalpalabras_Lee " & Math.Round(valorneto))
+            ' Math.Round rounds halves away from zero, as the figure does, so 1234.5 is sent as
+            ' 1235 and 1235.5 as 1236. The words come from this rounded value.
+            cmd3.CommandText = String.Format("exec TORVEREX_totalpalabras_Lee " & Math.Round(valorneto, MidpointRounding.AwayFromZero))
             cmd3.Connection = Conn
             Dim dr3 As SqlClient.SqlDataReader
             dr3 = cmd3.ExecuteReader()

@@ -103,6 +103,8 @@ Partial Public Class FormEContPagoM4
 
                     frm.CrystalReportViewer1.ReportSource = reporte
                     frm.ShowDialog()
+                    reporte.Close()
+                    reporte.Dispose()
 
                 Else
                     imprimir(False)
@@ -188,17 +190,21 @@ Partial Public Class FormEContPagoM4
                         Dim MontoPagado As String = Row.Cells("Debe").Value.ToString()
                         Dim _ArchivoAdjunto As String = String.Empty
                         Asunto = "CANCELACION DE DOCUMENTO " + TipoDocumento + " N° " + NumeroDocumento
+                        NuevoProveedorEmail = ""
                         Abre_Coneccion(False)
-                        Dim cmd As New SqlClient.SqlCommand
-                        cmd.CommandText = String.Format("TORVEREX_contacto_Mail '" & VELTEVIK_Cliente.Replace("'", "''") & "','" & VELTEVIK_Empresa.Replace("'", "''") & "','" & CodigoProveedor.Replace("'", "''") & "'")
-                        cmd.Connection = Conn
-                        Dim dr As SqlClient.SqlDataReader
-                        dr = cmd.ExecuteReader()
-                        If dr.Read = True Then
-                            NuevoProveedorEmail = dr("Email").ToString
-                        End If
-                        dr.Close()
-                        Cierra_Coneccion()
+                        Dim dr As SqlClient.SqlDataReader = Nothing
+                        Try
+                            Dim cmd As New SqlClient.SqlCommand
+                            cmd.CommandText = String.Format("TORVEREX_contacto_Mail '" & VELTEVIK_Cliente.Replace("'", "''") & "','" & VELTEVIK_Empresa.Replace("'", "''") & "','" & CodigoProveedor.Replace("'", "''") & "'")
+                            cmd.Connection = Conn
+                            dr = cmd.ExecuteReader()
+                            If dr.Read = True Then
+                                NuevoProveedorEmail = dr("Email").ToString
+                            End If
+                        Finally
+                            If dr IsNot Nothing Then dr.Close()
+                            Cierra_Coneccion()
+                        End Try
 
                         Html = "<b>Estimado(s) " + Row.Cells("Nombre").Value.ToString() + "</b><br>"
                         Html = Html + "De nuestra consideración: </b><br>"
@@ -211,11 +217,14 @@ Partial Public Class FormEContPagoM4
                         Html = Html + "<b>E-Mail :  " + SolicitanteEmail + "</b><br>"
                         Html = Html + "<b>Telefono :" + SolicitanteCelular + "</b><br>"
 
-                        Envia_Correo(sCorreoSaliente, sServidorSaliente, sClaveSaliente,
-                             NuevoProveedorEmail,
-                             Asunto,
-                             Html,
-                             _ArchivoAdjunto)
+                        ' A supplier without an email gets no mail of its own.
+                        If NuevoProveedorEmail <> "" Then
+                            Envia_Correo(sCorreoSaliente, sServidorSaliente, sClaveSaliente,
+                                 NuevoProveedorEmail,
+                                 Asunto,
+                                 Html,
+                                 _ArchivoAdjunto)
+                        End If
                         ' A non-numeric document number throws here, after the supplier mail was
                         ' sent. The Catch then ends the loop, so later selected rows get no mail.
                         Graba_Notas(TipoDocumento, CLng((NumeroDocumento)), "Enviar Proveedor", "Envia Mail a Proveedores - Cancelacion de Documento " + TipoDocumento + " N° " + NumeroDocumento)
@@ -320,9 +329,9 @@ Partial Public Class FormEContPagoM4
             dr2.Close()
 
             Dim cmd3 As New SqlClient.SqlCommand
-            ' Math.Round rounds halves to even, so 1234.5 is sent as 1234 and 1235.5 as 1236. The
-            ' words come from this rounded value.
-            cmd3.CommandText = String.Format("exec TORVEREX_totalpalabras_Lee " & Math.Round(valorneto))
+            ' Math.Round rounds halves away from zero, as the figure does, so 1234.5 is sent as
+            ' 1235 and 1235.5 as 1236. The words come from this rounded value.
+            cmd3.CommandText = String.Format("exec TORVEREX_totalpalabras_Lee " & Math.Round(valorneto, MidpointRounding.AwayFromZero))
             cmd3.Connection = Conn
             Dim dr3 As SqlClient.SqlDataReader
             dr3 = cmd3.ExecuteReader()
@@ -342,8 +351,6 @@ Partial Public Class FormEContPagoM4
     End Sub
     Private Sub BuscarTesoreriaVI()
 
-        Abre_Coneccion(False)
-
         ' "0" is sent when no project code is given.
         Dim _ProyID As String = "0"
 
@@ -352,6 +359,8 @@ Partial Public Class FormEContPagoM4
             ' here.
             _ProyID = CStr(CInt(TxtCodProy.Text))
         End If
+
+        Abre_Coneccion(False)
 
         Dim ssql As String = "TORVEREX_VITesoreriaDetPago_Importar '" & VELTEVIK_Cliente.Replace("'", "''") & "','" & VELTEVIK_Empresa.Replace("'", "''") & "','" & _ProyID & "'"
         Dim da As New SqlDataAdapter(ssql, Conn)
