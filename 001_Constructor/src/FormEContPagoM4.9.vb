@@ -241,9 +241,8 @@ Partial Public Class FormEContPagoM4
                     Dim Parametro4Act As New SqlParameter("@IdMovtoDetAct", SqlDbType.BigInt)
                     Parametro4Act.Direction = ParameterDirection.Output
                     cmdAD.Parameters.Add(Parametro4Act)
-                    ' Output parameters of a command run with ExecuteReader are filled only after
-                    ' its reader is closed.
-                    cmdAD.ExecuteReader()
+                    ' ExecuteNonQuery fills the output parameter before it returns.
+                    cmdAD.ExecuteNonQuery()
 
                     ' Each write opens and closes its own connection with no transaction. A
                     ' failure after this point leaves the debit line saved without its credit.
@@ -350,6 +349,7 @@ Partial Public Class FormEContPagoM4
                     End If
 
                 Catch ex As Exception
+                    Cierra_Coneccion()
 
                     ' An error here leaves earlier writes for this row in place. Only xidmovtodet
                     ' is reset.
@@ -426,8 +426,8 @@ Partial Public Class FormEContPagoM4
             comm.CommandText = String.Format("exec TORVEREX_mplancuenta_editar @cliente,@empresa,@ano,@cuenta")
             comm.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
             comm.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
-            ' The account name is read from the plan for Year(VELTEVIK_Fecha), not for TxtAno.
-            comm.Parameters.AddWithValue("@ano", Year(VELTEVIK_Fecha))
+            ' The account name is read from the plan for TxtAno.
+            comm.Parameters.AddWithValue("@ano", Me.TxtAno.Text)
             comm.Parameters.AddWithValue("@cuenta", ctabebeanticipo)
             comm.Connection = Conn
             Dim reader2 As SqlDataReader
