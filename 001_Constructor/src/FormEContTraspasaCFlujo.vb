@@ -12,6 +12,7 @@ Public Class FormEContTraspasaCFlujo
         ' inicia_campos must run before Llena_Campos, which applies CDbl to TxtSumaDebe and
         ' TxtSumaHaber and needs numeric text there.
         Call inicia_campos()
+        Call suma_detalle()
         Call Llena_Campos()
         Call llena_detalle()
         Call suma_detalle()
@@ -145,6 +146,7 @@ Public Class FormEContTraspasaCFlujo
             Call suma_detalle()
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
