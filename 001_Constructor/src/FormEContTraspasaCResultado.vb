@@ -19,6 +19,8 @@ Public Class FormEContTraspasaCResultado
 
         inicia_campos()
 
+        suma_detalle()
+
         Llena_Campos()
 
         llena_detalle()
@@ -66,8 +68,8 @@ Public Class FormEContTraspasaCResultado
                 TxtHaber.ReadOnly() = True
             End If
 
-            ' This runs before suma_detalle, so the sums are still 0 and the entry field defaults
-            ' to the full line amount. For example, a total of 150,000 minus 0 gives 150,000.
+            ' Load runs suma_detalle first, so the entry field defaults to what is left of the line
+            ' amount. For example, a total of 150,000 minus splits of 40,000 gives 110,000.
             TxtDebe.Text = (CDbl(TxtTotalDebe.Text) - CDbl(TxtSumaDebe.Text)).ToString("N0")
             TxtHaber.Text = (CDbl(TxtTotalHaber.Text) - CDbl(TxtSumaHaber.Text)).ToString("N0")
         End If
@@ -172,6 +174,7 @@ Public Class FormEContTraspasaCResultado
             suma_detalle()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
