@@ -53,10 +53,11 @@ Public Class FormEConversionesTorverexDet
             Par4.Value = CDbl(TxtCambio.Text)
             org.Parameters.Add(Par4)
             org.ExecuteReader()
-            Call Cierra_Coneccion()
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Call Cierra_Coneccion()
         End Try
 
     End Sub
