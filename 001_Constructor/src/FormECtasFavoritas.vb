@@ -25,6 +25,7 @@ Public Class FormECtasFavoritas
 
     Private Sub Llena_Favoritos()
         Call Abre_Coneccion(False)
+        Try
 
         Dim ds As New DataSet
         Dim comando As String
@@ -42,7 +43,9 @@ Public Class FormECtasFavoritas
         ' Quitar_Click reads this column through SelectedValue, so the procedure must return it
         ' under this name.
         Me.ListBoxFavoritos.ValueMember = "IdFavorita"
-        Cierra_Coneccion()
+        Finally
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub Llenar_Cuentas()
@@ -50,6 +53,7 @@ Public Class FormECtasFavoritas
         Dim comando As String
         comando = "exec TORVEREX_mplancuenta_BuscarParaFavoritas @Cliente, @Empresa, @Anio"
         Call Abre_Coneccion(False)
+        Try
         Dim da As New SqlDataAdapter(comando, Conn)
         da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
         da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
@@ -59,7 +63,9 @@ Public Class FormECtasFavoritas
         Me.ListBoxCuenta.DisplayMember = "Nombre"
         ' Grabar_Click sends this column as @IdCtaCont.
         Me.ListBoxCuenta.ValueMember = "IdCtaCont"
-        Cierra_Coneccion()
+        Finally
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub Grabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Grabar.Click
