@@ -145,9 +145,11 @@ Public Class FormECuentaVarias
 
     Private Sub ButtonGrabarSeleccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabarSeleccion.Click
         Dim ValorRetornado As Boolean = False
+        Dim HaySeleccion As Boolean = False
         Me.Cursor = Cursors.WaitCursor
         For Registro = 0 To DGVBuscar.Rows.Count - 1
             If DGVBuscar.Rows(Registro).Cells("Selecciona").Value = True Then
+                HaySeleccion = True
                 Try
                     Abre_Coneccion(False)
                     Dim comde As New SqlCommand("TORVEREX_mplanCuentasVarias_Grabar", Conn)
@@ -173,22 +175,22 @@ Public Class FormECuentaVarias
                     Dim Resp = comde.ExecuteReader()
                     Cierra_Coneccion()
                     ValorRetornado = True
+                    ' The tick is cleared only when the save succeeded, so a second click
+                    ' retries rows that failed.
+                    DGVBuscar.Rows(Registro).Cells("Selecciona").Value = False
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                     Cierra_Coneccion()
                 End Try
-                ' The tick is cleared whether or not the save succeeded, so a second click does
-                ' not retry rows that failed.
-                DGVBuscar.Rows(Registro).Cells("Selecciona").Value = False
             End If
         Next
         Me.Cursor = Cursors.Default
 
-        ' This is True if at least one row saved. When every ticked row failed, the "none
-        ' selected" message is shown as well.
+        ' This is True if at least one row saved. The "none selected" message is shown only
+        ' when no row was ticked.
         If ValorRetornado = True Then
             MsgBox("Cuentas creadas.")
-        Else
+        ElseIf Not HaySeleccion Then
             MsgBox("No existen cuentas seleccionadas.")
         End If
         ChkSeleccionaTodos.Checked = False
@@ -199,9 +201,11 @@ Public Class FormECuentaVarias
 
     Private Sub ButtonEliminarSeleccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarSeleccion.Click
         Dim ValorRetornado As Boolean = False
+        Dim HaySeleccion As Boolean = False
         Me.Cursor = Cursors.WaitCursor
         For Registro = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(Registro).Cells("Seleccion").Value = True Then
+                HaySeleccion = True
                 Try
                     Abre_Coneccion(False)
                     Dim comde As New SqlCommand("TORVEREX_mplanCuentasVarias_Eliminar", Conn)
@@ -238,7 +242,7 @@ Public Class FormECuentaVarias
 
         If ValorRetornado = True Then
             MsgBox("Cuentas Eliminadas.")
-        Else
+        ElseIf Not HaySeleccion Then
             MsgBox("No existen cuentas seleccionadas.")
         End If
 
@@ -264,12 +268,11 @@ Public Class FormECuentaVarias
     End Sub
 
     ''' <summary>
-    ''' This handler runs on every change of the check state, including the resets to False in
-    ''' Buscar1 and after deleting. Each reset from a checked box therefore inverts every row's tick
-    ''' again. Each row is inverted, not set to match the box, so rows ticked by hand before the
-    ''' click end up unticked.
+    ''' This handler is bound to Click, not CheckStateChanged, so the resets to False in Buscar1
+    ''' and after deleting do not touch the rows. Each row is inverted, not set to match the box,
+    ''' so rows ticked by hand before the click end up unticked.
     ''' </summary>
-    Private Sub ChkSeleccionaCtaVarias_CheckStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkSeleccionaCtaVarias.CheckStateChanged
+    Private Sub ChkSeleccionaCtaVarias_CheckStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkSeleccionaCtaVarias.Click
         For Registro = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(Registro).Cells("Seleccion").Value = True Then
                 DataGridView1.Rows(Registro).Cells("Seleccion").Value = False
