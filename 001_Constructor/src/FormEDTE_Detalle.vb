@@ -22,6 +22,10 @@ Public Class FormEDTE_Detalle
     ''' Supplier email read in Llena_Campos; empty string when the column is NULL.
     ''' </summary>
     Public XMAILPROVEE As String
+    ''' <summary>
+    ''' True only when the last call to Grabar completed the save.
+    ''' </summary>
+    Private GrabarOk As Boolean
 
     ''' <summary>
     ''' Activated fires again each time a modal dialog opened from this form closes. The grid is
@@ -125,6 +129,7 @@ Public Class FormEDTE_Detalle
     ''' Activa_Campos(3); on an exception it shows the error and leaves the panel unchanged.
     ''' </summary>
     Private Sub Grabar()
+        GrabarOk = False
         Try
             Abre_Coneccion(False)
 
@@ -260,7 +265,9 @@ Public Class FormEDTE_Detalle
             Cierra_Coneccion()
 
             Activa_Campos(3)
+            GrabarOk = True
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -280,6 +287,9 @@ Public Class FormEDTE_Detalle
 
         ' The header is saved before duplicating, so the copy is made from stored data.
         Grabar()
+        If Not GrabarOk Then
+            Exit Sub
+        End If
 
         Try
             Abre_Coneccion(False)
@@ -566,7 +576,9 @@ Public Class FormEDTE_Detalle
 
     Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Grabar()
-        MsgBox("Proceso terminado.")
+        If GrabarOk Then
+            MsgBox("Proceso terminado.")
+        End If
     End Sub
 
     Private Sub ButtonAyudaPersona_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -1233,7 +1245,13 @@ Public Class FormEDTE_Detalle
         If VELTEVIK_Obra <> "" Then
             CotiMan = New System.Data.DataTable
             ' When several rows come back, the loop keeps the values of the last one.
-            CotiMan = TRAERDATOS_GENERICO("exec TORVEREX_admin_usuarios_Editar '" & VELTEVIK_Cliente & "','" & VELTEVIK_Usuario & "'")
+            Abre_Coneccion(False)
+            Dim CmdUsr As New SqlClient.SqlCommand("exec TORVEREX_admin_usuarios_Editar @Cliente, @Usuario", Conn)
+            CmdUsr.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+            CmdUsr.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
+            Dim daUsr As New SqlClient.SqlDataAdapter(CmdUsr)
+            daUsr.Fill(CotiMan)
+            Cierra_Coneccion()
             For Each C4 In CotiMan.Rows
                 wNombreEnvia = C4("Nombre").ToString
                 wMailEnvia = C4("Email").ToString
