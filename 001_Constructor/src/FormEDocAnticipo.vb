@@ -297,9 +297,10 @@ Public Class FormEDocAnticipo
             '
             Dim Resultado As SqlClient.SqlDataReader
             Resultado = command.ExecuteReader
+            Resultado.Close()
             Cierra_Coneccion()
-            ' SqlClient fills output parameters only once the results of the reader have been
-            ' consumed or closed, so these reads must stay after Cierra_Coneccion.
+            ' SqlClient fills output parameters only once the reader has been closed, so these
+            ' reads must stay after Resultado.Close.
             TxtIdAnticipo.Text = Parametro20.Value
             TxtNroAnticipo.Text = Parametro21.Value
             ' Every successful save leaves the form in view mode.
@@ -323,7 +324,7 @@ Public Class FormEDocAnticipo
         End If
         '
         Dim W_Ok As Boolean = True
-        If TxtIdResponsable.Text = "" Then
+        If Val(TxtIdResponsable.Text) = 0 Then
             MsgBox("Debe agregar Responsable.")
             W_Ok = False
         End If
@@ -500,6 +501,7 @@ Public Class FormEDocAnticipo
                 Try
                     Dim Resultado As SqlClient.SqlDataReader
                     Resultado = command.ExecuteReader
+                    WModif_Detalle = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -653,7 +655,7 @@ Public Class FormEDocAnticipo
         If TxtRutResponsable.Text <> "" Then
             ' Left-pads with zeros to 10 characters, e.g. "9876543" (7) gets "000" and becomes
             ' "0009876543". At most 8 zeros are available, and 10-character input is unchanged.
-            TxtRutResponsable.Text = Mid("00000000", 1, 10 - Len(TxtRutResponsable.Text)) & TxtRutResponsable.Text
+            TxtRutResponsable.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRutResponsable.Text))) & TxtRutResponsable.Text
             Abre_Coneccion(False)
             Dim command As SqlClient.SqlCommand
             command = New SqlClient.SqlCommand
@@ -730,6 +732,8 @@ Public Class FormEDocAnticipo
         '
         FormE.CrystalReportViewer1.ReportSource = ReportDocument
         FormE.ShowDialog()
+        ReportDocument.Close()
+        ReportDocument.Dispose()
         '
     End Sub
     Private Sub ButtonImprimir1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir1.Click
@@ -764,6 +768,8 @@ Public Class FormEDocAnticipo
         '
         FormE.CrystalReportViewer1.ReportSource = ReportDocument
         FormE.ShowDialog()
+        ReportDocument.Close()
+        ReportDocument.Dispose()
         '
     End Sub
     Private Sub ButtonEstado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEstado.Click
