@@ -194,6 +194,7 @@ Public Class FormEDocAnticipoDet
 
       Dim dr As SqlClient.SqlDataReader
       dr = comm.ExecuteReader()
+      dr.Close()
       Cierra_Coneccion()
 
       ' The output parameter carries the id of the row the procedure saved.
@@ -204,6 +205,7 @@ Public Class FormEDocAnticipoDet
       ' On any failure the full exception text is shown and the form stays open with the entered
       ' data.
       MsgBox(ex.ToString)
+      Cierra_Coneccion()
     End Try
 
   End Sub
@@ -289,9 +291,15 @@ Public Class FormEDocAnticipoDet
     comm.Connection = Conn
     Dim dr As SqlClient.SqlDataReader
     dr = comm.ExecuteReader()
+    Dim wIdPerAnt As String = TxtIdPer.Text
     If dr.Read() Then
       TxtIdPer.Text = IIf(DBNull.Value.Equals(dr("IdPer")), "", dr("IdPer"))
       TxtNombre.Text = IIf(DBNull.Value.Equals(dr("Nombre")), "", dr("Nombre"))
+      If Val(TxtIdPer.Text) <> Val(wIdPerAnt) Then
+        TxtIdCabeza.Text = 0
+        TxtNroDoc.Text = 0
+        TxtTotalDoc.Text = 0
+      End If
     Else
       MsgBox("Proveedor No existe.")
       ' Clearing the id makes ButtonGrabar_Click reject the save until a valid supplier is chosen.
