@@ -179,6 +179,28 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' A flag captured for a country (FormECapturaImagen of Pais) is stored as the file's bytes, not one more.
+    <Fact>
+    Public Sub Bandera_SeGrabaConLosBytesDelArchivo()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "BanderaUY.png")
+        Using b As New System.Drawing.Bitmap(4, 3)
+            b.Save(archivo, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using d As New Dialogos With {.Archivo = archivo}
+            VELTEVIK_LlaveActual = "Pais" : VELTEVIK_LlaveActual2 = "UY"
+            Using f As New FormECapturaImagen
+                f.Show()
+                f.ButtonCapturar.PerformClick()
+            End Using
+        End Using
+        Using c As New SqlClient.SqlConnection(VELTEVIK_ConexionAdm)
+            c.Open()
+            Dim cmd As New SqlClient.SqlCommand("SELECT Bandera FROM MPais WHERE CodPais = 'UY'", c)
+            Assert.Equal(IO.File.ReadAllBytes(archivo), CType(cmd.ExecuteScalar(), Byte()))
+        End Using
+    End Sub
+
     ' Administración > Impuestos (FormBImpEspecifico) and the tax screen the lines read a tax's account from
     ' (FormEImpEspecifico, TORVEREX_mimpespecifico_Editar) share one table (issue 87 item 6): a tax made in the menu's screen
     ' opens there with its account and percentage, one made there is picked in the menu's with its own.
