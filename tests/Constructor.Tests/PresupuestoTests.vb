@@ -867,4 +867,32 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Avance (por gastar): progress typed in an item's units on one resource line (the grid's CantEjecPartida) is that
+    ' line's alone, not the other analysis line of the same resource in the same item (E7072 twice in P7072: 10 of 5 is 2).
+    <Fact>
+    Public Sub Avance_DeUnaLineaNoPasaALaOtraDelMismoRecurso()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 7072, 7072, 'A7072', 'Muros', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (7072, 7072, 'A7072', 'Partida', 'P7072', 'Estuco', 5)")
+        Ejecuta("INSERT INTO obrapresupanalisis (IdAnalisis, Cliente, Empresa, IdPpto, Partida, IdRec, Nombre, Cantidad, PUnitario) VALUES (7072, @c, @e, 7072, 'P7072', 'E7072', 'Arena 7072', 3, 1000), (7073, @c, @e, 7072, 'P7072', 'E7072', 'Arena 7072', 4, 1000)")
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 7072 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "0" : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+                Using f As New FormEAvancePptoA
+                    f.Show()
+                    f.TxtDescripcion.Text = "Avance 7072"
+                    f.ButtonGrabar.PerformClick()
+                    Dim fila = Filas(f.DGVRecursos).Single(Function(r) CLng(r.Cells("IdAnalisis").Value) = 7072)
+                    f.DGVRecursos.CurrentCell = fila.Cells("CantEjecPartida")
+                    fila.Cells("CantEjecPartida").Value = 10
+                    Assert.Equal({"7072 2", "7073 0"}, f.tabla.Rows.Cast(Of DataRow)().Select(Function(r) r("IdAnalisis").ToString() & " " & CDbl(r("CantEjecArea")).ToString()).OrderBy(Function(x) x).ToArray())
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
