@@ -895,4 +895,20 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Avance (por gastar) of a work without a budget: Avance Área, with no area to pick, asks for one.
+    <Fact>
+    Public Sub Avance_SinAreaLaPide()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "0" : VELTEVIK_LlaveActual2 = VELTEVIK_Obra
+            Using f As New FormEAvancePptoA
+                f.Show()
+                f.TxtDescripcion.Text = "Avance sin areas"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonAvanceArea.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Debe Selecionar un Area"}, d.Vistos)
+        End Using
+    End Sub
+
 End Class
