@@ -546,6 +546,48 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers with the company's option ValidaVoucherDesc on: a voucher of 1,10 and 2,20 to Debe against 3,30 to
+    ' Haber is balanced, and its screen closes without the Descuadrado warning.
+    <Fact>
+    Public Sub Vouchers_CuadradoConDecimalesSeCierra()
+        Iniciar()
+        Ejecuta("UPDATE opciones SET ValidaVoucherDesc = 'Si' WHERE Cliente = @c AND Empresa = @e")
+        Try
+            Using d As New Dialogos
+                AbrePeriodo()
+                Dim lineas As New Queue(Of Decimal())({New Decimal() {1.1D, 0D}, New Decimal() {2.2D, 0D}, New Decimal() {0D, 3.3D}})
+                d.AlVer = Sub(f)
+                              Dim l = TryCast(f, FormEContMovEdit)
+                              If l Is Nothing OrElse lineas.Count = 0 Then Return
+                              Dim x = lineas.Dequeue()
+                              l.TxtCuenta.Text = If(x(0) <> 0, "1101001", "2101001")
+                              l.TxtDebe.Text = x(0)
+                              l.TxtHaber.Text = x(1)
+                              l.ButtonGrabar.PerformClick()
+                          End Sub
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Editable"
+                Dim v As New FormEContMov
+                Try
+                    v.Show()
+                    v.ComboTipoMovto.Text = aTipoMovto(0)
+                    v.TxtGlosa.Text = "Voucher con decimales"
+                    v.ButtonGrabar.PerformClick()
+                    v.ButtonRecNueva.PerformClick()
+                    v.ButtonRecNueva.PerformClick()
+                    d.AlVer = Nothing
+                    Assert.Equal(3, Filas(v.DGVCuentas).Count)
+                    v.Close()
+                    Assert.False(v.Visible)
+                Finally
+                    v.Dispose()
+                End Try
+                Assert.DoesNotContain(d.Vistos, Function(x) x.Contains("Descuadrado"))
+            End Using
+        Finally
+            Ejecuta("UPDATE opciones SET ValidaVoucherDesc = NULL WHERE Cliente = @c AND Empresa = @e")
+        End Try
+    End Sub
+
     ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
     ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
     ' filter lists those alone.
