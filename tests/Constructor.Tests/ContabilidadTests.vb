@@ -588,6 +588,21 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ' Libros Auxiliares > Compras: the seed's document, stored without a TotalDoc, opens with its number and total.
+    <Fact>
+    Public Sub LibroAuxiliar_DocumentoSinTotalDocSeAbre()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 1
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using f As New FormEContDoc2
+                f.Show()
+                Assert.Equal({"1001", "119.000"}, {f.TxtNroDoc.Text, f.TxtTotal.Text})
+            End Using
+        End Using
+    End Sub
+
     ' Libros Auxiliares > Compras: the list warns of documents descuadrados only when a document of the
     ' month's lines don't add up to its header (a specific tax typed without its line), and its Cuadratura
     ' filter lists those alone.
