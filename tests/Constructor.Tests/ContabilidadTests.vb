@@ -87,6 +87,37 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers Masivos 2: a header dated in January of the next year is saved in that year's January, not in
+    ' January of the session's year.
+    <Fact>
+    Public Sub VouchersMasivos2_FechaDeOtroAnoGrabaSuPeriodo()
+        Iniciar()
+        Dim fecha As New Date(Year(VELTEVIK_Fecha) + 1, 1, 15)
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEContPagoM4
+                f.Show()
+                f.ButtonNuevo.PerformClick()
+                f.ComboTipoMovto.Text = aTipoMovto(0)
+                f.TxtGlosa.Text = "Pago de enero"
+                f.DTPFecha.Value = fecha
+                f.ButtonGrabar.PerformClick()
+                Using c As New SqlClient.SqlConnection(VELTEVIK_Coneccion)
+                    c.Open()
+                    Dim cmd As New SqlClient.SqlCommand("SELECT Ano, Mes FROM contmovtocabeza WHERE IdMovto = @Id", c)
+                    cmd.Parameters.AddWithValue("@Id", Val(f.TxtIdMovto.Text))
+                    Using r = cmd.ExecuteReader()
+                        Assert.True(r.Read())
+                        Assert.Equal({fecha.Year, 1}, {CInt(r("Ano")), CInt(r("Mes"))})
+                    End Using
+                    cmd.CommandText = "DELETE FROM contmovtocabeza WHERE IdMovto = @Id"
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End Using
+    End Sub
+
     ' Balances Personalizados: lines saved with their layout are listed in order, a line moved up
     ' passes the one before, and the report sums each line's account as the balance does; a Total line
     ' adds the account lines above it.
