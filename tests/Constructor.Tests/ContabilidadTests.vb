@@ -87,6 +87,34 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Vouchers Masivos: each line deleted from a voucher opened there is written to its notes, not only the
+    ' first one.
+    <Fact>
+    Public Sub VouchersMasivos_CadaLineaEliminadaQuedaEnLasNotas()
+        Iniciar()
+        Dim acciones As New List(Of String)
+        Using d As New Dialogos
+            Dim id As String = Voucher(d, "1101001", "2101001", 300, "", 0)
+            ' "¿ Esta seguro de Eliminar ?": Yes; Notas lists the voucher's notes.
+            d.AlVer = Sub(w)
+                          w.DialogResult = DialogResult.Yes
+                          If TypeOf w Is FormEAuditoria Then acciones.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Accion").Value)))
+                      End Sub
+            VELTEVIK_LlaveActual = id
+            Using p As New FormEContPagoM
+                p.Show()
+                p.ButtonEditar.PerformClick()
+                For Each i In {1, 2}
+                    p.DGVCuentas.CurrentCell = Filas(p.DGVCuentas)(0).Cells("Cuenta")
+                    p.ButtonRecBorrar.PerformClick()
+                Next
+                Assert.Empty(Filas(p.DGVCuentas))
+                p.ButtonNotas.PerformClick()
+            End Using
+        End Using
+        Assert.Equal(2, acciones.Where(Function(a) a = "Modif.Cta.").Count())
+    End Sub
+
     ' Vouchers Masivos 2: a header dated in January of the next year is saved in that year's January, not in
     ' January of the session's year.
     <Fact>
