@@ -626,6 +626,37 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Orden de Compra sent to its approvers (Enviar: the work's approver of orders, the order's approval row kept as
+    ' O.Compra), then a line deleted by Borrar: the order is back En digitacion and its approval row is gone, so it
+    ' has to be sent again (issue 104).
+    <Fact>
+    Public Sub OrdenEnviada_BorrarLineaQuitaSusAprobadores()
+        Iniciar()
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Rut, FormaPago, Moneda, Cambio, EstadoOC, EstadoAprobado) VALUES (@c, @e, @o, 1041001, 1041001, 1, '77000000-9', 'Contado', 'Peso', 1, 'En digitacion', 'En digitacion')")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Factor, Cantidad, Precio, SubTot) VALUES (1041001, 1041001, 'E1041', 'Cemento 104', 1, 10, 100, 1000), (1041002, 1041001, 'E1042', 'Fierro 104', 1, 5, 200, 1000)")
+        Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = @o, @Llave = 1, @TipoDoc = 'Orden de Compra', @Usuario1 = 'ADMIN'")
+        Dim aprobadores = Function() CInt(Ejecuta("SELECT COUNT(*) FROM mestadosaprob WHERE Cliente = @c AND Empresa = @e AND TipoDoc = 'O.Compra' AND numero = 1041001"))
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 1041001
+                Using o As New FormECompraOC
+                    o.Show()
+                    o.ButtonEnviar.PerformClick()
+                    Assert.Equal({aEstadoAprobado(1), "1"}, {o.TxtEstadoAprobado.Text, CStr(aprobadores())})
+                    o.ButtonEditar.PerformClick()
+                    o.DGVRecursos.CurrentCell = Filas(o.DGVRecursos).Single(Function(x) CLng(x.Cells("IdODetalle").Value) = 1041002).Cells("IdRec")
+                    o.ButtonRecBorrar.PerformClick()
+                    Assert.Equal(aEstadoAprobado(0), o.TxtEstadoAprobado.Text)
+                End Using
+            End Using
+            Assert.Equal(0, aprobadores())
+        Finally
+            Ejecuta("DELETE FROM maprobaciones WHERE Cliente = @c AND Empresa = @e AND Obra = @o AND TipoDoc = 'Orden de Compra'")
+            Ejecuta("DELETE FROM compocdetalle WHERE IdOCabeza = 1041001")
+            Ejecuta("DELETE FROM compoccabeza WHERE Cliente = @c AND Empresa = @e AND IdOCabeza = 1041001")
+        End Try
+    End Sub
+
     ' An invoice saved from Documentos de Compra and not yet sent holds no book year and month (its Enviar gives
     ' them); Despacho > Importación de Obra lists it in the month of its date, the session's, and not in another.
     <Fact>
