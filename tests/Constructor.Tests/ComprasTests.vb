@@ -198,6 +198,35 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Dash Gestión Compras: Nuevo on the dashboard just saved starts another, so the second Grabar makes a second dashboard
+    ' and the first keeps its description (issue 104).
+    <Fact>
+    Public Sub GestionCompras_NuevoNoReemplazaElDashboardAnterior()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEComprasGestionTodas With {.xtipo = "Compras"}
+                f.Show()
+                f.TxtDesc.Text = "Dash 104 A"
+                f.ButtonGrabar.PerformClick()
+                f.ButtonNuevo.PerformClick()
+                f.TxtDesc.Text = "Dash 104 B"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual2 = "Compras"
+            Using b As New FormBComprasGestionTodas
+                b.Show()
+                b.TxtDescripcion.Text = "Dash 104"
+                b.DTPDesde.Value = VELTEVIK_Fecha.AddDays(-7)
+                b.DTPHasta.Value = VELTEVIK_Fecha.AddDays(7)
+                b.ButtonBuscar.PerformClick()
+                Assert.Equal({"Dash 104 A", "Dash 104 B"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Descripcion").Value)).OrderBy(Function(x) x).ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' Avance > DashBoard Base (FormBDash): two dashboards saved from its Nuevo (FormEDash) are listed with the day they were
     ' made; its Numero DashBoard lists the second alone.
     <Fact>
