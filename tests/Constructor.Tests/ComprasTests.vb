@@ -1308,6 +1308,36 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Solicitud de Cotización > Editar of its line (FormECompraSCEdit): a quantity below one typed with its decimal comma,
+    ' 0,5 of the 10 the resource request asked, is saved as 0.5 (issue 104).
+    <Fact>
+    Public Sub CotizacionLinea_GuardaMenosDeUnaUnidad()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 1043, 'E1043', 'Cemento 104', 'SACO')")
+        Using d As New Dialogos
+            Dim nro As String
+            Using s = NuevaSolicitud(d, "E1043 10")
+                nro = s.TxtNroSRObra.Text
+            End Using
+            Dim avisos As String() = Nothing
+            Using f = NuevaCotizacion(d, nro, "")
+                d.AlVer = Sub(w)
+                              Dim l = TryCast(w, FormECompraSCEdit)
+                              If l Is Nothing Then Return
+                              Using d2 As New Dialogos
+                                  l.TxtCantidad.Text = "0,5"
+                                  l.ButtonGrabar.PerformClick()
+                                  avisos = d2.Vistos.ToArray()
+                              End Using
+                          End Sub
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single().Cells("IdRec")
+                f.ButtonRecEditar.PerformClick()
+                Assert.Empty(avisos)
+                Assert.Equal(0.5, CDbl(Filas(f.DGVRecursos).Single().Cells("Cantidad").Value))
+            End Using
+        End Using
+    End Sub
+
     ' Solicitud de Cotización > Precios (FormECompraSCProvPrecios): the supplier has a row for the request's line (10 of
     ' E7041), whose price typed (1.500) makes the supplier's total, 15.000 (17.850 with VAT); the order filled from the
     ' quote request (FormBCompraSCRecursosMultOC) takes the line at that price.
