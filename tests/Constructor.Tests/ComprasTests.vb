@@ -1149,6 +1149,41 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Anticipos Proveedores > a line of an advance (FormEDocAnticipoDet) given a second supplier by its Rut, whose pending
+    ' document its Nro.Doc picks, and then Proveedor Demo's Rut again: it is saved for Proveedor Demo without the other
+    ' supplier's document.
+    <Fact>
+    Public Sub AnticipoLinea_OtroProveedorNoSeGrabaConElDocumentoDelAnterior()
+        Iniciar()
+        Ejecuta("INSERT INTO mpersonas (Cliente1, Empresa, IdPer, Rut, Nombre, RazonSocial, Vigente, Proveedor) VALUES (@c, @e, 8751, '78751000-0', 'Proveedor G1', 'Proveedor G1', 'Si', 'Si')")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, IdPer, FechaDoc, EstadoDoc, Suma, Total) VALUES (@c, @e, @o, 8751001, 'Fac.Elect.', 87510, 8751, getdate(), 'Pendiente', 1000, 1190)")
+        Dim perderFoco = GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Using d As New Dialogos
+            Dim anticipo As String = NuevoAnticipo("8751", "Anticipo G1", "1190")
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBCompraDoc)
+                          If b Is Nothing Then Return
+                          b.DGVBuscar1.CurrentCell = Filas(b.DGVBuscar1).Single(Function(r) CLng(r.Cells("IdCabeza").Value) = 8751001).Cells("NroDoc")
+                          b.ButtonSeleccionar1.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = anticipo
+            Using f As New FormEDocAnticipoDet
+                f.Show()
+                f.ComboTipoDoc.Text = "Fac.Elect."
+                f.TxtRut.Text = "78751000-0"
+                perderFoco.Invoke(f.TxtRut, {EventArgs.Empty})
+                f.ButtonAyudaNroDoc.PerformClick()
+                f.TxtRut.Text = "77000000-9"
+                perderFoco.Invoke(f.TxtRut, {EventArgs.Empty})
+                f.TxtMonto.Text = "500"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Equal({"FormBCompraDoc: Documentos de Compra"}, d.Vistos)
+            Dim linea = Function(col As String) CLng(Ejecuta("SELECT " & col & " FROM docanticipodet WHERE IdAnticipo = " & Val(anticipo)))
+            Assert.Equal({1L, 0L}, {linea("IdPer"), linea("IdCabeza")})
+        End Using
+    End Sub
+
     ' Orden de Compra > a line of a dollar order at 950 (FormECompraOCEdit) shows its order's rate, and its Grabar saves
     ' the price in pesos by it: 30 x 950.
     <Fact>
