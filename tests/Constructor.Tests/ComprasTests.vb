@@ -1076,6 +1076,28 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Anticipos Proveedores > Nuevo of supplier 1 with no Responsable chosen: Grabar asks for one and saves nothing.
+    <Fact>
+    Public Sub Anticipo_SinResponsableNoSeGraba()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = "0"
+            Using f As New FormEDocAnticipo
+                f.Show()
+                f.TxtIdPer.Text = "1"
+                f.ComboTipo.Text = aTipoDocAnticipo(0)
+                f.TxtNumero.Text = "8753"
+                f.TxtDescripcion.Text = "Anticipo sin responsable"
+                f.TxtMontoAnticipo.Text = "1000"
+                f.TxtMontoPendiente.Text = "1000"
+                f.ButtonGrabar.PerformClick()
+                Assert.Equal("0", f.TxtIdAnticipo.Text)
+            End Using
+            Assert.Equal({"MessageBoxForm: Debe agregar Responsable."}, d.Vistos)
+        End Using
+    End Sub
+
     ' Documentos de Compra: a line of an invoice of each class that invoices a document (FormECompraDocEdit1) picks what is left
     ' of it: of the supplier's two guides (GDp.Compra) the first, 10.000 less the 4.000 an invoice of guides took, is offered
     ' with the second and not the invoice, and so are a machine liquidation, a payment state and an advance of the work's
