@@ -1589,4 +1589,45 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Doc. de Compra > Repartir linea: the line (10) split 9,5 and 0,5, the 0,5 taken back (X): Grabar refuses while 0,5
+    ' is left to assign, and the line stays whole where it was.
+    <Fact>
+    Public Sub RepartirLinea_ConSaldoNoGraba()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String
+            Using f = NuevaFactura("86081")
+                id = f.TxtIdCabeza.Text
+            End Using
+            Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Nombre, Factor, Cantidad, Precio, DescDet, SubTot, CodigoArea, Partida, IdDet) VALUES (8681, " & id & ", 'E8681', 'Arena 86', 1, 10, 100, 0, 1000, 'A1', 'P1', 8671)")
+            Dim avisos As New List(Of String)
+            d.AlVer = Sub(w)
+                          Dim r = TryCast(w, FormECompraDocRepartir)
+                          If r Is Nothing Then Return
+                          For Each s In {({"A2", "P2", "8672", "9,5"}), ({"A3", "P3", "8673", "0,5"})}
+                              r.TxtCodigoAreaAct.Text = s(0) : r.TxtPartidaAct.Text = s(1) : r.TxtIdDetAct.Text = s(2) : r.TxtCantidadAct.Text = s(3)
+                              r.ButtonRepartir.PerformClick()
+                          Next
+                          r.ButtonElimina2.PerformClick()
+                          Using m As New Dialogos
+                              r.ButtonGrabar.PerformClick()
+                              avisos.AddRange(m.Vistos)
+                          End Using
+                      End Sub
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraDoc
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single().Cells("IdRec")
+                f.ButtonRepartirLinea.PerformClick()
+            End Using
+            Assert.Contains(avisos, Function(v) v.EndsWith("Saldo debe ser igual a 0"))
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraDoc
+                f.Show()
+                Assert.Equal({"E8681 10 A1 P1"}, Filas(f.DGVRecursos).Select(Function(r) r.Cells("IdRec").Value & " " & CDbl(r.Cells("Cantidad").Value) & " " & r.Cells("CodigoArea").Value & " " & r.Cells("Partida").Value).ToArray())
+            End Using
+        End Using
+    End Sub
+
 End Class
