@@ -1147,6 +1147,42 @@ Public Class ComprasTests
                       "8741001", "8741001 3 7.000,00 Facturacion Estado de Pago Nro.3 EP G87 Obra:OBRA1", "8741001", "8741001 8741001 2.000,00 Facturacion Anticipo a Contrato Nro.8741001 Obra:OBRA1"}, lineas)
     End Sub
 
+    ' Documentos de Compra: an invoice's line of an order of one crane at 3.000.000.000 (more than an Integer holds) is
+    ' saved with its subtotal, and reopened from the invoice (Rec.Editar, FormECompraDocEdit1) shows it.
+    <Fact>
+    Public Sub FacturaLinea_DeTresMilMillonesSeGrabaYSeReabre()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 5201, 'E5201', 'Grua G52', 'UN', 'No')")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 5201, 5201, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO compocdetalle (IdODetalle, IdOCabeza, IdRec, UniEmbalaje, Factor, Cantidad, Precio, PrecioPesos, DescDet, SubTot, Notas) VALUES (5201, 5201, 'E5201', 'UN', 1, 1, 3000000000, 3000000000, 0, 3000000000, '')")
+        Using d As New Dialogos
+            Dim subtotal As String = ""
+            d.AlVer = Sub(w)
+                          Dim b = TryCast(w, FormBComprasOCRecursos)
+                          If b IsNot Nothing Then
+                              b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("IdRec").Value) = "E5201").Cells("IdRec")
+                              b.ButtonSeleccionar.PerformClick()
+                          End If
+                          Dim l = TryCast(w, FormECompraDocEdit1)
+                          If l IsNot Nothing Then subtotal = l.TxtSubTot.Text
+                      End Sub
+            Dim id As String
+            Using f = NuevaFactura("52010")
+                LineaDeLaOrden(f)
+                id = f.TxtIdCabeza.Text
+            End Using
+            Assert.Equal(3000000000.0, CDbl(Ejecuta("SELECT SubTot FROM compdocdetalle WHERE IdCabeza = " & id)))
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = id
+            Using f As New FormECompraDoc
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.DGVRecursos.CurrentCell = Filas(f.DGVRecursos).Single().Cells("IdRec")
+                f.ButtonRecEditar.PerformClick()
+            End Using
+            Assert.Equal("3.000.000.000,00", subtotal)
+        End Using
+    End Sub
+
     ' Anticipos Proveedores > a line's Nro.Doc (FormEDocAnticipoDet) picks the second of the supplier's two pending documents
     ' in Documentos de Compra (Seleccionar: Suma less Pagado, 0 as nothing pays it): the line takes its id, number and total
     ' (issue 87).
