@@ -434,6 +434,24 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Convenio de Compra in dollars at 950,1234: Editar and Grabar save the agreement with the rate it had, not that rate
+    ' cut to the two decimals of the screen.
+    <Fact>
+    Public Sub ConvenioDeCompra_GrabarConservaSuParidad()
+        Iniciar()
+        Ejecuta("INSERT INTO compcccabeza (Cliente, Empresa, IdCCCabeza, NroCCObra, FEmision, IdPer, Moneda, Cambio, EstadoCC, EstadoAprobado) VALUES (@c, @e, 1043, 1043, '2026-03-02', 1, 'Dolar', 950.1234, 'En digitacion', 'En digitacion')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 1043
+            Using f As New FormECompraCC
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+        Assert.Equal(950.1234, CDbl(Ejecuta("SELECT Cambio FROM compcccabeza WHERE IdCCCabeza = 1043")))
+    End Sub
+
     ' An order of E3801 100 x 6000 and E3802 50 x 8000 (neto 1,000,000) is invoiced from its lines:
     ' neto 1,000,000, IVA 190,000, total 1,190,000, and the reopened invoice shows the supplier; a
     ' second invoice of the same lines finds nothing left and is refused.
