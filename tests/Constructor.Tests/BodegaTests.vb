@@ -521,4 +521,40 @@ Public Class BodegaTests
         Assert.Equal("D102 5 5000", CStr(Ejecuta("SELECT Ubicacion FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")) & " " & CDbl(Ejecuta("SELECT Cantidad FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")) & " " & CDbl(Ejecuta("SELECT Total FROM bodsalidavubicdetalle WHERE IdBCabeza = 6130")))
     End Sub
 
+    ' Salida en Varias Ubicaciones, its line of 5 of E1043 in D1043 kept without a price: Editar of the line opens it with
+    ' price 0, and the 3 it is changed to are the document's quantity at once.
+    <Fact>
+    Public Sub SalidaVariasUbicaciones_LineaSinPrecioSeEdita()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock) VALUES (@c, @e, 1043, 'E1043', 'Adhesivo 1043', 'SACO', 'Si')")
+        Ejecuta("INSERT INTO compdoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, NroDoc, FechaDoc) VALUES (@c, @e, @o, 1043, 'Fac.Elect.', 10430, '2026-03-02')")
+        Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Cantidad, Factor, Precio, SubTot, ConStock, Bodega) VALUES (1043, 1043, 'E1043', 20, 1, 1000, 20000, 'Si', 'BOD1043')")
+        Ejecuta("INSERT INTO bodsalidavubiccabeza (Cliente, Empresa, Obra, IdBCabeza, NroBodObra, TipoBod, IdRecibe, IdRec, Bodega) VALUES (@c, @e, @o, 1043, 1043, 'Sal.V.Ubicaciones', 1, 'E1043', 'BOD1043')")
+        Ejecuta("INSERT INTO bodsalidavubicdetalle (IdBDetalle, IdBCabeza, GrupoUbic, Ubicacion, CantPpto, CantEntregado, CantSaldo, Cantidad) VALUES (1043, 1043, 'T1', 'D1043', 8, 0, 8, 5)")
+        Dim precio As String = Nothing
+        Using d As New Dialogos
+            d.AlVer = Sub(f)
+                          Dim l = TryCast(f, FormEBodSalidaVUbicEdit)
+                          If l Is Nothing Then Return
+                          precio = l.TxtPrecio.Text
+                          l.TxtCantidad.Text = "3"
+                          l.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 1043
+            VELTEVIK_LlaveActual2 = aTipoBod(1)
+            Using v As New FormEBodSalidaVUbic
+                v.Show()
+                Assert.Equal(5.0, CDbl(v.TxtCantTotal.Text))
+                v.ButtonEditar.PerformClick()
+                v.DGVRecursos.CurrentCell = Filas(v.DGVRecursos).Single().Cells("Ubicacion")
+                v.ButtonRecEditar.PerformClick()
+                Assert.Equal(3.0, CDbl(v.TxtCantTotal.Text))
+            End Using
+            Assert.Equal({"FormEBodSalidaVUbicEdit"}, d.Vistos.Select(Function(x) x.Split(":"c)(0)).ToArray())
+        End Using
+        Assert.Equal(0.0, CDbl(precio))
+        Assert.Equal(3.0, CDbl(Ejecuta("SELECT Cantidad FROM bodsalidavubicdetalle WHERE IdBDetalle = 1043")))
+    End Sub
+
 End Class
