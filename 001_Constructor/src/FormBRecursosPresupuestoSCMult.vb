@@ -55,12 +55,12 @@ Public Class FormBRecursosPresupuestoSCMult
 
         ' Single quotes are doubled for the RowFilter syntax. An empty field becomes LIKE '%%',
         ' which applies no restriction on that column.
-        strsql = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", EscaparLike(TxtIdRecB.Text), "") & "%'"
-        strsql = strsql & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", EscaparLike(TxtNombreB.Text), "") & "%'"
-        strsql = strsql & " and Clase like '%" & IIf(TxtClaseB.Text <> "", EscaparLike(TxtClaseB.Text), "") & "%'"
-        strsql = strsql & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", EscaparLike(TxtNombreClaseB.Text), "") & "%'"
-        strsql = strsql & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", EscaparLike(ComboConStockB.Text), "") & "%'"
-        strsql = strsql & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", EscaparLike(ComboTipoCostoB.Text), "") & "%'"
+        strsql = "IdRec like '%" & IIf(TxtIdRecB.Text <> "", Escapa_Like(TxtIdRecB.Text), "") & "%'"
+        strsql = strsql & " and Nombre like '%" & IIf(TxtNombreB.Text <> "", Escapa_Like(TxtNombreB.Text), "") & "%'"
+        strsql = strsql & " and Clase like '%" & IIf(TxtClaseB.Text <> "", Escapa_Like(TxtClaseB.Text), "") & "%'"
+        strsql = strsql & " and NombreClase like '%" & IIf(TxtNombreClaseB.Text <> "", Escapa_Like(TxtNombreClaseB.Text), "") & "%'"
+        strsql = strsql & " and ConStock like '%" & IIf(ComboConStockB.Text <> "", Escapa_Like(ComboConStockB.Text), "") & "%'"
+        strsql = strsql & " and TipoCosto like '%" & IIf(ComboTipoCostoB.Text <> "", Escapa_Like(ComboTipoCostoB.Text), "") & "%'"
 
         ' "Pendiente" keeps rows with at least one unit left to quote. "Cotizado" keeps rows with
         ' less than one. So a balance of 0.4 counts as quoted.
@@ -76,21 +76,6 @@ Public Class FormBRecursosPresupuestoSCMult
         Tabla.Select(strsql)
         DGVBuscar.Refresh()
     End Sub
-
-    Private Function EscaparLike(ByVal s As String) As String
-        Dim sb As New System.Text.StringBuilder
-        For Each c As Char In s
-            Select Case c
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
 
     Private Sub Llenar()
         Abre_Coneccion(False)

@@ -489,6 +489,25 @@ Partial Module ModuloConstructor
     End Sub
 
 
+    ''' <summary>
+    ''' Returns the text ready to sit inside a quoted LIKE pattern of a DataView filter: quotes are
+    ''' doubled and wildcard and bracket characters are enclosed in brackets.
+    ''' </summary>
+    Public Function Escapa_Like(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In s
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString
+    End Function
+
     Public Function ChequeaRut(wrut As String) As String
 
         Dim wrespuesta As String
