@@ -25,6 +25,10 @@ Public Class FormEEPAdelanto
     ''' Same as KeyBuscar, for the statement row in DGVDetalle.
     ''' </summary>
     Public KeyBuscar1 As Int64
+    ''' <summary>
+    ''' True when the last call to Grabar stored the data.
+    ''' </summary>
+    Private Grabacion_ok As Boolean
 
     ''' <summary>
     ''' Runs each time the form regains focus, so statements and return figures reload after any
@@ -207,6 +211,7 @@ Public Class FormEEPAdelanto
     ''' stays in edit mode, since Activa_Campos(3) is skipped.
     ''' </summary>
     Private Sub Grabar()
+        Grabacion_ok = False
         Try
             Dim Cmd As SqlClient.SqlCommand
             Call Abre_Coneccion(False)
@@ -226,12 +231,14 @@ Public Class FormEEPAdelanto
             Cmd.Parameters.Add(Pm5)
 
             Cmd.ExecuteReader()
+            Grabacion_ok = True
             Call Cierra_Coneccion()
 
             Call Activa_Campos(3)
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Call Cierra_Coneccion()
         End Try
     End Sub
 
@@ -257,15 +264,23 @@ Public Class FormEEPAdelanto
         If Grabacion_bien Then
             ' Saving a document that is awaiting approval drops it back to the initial state and
             ' deletes its approvers, so it must be sent again. The state is changed before Grabar
-            ' so that the reset is stored.
+            ' so that the reset is stored; the approvers are deleted only once the save succeeds.
+            Dim EstadoPrevio As String = TxtEstadoAprobado.Text
             If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
                 TxtEstadoAprobado.Text = aEstadoAprobado(0)
                 ButtonAprobado.Enabled = False
-                ' borra aprobadores si vuelve a estado 0.inicial
-                Call Borra_Aprobadores("Adelantos Est Pago", Val(TxtIdEPAdmin.Text))
             End If
 
             Grabar()
+            If Not Grabacion_ok Then
+                TxtEstadoAprobado.Text = EstadoPrevio
+                If EstadoPrevio = aEstadoAprobado(1) Then ButtonAprobado.Enabled = True
+                Exit Sub
+            End If
+            If EstadoPrevio = aEstadoAprobado(1) Then
+                ' borra aprobadores si vuelve a estado 0.inicial
+                Call Borra_Aprobadores("Adelantos Est Pago", Val(TxtIdEPAdmin.Text))
+            End If
             Call Graba_Estados("Adelantos Est Pago", Val(TxtIdEPAdmin.Text), "Estado", TxtEstadoAprobado.Text)
             Call Graba_Notas("Adelantos Est Pago", Val(TxtIdEPAdmin.Text), "Modifica", "Modifica Adelantos Est Pago Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
         End If
@@ -579,6 +594,8 @@ Public Class FormEEPAdelanto
         Rp.SetParameterValue("@IdEPAdmin", Val(TxtIdEPAdmin.Text))
         fin.CrystalReportViewer1.ReportSource = Rp
         fin.ShowDialog()
+        Rp.Close()
+        Rp.Dispose()
     End Sub
 
 
@@ -612,6 +629,7 @@ Public Class FormEEPAdelanto
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
 
                 Grabar()
+                If Not Grabacion_ok Then Exit Sub
                 Call Graba_Notas("Adelantos Est Pago", Val(TxtIdEPAdmin.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". Adelantos Est Pago Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
             End If
         End If
@@ -628,13 +646,14 @@ Public Class FormEEPAdelanto
     End Sub
     ''' <summary>
     ''' Sends for approval by storing approvers for the advance total, emailing them and moving to
-    ''' awaiting approval. It is refused while already approved. CDbl needs TxtTotalAdelantos to
-    ''' hold a number.
+    ''' awaiting approval. It is refused while already approved. An empty TxtTotalAdelantos (no
+    ''' advances) is sent as 0.
     ''' </summary>
     Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnviar.Click
         'estados
         If (TxtEstadoAprobado.Text <> aEstadoAprobado(2)) Then
             '1. grabar aprobadores
+            If TxtTotalAdelantos.Text = "" Then TxtTotalAdelantos.Text = 0
             Call Graba_Aprobadores(VELTEVIK_Obra, "Adelantos Est Pago", Val(TxtIdEPAdmin.Text), CDbl(TxtTotalAdelantos.Text))
 
             '2. enviar email aprobadores
@@ -666,6 +685,7 @@ Public Class FormEEPAdelanto
 
         ' Persists the states set above; until this runs only the text boxes hold them.
         Call Grabar()
+        If Not Grabacion_ok Then Exit Sub
         Call Graba_Notas("Adelantos Est Pago", Val(TxtIdEPAdmin.Text), "Enviar", "Envia Mail Aprobadores Adelantos Est Pago Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
         MsgBox("Proceso terminado.")
     End Sub
