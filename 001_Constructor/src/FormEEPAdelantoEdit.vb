@@ -70,12 +70,11 @@ Public Class FormEEPAdelantoEdit
             cmd.Parameters.AddWithValue("@IdEPAdelanto", TxtIdEPAdelanto.Text)
             cmd.Connection = Conn
             Rec = cmd.ExecuteReader
+            Dim Fecha As Object = Nothing
             If Rec.Read = True Then
                 TxtDescripcion.Text = IIf(DBNull.Value.Equals(Rec.Item("Descripcion")), "", Rec.Item("Descripcion"))
-                ' Setting the date fires DTPFecha_ValueChanged, which reruns calcularcambio for
-                ' the stored date. The stored Moneda, Cambio and CambioAMonedaEmp are assigned
-                ' after this line, so they overwrite the rates it loads.
-                DTPFecha.Value = IIf(DBNull.Value.Equals(Rec.Item("Fecha")), "01/01/1900", Rec.Item("Fecha"))
+                ' The stored date is applied once the reader and connection are closed.
+                Fecha = IIf(DBNull.Value.Equals(Rec.Item("Fecha")), "01/01/1900", Rec.Item("Fecha"))
                 TxtNeto.Text = IIf(DBNull.Value.Equals(Rec.Item("Neto")), "", Rec.Item("Neto"))
                 TxtMoneda.Text = IIf(DBNull.Value.Equals(Rec.Item("Moneda")), 0, Rec.Item("Moneda"))
                 TxtCambio.Text = IIf(DBNull.Value.Equals(Rec.Item("Cambio")), 0, Rec.Item("Cambio"))
@@ -89,6 +88,17 @@ Public Class FormEEPAdelantoEdit
             Rec.Close()
 
             Cierra_Coneccion()
+
+            If Fecha IsNot Nothing Then
+                ' Setting the date fires DTPFecha_ValueChanged, which reruns calcularcambio for
+                ' the stored date. The stored Cambio and CambioAMonedaEmp are put back afterwards,
+                ' so they overwrite the rates it loads.
+                Dim Cambio As String = TxtCambio.Text
+                Dim CambioEmp As String = TxtCambioAMonedaEmp.Text
+                DTPFecha.Value = Fecha
+                TxtCambio.Text = Cambio
+                TxtCambioAMonedaEmp.Text = CambioEmp
+            End If
 
         End If
 
@@ -155,7 +165,7 @@ Public Class FormEEPAdelantoEdit
 
     Private Sub Grabar()
         Dim cmd As SqlClient.SqlCommand
-        Dim Rec As SqlClient.SqlDataReader
+        Dim Rec As SqlClient.SqlDataReader = Nothing
         Try
 
             Abre_Coneccion(False)
@@ -192,9 +202,9 @@ Public Class FormEEPAdelantoEdit
             cmd.Parameters.Add(par_Cambio)
 
             Dim par_TxtCambioAMonedaEmp As SqlClient.SqlParameter = New SqlClient.SqlParameter("@CambioAMonedaEmp", SqlDbType.Decimal)
-            ' @CambioAMonedaEmp is sent from txtParidad, not from TxtCambioAMonedaEmp.
-            ' calcularcambio or Button6 must have filled it before saving.
-            par_TxtCambioAMonedaEmp.Value = CDbl(txtParidad.Text)
+            ' @CambioAMonedaEmp is sent from TxtCambioAMonedaEmp.
+            ' calcularcambio, Button6 or Llena_Campos must have filled it before saving.
+            par_TxtCambioAMonedaEmp.Value = CDbl(TxtCambioAMonedaEmp.Text)
             cmd.Parameters.Add(par_TxtCambioAMonedaEmp)
 
 
@@ -203,8 +213,10 @@ Public Class FormEEPAdelantoEdit
             cmd.Parameters.Add(par_IdEPAdelantoAct)
 
             ' With a SqlDataReader, output parameters are only filled once the reader is closed.
-            ' That is why the output value is read after Cierra_Coneccion.
+            ' That is why the reader is closed before the output value is read.
             Rec = cmd.ExecuteReader()
+
+            Rec.Close()
 
             Cierra_Coneccion()
 
@@ -214,6 +226,9 @@ Public Class FormEEPAdelantoEdit
             Me.Close()
 
         Catch ex As Exception
+
+            If Rec IsNot Nothing AndAlso Not Rec.IsClosed Then Rec.Close()
+            If Conn IsNot Nothing AndAlso Conn.State = ConnectionState.Open Then Cierra_Coneccion()
 
             MsgBox(ex.ToString)
 
@@ -270,9 +285,9 @@ Public Class FormEEPAdelantoEdit
 
             Cierra_Coneccion()
 
-            ' A negative value shows PanelParidadDoc so the user types the rate by hand. Otherwise
-            ' the rates come from parDoc and CambioAMonedaEmp.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' A negative or blank value shows PanelParidadDoc so the user types the rate by hand.
+            ' Otherwise the rates come from parDoc and CambioAMonedaEmp.
+            If Convert.ToString(CambioAMonedaEmp) = "" OrElse Val(CambioAMonedaEmp) < 0 Then
                 txtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -300,7 +315,7 @@ Public Class FormEEPAdelantoEdit
         End If
         ' Gives the company-currency rate as the typed rate divided by parEmpresa. For example,
         ' 950 / 2 = 475.00000000.
-        TxtCambioAMonedaEmp.Text = (Val(txtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
+        TxtCambioAMonedaEmp.Text = (CDbl(txtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
         TxtCambio.Text = CDbl(txtParidad.Text).ToString("N8")
         PanelParidadDoc.Visible = False
     End Sub
@@ -366,7 +381,7 @@ Public Class FormEEPAdelantoEdit
     ''' derived from TxtNetoImp.
     ''' </summary>
     Private Sub Calcula()
-        If CDbl(TxtNetoImp.Text) = 0 Then
+        If Not IsNumeric(TxtNetoImp.Text) OrElse CDbl(TxtNetoImp.Text) = 0 Then
             TxtNetoImp.Text = MontoConIGV(TxtNeto.Text, 0, 1, 0)
         Else
             TxtNeto.Text = MontoConIGV(TxtNetoImp.Text, 0, 2, 0)
