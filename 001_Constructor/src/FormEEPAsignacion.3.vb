@@ -11,6 +11,8 @@ Imports Microsoft.Office.Interop.Word
 Partial Public Class FormEEPAsignacion
     Inherits System.Windows.Forms.Form
 
+    Private WGrabarOk As Boolean
+
     ''''''Grilla
     Private Sub Grilla_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grilla.InitializeLayout
         Dim band As Infragistics.Win.UltraWinGrid.UltraGridBand
@@ -115,6 +117,7 @@ Partial Public Class FormEEPAsignacion
                         Cierra_Coneccion()
                     End If
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
@@ -125,6 +128,7 @@ Partial Public Class FormEEPAsignacion
 
     Private Sub Grabar()
         Dim WMsg As String
+        WGrabarOk = False
         Try
             Dim cambio As Single
             Dim retencion As Single
@@ -219,13 +223,14 @@ Partial Public Class FormEEPAsignacion
             Dim pEpAct As New SqlParameter("@IdEPAdminAct", SqlDbType.BigInt)
             pEpAct.Direction = ParameterDirection.Output
             sqlComm.Parameters.Add(pEpAct)
-            sqlComm.ExecuteReader()
+            sqlComm.ExecuteNonQuery()
 
             ' The output parameter gives the header id. A new header gets its id here, and later
             ' calls that read TxtIdEPAdmin, such as Graba_Notas and Borra_Aprobadores, depend on
             ' it.
             TxtIdEPAdmin.Text = pEpAct.Value
             Activa_Campos(3)
+            WGrabarOk = True
         Catch ex As InvalidOperationException
             WMsg = "Error. Operacion no valida"
             MessageBox.Show(WMsg, "Estado de Pago - Asignación Edición", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -255,7 +260,7 @@ Partial Public Class FormEEPAsignacion
                 MsgBox("Debe agregar Moneda.")
                 WGraba = False
             End If
-            If Not IsNumeric(Val(TxtCambio.Text)) Then
+            If Not IsNumeric(TxtCambio.Text) Then
                 MsgBox("Debe agregar Cambio de moneda valido.")
                 WGraba = False
             Else
@@ -287,8 +292,10 @@ Partial Public Class FormEEPAsignacion
 
             Grabar()
             ' Grabar reports its own errors and returns normally, so this audit note is written
-            ' whether or not the header save succeeded.
-            Graba_Notas("Asignacion EP", Val(TxtIdEPAdmin.Text), "Modifica", "Modifica Asignacion Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
+            ' only when WGrabarOk shows the header save succeeded.
+            If WGrabarOk Then
+                Graba_Notas("Asignacion EP", Val(TxtIdEPAdmin.Text), "Modifica", "Modifica Asignacion Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
+            End If
             MOD_AccionActual = "Editar"
         End If
     End Sub
@@ -411,6 +418,7 @@ Partial Public Class FormEEPAsignacion
             '1) Algun Estado de pago con el detalle que se eliminará
             If Chequea_RecursoEliminar() Then
                 MsgBox("Recurso con Estados de Pago. No se puede eliminar.")
+                Exit Sub
             Else
                 WResp = MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo)
                 ' 7 is the No result of a Yes/No MsgBox.
@@ -424,12 +432,14 @@ Partial Public Class FormEEPAsignacion
                 pdetalle.Value = Grilla.ActiveRow.Cells("IdEPAdminDet").Value
                 Command.Parameters.Add(pdetalle)
                 Try
-                    ' A failed delete is only shown. The audit, totals and approval steps that
-                    ' follow still run.
+                    ' A failed delete is shown and ends the handler, so the audit, totals and
+                    ' approval steps that follow do not run.
                     Command.ExecuteReader()
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
+                    Exit Sub
                 End Try
                 Cierra_Coneccion()
                 If WModif_Detalle = True Then
@@ -438,8 +448,8 @@ Partial Public Class FormEEPAsignacion
                 End If
                 Call Suma()
             End If
-            ' This reload and the approval reset sit outside the Else, so they run even when
-            ' deletion was refused because the line has payment states.
+            ' This reload and the approval reset sit outside the Else. A refused deletion leaves
+            ' the handler earlier, so they run only after a delete.
             Llena_Campos()
             If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
                 TxtEstadoAprobado.Text = aEstadoAprobado(0)
