@@ -87,6 +87,7 @@ Partial Public Class FormEEPAsignacion
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Grabar()
+                If Not WGrabarOk Then Exit Sub
                 Graba_Notas("Asignacion EP", Val(TxtIdEPAdmin.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". Asignacion Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
             End If
         End If
@@ -125,6 +126,7 @@ Partial Public Class FormEEPAsignacion
 
         ' Saved after the approval and document states are set, so the stored record carries both.
         Grabar()
+        If Not WGrabarOk Then Exit Sub
         Graba_Notas("Asignacion EP", Val(TxtIdEPAdmin.Text), "Enviar", "Envia Mail Aprobadores Asignacion Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
         MOD_AccionActual = "Editar"
 
@@ -229,7 +231,7 @@ Partial Public Class FormEEPAsignacion
         thisSQLcommand.Connection = Conn
         thisSQLdatareader = thisSQLcommand.ExecuteReader()
         If thisSQLdatareader.Read = True Then
-            IdPptoTra = IIf(System.DBNull.Value.Equals(thisSQLdatareader.Item("IdPptoTrabajo")), "", thisSQLdatareader.Item("IdPptoTrabajo"))
+            IdPptoTra = IIf(System.DBNull.Value.Equals(thisSQLdatareader.Item("IdPptoTrabajo")), 0, thisSQLdatareader.Item("IdPptoTrabajo"))
         Else
             IdPptoTra = 0
         End If
@@ -249,6 +251,7 @@ Partial Public Class FormEEPAsignacion
     Private Sub ButtonCambiaEstado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCambiaEstado.Click
         ' Toggles between Pendiente and Terminado. En digitacion is refused. Any other text is
         ' saved unchanged.
+        Dim estadoAnterior As String = TxtEstado.Text
         If TxtEstado.Text = "En digitacion" Then
             MsgBox("Asignacion en digitacion. Debe estar Pendiente o Terminado.")
             Exit Sub
@@ -277,6 +280,7 @@ Partial Public Class FormEEPAsignacion
             Activa_Campos(3)
 
         Catch ex As Exception
+            TxtEstado.Text = estadoAnterior
             MsgBox(ex.ToString)
         End Try
 
@@ -366,10 +370,9 @@ Partial Public Class FormEEPAsignacion
             thisSQLdatareader.Close()
             Cierra_Coneccion()
 
-            ' A negative company rate means no automatic rate was found, so the parity panel opens
-            ' for manual entry. A blank result gives Val = 0, which is not negative and takes the
-            ' automatic branch.
-            If Val(CambioAMonedaEmp) < 0.0 Then
+            ' A negative or blank company rate means no automatic rate was found, so the parity
+            ' panel opens for manual entry.
+            If Convert.ToString(CambioAMonedaEmp) = "" OrElse Val(CambioAMonedaEmp) < 0.0 Then
                 txtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -395,7 +398,7 @@ Partial Public Class FormEEPAsignacion
         Else
             ' Manual parity is divided by the company parity from the last lookup. For example,
             ' 900 / 1.5 gives 600.00000000. parEmpresa must be a nonzero number.
-            TxtCambioAMonedaEmp.Text = (Val(txtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
+            TxtCambioAMonedaEmp.Text = (CDbl(txtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
             TxtCambio.Text = CDbl(txtParidad.Text).ToString("N8")
             PanelParidadDoc.Visible = False
         End If
@@ -413,6 +416,7 @@ Partial Public Class FormEEPAsignacion
     ''' receives user and session date.
     ''' </summary>
     Private Sub ButtonTerminar_Click(sender As Object, e As EventArgs) Handles ButtonTerminar.Click
+        Dim estadoAnterior As String = TxtEstado.Text
         If TxtEstado.Text = "En digitacion" Then
             MsgBox("Asignacion en digitacion. Debe estar Pendiente o Terminado.")
             Exit Sub
@@ -451,6 +455,7 @@ Partial Public Class FormEEPAsignacion
             Activa_Campos(3)
 
         Catch ex As Exception
+            TxtEstado.Text = estadoAnterior
             MsgBox(ex.ToString)
         End Try
     End Sub
