@@ -10,6 +10,7 @@ Public Class FormEEPRetencion
     Public MOD_AccionActual As String
     Public MOD_LlaveActual As Object
     Public KeyBuscar As Long, KeyBuscar1 As Long
+    Private MOD_Grabado As Boolean
 
 
 #End Region
@@ -142,6 +143,7 @@ Public Class FormEEPRetencion
     End Sub
 
     Private Sub Grabar()
+        MOD_Grabado = False
         Try
             Abre_Coneccion(False)
             Dim SqlComm As New SqlClient.SqlCommand("TORVEREX_epadmincabeza_GrabarRetencion", Conn)
@@ -174,10 +176,12 @@ Public Class FormEEPRetencion
 
             Dim Reader As SqlDataReader = SqlComm.ExecuteReader
             ' The procedure is run only for its effect, and its result set is not read.
+            MOD_Grabado = True
             Cierra_Coneccion()
             Activa_Campos(3)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -217,15 +221,24 @@ Public Class FormEEPRetencion
                 If validado Then
                     ' Saving while the status is aEstadoAprobado(1) puts it back to
                     ' aEstadoAprobado(0) and deletes the approvers, so an edited retention must be
-                    ' sent again. This happens before Grabar so that the reset status is the one
-                    ' stored.
+                    ' sent again. The status is reset before Grabar so that the reset status is the
+                    ' one stored; the approvers are deleted only once the save succeeds.
+                    Dim EstadoPrevio As String = TxtEstadoAprobado.Text
                     If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
                         TxtEstadoAprobado.Text = aEstadoAprobado(0)
                         ButtonAprobado.Enabled = False
-                        Borra_Aprobadores("Retenciones", Val(TxtIdEPAdmin.Text))
                     End If
 
                     Grabar()
+
+                    If Not MOD_Grabado Then
+                        TxtEstadoAprobado.Text = EstadoPrevio
+                        If EstadoPrevio = aEstadoAprobado(1) Then ButtonAprobado.Enabled = True
+                        Exit Sub
+                    End If
+                    If EstadoPrevio = aEstadoAprobado(1) Then
+                        Borra_Aprobadores("Retenciones", Val(TxtIdEPAdmin.Text))
+                    End If
 
                     Graba_Estados("Retenciones", Val(TxtIdEPAdmin.Text), "Estado", TxtEstadoAprobado.Text)
                     Graba_Notas("Retenciones", Val(TxtIdEPAdmin.Text), "Modifica", "Modifica Retención Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
@@ -361,6 +374,9 @@ Public Class FormEEPRetencion
         FormImpresion.CrystalReportViewer1.ReportSource = Report
 
         FormImpresion.ShowDialog()
+        FormImpresion.Dispose()
+        Report.Close()
+        Report.Dispose()
     End Sub
 
     Private Function SUMA_RET() As Double
@@ -435,9 +451,14 @@ Public Class FormEEPRetencion
             ' Saves and logs only when the chosen status differs from the current one.
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 'Graba nuevo estado
+                Dim EstadoPrevio As String = TxtEstadoAprobado.Text
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 ' Grabar stores the new status together with the current percentages and total.
                 Grabar()
+                If Not MOD_Grabado Then
+                    TxtEstadoAprobado.Text = EstadoPrevio
+                    Exit Sub
+                End If
                 Graba_Notas("Retenciones", Val(TxtIdEPAdmin.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". Retención Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
             End If
 
@@ -450,6 +471,10 @@ Public Class FormEEPRetencion
         ' becomes aEstadoAprobado(1) unless Llena_EstadoAprobado already reports
         ' aEstadoAprobado(2).
         If TxtEstadoAprobado.Text <> aEstadoAprobado(2) Then
+            If Not IsNumeric(TxtTotalRetencion.Text) Then
+                MsgBox("Debe agregar Monto a retener valido.")
+                Exit Sub
+            End If
             Graba_Aprobadores(VELTEVIK_Obra, "Retenciones", Val(TxtIdEPAdmin.Text), CDbl(TxtTotalRetencion.Text))
             Envia_Email_Aprobadores(VELTEVIK_Obra, "Retenciones", "Retenciones", TxtNroContrato.Text, Val(TxtIdEPAdmin.Text))
 
@@ -472,6 +497,7 @@ Public Class FormEEPRetencion
         End If
         ' Stores the approval status set above.
         Grabar()
+        If Not MOD_Grabado Then Exit Sub
         Graba_Notas("Retenciones", Val(TxtIdEPAdmin.Text), "Enviar", "Envia Mail Aprobadores Retencion Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
         MsgBox("Proceso terminado.")
     End Sub
