@@ -199,7 +199,7 @@ Partial Public Class FormEEPago
                         paramorden.Value = Grilla.ActiveRow.Cells("Orden").Value
                         ComandoSQL.Parameters.Add(paramorden)
 
-                        ComandoSQL.ExecuteReader()
+                        ComandoSQL.ExecuteReader().Close()
 
                         Cierra_Coneccion()
                     End If
@@ -209,6 +209,7 @@ Partial Public Class FormEEPago
                     ' Any failure while saving the order shows the full exception text instead of
                     ' stopping the form.
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
                 End Try
 
             Else
