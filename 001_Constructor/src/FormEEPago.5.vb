@@ -5,6 +5,9 @@ Imports Infragistics.Shared
 Partial Public Class FormEEPago
     Inherits System.Windows.Forms.Form
 
+    ' True only when the last call to Grabar stored the header and read back its id.
+    Private GrabarOk As Boolean = False
+
     ''' <summary>
     ''' Saves the header through TORVEREX_epcabeza_Grabar and writes the returned id and statement
     ''' number back into the form. Any exception is shown as a message and the method returns
@@ -12,6 +15,7 @@ Partial Public Class FormEEPago
     ''' reached.
     ''' </summary>
     Private Sub Grabar()
+        GrabarOk = False
         Try
             Abre_Coneccion(False)
             Dim sqlComm As New SqlClient.SqlCommand("TORVEREX_epcabeza_Grabar", Conn)
@@ -134,6 +138,7 @@ Partial Public Class FormEEPago
             ' only once the reader is closed, so reading them earlier can give Nothing.
             TxtIdEPCabeza.Text = ParamIdEPCabezaAct.Value
             TxtNroEP.Text = ParamNroEPAct.Value
+            GrabarOk = True
 
             Activa_Campos(3)
 
@@ -165,12 +170,21 @@ Partial Public Class FormEEPago
             ' Index 1 is the state that ButtonEnviar_Click sets after notifying approvers. Saving
             ' a changed header drops it back to index 0 and removes the approvers, so the
             ' statement has to be sent again.
+            Dim wBorraAprob As Boolean = False
             If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
                 TxtEstadoAprobado.Text = aEstadoAprobado(0)
                 ButtonAprobado.Enabled = False
-                Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
+                wBorraAprob = True
             End If
             Grabar()
+            If Not GrabarOk Then
+                If wBorraAprob Then
+                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
+                    ButtonAprobado.Enabled = True
+                End If
+                Exit Sub
+            End If
+            If wBorraAprob Then Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
             Llena_Campos()
             ' For a new statement the id used below is the one Grabar just returned. Switching to
             ' "Editar" makes later saves log "Modifica" and skip the initial status entry.
@@ -288,11 +302,16 @@ Partial Public Class FormEEPago
             If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
                 TxtEstadoAprobado.Text = aEstadoAprobado(0)
                 ButtonAprobado.Enabled = False
-                Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
                 ' Grabar sends every header field from the text boxes. It therefore stays after
                 ' Suma(0) and Llena_Campos, or it would write back the totals as they stood before
                 ' the resource change.
                 Grabar()
+                If GrabarOk Then
+                    Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
+                Else
+                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
+                    ButtonAprobado.Enabled = True
+                End If
             End If
         Else
             MsgBox("Debe seleccionar un registro.", MsgBoxStyle.OkOnly)
@@ -314,11 +333,12 @@ Partial Public Class FormEEPago
             sqlCommDet.Parameters.Add(ParamIdEPDetalle)
 
             Try
-                ' A failed delete is only reported. The totals are still recalculated and reloaded
-                ' below.
+                ' A failed delete is reported and the rest of this routine is skipped.
                 sqlCommDet.ExecuteReader()
             Catch ex As System.Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
+                Exit Sub
             End Try
 
             Cierra_Coneccion()
@@ -331,8 +351,13 @@ Partial Public Class FormEEPago
             If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
                 TxtEstadoAprobado.Text = aEstadoAprobado(0)
                 ButtonAprobado.Enabled = False
-                Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
                 Grabar()
+                If GrabarOk Then
+                    Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
+                Else
+                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
+                    ButtonAprobado.Enabled = True
+                End If
             End If
         Else
             MsgBox("Debe seleccionar un registro.", MsgBoxStyle.OkOnly)
@@ -389,8 +414,13 @@ Partial Public Class FormEEPago
             ' The header is saved and a note written only when the chosen state differs from the
             ' current one.
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
+                Dim wEstadoAnt As String = TxtEstadoAprobado.Text
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Grabar()
+                If Not GrabarOk Then
+                    TxtEstadoAprobado.Text = wEstadoAnt
+                    Exit Sub
+                End If
                 Graba_Notas("Estado de Pago", Val(TxtIdEPCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " + TxtEstadoAprobado.Text + ". EP Nº" + TxtNroEP.Text + " Obra:" + VELTEVIK_Obra)
             End If
         End If
@@ -416,11 +446,17 @@ Partial Public Class FormEEPago
         End If
         ' The document status moves from index 0 to 1 only on the first send, and a status history
         ' entry is written only for that change.
+        Dim wCambiaEstado As Boolean = False
         If TxtEstado.Text = aEstadoDoc(0) Then
             TxtEstado.Text = aEstadoDoc(1)
-            Graba_Estados("Estado de Pago", Val(TxtIdEPCabeza.Text), "Estado", TxtEstado.Text)
+            wCambiaEstado = True
         End If
         Grabar()
+        If Not GrabarOk Then
+            If wCambiaEstado Then TxtEstado.Text = aEstadoDoc(0)
+            Exit Sub
+        End If
+        If wCambiaEstado Then Graba_Estados("Estado de Pago", Val(TxtIdEPCabeza.Text), "Estado", TxtEstado.Text)
         Graba_Notas("Estado de Pago", Val(TxtIdEPCabeza.Text), "Envia", "Envia mail Aprobadores Estado de Pago Nº" + TxtNroEP.Text + " Obra:" + VELTEVIK_Obra)
         MOD_AccionActual = "Editar"
         MsgBox("Proceso terminado.", MsgBoxStyle.OkOnly)
