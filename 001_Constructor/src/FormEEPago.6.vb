@@ -97,15 +97,20 @@ Partial Public Class FormEEPago
 
             Llena_Detalle()
 
-            ' Once the detail has been refreshed, a statement in state 1 goes back to state 0. Its
-            ' approvers are deleted and it is saved, and the approval button stays disabled.
+            ' Once the detail has been refreshed, a statement in state 1 goes back to state 0. It
+            ' is saved and then its approvers are deleted, and the approval button stays disabled.
             If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
 
                 TxtEstadoAprobado.Text = aEstadoAprobado(0)
                 ButtonAprobado.Enabled = False
 
-                Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
                 Me.Grabar()
+                If GrabarOk Then
+                    Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
+                Else
+                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
+                    ButtonAprobado.Enabled = True
+                End If
 
             End If
 
@@ -301,7 +306,7 @@ Partial Public Class FormEEPago
         Comm2.Connection = Conn
         Dr2 = Comm2.ExecuteReader
         If Dr2.Read Then
-            xIDCABEZA = IIf(Dr2.Item("IdCabeza").Equals(System.DBNull.Value), "", Dr2.Item("IdCabeza"))
+            xIDCABEZA = IIf(Dr2.Item("IdCabeza").Equals(System.DBNull.Value), 0, Dr2.Item("IdCabeza"))
             xTipoDoc = IIf(Dr2.Item("TipoDoc").Equals(System.DBNull.Value), "0", Dr2.Item("TipoDoc"))
         End If
         Dr2.Close()
@@ -426,16 +431,18 @@ Partial Public Class FormEEPago
             Comm3.Parameters.AddWithValue("@Fecha", CStr(DTPHasta.Value))
             Comm3.Connection = Conn
             Dim Dr3 As SqlClient.SqlDataReader = Comm3.ExecuteReader
+            Dim xSinTasa As Boolean = False
             If Dr3.Read Then
+                xSinTasa = Dr3.Item("parDoc").Equals(System.DBNull.Value) Or Dr3.Item("CombioAMonedaEmp").Equals(System.DBNull.Value)
                 parEmpresa = IIf(Dr3.Item("parEmpresa").Equals(System.DBNull.Value), "", Dr3.Item("parEmpresa"))
                 parDoc = IIf(Dr3.Item("parDoc").Equals(System.DBNull.Value), "", Dr3.Item("parDoc"))
                 CambioAMonedaEmp = IIf(Dr3.Item("CombioAMonedaEmp").Equals(System.DBNull.Value), "", Dr3.Item("CombioAMonedaEmp"))
             End If
             Dr3.Close()
             Cierra_Coneccion()
-            ' A negative rate sends the user to the manual parity panel. When no row comes back,
+            ' A negative or missing rate sends the user to the manual parity panel. When no row comes back,
             ' parEmpresa, parDoc and CambioAMonedaEmp keep the values from the previous lookup.
-            If Val(CambioAMonedaEmp) < 0 Then
+            If xSinTasa OrElse Val(CambioAMonedaEmp) < 0 Then
                 txtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -463,7 +470,7 @@ Partial Public Class FormEEPago
             ' Rate in company currency = parity / parEmpresa. For example, 1.5 / 0.75 gives
             ' 2.00000000. Because this is Double division, a parEmpresa of 0 yields Infinity
             ' rather than an exception.
-            TxtCambioAMonedaEmp.Text = (Val(txtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
+            TxtCambioAMonedaEmp.Text = (CDbl(txtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
             TxtCambio.Text = CDbl(txtParidad.Text).ToString("N8")
             PanelParidadDoc.Visible = False
         End If
