@@ -373,11 +373,11 @@ Public Class FormEEPagoEdit
 
         If RegistroT.Read Then
 
-            wcinicial = IIf(DBNull.Value.Equals(RegistroT("CantAvance")), "", RegistroT("CantAvance"))
-            wvinicial = IIf(DBNull.Value.Equals(RegistroT("TotAvance")), "", RegistroT("TotAvance"))
+            wcinicial = IIf(DBNull.Value.Equals(RegistroT("CantAvance")), 0, RegistroT("CantAvance"))
+            wvinicial = IIf(DBNull.Value.Equals(RegistroT("TotAvance")), 0, RegistroT("TotAvance"))
 
-            wcfinal = IIf(DBNull.Value.Equals(RegistroT("CantAsigna")), "", RegistroT("CantAsigna"))
-            wvfinal = IIf(DBNull.Value.Equals(RegistroT("TotAsigna")), "", RegistroT("TotAsigna"))
+            wcfinal = IIf(DBNull.Value.Equals(RegistroT("CantAsigna")), 0, RegistroT("CantAsigna"))
+            wvfinal = IIf(DBNull.Value.Equals(RegistroT("TotAsigna")), 0, RegistroT("TotAsigna"))
 
             ' Round-tripping through an "N2" string rounds these values to two decimals before
             ' they are compared. For example, 12.3456 becomes "12.35", which reads back as 12.35.
@@ -588,17 +588,17 @@ Public Class FormEEPagoEdit
 
         If RegistroA.Read Then
 
-            TxtCantAvance.Text = IIf(DBNull.Value.Equals(RegistroA("CantAvance")), "", RegistroA("CantAvance"))
-            TxtTotAvance.Text = IIf(DBNull.Value.Equals(RegistroA("TotAvance")), "", RegistroA("TotAvance"))
+            TxtCantAvance.Text = IIf(DBNull.Value.Equals(RegistroA("CantAvance")), 0, RegistroA("CantAvance"))
+            TxtTotAvance.Text = IIf(DBNull.Value.Equals(RegistroA("TotAvance")), 0, RegistroA("TotAvance"))
 
-            TxtCantAnterior.Text = IIf(DBNull.Value.Equals(RegistroA("CantAnterior")), "", RegistroA("CantAnterior"))
-            TxtTotAnterior.Text = IIf(DBNull.Value.Equals(RegistroA("TotAnterior")), "", RegistroA("TotAnterior"))
+            TxtCantAnterior.Text = IIf(DBNull.Value.Equals(RegistroA("CantAnterior")), 0, RegistroA("CantAnterior"))
+            TxtTotAnterior.Text = IIf(DBNull.Value.Equals(RegistroA("TotAnterior")), 0, RegistroA("TotAnterior"))
 
-            TxtCantAcum.Text = IIf(DBNull.Value.Equals(RegistroA("CantAcum")), "", RegistroA("CantAcum"))
-            TxtTotAcum.Text = IIf(DBNull.Value.Equals(RegistroA("TotAcum")), "", RegistroA("TotAcum"))
+            TxtCantAcum.Text = IIf(DBNull.Value.Equals(RegistroA("CantAcum")), 0, RegistroA("CantAcum"))
+            TxtTotAcum.Text = IIf(DBNull.Value.Equals(RegistroA("TotAcum")), 0, RegistroA("TotAcum"))
 
-            wcantasig = IIf(DBNull.Value.Equals(RegistroA("CantAsigna")), "", RegistroA("CantAsigna"))
-            wvalasig = IIf(DBNull.Value.Equals(RegistroA("TotAsigna")), "", RegistroA("TotAsigna"))
+            wcantasig = IIf(DBNull.Value.Equals(RegistroA("CantAsigna")), 0, RegistroA("CantAsigna"))
+            wvalasig = IIf(DBNull.Value.Equals(RegistroA("TotAsigna")), 0, RegistroA("TotAsigna"))
 
             TxtCantAvance.Text = CDbl(TxtCantAvance.Text).ToString("N4")
             TxtTotAvance.Text = CDbl(TxtTotAvance.Text).ToString("N2")
