@@ -39,13 +39,14 @@ Public Class FormEEmpresasPieFirma
 
     Private Sub Llena_Campos()
         Dim ConsultaSQL As SqlClient.SqlCommand
-        Dim Datos_Registro As SqlClient.SqlDataReader
+        Dim Datos_Registro As SqlClient.SqlDataReader = Nothing
         Dim RegistroDatos As New DataSet
 
         ' With no company key there is nothing to read, and the fields stay empty.
         If MOD_LlaveActual <> "" Then
 
             Abre_Coneccion(False) ' Conectarse al servido SQL
+            Try
             ConsultaSQL = New SqlClient.SqlCommand                             ' Declarar la nueva consulta
             ConsultaSQL.CommandText = "exec TORVEREX_mempresaspiefirma_editar @cliente, @empresa" ' Instruccion SQL
             ConsultaSQL.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
@@ -65,8 +66,10 @@ Public Class FormEEmpresasPieFirma
                 Me.TxtTituloBG2.Text = IIf(System.DBNull.Value.Equals(Datos_Registro.Item("TituloBG2")), "", Datos_Registro.Item("TituloBG2"))
                 Me.TxtTituloBG3.Text = IIf(System.DBNull.Value.Equals(Datos_Registro.Item("TituloBG3")), "", Datos_Registro.Item("TituloBG3"))
             End If
-            Datos_Registro.Close()
-            Cierra_Coneccion()
+            Finally
+                If Datos_Registro IsNot Nothing Then Datos_Registro.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Sub
 
@@ -104,14 +107,15 @@ Public Class FormEEmpresasPieFirma
             parametro_campo08.Value = Me.TxtTituloBG3.Text
             consultasql.Parameters.Add(parametro_campo08)
 
-            consultasql.ExecuteReader()
-            Cierra_Coneccion()
+            consultasql.ExecuteReader().Close()
 
             ' The window closes only after a successful save. On an error the message is shown and
             ' the edits stay on screen.
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 

@@ -26,21 +26,25 @@ Public Class FormEObrasPieFirma
     Private Sub Llena_Campos()
         If MOD_LlaveActual = "" Then Exit Sub
         Abre_Coneccion(False)
-        Dim cmd As New SqlClient.SqlCommand("exec TORVEREX_mobraspiefirma_Editar @cliente,@empresa,@obra", Conn)
-        cmd.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
-        cmd.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
-        cmd.Parameters.AddWithValue("@obra", CStr(MOD_LlaveActual))
-        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
-        If dr.Read() Then
-            TxtPFirmaBG1.Text = IIf(DBNull.Value.Equals(dr("PFirmaBG1")), "", dr("PFirmaBG1"))
-            TxtPFirmaBG2.Text = IIf(DBNull.Value.Equals(dr("PFirmaBG2")), "", dr("PFirmaBG2"))
-            TxtPFirmaBG3.Text = IIf(DBNull.Value.Equals(dr("PFirmaBG3")), "", dr("PFirmaBG3"))
-            TxtTituloBG1.Text = IIf(DBNull.Value.Equals(dr("TituloBG1")), "", dr("TituloBG1"))
-            TxtTituloBG2.Text = IIf(DBNull.Value.Equals(dr("TituloBG2")), "", dr("TituloBG2"))
-            TxtTituloBG3.Text = IIf(DBNull.Value.Equals(dr("TituloBG3")), "", dr("TituloBG3"))
-        End If
-        dr.Close()
-        Cierra_Coneccion()
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Try
+            Dim cmd As New SqlClient.SqlCommand("exec TORVEREX_mobraspiefirma_Editar @cliente,@empresa,@obra", Conn)
+            cmd.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
+            cmd.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
+            cmd.Parameters.AddWithValue("@obra", CStr(MOD_LlaveActual))
+            dr = cmd.ExecuteReader
+            If dr.Read() Then
+                TxtPFirmaBG1.Text = IIf(DBNull.Value.Equals(dr("PFirmaBG1")), "", dr("PFirmaBG1"))
+                TxtPFirmaBG2.Text = IIf(DBNull.Value.Equals(dr("PFirmaBG2")), "", dr("PFirmaBG2"))
+                TxtPFirmaBG3.Text = IIf(DBNull.Value.Equals(dr("PFirmaBG3")), "", dr("PFirmaBG3"))
+                TxtTituloBG1.Text = IIf(DBNull.Value.Equals(dr("TituloBG1")), "", dr("TituloBG1"))
+                TxtTituloBG2.Text = IIf(DBNull.Value.Equals(dr("TituloBG2")), "", dr("TituloBG2"))
+                TxtTituloBG3.Text = IIf(DBNull.Value.Equals(dr("TituloBG3")), "", dr("TituloBG3"))
+            End If
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonGrabar.Click
@@ -61,6 +65,7 @@ Public Class FormEObrasPieFirma
             Cierra_Coneccion()
             Me.Close()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
