@@ -100,7 +100,8 @@ Public Class FormEEnvioInvitacionesPortal
             sqlParam6.Value = txtUsuarioInvitador.Text
             cmd_OC.Parameters.Add(sqlParam6)
 
-            cmd_OC.ExecuteReader()
+            Using rdr As SqlDataReader = cmd_OC.ExecuteReader()
+            End Using
 
             Cierra_Coneccion()
 
@@ -111,6 +112,9 @@ Public Class FormEEnvioInvitacionesPortal
 
         Catch ex As Exception
             ' On any failure the full exception is shown and the form stays open with its data.
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then
+                Cierra_Coneccion()
+            End If
             MsgBox(ex.ToString)
         End Try
 
