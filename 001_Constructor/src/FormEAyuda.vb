@@ -379,7 +379,7 @@ Public Class FormEAyuda
                 par_tipodoc.Value = "Ayuda"
                 CMD.Parameters.Add(par_tipodoc)
 
-                Dim par_numero As New SqlParameter("@numero", SqlDbType.Int)
+                Dim par_numero As New SqlParameter("@numero", SqlDbType.BigInt)
                 par_numero.Value = Val(TxtCodigo.Text)
                 CMD.Parameters.Add(par_numero)
 

@@ -62,6 +62,7 @@ Public Class FormEEspTecnicas
                 Cierra_Coneccion()
                 Buscar()
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         Else
@@ -107,6 +108,7 @@ Public Class FormEEspTecnicas
 
             Inicia_campos()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -156,6 +158,7 @@ Public Class FormEEspTecnicas
             End If
             Inicia_campos()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -199,6 +202,7 @@ Public Class FormEEspTecnicas
 
                 Buscar()
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         End If
@@ -242,7 +246,9 @@ Public Class FormEEspTecnicas
         cmd.Parameters.Add(prmEmpresa)
 
         cmd.Connection = conn
-        Dim dr As SqlDataReader = cmd.ExecuteReader
+        Dim dr As SqlDataReader = Nothing
+        Try
+        dr = cmd.ExecuteReader
         TreeView1.Nodes.Clear()
         TreeView1.BeginUpdate()
         ' A parent must already be in the tree before its child is read. Otherwise the keyed
@@ -280,9 +286,11 @@ Public Class FormEEspTecnicas
 
             End If
         Loop
-        TreeView1.EndUpdate()
-        dr.Close()
-        Cierra_Coneccion()
+        Finally
+            TreeView1.EndUpdate()
+            If Not IsNothing(dr) Then dr.Close()
+            Cierra_Coneccion()
+        End Try
 
     End Sub
     ''' <summary>
@@ -409,7 +417,7 @@ Public Class FormEEspTecnicas
             prmTipodoc.Value = "ETecnica"
             Comm.Parameters.Add(prmTipodoc)
 
-            Dim prmNumero As New SqlParameter("@numero", SqlDbType.Int)
+            Dim prmNumero As New SqlParameter("@numero", SqlDbType.BigInt)
             prmNumero.Value = Val(TxtCodigo.Text)
             Comm.Parameters.Add(prmNumero)
 
