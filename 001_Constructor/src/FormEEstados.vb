@@ -32,11 +32,12 @@ Public Class FormEEstados
     Private Sub Llena_Campos()
         'Carga datagridview la informacion de la base de datos
 
-        Dim DtAdap As SqlDataAdapter
+        Dim DtAdap As SqlDataAdapter = Nothing
         Dim DtSourc As BindingSource
         Dim DtTabl As DataTable
 
         Abre_Coneccion(False)
+        Try
 
         ' The search is keyed by the hidden TxtNroDoc, not by the number shown in TxtNroDocObra.
         DtAdap = New SqlDataAdapter("exec TORVEREX_mestados_buscar @Cliente, @Empresa, @TipoDoc, @NroDoc, 'Estado'", Conn)
@@ -51,7 +52,10 @@ Public Class FormEEstados
         DtSourc.DataSource = DtTabl
         DGVRecursos.DataSource = DtSourc.DataSource
 
-        Cierra_Coneccion()
+        Finally
+            If DtAdap IsNot Nothing Then DtAdap.Dispose()
+            Cierra_Coneccion()
+        End Try
         DGVRecursos.Refresh()
 
     End Sub
