@@ -9,6 +9,7 @@ Public Class FormEEstadosAprob
     Public wult_resp As String
     Public xtextoEmail As String
     Public FlagInvitacion As Boolean
+    Private wgrabo_ok As Boolean
 
     ''' <summary>
     ''' Closing always pushes the document header status, whichever button closed the form and even
@@ -191,6 +192,7 @@ Public Class FormEEstadosAprob
         ' afterwards.
         wbt_aprob = "Si"
         Aprobar()
+        If Not wgrabo_ok Then Exit Sub
         Chequea_Estado(1)
 
         ' The supplier-portal writes run on every approval step, not only the one that completes
@@ -213,17 +215,19 @@ Public Class FormEEstadosAprob
             TxtFecha3.Text = ""
             TxtFecha4.Text = ""
             Aprobar()
+            If Not wgrabo_ok Then Exit Sub
             VELTEVIK_varstr1 = aEstadoAprobado(1)
             Me.Close()
         End If
     End Sub
     ''' <summary>
     ''' Writes all four user/date pairs exactly as the boxes show them. An empty date means that
-    ''' slot has not approved. Errors are shown and not rethrown, so callers go on to their next
-    ''' step.
+    ''' slot has not approved. Errors are shown and not rethrown; wgrabo_ok tells callers whether
+    ''' the write succeeded.
     ''' </summary>
     Private Sub Aprobar()
 
+        wgrabo_ok = False
         Try
 
             Abre_Coneccion(False)
@@ -250,6 +254,7 @@ Public Class FormEEstadosAprob
 
             cmmComp.ExecuteReader()
             Cierra_Coneccion()
+            wgrabo_ok = True
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -345,6 +350,7 @@ Public Class FormEEstadosAprob
             ' The cleared dates are written before the rejected state is set, so Actualiza_Estado
             ' on close sees an empty chain.
             Aprobar()
+            If Not wgrabo_ok Then Exit Sub
 
             VELTEVIK_varstr1 = aEstadoAprobado(3)
             ' Notification failures are ignored, so the form still closes after the rejection has
@@ -381,6 +387,7 @@ Public Class FormEEstadosAprob
 
 
         Aprobar()
+        If Not wgrabo_ok Then Exit Sub
 
         VELTEVIK_varstr1 = aEstadoAprobado1Part(3)
 
@@ -407,12 +414,13 @@ Public Class FormEEstadosAprob
         'aprueba y cierra
         TxtUsuario1.Text = VELTEVIK_Usuario : TxtUsuario2.Text = "" : TxtUsuario3.Text = "" : TxtUsuario4.Text = ""
         ' This becomes a single dated approver in slot 1, so Chequea_Estado finds ap = 1 with
-        ' Fecha1 set and marks the document approved. Now() includes the time; only the first 10
-        ' characters reach @fecha1.
-        TxtFecha1.Text = (Now()) : TxtFecha2.Text = "" : TxtFecha3.Text = "" : TxtFecha4.Text = ""
+        ' Fecha1 set and marks the document approved. A short date is used so it fits the
+        ' 10-character @fecha1 parameter.
+        TxtFecha1.Text = (FormatDateTime(Now, 2)) : TxtFecha2.Text = "" : TxtFecha3.Text = "" : TxtFecha4.Text = ""
         wbt_aprob = "Si"
 
         Aprobar()
+        If Not wgrabo_ok Then Exit Sub
         Chequea_Estado(1)
 
         Me.Close()
