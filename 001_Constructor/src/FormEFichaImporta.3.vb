@@ -250,11 +250,11 @@ Partial Public Class FormEFichaImporta
             Param40.Value = CLey18566
             Comm.Parameters.Add(Param40)
 
-            Dim Param41 As New SqlClient.SqlParameter("@PorcLey18566", SqlDbType.VarChar, 2)
+            Dim Param41 As New SqlClient.SqlParameter("@PorcLey18566", SqlDbType.Money)
             Param41.Value = CDbl(IIf(IsNumeric(PorcLey18566), PorcLey18566, "0"))
             Comm.Parameters.Add(Param41)
 
-            Dim Param42 As New SqlClient.SqlParameter("@PesosLey18566", SqlDbType.VarChar, 2)
+            Dim Param42 As New SqlClient.SqlParameter("@PesosLey18566", SqlDbType.Money)
             Param42.Value = CDbl(IIf(IsNumeric(PesosLey18566), PesosLey18566, "0"))
             Comm.Parameters.Add(Param42)
 
