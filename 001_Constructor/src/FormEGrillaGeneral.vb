@@ -152,6 +152,9 @@ Partial Public Class FormEGrillaGeneral
 
         rform.CrystalReportViewer1.ReportSource = Rpt
         rform.ShowDialog()
+        rform.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
 
@@ -215,10 +218,11 @@ Partial Public Class FormEGrillaGeneral
             Exit Sub
         End If
 
-        ' The lookup form returns its choice through these globals. Area and partida are blanked
+        ' The lookup form returns its choice through these globals. Area, partida and resource are blanked
         ' first so an earlier selection is not read back as this one.
         VELTEVIK_varstr1 = ""        'Codigo de Area
         VELTEVIK_varstr2 = ""        'Partida
+        VELTEVIK_varstr3 = ""        'Recurso
         VELTEVIK_varnum1 = 0         'Cantidad
 
         VELTEVIK_LlaveActual = iPres 'Id Presupuesto

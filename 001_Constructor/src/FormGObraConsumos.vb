@@ -231,6 +231,9 @@ Public Class FormGObraConsumos
 
             frm.CrystalReportViewer1.ReportSource = cryrpt
             frm.ShowDialog()
+            frm.Dispose()
+            cryrpt.Close()
+            cryrpt.Dispose()
         End Sub
 
         Private Sub Inicia_campos()
@@ -293,9 +296,10 @@ Public Class FormGObraConsumos
             End If
 
             ' The selection dialog reports back only through these globals. Clearing them first
-            ' means a dialog closed without a choice leaves area and partida empty.
+            ' means a dialog closed without a choice leaves area, partida and resource empty.
             VELTEVIK_varstr1 = ""
             VELTEVIK_varstr2 = ""
+            VELTEVIK_varstr3 = ""
             VELTEVIK_varnum1 = 0
 
             ' The dialog reads the obra's IdPptoTrabajo from VELTEVIK_LlaveActual and its mode from
