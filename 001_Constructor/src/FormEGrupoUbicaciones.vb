@@ -87,7 +87,7 @@ Public Class FormEGrupoUbicaciones
                 cmd.Parameters.Add(prm2)
 
                 Dim prm3 As New SqlParameter("@obra", SqlDbType.VarChar, 10)
-                prm3.Value = VELTEVIK_LlaveActual
+                prm3.Value = MOD_LlaveActual
                 cmd.Parameters.Add(prm3)
 
                 Dim prm4 As New SqlParameter("@grupoubic", SqlDbType.VarChar, 10)
@@ -105,6 +105,7 @@ Public Class FormEGrupoUbicaciones
                 Buscar()
 
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
 
@@ -161,7 +162,7 @@ Public Class FormEGrupoUbicaciones
                 cmd.Parameters.Add(prm2)
 
                 Dim prm3 As New SqlParameter("@obra", SqlDbType.VarChar, 10)
-                prm3.Value = VELTEVIK_LlaveActual
+                prm3.Value = MOD_LlaveActual
                 cmd.Parameters.Add(prm3)
 
                 Dim prm4 As New SqlParameter("@grupoubic", SqlDbType.VarChar, 10)
@@ -180,6 +181,7 @@ Public Class FormEGrupoUbicaciones
                 Activa_campos(3)
 
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
 
@@ -283,8 +285,10 @@ Public Class FormEGrupoUbicaciones
         If IsNothing(TreeView1.SelectedNode) Then
             ' With no node selected, an empty group is passed to the report.
             waobras = ""
-        Else
+        ElseIf IsNothing(TreeView1.SelectedNode.Parent) Then
             waobras = Trim(Mid(TreeView1.SelectedNode.Text, 1, 10))
+        Else
+            waobras = Trim(Mid(TreeView1.SelectedNode.Parent.Text, 1, 10))
         End If
 
         Dim myConnectionInfo As New CrystalDecisions.Shared.ConnectionInfo()
@@ -310,6 +314,9 @@ Public Class FormEGrupoUbicaciones
 
         FInf.CrystalReportViewer1.ReportSource = NRep
         FInf.ShowDialog()
+        FInf.Dispose()
+        NRep.Close()
+        NRep.Dispose()
 
     End Sub
 
@@ -354,8 +361,8 @@ Public Class FormEGrupoUbicaciones
 
     Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
         Dim FormA As New FormAAyuda
-        ' This overwrites the shared key that Grabar and Eliminar send as @obra. Buscar keeps
-        ' using the copy taken at load.
+        ' This overwrites the shared key. Buscar, Grabar and Eliminar keep using the copy taken
+        ' at load.
         VELTEVIK_LlaveActual = "FormEGrupoUbicaciones"
         FormA.Show()
     End Sub
