@@ -61,6 +61,7 @@ Public Class FormEAyuda
             Buscar()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -103,6 +104,7 @@ Public Class FormEAyuda
             ' Grabar sends it with the name typed in TxtNombre.
             Inicia_campos()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -148,6 +150,7 @@ Public Class FormEAyuda
 
             Inicia_campos()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -189,6 +192,7 @@ Public Class FormEAyuda
 
             Buscar()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -223,7 +227,9 @@ Public Class FormEAyuda
         CMD.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
 
         CMD.Connection = Conn
-        Dim dr As SqlDataReader = CMD.ExecuteReader
+        Dim dr As SqlDataReader = Nothing
+        Try
+        dr = CMD.ExecuteReader
 
         TreeView1.Nodes.Clear()
         TreeView1.BeginUpdate()
@@ -258,10 +264,12 @@ Public Class FormEAyuda
             End If
         End While
 
-        TreeView1.EndUpdate()
-        dr.Close()
+        Finally
+            TreeView1.EndUpdate()
+            If Not IsNothing(dr) Then dr.Close()
 
-        Cierra_Coneccion()
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub Llena_Grilla()

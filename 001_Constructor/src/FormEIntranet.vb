@@ -60,6 +60,7 @@ Public Class FormEIntranet
             Call Buscar()
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -105,6 +106,7 @@ Public Class FormEIntranet
             Call Inicia_campos()
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -154,6 +156,7 @@ Public Class FormEIntranet
             Call Inicia_campos()
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -199,6 +202,7 @@ Public Class FormEIntranet
                 Call Buscar()
 
             Catch ex As Exception
+                Call Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
 
@@ -248,7 +252,8 @@ Public Class FormEIntranet
         ParEmpresa.Value = VELTEVIK_Empresa
         Comm.Parameters.Add(ParEmpresa)
 
-        Dim DR As SqlClient.SqlDataReader
+        Dim DR As SqlClient.SqlDataReader = Nothing
+        Try
         DR = Comm.ExecuteReader
 
         ' The old nodes are cleared before BeginUpdate, so the tree is briefly empty while the
@@ -294,10 +299,12 @@ Public Class FormEIntranet
             End If
         Loop
 
-        TreeView1.EndUpdate()
+        Finally
+            TreeView1.EndUpdate()
 
-        DR.Close()
-        Call Cierra_Coneccion()
+            If Not IsNothing(DR) Then DR.Close()
+            Call Cierra_Coneccion()
+        End Try
 
     End Sub
 
@@ -432,7 +439,7 @@ Public Class FormEIntranet
                 ParTipoDoc.Value = "Intranet"
                 Comm.Parameters.Add(ParTipoDoc)
 
-                Dim ParNumero As New SqlClient.SqlParameter("@numero", SqlDbType.Int)
+                Dim ParNumero As New SqlClient.SqlParameter("@numero", SqlDbType.BigInt)
                 ParNumero.Value = Val(TxtCodigo.Text)
                 Comm.Parameters.Add(ParNumero)
 
