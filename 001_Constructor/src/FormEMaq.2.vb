@@ -18,6 +18,7 @@ Partial Public Class FormEMaq
         cmd.Parameters.AddWithValue("@IdMaq", Me.TxtIdMaq.Text)
         cmd.Connection = Conn
         Dim dr As SqlDataReader = cmd.ExecuteReader()
+        Try
         If dr.Read Then
             TxtIdMaq.Text = IIf(System.DBNull.Value.Equals(dr.Item("IdMaq")), "", dr.Item("IdMaq"))
             TxtObra.Text = IIf(System.DBNull.Value.Equals(dr.Item("Obra")), "", dr.Item("Obra"))
@@ -82,18 +83,18 @@ Partial Public Class FormEMaq
             If ComboPeriodoFac.Text = "" Then ComboPeriodoFac.Text = aPeriodoFac(2)
             If TxtCantMinimo.Text = 0 Then TxtCantMinimo.Text = 0
 
-            If TxtLitrosInicial.Text = 0 Then TxtLitrosInicial.Text = 0
-            If TxtConsumo.Text = 0 Then TxtConsumo.Text = 0
+            If TxtLitrosInicial.Text = "" Then TxtLitrosInicial.Text = 0
+            If TxtConsumo.Text = "" Then TxtConsumo.Text = 0
 
-            If TxtLitroActual.Text = 0 Then TxtLitroActual.Text = 0
-            If TxtNumGuia.Text = 0 Then TxtNumGuia.Text = 0
-            If TxtTotalDispo.Text = 0 Then TxtTotalDispo.Text = 0
+            If TxtLitroActual.Text = "" Then TxtLitroActual.Text = 0
+            If TxtNumGuia.Text = "" Then TxtNumGuia.Text = 0
+            If TxtTotalDispo.Text = "" Then TxtTotalDispo.Text = 0
 
-            If TxtValorDispo.Text = 0 Then TxtValorDispo.Text = 0
-            If TxtPunitProm.Text = 0 Then TxtPunitProm.Text = 0
-            If TxtNumGuiaDevol.Text = 0 Then TxtNumGuiaDevol.Text = 0
-            If TxtRendimiento.Text = 0 Then TxtRendimiento.Text = 0
-            If TxtCapacidad.Text = 0 Then TxtCapacidad.Text = 0
+            If TxtValorDispo.Text = "" Then TxtValorDispo.Text = 0
+            If TxtPunitProm.Text = "" Then TxtPunitProm.Text = 0
+            If TxtNumGuiaDevol.Text = "" Then TxtNumGuiaDevol.Text = 0
+            If TxtRendimiento.Text = "" Then TxtRendimiento.Text = 0
+            If TxtCapacidad.Text = "" Then TxtCapacidad.Text = 0
 
             If TxtLitroActual.Text = 0 Then TxtLitroActual.Text = 0
 
@@ -107,11 +108,13 @@ Partial Public Class FormEMaq
             If IsNumeric(TxtCapacidad.Text) = True Then TxtCapacidad.Text = CDbl(TxtCapacidad.Text).ToString("N2")
 
         End If
+        Finally
         ' The reader is closed before the connection is closed and before Llena_Detalle and Suma
         ' issue their own commands on Conn. An open reader on the same connection would block
         ' those commands.
         dr.Close()
         Cierra_Coneccion()
+        End Try
 
         ' Built after the load so the label shows the contract's unit, for example "Cantidad(hr)".
         Label29.Text = "Cantidad(" & TxtUnidad.Text & ")"
