@@ -8,12 +8,15 @@ Imports System.Windows.Forms
 Partial Public Class FormEMaq
     Inherits System.Windows.Forms.Form
 
+    Private GrabarOk As Boolean = False
+
     ''' <summary>
     ''' One stored procedure call both creates and updates the machine contract. The header, rate,
     ''' fuel and return fields all go as parameters, and the resulting id and number come back as
     ''' output parameters.
     ''' </summary>
     Private Sub Grabar()
+        GrabarOk = False
         Try
             Abre_Coneccion(False)
             Dim Cmd As New SqlClient.SqlCommand("TORVEREX_MaqContrato_Grabar", Conn)
@@ -173,9 +176,11 @@ Partial Public Class FormEMaq
             ' Only reached when the save did not throw; on an error the fields keep their current
             ' enabled state.
             Activa_Campos(3)
+            GrabarOk = True
         Catch ex As Exception
-            ' The exception text is the only error shown; callers are not told that the save
-            ' failed.
+            Cierra_Coneccion()
+            ' The exception text is the only error shown; GrabarOk stays False so callers can
+            ' tell that the save failed.
             MsgBox(ex.ToString)
         End Try
 
@@ -190,7 +195,7 @@ Partial Public Class FormEMaq
         'validaciones
         If ComboTipoMaq.SelectedIndex = 2 Then
             'equipo
-            If TxtCapacidad.Text = 0 Then
+            If Not IsNumeric(TxtCapacidad.Text) OrElse CDbl(TxtCapacidad.Text) = 0 Then
                 ' Only the third entry of ComboTipoMaq requires a capacity before saving.
                 MsgBox("Debe Llenar Capacidad")
                 Exit Sub
@@ -201,6 +206,7 @@ Partial Public Class FormEMaq
         If ok = True Then
             'Graba el registro
             Grabar()
+            If Not GrabarOk Then Exit Sub
             ' The note is written after Grabar, so for a new record it uses the id and number just
             ' returned.
             If MOD_AccionActual = "Nuevo" Then
@@ -388,7 +394,7 @@ Partial Public Class FormEMaq
         ' With no rate lines left, the minimum and charge settings go back to "No" and the
         ' quantities to 0. This also runs when nothing was selected.
         If DGVTarifas.Rows.Count = 0 Then
-            DataGridView1.DataSource = ""
+            DataGridView1.DataSource = Nothing
             ComboTipoMinimo.Text = "No"
             ComboPeriodoFac.Text = "No"
             ComboCCombustible.Text = "No"
@@ -473,6 +479,7 @@ Partial Public Class FormEMaq
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 'guarda movimiento
                 Grabar()
+                If Not GrabarOk Then Exit Sub
                 cNotas = "Cambio de estado de aprobacion a " + TxtEstadoAprobado.Text + ". Ingreso de Maquinaria Nº" + TxtNroMaq.Text + " Obra:" + TxtObra.Text
                 Graba_Notas("Maq.Ingreso", Val(TxtIdMaq.Text), "Aprobar", cNotas)
             End If
