@@ -11,7 +11,7 @@ Partial Public Class FormEMaq
     ''' 60, efficiency is 120 / 60 = 2.00.
     ''' </summary>
     Private Sub calcularendimiento()
-        Dim LitrosConsumidos As Integer = 0
+        Dim LitrosConsumidos As Double = 0
         If TxtIdMaq.Text <> "" Then
             Abre_Coneccion()
             Dim SQLC As New SqlClient.SqlCommand
@@ -61,7 +61,7 @@ Partial Public Class FormEMaq
         
         ' Any nonzero slip number sets the state to index 2 (returned). A zero leaves the state
         ' unchanged.
-        If CDbl(TxtNumGuiaDevol.Text) <> 0 Then
+        If IsNumeric(TxtNumGuiaDevol.Text) AndAlso CDbl(TxtNumGuiaDevol.Text) <> 0 Then
             ComboEstadoMaq.SelectedIndex = 2
         End If
     End Sub
@@ -104,7 +104,7 @@ Partial Public Class FormEMaq
             sdr = Sqlc.ExecuteReader
             If sdr.Read Then
                 ' Null columns fall back to the first entry of aTipoMinimo or aPeriodoFac, or to
-                ' "No". A null CantMinimo is shown as 0.
+                ' "No". A null minimum, days, price or overtime value is shown as 0.
                 ComboTipoMinimo.Text = IIf(DBNull.Value.Equals(sdr("TipoMinimo")), aTipoMinimo(0), sdr("TipoMinimo"))
                 ComboPeriodoFac.Text = IIf(DBNull.Value.Equals(sdr("PeriodoFac")), aPeriodoFac(0), sdr("PeriodoFac"))
                 ComboCCombustible.Text = IIf(DBNull.Value.Equals(sdr("CCombustible")), "No", sdr("CCombustible"))
@@ -113,11 +113,11 @@ Partial Public Class FormEMaq
                 ComboCAlojamiento.Text = IIf(DBNull.Value.Equals(sdr("CAlojamiento")), "No", sdr("CAlojamiento"))
                 ComboCColacion.Text = IIf(DBNull.Value.Equals(sdr("CColacion")), "No", sdr("CColacion"))
                 TxtCantMinimo.Text = CDbl(IIf(DBNull.Value.Equals(sdr("CantMinimo")), "0", sdr("CantMinimo"))).ToString("N2")
-                TxtCantMin2T.Text = CDbl(sdr("CantMin2T")).ToString("N2")
-                TxtCantMin3T.Text = CDbl(sdr("CantMin3T")).ToString("N2")
-                TxtDiasParaMin.Text = CDbl(sdr("DiasParaMin")).ToString("N2")
-                TxtPUSinOperador.Text = CDbl(sdr("PUSinOperador")).ToString("N2")
-                txthextra.Text = CDbl(sdr("HoraExtra")).ToString("N2")
+                TxtCantMin2T.Text = CDbl(IIf(DBNull.Value.Equals(sdr("CantMin2T")), "0", sdr("CantMin2T"))).ToString("N2")
+                TxtCantMin3T.Text = CDbl(IIf(DBNull.Value.Equals(sdr("CantMin3T")), "0", sdr("CantMin3T"))).ToString("N2")
+                TxtDiasParaMin.Text = CDbl(IIf(DBNull.Value.Equals(sdr("DiasParaMin")), "0", sdr("DiasParaMin"))).ToString("N2")
+                TxtPUSinOperador.Text = CDbl(IIf(DBNull.Value.Equals(sdr("PUSinOperador")), "0", sdr("PUSinOperador"))).ToString("N2")
+                txthextra.Text = CDbl(IIf(DBNull.Value.Equals(sdr("HoraExtra")), "0", sdr("HoraExtra"))).ToString("N2")
             End If
             sdr.Close()
             Cierra_Coneccion()
