@@ -7,6 +7,7 @@ Option Compare Text
 Public Class FormEMaqAdmin
     Public MOD_AccionActual As String
     Public MOD_LlaveActual
+    Private MOD_Grabado As Boolean
 
     Private Sub FormEMaqAdmin_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
@@ -148,6 +149,7 @@ Public Class FormEMaqAdmin
     End Sub
 
     Private Sub Grabar()
+        MOD_Grabado = False
         Try
             Abre_Coneccion()
 
@@ -186,7 +188,7 @@ Public Class FormEMaqAdmin
             param9.Direction = ParameterDirection.Output
             cmd.Parameters.Add(param9)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
             Cierra_Coneccion()
 
             ' The procedure returns the stored id and number through output parameters. They are
@@ -195,8 +197,10 @@ Public Class FormEMaqAdmin
             TxtIdMaq.Text = Val(param8.Value)
             TxtNroMaq.Text = Val(param9.Value)
             Activa_Campos(3)
+            MOD_Grabado = True
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -316,9 +320,9 @@ Public Class FormEMaqAdmin
         End If
         If Verif Then
             Grabar()
-            ' Grabar catches its own exceptions, so this note is written even if the save raised
-            ' an error. It uses whatever id TxtIdMaq holds at that point.
-            Graba_Notas("Maquinaria", Val(TxtIdMaq.Text), "Crea", "Crea Ingreso de maquinaria Nº" + TxtNroMaq.Text + " Obra:" + TxtObra.Text)
+            ' Grabar catches its own exceptions, so this note is written only when the save
+            ' succeeded. It uses the id TxtIdMaq holds at that point.
+            If MOD_Grabado Then Graba_Notas("Maquinaria", Val(TxtIdMaq.Text), "Crea", "Crea Ingreso de maquinaria Nº" + TxtNroMaq.Text + " Obra:" + TxtObra.Text)
         End If
     End Sub
     Private Sub ButtonEditar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
