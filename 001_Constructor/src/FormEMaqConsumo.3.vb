@@ -254,8 +254,8 @@ Partial Public Class FormEMaqConsumo
                 TxtPUSinOp.Text = 0
             End If
             RegCarga2.Close()
-            Cierra_Coneccion()
         End If
+        Cierra_Coneccion()
         Define_Paneles()
     End Sub
 
