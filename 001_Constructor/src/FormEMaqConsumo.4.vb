@@ -7,6 +7,8 @@ Imports System.Data.SqlClient
 Partial Public Class FormEMaqConsumo
     Inherits System.Windows.Forms.Form
 
+    Private GrabarExitoso As Boolean
+
     Private Sub Llena_Detalle()
         Abre_Coneccion(False)
         Dim Sentencia_Select As New SqlDataAdapter("exec TORVEREX_MaqConsumoDet_buscar @IdMConsumoCab", Conn)
@@ -43,8 +45,8 @@ Partial Public Class FormEMaqConsumo
     End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
-        ' Only a text of exactly one space matches this check.
-        If TxtNBitacora.Text = " " Then
+        ' An empty or blank text matches this check.
+        If Trim(TxtNBitacora.Text) = "" Then
             MsgBox("Debe agregar N° de Bitacora.")
             Exit Sub
         End If
@@ -65,10 +67,11 @@ Partial Public Class FormEMaqConsumo
         ExcluyeAviso()
 
         ' After a save the form stays in edit mode for the same header.
-        MOD_AccionActual = "Editar"
+        If GrabarExitoso Then MOD_AccionActual = "Editar"
     End Sub
 
     Private Sub Grabar()
+        GrabarExitoso = False
         Try
             Abre_Coneccion(False)
             Dim Comm As New SqlCommand
@@ -216,6 +219,7 @@ Partial Public Class FormEMaqConsumo
             ' @IdMConsumoCabAct is written back so later saves, line edits and sums use it.
             TxtIdMConsumoCab.Text = CampoCodigoOUT.Value
             Activa_Campos(3)
+            GrabarExitoso = True
 
             If define_descuadre() = False Then
                 LabelDescuadrado.Visible = False
@@ -343,7 +347,7 @@ Partial Public Class FormEMaqConsumo
                 TxtCantidad.Text = (CDbl(txtDistancia.Text) * CDbl(txtCapacidad.Text)).ToString("N2")
                 TxtTotal.Text = (CDbl(TxtCantidad.Text) * CDbl(txtPUnitarios.Text)).ToString("N2")
             Else
-                TxtTotal.Text = 0
+                TxtTotal.Text = CDbl(0).ToString("N2")
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
