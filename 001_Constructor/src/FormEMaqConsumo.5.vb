@@ -170,22 +170,25 @@ Partial Public Class FormEMaqConsumo
 
             Dim Reader As SqlClient.SqlDataReader
             Reader = Cmd.ExecuteReader
-            ' With no row, the three fields keep whatever values they held from the previous
-            ' lookup.
+            ' With no row, the three fields are cleared so no value from a previous lookup is
+            ' reused.
             If Reader.Read Then
                 parEmpresa = IIf(IsDBNull(Reader("parEmpresa")), "", Reader("parEmpresa"))
                 parDoc = IIf(IsDBNull(Reader("parDoc")), "", Reader("parDoc"))
                 CambioAMonedaEmp = IIf(IsDBNull(Reader("CombioAMonedaEmp")), "", Reader("CombioAMonedaEmp"))
 
+            Else
+                parEmpresa = ""
+                parDoc = ""
+                CambioAMonedaEmp = ""
             End If
             Reader.Close()
             Cierra_Coneccion()
 
 
             ' A negative value from the procedure means the rate has to be typed in by hand, so
-            ' the parity panel is shown with empty fields. Val("") is 0, so a missing value takes
-            ' the other branch.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' the parity panel is shown with empty fields. A missing value is handled the same way.
+            If Val(CambioAMonedaEmp) < 0 OrElse Not IsNumeric(parDoc) OrElse Not IsNumeric(CambioAMonedaEmp) Then
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -214,6 +217,8 @@ Partial Public Class FormEMaqConsumo
     Private Sub BotonAceptarParidadDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonAceptarParidadDoc.Click
         If Not IsNumeric(TxtParidad.Text) Then
             MessageBox.Show("Ingrese valores numéricos")
+        ElseIf Not IsNumeric(parEmpresa) OrElse CDbl(parEmpresa) = 0 Then
+            MessageBox.Show("No existe paridad de la empresa para la fecha")
         Else
             ' This converts the typed parity using the company parity from the last lookup, e.g.
             ' 950 / 1.25 = 760.00000000.
