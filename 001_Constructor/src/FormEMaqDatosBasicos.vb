@@ -4,6 +4,7 @@ Public Class FormEMaqDatosBasicos
     Public MOD_LlaveActual
     Public KeyBuscar As Long
     Public KeyBuscar1 As Long
+    Private MOD_Grabado As Boolean
     Private Sub FormEEPDatosBasicos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Call ClearMemory()
     End Sub
@@ -137,6 +138,7 @@ Public Class FormEMaqDatosBasicos
         End If
     End Sub
     Private Sub Grabar()
+        MOD_Grabado = False
         Try
             Call Abre_Coneccion(False)
             Dim cmm As New SqlClient.SqlCommand("TORVEREX_maqcontrato_GrabarDatos", Conn)
@@ -197,17 +199,20 @@ Public Class FormEMaqDatosBasicos
             cmm.Parameters.Add(parm17)
 
             dr = cmm.ExecuteReader()
+            dr.Close()
             Call Cierra_Coneccion()
             ' The procedure returns the key and contract number as output parameters. On a new
             ' contract this is where TxtIdMaq stops being 0, and the note written after Grabar
             ' relies on that.
             TxtIdMaq.Text = parm15.Value
             TxtNroContrato.Text = parm16.Value
+            MOD_Grabado = True
             ' This re-syncs the parameter rows for the saved contract and type, then drops back to
             ' view mode. If an error is caught, the form stays in edit mode.
             Call actualizar()
             Call Activa_Campos(3)
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -221,11 +226,13 @@ Public Class FormEMaqDatosBasicos
         End If
         If VarControl Then
             Call Grabar()
+            If Not MOD_Grabado Then Exit Sub
             If (MOD_AccionActual = "Nuevo") Then
                 ' The note uses TxtIdMaq as it stands after Grabar, so a new contract's note is
                 ' filed under its new id. "Nuevo" is compared case-insensitively under Option
                 ' Compare Text.
                 Call Graba_Notas("Maquinaria", Val(TxtIdMaq.Text), "Crea", "Crea Datos Basicos de Maquinaria Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
+                MOD_AccionActual = "Editar"
             Else
                 Call Graba_Notas("Maquinaria", Val(TxtIdMaq.Text), "Modifica", "Modifica Datos Basicos de Maquinaria Nº" & TxtNroContrato.Text & " Obra:" & VELTEVIK_Obra)
             End If
@@ -506,6 +513,7 @@ Public Class FormEMaqDatosBasicos
             Call Cierra_Coneccion()
             Call BuscarGrillaDatos()
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
