@@ -249,6 +249,7 @@ Public Class FormEMaqLiquidacion
             ButtonAdjuntos.Enabled = True
             '
 
+            ButtonImprimir.Enabled = True
             ButtonFacturar.Enabled = True
 
             '
@@ -291,12 +292,12 @@ Public Class FormEMaqLiquidacion
                 DTPFecha.Text = IIf(DBNull.Value.Equals(Dr("Fecha")) = True, "", Dr("Fecha"))
                 TxtCantAPagar.Text = IIf(DBNull.Value.Equals(Dr("Cantidad")) = True, "0", Dr("Cantidad"))
 
-                TxtDiasCorridos.Text = IIf(DBNull.Value.Equals(Dr("DiasCorridos")) = True, "", Dr("DiasCorridos"))
+                TxtDiasCorridos.Text = IIf(DBNull.Value.Equals(Dr("DiasCorridos")) = True, "0", Dr("DiasCorridos"))
                 txtSbTotal.Text = IIf(DBNull.Value.Equals(Dr("SbTotal")) = True, "0", Dr("SbTotal"))
                 ' Replaces the Cantidad value read just before, so the box ends up holding
                 ' CantAPagar.
                 TxtCantAPagar.Text = IIf(DBNull.Value.Equals(Dr("CantAPagar")) = True, "0", Dr("CantAPagar"))
-                TxtDescuento.Text = IIf(DBNull.Value.Equals(Dr("Descuento")) = True, "", Dr("Descuento"))
+                TxtDescuento.Text = IIf(DBNull.Value.Equals(Dr("Descuento")) = True, "0", Dr("Descuento"))
                 TxtNotasDescuento.Text = IIf(DBNull.Value.Equals(Dr("NotasDescuento")) = True, "", Dr("NotasDescuento"))
                 txtNeto.Text = IIf(DBNull.Value.Equals(Dr("Neto")) = True, "0", Dr("Neto"))
                 txtNotas.Text = IIf(DBNull.Value.Equals(Dr("Notas")) = True, "", Dr("Notas"))
@@ -309,7 +310,7 @@ Public Class FormEMaqLiquidacion
                 ' Replaces CantMinima, so the box ends up holding CantidadMinimo. Grabar sends
                 ' this one value as both @CantMinima and @CantidadMinimo.
                 txtCantMinima.Text = IIf(DBNull.Value.Equals(Dr("CantidadMinimo")) = True, "", Dr("CantidadMinimo"))
-                TxtFactorMinimo.Text = IIf(DBNull.Value.Equals(Dr("FactorMinimo")) = True, "", Dr("FactorMinimo"))
+                TxtFactorMinimo.Text = IIf(DBNull.Value.Equals(Dr("FactorMinimo")) = True, "0", Dr("FactorMinimo"))
                 '
                 If IsNumeric(txtPUnitarios.Text) Then txtPUnitarios.Text = CDbl(txtPUnitarios.Text).ToString("N2")
                 ' N2 rounds to two decimals and adds group separators; for example, 1234.567
@@ -483,10 +484,10 @@ Public Class FormEMaqLiquidacion
     End Sub
     '
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
-        ' Only state 1, which ButtonEnviar sets after mailing the approvers, is reset here, and
-        ' state 2 passes through unchanged. The pending state must be set before Grabar so the
+        ' State 1, which ButtonEnviar sets after mailing the approvers, and state 2 are both
+        ' reset here. The pending state must be set before Grabar so the
         ' saved row carries it.
-        If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then             'Si modifica doc  Aprobado pasa a estado pendiente
+        If TxtEstadoAprobado.Text = aEstadoAprobado(1) OrElse TxtEstadoAprobado.Text = aEstadoAprobado(2) Then             'Si modifica doc  Aprobado pasa a estado pendiente
             TxtEstadoAprobado.Text = aEstadoAprobado(0)                 'tiene que ser antes de Graba
             ButtonAprobado.Enabled = False
             Borra_Aprobadores("Liquidacion Maq", Val(TxtIdMLiq.Text))
@@ -733,10 +734,10 @@ Public Class FormEMaqLiquidacion
             ' comes after it, so the shown figures may not multiply out. For example, quantity 3
             ' at 3.333 gives 9.999, which is shown as 10.00 next to a price of 3.33.
             txtSbTotal.Text = CDbl(TxtCantAPagar.Text) * CDbl(txtPUnitarios.Text)
-            ' Any discount entered is discarded whenever the procedure returns a row. Because
-            ' Grabar calls this first, the saved Descuento is then 0 and Neto equals SbTotal.
-            TxtDescuento.Text = 0
-            txtNeto.Text = txtSbTotal.Text
+            ' The discount entered is kept and Neto is SbTotal less that discount. A discount box
+            ' that does not hold a number is set to 0.
+            If Not IsNumeric(TxtDescuento.Text) Then TxtDescuento.Text = 0
+            txtNeto.Text = CDbl(txtSbTotal.Text) - CDbl(TxtDescuento.Text)
 
             '
             If IsNumeric(txtCantHormetro.Text) Then txtCantHormetro.Text = CDbl(txtCantHormetro.Text).ToString("N2")
@@ -810,6 +811,8 @@ Public Class FormEMaqLiquidacion
         Reporte.SetParameterValue("@HoraExtra", CDbl(lblhextra.Text))
         MiFormulario.CrystalReportViewer1.ReportSource = Reporte
         MiFormulario.ShowDialog()
+        Reporte.Close()
+        Reporte.Dispose()
 
     End Sub
     '
