@@ -196,9 +196,9 @@ Public Class FormEMaqRepartir
 
 
         ' The ButtonElimina handlers raise the balance without disabling ButtonGrabar, so this
-        ' check is what still blocks saving after a slot is removed. Val parses invariantly and
-        ' stops at the first character it cannot read.
-        If Val(TxtSaldo.Text) <> 0 Then
+        ' check is what still blocks saving after a slot is removed. The balance is parsed with
+        ' the current culture, as elsewhere in this form.
+        If CType(TxtSaldo.Text, Double) <> 0 Then
 
             MsgBox("Saldo debe ser igual a 0")
 
@@ -211,8 +211,8 @@ Public Class FormEMaqRepartir
     End Sub
     ''' <summary>
     ''' The original line is deleted first and the replacement lines are inserted afterwards. Each
-    ''' stored procedure call runs on its own on the shared Conn. An exception after the delete goes
-    ''' straight to the outer Catch, and whatever was already written stays in place.
+    ''' stored procedure call runs on the shared Conn inside one transaction. An exception goes
+    ''' to the outer Catch, which rolls back whatever was already written.
     ''' </summary>
     Private Sub Grabar()
 
@@ -227,12 +227,14 @@ Public Class FormEMaqRepartir
         If Not IsNumeric(TxtCantidad6.Text) Then TxtCantidad6.Text = 0
 
 
+        Dim tr As Data.SqlClient.SqlTransaction = Nothing
         Try
             Abre_Coneccion(False)
+            tr = Conn.BeginTransaction()
 
             ' The original detail row is removed before any of the six replacement lines is
             ' written. The replacements reuse its header id and unit price.
-            Dim sqlcmd As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Eliminar", Conn)
+            Dim sqlcmd As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Eliminar", Conn, tr)
             sqlcmd.CommandType = CommandType.StoredProcedure
             Dim parId As New Data.SqlClient.SqlParameter("@IdMConsumoDet", SqlDbType.BigInt)
             parId.Value = TxtIdDetalle.Text
@@ -245,7 +247,7 @@ Public Class FormEMaqRepartir
             ' Only slots with a non-zero quantity produce a row.
             If CType(TxtCantidad1.Text, Double) <> 0 Then
 
-                Dim sqlcmd4 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn)
+                Dim sqlcmd4 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn, tr)
                 sqlcmd4.CommandType = CommandType.StoredProcedure
 
 
@@ -301,7 +303,7 @@ Public Class FormEMaqRepartir
 
             If CType(TxtCantidad2.Text, Double) <> 0 Then
 
-                Dim sqlcmd5 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn)
+                Dim sqlcmd5 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn, tr)
                 sqlcmd5.CommandType = CommandType.StoredProcedure
 
 
@@ -353,7 +355,7 @@ Public Class FormEMaqRepartir
             If CType(TxtCantidad3.Text, Double) <> 0 Then
 
 
-                Dim sqlcmd6 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn)
+                Dim sqlcmd6 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn, tr)
                 sqlcmd6.CommandType = CommandType.StoredProcedure
 
 
@@ -404,7 +406,7 @@ Public Class FormEMaqRepartir
 
             If CType(TxtCantidad4.Text, Double) <> 0 Then
 
-                Dim sqlcmd7 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn)
+                Dim sqlcmd7 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn, tr)
                 sqlcmd7.CommandType = CommandType.StoredProcedure
 
 
@@ -455,7 +457,7 @@ Public Class FormEMaqRepartir
 
             If CType(TxtCantidad5.Text, Double) <> 0 Then
 
-                Dim sqlcmd8 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn)
+                Dim sqlcmd8 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn, tr)
                 sqlcmd8.CommandType = CommandType.StoredProcedure
 
 
@@ -508,7 +510,7 @@ Public Class FormEMaqRepartir
             If CType(TxtCantidad6.Text, Double) <> 0 Then
 
 
-                Dim sqlcmd9 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn)
+                Dim sqlcmd9 As New Data.SqlClient.SqlCommand("TORVEREX_MaqConsumodet_Grabar", Conn, tr)
                 sqlcmd9.CommandType = CommandType.StoredProcedure
 
 
@@ -566,6 +568,7 @@ Public Class FormEMaqRepartir
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
+            tr.Commit()
             MsgBox("Se realizo distribución de Consumo, Debe Actualizar Avance de Obra")
 
             Cierra_Coneccion()
@@ -573,6 +576,8 @@ Public Class FormEMaqRepartir
             Me.Close()
 
         Catch ex As Exception
+            If tr IsNot Nothing AndAlso tr.Connection IsNot Nothing Then tr.Rollback()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -774,6 +779,7 @@ Public Class FormEMaqRepartir
     Private Sub ButtonElimina1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina1.Click
 
         TxtSaldo.Text = CType(TxtSaldo.Text, Double) + CType(TxtCantidad1.Text, Double)
+        ButtonRepartir.Enabled = True
         TxtCantidad1.Text = 0
         TxtCodigoArea1.Text = ""
         TxtNombreArea1.Text = ""
@@ -785,6 +791,7 @@ Public Class FormEMaqRepartir
     Private Sub ButtonElimina2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina2.Click
 
         TxtSaldo.Text = CType(TxtSaldo.Text, Double) + CType(TxtCantidad2.Text, Double)
+        ButtonRepartir.Enabled = True
         TxtCantidad2.Text = 0
         TxtCodigoArea2.Text = ""
         TxtNombreArea2.Text = ""
@@ -796,6 +803,7 @@ Public Class FormEMaqRepartir
     Private Sub ButtonElimina3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina3.Click
 
         TxtSaldo.Text = CType(TxtSaldo.Text, Double) + CType(TxtCantidad3.Text, Double)
+        ButtonRepartir.Enabled = True
         TxtCantidad3.Text = 0
         TxtCodigoArea3.Text = ""
         TxtNombreArea3.Text = ""
@@ -807,6 +815,7 @@ Public Class FormEMaqRepartir
     Private Sub ButtonElimina4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina4.Click
 
         TxtSaldo.Text = CType(TxtSaldo.Text, Double) + CType(TxtCantidad4.Text, Double)
+        ButtonRepartir.Enabled = True
         TxtCantidad4.Text = 0
         TxtCodigoArea4.Text = ""
         TxtNombreArea4.Text = ""
@@ -818,6 +827,7 @@ Public Class FormEMaqRepartir
     Private Sub ButtonElimina5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina5.Click
 
         TxtSaldo.Text = CType(TxtSaldo.Text, Double) + CType(TxtCantidad5.Text, Double)
+        ButtonRepartir.Enabled = True
         TxtCantidad5.Text = 0
         TxtCodigoArea5.Text = ""
         TxtNombreArea5.Text = ""
@@ -829,6 +839,7 @@ Public Class FormEMaqRepartir
     Private Sub ButtonElimina6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina6.Click
 
         TxtSaldo.Text = CType(TxtSaldo.Text, Double) + CType(TxtCantidad6.Text, Double)
+        ButtonRepartir.Enabled = True
         TxtCantidad6.Text = 0
         TxtCodigoArea6.Text = ""
         TxtNombreArea6.Text = ""
