@@ -131,7 +131,7 @@ Public Class FormEMaqTarifa
             TxtSubTotOC.Text = IIf(DBNull.Value.Equals(Lector.Item("SubTotOC")), "0", Lector.Item("SubTotOC"))
             TxtCantConsumo.Text = IIf(DBNull.Value.Equals(Lector.Item("CantConsumo")), "0", Lector.Item("CantConsumo"))
             TxtValConsumo.Text = IIf(DBNull.Value.Equals(Lector.Item("ValConsumo")), "0", Lector.Item("ValConsumo"))
-            DtpFechaEmision.Text = IIf(DBNull.Value.Equals(Lector.Item("FEmision")), "0", Lector.Item("FEmision"))
+            DtpFechaEmision.Text = IIf(DBNull.Value.Equals(Lector.Item("FEmision")), "01/01/1900", Lector.Item("FEmision"))
             ComboVigencia.Text = IIf(DBNull.Value.Equals(Lector.Item("EstadoVigente")), "", Lector.Item("EstadoVigente"))
             TxtMoneda.Text = IIf(DBNull.Value.Equals(Lector.Item("moneda")), "", Lector.Item("moneda"))
             txtidrec.Text = IIf(DBNull.Value.Equals(Lector.Item("idrec")), "", Lector.Item("idrec"))
@@ -214,8 +214,9 @@ Public Class FormEMaqTarifa
 
             Dim dr1 As SqlDataReader = Cmd.ExecuteReader()
 
-            ' Closing the connection also ends the reader, and SqlClient fills output parameters
+            ' The reader is closed before the connection, since SqlClient fills output parameters
             ' only once the reader is done.
+            dr1.Close()
             Cierra_Coneccion()
 
             TxtIdMaqDet.Text = prmIdMaqDet1.Value
@@ -229,6 +230,7 @@ Public Class FormEMaqTarifa
 
         Catch ex As Exception
 
+            Cierra_Coneccion()
             MsgBox(ex.ToString())
 
 
@@ -315,6 +317,7 @@ Public Class FormEMaqTarifa
 
         Catch ex As Exception
 
+            Cierra_Coneccion()
             MsgBox(ex.ToString())
 
         End Try
@@ -378,6 +381,7 @@ Public Class FormEMaqTarifa
     ''' a new one starting 31/03 is rejected and one starting 01/04 passes.
     ''' </summary>
     Private Function Chequea_Fecha() As Boolean
+        Dim Lector As SqlDataReader = Nothing
         Try
             Dim Comm2 As SqlCommand
             Dim strsqlxp As String
@@ -395,7 +399,7 @@ Public Class FormEMaqTarifa
             Comm2.Parameters.AddWithValue("@VigenciaDesde", DTPVigenciaDesde.Value.ToString("dd/MM/yyyy"))
 
             Comm2.Connection = Conn
-            Dim Lector As SqlDataReader = Comm2.ExecuteReader
+            Lector = Comm2.ExecuteReader
 
             If Lector.Read Then
                 MsgBox("Existe registro con fecha hasta, superior a actual fecha desde. Debe corregir para continuar")
@@ -403,12 +407,14 @@ Public Class FormEMaqTarifa
             Else
                 Chequea_Fecha = True
             End If
-            Cierra_Coneccion()
         Catch ex As Exception
 
             ' Any error blocks the save, because the function returns False.
             MsgBox(ex.ToString + "  " + DTPVigenciaDesde.Value.ToString)
             Chequea_Fecha = False
+        Finally
+            If Lector IsNot Nothing Then Lector.Close()
+            Cierra_Coneccion()
         End Try
 
 
