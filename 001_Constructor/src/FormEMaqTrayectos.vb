@@ -57,9 +57,8 @@ Public Class FormEMaqTrayectos
                 command.CommandType = CommandType.StoredProcedure
 
                 rp1 = New SqlParameter("@IdMaqTray", SqlDbType.BigInt)
-                ' The id comes from the hidden box filled by DGVBuscar_Click, so the deleted route
-                ' is the one last clicked, not necessarily the current row.
-                rp1.Value = Val(TxtIdMaqTray.Text)
+                ' The id comes from the current grid row, so the deleted route is the selected one.
+                rp1.Value = DGVBuscar.Item("IdMaqTray", DGVBuscar.CurrentCell.RowIndex).Value
                 command.Parameters.Add(rp1)
 
                 Try
@@ -107,7 +106,7 @@ Public Class FormEMaqTrayectos
         End If
 
         'GRABAR UNA DISTANCIA VALIDA
-        If TxtDistancia.Text = 0 Then
+        If Not IsNumeric(TxtDistancia.Text) OrElse CDbl(TxtDistancia.Text) = 0 Then
             MsgBox("Debe agregar Distancia Valida.")
             validar = False
         End If
@@ -249,6 +248,7 @@ Public Class FormEMaqTrayectos
             VELTEVIK_varnum2 = 0
             VELTEVIK_varstr1 = ""
             VELTEVIK_varstr2 = ""
+            VELTEVIK_varstr6 = ""
 
             If (DGVBuscar.CurrentCell.Selected) Then
                 VELTEVIK_varstr6 = DGVBuscar.Item("Codigo", DGVBuscar.CurrentCell.RowIndex).Value
