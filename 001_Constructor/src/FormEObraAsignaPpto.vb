@@ -52,7 +52,7 @@ Public Class FormEObraAsignaPpto
                 TxtIdPptoAnt.Text = IIf(System.DBNull.Value.Equals(dr.Item("IdPpto")), "", dr.Item("IdPpto"))
                 ' The Ant box keeps the budget id the job already had, so ButtonGrabar can tell a
                 ' change; the visible fields are filled only when that id is not zero.
-                If TxtIdPptoAnt.Text <> 0 Then
+                If Val(TxtIdPptoAnt.Text) <> 0 Then
                     TxtIdPpto.Text = IIf(System.DBNull.Value.Equals(dr.Item("IdPpto")), "", dr.Item("IdPpto"))
                     TxtNroPpto.Text = IIf(System.DBNull.Value.Equals(dr.Item("NroPpto")), "", dr.Item("NroPpto"))
                     TxtNombrePpto.Text = IIf(System.DBNull.Value.Equals(dr.Item("NombrePpto")), "", dr.Item("NombrePpto"))
@@ -60,7 +60,7 @@ Public Class FormEObraAsignaPpto
                 ' Same pattern as the original budget: the old id is kept apart from the editable
                 ' id.
                 TxtIdPptoTrabajoAnt.Text = IIf(System.DBNull.Value.Equals(dr.Item("IdPptoTrabajo")), "", dr.Item("IdPptoTrabajo"))
-                If TxtIdPptoTrabajoAnt.Text <> 0 Then
+                If Val(TxtIdPptoTrabajoAnt.Text) <> 0 Then
                     TxtIdPptoTrabajo.Text = IIf(System.DBNull.Value.Equals(dr.Item("IdPptoTrabajo")), "", dr.Item("IdPptoTrabajo"))
                     TxtNroPptoTrabajo.Text = IIf(System.DBNull.Value.Equals(dr.Item("NroPptoTrabajo")), "", dr.Item("NroPptoTrabajo"))
                     TxtNombrePptoTrabajo.Text = IIf(System.DBNull.Value.Equals(dr.Item("NombrePptoTrabajo")), "", dr.Item("NombrePptoTrabajo"))
