@@ -356,7 +356,7 @@ Public Class FormEObraDocumentos
                 Dim pTipoDoc As New SqlClient.SqlParameter("@tipodoc", SqlDbType.VarChar, 20)
                 pTipoDoc.Value = "Doct.Obra" & VELTEVIK_Obra
                 com.Parameters.Add(pTipoDoc)
-                Dim pnumero As New SqlClient.SqlParameter("@numero", SqlDbType.Int)
+                Dim pnumero As New SqlClient.SqlParameter("@numero", SqlDbType.Float)
                 pnumero.Value = Val(TxtCodigo.Text)
                 com.Parameters.Add(pnumero)
                 Dim pArchivo As New SqlClient.SqlParameter("@archivo", SqlDbType.VarChar, 200)
