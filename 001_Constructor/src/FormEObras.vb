@@ -665,6 +665,7 @@ Public Class FormEObras
                     Me.Close()
 
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             End If
@@ -763,6 +764,7 @@ Public Class FormEObras
                         ' Reloads the header fields and the warehouse grid.
                         Llena_Campos()
                     Catch ex As Exception
+                        Cierra_Coneccion()
                         MsgBox(ex.ToString)
                     End Try
                 End If
