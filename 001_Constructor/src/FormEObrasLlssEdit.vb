@@ -69,7 +69,7 @@ Public Class FormEObrasLlssEdit
             TxtIdAnalisis.Text = IIf(DBNull.Value.Equals(DR("IdAnalisis")), "", DR("IdAnalisis"))
             TxtNombreRec.Text = IIf(DBNull.Value.Equals(DR("NombreRec")), "", DR("NombreRec"))
             TxtUnidad.Text = IIf(DBNull.Value.Equals(DR("Unidad")), "", DR("Unidad"))
-            TxtPorcentaje.Text = IIf(DBNull.Value.Equals(DR("Porcentaje")), "", DR("Porcentaje"))
+            TxtPorcentaje.Text = IIf(DBNull.Value.Equals(DR("Porcentaje")), 0, DR("Porcentaje"))
             ' Shows the percentage with two decimals, so 12.5 appears as 12.50 in the current
             ' culture.
             TxtPorcentaje.Text = CDbl(TxtPorcentaje.Text).ToString("N2")
