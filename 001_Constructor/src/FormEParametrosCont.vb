@@ -332,6 +332,7 @@ Public Class FormEParametrosCont
             ' On any failure Activa_Campos(3) is skipped, so the form stays in edit mode with the
             ' typed values kept.
             MsgBox(ex.ToString)
+            Call Cierra_Coneccion()
         End Try
     End Sub
 
