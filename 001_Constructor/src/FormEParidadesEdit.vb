@@ -59,6 +59,7 @@ Public Class FormEParidadesEdit
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
 
         End Try
