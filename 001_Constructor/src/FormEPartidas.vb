@@ -11,6 +11,7 @@ Public Class FormEPartidas
     Public KeyBuscar As Long
     Public wIdPptoOrigen As Long
     Public xPartida, xDescripcion, xUnidad As String
+    Private UltimoGrabarOk As Boolean
     '----------------------------------------------------
 
     Private Sub FormEPartidas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -253,6 +254,7 @@ Public Class FormEPartidas
 
         ' Boton GRABAR COMUN PARA TODO
         ' GRABA CABEZA Y RECURSOS
+        UltimoGrabarOk = False
 
 
         Try
@@ -343,6 +345,7 @@ Public Class FormEPartidas
             TxtPartida.Text = param17.Value
 
             Activa_Campos(3)
+            UltimoGrabarOk = True
 
         Catch ex As Exception
             MsgBox(ex.ToString())
@@ -366,9 +369,10 @@ Public Class FormEPartidas
             Exit Sub
         End If
 
-        ' Grabar shows its own errors and returns normally, so the next step runs whether or not
-        ' the save succeeded.
+        ' Grabar shows its own errors and returns normally; the next step runs only if the save
+        ' succeeded.
         Grabar()
+        If Not UltimoGrabarOk Then Exit Sub
 
         If MOD_AccionActual = "Nuevo" Then
             ' MOD_AccionActual stays "Nuevo" after the save, which keeps the resource panel
@@ -638,6 +642,7 @@ Public Class FormEPartidas
 
         ' Grabar must run first so TxtPartida holds the new code passed as @Partida below.
         Grabar()
+        If Not UltimoGrabarOk Then Exit Sub
 
         Try
             Abre_Coneccion(False)
@@ -719,6 +724,8 @@ Public Class FormEPartidas
 
         formInf.CrystalReportViewer1.ReportSource = reportDocument9
         formInf.ShowDialog()
+        reportDocument9.Close()
+        reportDocument9.Dispose()
     End Sub
 
 

@@ -41,6 +41,8 @@ Partial Public Class FormEPartidasSub
 
         f.CrystalReportViewer1.ReportSource = rpDoc
         f.ShowDialog()
+        rpDoc.Close()
+        rpDoc.Dispose()
     End Sub
 
     Private Sub ButtonVerRecurso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonVerRecurso.Click
