@@ -66,9 +66,11 @@ Public Class FormEPartidasGrupo
             Exit Sub
         End If
 
-        ' The in-use check runs on the code loaded by the last selection, before the leaf check
+        If IsNothing(TreeView1.SelectedNode) Then Exit Sub
+
+        ' The in-use check runs on the selected node's code, before the leaf check
         ' below.
-        wrespuesta2 = Control_Eliminacion("GrupoPartida", TxtGrupo.Text)
+        wrespuesta2 = Control_Eliminacion("GrupoPartida", Mid(TreeView1.SelectedNode.Text, 1, wn1 + wn2 + wn3 + wn4 + wn5))
         If wrespuesta2 = "No" Then
             MsgBox("El registro esta en uso. No se puede eliminar.")
             Exit Sub
@@ -169,24 +171,24 @@ Public Class FormEPartidasGrupo
             ' The parent code keeps the segments above this level and zeroes the rest, e.g.
             ' "0103000000" gives parent "0100000000".
             xnivelsup = Mid(TxtGrupo.Text, 1, wn1) + Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5)
-            ' The segment is compared as a number, so "00" counts as zero; a zero parent segment
-            ' means the previous level is blank.
-            If Mid(TxtGrupo.Text, 1, wn1) = 0 Then
+            ' The segment is compared with zeros of its full width; a zero parent segment means
+            ' the previous level is blank.
+            If Mid(TxtGrupo.Text, 1, wn1) = Mid("0000000000", 1, wn1) Then
                 existeup = False
             End If
         ElseIf wi = 3 Then
             xnivelsup = Mid(TxtGrupo.Text, 1, wn1 + wn2) + Mid("0000000000", 1, wn3 + wn4 + wn5)
-            If Mid(TxtGrupo.Text, wn1 + 1, wn2) = 0 Then
+            If Mid(TxtGrupo.Text, wn1 + 1, wn2) = Mid("0000000000", 1, wn2) Then
                 existeup = False
             End If
         ElseIf wi = 4 Then
             xnivelsup = Mid(TxtGrupo.Text, 1, wn1 + wn2 + wn3) + Mid("0000000000", 1, wn4 + wn5)
-            If Mid(TxtGrupo.Text, wn1 + wn2 + 1, wn3) = 0 Then
+            If Mid(TxtGrupo.Text, wn1 + wn2 + 1, wn3) = Mid("0000000000", 1, wn3) Then
                 existeup = False
             End If
         ElseIf wi = 5 Then
             xnivelsup = Mid(TxtGrupo.Text, 1, wn1 + wn2 + wn3 + wn4) + Mid("0000000000", 1, wn5)
-            If Mid(TxtGrupo.Text, wn1 + wn2 + wn3 + 1, wn4) = 0 Then
+            If Mid(TxtGrupo.Text, wn1 + wn2 + wn3 + 1, wn4) = Mid("0000000000", 1, wn4) Then
                 existeup = False
             End If
         End If
@@ -396,7 +398,13 @@ Public Class FormEPartidasGrupo
         CR.SetParameterValue("@empresa", VELTEVIK_Empresa)
 
         VER.CrystalReportViewer1.ReportSource = CR
-        VER.ShowDialog()
+        Try
+            VER.ShowDialog()
+        Finally
+            VER.Dispose()
+            CR.Close()
+            CR.Dispose()
+        End Try
 
     End Sub
 
