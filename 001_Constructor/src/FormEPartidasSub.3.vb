@@ -36,12 +36,12 @@ Partial Public Class FormEPartidasSub
                 ComboVigente.Text = IIf(DBNull.Value.Equals(dtr.Item("Vigente")), "", dtr.Item("Vigente"))
                 ' The decimals for each amount come from a stored setting, e.g. a setting of 2
                 ' gives the format "N2", which shows 1234.5 as 1,234.50.
-                TxtSumaVU.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("SumaVU")), "", dtr.Item("SumaVU"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_SumaVU", dsN).ToString)
-                TxtSumaPorc.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("SumaPorc")), "", dtr.Item("SumaPorc"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_SumaPorc", dsN).ToString)
-                TxtImprevistos.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("Imprevistos")), "", dtr.Item("Imprevistos"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_Imprevistos", dsN).ToString)
-                TxtGastosGenerales.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("GastosGenerales")), "", dtr.Item("GastosGenerales"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_GastosGenerales", dsN).ToString)
-                TxtUtilidad.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("Utilidad")), "", dtr.Item("Utilidad"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_Utilidad", dsN).ToString)
-                TxtPUnitario.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("PUnitario")), "", dtr.Item("PUnitario"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_PUnitario", dsN).ToString)
+                TxtSumaVU.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("SumaVU")), 0, dtr.Item("SumaVU"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_SumaVU", dsN).ToString)
+                TxtSumaPorc.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("SumaPorc")), 0, dtr.Item("SumaPorc"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_SumaPorc", dsN).ToString)
+                TxtImprevistos.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("Imprevistos")), 0, dtr.Item("Imprevistos"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_Imprevistos", dsN).ToString)
+                TxtGastosGenerales.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("GastosGenerales")), 0, dtr.Item("GastosGenerales"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_GastosGenerales", dsN).ToString)
+                TxtUtilidad.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("Utilidad")), 0, dtr.Item("Utilidad"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_Utilidad", dsN).ToString)
+                TxtPUnitario.Text = CDec(IIf(DBNull.Value.Equals(dtr.Item("PUnitario")), 0, dtr.Item("PUnitario"))).ToString("N" & NParammBuscar("Can_ObraPresupPar_PUnitario", dsN).ToString)
             End If
 
             dtr.Close()
