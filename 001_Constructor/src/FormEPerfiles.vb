@@ -64,6 +64,7 @@ Public Class FormEPerfiles
         ListMenu.Items.Add(aMenuOpcion(11))
         ListMenu.Items.Add(aMenuOpcion(12))
         ListMenu.Items.Add(aMenuOpcion(13))
+        ListMenu.Items.Add(aMenuOpcion(14))
         ' After Items.Clear the index is -1, so this raises SelectedIndexChanged, which sets
         ' LetraMenu and runs Llena_Campos before the caller's own call.
         ListMenu.SelectedIndex = 0
@@ -213,6 +214,7 @@ Public Class FormEPerfiles
 
     Private Sub ButtonNuevo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
         TxtPerfil.Text = ""
+        MOD_AccionActual = "Nuevo"
         Call Inicia_campos()
         Call Llena_Campos()
         Call Activa_Campos(1)
@@ -452,6 +454,9 @@ Public Class FormEPerfiles
 
         f.CrystalReportViewer1.ReportSource = Rpr
         f.ShowDialog()
+        f.Dispose()
+        Rpr.Close()
+        Rpr.Dispose()
     End Sub
 
     Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
