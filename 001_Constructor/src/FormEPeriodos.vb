@@ -231,7 +231,7 @@ Public Class FormEPeriodos
             param9.Direction = ParameterDirection.Output
             sqlComm.Parameters.Add(param9)
 
-            sqlComm.ExecuteReader()
+            sqlComm.ExecuteNonQuery()
             Cierra_Coneccion()
             Activa_Campos(3)
             ' The id returned by the procedure makes later saves from this form update the same
