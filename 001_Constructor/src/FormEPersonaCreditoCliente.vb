@@ -9,6 +9,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' </summary>
 Public Class FormEPersonaCreditoCliente
     Public mod_rut As String
+    Private grabado As Boolean
 
     Private Sub FormEPersonasProv_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
     End Sub
@@ -64,38 +65,44 @@ Public Class FormEPersonaCreditoCliente
         Comm.Parameters.AddWithValue("@idper", idper.Text)
 
         Comm.Connection = Conn
-        Reader = Comm.ExecuteReader
-        If Reader.Read Then
-            TxtFormaPago.Text = IIf(DBNull.Value.Equals(Reader("FormaDePago")), "", Reader("FormaDePago"))
-            TxtTipoCliente.Text = IIf(DBNull.Value.Equals(Reader("TipoCliente")), "", Reader("TipoCliente"))
-            TxtTipoSeguro.Text = IIf(DBNull.Value.Equals(Reader("TipoSeguro")), "", Reader("TipoSeguro"))
+        Try
+            Reader = Comm.ExecuteReader
+            If Reader.Read Then
+                TxtFormaPago.Text = IIf(DBNull.Value.Equals(Reader("FormaDePago")), "", Reader("FormaDePago"))
+                TxtTipoCliente.Text = IIf(DBNull.Value.Equals(Reader("TipoCliente")), "", Reader("TipoCliente"))
+                TxtTipoSeguro.Text = IIf(DBNull.Value.Equals(Reader("TipoSeguro")), "", Reader("TipoSeguro"))
 
-            DTPDesde.Value = IIf(DBNull.Value.Equals(Reader("FEchaSeguro")), "", Reader("FEchaSeguro"))
-            txtEstadoSeguro.Text = IIf(DBNull.Value.Equals(Reader("EstadoSeguro")), "", Reader("EstadoSeguro"))
-            txtLineaCrAsignada.Text = IIf(DBNull.Value.Equals(Reader("LinCRAsignada")), "0", Reader("LinCRAsignada"))
-            TxtDiaVcto.Text = IIf(DBNull.Value.Equals(Reader("DiasVcto")), "0", Reader("DiasVcto"))
-            TxtVendedor.Text = IIf(DBNull.Value.Equals(Reader("vendedor")), "", Reader("vendedor"))
+                If Not DBNull.Value.Equals(Reader("FEchaSeguro")) Then
+                    DTPDesde.Value = Reader("FEchaSeguro")
+                End If
+                txtEstadoSeguro.Text = IIf(DBNull.Value.Equals(Reader("EstadoSeguro")), "", Reader("EstadoSeguro"))
+                txtLineaCrAsignada.Text = IIf(DBNull.Value.Equals(Reader("LinCRAsignada")), "0", Reader("LinCRAsignada"))
+                TxtDiaVcto.Text = IIf(DBNull.Value.Equals(Reader("DiasVcto")), "0", Reader("DiasVcto"))
+                TxtVendedor.Text = IIf(DBNull.Value.Equals(Reader("vendedor")), "", Reader("vendedor"))
 
-            TxtCrDisponible.Text = IIf(DBNull.Value.Equals(Reader("CreditoDisponible")), "0", Reader("CreditoDisponible"))
-            TxtDiasMora.Text = IIf(DBNull.Value.Equals(Reader("DiasMora")), "0", Reader("DiasMora"))
-            ' Val keeps only the leading numeric part, so the box always holds a plain number.
-            TxtDiaVcto.Text = Val(TxtDiaVcto.Text)
-            TxtDiasMora.Text = Val(TxtDiasMora.Text)
+                TxtCrDisponible.Text = IIf(DBNull.Value.Equals(Reader("CreditoDisponible")), "0", Reader("CreditoDisponible"))
+                TxtDiasMora.Text = IIf(DBNull.Value.Equals(Reader("DiasMora")), "0", Reader("DiasMora"))
+                ' Val keeps only the leading numeric part, so the box always holds a plain number.
+                TxtDiaVcto.Text = Val(TxtDiaVcto.Text)
+                TxtDiasMora.Text = Val(TxtDiasMora.Text)
 
-            ' N0 rounds to whole units and adds group separators, so decimals are lost on the next
-            ' save. For example, 1500000.6 is shown as 1,500,001 in a culture that groups with
-            ' commas.
-            txtLineaCrAsignada.Text = CDbl(txtLineaCrAsignada.Text).ToString("N0")
+                ' N0 rounds to whole units and adds group separators, so decimals are lost on the next
+                ' save. For example, 1500000.6 is shown as 1,500,001 in a culture that groups with
+                ' commas.
+                txtLineaCrAsignada.Text = CDbl(txtLineaCrAsignada.Text).ToString("N0")
 
-            TxtCrDisponible.Text = CDbl(TxtCrDisponible.Text).ToString("N0")
+                TxtCrDisponible.Text = CDbl(TxtCrDisponible.Text).ToString("N0")
 
-        End If
-        Reader.Close()
+            End If
+        Finally
+            If Reader IsNot Nothing Then Reader.Close()
 
-        Cierra_Coneccion()
+            Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub Grabar()
+        grabado = False
         Try
             Abre_Coneccion()
             'Grabo encabezado
@@ -154,12 +161,14 @@ Public Class FormEPersonaCreditoCliente
             Dim Reader As SqlDataReader
             Reader = Comm.ExecuteReader
             Cierra_Coneccion()
+            grabado = True
             ' The form closes only when the procedure runs without an exception. On an exception,
             ' the message is shown and the form stays open.
             Me.Close()
 
         Catch ex As System.Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -227,8 +236,10 @@ Public Class FormEPersonaCreditoCliente
         ' is saved unless all of them pass.
         If camposOK = True Then
             Grabar()
-            Llena_Campos()
-            Llena_Credito_Disp()
+            If grabado Then
+                Llena_Campos()
+                Llena_Credito_Disp()
+            End If
         End If
 
     End Sub
@@ -351,9 +362,9 @@ Public Class FormEPersonaCreditoCliente
         ' back as a number.
         TxtCrDisponible.Text = (txtLineaCrAsignada.Text) - Debe + Haber
 
-        ' These replace the overdue and due-day values loaded by Llena_Campos. If no row comes
-        ' back, both become 0.
-        TxtDiaVcto.Text = Vencimiento
+        ' This replaces the overdue days loaded by Llena_Campos. If no row comes back, they become
+        ' 0. Due days come from accounting only when no stored value was loaded.
+        If Val(TxtDiaVcto.Text) = 0 Then TxtDiaVcto.Text = Vencimiento
         TxtDiasMora.Text = DiasMora
 
 
