@@ -199,6 +199,7 @@ Public Class FormEPersonasEmpl
             ' message.
             Me.Close()
         Catch e As Exception
+            If Conn IsNot Nothing Then Conn.Close()
             MsgBox(e.ToString())
         End Try
     End Sub
@@ -322,8 +323,8 @@ Public Class FormEPersonasEmpl
             xTexto &= " Nº de Ficha ya existe en Obra."
         End If
         ReaderPersonas.Close()
-        Cierra_Coneccion()
 saltaFicha:
+        Cierra_Coneccion()
 
         If xTexto <> "" Then
             xRetorno = False
