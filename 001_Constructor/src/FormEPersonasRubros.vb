@@ -81,6 +81,8 @@ Public Class FormEPersonasRubros
 
             Catch myerror As Exception
 
+                If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+
                 MsgBox(myerror.ToString)
 
             End Try
@@ -133,6 +135,8 @@ Public Class FormEPersonasRubros
 
                 Catch myerror As Exception
 
+                    If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+
                     MsgBox(myerror.ToString)
 
                 End Try
@@ -157,9 +161,19 @@ Public Class FormEPersonasRubros
         mydataadapt.SelectCommand.Parameters.Add("@empresa", SqlDbType.VarChar, 10).Value = VELTEVIK_Empresa
         mydataadapt.SelectCommand.Parameters.Add("@IdPer", SqlDbType.Int).Value = MOD_LlaveActual
 
-        mydataadapt.Fill(mydataset, "Rubros")
+        Try
 
-        Cierra_Coneccion()
+            mydataadapt.Fill(mydataset, "Rubros")
+
+        Catch myerror As Exception
+
+            MsgBox(myerror.ToString)
+
+        Finally
+
+            Cierra_Coneccion()
+
+        End Try
 
         ' The grid columns bind by DataPropertyName, so the result set must return the Clase and
         ' Nombre columns.
