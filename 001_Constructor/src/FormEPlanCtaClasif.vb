@@ -59,8 +59,8 @@ Public Class FormEPlanCtaClasif
             new_sqlda.SelectCommand.Parameters.Add("@Nombre", SqlDbType.VarChar).Value = TxtNombreB.Text
             ' The grid columns bind by DataPropertyName, so the result must carry IdCtaContClasif,
             ' Clasificador, Nombre and Activo under those names.
-            new_sqlda.Fill(objdts, "Glosas")
             Try
+                new_sqlda.Fill(objdts, "Glosas")
                 DGVGlosa.DataSource = objdts.Tables("Glosas")
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -126,9 +126,11 @@ Public Class FormEPlanCtaClasif
         comm.Parameters.Add(prmNewIdCtaCont)
 
         Try
-            comm.ExecuteReader()
+            comm.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
         Cierra_Coneccion()
 
@@ -152,7 +154,7 @@ Public Class FormEPlanCtaClasif
 
                 Dim prmCodigo As SqlClient.SqlParameter = New SqlClient.SqlParameter( _
                                     "@IdCtaContClasif", SqlDbType.BigInt)
-                prmCodigo.Value = Val(TxtIdCtaContClasif.Text)
+                prmCodigo.Value = Val(DGVGlosa.Item("IdCtaContClasif", DGVGlosa.CurrentCell.RowIndex).Value)
                 comm.Parameters.Add(prmCodigo)
 
                 Try
@@ -177,7 +179,7 @@ Public Class FormEPlanCtaClasif
                 TxtClasificador.Text = DGVGlosa.Item("Clasificador", DGVGlosa.CurrentCell.RowIndex).Value
                 TxtNombre.Text = DGVGlosa.Item("Nombre", DGVGlosa.CurrentCell.RowIndex).Value
                 ComboActivo.Text = DGVGlosa.Item("Activo", DGVGlosa.CurrentCell.RowIndex).Value
-                ' Grabar and Eliminar send the id held here, so they act on the row picked by the
+                ' Grabar sends the id held here, so it acts on the row picked by the
                 ' last grid click, not on whatever row is current later.
                 TxtIdCtaContClasif.Text = DGVGlosa.Item("IdCtaContClasif", DGVGlosa.CurrentCell.RowIndex).Value
 
