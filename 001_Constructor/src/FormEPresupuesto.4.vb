@@ -261,6 +261,7 @@ Partial Public Class FormEPresupuesto
         ' The current id is kept before the fields are cleared, because the duplicate procedure
         ' needs both the new id and the old one.
         Dim xidppto As Long = Val(TxtIdPpto.Text)
+        Dim xnroppto As Long = Val(TxtNroPpto.Text)
 
         ' With id and number at 0, Grabar saves the form contents and returns the new budget's id
         ' into TxtIdPpto, which becomes @idppto below.
@@ -268,6 +269,12 @@ Partial Public Class FormEPresupuesto
         TxtNroPpto.Text = 0
 
         Grabar(0)
+
+        If Val(TxtIdPpto.Text) = 0 Then
+            TxtIdPpto.Text = xidppto
+            TxtNroPpto.Text = xnroppto
+            Exit Sub
+        End If
 
         Try
 
@@ -513,6 +520,8 @@ Partial Public Class FormEPresupuesto
                 CambioAMonedaEmp = IIf(DBNull.Value.Equals(Rea("CombioAMonedaEmp")), "", Rea("CombioAMonedaEmp"))
             Else
                 TxtCambio.Text = 1
+                parDoc = ""
+                CambioAMonedaEmp = ""
             End If
 
             Rea.Close()
@@ -521,10 +530,9 @@ Partial Public Class FormEPresupuesto
             ' A negative CambioAMonedaEmp sets the rate to 1. Otherwise parDoc is shown with five
             ' decimals, matching Scale 5 of @cambio in Grabar.
             If Val(CambioAMonedaEmp) < 0 Then
-                ' This text reads back as 1 only where the current culture uses a comma as the
-                ' decimal separator, since Grabar parses TxtCambio with CDec.
-                TxtCambio.Text = "1,00000"
-            Else
+                ' Formatted with the current culture, so CDec in Grabar reads it back as 1.
+                TxtCambio.Text = (1D).ToString("N5")
+            ElseIf parDoc <> "" Then
                 TxtCambio.Text = CDec(parDoc)
                 TxtCambio.Text = CDec(TxtCambio.Text).ToString("N5")
             End If
@@ -536,7 +544,7 @@ Partial Public Class FormEPresupuesto
         Dim ventana As New FormBUsuarios
 
         VELTEVIK_varnum1 = 0
-        VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr1 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         ventana.ShowDialog()
         ' Only the user name from the picker is kept; the id field is always reset to 0.
