@@ -46,6 +46,7 @@ Partial Public Class FormEPresupuesto
             Dim Dr As SqlDataReader = SqlCommand.ExecuteReader
             Cierra_Coneccion()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -264,6 +265,7 @@ Partial Public Class FormEPresupuesto
                     KeyBuscar = DGVAreas.Item("IdArea", DGVAreas.CurrentCell.RowIndex).Value
                     Llena_Detalle()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
@@ -300,6 +302,7 @@ Partial Public Class FormEPresupuesto
                     KeyBuscar = DGVAreas.Item("IdArea", DGVAreas.CurrentCell.RowIndex).Value
                     Llena_Detalle()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
@@ -383,6 +386,7 @@ Partial Public Class FormEPresupuesto
             Cierra_Coneccion()
             MsgBox("Fecha Grabadas exitósamente.")
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
         ' The date panel is hidden whether the save succeeded or failed.
@@ -429,20 +433,20 @@ Partial Public Class FormEPresupuesto
         ' The columns are matched by position. Reordering the grid columns changes which values
         ' get which decimal count.
         If e.ColumnIndex = 7 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Not IsNothing(e.Value) AndAlso e.Value.ToString <> "" Then
                 ' The decimal count for each column comes from dsN through NParammBuscar.
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
         If e.ColumnIndex = 6 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Not IsNothing(e.Value) AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupArea_Cantidad", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
         If e.ColumnIndex = 8 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Not IsNothing(e.Value) AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
                 e.FormattingApplied = True
             End If
