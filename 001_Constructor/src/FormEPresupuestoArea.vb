@@ -96,10 +96,10 @@ Public Class FormEPresupuestoArea
 
                 ' SubTotal and Neto both come from the Total column and differ only in their digit
                 ' counts, which come from dsN. For example, Total 1234.5 with "N2" shows 1,234.50.
-                Me.TxtCantidad.Text = CDbl(IIf(DBNull.Value.Equals(dr("Cantidad")) = True, "", dr("Cantidad"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_Cantidad", dsN).ToString)
-                Me.TxtVUnitario.Text = CDbl(IIf(DBNull.Value.Equals(dr("VUnitario")) = True, "", dr("VUnitario"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_PUnitario", dsN).ToString)
-                Me.TxtSubTotal.Text = CDbl(IIf(DBNull.Value.Equals(dr("Total")) = True, "", dr("Total"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_SubTotal", dsN).ToString)
-                TxtNeto.Text = CDbl(IIf(DBNull.Value.Equals(dr("Total")) = True, "", dr("Total"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_Neto", dsN).ToString)
+                Me.TxtCantidad.Text = CDbl(IIf(DBNull.Value.Equals(dr("Cantidad")) = True, 0, dr("Cantidad"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_Cantidad", dsN).ToString)
+                Me.TxtVUnitario.Text = CDbl(IIf(DBNull.Value.Equals(dr("VUnitario")) = True, 0, dr("VUnitario"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_PUnitario", dsN).ToString)
+                Me.TxtSubTotal.Text = CDbl(IIf(DBNull.Value.Equals(dr("Total")) = True, 0, dr("Total"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_SubTotal", dsN).ToString)
+                TxtNeto.Text = CDbl(IIf(DBNull.Value.Equals(dr("Total")) = True, 0, dr("Total"))).ToString("N" + NParammBuscar("Can_ObraPresupDet_Neto", dsN).ToString)
 
             End If
             dr.Close()
@@ -337,6 +337,7 @@ Public Class FormEPresupuestoArea
 
                     Llena_Campos()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else

@@ -90,14 +90,13 @@ Public Class FormEPresupuestoArea1
                 TxtNombreArea.Text = IIf(System.DBNull.Value.Equals(Reader.Item("NombreArea")) = True, "", Reader.Item("NombreArea"))
                 wtipoubicacion = IIf(System.DBNull.Value.Equals(Reader.Item("TipoUbicacion")) = True, "", Reader.Item("TipoUbicacion"))
 
-                ' The point is swapped for a comma before CDbl, so the value parses only under a
-                ' culture whose decimal separator is a comma. A null amount becomes an empty
-                ' string, which CDbl does not accept. "N" plus the configured decimals, for
+                ' The value is converted with the invariant culture, and a null amount is shown
+                ' as zero. "N" plus the configured decimals, for
                 ' example N2, fixes the number of decimals shown.
-                TxtCantidad.Text = CDbl(Replace(CStr(IIf(System.DBNull.Value.Equals(Reader.Item("Cantidad")) = True, "", Reader.Item("Cantidad"))), ".", ",")).ToString("N" + NParammBuscar("Can_ObraPresupArea_Cantidad", dsN).ToString)
-                TxtVUnitario.Text = CDbl(Replace(CStr(IIf(System.DBNull.Value.Equals(Reader.Item("VUnitario")) = True, "", Reader.Item("VUnitario"))), ".", ",")).ToString("N" + NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString)
-                TxtSubTotal.Text = CDbl(Replace(CStr(IIf(System.DBNull.Value.Equals(Reader.Item("Total")) = True, "", Reader.Item("Total"))), ".", ",")).ToString("N" + NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
-                TxtNeto.Text = CDbl(Replace(CStr(IIf(System.DBNull.Value.Equals(Reader.Item("Total")) = True, "", Reader.Item("Total"))), ".", ",")).ToString("N" + NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
+                TxtCantidad.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("Cantidad")) = True, 0, Reader.Item("Cantidad")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_Cantidad", dsN).ToString)
+                TxtVUnitario.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("VUnitario")) = True, 0, Reader.Item("VUnitario")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString)
+                TxtSubTotal.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("Total")) = True, 0, Reader.Item("Total")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
+                TxtNeto.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("Total")) = True, 0, Reader.Item("Total")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
             End If
             Reader.Close()
 
@@ -303,6 +302,7 @@ Public Class FormEPresupuestoArea1
                 Cierra_Coneccion()
 
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
             ' The grid is reloaded even when the delete raised an error.
@@ -886,7 +886,9 @@ Public Class FormEPresupuestoArea1
 
     Private Sub Buttonordenar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonordenar.Click
         ' Reloads the grid in the order returned by the database and reselects the current line.
-        IdDetAntiguo = DGVPartidas.ActiveRow.Cells("IdDet").Value
+        If Not IsNothing(DGVPartidas.ActiveRow) Then
+            IdDetAntiguo = DGVPartidas.ActiveRow.Cells("IdDet").Value
+        End If
         Llena_Campos()
     End Sub
 
