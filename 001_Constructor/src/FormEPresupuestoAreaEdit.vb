@@ -95,9 +95,9 @@ Public Class FormEPresupuestoAreaEdit
                 ' Keeps the location type as loaded so ButtonUbicaciones can tell whether it
                 ' changed without being saved.
                 xtipoubicacion = ComboTipoUbicacion.Text
-                TxtCantidad.Text = CDec(IIf(DBNull.Value.Equals(DRs.Item("Cantidad")) = True, "", DRs.Item("Cantidad"))).ToString("N" & NParammBuscar("Can_ObraPresupArea_Cantidad", dsN).ToString())
-                TxtVUnitario.Text = CDec(IIf(DBNull.Value.Equals(DRs.Item("VUnitario")) = True, "", DRs.Item("VUnitario"))).ToString("N" & NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString())
-                TxtTotal.Text = CDec(IIf(DBNull.Value.Equals(DRs.Item("Total")) = True, "", DRs.Item("Total"))).ToString("N" & NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString())
+                TxtCantidad.Text = CDec(IIf(DBNull.Value.Equals(DRs.Item("Cantidad")) = True, 0, DRs.Item("Cantidad"))).ToString("N" & NParammBuscar("Can_ObraPresupArea_Cantidad", dsN).ToString())
+                TxtVUnitario.Text = CDec(IIf(DBNull.Value.Equals(DRs.Item("VUnitario")) = True, 0, DRs.Item("VUnitario"))).ToString("N" & NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString())
+                TxtTotal.Text = CDec(IIf(DBNull.Value.Equals(DRs.Item("Total")) = True, 0, DRs.Item("Total"))).ToString("N" & NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString())
             End If
             DRs.Close()
             Cierra_Coneccion()
@@ -198,9 +198,10 @@ Public Class FormEPresupuestoAreaEdit
             param13.Direction = ParameterDirection.Output
             cmd.Parameters.Add(param13)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
             Cierra_Coneccion()
             TxtIdArea.Text = param13.Value
+            xtipoubicacion = ComboTipoUbicacion.Text
             ' Runs after the save and on its own connection, so the budget's areas are renumbered
             ' including this one.
             Reordena()
@@ -324,7 +325,8 @@ Public Class FormEPresupuestoAreaEdit
             If MsgBox("Debe grabar los cambios antes de continuar. ¿ Grabar los cambios ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             End If
-            Grabar()
+            ButtonGrabar_Click(sender, e)
+            If xtipoubicacion <> ComboTipoUbicacion.Text Then Exit Sub
         End If
 
         Dim fUbicac As New FormEPresupuestoUbicaciones
