@@ -69,11 +69,11 @@ Public Class FormEPresupuestoComparaRec
 
                 Comando_Grabar.ExecuteReader()
 
+                DGVBuscar.Item("TipoPrecio", DGVBuscar.CurrentCell.RowIndex).Value = "Nuevo"
+
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
-
-            DGVBuscar.Item("TipoPrecio", DGVBuscar.CurrentCell.RowIndex).Value = "Nuevo"
         Else
 
             Try
@@ -102,11 +102,11 @@ Public Class FormEPresupuestoComparaRec
 
                 Comando_Grabar.ExecuteReader()
 
+                DGVBuscar.Item("TipoPrecio", DGVBuscar.CurrentCell.RowIndex).Value = "Actual"
+
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
-
-            DGVBuscar.Item("TipoPrecio", DGVBuscar.CurrentCell.RowIndex).Value = "Actual"
         End If
 
 
@@ -151,8 +151,8 @@ Public Class FormEPresupuestoComparaRec
         Tabla = New DataTable("tabla")
         Tabla.Columns.Add("IdRec", GetType(String))
         Tabla.Columns.Add("Nombre", GetType(String))
-        Tabla.Columns.Add("VPpto", GetType(Long))
-        Tabla.Columns.Add("VPptoFrom", GetType(Long))
+        Tabla.Columns.Add("VPpto", GetType(Decimal))
+        Tabla.Columns.Add("VPptoFrom", GetType(Decimal))
         Tabla.Columns.Add("TipoPrecio", GetType(String))
 
         Do While reader.Read
