@@ -50,6 +50,7 @@ Public Class FormEPresupuestoPartidas
         Dim cmd As SqlCommand
 
         Call Abre_Coneccion(False)
+        Try
 
         ssql = "exec TORVEREX_obrapresuppar_VerPartidas @Cliente, @Empresa, @IdPpto, @Grupo, @Partida, @Nombre"
         cmd = New SqlCommand(ssql, Conn)
@@ -64,7 +65,9 @@ Public Class FormEPresupuestoPartidas
         da = New SqlDataAdapter(cmd)
         da.Fill(ds, "Partidas")
 
-        Call Cierra_Coneccion()
+        Finally
+            Call Cierra_Coneccion()
+        End Try
 
         ' The designer columns bind through DataPropertyName, so the procedure's result columns
         ' must keep the names Partida, Grupo, Nombre, Unidad, Cantidad, PUnitario and SubTotal.
@@ -109,6 +112,9 @@ Public Class FormEPresupuestoPartidas
 
         FrmReportes.CrystalReportViewer1.ReportSource = rpt
         FrmReportes.ShowDialog()
+        FrmReportes.Dispose()
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
