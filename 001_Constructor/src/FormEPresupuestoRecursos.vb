@@ -170,10 +170,10 @@ Public Class FormEPresupuestoRecursos
     Private Sub Buscar()
         Abre_Coneccion(False)
         Dim mstr As String
-        mstr = "IdRec like '%" & (IIf(TxtIdRec.Text <> "", TxtIdRec.Text, "")) & ("%'")
-        mstr = mstr + " and Nombre like '%" & (IIf(TxtNombre.Text <> "", TxtNombre.Text, "")) & ("%'")
-        mstr = mstr + " and Clase like '%" & (IIf(TxtClase.Text <> "", TxtClase.Text, "")) & ("%'")
-        mstr = mstr + " and NombreClase like '%" & (IIf(TxtNombreClase.Text <> "", TxtNombreClase.Text, "")) & ("%'")
+        mstr = "IdRec like '%" & (IIf(TxtIdRec.Text <> "", TxtIdRec.Text.Replace("'", "''"), "")) & ("%'")
+        mstr = mstr + " and Nombre like '%" & (IIf(TxtNombre.Text <> "", TxtNombre.Text.Replace("'", "''"), "")) & ("%'")
+        mstr = mstr + " and Clase like '%" & (IIf(TxtClase.Text <> "", TxtClase.Text.Replace("'", "''"), "")) & ("%'")
+        mstr = mstr + " and NombreClase like '%" & (IIf(TxtNombreClase.Text <> "", TxtNombreClase.Text.Replace("'", "''"), "")) & ("%'")
         mstr = mstr + " and ConStock like '%" & (IIf(ComboConStock.Text <> "", ComboConStock.Text, "")) & ("%'")
         mstr = mstr + " and TipoCosto like '%" & (IIf(ComboTipoCosto.Text <> "", ComboTipoCosto.Text, "")) & ("%'")
         ' The date filter is applied locally here, while Llenar sends the same date to the stored
@@ -229,6 +229,8 @@ Public Class FormEPresupuestoRecursos
 
         vf.CrystalReportViewer1.ReportSource = rpt
         vf.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
     End Sub
 
     Private Sub Inicia_campos()
@@ -285,6 +287,7 @@ Public Class FormEPresupuestoRecursos
         'Si no tiene permiso de cambio de precios se desactiva el botón
         If Valida_Usuario("C1", 3) = False Then
             ButtonCambioPrecio.Enabled = False
+            ButtonCambioPrecioMasivo.Enabled = False
         End If
     End Sub
 
@@ -325,6 +328,10 @@ Public Class FormEPresupuestoRecursos
     End Sub
 
     Private Sub ButtonInfRecxActiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfRecxActiv.Click
+        If IsNothing(DGVBuscar.CurrentCell) Then
+            MsgBox("Debe seleccionar un registro.")
+            Exit Sub
+        End If
         Dim rpt As New ReportDocument
         Dim vf As New FormInformes
         Dim dbconnection As New ConnectionInfo
@@ -354,6 +361,8 @@ Public Class FormEPresupuestoRecursos
 
         vf.CrystalReportViewer1.ReportSource = rpt
         vf.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
 
 
     End Sub
