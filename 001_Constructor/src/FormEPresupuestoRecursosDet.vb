@@ -90,7 +90,7 @@ Public Class FormEPresupuestoRecursosDet
             ' The dot is replaced by a comma before CDbl, so the parse expects a culture whose
             ' decimal separator is a comma. With a parameter of 2, a stored 1234.5 is shown as
             ' 1.234,50 under such a culture.
-            TxtPUnitario.Text = CDbl(Replace(IIf(System.DBNull.Value.Equals(reader("VUnitario")), "", reader("VUnitario")), ".", ",")).ToString("N" & NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString)
+            TxtPUnitario.Text = CDbl(Replace(IIf(System.DBNull.Value.Equals(reader("VUnitario")), "0", reader("VUnitario")), ".", ",")).ToString("N" & NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString)
         End If
 
 
@@ -229,7 +229,7 @@ Public Class FormEPresupuestoRecursosDet
                     SqlParameterId.Value = DGVRecursos.Item("Id", DGVRecursos.CurrentCell.RowIndex).Value
                     Command.Parameters.Add(SqlParameterId)
 
-                    Command.ExecuteReader()
+                    Command.ExecuteNonQuery()
 
                     Cierra_Coneccion()
 
@@ -237,6 +237,7 @@ Public Class FormEPresupuestoRecursosDet
 
                     Llena_Campos()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
@@ -288,9 +289,10 @@ Public Class FormEPresupuestoRecursosDet
     Private Sub DGVRecursos_DoubleClick(sender As Object, e As EventArgs) Handles DGVRecursos.DoubleClick
 
         Dim FormERecursos As New FormERecursos
+        If IsNothing(DGVRecursos.CurrentCell) Then Exit Sub
         VELTEVIK_AccionActual = "Editar"
         VELTEVIK_LlaveActual = DGVRecursos.Item("IdRec", DGVRecursos.CurrentCell.RowIndex).Value
-        KeyBuscar = DGVRecursos.Item("IdAnalisis", DGVRecursos.CurrentCell.RowIndex).Value
+        KeyBuscar = DGVRecursos.Item("Id", DGVRecursos.CurrentCell.RowIndex).Value
 
         FormERecursos.ShowDialog()
 
@@ -309,14 +311,14 @@ Public Class FormEPresupuestoRecursosDet
         ' These indices are positions in the designer's column order, so moving a column changes
         ' which column each branch formats. A DBNull value fails both tests and is left as it is.
         If e.ColumnIndex = 8 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupAnalisisDetCant_Cantidad", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 9 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
@@ -324,7 +326,7 @@ Public Class FormEPresupuestoRecursosDet
 
 
         If e.ColumnIndex = 10 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
@@ -332,7 +334,7 @@ Public Class FormEPresupuestoRecursosDet
 
 
         If e.ColumnIndex = 12 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupAnalisisDet_Porcent", dsN).ToString)
                 e.FormattingApplied = True
             End If
@@ -340,7 +342,7 @@ Public Class FormEPresupuestoRecursosDet
 
 
         If e.ColumnIndex = 13 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupAnalisisDet_PorcValor", dsN).ToString)
                 e.FormattingApplied = True
             End If
@@ -348,7 +350,7 @@ Public Class FormEPresupuestoRecursosDet
 
 
         If e.ColumnIndex = 14 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso e.Value IsNot Nothing AndAlso e.Value.ToString <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" & NParammBuscar("Can_ObraPresupAnalisis_ValorTotal", dsN).ToString)
                 e.FormattingApplied = True
             End If
