@@ -40,9 +40,8 @@ Public Class FormEPresupuestoUbicacionesEdit
             cm.Parameters.AddWithValue("@IdDet", Val(TxtIdDet.Text))
             cm.Parameters.AddWithValue("@GrupoUbic", TxtGrupoUbic.Text)
             cm.Parameters.AddWithValue("@Ubicacion", TxtUbicacion.Text)
-            ' Sent as the box text, not parsed, so the procedure receives any separators typed or
-            ' formatted.
-            cm.Parameters.AddWithValue("@Cantidad", TxtCantidad.Text)
+            ' Parsed with the current culture, so separators typed or formatted are read as a number.
+            cm.Parameters.AddWithValue("@Cantidad", Decimal.Parse(TxtCantidad.Text))
             cm.Connection = Conn
             cm.ExecuteNonQuery()
 
