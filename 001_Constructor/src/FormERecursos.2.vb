@@ -150,6 +150,7 @@ Partial Public Class FormERecursos
                     Cierra_Coneccion()
                     Llena_Campos()
                 Catch ex As Exception
+                    Cierra_Coneccion()
                     MsgBox(ex.ToString)
                 End Try
             Else
