@@ -88,10 +88,6 @@ Public Class FormERecursosClase
     Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
 
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If Control_Eliminacion("ClaseRecurso", TxtClase.Text) = "No" Then
-            MsgBox("El registro esta en uso. No se puede eliminar.")
-            Exit Sub
-        End If
 
         If IsNothing(TreeView1.SelectedNode) Then Exit Sub
         ' Only a node with no descendants may be deleted, which keeps every stored code's parent
@@ -102,6 +98,10 @@ Public Class FormERecursosClase
             ' The first wn1+...+wn5 characters of the node text are the code, because Buscar
             ' builds the text as code/name/account.
             TxtClase.Text = Mid(NodoActual.Text, 1, wn1 + wn2 + wn3 + wn4 + wn5)
+            If Control_Eliminacion("ClaseRecurso", TxtClase.Text) = "No" Then
+                MsgBox("El registro esta en uso. No se puede eliminar.")
+                Exit Sub
+            End If
             Try
                 Abre_Coneccion(False)
                 Dim Comand As New SqlClient.SqlCommand("TORVEREX_mrecclases_Eliminar", Conn)
@@ -189,24 +189,24 @@ Public Class FormERecursosClase
             ' The parent key is the code up to the previous level, padded with zeros. With widths
             ' 2,2,2, "010203" has the parent "010200".
             KeyNivelAnterior = Mid(TxtClase.Text, 1, wn1) & Mid("0000000000", 1, (wn2 + wn3 + wn4 + wn5))
-            ' The segment is compared as a number, so "0" and "00" both count as an empty parent
-            ' level.
-            If Mid(TxtClase.Text, 1, wn1) = 0 Then
+            ' The segment is compared with zeros of its full width, so an all-zero segment counts
+            ' as an empty parent level.
+            If Mid(TxtClase.Text, 1, wn1) = Mid("0000000000", 1, wn1) Then
                 sigueProceso = False
             End If
         ElseIf sw = 3 Then
             KeyNivelAnterior = Mid(TxtClase.Text, 1, wn1 + wn2) & Mid("0000000000", 1, (wn3 + wn4 + wn5))
-            If Mid(TxtClase.Text, wn1 + 1, wn2) = 0 Then
+            If Mid(TxtClase.Text, wn1 + 1, wn2) = Mid("0000000000", 1, wn2) Then
                 sigueProceso = False
             End If
         ElseIf sw = 4 Then
             KeyNivelAnterior = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3) & Mid("0000000000", 1, (wn4 + wn5))
-            If Mid(TxtClase.Text, wn1 + wn2 + 1, wn3) = 0 Then
+            If Mid(TxtClase.Text, wn1 + wn2 + 1, wn3) = Mid("0000000000", 1, wn3) Then
                 sigueProceso = False
             End If
         ElseIf sw = 5 Then
             KeyNivelAnterior = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3 + wn4) & Mid("0000000000", 1, (wn5))
-            If Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4) = 0 Then
+            If Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4) = Mid("0000000000", 1, wn4) Then
                 sigueProceso = False
             End If
         End If
@@ -327,16 +327,17 @@ Public Class FormERecursosClase
             ' The checks run from the deepest level upward. Each one compares the part after a
             ' level with zeros as wide as all deeper levels, and cuts the code back to that level
             ' when they match.
-            If wniv > 4 And Mid(TxtClase.Text, wn1 + wn2 + wn3 + wn4 + 1, wn5) = Mid("0000000000", 1, wn5) Then
+            Dim wcodigo As String = TxtClase.Text
+            If wniv > 4 And Mid(wcodigo, wn1 + wn2 + wn3 + wn4 + 1, wn5) = Mid("0000000000", 1, wn5) Then
                 TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3 + wn4)
             End If
-            If wniv > 3 And Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4 + wn5) = Mid("0000000000", 1, wn4 + wn5) Then
+            If wniv > 3 And Mid(wcodigo, wn1 + wn2 + wn3 + 1, wn4 + wn5) = Mid("0000000000", 1, wn4 + wn5) Then
                 TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3)
             End If
-            If wniv > 2 And Mid(TxtClase.Text, wn1 + wn2 + 1, wn3 + wn4 + wn5) = Mid("0000000000", 1, wn3 + wn4 + wn5) Then
+            If wniv > 2 And Mid(wcodigo, wn1 + wn2 + 1, wn3 + wn4 + wn5) = Mid("0000000000", 1, wn3 + wn4 + wn5) Then
                 TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2)
             End If
-            If wniv > 1 And Mid(TxtClase.Text, wn1 + 1, wn2 + wn3 + wn4 + wn5) = Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5) Then
+            If wniv > 1 And Mid(wcodigo, wn1 + 1, wn2 + wn3 + wn4 + wn5) = Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5) Then
                 TxtClase.Text = Mid(TxtClase.Text, 1, wn1)
             End If
 
@@ -520,6 +521,8 @@ Public Class FormERecursosClase
         oRpt.SetParameterValue("@empresa", VELTEVIK_Empresa)
         oFrm.CrystalReportViewer1.ReportSource = oRpt
         oFrm.ShowDialog()
+        oRpt.Close()
+        oRpt.Dispose()
     End Sub
 
     Private Sub Inicia_campos()

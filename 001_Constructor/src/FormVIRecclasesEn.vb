@@ -81,7 +81,8 @@ Public Class FormVIRecclasesEn
 
     Private Sub ButtonEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminar.Click
         If MsgBox("¿ Esta seguro de Eliminar ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If Control_Eliminacion("ClaseProductoVI", TxtClase.Text) = "No" Then
+        If IsNothing(TreeView1.SelectedNode) Then Exit Sub
+        If Control_Eliminacion("ClaseProductoVI", Mid(TreeView1.SelectedNode.Text, 1, wn1 + wn2 + wn3 + wn4 + wn5)) = "No" Then
             MsgBox("El registro esta en uso. No se puede eliminar.")
         Else
             If IsNothing(TreeView1.SelectedNode) Then Exit Sub
@@ -348,6 +349,8 @@ Public Class FormVIRecclasesEn
             myReportDocument.SetParameterValue("@empresa", VELTEVIK_Empresa)
             Deta1.CrystalReportViewer1.ReportSource = myReportDocument
             Deta1.ShowDialog()
+            myReportDocument.Close()
+            myReportDocument.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -390,18 +393,19 @@ Public Class FormVIRecclasesEn
             ' "Seleccionar1", which allows any level.
             If ComboImputable.Text = "Si" Or MOD_AccionActual = "Seleccionar1" Then
                 ' Trailing zero segments are trimmed so the caller gets only the meaningful
-                ' prefix. The checks run from the deepest level up and each one sees the already
-                ' trimmed text. With widths 2,2,2,0,0 and wniv 3, "010200" becomes "0102".
-                If wniv > 4 And Mid(TxtClase.Text, wn1 + wn2 + wn3 + wn4 + 1, wn5) = Mid("0000000000", 1, wn5) Then
+                ' prefix. The checks run from the deepest level up and each one reads the full
+                ' code. With widths 2,2,2,0,0 and wniv 3, "010200" becomes "0102" and "010000" "01".
+                Dim wcodigo As String = TxtClase.Text
+                If wniv > 4 And Mid(wcodigo, wn1 + wn2 + wn3 + wn4 + 1, wn5) = Mid("0000000000", 1, wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3 + wn4)
                 End If
-                If wniv > 3 And Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4 + wn5) = Mid("0000000000", 1, wn4 + wn5) Then
+                If wniv > 3 And Mid(wcodigo, wn1 + wn2 + wn3 + 1, wn4 + wn5) = Mid("0000000000", 1, wn4 + wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3)
                 End If
-                If wniv > 2 And Mid(TxtClase.Text, wn1 + wn2 + 1, wn3 + wn4 + wn5) = Mid("0000000000", 1, wn3 + wn4 + wn5) Then
+                If wniv > 2 And Mid(wcodigo, wn1 + wn2 + 1, wn3 + wn4 + wn5) = Mid("0000000000", 1, wn3 + wn4 + wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2)
                 End If
-                If wniv > 1 And Mid(TxtClase.Text, wn1 + 1, wn2 + wn3 + wn4 + wn5) = Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5) Then
+                If wniv > 1 And Mid(wcodigo, wn1 + 1, wn2 + wn3 + wn4 + wn5) = Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1)
                 End If
                 VELTEVIK_varstr1 = TxtClase.Text

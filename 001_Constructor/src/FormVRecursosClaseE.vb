@@ -147,24 +147,24 @@ Public Class FormVRecursosClaseE
             ' wclasean is the parent code, which is the new code with its own segment zeroed. For
             ' "0103000000" it is "0100000000".
             wclasean = Mid(TxtClase.Text, 1, wn1) & Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5)
-            ' The parent's own segment is compared as a number, so the parent cannot be an
-            ' all-zero code.
-            If Mid(TxtClase.Text, 1, wn1) = 0 Then
+            ' The parent's own segment is compared with zeros of its full width, so the parent
+            ' cannot be an all-zero code.
+            If Mid(TxtClase.Text, 1, wn1) = Mid("0000000000", 1, wn1) Then
                 wvalido = False
             End If
         ElseIf wnivel = 3 Then
             wclasean = Mid(TxtClase.Text, 1, wn1 + wn2) & Mid("0000000000", 1, wn3 + wn4 + wn5)
-            If Mid(TxtClase.Text, wn1 + 1, wn2) = 0 Then
+            If Mid(TxtClase.Text, wn1 + 1, wn2) = Mid("0000000000", 1, wn2) Then
                 wvalido = False
             End If
         ElseIf wnivel = 4 Then
             wclasean = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3) & Mid("0000000000", 1, wn4 + wn5)
-            If Mid(TxtClase.Text, wn1 + wn2 + 1, wn3) = 0 Then
+            If Mid(TxtClase.Text, wn1 + wn2 + 1, wn3) = Mid("0000000000", 1, wn3) Then
                 wvalido = False
             End If
         ElseIf wnivel = 5 Then
             wclasean = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3 + wn4) & Mid("0000000000", 1, wn5)
-            If Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4) = 0 Then
+            If Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4) = Mid("0000000000", 1, wn4) Then
                 wvalido = False
             End If
         End If
@@ -255,16 +255,17 @@ Public Class FormVRecursosClaseE
             ' allows any class.
             If ComboImputable.Text = "Si" Or MOD_AccionActual = "Seleccionar1" Then
                 ' Each test runs only for levels that exist in the configuration.
-                If wniv > 4 And Mid(TxtClase.Text, wn1 + wn2 + wn3 + wn4 + 1, wn5) = Mid("0000000000", 1, wn5) Then
+                Dim wcodigo As String = TxtClase.Text
+                If wniv > 4 And Mid(wcodigo, wn1 + wn2 + wn3 + wn4 + 1, wn5) = Mid("0000000000", 1, wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3 + wn4)
                 End If
-                If wniv > 3 And Mid(TxtClase.Text, wn1 + wn2 + wn3 + 1, wn4 + wn5) = Mid("0000000000", 1, wn4 + wn5) Then
+                If wniv > 3 And Mid(wcodigo, wn1 + wn2 + wn3 + 1, wn4 + wn5) = Mid("0000000000", 1, wn4 + wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2 + wn3)
                 End If
-                If wniv > 2 And Mid(TxtClase.Text, wn1 + wn2 + 1, wn3 + wn4 + wn5) = Mid("0000000000", 1, wn3 + wn4 + wn5) Then
+                If wniv > 2 And Mid(wcodigo, wn1 + wn2 + 1, wn3 + wn4 + wn5) = Mid("0000000000", 1, wn3 + wn4 + wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1 + wn2)
                 End If
-                If wniv > 1 And Mid(TxtClase.Text, wn1 + 1, wn2 + wn3 + wn4 + wn5) = Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5) Then
+                If wniv > 1 And Mid(wcodigo, wn1 + 1, wn2 + wn3 + wn4 + wn5) = Mid("0000000000", 1, wn2 + wn3 + wn4 + wn5) Then
                     TxtClase.Text = Mid(TxtClase.Text, 1, wn1)
                 End If
                 ' The calling screen reads the code and name from these shared variables after
@@ -383,6 +384,8 @@ Public Class FormVRecursosClaseE
 
         frm.CrystalReportViewer1.ReportSource = rpt
         frm.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
     End Sub
     Private Sub Inicia_campos()
         TxtClase.Text = ""
