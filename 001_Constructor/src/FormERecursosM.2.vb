@@ -32,12 +32,12 @@ Partial Public Class FormERecursosM
 
             ' The procedure is run through a reader whose rows are never read. Only its side
             ' effect on the cost matters.
-            Cmd.ExecuteReader()
-
-            Call Cierra_Coneccion()
+            Cmd.ExecuteReader().Close()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Call Cierra_Coneccion()
         End Try
 
     End Sub
