@@ -172,9 +172,9 @@ Public Class FormERemCalculoBase
             Exit Sub
         End If
 
-        ' Val reads only a leading number with a period as decimal point: "1.500.000" gives 1.5
-        ' and "1,500" gives 1.
-        If Val(txtval1.Text.Trim) = 0 Then
+        ' LeeValor reads the amount with the current culture's separators; empty or non-numeric
+        ' text gives 0.
+        If LeeValor(txtval1.Text) = 0 Then
             MsgBox("Debe Ingresar Valor Liquido Estimado")
             Exit Sub
         End If
@@ -183,6 +183,14 @@ Public Class FormERemCalculoBase
         grabar()
 
     End Sub
+
+    Private Function LeeValor(ByVal texto As String) As Decimal
+        Dim valor As Decimal
+        If Decimal.TryParse(texto.Trim, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, valor) Then
+            Return valor
+        End If
+        Return 0
+    End Function
 
     Private Sub grabar()
 
@@ -238,8 +246,8 @@ Public Class FormERemCalculoBase
             cmd.Parameters.Add(nomina)
 
             Dim LIquidoEstimado As New SqlParameter("@C", SqlDbType.Money)
-            ' The untrimmed text is fine here because Val skips spaces.
-            LIquidoEstimado.Value = Val(txtval1.Text)
+            ' The untrimmed text is fine here because LeeValor trims it.
+            LIquidoEstimado.Value = LeeValor(txtval1.Text)
             cmd.Parameters.Add(LIquidoEstimado)
 
 
@@ -259,13 +267,14 @@ Public Class FormERemCalculoBase
 
             ' A DBNull result turns into "" and then 0. N0 rounds to whole units with group
             ' separators, so 1234567.6 becomes 1,234,568.
-            txtval2.Text = Val(basepactado.Value.ToString).ToString("N0")
-            txtval3.Text = Val(liquidorresultante.Value.ToString).ToString("N0")
+            txtval2.Text = Val(Convert.ToString(basepactado.Value, System.Globalization.CultureInfo.InvariantCulture)).ToString("N0")
+            txtval3.Text = Val(Convert.ToString(liquidorresultante.Value, System.Globalization.CultureInfo.InvariantCulture)).ToString("N0")
 
             MsgBox("Proceso Terminado")
 
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
 
         Finally
