@@ -149,16 +149,17 @@ Public Class FormERemCalculoLicencias
 
             Dim reader1 As SqlDataReader = cm.ExecuteReader()
 
-            Cierra_Coneccion()
+            reader1.Close()
             ' A null output gives an empty string, which Val turns into 0. Val stops at the first
             ' character it cannot read, so "12.5" gives 12.5.
-            txtval3.Text = Val(prmtotaldias.Value.ToString)
+            txtval3.Text = Val(Convert.ToString(prmtotaldias.Value, System.Globalization.CultureInfo.InvariantCulture))
 
             MsgBox("Proceso Terminado")
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
             Cursor.Current = Cursors.Default
+            Cierra_Coneccion()
         End Try
 
     End Sub
