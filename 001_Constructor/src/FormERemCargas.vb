@@ -72,7 +72,7 @@ Public Class FormERemCargas
     Private Sub Llena_Campos()
 
         Dim myCommand As System.Data.SqlClient.SqlCommand
-        Dim myReader As SqlDataReader
+        Dim myReader As SqlDataReader = Nothing
         Dim dsC As New DataSet
 
 
@@ -82,6 +82,7 @@ Public Class FormERemCargas
 
 
             Abre_Coneccion(False)
+            Try
 
             myCommand = New SqlClient.SqlCommand
             myCommand.CommandText = String.Format("exec TORVEREX_RemCargas_Editar " & Val(TxtIdcarga.Text))
@@ -108,8 +109,10 @@ Public Class FormERemCargas
             End If
 
 
-            myReader.Close()
+            Finally
+            If myReader IsNot Nothing Then myReader.Close()
             Cierra_Coneccion()
+            End Try
 
         End If
 
@@ -191,6 +194,7 @@ Public Class FormERemCargas
 
         Catch EX As Exception
             MsgBox(EX.ToString)
+            Cierra_Coneccion()
         End Try
 
 
@@ -264,6 +268,7 @@ Public Class FormERemCargas
 
         Catch EX As Exception
             MsgBox(EX.ToString)
+            Cierra_Coneccion()
         End Try
 
     End Sub
@@ -272,14 +277,14 @@ Public Class FormERemCargas
 
         If ComboVinculo.Text = "Hijo(a)" Then
             ' A child's coverage ends on 31 December of the year they turn 18. For example, a
-            ' birth date of 3 May 2010 gives 31-12-2028. The string is parsed by CDate using the
-            ' current culture's date order.
-            DTPVigenciaHasta.Value = CDate("31-12-" & Str(Year(DateAdd(DateInterval.Year, 18, DTPFNacimiento.Value))))
+            ' birth date of 3 May 2010 gives 31-12-2028. The date is built from its parts, so the
+            ' culture's date order does not matter.
+            DTPVigenciaHasta.Value = New Date(Year(DateAdd(DateInterval.Year, 18, DTPFNacimiento.Value)), 12, 31)
         End If
         If ComboVinculo.Text = "Cónyugue" Then
             ' A spouse gets a fixed end date. Option Compare Text makes these comparisons
             ' case-insensitive. "Otros" leaves the end date as it is.
-            DTPVigenciaHasta.Value = CDate("31-12-2030")
+            DTPVigenciaHasta.Value = New Date(2030, 12, 31)
         End If
 
     End Sub
