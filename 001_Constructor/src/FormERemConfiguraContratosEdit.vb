@@ -111,7 +111,7 @@ Public Class FormERemConfiguraContratosEdit
                 meparam.Value = Archivo.SafeFileName
 
             Else
-                meparam.Value = TxtArchivo.Text
+                meparam.Value = Path.GetFileName(TxtArchivo.Text)
             End If
             SQL.Parameters.Add(meparam)
 
@@ -119,7 +119,7 @@ Public Class FormERemConfiguraContratosEdit
             meparam.Direction = ParameterDirection.Output
             SQL.Parameters.Add(meparam)
 
-            SQL.ExecuteReader()
+            SQL.ExecuteNonQuery()
 
             ' meparam now points to @IdAct, the output id.
             TxtId.Text = meparam.Value
@@ -167,6 +167,7 @@ Public Class FormERemConfiguraContratosEdit
 
 
         Catch ex As Exception
+            MsgBox(ex.ToString)
 
         Finally
             Cierra_Coneccion()
@@ -180,9 +181,7 @@ Public Class FormERemConfiguraContratosEdit
         Archivo.Filter = "Archivos Word 97-2003|*.doc|Archivos Word 2007|*.docx"
 
         Archivo.Multiselect = False
-        Archivo.ShowDialog()
-
-        If Archivo.CheckFileExists Then
+        If Archivo.ShowDialog() = DialogResult.OK Then
             TxtArchivo.Text = Archivo.FileName
         End If
 

@@ -84,12 +84,12 @@ Public Class FormVISubirFormatosEdit
 
 
             Dim parRecPDF_CAR_Nombre As SqlParameter = New SqlParameter("@Archivo", SqlDbType.VarChar, 100)
-            ' A new record (id 0) stores only the file name. An edit sends TxtArchivo.Text, which
-            ' holds the stored NombreArchivo unless the user picked another file.
+            ' A new record (id 0) stores only the file name. An edit sends the file name of
+            ' TxtArchivo.Text, the stored NombreArchivo unless the user picked another file.
             If Val(miId) = 0 Then
                 parRecPDF_CAR_Nombre.Value = Archivo.SafeFileName
             Else
-                parRecPDF_CAR_Nombre.Value = TxtArchivo.Text
+                parRecPDF_CAR_Nombre.Value = System.IO.Path.GetFileName(TxtArchivo.Text)
             End If
 
             Dim partip As SqlParameter = New SqlParameter("@tipo", SqlDbType.VarChar, 100)
@@ -101,7 +101,7 @@ Public Class FormVISubirFormatosEdit
             Dim par As SqlParameter = New SqlParameter("@IdAct", SqlDbType.BigInt)
             par.Direction = ParameterDirection.Output
             comm.Parameters.Add(par)
-            comm.ExecuteReader()
+            comm.ExecuteNonQuery()
             ' Desplegar returns TxtId.Text, so after a save the caller gets the id from @IdAct; if
             ' the user closes without saving, it gets the id loaded by Llena_Campos, or an empty
             ' string for a new record.
@@ -148,6 +148,7 @@ Public Class FormVISubirFormatosEdit
 
 
         Catch ex As Exception
+            MsgBox(ex.ToString)
         Finally
             Cierra_Coneccion()
         End Try
