@@ -20,6 +20,7 @@ Public Class FormERemContrato
     End Sub
 
     Private xrut As String
+    Private grabarOK As Boolean
     Private xano As String
     Private xmes As String
 
@@ -164,6 +165,7 @@ Public Class FormERemContrato
     End Sub
 
     Private Sub grabar()
+        grabarOK = False
         Try
             Abre_Coneccion()
             Dim cmd As New SqlClient.SqlCommand("TORVEREX_RemContratoCabeza_Grabar", Conn)
@@ -216,6 +218,7 @@ Public Class FormERemContrato
             ' Every later step keys off this text. BuscarGrillaDatos and buscar do nothing while
             ' it is 0.
             TxtIdContrato.Text = pcontratoact.Value
+            grabarOK = True
             Grabar_Fechas()
             Activa_Campos(3)
             BuscarGrillaDatos()
@@ -382,7 +385,9 @@ Public Class FormERemContrato
         Dim FechasOK = True
         If FechasOK = True Then
             grabar()
-            actualizar()
+            If grabarOK Then
+                actualizar()
+            End If
         End If
 
     End Sub
@@ -640,10 +645,10 @@ Public Class FormERemContrato
             excel.Sheets(1).Range("AA1").Value = DGVParam.Columns(27).Name
         End If
         If DGVParam.ColumnCount > 28 Then
-            excel.Sheets(1).Range("AB1").value = DGVParam.Columns(27).Name
+            excel.Sheets(1).Range("AB1").value = DGVParam.Columns(28).Name
         End If
         If DGVParam.ColumnCount > 29 Then
-            excel.Sheets(1).Range("AC1").value = DGVParam.Columns(27).Name
+            excel.Sheets(1).Range("AC1").value = DGVParam.Columns(29).Name
         End If
         If DGVParam.ColumnCount > 30 Then
             excel.Sheets(1).Range("AD1").value = DGVParam.Columns(30).Name
