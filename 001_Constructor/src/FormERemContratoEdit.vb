@@ -109,12 +109,15 @@ Public Class FormERemContratoEdit
                 par5.Value = TxtValor.Text
             End If
             cmdDetF.Parameters.Add(par5)
-            cmdDetF.ExecuteReader()
+            cmdDetF.ExecuteReader().Close()
             Cierra_Coneccion()
             ' The form closes only after a successful save; on an error the message is shown and
             ' the form stays open.
             Me.Close()
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then
+                Cierra_Coneccion()
+            End If
             MsgBox(ex.ToString)
         End Try
     End Sub
