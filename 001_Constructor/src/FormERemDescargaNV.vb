@@ -9,8 +9,8 @@ Public Class FormERemDescargaNV
     Public MOD_LlaveActual
     Public KeyBuscar As Long
     ''' <summary>
-    ''' Both totals are Integer, so each Double from Val is rounded back to a whole number as it is
-    ''' added. Values 10.4 and 10.4 sum to 20, not 20.8, and the N2 format then shows 20.00.
+    ''' Both totals are Integer, so they keep the rounded sum. The shown totals are summed as
+    ''' Double, so values 10.4 and 10.4 show as 20.80.
     ''' </summary>
     Public TotalPorcentaje As Integer = 0
     Public TotalValor As Integer = 0
@@ -216,11 +216,11 @@ Public Class FormERemDescargaNV
         If (reader.Read()) Then
             txtMontoRem.Text = IIf(DBNull.Value.Equals(reader("valor")), "0", reader("valor"))
         End If
+        reader.Close()
+        Cierra_Coneccion()
         ' Runs even when no row came back, so the previous amount stays and only its format is
         ' refreshed. Shares are not recomputed until Calcular.
         txtMontoRem.Text = CDbl(txtMontoRem.Text).ToString("N" & VELTEVIK_DecimalesMoneda)
-        reader.Close()
-        Cierra_Coneccion()
     End Sub
 
 
@@ -353,14 +353,18 @@ Public Class FormERemDescargaNV
             TotalValor = 0
             TotalPorcentaje = 0
             Dim contador As Integer = 0
+            Dim sumaPorcentaje As Double = 0
+            Dim sumaValor As Double = 0
             For Each Item As DataGridViewRow In DGVBuscar.Rows
                 contador += 1
-                TotalPorcentaje += Val(Item.Cells("Porcentaje").Value)
-                TotalValor += Val(Item.Cells("Valor").Value)
+                sumaPorcentaje += Val(Item.Cells("Porcentaje").Value)
+                sumaValor += Val(Item.Cells("Valor").Value)
 
             Next
-            txtPorcentaje.Text = TotalPorcentaje.ToString("N" & 2)
-            txtValorTotal.Text = TotalValor.ToString("N" & 2)
+            TotalPorcentaje = sumaPorcentaje
+            TotalValor = sumaValor
+            txtPorcentaje.Text = sumaPorcentaje.ToString("N" & 2)
+            txtValorTotal.Text = sumaValor.ToString("N" & 2)
         Catch ex As Exception
             MessageBox.Show("Error al calcular")
         End Try
@@ -374,21 +378,25 @@ Public Class FormERemDescargaNV
     Private Sub calcular()
         TotalValor = 0
         TotalPorcentaje = 0
+        Dim sumaPorcentaje As Double = 0
+        Dim sumaValor As Double = 0
         For Each Item As DataGridViewRow In DGVBuscar.Rows
-            TotalPorcentaje += Val(Item.Cells("Porcentaje").Value)
+            sumaPorcentaje += Val(Item.Cells("Porcentaje").Value)
             ' Each share is the monthly amount times its percentage over 100. With an amount of
             ' 1,500,000 and 25 percent, the row gets 375,000. The amount text carries group
             ' separators from its N format, which Convert.ToDecimal reads with the current
             ' culture.
             Item.Cells("Valor").Value = Convert.ToDecimal(txtMontoRem.Text) * (Val(Item.Cells("Porcentaje").Value) / CDbl(100))
-            TotalValor += Val(Item.Cells("Valor").Value)
+            sumaValor += Val(Item.Cells("Valor").Value)
             ' Every row is resaved here, so pressing Calcular writes all shares back, not only the
             ' ones that changed. The percentage goes through an Integer parameter, so only whole
             ' percentages reach the database.
             GRABARDETALLE(Item.Cells("IdOCabeza").Value, Item.Cells("NroNotaVenta").Value, Item.Cells("Porcentaje").Value, Item.Cells("Valor").Value)
         Next
-        txtPorcentaje.Text = TotalPorcentaje.ToString("N" & 2)
-        txtValorTotal.Text = TotalValor.ToString("N" & 2)
+        TotalPorcentaje = sumaPorcentaje
+        TotalValor = sumaValor
+        txtPorcentaje.Text = sumaPorcentaje.ToString("N" & 2)
+        txtValorTotal.Text = sumaValor.ToString("N" & 2)
 
     End Sub
 
@@ -463,6 +471,7 @@ Public Class FormERemDescargaNV
             Cierra_Coneccion()
             resultado = True
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
             resultado = False
         End Try
@@ -499,6 +508,7 @@ Public Class FormERemDescargaNV
             cmd.ExecuteReader()
             Cierra_Coneccion()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -543,6 +553,7 @@ Public Class FormERemDescargaNV
             Cierra_Coneccion()
             Me.Close()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -639,6 +650,11 @@ Public Class FormERemDescargaNV
                 End If
 
 
+            End If
+
+            If IdOCabeza = 0 Then
+                MsgBox("Debe seleccionar un registro.")
+                Exit Sub
             End If
 
             ' A sales order may appear only once in the distribution. A new one starts at 0
