@@ -66,6 +66,7 @@ Partial Public Class FormERemFicha
                     Cmd.ExecuteNonQuery()
                     Cierra_Coneccion()
                 Catch elError As Exception
+                    Cierra_Coneccion()
                     ' The failure is raised again with its message attached. The caller has to
                     ' catch it, or the screen stops with an unhandled exception.
                     Throw New Exception("Error al Actualizar Calculo de Ficha: " + Chr(13).ToString + elError.Message.ToString())
@@ -275,7 +276,7 @@ Partial Public Class FormERemFicha
 
             ' The result rows are never read. The call is made only for its effect and the output
             ' id.
-            Cmd.ExecuteReader()
+            Cmd.ExecuteNonQuery()
             Cierra_Coneccion()
             ' The id returned by the procedure is written back to the form, so a second save sends
             ' it as @idContrato.
@@ -288,6 +289,7 @@ Partial Public Class FormERemFicha
         Catch elError As Exception
             ' Any failure shows the full exception text, and the reload steps after the call are
             ' skipped.
+            Cierra_Coneccion()
             MsgBox(elError.ToString)
         End Try
     End Sub
