@@ -69,9 +69,11 @@ Partial Public Class FormERemFicha
 
         If Gdr2.Read Then
             ' Only the first returned row is used. A null id becomes 0, which makes every method
-            ' guarded by Val(TxtidContratof.Text) <> 0 skip its work. With no row, the previous id
-            ' stays.
+            ' guarded by Val(TxtidContratof.Text) <> 0 skip its work. With no row, the id also
+            ' becomes 0.
             TxtidContratof.Text = IIf(DBNull.Value.Equals(Gdr2("IdContrato")), 0, Gdr2("IdContrato"))
+        Else
+            TxtidContratof.Text = "0"
         End If
         Gdr2.Close()
         Cierra_Coneccion()
@@ -186,6 +188,7 @@ Partial Public Class FormERemFicha
             buscar_variableFiniquito()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -220,6 +223,7 @@ Partial Public Class FormERemFicha
             buscar_variableFiniquito()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -249,6 +253,7 @@ Partial Public Class FormERemFicha
                 ' closes. The reload afterwards shows the new value, and KeyBuscar brings the grid
                 ' back to the same row.
                 FormDetalle.ShowDialog()
+                FormDetalle.Dispose()
                 BuscarParamFiniquito()
             Else
                 MsgBox("Debe seleccionar un registro.")
@@ -353,6 +358,7 @@ Partial Public Class FormERemFicha
 
                         Catch ex As Exception
                             MsgBox(ex.ToString)
+                            Cierra_Coneccion()
                         End Try
                     End If
                     buscar_variableFiniquito()
@@ -444,6 +450,7 @@ Partial Public Class FormERemFicha
         adapter.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_empresa)
 
         adapter.Fill(ds, "Archivo")
+        Cierra_Coneccion()
         ComboBoxFormato.DataSource = ds.Tables("Archivo")
         ' Display and value are both the file name, so the SelectedValue passed to GenerarDocWord
         ' names the same file that DescargarAchivo downloads by Text.
@@ -555,7 +562,7 @@ Partial Public Class FormERemFicha
                 If Val(Me.txt_vactomada.Text) > Val(Me.txtDiasVacHabf.Text) Then
                     Me.txtDiasPagar.Text = CStr(0)
                 Else
-                    Me.txtDiasPagar.Text = CStr(CDbl(Me.TxtDiasVacCorriF.Text) + CDbl(Me.txt_vactomada.Text))
+                    Me.txtDiasPagar.Text = CStr(CDbl(Me.TxtDiasVacCorriF.Text))
                 End If
 
             End If
@@ -568,7 +575,7 @@ Partial Public Class FormERemFicha
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         Finally
             Cierra_Coneccion()
         End Try
