@@ -56,7 +56,7 @@ Partial Public Class FormERemFicha
             End If
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.ToString)
         Finally
 
             Cierra_Coneccion()
@@ -168,7 +168,7 @@ Partial Public Class FormERemFicha
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         Finally
 
             Cierra_Coneccion()
@@ -218,12 +218,12 @@ Partial Public Class FormERemFicha
         Dim ufanterior As String = "01/" & ComboMes.Text & "/" & TxtAno.Text
         ufanterior = DateAdd(DateInterval.Day, -1, CDate(ufanterior))
 
-        Dim parauf As Double = ObtieneValorMoneda(VELTEVIK_Fecha, "UF")
+        Dim parauf As Double = ObtieneValorMoneda(ufanterior, "UF")
 
         If ComboDerechoIndem.Text = "Si" Then
 
-            ' With no UF value for the system date the cap is skipped and the full average is
-            ' used.
+            ' With no UF value for the last day of the previous month the cap is skipped and the
+            ' full average is used.
             If parauf <> 0 Then
                 ' Caps the monthly base at 90 UF. Example: with UF at 36,000, a base of 4,000,000
                 ' is about 111 UF, so it becomes 3,240,000.
@@ -338,8 +338,11 @@ Partial Public Class FormERemFicha
                 prmIdContrato.Value = Val(TxtidContratof.Text)
                 COMANDO.Parameters.Add(prmIdContrato)
 
-                COMANDO.ExecuteReader()
-                Cierra_Coneccion()
+                Try
+                    COMANDO.ExecuteReader().Close()
+                Finally
+                    Cierra_Coneccion()
+                End Try
 
                 buscar_variableFiniquito()
 
@@ -383,8 +386,11 @@ Partial Public Class FormERemFicha
                 prmIdficha.Value = Xidficha
                 COMANDO.Parameters.Add(prmIdficha)
 
-                COMANDO.ExecuteReader()
-                Cierra_Coneccion()
+                Try
+                    COMANDO.ExecuteReader().Close()
+                Finally
+                    Cierra_Coneccion()
+                End Try
                 Cheqfiniquito.Checked = False
 
                 buscar_variableFiniquito()
@@ -402,6 +408,7 @@ Partial Public Class FormERemFicha
                 TxtHabImpoSGrat.Text = 0
                 txtAnosIndem.Text = 0
                 TxtValorIndemnizacion.Text = 0
+                TxtValorIndemnizacionObraoFaena.Text = 0
                 txtDiasVacHabf.Text = 0
                 TxtDiasVacCorriF.Text = 0
                 TxtValorVacaciones.Text = 0
@@ -549,7 +556,7 @@ Partial Public Class FormERemFicha
 
         ' Leftover days use a 30-day month. Example: from day 10 to day 5 gives 30 - 10 + 5 + 1 =
         ' 26.
-        If XDIAF <= XDIAI Then
+        If XDIAF < XDIAI Or DateDiff("d", DtpIngresoVacaciones.Value, DtpFhastaVacaciones.Value) < 1 Then
             XDIAS = 30 - XDIAI + XDIAF + 1
         Else
             XDIAS = XDIAF - XDIAI + 1
