@@ -14,18 +14,17 @@ Partial Public Class FormERemFicha
 
     ''' <summary>
     ''' Averages the three salary boxes, counting only those above zero. Example: 300000, 0 and
-    ''' 450000 give a divisor of 2 and a result of 375000. TXT1S and TXT2S must hold numbers, or the
-    ''' comparisons below throw.
+    ''' 450000 give a divisor of 2 and a result of 375000. A blank TXT1S or TXT2S counts as 0.
     ''' </summary>
     Private Sub TXT3S_LotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXT3S.LostFocus
         Dim divisor As Integer
 
         If (IsNumeric(TXT3S.Text)) Then
             divisor = 0
-            If (TXT1S.Text > 0) Then
+            If (ValorNumerico(TXT1S.Text) > 0) Then
                 divisor += 1
             End If
-            If (TXT2S.Text > 0) Then
+            If (ValorNumerico(TXT2S.Text) > 0) Then
                 divisor += 1
             End If
             If (TXT3S.Text > 0) Then
@@ -33,7 +32,7 @@ Partial Public Class FormERemFicha
             End If
 
             If (divisor > 0) Then
-                TxtHabImpoSGrat.Text = ((CDbl(TXT1S.Text) + CDbl(TXT2S.Text) + CDbl(TXT3S.Text)) / divisor)
+                TxtHabImpoSGrat.Text = ((ValorNumerico(TXT1S.Text) + ValorNumerico(TXT2S.Text) + CDbl(TXT3S.Text)) / divisor)
             Else
                 TxtHabImpoSGrat.Text = 0
             End If
