@@ -53,6 +53,10 @@ Partial Public Class FormERemFicha
                 frminf.ShowDialog()
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                frminf.Dispose()
+                CRC2.Close()
+                CRC2.Dispose()
             End Try
         Else
             MsgBox("Deben existir registros para poder Imprimir.")
@@ -125,7 +129,12 @@ Partial Public Class FormERemFicha
         openFileDialog.Title = "Seleccione imagen"
         openFileDialog.Filter = "(*.jpg;*.bmp;*.jpeg;*.png)|*.JPG;*.BMP;*.JPEG;*.PNG"
         If openFileDialog.ShowDialog() = DialogResult.OK Then
-            PboxFotoEmpleado.Image = New Bitmap(openFileDialog.FileName)
+            Dim anterior As Image = PboxFotoEmpleado.Image
+            Using bmp As New Bitmap(openFileDialog.FileName)
+                PboxFotoEmpleado.Image = New Bitmap(bmp)
+            End Using
+            ' A save without a photo shows the box's InitialImage, which stays in use: it is not disposed.
+            If anterior IsNot Nothing AndAlso anterior IsNot PboxFotoEmpleado.InitialImage Then anterior.Dispose()
         End If
         ' The stretch mode is applied even when the dialog is cancelled.
         PboxFotoEmpleado.SizeMode = PictureBoxSizeMode.StretchImage
@@ -253,11 +262,15 @@ Partial Public Class FormERemFicha
         Dim InsertCmd As New SqlCommand
         Dim tabla As New DataTable
         Call Abre_Coneccion_ADM() 'BD Admimistrativa
-        InsertCmd.CommandText = "select NombrePais from MPais"
-        InsertCmd.Connection = Conn
-        InsertCmd.CommandType = CommandType.Text
-        Dim adapter As New SqlDataAdapter(InsertCmd)
-        adapter.Fill(tabla)
+        Try
+            InsertCmd.CommandText = "select NombrePais from MPais"
+            InsertCmd.Connection = Conn
+            InsertCmd.CommandType = CommandType.Text
+            Dim adapter As New SqlDataAdapter(InsertCmd)
+            adapter.Fill(tabla)
+        Finally
+            Call Cierra_Coneccion()
+        End Try
         ' An empty country table leaves the current items untouched.
         If tabla.Rows.Count > 0 Then
             ComboNacionalidad.Items.Clear()
@@ -353,6 +366,7 @@ Partial Public Class FormERemFicha
             Call Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(Err.Description)
+            Call Cierra_Coneccion()
         End Try
 
     End Sub
@@ -363,6 +377,7 @@ Partial Public Class FormERemFicha
             calcula_Indem()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -402,11 +417,12 @@ Partial Public Class FormERemFicha
                 DR.Close()
             End If
         Catch ex As Exception
+            Throw
         Finally
             ' The connection is closed on every path, including failures.
             Call Cierra_Coneccion()
         End Try
-        ' Returns 0 when the procedure gives no row or any step fails, because the Catch is empty.
+        ' Returns 0 when the procedure gives no row. Failures are passed on to the caller.
         Return cantidadferiados
     End Function
 
@@ -418,6 +434,7 @@ Partial Public Class FormERemFicha
             calcula_Vacaciones()
             SumaVacaciones()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
