@@ -112,19 +112,22 @@ Partial Public Class FormERemFicha
         Dim sentencia As String = "exec TORVEREX_codINE_buscar @Cliente, @Empresa, @NFicha, @CResultado"
         Dim da As SqlDataAdapter
         Abre_Coneccion(False)
-        da = New SqlDataAdapter(sentencia, Conn)
-        ' If() turns Nothing into an empty string, because ADO.NET treats a parameter whose value
-        ' is Nothing as not supplied.
-        da.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
-        da.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
-        da.SelectCommand.Parameters.AddWithValue("@NFicha", If(TxtNficha.Text, ""))
-        da.SelectCommand.Parameters.AddWithValue("@CResultado", If(VELTEVIK_CResultado, ""))
-        da.Fill(dts, "CodINE")
-        ComboCodINE.DataSource = dts.Tables("CodINE")
-        ' "concepto" and "numero" must be columns returned by TORVEREX_codINE_buscar.
-        ComboCodINE.DisplayMember = "concepto"
-        ComboCodINE.ValueMember = "numero"
-        Cierra_Coneccion()
+        Try
+            da = New SqlDataAdapter(sentencia, Conn)
+            ' If() turns Nothing into an empty string, because ADO.NET treats a parameter whose value
+            ' is Nothing as not supplied.
+            da.SelectCommand.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
+            da.SelectCommand.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
+            da.SelectCommand.Parameters.AddWithValue("@NFicha", If(TxtNficha.Text, ""))
+            da.SelectCommand.Parameters.AddWithValue("@CResultado", If(VELTEVIK_CResultado, ""))
+            da.Fill(dts, "CodINE")
+            ComboCodINE.DataSource = dts.Tables("CodINE")
+            ' "concepto" and "numero" must be columns returned by TORVEREX_codINE_buscar.
+            ComboCodINE.DisplayMember = "concepto"
+            ComboCodINE.ValueMember = "numero"
+        Finally
+            Cierra_Coneccion()
+        End Try
 
     End Sub
 
