@@ -74,6 +74,7 @@ Partial Public Class FormERemFicha
             ComboAsignacion.Visible = False
             Label27.Visible = False
             CheckBoxCINP.Enabled = True
+            CheckBoxCAFP.Enabled = True
             CheckBoxCIsapre.Enabled = True
             CheckBoxCCajaComp.Enabled = True
 
@@ -184,7 +185,7 @@ Partial Public Class FormERemFicha
             ' also blocks it.
             ButtonNuevo.Enabled = IIf(VELTEVIK_EstadoPeriodoRem = "Cerrado" Or Not Valida_Usuario("L10", 2), False, True)
             ButtonEditar.Enabled = False
-            ButtonEliminar.Enabled = Valida_Usuario("L10", 2)
+            ButtonEliminar.Enabled = Valida_Usuario("L10", 4)
             ButtonImportarDatos.Enabled = False
             PanelVacaBoton.Enabled = True
             PanelVacaCabeza.Enabled = True
@@ -510,7 +511,7 @@ Partial Public Class FormERemFicha
             ' This uses the same closed-period and "L10" level 2 rule as the Chile branches.
             ButtonNuevo.Enabled = IIf(VELTEVIK_EstadoPeriodoRem = "Cerrado" Or Not Valida_Usuario("L10", 2), False, True)
             ButtonEditar.Enabled = False
-            ButtonEliminar.Enabled = Valida_Usuario("L10", 2)
+            ButtonEliminar.Enabled = Valida_Usuario("L10", 4)
             ButtonImportarDatos.Enabled = False
             PanelVacaBoton.Enabled = True
             PanelVacaCabeza.Enabled = True
