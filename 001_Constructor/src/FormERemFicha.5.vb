@@ -170,15 +170,16 @@ Partial Public Class FormERemFicha
 
 
                     '/// VACACIONES ///
-                    DtpFIVaca.Value = IIf(DBNull.Value.Equals(dr.Item("FIVaca")) = True, "", dr.Item("FIVaca"))
-                    ' The same AnoOEmp column fills two boxes, so both start out equal.
-                    TxtdiasOEmp.Text = IIf(DBNull.Value.Equals(dr.Item("AnoOEmp")) = True, "", dr.Item("AnoOEmp"))
-                    TxtdiasOEmpF.Text = IIf(DBNull.Value.Equals(dr.Item("AnoOEmp")) = True, "", dr.Item("AnoOEmp"))
-                    DtpVacProg.Value = IIf(DBNull.Value.Equals(dr.Item("VacProg")) = True, "", dr.Item("VacProg"))
+                    DtpFIVaca.Value = IIf(DBNull.Value.Equals(dr.Item("FIVaca")) = True, "01/01/1900", dr.Item("FIVaca"))
+                    ' The same AnoOEmp column fills two boxes, so both start out equal. A null shows
+                    ' "0", as a new record does, since the vacation balance reads them as numbers.
+                    TxtdiasOEmp.Text = IIf(DBNull.Value.Equals(dr.Item("AnoOEmp")) = True, "0", dr.Item("AnoOEmp"))
+                    TxtdiasOEmpF.Text = IIf(DBNull.Value.Equals(dr.Item("AnoOEmp")) = True, "0", dr.Item("AnoOEmp"))
+                    DtpVacProg.Value = IIf(DBNull.Value.Equals(dr.Item("VacProg")) = True, "01/01/1900", dr.Item("VacProg"))
                     DTPFIngreso.Text = IIf(DBNull.Value.Equals(dr.Item("FIngreso")) = True, "", dr.Item("FIngreso"))
 
-                    DTPFTermContrato.Value = IIf(DBNull.Value.Equals(dr.Item("FTermContrato")) = True, "", dr.Item("FTermContrato"))
-                    DTPFContratoVig.Value = IIf(DBNull.Value.Equals(dr.Item("FContratoVig")) = True, "", dr.Item("FContratoVig"))
+                    DTPFTermContrato.Value = IIf(DBNull.Value.Equals(dr.Item("FTermContrato")) = True, "01/01/1900", dr.Item("FTermContrato"))
+                    DTPFContratoVig.Value = IIf(DBNull.Value.Equals(dr.Item("FContratoVig")) = True, "01/01/1900", dr.Item("FContratoVig"))
                     ' A null contract start date shows the same 01/01/1900 placeholder as the
                     ' birth date. The two pickers assigned just below copy this value.
                     DTPFInicioContra.Value = IIf(DBNull.Value.Equals(dr.Item("FInicioContra")) = True, "01/01/1900", dr.Item("FInicioContra"))
@@ -285,7 +286,7 @@ Partial Public Class FormERemFicha
                         DtpFhastaVacaciones.Value = VELTEVIK_Fecha
                     End If
                     TxtDiasCorridoVaca.Text = IIf(DBNull.Value.Equals(dr.Item("DiasCorridoVaca")) = True, "", dr.Item("DiasCorridoVaca"))
-                    TxtDiasVacaCorre.Text = IIf(DBNull.Value.Equals(dr.Item("DiasVaca")) = True, "", dr.Item("DiasVaca"))
+                    TxtDiasVacaCorre.Text = IIf(DBNull.Value.Equals(dr.Item("DiasVaca")) = True, "0", dr.Item("DiasVaca"))
                     ' Only numeric text is reformatted to two decimals using the current culture.
                     ' For example, 15 becomes "15.00" and 1234.5 becomes "1,234.50" in an English
                     ' culture. Non-numeric text is left unchanged.
