@@ -192,10 +192,9 @@ Partial Public Class FormERemFicha
                 PMonedaCotVolAFP.Value = ComboMonedaCotVolAFP.Text
                 cmdInsertar.Parameters.Add(PMonedaCotVolAFP)
                 Dim PPorcCotVolAFP As New SqlParameter("@PorcCotVolAFP", SqlDbType.Money)
-                ' Val picks the branch and CDbl reads the value, and the two treat separators
-                ' differently. Under a comma decimal culture "0,5" gives Val 0, so
-                ' TxtPorcCotVolAFP is used even though txtcotvolnoafp holds 0.5.
-                If CheckBoxCAFP.Checked = False And Val(txtcotvolnoafp.Text) > 0 Then
+                ' IsNumeric and CDbl both follow the regional decimal separator, so under a comma
+                ' decimal culture "0,5" is read as 0.5 and txtcotvolnoafp is used.
+                If CheckBoxCAFP.Checked = False AndAlso IsNumeric(txtcotvolnoafp.Text) AndAlso CDbl(txtcotvolnoafp.Text) > 0 Then
                     PPorcCotVolAFP.Value = CDbl(txtcotvolnoafp.Text)
                 Else
                     PPorcCotVolAFP.Value = CDbl(TxtPorcCotVolAFP.Text)
@@ -226,7 +225,7 @@ Partial Public Class FormERemFicha
                     Dim PPorcCotVolAFP As New SqlParameter("@PorcCotVolAFP", SqlDbType.Money)
                     ' Unlike the Chile branch, txtcotvolnoafp wins here whenever it holds a
                     ' positive number, even with CheckBoxCAFP checked.
-                    If Val(txtcotvolnoafp.Text) > 0 Then
+                    If IsNumeric(txtcotvolnoafp.Text) AndAlso CDbl(txtcotvolnoafp.Text) > 0 Then
                         PPorcCotVolAFP.Value = CDbl(txtcotvolnoafp.Text)
                     Else
                         PPorcCotVolAFP.Value = CDbl(TxtPorcCotVolAFP.Text)
@@ -253,7 +252,7 @@ Partial Public Class FormERemFicha
                     PMonedaCotVolAFP.Value = ComboMonedaCotVolAFP.Text
                     cmdInsertar.Parameters.Add(PMonedaCotVolAFP)
                     Dim PPorcCotVolAFP As New SqlParameter("@PorcCotVolAFP", SqlDbType.Money)
-                    If Val(txtcotvolnoafp.Text) > 0 Then
+                    If IsNumeric(txtcotvolnoafp.Text) AndAlso CDbl(txtcotvolnoafp.Text) > 0 Then
                         PPorcCotVolAFP.Value = CDbl(txtcotvolnoafp.Text)
                     Else
                         PPorcCotVolAFP.Value = CDbl(TxtPorcCotVolAFP.Text)
