@@ -144,9 +144,9 @@ Partial Public Class FormERemFicha
                         validacontinuar = False
                     End If
                     ' At least one amount must be positive: 7 + 0 + 0 passes, while 0 + 0 + 0
-                    ' fails. All three boxes must hold numeric text here, because CDbl runs before
+                    ' fails. A blank or non-numeric box counts as 0 here, because this runs before
                     ' the IsNumeric pass further down.
-                    If CDbl(TxtPorcIsapre.Text) + CDbl(TxtPesosIsapre.Text) + CDbl(TxtUFIsapre.Text) <= 0 Then
+                    If NumeroOCero(TxtPorcIsapre.Text) + NumeroOCero(TxtPesosIsapre.Text) + NumeroOCero(TxtUFIsapre.Text) <= 0 Then
                         MsgBox("Debe llenar Valor a cotizar en Isapre, revisar en  Aleta Previsión")
                         validacontinuar = False
                     End If
@@ -178,7 +178,7 @@ Partial Public Class FormERemFicha
         Else
             If CheckBoxCINP.Checked = True Then
 
-                If TxtPorcCotINP.Text = 0 Then
+                If NumeroOCero(TxtPorcCotINP.Text) = 0 Then
                     MsgBox("Debe llenar % Cotización IPS, revisar en Aleta Previsión")
                     validacontinuar = False
                 End If
@@ -426,6 +426,13 @@ Partial Public Class FormERemFicha
 
 
     End Sub
+
+    Private Function NumeroOCero(ByVal texto As String) As Double
+        If IsNumeric(texto) Then
+            Return CDbl(texto)
+        End If
+        Return 0
+    End Function
 
     ''' <summary>
     ''' Returns True when the cost centre belongs to a row in mobras. As a side effect it fills
