@@ -52,11 +52,13 @@ Public Class FormERemFichaHistorico
             dgvHistoricoFichas.Columns("IdFicha").Visible = False
             Cierra_Coneccion()
 
-            ' This runs only after both grids are bound. If anything above throws, the exception
-            ' is discarded, this step is skipped, and both buttons keep their designer visibility.
+            ' This runs after both grids are bound. If anything above throws, the error is shown
+            ' and the buttons are set from whatever the grids hold.
             Inicia_Campos()
         Catch ex As Exception
-
+            Cierra_Coneccion()
+            MessageBox.Show(ex.Message, "Importante", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Inicia_Campos()
         End Try
       
     End Sub
@@ -80,6 +82,8 @@ Public Class FormERemFichaHistorico
             End If
 
         Catch ex As Exception
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
@@ -109,6 +113,7 @@ Public Class FormERemFichaHistorico
         If dgvCausalesFiniquito.Rows.Count > 0 Then
             ' The finiquito procedure must return columns named Numero_ficha and centro_resultado
             ' for this lookup.
+            VELTEVIK_LlaveActual = Nothing
             BuscaFicha(dgvCausalesFiniquito.CurrentRow.Cells("Numero_ficha").Value, dgvCausalesFiniquito.CurrentRow.Cells("centro_resultado").Value)
             If Not String.IsNullOrEmpty(VELTEVIK_LlaveActual) Then
                 Dim FrmFicha As New FormERemFicha
