@@ -55,9 +55,11 @@ Public Class FormERemIMSS
         TxtInfonavit.Text = ""
         TxtGuarderias.Text = ""
 
-        For i As Integer = 1 To 12
-            ComboMes.Items.Add(i)
-        Next
+        If ComboMes.Items.Count = 0 Then
+            For i As Integer = 1 To 12
+                ComboMes.Items.Add(i)
+            Next
+        End If
 
     End Sub
     ''' <summary>
@@ -219,7 +221,7 @@ Public Class FormERemIMSS
             Comand.Parameters.Add(prmMes)
 
             Dim prmInvalidez As New SqlClient.SqlParameter("@Invalidez", SqlDbType.Decimal)
-            prmInvalidez.Value = Val(TxtInvalidez.Text)
+            prmInvalidez.Value = CDbl(TxtInvalidez.Text)
             Comand.Parameters.Add(prmInvalidez)
 
             Dim prmCesantia As New SqlClient.SqlParameter("@Cesantia", SqlDbType.Decimal)
@@ -273,6 +275,7 @@ Public Class FormERemIMSS
 
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -281,6 +284,11 @@ Public Class FormERemIMSS
     Private Sub ButtonGrabar_Click(sender As Object, e As EventArgs) Handles ButtonGrabar.Click
         '----- Graba los datos
         '----- Verifico que sea posible de Grabar (Estado del Periodo)
+
+        If Not IsNumeric(Txtano.Text) Or Not IsNumeric(ComboMes.Text) Then
+            MsgBox("Periodo No Valido")
+            Exit Sub
+        End If
 
         If Estado_PeriodoR(Txtano.Text, ComboMes.Text) = aEstadoPeriodo(1) Then
             MsgBox("Periodo Cerrado. No se puede Grabar")
@@ -391,6 +399,7 @@ Public Class FormERemIMSS
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
