@@ -41,17 +41,19 @@ Public Class FormERemImpSubsidioMX
     End Sub
 
     ''' <summary>
-    ''' Clears the amount fields and adds months 1 to 12 to ComboMes on every call.
+    ''' Clears the amount fields and adds months 1 to 12 to ComboMes on the first call.
     ''' </summary>
     Private Sub Inicia_campos()
         TxtTopeMin.Text = ""
         TxtTopeMax.Text = ""
         TxtRebaja.Text = ""
 
-        For i As Integer = 1 To 12 Step 1
-            ComboMes.Items.Add(i)
+        If ComboMes.Items.Count = 0 Then
+            For i As Integer = 1 To 12 Step 1
+                ComboMes.Items.Add(i)
 
-        Next
+            Next
+        End If
     End Sub
 
     ''' <summary>
@@ -189,12 +191,18 @@ Public Class FormERemImpSubsidioMX
 			Activa_Campos(3)
 
 		Catch ex As Exception
+			If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
 			MsgBox(ex.ToString)
 		End Try
 
 	End Sub
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+        If Not IsNumeric(Txtano.Text) Or Not IsNumeric(ComboMes.Text) Then
+            MsgBox("Periodo No Valido")
+            Exit Sub
+        End If
+
         ' The closed-period check runs before the field checks.
         If Estado_PeriodoR(CInt(Txtano.Text), CInt(ComboMes.Text)) = aEstadoPeriodo(1) Then
             MsgBox("Periodo Cerrado. No se puede Grabar")
@@ -273,6 +281,7 @@ Public Class FormERemImpSubsidioMX
             Me.Close()
 
         Catch ex As Exception
+            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
