@@ -212,6 +212,7 @@ Public Class FormERemImpUnico
 
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -221,6 +222,11 @@ Public Class FormERemImpUnico
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
 
         Dim Salida As Boolean = True
+
+        If Not IsNumeric(Txtano.Text) Or Not IsNumeric(ComboMes.Text) Then
+            MsgBox("Periodo No Valido")
+            Exit Sub
+        End If
 
         ' The closed-period check runs before the field checks, so a closed period blocks saving
         ' even when the fields are valid.
@@ -328,6 +334,7 @@ Public Class FormERemImpUnico
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
