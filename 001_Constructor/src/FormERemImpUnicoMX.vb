@@ -192,11 +192,17 @@ Public Class FormERemImpUnicoMX
             Activa_Campos(3)
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
     End Sub
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+
+        If Not IsNumeric(Txtano.Text) Or Not IsNumeric(ComboMes.Text) Then
+            MsgBox("Periodo No Valido")
+            Exit Sub
+        End If
 
         ' The closed-period check runs before any field validation, so a closed period is rejected
         ' even when the fields are incomplete.
@@ -310,6 +316,7 @@ Public Class FormERemImpUnicoMX
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
