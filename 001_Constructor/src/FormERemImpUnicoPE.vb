@@ -165,6 +165,7 @@ Public Class FormERemImpUnicoPE
             Activa_Campos(3)
 
         Catch caught As Exception
+            Cierra_Coneccion()
             MsgBox(caught.ToString)
         End Try
     End Sub
@@ -173,6 +174,11 @@ Public Class FormERemImpUnicoPE
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         Dim Correcto As Boolean
+
+        If Not IsNumeric(Txtano.Text) Or Not IsNumeric(ComboMes.Text) Then
+            MsgBox("Periodo No Valido")
+            Exit Sub
+        End If
 
         ' The closed-period check runs before field validation, so a closed period is reported
         ' even when fields are empty.
@@ -241,6 +247,7 @@ Public Class FormERemImpUnicoPE
             ' The form closes only after the delete runs without an exception.
             Me.Close()
         Catch caught As Exception
+            Cierra_Coneccion()
             MsgBox(caught.ToString)
         End Try
     End Sub
