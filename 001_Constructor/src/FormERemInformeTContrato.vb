@@ -159,6 +159,9 @@ Public Class FormERemInformeTContrato
             MsgBox(ex.Message.ToString)
         Finally
             Me.Cursor = Cursors.Default
+            frm.Dispose()
+            rptdoc.Close()
+            rptdoc.Dispose()
         End Try
     End Sub
 
@@ -178,6 +181,7 @@ Public Class FormERemInformeTContrato
         Dim TablaPeriodos As New DataTable
 
         Call Abre_Coneccion(False)
+        Try
         SQL = "exec TORVEREX_mcresultados_buscarAtrib @Cliente, @Empresa, @Obra, @Usuario"
         Dim adapter As New SqlDataAdapter(SQL, Conn)
         ' Concatenating with "" turns Nothing into an empty string, so every parameter gets a
@@ -198,7 +202,11 @@ Public Class FormERemInformeTContrato
             ComboCResultado.SelectedValue = VELTEVIK_CResultado
         End If
 
-        Call Cierra_Coneccion()
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+        Finally
+            Call Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub ComboTipoPlazoContrato_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboTipoPlazoContrato.SelectedIndexChanged

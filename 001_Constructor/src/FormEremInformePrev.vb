@@ -115,6 +115,10 @@ Public Class FormEremInformePrev
             frm.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
+        Finally
+            frm.Dispose()
+            rep.Close()
+            rep.Dispose()
         End Try
     End Sub
     Private Sub exportarcrpdf()
@@ -196,6 +200,7 @@ Public Class FormEremInformePrev
     Private Sub Llena_Centroresultado()
         Dim dtCR As New DataTable, comm As String
         Call Abre_Coneccion(False)
+        Try
         comm = "exec TORVEREX_mcresultados_buscarAtrib @Cliente, @Empresa, @Obra, @Usuario"
         Dim cmd As New SqlDataAdapter(comm, Conn)
         ' Appending "" turns a Nothing session value into an empty string before it is sent as a
@@ -214,6 +219,10 @@ Public Class FormEremInformePrev
         If drw.Length <> 0 Then
             ComboCResultado.SelectedValue = VELTEVIK_CResultado
         End If
-        Call Cierra_Coneccion()
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+        Finally
+            Call Cierra_Coneccion()
+        End Try
     End Sub
 End Class
