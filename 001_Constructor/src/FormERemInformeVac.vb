@@ -148,6 +148,10 @@ Public Class FormERemInformeVac
 
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
+        Finally
+            lista.Dispose()
+            crdoc.Close()
+            crdoc.Dispose()
         End Try
     End Sub
 
@@ -226,10 +230,10 @@ Public Class FormERemInformeVac
     End Function
 
     Private Sub ButtonExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportar.Click
-        exportarcrpdf()
         If ComboCResultado.Text = "Todos" Then
             ComboCResultado.Text = ""
         End If
+        exportarcrpdf()
 
     End Sub
 
@@ -248,6 +252,7 @@ Public Class FormERemInformeVac
 
         ' Conn is opened for the fill and closed once the combo is bound.
         Abre_Coneccion(False)
+        Try
 
         Consultasql = "exec TORVEREX_mcresultados_buscarAtrib @Cliente, @Empresa, @Obra, @Usuario"
 
@@ -269,7 +274,11 @@ Public Class FormERemInformeVac
         If dt.Select("cresultado = '" & Replace("" & VELTEVIK_CResultado, "'", "''") & "'").Length <> 0 Then
             ComboCResultado.SelectedValue = VELTEVIK_CResultado
         End If
-        Cierra_Coneccion()
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+        Finally
+            Cierra_Coneccion()
+        End Try
     End Sub
 
   
