@@ -168,7 +168,7 @@ Partial Public Class FormERemListadoPago
         ComboCResultado.ValueMember = "cresultado"
         ' The centre is chosen only if the list holds it. Otherwise the combo stays on its first
         ' row, or is empty when the procedure returns no rows.
-        If tbl2.Select("cresultado = '" & VELTEVIK_CResultado & "'").Length <> 0 Then ComboCResultado.SelectedValue = VELTEVIK_CResultado
+        If tbl2.Select("cresultado = '" & (VELTEVIK_CResultado & "").Replace("'", "''") & "'").Length <> 0 Then ComboCResultado.SelectedValue = VELTEVIK_CResultado
         Cierra_Coneccion()
     End Sub
     Private Sub Llena_Banco()
