@@ -312,6 +312,7 @@ Partial Public Class FormERemListadoPago
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
         Finally
+            If ModuloConstructor.Conn IsNot Nothing AndAlso ModuloConstructor.Conn.State <> ConnectionState.Closed Then ModuloConstructor.Cierra_Coneccion()
             Me.Cursor = Cursors.Default
         End Try
 
@@ -334,7 +335,11 @@ Partial Public Class FormERemListadoPago
         Da = New SqlDataAdapter(Sql, ModuloConstructor.Conn)
         Da.SelectCommand.Parameters.AddWithValue("@Cliente", ModuloConstructor.VELTEVIK_Cliente)
         Da.SelectCommand.Parameters.AddWithValue("@Empresa", ModuloConstructor.VELTEVIK_Empresa)
-        Da.Fill(Ds, "nombre")
+        Try
+            Da.Fill(Ds, "nombre")
+        Finally
+            Call ModuloConstructor.Cierra_Coneccion()
+        End Try
 
         Ds.Tables("nombre").Columns.Add("valor", GetType(String))
         For Each Row As DataRow In Ds.Tables("nombre").Rows
