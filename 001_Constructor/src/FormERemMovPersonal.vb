@@ -142,7 +142,7 @@ Public Class FormERemMovPersonal
             parRut.Value = TxtRut.Text
             Comando.Parameters.Add(parRut)
 
-            Comando.ExecuteReader()
+            Comando.ExecuteNonQuery()
 
             Cierra_Coneccion()
 
@@ -150,6 +150,7 @@ Public Class FormERemMovPersonal
             ' and the entries stay on screen.
             Me.Close()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -234,11 +235,12 @@ Public Class FormERemMovPersonal
             parIdMovp = New SqlClient.SqlParameter("@IdMovp", SqlDbType.Int)
             parIdMovp.Value = Val(TxtIdMovp.Text)
             Comando.Parameters.Add(parIdMovp)
-            Comando.ExecuteReader()
+            Comando.ExecuteNonQuery()
 
             Cierra_Coneccion()
             Me.Close()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
