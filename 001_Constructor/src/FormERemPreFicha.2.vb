@@ -444,9 +444,8 @@ Partial Public Class FormERemPreFicha
             ButtonGrabar.Enabled = True
             ButtonNuevo.Enabled = Valida_Usuario("L35", 2)
             ButtonEditar.Enabled = False
-            ' Here Eliminar uses the same rights level as Nuevo (2), while read-only mode checks
-            ' level 4 for it.
-            ButtonEliminar.Enabled = Valida_Usuario("L35", 2)
+            ' Here Eliminar uses the same rights level as read-only mode checks for it (4).
+            ButtonEliminar.Enabled = Valida_Usuario("L35", 4)
             PanelVacaBoton.Enabled = True
             PanelVacaCabeza.Enabled = True
 
