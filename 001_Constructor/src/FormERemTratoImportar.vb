@@ -90,10 +90,10 @@ Public Class FormERemTratoImportar
             ' this dialog closes. "Si"/"No" are passed as text.
             FormEVariablesValor.s_TratoCostoCod = TxtCodVar.Text.Trim
             FormEVariablesValor.s_TratoCosto = TxtNombre.Text.Trim.ToUpper
-            ' Keeps the first 10 characters of the culture-formatted date and time, so it relies
-            ' on the short date filling exactly 10 characters, as in "dd/MM/yyyy".
-            FormEVariablesValor.s_DesdeFec = DTPFecha.Value.ToString.Trim.Substring(0, 10)
-            FormEVariablesValor.s_HastaFec = DTPFechaHasta.Value.ToString.Trim.Substring(0, 10)
+            ' Formats the date alone as exactly 10 characters, as in "dd/MM/yyyy", with the
+            ' culture's date separator.
+            FormEVariablesValor.s_DesdeFec = DTPFecha.Value.ToString("dd/MM/yyyy")
+            FormEVariablesValor.s_HastaFec = DTPFechaHasta.Value.ToString("dd/MM/yyyy")
             FormEVariablesValor.s_ConFiniq = ComboIncFiniq.Text
             FormEVariablesValor.s_sobreesc = ComboSobreEsc.Text
             Me.Close()
