@@ -192,6 +192,7 @@ Public Class FormERemValorConstantes
                         Cierra_Coneccion()
 
                     Catch ex As System.Exception
+                        Cierra_Coneccion()
                         MsgBox(ex.ToString)
                     End Try
                     ' Reloaded once the grid has finished the edit (the Enter's move to the next row, under Mono).
@@ -210,6 +211,7 @@ Public Class FormERemValorConstantes
                         Exit Sub
                     End If
 
+                    Try
                     Abre_Coneccion(False)
 
                     Dim Cmd As New SqlCommand
@@ -226,6 +228,11 @@ Public Class FormERemValorConstantes
                     Cmd.Parameters.AddWithValue("@NAlias", If(DGVBuscar.Item("NAlias", DGVBuscar.CurrentCell.RowIndex).Value, ""))
                     Cmd.Connection = Conn
                     Cmd.ExecuteNonQuery()
+                    Catch ex As SqlException
+                        MsgBox(ex.ToString)
+                    Finally
+                        Cierra_Coneccion()
+                    End Try
 
                     Buscar()
 
@@ -243,6 +250,7 @@ Public Class FormERemValorConstantes
                         Exit Sub
                     End If
 
+                    Try
                     Abre_Coneccion(False)
 
                     Dim Cmd As New SqlCommand
@@ -257,6 +265,11 @@ Public Class FormERemValorConstantes
                     Cmd.Parameters.AddWithValue("@NAlias", If(DGVBuscar.Item("NAlias", DGVBuscar.CurrentCell.RowIndex).Value, ""))
                     Cmd.Connection = Conn
                     Cmd.ExecuteNonQuery()
+                    Catch ex As SqlException
+                        MsgBox(ex.ToString)
+                    Finally
+                        Cierra_Coneccion()
+                    End Try
 
                     Buscar()
 
