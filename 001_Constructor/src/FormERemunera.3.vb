@@ -115,6 +115,7 @@ Partial Public Class FormERemunera
     End Sub
 
     Private Sub Grabar()
+        GrabarOk = False
         Try
             Abre_Coneccion(False)
             Dim CmdLC As New SqlCommand("TORVEREX_remuncabeza_Grabar", Conn)
@@ -186,19 +187,21 @@ Partial Public Class FormERemunera
             CmdLC.Parameters.Add(p22)
             ' The procedure returns the document id and per-site number as output parameters. For
             ' a new document (IdRemun 0) these are the only source of the new id.
-            CmdLC.ExecuteReader()
+            CmdLC.ExecuteNonQuery()
             Cierra_Coneccion()
             ' Later steps such as Graba_Estados, Graba_Notas and Borra_Aprobadores read the id
             ' from TxtIdRemun, so these write-backs must happen before them.
             TxtIdRemun.Text = p21.Value
             TxtNroDocObra.Text = p22.Value
             Activa_Campos(3)
+            GrabarOk = True
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
     End Sub
 
     Private CambioAMonedaEmp As Object
+    Private GrabarOk As Boolean
 
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
 
@@ -221,6 +224,7 @@ Partial Public Class FormERemunera
             End If
 
             Grabar()
+            If Not GrabarOk Then Exit Sub
 
             ' Only the first save of a new document records the initial state and a "Crea" note.
             ' Switching to "Editar" makes every later save log "Modifica".
