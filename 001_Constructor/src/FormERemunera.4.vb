@@ -26,9 +26,11 @@ Partial Public Class FormERemunera
                     CmdEjecutar.ExecuteReader()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
+                    Exit Sub
                 End Try
-                ' The connection is closed even when the delete fails, and the totals are still
-                ' recomputed below.
+                ' The connection is closed even when the delete fails. A failed delete leaves before
+                ' the totals are recomputed below.
                 Cierra_Coneccion()
 
                 If WModif_Detalle = True Then
@@ -364,6 +366,8 @@ Partial Public Class FormERemunera
                     CmdEjecutar.ExecuteReader()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Cierra_Coneccion()
+                    Exit Sub
                 End Try
                 Cierra_Coneccion()
 
