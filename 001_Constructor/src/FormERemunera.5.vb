@@ -112,9 +112,9 @@ Partial Public Class FormERemunera
             End If
             dr.Close()
             Call Cierra_Coneccion()
-            ' A negative rate clears the fields and opens the panel so the parity is typed by
-            ' hand.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' A negative or missing rate clears the fields and opens the panel so the parity is
+            ' typed by hand.
+            If CStr(parDoc) = "" OrElse CStr(CambioAMonedaEmp) = "" OrElse Val(CambioAMonedaEmp) < 0 Then
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -142,7 +142,7 @@ Partial Public Class FormERemunera
         End If
         ' Uses parEmpresa from the last calcularcambio: parity 900 and parEmpresa 3 give
         ' 300.00000000.
-        TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8") 'cambio de moneda de la empresa a moneda de validacion.
+        TxtCambioAMonedaEmp.Text = (CDbl(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8") 'cambio de moneda de la empresa a moneda de validacion.
         TxtCambio.Text = CDbl(TxtParidad.Text).ToString("N8")
         PanelParidadDoc.Visible = False
 
