@@ -544,7 +544,7 @@ Public Class FormERemuneraEdit
         Cm1.Connection = Conn
         Dr = Cm1.ExecuteReader
         If Dr.Read Then
-            Id_PptoTrabajo = IIf(DBNull.Value.Equals(Dr.Item("IdPptoTrabajo")), "", Dr.Item("IdPptoTrabajo"))
+            Id_PptoTrabajo = IIf(DBNull.Value.Equals(Dr.Item("IdPptoTrabajo")), 0, Dr.Item("IdPptoTrabajo"))
             Dr.Close()
             Cierra_Coneccion()
         Else
@@ -614,6 +614,7 @@ Public Class FormERemuneraEdit
         ' resource chosen here.
         TxtIdAnalisis.Text = 0
         TxtUnidad.Text = VELTEVIK_varstr3
+        Llena_Presupuestado()
 
 
     End Sub
