@@ -101,7 +101,7 @@ Partial Public Class FormETrato
     ''' Sends the whole header to TORVEREX_tratocabeza_Grabar and copies the ids returned in the output
     ''' parameters back into TxtIdTCabeza and TxtNroTratoObra. Graba_Estados and Graba_Notas read
     ''' those boxes afterwards. Errors are only shown in a message box and not returned, so
-    ''' ButtonGrabar_Click goes on to write states and notes either way.
+    ''' ButtonGrabar_Click skips states and notes only when TxtIdTCabeza is still 0.
     ''' </summary>
     Private Sub Grabar()
         Try
@@ -312,7 +312,11 @@ Partial Public Class FormETrato
                 ' rounding) before comparing. For example, Precio 1000 and Factor 2 give 500, and
                 ' a budget of 499.6 also rounds to 500, so the check passes. CInt(500.5) is 500
                 ' but CInt(501.5) is 502. A budget of 0 switches the check off. A Factor of 0
-                ' makes the quotient infinite and CInt throws OverflowException.
+                ' or a non-numeric box stops the save before the comparison.
+                If Not IsNumeric(TxtPrecio.Text) OrElse Not IsNumeric(TxtFactor.Text) OrElse Not IsNumeric(TxtPrecioPpto.Text) OrElse CDbl(TxtFactor.Text) = 0 Then
+                    MsgBox("Debe agregar Precio y Factor.")
+                    Exit Sub
+                End If
                 If (CInt(CDbl(TxtPrecio.Text) / CDbl(TxtFactor.Text)) > CInt(CDbl(TxtPrecioPpto.Text))) And (CDbl(TxtPrecioPpto.Text) <> 0) Then
                     MsgBox("Precio con valor mayor al presupuestado.")
                 Else
@@ -332,6 +336,7 @@ Partial Public Class FormETrato
                         End If
 
                         Grabar()
+                        If Val(TxtIdTCabeza.Text) = 0 Then Exit Sub
 
                         ' For a new record, states and the creation note are written after Grabar
                         ' so that they carry the id it returned. Switching to "Editar" makes later

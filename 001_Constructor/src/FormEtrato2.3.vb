@@ -300,14 +300,19 @@ Partial Public Class FormEtrato2
         End If
         ' Both sides are rounded to whole numbers with CInt before comparing. For example, Precio
         ' 1050 with Factor 2 gives 525, which is blocked against a budget of 520. A budget price
-        ' of 0 means the resource is out of budget, and then no ceiling applies. TxtFactor must be
-        ' nonzero here.
+        ' of 0 means the resource is out of budget, and then no ceiling applies. A Factor of 0 or
+        ' a non-numeric box stops the save before the comparison.
+        If Not IsNumeric(TxtPrecio.Text) OrElse Not IsNumeric(TxtFactor.Text) OrElse Not IsNumeric(TxtPrecioPpto.Text) OrElse CDbl(TxtFactor.Text) = 0 Then
+            MsgBox("Debe agregar Precio y Factor.")
+            Exit Sub
+        End If
         If (CInt(CDbl(TxtPrecio.Text) / CDbl(TxtFactor.Text)) > CInt(CDbl(TxtPrecioPpto.Text))) And CDbl(TxtPrecioPpto.Text) <> 0 Then
             MsgBox("Precio con valor mayor al presupuestado.")
             Exit Sub
         End If
         If aError Then
             Call Grabar()
+            If Val(TxtIdTCabeza.Text) = 0 Then Exit Sub
             ' The state entry is logged only when the contract is created. Switching to "Editar"
             ' makes later saves of the same contract log a modification instead. The log uses the
             ' id that Grabar wrote back into TxtIdTCabeza.
