@@ -229,7 +229,6 @@ Partial Public Class FormETrato
         If Me.TxtEstadoAprobado.Text = aEstadoAprobado(1) Then '1-Aprobado
             Me.TxtEstadoAprobado.Text = aEstadoAprobado(0) '0-No Aprobado
             Me.ButtonAprobado.Enabled = False
-            Borra_Aprobadores(Me.LblTipoTrato.Text, Val(Me.TxtIdTCabeza.Text))
             If Mid(Me.ComboModoTrato.Text, 1, 2) = "FP" Then
                 Borra_Aprobadores(aTipoDocAprobadores(29), Val(Me.TxtIdTCabeza.Text))
             Else
@@ -291,6 +290,9 @@ Partial Public Class FormETrato
         rp.SetParameterValue("@IdTCabeza", Me.TxtIdTCabeza.Text)
         f3.CrystalReportViewer1.ReportSource = rp
         f3.ShowDialog()
+        f3.Dispose()
+        rp.Close()
+        rp.Dispose()
     End Sub
     ''' <summary>
     ''' Refreshes the header totals, checks that they match, and locks the selection buttons when
