@@ -45,6 +45,9 @@ Partial Public Class FormETrato
         Reporte.SetParameterValue("@Hasta", "01/01/2050")
         MiForm.CrystalReportViewer1.ReportSource = Reporte
         MiForm.ShowDialog()
+        MiForm.Dispose()
+        Reporte.Close()
+        Reporte.Dispose()
     End Sub
     Private Function VERIFICA_LLSS() As Boolean
         Try
@@ -71,6 +74,7 @@ Partial Public Class FormETrato
             lector5.Close()
             ModuloConstructor.Cierra_Coneccion()
         Catch ex As System.Exception
+            ModuloConstructor.Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Function
@@ -97,13 +101,14 @@ Partial Public Class FormETrato
 
             ModuloConstructor.Abre_Coneccion(False)
             Dim comando As New SqlCommand
-            Dim lector As SqlDataReader
+            Dim lector As SqlDataReader = Nothing
             comando.CommandText = String.Format("TORVEREX_calculacambiomoneda_seleccionar @Cliente, @Empresa, @Moneda, @Fecha")
             comando.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             comando.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
             comando.Parameters.AddWithValue("@Moneda", TxtMoneda.Text)
             comando.Parameters.AddWithValue("@Fecha", CStr(DTPFEmision.Value))
             comando.Connection = Conn
+            Try
             lector = comando.ExecuteReader()
 
             ' If no row is read, parEmpresa, parDoc and CambioAMonedaEmp keep their values from
@@ -113,12 +118,14 @@ Partial Public Class FormETrato
                 parDoc = IIf((DBNull.Value.Equals(lector("parDoc"))), "", lector("parDoc"))
                 CambioAMonedaEmp = IIf((DBNull.Value.Equals(lector("CombioAMonedaEmp"))), "", lector("CombioAMonedaEmp"))
             End If
-            lector.Close()
-            ModuloConstructor.Cierra_Coneccion()
+            Finally
+                If lector IsNot Nothing Then lector.Close()
+                ModuloConstructor.Cierra_Coneccion()
+            End Try
 
-            ' A negative rate from the procedure means there is no usable rate, so the panel asks
-            ' the user to type the parity by hand.
-            If (Val(CambioAMonedaEmp) < 0) Then
+            ' A negative or missing rate from the procedure means there is no usable rate, so the
+            ' panel asks the user to type the parity by hand.
+            If (Val(CambioAMonedaEmp) < 0) OrElse CStr(parDoc) = "" OrElse CStr(CambioAMonedaEmp) = "" Then
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -135,7 +142,7 @@ Partial Public Class FormETrato
             TxtCambio.Text = 1
             TxtCambioAMonedaEmp.Text = 1
         End If
-        If IIf(TxtCambioAMonedaEmp.Text = "", "0", TxtCambioAMonedaEmp.Text) <> "0" Then
+        If IsNumeric(TxtCambioAMonedaEmp.Text) AndAlso CDbl(TxtCambioAMonedaEmp.Text) <> 0 Then
             ' The inverse is rounded to a whole number by CLng, e.g. a rate of 0.0025 gives 400,
             ' while a rate of 2 gives 0.5, which rounds to 0.
             XInversoCambioAMonedaEmp = CLng(1 / CDbl(TxtCambioAMonedaEmp.Text))
@@ -153,7 +160,7 @@ Partial Public Class FormETrato
         End If
         ' The company rate is the typed parity divided by the company parity, e.g. 950 / 1 gives
         ' 950.00000000.
-        TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
+        TxtCambioAMonedaEmp.Text = (CDbl(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
         TxtCambio.Text = CDbl(TxtParidad.Text).ToString("N8")
         PanelParidadDoc.Visible = False
     End Sub

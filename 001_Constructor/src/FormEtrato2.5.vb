@@ -329,6 +329,7 @@ Partial Public Class FormEtrato2
             Cierra_Coneccion()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Function
@@ -353,10 +354,10 @@ Partial Public Class FormEtrato2
             Rs2.Close()
             Cierra_Coneccion()
 
-            ' Val of an empty value is 0, so only a negative rate from the procedure opens the
-            ' panel for entering the parity by hand. The parity and rate boxes are cleared so
-            ' nothing stale is shown while the panel is open.
-            If Val(CambioAMonedaEmp) < 0 Then
+            ' A negative or missing rate from the procedure opens the panel for entering the
+            ' parity by hand. The parity and rate boxes are cleared so nothing stale is shown
+            ' while the panel is open.
+            If Val(CambioAMonedaEmp) < 0 OrElse CStr(parDoc) = "" OrElse CStr(CambioAMonedaEmp) = "" Then
                 TxtParidad.Text = ""
                 TxtCambio.Text = ""
                 PanelParidadDoc.Visible = True
@@ -407,8 +408,8 @@ Partial Public Class FormEtrato2
         Else
             ' The document's exchange rate to the company currency is the entered parity divided
             ' by the company parity. For example, a parity of 950 with parEmpresa 1.25 gives
-            ' 760.00000000. IsNumeric is checked first, so Val only ever sees a number here.
-            TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
+            ' 760.00000000. IsNumeric is checked first, so CDbl only ever sees a number here.
+            TxtCambioAMonedaEmp.Text = (CDbl(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
             TxtCambio.Text = CDbl(TxtParidad.Text).ToString("N8")
             PanelParidadDoc.Visible = False
         End If
