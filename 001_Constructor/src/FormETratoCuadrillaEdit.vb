@@ -12,6 +12,9 @@ Public Class FormETratoCuadrillaEdit
     Public MOD_AccionActual As String
     Public MOD_LlaveActual
     Public fechaCuadrilla As String
+    Private idOriginal As String = ""
+    Private fichaOriginal As String = ""
+    Private resultadoOriginal As String = ""
 
 
 
@@ -88,6 +91,9 @@ Public Class FormETratoCuadrillaEdit
                 TxtNotas.Text = IIf(System.DBNull.Value.Equals(dr("Notas")), "", dr("Notas"))
 
                 TxtCresultado.Text = IIf(System.DBNull.Value.Equals(dr("Cresultado")), "", dr("Cresultado"))
+                idOriginal = TxtIdTratero.Text
+                fichaOriginal = TxtNficha.Text
+                resultadoOriginal = TxtCresultado.Text
 
 
             End If
@@ -187,6 +193,7 @@ Public Class FormETratoCuadrillaEdit
 
         Catch ex As Exception
 
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
 
         End Try
@@ -216,7 +223,7 @@ Public Class FormETratoCuadrillaEdit
         End If
         ' This hits the database even when earlier checks already failed. It returns False after
         ' an error, so a failed lookup does not block the save.
-        If validaexiste() Then
+        If Not (TxtIdTratero.Text <> "" AndAlso TxtIdTratero.Text = idOriginal AndAlso TxtNficha.Text = fichaOriginal AndAlso TxtCresultado.Text = resultadoOriginal) AndAlso validaexiste() Then
             MsgBox("Numero de Ficha ya existe")
             Errores = False
         End If
@@ -319,6 +326,7 @@ Public Class FormETratoCuadrillaEdit
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
