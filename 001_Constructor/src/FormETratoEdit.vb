@@ -83,12 +83,12 @@ Public Class FormETratoEdit
 
             TxtGrupoUbic.Text = IIf(DBNull.Value.Equals(dr("GrupoUbic")), "", dr("GrupoUbic"))
             TxtUbicacion.Text = IIf(DBNull.Value.Equals(dr("Ubicacion")), "", dr("Ubicacion"))
-            TxtCantPpto.Text = IIf(DBNull.Value.Equals(dr("CantPpto")), "", dr("CantPpto"))
-            TxtCantEntregado.Text = IIf(DBNull.Value.Equals(dr("CantEntregado")), "", dr("CantEntregado"))
-            TxtCantSaldo.Text = IIf(DBNull.Value.Equals(dr("CantSaldo")), "", dr("CantSaldo"))
-            TxtCantidad.Text = IIf(DBNull.Value.Equals(dr("Cantidad")), "", dr("Cantidad"))
-            TxtPrecio.Text = IIf(DBNull.Value.Equals(dr("Precio")), "", dr("Precio"))
-            TxtTotal.Text = IIf(DBNull.Value.Equals(dr("Total")), "", dr("Total"))
+            TxtCantPpto.Text = IIf(DBNull.Value.Equals(dr("CantPpto")), 0, dr("CantPpto"))
+            TxtCantEntregado.Text = IIf(DBNull.Value.Equals(dr("CantEntregado")), 0, dr("CantEntregado"))
+            TxtCantSaldo.Text = IIf(DBNull.Value.Equals(dr("CantSaldo")), 0, dr("CantSaldo"))
+            TxtCantidad.Text = IIf(DBNull.Value.Equals(dr("Cantidad")), 0, dr("Cantidad"))
+            TxtPrecio.Text = IIf(DBNull.Value.Equals(dr("Precio")), 0, dr("Precio"))
+            TxtTotal.Text = IIf(DBNull.Value.Equals(dr("Total")), 0, dr("Total"))
             TxtFactor.Text = IIf(DBNull.Value.Equals(dr("Factor")), "", dr("Factor"))
 
             ' Each value is reformatted to two decimals, and later CDbl calls parse this formatted
@@ -185,7 +185,7 @@ Public Class FormETratoEdit
             param11.Direction = ParameterDirection.Output
             cmd.Parameters.Add(param11)
 
-            cmd.ExecuteReader()
+            cmd.ExecuteNonQuery()
 
             Cierra_Coneccion()
 
