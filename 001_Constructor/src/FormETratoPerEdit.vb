@@ -76,8 +76,8 @@ Public Class FormETratoPerEdit
             TxtIdPer.Text = IIf(DBNull.Value.Equals(myReader.Item("IdPer")), "", myReader.Item("IdPer"))
             TxtRut.Text = IIf(DBNull.Value.Equals(myReader.Item("Rut")), "", myReader.Item("Rut"))
             TxtNombre.Text = IIf(DBNull.Value.Equals(myReader.Item("Nombre")), "", myReader.Item("Nombre"))
-            TxtCantidad.Text = IIf(DBNull.Value.Equals(myReader.Item("Cantidad")), "", myReader.Item("Cantidad"))
-            TxtTotal.Text = IIf(DBNull.Value.Equals(myReader.Item("Total")), "", myReader.Item("Total"))
+            TxtCantidad.Text = IIf(DBNull.Value.Equals(myReader.Item("Cantidad")), 0, myReader.Item("Cantidad"))
+            TxtTotal.Text = IIf(DBNull.Value.Equals(myReader.Item("Total")), 0, myReader.Item("Total"))
             ' The quantity is shown with 4 decimals and the amounts with 2. For example, 12.5
             ' displays as 12.5000, and CDbl later parses the text back in the current culture.
             TxtCantidad.Text = CDbl(TxtCantidad.Text).ToString("N4")
@@ -156,8 +156,7 @@ Public Class FormETratoPerEdit
 
             Dim myReader As SqlDataReader
             myReader = cmd.ExecuteReader()
-
-            Cierra_Coneccion()
+            myReader.Close()
 
             ' For a new line, this is the key the procedure assigned.
             TxtIdTDetallePer.Text = par0.Value
@@ -166,6 +165,8 @@ Public Class FormETratoPerEdit
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
     '
