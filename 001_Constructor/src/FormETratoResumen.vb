@@ -161,10 +161,10 @@ Public Class FormETratoResumen
             ' Both dates go out as text of at most 10 characters, so the procedure has to parse
             ' them.
             Dim par4 As New SqlParameter("@Desde", SqlDbType.VarChar, 10)
-            par4.Value = DTPDesde.Value
+            par4.Value = DTPDesde.Value.ToString("dd/MM/yyyy")
             sp1.Parameters.Add(par4)
             Dim par5 As New SqlParameter("@Hasta", SqlDbType.VarChar, 10)
-            par5.Value = DTPHasta.Value
+            par5.Value = DTPHasta.Value.ToString("dd/MM/yyyy")
             sp1.Parameters.Add(par5)
             Dim par6 As New SqlParameter("@MontoTratos", SqlDbType.Money)
             par6.Value = CDbl(TxtMontoTratos.Text)
@@ -208,7 +208,7 @@ Public Class FormETratoResumen
             Dim par20 As New SqlParameter("@IdRTratosAct", SqlDbType.BigInt)
             par20.Direction = ParameterDirection.Output
             sp1.Parameters.Add(par20)
-            sp1.ExecuteReader()
+            sp1.ExecuteNonQuery()
             Cierra_Coneccion()
 
             Activa_Campos(3)
@@ -334,10 +334,12 @@ Public Class FormETratoResumen
         Else
             TxtMontoTratos.Text = 0
         End If
-        ' With no tratos amount the method stops here, so neither the total nor the factor is
-        ' updated and both keep their earlier values.
+        ' With no tratos amount the method stops here, and the total and factor are set to 0
+        ' so no earlier values remain.
         If CDbl(TxtMontoTratos.Text) = 0 Then
             MsgBox("Suma de tratos del periodo igual a 0. No se puede calcular.")
+            TxtTotal.Text = 0
+            TxtFactor.Text = 0
             Exit Sub
         End If
         If IsNumeric(TxtValor1.Text) Then
