@@ -605,4 +605,57 @@ Public Class EstadosPagoTests
         Assert.Equal({"9321001 0", "9322001 300"}, ofrecidos)
     End Sub
 
+    ' Adelantos > Enviar of a contract with no advance yet (its total box empty): sent as an amount of 0, it ends with its
+    ' message, approved at once where the work has no approvers of advances.
+    <Fact>
+    Public Sub Adelanto_EnviarSinAdelantosTermina()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, Estado, EstadoAprobadoAdel) VALUES (@c, @e, @o, 1201001, 1201001, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'En digitacion', 'En digitacion')")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 1201001
+                Using a As New FormEEPAdelanto
+                    a.Show()
+                    a.ButtonEnviar.PerformClick()
+                    Assert.Equal("Aprobado", a.TxtEstadoAprobado.Text)
+                End Using
+                Assert.Equal("MessageBoxForm: Proceso terminado.", d.Vistos.Last())
+            End Using
+        Finally
+            Ejecuta("DELETE FROM mestadosaprob WHERE Cliente = @c AND Empresa = @e AND numero = 1201001")
+            Ejecuta("DELETE FROM mestados WHERE Cliente = @c AND Empresa = @e AND numero = 1201001")
+            Ejecuta("DELETE FROM mauditoria WHERE Cliente = @c AND Empresa = @e AND numero = 1201001")
+            Ejecuta("DELETE FROM epadmincabeza WHERE IdEPAdmin = 1201001")
+        End Try
+    End Sub
+
+    ' Asignación > Editar > Eliminar of a line some payment state holds, in an assignment waiting for approval: refused, the
+    ' assignment stays Por Aprobar (nothing changed, so it is not sent back to En digitacion).
+    <Fact>
+    Public Sub Asignacion_EliminarRehusadoSigueFaltandoAprobar()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, Estado, EstadoAprobado) VALUES (@c, @e, @o, 1202001, 1202001, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Pendiente', 'Por Aprobar')")
+        Ejecuta("INSERT INTO epadmindetalle (IdEPAdminDet, IdEPAdmin, TipoUbicacion, Descripcion, UnidadEP, CantAsig, Precio, TotAsig, Factor, Orden) VALUES (1202001, 1202001, 'Otro', 'Moldaje G12', 'm2', 10, 1000, 10000, 1, 1)")
+        Ejecuta("INSERT INTO epdetalle (IdEPDetalle, IdEPAdminDet, Nombre, CantAvance, TotAvance) VALUES (1202001, 1202001, 'Moldaje G12', 4, 4000)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 1202001
+                Using a As New FormEEPAsignacion
+                    a.Show()
+                    a.ButtonEditar.PerformClick()
+                    a.Grilla.ActiveRow = a.Grilla.Rows(0)
+                    a.ButtonRecBorrar.PerformClick()
+                    Assert.Equal("Por Aprobar", a.TxtEstadoAprobado.Text)
+                End Using
+                Assert.Equal({"MessageBoxForm: Recurso con Estados de Pago. No se puede eliminar."}, d.Vistos)
+            End Using
+            Assert.Equal("Por Aprobar", CStr(Ejecuta("SELECT EstadoAprobado FROM epadmincabeza WHERE IdEPAdmin = 1202001")))
+            Assert.Equal(1, CInt(Ejecuta("SELECT COUNT(*) FROM epadmindetalle WHERE IdEPAdmin = 1202001")))
+        Finally
+            Ejecuta("DELETE FROM epdetalle WHERE IdEPDetalle = 1202001")
+            Ejecuta("DELETE FROM epadmindetalle WHERE IdEPAdmin = 1202001")
+            Ejecuta("DELETE FROM epadmincabeza WHERE IdEPAdmin = 1202001")
+        End Try
+    End Sub
+
 End Class
