@@ -443,6 +443,31 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Ubicaciones of the session's work: a group saved after the screen's help was opened (which writes the screen's
+    ' name into the shared key) is still saved under the work.
+    <Fact>
+    Public Sub Ubicaciones_TrasLaAyuda_SeGrabanEnLaObra()
+        Iniciar()
+        Using d As New Dialogos
+            Try
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = VELTEVIK_Obra
+                Using g As New FormEGrupoUbicaciones
+                    g.Show()
+                    g.ButtonAyuda.PerformClick()
+                    For Each a In Application.OpenForms.OfType(Of FormAAyuda)().ToList()
+                        a.Close()
+                    Next
+                    g.ButtonNuevo.PerformClick()
+                    g.TxtGrupoUbic.Text = "G83" : g.TxtUbicacion1.Text = "A83" : g.TxtUbicacion2.Text = "PISO1"
+                    g.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Equal(VELTEVIK_Obra, CStr(Ejecuta("SELECT Obra FROM obrapresupubicgrupo WHERE Cliente = @c AND Empresa = @e AND GrupoUbic = 'G83'")))
+            Finally
+                Ejecuta("DELETE FROM obrapresupubicgrupo WHERE Cliente = @c AND Empresa = @e AND GrupoUbic = 'G83'")
+            End Try
+        End Using
+    End Sub
+
     ' A budget's new item gets a code of 6 characters (000001, its code box is closed) and, on an area's line,
     ' opens for costs from Abrir/Cerrar I.Partida (FormBPresupuestoAreaPartida reads the code as the first 6
     ' characters of the item's node): reopened, then offered to close.
