@@ -397,4 +397,41 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
+    ' The rows a test made for the machine maq of order line orden: the order, the machine, its tariff,
+    ' consumptions and liquidations.
+    Private Shared Sub BorraMaquina(ByVal orden As Long, ByVal maq As Long)
+        If maq <> 0 Then
+            For Each t In {"MaqLiquidacion", "MaqConsumocab", "maqcontratotarifas", "MaqContrato"}
+                Ejecuta("DELETE FROM " & t & " WHERE IdMaq = " & maq)
+            Next
+        End If
+        Ejecuta("DELETE FROM compocdetalle WHERE IdODetalle = " & orden)
+        Ejecuta("DELETE FROM compoccabeza WHERE IdOCabeza = " & orden)
+    End Sub
+
+    ' A liquidation (FormEMaqLiquidacion) keeps the discount typed in it: 70 hours at 25.000 less 250.000 are saved
+    ' with that discount and a net of 1.500.000, not with the discount dropped and the net of the whole 1.750.000.
+    <Fact>
+    Public Sub Liquidacion_GuardaSuDescuento()
+        Iniciar()
+        Dim maq As Long = 0
+        Try
+            OrdenDeHoras(3881, 100, 25000)
+            Using d As New Dialogos
+                maq = Maquina(d, 3881)
+                Using c = NuevoConsumo(maq)
+                    c.TxtCantidad.Text = "70"
+                    c.ButtonGrabar.PerformClick()
+                End Using
+                Dim idLiq = Liquidacion(maq, 0, Sub(l)
+                                                    l.TxtDescuento.Text = "250000"
+                                                    l.ButtonGrabar.PerformClick()
+                                                End Sub)
+                Assert.Equal({250000.0, 1500000.0}, {"Descuento", "Neto"}.Select(Function(n) CDbl(Ejecuta("SELECT " & n & " FROM MaqLiquidacion WHERE IdMLiq = " & idLiq))).ToArray())
+            End Using
+        Finally
+            BorraMaquina(3881, maq)
+        End Try
+    End Sub
+
 End Class
