@@ -434,4 +434,38 @@ Public Class MaquinariaTests
         End Try
     End Sub
 
+    ' An approved liquidation edited and saved again (FormEMaqLiquidacion > Editar, Grabar) goes back to En
+    ' digitacion: Facturar then asks for its approval instead of invoicing what was approved before the change.
+    <Fact>
+    Public Sub Liquidacion_AprobadaModificadaVuelveADigitacion()
+        Iniciar()
+        Dim maq As Long = 0
+        Try
+            OrdenDeHoras(3882, 10, 30000)
+            Using d As New Dialogos
+                maq = Maquina(d, 3882)
+                Using c = NuevoConsumo(maq)
+                    c.TxtCantidad.Text = "10"
+                    c.ButtonGrabar.PerformClick()
+                End Using
+                Dim idLiq = Liquidacion(maq, 0, Sub(l) l.ButtonGrabar.PerformClick())
+                Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, VELTEVIK_Obra, "Liquidacion Maq", idLiq, aEstadoAprobado(2), "Liquidacion Maq", CStr(idLiq))
+                Dim facturar As Boolean = False
+                d.AlVer = Sub(f) facturar = facturar OrElse TypeOf f Is FormEMaqFacturar
+                d.Vistos.Clear()
+                Liquidacion(maq, idLiq, Sub(l)
+                                            l.ButtonEditar.PerformClick()
+                                            l.txtNotas.Text = "Corregida"
+                                            l.ButtonGrabar.PerformClick()
+                                            l.ButtonFacturar.PerformClick()
+                                        End Sub)
+                Assert.Equal(aEstadoAprobado(0), CStr(Ejecuta("SELECT EstadoAprobado FROM MaqLiquidacion WHERE IdMLiq = " & idLiq)))
+                Assert.False(facturar)
+                Assert.Contains("MessageBoxForm: Primero debe aprobar Liquidación.", d.Vistos)
+            End Using
+        Finally
+            BorraMaquina(3882, maq)
+        End Try
+    End Sub
+
 End Class
