@@ -1048,4 +1048,27 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' IMSS (FormERemIMSS), opened as FormBRemIMSS's Editar opens a month's row: Editar and Grabar keep its Invalidez of
+    ' 1,5, read as the other rates are, not by Val of the text, which stops at the comma.
+    <Fact>
+    Public Sub IMSS_GrabarGuardaLaInvalidezConDecimales()
+        Iniciar()
+        Ejecuta("INSERT INTO RemIMSS (Id, Cliente, Empresa, Tipo, Ano, Mes, Invalidez, Cesantia) VALUES (8271, @c, @e, 0, 2025, 9, 1.5, 2.25)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 2025 : VELTEVIK_LlaveActual3 = 9 : VELTEVIK_LlaveActual4 = 8271
+                Using f As New FormERemIMSS
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+            Assert.Equal({1.5D, 2.25D}, {CDec(Ejecuta("SELECT Invalidez FROM RemIMSS WHERE Id = 8271")), CDec(Ejecuta("SELECT Cesantia FROM RemIMSS WHERE Id = 8271"))})
+        Finally
+            Ejecuta("DELETE FROM RemIMSS WHERE Id = 8271")
+        End Try
+    End Sub
+
 End Class
