@@ -1071,4 +1071,39 @@ Public Class RemuneracionesTests
         End Try
     End Sub
 
+    ' Informes of a contract type (FormBRemInformes) > Editar of a template, another Word file chosen for it
+    ' (FormERemConfiguraContratosEdit): the template is saved by the file's name, the name it is copied under to
+    ' Plantillas, not by its full path.
+    <Fact>
+    Public Sub PlantillaDeContrato_OtroArchivoSeGrabaPorSuNombre()
+        Iniciar()
+        Dim plantilla As String = IO.Path.Combine(IO.Path.GetTempPath(), "ContratoG6b.docx")
+        IO.File.WriteAllText(plantilla, "plantilla")
+        Ejecuta("INSERT INTO RemContratoArchivos (Id, Cliente, Empresa, NombreArchivo, Uso) VALUES (9661, @c, @e, 'ContratoG6a.docx', 'Uso G6')")
+        Try
+            Using d As New Dialogos
+                ' The edit screen with the Word file chosen, as its file dialog leaves it.
+                d.AlVer = Sub(f)
+                              Dim s = TryCast(f, FormERemConfiguraContratosEdit)
+                              If s Is Nothing Then Return
+                              s.Archivo.FileName = plantilla
+                              s.TxtArchivo.Text = plantilla
+                              s.ButtonGrabar.PerformClick()
+                          End Sub
+                VELTEVIK_AccionActual = "Buscar"
+                VELTEVIK_LlaveActual = "Uso G6"
+                Using b As New FormBRemInformes
+                    b.Show()
+                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single().Cells("NombreArchivo")
+                    b.ButtonEditar.PerformClick()
+                End Using
+            End Using
+            Assert.Equal("ContratoG6b.docx", CStr(Ejecuta("SELECT NombreArchivo FROM RemContratoArchivos WHERE Id = 9661")))
+        Finally
+            Ejecuta("DELETE FROM RemContratoArchivos WHERE Id = 9661")
+            IO.File.Delete(plantilla)
+            IO.File.Delete(IO.Path.Combine(DirectorioTrabajo, "Plantillas", "ContratoG6b.docx"))
+        End Try
+    End Sub
+
 End Class
