@@ -283,6 +283,36 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' A budget's Ejecuta (FormBUsuarios) closed without picking a user, after its client was picked (Proveedor Demo, from
+    ' FormBPersonas): the budget is saved without a user, not with the client's RUT.
+    <Fact>
+    Public Sub Ejecuta_SinElegirNoGrabaElRutDelCliente()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String = ""
+            Try
+                Using p = NuevoPresupuesto("Ppto ejecuta 55")
+                    id = p.TxtIdPpto.Text
+                    p.ButtonEditar.PerformClick()
+                    d.AlVer = Sub(w)
+                                  Dim b = TryCast(w, FormBPersonas)
+                                  If b Is Nothing Then Return
+                                  b.ButtonBuscar.PerformClick()
+                                  b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).First(Function(r) CStr(r.Cells("Nombre").Value) = "Proveedor Demo").Cells("Nombre")
+                                  b.ButtonSeleccionar.PerformClick()
+                              End Sub
+                    p.ButtonAyudaCliente.PerformClick()
+                    Assert.Equal("77000000-9", p.TxtRut.Text)
+                    p.ButtonAyudaEjecuta.PerformClick()
+                    p.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Equal("", Ejecuta("SELECT Usuario FROM obrapresup WHERE IdPpto = " & id) & "")
+            Finally
+                If id <> "" Then Ejecuta("DELETE FROM obrapresup WHERE IdPpto = " & id)
+            End Try
+        End Using
+    End Sub
+
     ' An area's line picked from a master item (FormEPartida2: the item, its master version double-clicked,
     ' a quantity) brings the item into the budget: the line's analysis (Ver Partida) opens with the master's
     ' name, unit and resource line, not the master's own line nor another budget's of that code, and saves;
