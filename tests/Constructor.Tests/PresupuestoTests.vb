@@ -498,6 +498,34 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Ubicaciones of an area (FormEPresupuestoUbicaciones), Editar of one of its locations: a quantity typed with a decimal
+    ' comma (2,5) is saved as 2.5.
+    <Fact>
+    Public Sub UbicacionDelArea_GrabaSuCantidadConDecimales()
+        Iniciar()
+        Try
+            Ejecuta("INSERT INTO obrapresupubic (Cliente, Empresa, Obra, CodigoArea, Partida, IdDet, GrupoUbic, Ubicacion, Cantidad) VALUES (@c, @e, @o, 'U8851', '', 0, 'G8851', 'PISO1', 1)")
+            Using d As New Dialogos
+                d.AlVer = Sub(w)
+                              Dim u = TryCast(w, FormEPresupuestoUbicacionesEdit)
+                              If u Is Nothing Then Return
+                              u.TxtCantidad.Text = "2,5"
+                              u.ButtonGrabar.PerformClick()
+                          End Sub
+                VELTEVIK_varnum1 = 0 : VELTEVIK_varstr1 = "U8851" : VELTEVIK_varstr2 = "" : VELTEVIK_varnum3 = 0 : VELTEVIK_varnum2 = 10 : VELTEVIK_varstr3 = "G8851"
+                Using f As New FormEPresupuestoUbicaciones
+                    f.Show()
+                    f.DGVUbicaciones.CurrentCell = Filas(f.DGVUbicaciones).Single().Cells("Ubicacion")
+                    f.ButtonEditar.PerformClick()
+                End Using
+                Assert.Equal(2.5D, CDec(Ejecuta("SELECT Cantidad FROM obrapresupubic WHERE Cliente = @c AND Empresa = @e AND GrupoUbic = 'G8851'")))
+                Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Exception"))
+            End Using
+        Finally
+            Ejecuta("DELETE FROM obrapresupubic WHERE Cliente = @c AND Empresa = @e AND GrupoUbic = 'G8851'")
+        End Try
+    End Sub
+
     ' A budget's new item gets a code of 6 characters (000001, its code box is closed) and, on an area's line,
     ' opens for costs from Abrir/Cerrar I.Partida (FormBPresupuestoAreaPartida reads the code as the first 6
     ' characters of the item's node): reopened, then offered to close.
