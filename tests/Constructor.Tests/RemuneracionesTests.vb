@@ -1106,4 +1106,69 @@ Public Class RemuneracionesTests
         End Try
     End Sub
 
+    ' Fichas > Editar of a ficha whose vacation and contract dates are empty (one not typed in the screen) shows the fields
+    ' after them, its email among them: the empty vacation start stopped the load there.
+    <Fact>
+    Public Sub Ficha_SinFechasDeVacacionesMuestraSuCorreo()
+        Iniciar()
+        Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes, Email) VALUES (@c, @e, 8971, 'V97', 'CR97', '17097097-1', 2020, 1, 'v97@demo.cl')")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 8971
+                Using f As New FormERemFicha
+                    f.Show()
+                    Assert.Equal("v97@demo.cl", f.TxtEmail.Text)
+                End Using
+            End Using
+        Finally
+            Ejecuta("DELETE FROM RemFicha WHERE IdFicha = 8971")
+        End Try
+    End Sub
+
+    ' Fichas > Editar > Grabar of a file without AFP: the voluntary rate typed with a decimal comma, 0,5, is saved as 0,5
+    ' (Val read it as 0, and the other box's 0 was saved).
+    <Fact>
+    Public Sub Ficha_TasaVoluntariaConComaSeGraba()
+        Preparar()
+        Dim ficha = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '2' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = ficha
+                Using f As New FormERemFicha
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.txtcotvolnoafp.Text = "0,5"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            End Using
+            Assert.Equal(0.5D, CDec(Ejecuta("SELECT PorcCotVolAFP FROM RemFicha WHERE IdFicha = " & ficha)))
+        Finally
+            Ejecuta("UPDATE RemFicha SET PorcCotVolAFP = 0 WHERE IdFicha = " & ficha)
+        End Try
+    End Sub
+
+    ' Fichas > the finiquito's monthly wages: the second left blank, the first typed is averaged alone (600.000) as it
+    ' loses focus, where the blank box's comparison threw.
+    <Fact>
+    Public Sub FiniquitoSueldos_UnoEnBlancoNoCuenta()
+        Preparar()
+        Dim foco = Sub(c As Control) GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '1' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TabControlFicha.SelectedTab = f.tabFiniquito
+                f.TXT2.Text = ""
+                foco(f.TXT2)
+                f.TXT1.Text = "600000"
+                foco(f.TXT1)
+                Assert.Equal("600.000", f.TxtHabImpo.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
