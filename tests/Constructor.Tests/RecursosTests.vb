@@ -246,4 +246,33 @@ Public Class RecursosTests
         Assert.Equal({"72144770", "U47"}, hallados)
     End Sub
 
+    ' Clases de Recursos: Eliminar of a class a resource is of, reached in the tree after clicking another (as the arrow
+    ' keys move to it): refused as in use, the class stays.
+    <Fact>
+    Public Sub ClaseRecurso_EnUsoNoSeElimina()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecclases (Cliente, Empresa, Clase, Nombre, Cuenta, Imputable) VALUES (@c, @e, '7400000', 'Libre 74', '', 'No'), (@c, @e, '7500000', 'Usada 75', '', 'No')")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRec, Nombre, Clase) VALUES (@c, @e, 'R7501', 'Recurso 75', '7500000')")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Buscar"
+                Using f As New FormERecursosClase
+                    f.Show()
+                    Dim nodo = Function(c As String) f.TreeView1.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text.StartsWith(c & "/"))
+                    f.TreeView1.SelectedNode = nodo("7400000")
+                    GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).
+                        Invoke(f.TreeView1, {New TreeNodeMouseClickEventArgs(nodo("7400000"), MouseButtons.Left, 1, 0, 0)})
+                    f.TreeView1.SelectedNode = nodo("7500000")
+                    f.ButtonEliminar.PerformClick()
+                    Assert.Contains(f.TreeView1.Nodes.Cast(Of TreeNode)(), Function(n) n.Text.StartsWith("7500000/"))
+                End Using
+                Assert.Contains("MessageBoxForm: El registro esta en uso. No se puede eliminar.", d.Vistos)
+            End Using
+        Finally
+            Ejecuta("DELETE FROM mrecursos WHERE Cliente = @c AND Empresa = @e AND IdRec = 'R7501'")
+            Ejecuta("DELETE FROM mrecclases WHERE Cliente = @c AND Empresa = @e AND Clase = '7500000'")
+            Ejecuta("DELETE FROM mrecclases WHERE Cliente = @c AND Empresa = @e AND Clase = '7400000'")
+        End Try
+    End Sub
+
 End Class
