@@ -1231,4 +1231,25 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Clasificadores of an account (FormEPlanCtaClasif): Eliminar deletes the row selected in the grid, the other stays.
+    <Fact>
+    Public Sub Clasificador_EliminaLaFilaSeleccionada()
+        Iniciar()
+        Ejecuta("INSERT INTO mplancuentaclasif (IdCtaContClasif, IdCtaCont, Clasificador, Nombre, Activo) VALUES (9741, 9740, 'C9741', 'Norte 97', 'Si'), (9742, 9740, 'C9742', 'Sur 97', 'Si')")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 9740
+                Using f As New FormEPlanCtaClasif
+                    f.Show()
+                    f.DGVGlosa.CurrentCell = Filas(f.DGVGlosa).Single(Function(r) CStr(r.Cells("Clasificador").Value) = "C9742").Cells("Clasificador")
+                    f.ButtonEliminar.PerformClick()
+                    Assert.Equal({"C9741"}, Filas(f.DGVGlosa).Select(Function(r) CStr(r.Cells("Clasificador").Value)).ToArray())
+                End Using
+            End Using
+        Finally
+            Ejecuta("DELETE FROM mplancuentaclasif WHERE IdCtaCont = 9740")
+        End Try
+    End Sub
+
 End Class
