@@ -551,4 +551,34 @@ Public Class ReglasTests
         End Using
     End Sub
 
+    ' Perfiles: a second profile made with Nuevo after saving a first, in the same window, gets its rights rows too.
+    <Fact>
+    Public Sub Perfil_SegundoNuevoCreaSusDerechos()
+        Iniciar()
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = ""
+                Using p As New FormEPerfiles
+                    p.Show()
+                    For Each perfil In {"PRF9A", "PRF9B"}
+                        p.ButtonNuevo.PerformClick()
+                        p.TxtPerfil.Text = perfil
+                        p.TxtNombrePerfil.Text = "Perfil " & perfil
+                        p.ComboActivo.Text = "Si"
+                        p.ButtonGrabar.PerformClick()
+                        p.ListMenu.SelectedIndex = 7
+                        Assert.True(Filas(p.DGVOpciones).Count > 0, perfil)
+                    Next
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            For Each perfil In {"PRF9A", "PRF9B"}
+                Ejecuta("DELETE FROM admin_perfildetalle WHERE Cliente = @c AND Perfil = '" & perfil & "'")
+                Ejecuta("DELETE FROM admin_perfil WHERE Cliente = @c AND Perfil = '" & perfil & "'")
+            Next
+        End Try
+    End Sub
+
 End Class
