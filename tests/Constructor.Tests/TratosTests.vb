@@ -326,4 +326,36 @@ Public Class TratosTests
         End Using
     End Sub
 
+    ' Resumen de Tratos > Nuevo: once May 2025's tratos (15.000) and 1.500 more gave a factor of 1,1, the period moved to
+    ' May 2024, which has no tratos, is not saved with that factor: Grabar stores no summary of the work.
+    <Fact>
+    Public Sub TratoResumen_SinTratosNoGrabaElFactorAnterior()
+        Iniciar()
+        Ejecuta("INSERT INTO tratocabeza (IdTCabeza, Cliente, Empresa, Obra, NroTratoObra, FEmision, TotalUbic, TotalPer) VALUES (6781, @c, @e, @o, 6781, '2025-05-12', 15000, 15000)")
+        Dim pierdeFoco = Sub(c As Control) GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                Using r As New FormETratoResumen
+                    r.Show()
+                    r.DTPDesde.Value = New Date(2025, 5, 1)
+                    r.DTPHasta.Value = New Date(2025, 5, 31)
+                    pierdeFoco(r.DTPHasta)
+                    r.TxtValor1.Text = "1500"
+                    pierdeFoco(r.TxtValor1)
+                    Assert.Equal("1,1000", r.TxtFactor.Text)
+                    r.DTPDesde.Value = New Date(2024, 5, 1)
+                    r.DTPHasta.Value = New Date(2024, 5, 31)
+                    pierdeFoco(r.DTPHasta)
+                    r.ButtonGrabar.PerformClick()
+                End Using
+            End Using
+            Assert.Equal(0, CInt(Ejecuta("SELECT count(*) FROM tratoresumen WHERE Obra = @o")))
+        Finally
+            Ejecuta("DELETE FROM tratoresumen WHERE Obra = @o")
+            Ejecuta("DELETE FROM tratocabeza WHERE IdTCabeza = 6781")
+        End Try
+    End Sub
+
 End Class
