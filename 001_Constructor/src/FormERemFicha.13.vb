@@ -482,18 +482,18 @@ Partial Public Class FormERemFicha
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT2.Text) > 0 Then
+            If NumeroOCero(TXT2.Text) > 0 Then
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT3.Text) > 0 Then
+            If NumeroOCero(TXT3.Text) > 0 Then
                 contador = contador + 1
             End If
 
             ' When all three months are zero or negative, the result is 0, so the division never
             ' runs with a zero count.
             If contador > 0 Then
-                TxtHabImpo.Text = ((CDbl(TXT1.Text) + ValorNumerico(TXT2.Text) + ValorNumerico(TXT3.Text)) / contador)
+                TxtHabImpo.Text = ((CDbl(TXT1.Text) + NumeroOCero(TXT2.Text) + NumeroOCero(TXT3.Text)) / contador)
 
             Else
                 TxtHabImpo.Text = 0
@@ -517,7 +517,7 @@ Partial Public Class FormERemFicha
 
         If IsNumeric(TXT2.Text) Then
 
-            If ValorNumerico(TXT1.Text) > 0 Then
+            If NumeroOCero(TXT1.Text) > 0 Then
                 contador = contador + 1
             End If
 
@@ -525,12 +525,12 @@ Partial Public Class FormERemFicha
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT3.Text) > 0 Then
+            If NumeroOCero(TXT3.Text) > 0 Then
                 contador = contador + 1
             End If
 
             If contador > 0 Then
-                TxtHabImpo.Text = ((ValorNumerico(TXT1.Text) + CDbl(TXT2.Text) + ValorNumerico(TXT3.Text)) / contador)
+                TxtHabImpo.Text = ((NumeroOCero(TXT1.Text) + CDbl(TXT2.Text) + NumeroOCero(TXT3.Text)) / contador)
             Else
                 TxtHabImpo.Text = 0
             End If
@@ -549,11 +549,11 @@ Partial Public Class FormERemFicha
 
         If IsNumeric(TXT3.Text) Then
 
-            If ValorNumerico(TXT1.Text) > 0 Then
+            If NumeroOCero(TXT1.Text) > 0 Then
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT2.Text) > 0 Then
+            If NumeroOCero(TXT2.Text) > 0 Then
                 contador = contador + 1
             End If
 
@@ -562,7 +562,7 @@ Partial Public Class FormERemFicha
             End If
 
             If contador > 0 Then
-                TxtHabImpo.Text = ((ValorNumerico(TXT1.Text) + ValorNumerico(TXT2.Text) + CDbl(TXT3.Text)) / contador)
+                TxtHabImpo.Text = ((NumeroOCero(TXT1.Text) + NumeroOCero(TXT2.Text) + CDbl(TXT3.Text)) / contador)
             Else
                 TxtHabImpo.Text = 0
             End If
@@ -589,16 +589,16 @@ Partial Public Class FormERemFicha
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT2S.Text) > 0 Then
+            If NumeroOCero(TXT2S.Text) > 0 Then
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT3S.Text) > 0 Then
+            If NumeroOCero(TXT3S.Text) > 0 Then
                 contador = contador + 1
             End If
 
             If contador > 0 Then
-                TxtHabImpoSGrat.Text = ((CDbl(TXT1S.Text) + ValorNumerico(TXT2S.Text) + ValorNumerico(TXT3S.Text)) / contador)
+                TxtHabImpoSGrat.Text = ((CDbl(TXT1S.Text) + NumeroOCero(TXT2S.Text) + NumeroOCero(TXT3S.Text)) / contador)
 
             Else
                 TxtHabImpoSGrat.Text = 0
@@ -618,7 +618,7 @@ Partial Public Class FormERemFicha
 
         If IsNumeric(TXT2S.Text) Then
 
-            If ValorNumerico(TXT1S.Text) > 0 Then
+            If NumeroOCero(TXT1S.Text) > 0 Then
                 contador = contador + 1
             End If
 
@@ -626,12 +626,12 @@ Partial Public Class FormERemFicha
                 contador = contador + 1
             End If
 
-            If ValorNumerico(TXT3S.Text) > 0 Then
+            If NumeroOCero(TXT3S.Text) > 0 Then
                 contador = contador + 1
             End If
 
             If contador > 0 Then
-                TxtHabImpoSGrat.Text = ((ValorNumerico(TXT1S.Text) + CDbl(TXT2S.Text) + ValorNumerico(TXT3S.Text)) / contador)
+                TxtHabImpoSGrat.Text = ((NumeroOCero(TXT1S.Text) + CDbl(TXT2S.Text) + NumeroOCero(TXT3S.Text)) / contador)
             Else
                 TxtHabImpoSGrat.Text = 0
             End If
@@ -643,12 +643,5 @@ Partial Public Class FormERemFicha
             calcula_Vacaciones()
         End If
     End Sub
-
-    Private Function ValorNumerico(ByVal texto As String) As Double
-        If IsNumeric(texto) Then
-            Return CDbl(texto)
-        End If
-        Return 0
-    End Function
 
 End Class

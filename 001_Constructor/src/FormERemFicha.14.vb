@@ -21,10 +21,10 @@ Partial Public Class FormERemFicha
 
         If (IsNumeric(TXT3S.Text)) Then
             divisor = 0
-            If (ValorNumerico(TXT1S.Text) > 0) Then
+            If (NumeroOCero(TXT1S.Text) > 0) Then
                 divisor += 1
             End If
-            If (ValorNumerico(TXT2S.Text) > 0) Then
+            If (NumeroOCero(TXT2S.Text) > 0) Then
                 divisor += 1
             End If
             If (TXT3S.Text > 0) Then
@@ -32,7 +32,7 @@ Partial Public Class FormERemFicha
             End If
 
             If (divisor > 0) Then
-                TxtHabImpoSGrat.Text = ((ValorNumerico(TXT1S.Text) + ValorNumerico(TXT2S.Text) + CDbl(TXT3S.Text)) / divisor)
+                TxtHabImpoSGrat.Text = ((NumeroOCero(TXT1S.Text) + NumeroOCero(TXT2S.Text) + CDbl(TXT3S.Text)) / divisor)
             Else
                 TxtHabImpoSGrat.Text = 0
             End If
