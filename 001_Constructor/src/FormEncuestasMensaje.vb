@@ -106,9 +106,16 @@ Public Class FormEncuestasMensaje
 
     Private Sub btnGrabar_Click(sender As Object, e As EventArgs) Handles btnGrabar.Click
         Call GrabarEncuesta()
-        ' GrabarEncuesta has already reloaded through Llena_Campos, so Siguiente moves on from the
-        ' lblID just loaded and leaves the stars grey with calificacion at 0.
-        Call Siguiente()
+        ' GrabarEncuesta has already reloaded through Llena_Campos, so only the stars are greyed
+        ' here with calificacion at 0, unless the form closed because none was left.
+        If Me.IsDisposed Then Return
+        DgvValoracion.CurrentRow.Cells.Item("Estrella1").Value = My.Resources.EstrellaGris
+        DgvValoracion.CurrentRow.Cells.Item("Estrella2").Value = My.Resources.EstrellaGris
+        DgvValoracion.CurrentRow.Cells.Item("Estrella3").Value = My.Resources.EstrellaGris
+        DgvValoracion.CurrentRow.Cells.Item("Estrella4").Value = My.Resources.EstrellaGris
+        DgvValoracion.CurrentRow.Cells.Item("Estrella5").Value = My.Resources.EstrellaGris
+        calificacion = 0
+        btnGrabar.Enabled = False
     End Sub
 
     Private Sub GrabarEncuesta()
@@ -276,6 +283,7 @@ Public Class FormEncuestasMensaje
         DgvValoracion.CurrentRow.Cells.Item("Estrella4").Value = My.Resources.EstrellaGris
         DgvValoracion.CurrentRow.Cells.Item("Estrella5").Value = My.Resources.EstrellaGris
         calificacion = 0
+        btnGrabar.Enabled = False
 
     End Sub
 
@@ -320,6 +328,7 @@ Public Class FormEncuestasMensaje
         DgvValoracion.CurrentRow.Cells.Item("Estrella4").Value = My.Resources.EstrellaGris
         DgvValoracion.CurrentRow.Cells.Item("Estrella5").Value = My.Resources.EstrellaGris
         calificacion = 0
+        btnGrabar.Enabled = False
 
     End Sub
 
@@ -337,6 +346,7 @@ Public Class FormEncuestasMensaje
         DgvValoracion.CurrentRow.Cells.Item("Estrella4").Value = My.Resources.EstrellaGris
         DgvValoracion.CurrentRow.Cells.Item("Estrella5").Value = My.Resources.EstrellaGris
         calificacion = 0
+        btnGrabar.Enabled = False
 
     End Sub
 
@@ -396,7 +406,8 @@ Public Class FormEncuestasMensaje
         ' Both globals are assigned before the modal dialog opens, which blocks until it closes.
         VELTEVIK_LlaveActual = txtID.Text
         VELTEVIK_LlaveActual2 = "Soporte"
-        FormESoporte.ShowDialog()
+        f.ShowDialog()
+        f.Dispose()
 
 
     End Sub
