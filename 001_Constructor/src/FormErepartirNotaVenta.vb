@@ -28,6 +28,7 @@ Public Class FormErepartirNotaVenta
         ' order the loaded quantity and balance would be wiped.
         Inicia_campos()
         Llena_Campos()
+        ButtonGrabar.Enabled = (CDbl(TxtSaldo.Text) = 0)
     End Sub
 
     Private Sub Inicia_campos()
@@ -86,6 +87,7 @@ Public Class FormErepartirNotaVenta
     ''' </summary>
     Private Sub ButtonElimina1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina1.Click
         TxtSaldo.Text = CDbl(TxtSaldo.Text) + CDbl(TxtCantidad1.Text)
+        ButtonRepartir.Enabled = True
         TxtCantidad1.Text = 0
         txtIdNV1.Text = ""
         txtNroNV1.Text = ""
@@ -93,6 +95,7 @@ Public Class FormErepartirNotaVenta
     End Sub
     Private Sub ButtonElimina2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina2.Click
         TxtSaldo.Text = CDbl(TxtSaldo.Text) + CDbl(TxtCantidad2.Text)
+        ButtonRepartir.Enabled = True
         TxtCantidad2.Text = 0
         txtIdNV2.Text = ""
         txtNroNV2.Text = ""
@@ -100,6 +103,7 @@ Public Class FormErepartirNotaVenta
     End Sub
     Private Sub ButtonElimina3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina3.Click
         TxtSaldo.Text = CDbl(TxtSaldo.Text) + CDbl(TxtCantidad3.Text)
+        ButtonRepartir.Enabled = True
         TxtCantidad3.Text = 0
         txtIdNV3.Text = ""
         txtNroNV3.Text = ""
@@ -107,6 +111,7 @@ Public Class FormErepartirNotaVenta
     End Sub
     Private Sub ButtonElimina4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina4.Click
         TxtSaldo.Text = CDbl(TxtSaldo.Text) + CDbl(TxtCantidad4.Text)
+        ButtonRepartir.Enabled = True
         TxtCantidad4.Text = 0
         txtIdNV4.Text = ""
         txtNroNV4.Text = ""
@@ -114,6 +119,7 @@ Public Class FormErepartirNotaVenta
     End Sub
     Private Sub ButtonElimina5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina5.Click
         TxtSaldo.Text = CDbl(TxtSaldo.Text) + CDbl(TxtCantidad5.Text)
+        ButtonRepartir.Enabled = True
         TxtCantidad5.Text = 0
         txtIdNV5.Text = ""
         txtNroVN5.Text = ""
@@ -121,6 +127,7 @@ Public Class FormErepartirNotaVenta
     End Sub
     Private Sub ButtonElimina6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonElimina6.Click
         TxtSaldo.Text = CDbl(TxtSaldo.Text) + CDbl(TxtCantidad6.Text)
+        ButtonRepartir.Enabled = True
         TxtCantidad6.Text = 0
         txtIdNV6.Text = ""
         txtNroNV6.Text = ""
@@ -201,8 +208,8 @@ Public Class FormErepartirNotaVenta
                                 txtIdNV6.Text = txtIdNV.Text
                                 txtNroNV6.Text = TxtNumNV.Text
                                 txtDescripcion6.Text = TxtDescripcionOC.Text
-                                ' Repartir stays disabled after the sixth slot is filled, even if
-                                ' a slot is later cleared.
+                                ' Repartir stays disabled after the sixth slot is filled, until a
+                                ' slot is cleared.
                                 ButtonRepartir.Enabled = False
                                 TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad6.Text)
                             End If
@@ -295,7 +302,7 @@ Public Class FormErepartirNotaVenta
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         ' This check runs whatever the button state is, so it is the last guard before anything is
         ' written.
-        If Val(TxtSaldo.Text) <> 0 Then
+        If CDbl(TxtSaldo.Text) <> 0 Then
             MsgBox("Saldo debe ser igual a 0")
             Exit Sub
         End If
@@ -305,8 +312,10 @@ Public Class FormErepartirNotaVenta
     End Sub
 
     Private Sub Grabar()
+        Dim tran As SqlTransaction = Nothing
         Try
             Abre_Coneccion(False)
+            tran = Conn.BeginTransaction()
 
             Dim cmd As SqlCommand
 
@@ -340,6 +349,7 @@ Public Class FormErepartirNotaVenta
                 ' CommandTimeout is in seconds.
                 cmd.CommandTimeout = 15000
 
+                cmd.Transaction = tran
                 Dim _IdDetalle1 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
                 _IdDetalle1.Value = Val(TxtIdDetalle.Text)
                 cmd.Parameters.Add(_IdDetalle1)
@@ -366,6 +376,7 @@ Public Class FormErepartirNotaVenta
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandTimeout = 15000
 
+                cmd.Transaction = tran
                 Dim _IdDetalle2 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
                 _IdDetalle2.Value = Val(TxtIdDetalle.Text)
                 cmd.Parameters.Add(_IdDetalle2)
@@ -390,6 +401,7 @@ Public Class FormErepartirNotaVenta
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandTimeout = 15000
 
+                cmd.Transaction = tran
                 Dim _IdDetalle3 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
                 _IdDetalle3.Value = Val(TxtIdDetalle.Text)
                 cmd.Parameters.Add(_IdDetalle3)
@@ -414,6 +426,7 @@ Public Class FormErepartirNotaVenta
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandTimeout = 15000
 
+                cmd.Transaction = tran
                 Dim _IdDetalle4 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
                 _IdDetalle4.Value = Val(TxtIdDetalle.Text)
                 cmd.Parameters.Add(_IdDetalle4)
@@ -438,6 +451,7 @@ Public Class FormErepartirNotaVenta
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandTimeout = 15000
 
+                cmd.Transaction = tran
                 Dim _IdDetalle5 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
                 _IdDetalle5.Value = Val(TxtIdDetalle.Text)
                 cmd.Parameters.Add(_IdDetalle5)
@@ -462,6 +476,7 @@ Public Class FormErepartirNotaVenta
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandTimeout = 15000
 
+                cmd.Transaction = tran
                 Dim _IdDetalle6 As New SqlParameter("@IdDetalle", SqlDbType.BigInt)
                 _IdDetalle6.Value = Val(TxtIdDetalle.Text)
                 cmd.Parameters.Add(_IdDetalle6)
@@ -483,18 +498,22 @@ Public Class FormErepartirNotaVenta
 
             ' The original line is deleted only after every split call has returned. An exception
             ' jumps to the Catch, so the deletion is skipped and the form stays open. Splits
-            ' already written are not undone by this method.
+            ' already written are rolled back.
             Dim sqlbor As New SqlCommand
             sqlbor.CommandText = String.Format("exec TORVEREX_compdocdetalle_repartirborra @IdDetalle")
             sqlbor.Parameters.AddWithValue("@IdDetalle", TxtIdDetalle.Text)
             sqlbor.Connection = Conn
+            sqlbor.Transaction = tran
             sqlbor.ExecuteNonQuery()
 
+            tran.Commit()
             Cierra_Coneccion()
 
             ' The form closes only on success.
             Me.Close()
         Catch ex As Exception
+            If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then tran.Rollback()
+            Cierra_Coneccion()
             ' The full exception text is shown to the user.
             MsgBox(ex.ToString())
         End Try
@@ -514,13 +533,14 @@ Public Class FormErepartirNotaVenta
         If TxtNumNV.Text <> "" And TxtNumNV.Text <> "0" Then
             Abre_Coneccion(False)
             Dim sqlEdit As New SqlCommand
-            ' The search uses a fixed date range and the 'Pendiente' filter. Orders outside them
-            ' are reported as not existing.
-            sqlEdit.CommandText = String.Format("exec TORVEREX_VentaOCCabeza_buscar @Cliente,@Empresa,@Obra,'01/01/2000','01/01/2022','','','Pendiente','','',@NumNV,''")
+            ' The search uses a date range up to the start of next year and the 'Pendiente' filter.
+            ' Orders outside them are reported as not existing.
+            sqlEdit.CommandText = String.Format("exec TORVEREX_VentaOCCabeza_buscar @Cliente,@Empresa,@Obra,'01/01/2000',@Hasta,'','','Pendiente','','',@NumNV,''")
             sqlEdit.Parameters.AddWithValue("@Cliente", If(VELTEVIK_Cliente, ""))
             sqlEdit.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
             sqlEdit.Parameters.AddWithValue("@Obra", If(VELTEVIK_Obra, ""))
             sqlEdit.Parameters.AddWithValue("@NumNV", TxtNumNV.Text)
+            sqlEdit.Parameters.AddWithValue("@Hasta", "01/01/" & CStr(Date.Today.Year + 1))
             sqlEdit.Connection = Conn
             Dim drEdit As SqlDataReader
             drEdit = sqlEdit.ExecuteReader()
