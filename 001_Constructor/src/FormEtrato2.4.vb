@@ -85,9 +85,10 @@ Partial Public Class FormEtrato2
                 MParam1.Value = DGVUbicac.Item("IdTDetalle", DGVUbicac.CurrentCell.RowIndex).Value
                 MSqlCmd.Parameters.Add(MParam1)
                 Try
-                    ' A failed delete is only shown as a message, and the connection close, note
+                    ' A failed delete is only shown as a message, and the connection close
                     ' and reload below still run.
                     MSqlCmd.ExecuteReader()
+                    WModif_Detalle = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -189,6 +190,7 @@ Partial Public Class FormEtrato2
                 MSqlCmd.Parameters.Add(MParam1)
                 Try
                     MSqlCmd.ExecuteReader()
+                    WModif_Detalle1 = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -277,6 +279,7 @@ Partial Public Class FormEtrato2
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Call Grabar()
+                If Not mGrabarOk Then Exit Sub
                 Call Graba_Notas(LblTipoTrato.Text, Val(TxtIdTCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". " & LblTipoTrato.Text & " Nº" & TxtNroTratoObra.Text & " Obra:" & TxtObra.Text)
             End If
         End If
