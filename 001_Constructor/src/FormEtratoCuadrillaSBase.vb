@@ -189,6 +189,7 @@ Public Class FormEtratoCuadrillaSBase
             ' previous calculation.
             DGVUbicac.DataSource = Nothing
             DGVUbicac.Refresh()
+            Try
             Abre_Coneccion(False)
             Dim dta As New SqlDataAdapter("exec torverex_tratocuadrilla_Calculobase @cliente,@empresa,@obra,@fechadesde,@fechahasta,@mes,@ano,@codvar,@cuadrilla,1", Conn)
             ' The crew filter is 0 here. Only the detail call passes a chosen crew number.
@@ -218,6 +219,9 @@ Public Class FormEtratoCuadrillaSBase
                 End If
             End If
 
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
             Cierra_Coneccion()
         End If
     End Sub
@@ -229,6 +233,7 @@ Public Class FormEtratoCuadrillaSBase
             Exit Sub
         End If
 
+        Try
         Abre_Coneccion(False)
 
         Dim dta As New SqlDataAdapter("exec torverex_tratobase_calculadabuscar @cliente,@empresa,@obra,@mes,@ano,@cuadrilla", Conn)
@@ -245,6 +250,9 @@ Public Class FormEtratoCuadrillaSBase
 
         dgvcalccabeza.DataSource = casadetail.DataSource
 
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
         Cierra_Coneccion()
 
     End Sub
@@ -367,6 +375,10 @@ Public Class FormEtratoCuadrillaSBase
 
 
     Private Sub ButtonGrabar_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
+        If TxtCodigoVar.Text = "" Then
+            MsgBox("Debe agregar Area/Partida.")
+            Exit Sub
+        End If
         Try
             Abre_Coneccion(False)
 
@@ -398,14 +410,14 @@ Public Class FormEtratoCuadrillaSBase
 
             Dim var_fechadesde As New SqlParameter("@fechadesde", SqlDbType.VarChar, 10)
 
-            var_fechadesde.Value = DTPFdesde.Value
+            var_fechadesde.Value = DTPFdesde.Text
 
             THCP.Parameters.Add(var_fechadesde)
 
 
             Dim var_fechahasta As New SqlParameter("@fechahasta", SqlDbType.VarChar, 10)
 
-            var_fechahasta.Value = DTPFhasta.Value
+            var_fechahasta.Value = DTPFhasta.Text
 
             THCP.Parameters.Add(var_fechahasta)
 
@@ -448,13 +460,12 @@ Public Class FormEtratoCuadrillaSBase
 
             lee = THCP.ExecuteReader
 
-            Cierra_Coneccion()
-
             MsgBox("Se Guardo Calculo segun parametros.")
 
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
+        Cierra_Coneccion()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -582,8 +593,9 @@ Public Class FormEtratoCuadrillaSBase
     ''' Grilla1 is filled first because the exporter writes whatever that grid currently holds.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Grilla1.DataSource = Nothing
         Llena_DetallePorFicha()
-        Call EXPORTAR()
+        If Grilla1.DataSource IsNot Nothing Then Call EXPORTAR()
     End Sub
 
     ''' <summary>
