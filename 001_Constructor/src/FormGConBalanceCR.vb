@@ -64,12 +64,15 @@ Public Class FormGConBalanceCR
         Adaptador.SelectCommand.Parameters.AddWithValue("@CResultado", IIf(TxtCResultado.Text <> "", TxtCResultado.Text, ""))
         Dim FuenteInformacion As New BindingSource()
         Dim Tabla As New DataTable()
-        Adaptador.Fill(Tabla)
-        FuenteInformacion.DataSource = Tabla
-        DGVBuscar.DataSource = FuenteInformacion.DataSource
-        Suma_Totales()
-        Cierra_Coneccion()
-        Me.Cursor = Cursors.Default
+        Try
+            Adaptador.Fill(Tabla)
+            FuenteInformacion.DataSource = Tabla
+            DGVBuscar.DataSource = FuenteInformacion.DataSource
+            Suma_Totales()
+        Finally
+            Cierra_Coneccion()
+            Me.Cursor = Cursors.Default
+        End Try
         If KeyBuscar <> "" Then
             ' Find returns -1 when the account is not in the table, so the scroll below is
             ' guarded.
@@ -114,10 +117,12 @@ Public Class FormGConBalanceCR
         End Try
         Cierra_Coneccion()
         Grilla.DataSource = FuenteInformacion.DataSource
-        If TxtCuenta.Text <> "" Then
-            Dim _posicion As Integer = FuenteInformacion.Find("Cuenta", KeyBuscar)
+        If TxtCuenta.Text <> "" AndAlso FuenteInformacion.DataSource IsNot Nothing Then
+            Dim _posicion As Integer = FuenteInformacion.Find("Cuenta", TxtCuenta.Text)
             FuenteInformacion.Position = _posicion
-            Grilla.Rows(_posicion).Cells("Cuenta").Activate()
+            If Not _posicion < 0 Then
+                Grilla.Rows(_posicion).Cells("Cuenta").Activate()
+            End If
         End If
     End Sub
 
@@ -195,6 +200,9 @@ Public Class FormGConBalanceCR
         Reporte.SetParameterValue("@CResultado", TxtCResultado.Text)
         Visor.CrystalReportViewer1.ReportSource = Reporte
         Visor.ShowDialog()
+        Visor.Dispose()
+        Reporte.Close()
+        Reporte.Dispose()
     End Sub
 
     Private Sub Inicia_campos()
