@@ -99,18 +99,20 @@ Public Class FormGContBalance
         adaptador.SelectCommand.Parameters.AddWithValue("@CResultado", IIf(TxtCResultado.Text <> "", TxtCResultado.Text, ""))
         fuente = New BindingSource
         tabla = New DataTable
-        adaptador.Fill(tabla)
-        fuente.DataSource = tabla
-        DGVBuscar.DataSource = fuente.DataSource
+        Try
+            adaptador.Fill(tabla)
+            fuente.DataSource = tabla
+            DGVBuscar.DataSource = fuente.DataSource
 
-        ' Suma Totales
-        Suma_Totales()
+            ' Suma Totales
+            Suma_Totales()
+        Finally
+            ' Close Conn
+            Cierra_Coneccion()
 
-        ' Close Conn
-        Cierra_Coneccion()
-
-        ' End Cursor
-        Me.Cursor = Cursors.Default
+            ' End Cursor
+            Me.Cursor = Cursors.Default
+        End Try
 
         ' Buscar Item
         If KeyBuscar <> "" Then
@@ -165,15 +167,17 @@ Public Class FormGContBalance
         adaptador.SelectCommand.Parameters.AddWithValue("@CResultado", IIf(TxtCResultado.Text <> "", TxtCResultado.Text, ""))
         fuente = New BindingSource
         tabla = New DataTable
-        adaptador.Fill(tabla)
-        fuente.DataSource = tabla
-        DGVBuscar.DataSource = fuente.DataSource
+        Try
+            adaptador.Fill(tabla)
+            fuente.DataSource = tabla
+            DGVBuscar.DataSource = fuente.DataSource
+        Finally
+            ' Close Conn
+            Cierra_Coneccion()
 
-        ' Close Conn
-        Cierra_Coneccion()
-
-        ' End Cursor
-        Me.Cursor = Cursors.Default
+            ' End Cursor
+            Me.Cursor = Cursors.Default
+        End Try
 
         ' Buscar Item
         If TxtCuenta.Text <> "" Then
@@ -356,6 +360,8 @@ Public Class FormGContBalance
 
         FormVisualizacion.CrystalReportViewer1.ReportSource = RepOrig
         FormVisualizacion.ShowDialog()
+        RepOrig.Close()
+        RepOrig.Dispose()
     End Sub
 
     '----------------------------------------------------------------------------------
@@ -550,8 +556,8 @@ Public Class FormGContBalance
             comm.Connection = Conn
             comm.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
             comm.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
-            ' The year comes from VELTEVIK_Fecha, the same source as TxtAno.
-            comm.Parameters.AddWithValue("@Ano", Year(VELTEVIK_Fecha))
+            ' The year comes from TxtAno, the year being viewed.
+            comm.Parameters.AddWithValue("@Ano", Val(TxtAno.Text))
             comm.Parameters.AddWithValue("@Cuenta", TxtCuenta.Text)
 
             ' Runs the Query
