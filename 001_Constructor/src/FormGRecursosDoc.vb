@@ -79,12 +79,15 @@ Public Class FormGRecursosDoc
         da.SelectCommand.Parameters.AddWithValue("@IdRec", If(widrec, ""))
         Dim bs As New BindingSource
         Dim dt As New DataTable
+        Try
         da.Fill(dt)
         bs.DataSource = dt
         ' The grid is bound to the table directly, and to the BindingSource only when a row must
         ' be re-selected, so that it follows bs.Position.
         DGVBuscar.DataSource = bs.DataSource
-        Cierra_Coneccion()
+        Finally
+            Cierra_Coneccion()
+        End Try
         If KeyBuscar <> "" Then
             ' Find returns -1 when the document is no longer in the list.
             Dim index As Integer = bs.Find("IdCabeza", KeyBuscar)
@@ -114,6 +117,7 @@ Public Class FormGRecursosDoc
                     VELTEVIK_LlaveActual2 = DGVBuscar("TipoDoc", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_LlaveActual3 = "" ' NO ENVIO SE0..
                     frm.ShowDialog()
+                    frm.Dispose()
                 ElseIf wtipo = "DT" Then
                     Dim frm As FormECompraDoc
                     frm = New FormECompraDoc
@@ -122,6 +126,7 @@ Public Class FormGRecursosDoc
                     KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                     VELTEVIK_LlaveActual2 = DGVBuscar("TipoDoc", DGVBuscar.CurrentCell.RowIndex).Value
                     frm.ShowDialog()
+                    frm.Dispose()
                 ElseIf wtipo = "SR" Then
                     Dim frm As FormECompraSR
                     frm = New FormECompraSR
@@ -129,6 +134,7 @@ Public Class FormGRecursosDoc
                     VELTEVIK_LlaveActual = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                     KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                     frm.ShowDialog()
+                    frm.Dispose()
                 ElseIf wtipo = "OC" Then
                     ' In the OC list, any type other than O.Compra opens FormEBodSalida.
                     If DGVBuscar("TipoDoc", DGVBuscar.CurrentCell.RowIndex).Value = "O.Compra" Then
@@ -138,6 +144,7 @@ Public Class FormGRecursosDoc
                         VELTEVIK_LlaveActual = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         frm.ShowDialog()
+                        frm.Dispose()
                     Else
                         Dim frm As FormEBodSalida
                         frm = New FormEBodSalida
@@ -147,6 +154,7 @@ Public Class FormGRecursosDoc
                         VELTEVIK_LlaveActual3 = "" ' NO ENVIO SE0..
                         KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         frm.ShowDialog()
+                        frm.Dispose()
                     End If
                 ElseIf wtipo = "OC-EP" Then
                     ' OC-EP also sends Asignacion EP rows to their own edit window.
@@ -157,6 +165,7 @@ Public Class FormGRecursosDoc
                         VELTEVIK_LlaveActual = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         frm.ShowDialog()
+                        frm.Dispose()
                     ElseIf DGVBuscar("TipoDoc", DGVBuscar.CurrentCell.RowIndex).Value = "Asignacion EP" Then
                         Dim frm As FormEEPAsignacion
                         frm = New FormEEPAsignacion
@@ -164,6 +173,7 @@ Public Class FormGRecursosDoc
                         VELTEVIK_LlaveActual = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         frm.ShowDialog()
+                        frm.Dispose()
                     Else
                         Dim frm As FormEBodSalida
                         frm = New FormEBodSalida
@@ -173,6 +183,7 @@ Public Class FormGRecursosDoc
                         VELTEVIK_LlaveActual3 = "" ' NO ENVIO SE0..
                         KeyBuscar = DGVBuscar("IdCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                         frm.ShowDialog()
+                        frm.Dispose()
                     End If
                 End If
             End If
