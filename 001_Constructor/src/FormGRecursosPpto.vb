@@ -133,6 +133,8 @@ Public Class FormGRecursosPpto
                                           wReader.Item("tipocosto"), _
                                           wReader.Item("constock"), wReader.Item("CantidadStock")})
             End While
+            wReader.Close()
+            Cierra_Coneccion()
 
             miVista = New DataView(DT)
 
@@ -155,6 +157,9 @@ Public Class FormGRecursosPpto
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            wReader.Close()
+            DGVBuscar.DataSource = Nothing
+            Me.Cursor = Cursors.Default
             MsgBox(ex.ToString)
             MsgBox(ex.Message)
         End Try
@@ -218,6 +223,9 @@ Public Class FormGRecursosPpto
 
         wForm.CrystalReportViewer1.ReportSource = myReport
         wForm.ShowDialog()
+        wForm.Dispose()
+        myReport.Close()
+        myReport.Dispose()
 
     End Sub
 
@@ -282,9 +290,6 @@ Public Class FormGRecursosPpto
     End Sub
 
     Private Sub ButtonInfRecxActiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfRecxActiv.Click
-        Dim myReport As New CrystalDecisions.CrystalReports.Engine.ReportDocument
-        Dim wForm As New FormInformes
-
         If IsNothing(DGVBuscar.CurrentCell) Then
             MsgBox("Debe seleccionar registros.")
             Exit Sub
@@ -296,6 +301,9 @@ Public Class FormGRecursosPpto
             MsgBox("Debe seleccionar registros.")
             Exit Sub
         End If
+
+        Dim myReport As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim wForm As New FormInformes
 
         Dim wArchRpt As String = VELTEVIK_RutaInformes & "\Inf_PptoRecursosActiv" & IIf(VELTEVIK_SiglaInternet.ToUpper = ".CL", "", Replace(VELTEVIK_SiglaInternet, ".", "_")).ToString & ".rpt"
         If Not System.IO.File.Exists(wArchRpt) Then
@@ -331,6 +339,9 @@ Public Class FormGRecursosPpto
 
         wForm.CrystalReportViewer1.ReportSource = myReport
         wForm.ShowDialog()
+        wForm.Dispose()
+        myReport.Close()
+        myReport.Dispose()
     End Sub
 
 
