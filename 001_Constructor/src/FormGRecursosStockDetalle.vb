@@ -38,11 +38,13 @@ Public Class FormGRecursosStockDetalle
         Dim bs As New BindingSource
         Dim dt As New DataTable
 
-        da.Fill(dt)
-        bs.DataSource = dt
-        Grilla.DataSource = bs.DataSource
-
-        Cierra_Coneccion()
+        Try
+            da.Fill(dt)
+            bs.DataSource = dt
+            Grilla.DataSource = bs
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         ' Under VB string comparison a Nothing key equals "", so no search is done.
         If KeyBuscar <> "" Then
