@@ -15,8 +15,8 @@ Public Class FormGanECabeza
     Private Sub FormEEmpresas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Kept because the budget search button later changes VELTEVIK_AccionActual.
         MOD_AccionActual = VELTEVIK_AccionActual
-        txtIdGan.Text = VELTEVIK_LlaveActual
         Inicia_campos()
+        txtIdGan.Text = VELTEVIK_LlaveActual
         Llena_Campos()
         If txtIdGan.Text <> 0 Then
             Activa_Campos(3)
@@ -57,6 +57,7 @@ Public Class FormGanECabeza
             ButtonImprimir.Enabled = True
             LblAccion.Text = "Editando..."
         ElseIf n = 3 Then
+            PanelCabeza.Enabled = False
             ButtonGrabar.Enabled = False
             ButtonNuevo.Enabled = Valida_Usuario("A1", 2)
             ButtonEditar.Enabled = Valida_Usuario("A1", 3)
@@ -165,7 +166,7 @@ Public Class FormGanECabeza
             P2B.Direction = Data.ParameterDirection.Output
             Cmd.Parameters.Add(P2B)
 
-            Cmd.ExecuteReader()
+            Cmd.ExecuteNonQuery()
 
             ' The numbers returned by the procedure replace the form's own, so a later save sends
             ' them as @IdGan and @NroGan. An output left as DBNull becomes empty text here.
@@ -215,7 +216,8 @@ Public Class FormGanECabeza
             Cmd.CommandType = CommandType.StoredProcedure
             ' ------------------------------------------------------------
             Dim P6 As New SqlClient.SqlParameter("@Idgan", SqlDbType.BigInt)
-            P6.Value = VELTEVIK_Cliente
+            P6.Value = Val(txtIdGan.Text)
+            Cmd.Parameters.Add(P6)
 
             Cmd.ExecuteReader()
 
