@@ -246,8 +246,8 @@ Public Class FormGanEditar
                 If IsNumeric(col.Key) Then
                     col.Hidden = False
                 End If
-                Exit Sub
             Next
+            Exit Sub
         End If
 
         If Val(Combover.Text) > 0 Then
@@ -285,8 +285,8 @@ Public Class FormGanEditar
                 If IsNumeric(col.Key) Then
                     col.Hidden = True
                 End If
-                Exit Sub
             Next
+            Exit Sub
         End If
 
     End Sub
@@ -425,7 +425,7 @@ Public Class FormGanEditar
                             If Val(rw(0)("Decimales").ToString) = 2 Then col.Format = "#,##0.#0"
                             If Val(rw(0)("Decimales").ToString) = 3 Then col.Format = "#,##0.#00"
                             If Val(rw(0)("Decimales").ToString) = 4 Then col.Format = "#,##0.#000"
-                            If Val(rw(0)("Decimales").ToString) = 5 Then col.Format = "#,##0.#000"
+                            If Val(rw(0)("Decimales").ToString) = 5 Then col.Format = "#,##0.#0000"
                             If Val(rw(0)("Decimales").ToString) = 6 Then col.Format = "#,##0.#00000"
                         Else
                             If rw(0)("Decimales").ToString = "0" Then
@@ -532,7 +532,7 @@ Public Class FormGanEditar
 
             ' Stored before the dialog opens so that Llena_Campos can reselect this row after the
             ' reload.
-            IdDetAntiguo = DGVPartidas.ActiveRow.Cells("IdDet").Value
+            IdDetAntiguo = DGVPartidas.ActiveRow.Cells("Idreg").Value
             If f.Iniciar(DGVPartidas.ActiveRow.Cells("IdDet").Value, TxtidGan.Text, color1) Then
                 Call Llena_Campos()
             End If
@@ -747,6 +747,7 @@ Public Class FormGanEditar
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim F As New FormEPresupuesto
+        If IsNothing(DGVPartidas.ActiveRow) Then Exit Sub
         VELTEVIK_AccionActual = "Editar"
         VELTEVIK_LlaveActual = DGVPartidas.ActiveRow.Cells("A").Value
         F.ShowDialog()
