@@ -29,6 +29,10 @@ Public Class FormGastosObra
 
 
     Private Sub Buscar()
+        If ComboNivel.Text <> "" AndAlso Not IsNumeric(ComboNivel.Text) Then
+            MsgBox("Nivel invalido")
+            Exit Sub
+        End If
         DGVBuscar.Visible() = True
         Grilla2.Visible() = False
         Dim Sql As String
@@ -57,8 +61,8 @@ Public Class FormGastosObra
         AdaptadorD1.SelectCommand.Parameters.AddWithValue("@Desde", IIf(CStr(DTPDesde.Value) <> "", CStr(DTPDesde.Value), ""))
         AdaptadorD1.SelectCommand.Parameters.AddWithValue("@Hasta", IIf(CStr(DTPHasta.Value) <> "", CStr(DTPHasta.Value), ""))
         AdaptadorD1.SelectCommand.Parameters.AddWithValue("@Activa", IIf(ChkOActiva.Checked = False, "No", "Si"))
-        ' Empty level text sends 0. Any other text must convert to an integer, and this runs
-        ' outside the Try, so typed non-numeric text raises an error here.
+        ' Empty level text sends 0. Any other text must convert to an integer; typed non-numeric
+        ' text is rejected at the start of Buscar, before the connection opens.
         AdaptadorD1.SelectCommand.Parameters.AddWithValue("@Nivel", If(ComboNivel.Text <> "", CInt(ComboNivel.Text), 0))
         Dim bsObjetos As New BindingSource
 
