@@ -57,7 +57,7 @@ Partial Public Class FormInfBodega
         ComboTipo1.Items.Add("Resumido")
         ComboTipo1.Items.Add("Detallado")
         ComboTipo1.Items.Add("Por Recurso")
-        ComboTipo1.SelectedItem = 0
+        ComboTipo1.SelectedIndex = 0
 
         ComboTipoDoc1.Items.Clear()
         ' The blank first item lets the user leave the filter empty. Its empty text is what goes
@@ -135,7 +135,7 @@ Partial Public Class FormInfBodega
         ComboRango3.Items.Clear()
         ComboRango3.Items.Add("Detallado")
         ComboRango3.Items.Add("Resumido por Clase")
-        ComboRango3.SelectedItem = 0
+        ComboRango3.SelectedIndex = 0
 
 
         ComboNivel3.Items.Clear()
@@ -163,7 +163,7 @@ Partial Public Class FormInfBodega
         ComboTipoInforme5.Items.Clear()
         ComboTipoInforme5.Items.Add("Sin valores")
         ComboTipoInforme5.Items.Add("Con valores")
-        ComboTipoInforme5.SelectedItem = 0
+        ComboTipoInforme5.SelectedIndex = 0
 
         ComboEstadoDoc5.Items.Clear()
         ComboEstadoDoc5.Items.Add("")
@@ -375,6 +375,11 @@ Partial Public Class FormInfBodega
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            rptDoc.Close()
+            rptDoc.Dispose()
+            f.Dispose()
         End Try
     End Sub
 
@@ -433,6 +438,9 @@ Partial Public Class FormInfBodega
 
         f.CrystalReportViewer1.ReportSource = rptDoc
         f.ShowDialog()
+        rptDoc.Close()
+        rptDoc.Dispose()
+        f.Dispose()
 
     End Sub
 
