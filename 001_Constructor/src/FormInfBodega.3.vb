@@ -103,6 +103,9 @@ Partial Public Class FormInfBodega
         frm.CrystalReportViewer1.ReportSource = orp
         ' ShowDialog blocks until the viewer is closed.
         frm.ShowDialog()
+        frm.Dispose()
+        orp.Close()
+        orp.Dispose()
 
     End Sub
 
@@ -151,6 +154,9 @@ Partial Public Class FormInfBodega
 
         frm.CrystalReportViewer1.ReportSource = orp
         frm.ShowDialog()
+        frm.Dispose()
+        orp.Close()
+        orp.Dispose()
 
     End Sub
 
