@@ -40,7 +40,7 @@ Public Class FormInfCompraP
         ComboTipo1.Items.Add("Compras del Presupuesto")
         ' ComboTipo1 and ComboFormato1 keep the default editable style, so printing compares their
         ' Text. Under Option Compare Text that comparison ignores case.
-        ComboTipo1.SelectedItem = 1
+        ComboTipo1.SelectedIndex = 1
 
         ' Val gives 0 for empty or non-numeric text, so a missing option leaves only "Detallado
         ' por Recurso" offered. For example, a value of 3 offers the detailed format plus levels 1
@@ -53,7 +53,7 @@ Public Class FormInfCompraP
         If ninf > 2 Then ComboFormato1.Items.Add("Resumen Clase Nivel 3")
         If ninf > 3 Then ComboFormato1.Items.Add("Resumen Clase Nivel 4")
         If ninf > 4 Then ComboFormato1.Items.Add("Resumen Clase Nivel 5")
-        ComboFormato1.SelectedItem = 0
+        ComboFormato1.SelectedIndex = 0
 
         LabelObra.Text = VELTEVIK_NombreCR.Trim
         Buscar()
@@ -104,7 +104,11 @@ Public Class FormInfCompraP
         ' Looked up again on each print, shadowing the field. Selec_Obra returns 0 both for an
         ' unknown work and for a null IdPptoTrabajo, and only the first case shows a message.
         Dim widppto As Integer = CInt(Selec_Obra(TxtObra1.Text))
-        If widppto = 0 Then Exit Sub
+        If widppto = 0 Then
+            formul.Dispose()
+            reporte.Dispose()
+            Exit Sub
+        End If
         If ComboTipo1.Text = "Ppto-Pedido-Comprado-Recibido Cantidades" Then
             If ninf <> 0 Then
                 ' Detailed file per level count. For example, ninf = 3 loads Inf_CompRecCant3.rpt.
@@ -167,6 +171,12 @@ Public Class FormInfCompraP
                 If ComboFormato1.Text = "Resumen Clase Nivel 5" Then
                     reporte.Load(VELTEVIK_RutaInformes & "\Inf_CompRecValorRes5.rpt")
                 End If
+                If Not reporte.IsLoaded Then
+                    MsgBox("Debe especificar formato de informe.")
+                    formul.Dispose()
+                    reporte.Dispose()
+                    Exit Sub
+                End If
                 reporte.SetDatabaseLogon(VELTEVIK_Conn_usuario, _
                 VELTEVIK_Conn_clave, _
                 VELTEVIK_Conn_ftp, _
@@ -194,6 +204,8 @@ Public Class FormInfCompraP
                 formul.CrystalReportViewer1.ReportSource = reporte
                 formul.ShowDialog()
 
+            Else
+                MsgBox("Debe especificar Cantidad de niveles de clase de recursos en opciones.")
             End If
         ElseIf ComboTipo1.Text = "Compras del Presupuesto" Then
             If ninf <> 0 Then
@@ -214,6 +226,12 @@ Public Class FormInfCompraP
                 End If
                 If ComboFormato1.Text = "Resumen Clase Nivel 5" Then
                     reporte.Load(VELTEVIK_RutaInformes & "\Inf_PptovsCompraRes5.rpt")
+                End If
+                If Not reporte.IsLoaded Then
+                    MsgBox("Debe especificar formato de informe.")
+                    formul.Dispose()
+                    reporte.Dispose()
+                    Exit Sub
                 End If
                 reporte.SetDatabaseLogon(VELTEVIK_Conn_usuario, _
                 VELTEVIK_Conn_clave, _
@@ -248,6 +266,9 @@ Public Class FormInfCompraP
         Else
             MsgBox("Debe especificar tipo de informe.")
         End If
+        reporte.Close()
+        reporte.Dispose()
+        formul.Dispose()
 
     End Sub
 

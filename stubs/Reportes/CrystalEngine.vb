@@ -28,6 +28,15 @@ Namespace CrystalDecisions.CrystalReports.Engine
         End Sub
 
         ''' <summary>
+        ''' True once Load has been given a template.
+        ''' </summary>
+        Public ReadOnly Property IsLoaded As Boolean
+            Get
+                Return _plantilla <> ""
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Keeps a copy of the rows, so later changes to the caller's table do not reach the report.
         ''' The table also becomes the report's one database table.
         ''' </summary>
