@@ -60,6 +60,9 @@ Public Class FormInfContChequera
         TReportes.CrystalReportViewer1.ReportSource = Report
         ' The viewer is modal, so this handler returns only after the report window is closed.
         TReportes.ShowDialog()
+        TReportes.Dispose()
+        Report.Close()
+        Report.Dispose()
     End Sub
 
     Private Sub ButtonAyudaCuenta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyudaCuenta.Click
@@ -85,6 +88,8 @@ Public Class FormInfContChequera
         ' were.
         If TxtCuenta.Text <> "" Then
             Call Abre_Coneccion(False)
+            Dim dr As SqlDataReader = Nothing
+            Try
             Dim sSQL As New SqlCommand
             sSQL.CommandText = _
                    String.Format("exec TORVEREX_mplancuenta_editar @Cliente, @Empresa, @Anio, @Cuenta")
@@ -94,7 +99,7 @@ Public Class FormInfContChequera
             sSQL.Parameters.AddWithValue("@Anio", Year(VELTEVIK_Fecha))
             sSQL.Parameters.AddWithValue("@Cuenta", TxtCuenta.Text)
             sSQL.Connection = Conn
-            Dim dr As SqlDataReader = sSQL.ExecuteReader()
+            dr = sSQL.ExecuteReader()
             If dr.Read Then
                 TxtNombreCuenta.Text = IIf(DBNull.Value.Equals(dr("Nombre")), "", dr("Nombre"))
                 ' widctacont keeps the id of the account last found, and goes back to 0 when the
@@ -106,8 +111,10 @@ Public Class FormInfContChequera
                 widctacont = 0
             End If
             ' The reader is closed before the shared connection is closed.
-            dr.Close()
-            Call Cierra_Coneccion()
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                Call Cierra_Coneccion()
+            End Try
         End If
     End Sub
 
@@ -118,6 +125,8 @@ Public Class FormInfContChequera
             Exit Sub
         End If
         Call Abre_Coneccion(False)
+        Dim dr As SqlDataReader = Nothing
+        Try
         Dim sSQL As New SqlCommand
         sSQL.CommandText = _
                String.Format("exec TORVEREX_mplancuenta_buscarcorrelativo @Cliente, @Empresa, @Anio, @Correlativo")
@@ -126,7 +135,7 @@ Public Class FormInfContChequera
         sSQL.Parameters.AddWithValue("@Anio", Year(VELTEVIK_Fecha))
         sSQL.Parameters.AddWithValue("@Correlativo", TxtCorrelativo.Text)
         sSQL.Connection = Conn
-        Dim dr As SqlDataReader = sSQL.ExecuteReader()
+        dr = sSQL.ExecuteReader()
         If dr.Read Then
             TxtNombreCuenta.Text = IIf(DBNull.Value.Equals(dr("Nombre")), "", dr("Nombre"))
             TxtCuenta.Text = IIf(DBNull.Value.Equals(dr("Cuenta")), "", dr("Cuenta"))
@@ -137,8 +146,10 @@ Public Class FormInfContChequera
             TxtCuenta.Text = ""
             widctacont = 0
         End If
-        dr.Close()
-        Call Cierra_Coneccion()
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            Call Cierra_Coneccion()
+        End Try
     End Sub
 
     Private Sub TxtCuenta_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCuenta.LostFocus
