@@ -42,9 +42,9 @@ Public Class FormInfContCtasCorr
         DTPFechaInicio.Value = "01/01/2000"
         DTPFechaFin.Value = "01/01/2030"
 
-        ' This check matches only the unaccented spelling, while the layout choice in
-        ' ButtonImprimir_Click also accepts "Perú".
-        If VELTEVIK_Pais.ToUpper = "PERU" Then
+        ' This check accepts both spellings, as the layout choice in
+        ' ButtonImprimir_Click does.
+        If VELTEVIK_Pais.ToUpper = "PERU" OrElse VELTEVIK_Pais.ToUpper = "PERÚ" Then
             Label4.Text = "Ruc"
         End If
 
@@ -131,6 +131,9 @@ Public Class FormInfContCtasCorr
 
         ' This blocks until the viewer is closed.
         Form.ShowDialog()
+        Form.Dispose()
+        rptDocument.Close()
+        rptDocument.Dispose()
 
 
     End Sub
