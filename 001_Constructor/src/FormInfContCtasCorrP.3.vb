@@ -299,10 +299,11 @@ Partial Public Class FormInfContCtasCorrP
     End Sub
 
     Private Sub Carga_Cuenta()
-        Dim sqlReader As SqlDataReader
+        Dim sqlReader As SqlDataReader = Nothing
         ' With an empty account, nothing is queried and the previous name and widctacont are kept.
         If TxtCuenta.Text <> "" Then
             Abre_Coneccion(False)
+            Try
             Dim sqlComm As New SqlCommand
             Dim sqlSelect As String
             sqlSelect = "exec TORVEREX_mplancuenta_editar @Cliente,@Empresa,@Ano,@Cuenta"
@@ -321,14 +322,19 @@ Partial Public Class FormInfContCtasCorrP
                 ' An unknown account leaves widctacont at 0 and the name blank.
                 widctacont = 0
             End If
-            sqlReader.Close()
-            Cierra_Coneccion()
+            Catch ex As Exception
+                MsgBox(ex.ToString())
+            Finally
+                If sqlReader IsNot Nothing Then sqlReader.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Sub
     Private Sub Carga_Cuenta1()
-        Dim sqlReader As SqlDataReader
+        Dim sqlReader As SqlDataReader = Nothing
         If TxtCuenta1.Text <> "" Then
             Abre_Coneccion(False)
+            Try
             Dim sqlComm As New SqlCommand
             Dim sqlSelect As String
             sqlSelect = "exec TORVEREX_mplancuenta_editar @Cliente,@Empresa,@Ano,@Cuenta"
@@ -341,15 +347,19 @@ Partial Public Class FormInfContCtasCorrP
             sqlReader = sqlComm.ExecuteReader()
             If sqlReader.Read Then
                 TxtNombreCuenta1.Text = IIf(DBNull.Value.Equals(sqlReader("Nombre")), "", sqlReader("Nombre"))
-                ' This shares widctacont with Carga_Cuenta, so whichever account was looked up
-                ' last wins.
-                widctacont = IIf(DBNull.Value.Equals(sqlReader("idctacont")), "", sqlReader("idctacont"))
+                ' The second account's id goes to widctacont1, as TxtCorrelativo1 does; widctacont
+                ' keeps the first account's.
+                widctacont1 = IIf(DBNull.Value.Equals(sqlReader("idctacont")), "", sqlReader("idctacont"))
             Else
                 TxtNombreCuenta1.Text = ""
-                widctacont = 0
+                widctacont1 = 0
             End If
-            sqlReader.Close()
-            Cierra_Coneccion()
+            Catch ex As Exception
+                MsgBox(ex.ToString())
+            Finally
+                If sqlReader IsNot Nothing Then sqlReader.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Sub
 
@@ -373,9 +383,10 @@ Partial Public Class FormInfContCtasCorrP
             ' The box is rewritten with ChequeaRut's result before the lookup. The searches and
             ' the report then use that same text.
             TxtRut.Text = ChequeaRut(TxtRut.Text)
-            Dim sqlReader As SqlDataReader
+            Dim sqlReader As SqlDataReader = Nothing
 
             Abre_Coneccion(False)
+            Try
             Dim sqlComm As New SqlCommand
             Dim sqlSelect As String
             ' The second filter is always empty, so the person is looked up by tax ID alone. No
@@ -392,8 +403,12 @@ Partial Public Class FormInfContCtasCorrP
             Else
                 TxtNombre.Text = ""
             End If
-            sqlReader.Close()
-            Cierra_Coneccion()
+            Catch ex As Exception
+                MsgBox(ex.ToString())
+            Finally
+                If sqlReader IsNot Nothing Then sqlReader.Close()
+                Cierra_Coneccion()
+            End Try
         End If
     End Sub
 
