@@ -151,10 +151,10 @@ Partial Public Class FormInfContCtasCorrP
                 VELTEVIK_varnum2 = DGVBuscar("NroDoc", DGVBuscar.CurrentCell.RowIndex).Value
                 VELTEVIK_varnum3 = DGVBuscar("IdLibroCabeza", DGVBuscar.CurrentCell.RowIndex).Value
                 ' Picks the amount handed back to the calling screen. A credit (Haber) becomes
-                ' negative and Debe is used only when Haber is below zero. Example: Haber 500
-                ' gives -500, and Haber -20 gives the row's Debe. A zero Haber takes the first
-                ' branch and returns zero whatever Debe holds.
-                If DGVBuscar("Haber", DGVBuscar.CurrentCell.RowIndex).Value >= 0 Then
+                ' negative and Debe is used only when Haber is zero or below. Example: Haber 500
+                ' gives -500, and Haber -20 gives the row's Debe. A zero Haber takes the second
+                ' branch and returns the row's Debe.
+                If DGVBuscar("Haber", DGVBuscar.CurrentCell.RowIndex).Value > 0 Then
                     VELTEVIK_varnum1 = -DGVBuscar("Haber", DGVBuscar.CurrentCell.RowIndex).Value
                 Else
                     VELTEVIK_varnum1 = DGVBuscar("Debe", DGVBuscar.CurrentCell.RowIndex).Value
@@ -325,7 +325,9 @@ Partial Public Class FormInfContCtasCorrP
 
     Private Sub ButtonVerMovimiento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonVerMovimiento.Click
         Muestra_mov()
-        KeyBuscar = DGVBuscar("IdMovtoDet", DGVBuscar.CurrentCell.RowIndex).Value
+        If Not IsNothing(DGVBuscar.CurrentCell) Then
+            KeyBuscar = DGVBuscar("IdMovtoDet", DGVBuscar.CurrentCell.RowIndex).Value
+        End If
     End Sub
 
     ''' <summary>
