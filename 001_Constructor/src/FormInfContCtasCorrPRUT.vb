@@ -276,13 +276,13 @@ Public Class FormInfContCtasCorrPRUT
             Dim dr As SqlDataReader = cmdi.ExecuteReader
             If dr.Read = True Then
                 TxtNombreCuenta1.Text = IIf(DBNull.Value.Equals(dr.Item("Nombre")), "", dr.Item("Nombre"))
-                widctacont = IIf(DBNull.Value.Equals(dr.Item("idctacont")), "", dr.Item("idctacont"))
+                widctacont1 = IIf(DBNull.Value.Equals(dr.Item("idctacont")), "", dr.Item("idctacont"))
 
                 dr.Close()
                 Call Cierra_Coneccion()
             Else
                 TxtNombreCuenta1.Text = ""
-                widctacont = 0
+                widctacont1 = 0
                 dr.Close()
                 Call Cierra_Coneccion()
             End If
