@@ -24,9 +24,11 @@ Public Class FormInfContFolios
     End Sub
 
     Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
+        Dim rpt As ReportDocument = Nothing
+        Dim frm As FormInformes = Nothing
         Try
-            Dim rpt As New ReportDocument
-            Dim frm As New FormInformes
+            rpt = New ReportDocument
+            frm = New FormInformes
 
             ' Option Compare Text makes this match case-insensitive, and any value other than
             ' "Normal" loads the landscape layout.
@@ -76,6 +78,12 @@ Public Class FormInfContFolios
             frm.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If frm IsNot Nothing Then frm.Dispose()
+            If rpt IsNot Nothing Then
+                rpt.Close()
+                rpt.Dispose()
+            End If
         End Try
     End Sub
 
