@@ -109,9 +109,9 @@ Public Class FormInfContLMayorP
         Dim dat_buscar = New SqlClient.SqlDataAdapter(sql, Conn)
         dat_buscar.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         dat_buscar.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        ' The year comes from VELTEVIK_Fecha here. Carga_Cuenta, the correlativo lookups and the
-        ' printed report read TxtAno.Text instead.
-        dat_buscar.SelectCommand.Parameters.AddWithValue("@Ano", CStr(Year(VELTEVIK_Fecha)))
+        ' The year comes from TxtAno.Text here, as in Carga_Cuenta, the correlativo lookups and the
+        ' printed report.
+        dat_buscar.SelectCommand.Parameters.AddWithValue("@Ano", TxtAno.Text)
         ' A blank filter goes to the procedure as an empty string, not DBNull.
         ' Rpt_Informe_contlibromayorP must treat "" as no bound.
         dat_buscar.SelectCommand.Parameters.AddWithValue("@MesDesde", IIf(ComboMesDesde.Text <> "", ComboMesDesde.Text, ""))
@@ -127,6 +127,7 @@ Public Class FormInfContLMayorP
             dat_buscar.Fill(wdatos)
             bs_buscar.DataSource = wdatos
         Catch ex As Exception
+            bs_buscar.DataSource = wdatos
             MsgBox(ex.ToString)
         End Try
         Call Cierra_Coneccion()
@@ -138,9 +139,9 @@ Public Class FormInfContLMayorP
 
         ' KeyBuscar holds the IdMovtoDet of the last row opened from this screen. After a fresh
         ' search the grid returns to that row. Load sets it to 0, which as a String is "0", so
-        ' this block always runs. When nothing matches, Find returns -1 and the scroll below is
-        ' skipped.
-        If KeyBuscar <> "" Then
+        ' this block runs whenever the result has the IDmovtodet column. When nothing matches,
+        ' Find returns -1 and the scroll below is skipped.
+        If KeyBuscar <> "" AndAlso wdatos.Columns.Contains("IDmovtodet") Then
             Dim row As Integer = bs_buscar.Find("IDmovtodet", KeyBuscar)
             bs_buscar.Position = row      '** tell grid to refresh itself with current row
             ' Rebinding the grid to the BindingSource, instead of the bare table, lets it follow
@@ -167,13 +168,13 @@ Public Class FormInfContLMayorP
             ' The .rpt file depends on the report type text and on CheckBoxFolio. The files with
             ' suffix 1 load only when it is checked. The checkbox is hidden in the designer, and
             ' nothing here checks it.
-            If ComboTipoInforme.Text = "Totalizado por Cuenta-Mes" Or ComboTipoInforme.Text = "Totalizado por Cuenta" Then
+            If ComboTipoInforme.Text = "Totalizado por Cuenta-Mes" Then
                 If CheckBoxFolio.Checked = False Then
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayorMes.rpt")
                 Else
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayorMes1.rpt")
                 End If
-            ElseIf ComboTipoInforme.Text = "Totalizado por Cuenta-Mes Apaisado" Or ComboTipoInforme.Text = "Totalizado por Cuenta Horizontal" Then
+            ElseIf ComboTipoInforme.Text = "Totalizado por Cuenta-Mes Apaisado" Or ComboTipoInforme.Text = "Totalizado por Cuenta-Mes Horizontal" Then
                 If CheckBoxFolio.Checked = False Then
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayorMesApaisado.rpt")
                 Else
@@ -185,7 +186,7 @@ Public Class FormInfContLMayorP
                 Else
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayor1.rpt")
                 End If
-            ElseIf ComboTipoInforme.Text = "Totalizado por Cuenta Apaisado" Or ComboTipoInforme.Text = "Totalizado por Cuenta-Mes Horizontal" Then
+            ElseIf ComboTipoInforme.Text = "Totalizado por Cuenta Apaisado" Or ComboTipoInforme.Text = "Totalizado por Cuenta Horizontal" Then
                 If CheckBoxFolio.Checked = False Then
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayorApaisado.rpt")
                 Else
@@ -217,7 +218,7 @@ Public Class FormInfContLMayorP
             Next
 
             ' These names must match the parameters defined in each .rpt file. The filters mirror
-            ' Buscar, except @Ano, which is taken from TxtAno.
+            ' Buscar, including @Ano, which is taken from TxtAno.
             rpt.SetParameterValue("@Cliente", VELTEVIK_Cliente)
             rpt.SetParameterValue("@Empresa", VELTEVIK_Empresa)
             rpt.SetParameterValue("@Ano", TxtAno.Text)
@@ -234,6 +235,9 @@ Public Class FormInfContLMayorP
             ' Any load, logon or parameter error ends here as a message; nothing is rethrown.
             System.Windows.Forms.MessageBox.Show(ex.Message.Trim, "Libro Mayor", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            frm.Dispose()
+            rpt.Close()
+            rpt.Dispose()
         End Try
     End Sub
 
