@@ -392,6 +392,8 @@ Public Class FormInfContLibros
 
             VwrInfo.CrystalReportViewer1.ReportSource = obRpt
             VwrInfo.ShowDialog()
+            obRpt.Close()
+            obRpt.Dispose()
 
         Catch ex As Exception
             ' Err.Description holds the message of the exception just caught, such as a .rpt file
@@ -653,6 +655,7 @@ Public Class FormInfContLibros
                 da.Fill(Data)
             Catch ex As Exception
                 MsgBox("Error al procesar :" & ex.Message)
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End Try
             If Data.Tables(0).Rows.Count > 0 Then
@@ -663,14 +666,12 @@ Public Class FormInfContLibros
                 sLibros.Add(lineaold)
                 For Each row As DataRow In Data.Tables(0).Rows
                     lineaold = ""
-                    ' Only columns 0 to 27 are written, for both books, while the header lists
-                    ' every column. The procedure must return at least 28 columns or this indexer
-                    ' throws.
-                    For c As Integer = 0 To 27
+                    ' Every column listed in the header is written for each row.
+                    For c As Integer = 0 To Data.Tables(0).Columns.Count - 1
                         lineaold &= row.Item(c).ToString & ";"
                     Next
                     Dim LastChar As String = lineaold.Substring(lineaold.Length - 1, 1)
-                    sLibros.Add(lineaold.Substring(0, lineaold.Length - 1))
+                    sLibros.Add(lineaold)
                 Next
                 ' GetDirectoryName on the path plus "\" returns the path itself without the
                 ' trailing separator, so the target folder itself is created when missing.
@@ -746,13 +747,15 @@ Public Class FormInfContLibros
             Cierra_Coneccion()
         Catch ex As SqlClient.SqlException
             MsgBox(ex.Message)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
 
 
         Try
             ' Create temporary files, deleted on close, to check write permissions.
             sfile1 = File.Create(My.Computer.FileSystem.CurrentDirectory + "\temp" + Date.Now.Millisecond.ToString + ".txt", 1, FileOptions.DeleteOnClose)
-            sfile2 = File.Create(My.Computer.FileSystem.CurrentDirectory + "\temp" + Date.Now.Millisecond.ToString + ".txt", 1, FileOptions.DeleteOnClose)
+            sfile2 = File.Create(My.Computer.FileSystem.CurrentDirectory + "\temp" + Date.Now.Millisecond.ToString + "b.txt", 1, FileOptions.DeleteOnClose)
             sfile2.Close()
             sfile1.Close()
         Catch ex As Exception
@@ -917,6 +920,7 @@ Public Class FormInfContLibros
                 ' For Ventas, sfile2 still holds the permission-check stream closed above, so
                 ' closing it again has no effect.
                 sfile2.Close()
+                Cierra_Coneccion()
 
             Else
 
@@ -950,6 +954,7 @@ Public Class FormInfContLibros
         Catch ex As Exception
             MsgBox(ex.Message)
             sfile1.Close()
+            sfile2.Close()
             Cierra_Coneccion()
             Exit Sub
         End Try
