@@ -76,6 +76,9 @@ Public Class FormInfContPagos
         f.CrystalReportViewer1.ReportSource = rp
 
         f.ShowDialog()
+        f.Dispose()
+        rp.Close()
+        rp.Dispose()
 
     End Sub
 
@@ -334,12 +337,14 @@ Public Class FormInfContPagos
 
         Grilla.DataSource = bs.DataSource
 
-        ' After a reload, the row whose NroDoc equals KeyBuscar is made active again.
-        If KeyBuscar <> "" Then
+        ' After a reload, the row whose IdDet equals KeyBuscar is made active again.
+        If KeyBuscar <> "" AndAlso bs.DataSource IsNot Nothing Then
             Dim fila As Integer
-            fila = bs.Find("NroDoc", KeyBuscar)
-            bs.Position = fila
-            Grilla.Rows(fila).Cells("NroDoc").Activate()
+            fila = bs.Find("IdDet", KeyBuscar)
+            If fila >= 0 Then
+                bs.Position = fila
+                Grilla.Rows(fila).Cells("NroDoc").Activate()
+            End If
 
         End If
 
