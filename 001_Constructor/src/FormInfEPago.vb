@@ -89,8 +89,8 @@ Public Class FormInfEPago
         ' Both budget ids come from one project row. The reader is closed and the connection
         ' released on both paths before any other query runs.
         If Reg1.Read Then
-            wpptoO = CLng(IIf(DBNull.Value.Equals(Reg1.Item("IdPpto")), "", Reg1.Item("IdPpto")))
-            wpptoW = CLng(IIf(DBNull.Value.Equals(Reg1.Item("IdPptoTrabajo")), "", Reg1.Item("IdPptoTrabajo")))
+            wpptoO = CLng(IIf(DBNull.Value.Equals(Reg1.Item("IdPpto")), 0, Reg1.Item("IdPpto")))
+            wpptoW = CLng(IIf(DBNull.Value.Equals(Reg1.Item("IdPptoTrabajo")), 0, Reg1.Item("IdPptoTrabajo")))
             Reg1.Close()
             Cierra_Coneccion()
         Else
@@ -239,6 +239,8 @@ Public Class FormInfEPago
         Else
             MsgBox("Debe especificar tipo de informe.")
         End If
+        myReporte.Dispose()
+        Report.Dispose()
     End Sub
 
     ''' <summary>
@@ -274,6 +276,8 @@ Public Class FormInfEPago
         Report.SetParameterValue("@CodigoArea", TxtCodigoArea2.Text)
         myReporte.CrystalReportViewer1.ReportSource = Report
         myReporte.ShowDialog()
+        myReporte.Dispose()
+        Report.Dispose()
     End Sub
 
     ''' <summary>
@@ -348,6 +352,8 @@ Public Class FormInfEPago
                 MsgBox("Debe especificar tipo de informe.")
             End If
         End If
+        myReporte.Dispose()
+        Report.Dispose()
 
     End Sub
 
@@ -383,6 +389,8 @@ Public Class FormInfEPago
         Report.SetParameterValue("@IdPpto", wpptoW)
         myReporte.CrystalReportViewer1.ReportSource = Report
         myReporte.ShowDialog()
+        myReporte.Dispose()
+        Report.Dispose()
 
     End Sub
 
@@ -420,6 +428,8 @@ Public Class FormInfEPago
         Report.SetParameterValue("@Hasta", DTPHasta5.Value)
         myReporte.CrystalReportViewer1.ReportSource = Report
         myReporte.ShowDialog()
+        myReporte.Dispose()
+        Report.Dispose()
 
     End Sub
 
@@ -454,6 +464,8 @@ Public Class FormInfEPago
         Report.SetParameterValue("@Obra", TxtObra6.Text)
         myReporte.CrystalReportViewer1.ReportSource = Report
         myReporte.ShowDialog()
+        myReporte.Dispose()
+        Report.Dispose()
 
     End Sub
 
@@ -481,6 +493,7 @@ Public Class FormInfEPago
             MsgBox("Debe seleccionar informe.")
             Exit Sub
         End If
+        If File.Exists(REPORTE1) = False Then REPORTE1 = Replace(REPORTE1, Replace(VELTEVIK_SiglaInternet, ".", "_").ToString & ".rpt", ".rpt")
         Report.Load(REPORTE1)
         Report.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
         tconnectionInfo = New ConnectionInfo
@@ -517,6 +530,8 @@ Public Class FormInfEPago
         If ComboTipo7.Text = "Retenciones - Resumido" Then Report.SetParameterValue("@FiltroEstado", wFiltroTrx)
         myReporte.CrystalReportViewer1.ReportSource = Report
         myReporte.ShowDialog()
+        myReporte.Dispose()
+        Report.Dispose()
 
     End Sub
 
@@ -650,7 +665,7 @@ Public Class FormInfEPago
     ''' <summary>
     ''' This runs on every change to the contract number, including each keystroke and each value
     ''' set from code. It looks up IdEPAdmin for the session's VELTEVIK_Obra, not for TxtObra1. When no
-    ''' row matches, TxtIdEPAdmin1 keeps its previous value.
+    ''' row matches, TxtIdEPAdmin1 is cleared.
     ''' </summary>
     Private Sub TxtNroContrato1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNroContrato1.TextChanged
         Dim cmd1 As SqlCommand
@@ -667,6 +682,8 @@ Public Class FormInfEPago
         Rs1 = cmd1.ExecuteReader
         If Rs1.Read Then
             TxtIdEPAdmin1.Text = IIf(DBNull.Value.Equals(Rs1.Item("IdEPAdmin")), "", Rs1.Item("IdEPAdmin"))
+        Else
+            TxtIdEPAdmin1.Text = ""
         End If
         Rs1.Close()
         Cierra_Coneccion()
