@@ -41,7 +41,7 @@ Public Class FormInfEpControl
     End Sub
 
     Private Sub Editar(ByVal Param As String)
-        Dim Var_ObjetoResult As New FormEEPago
+        Dim Var_ObjetoResult As FormEEPago
 
         If (IsNothing(DgvItem.ActiveRow) = False) Then
             ' A null IdEPCabeza comes back as DBNull, whose ToString is "", so such a row has only
@@ -54,6 +54,7 @@ Public Class FormInfEpControl
                 ' to 0 when it closes.
                 KeyBuscar = DgvItem.ActiveRow.Cells("IDEpadmin").Value
                 mForm.ShowDialog()
+                mForm.Dispose()
                 KeyBuscar = 0
             Else
                 ' With "Seleccionar", a row that has a statement opens nothing; only "Editar"
@@ -63,7 +64,9 @@ Public Class FormInfEpControl
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual = DgvItem.ActiveRow.Cells("IdEPCabeza").Value
                     VELTEVIK_LlaveActual2 = DgvItem.ActiveRow.Cells("IDEpadmin").Value
+                    Var_ObjetoResult = New FormEEPago
                     Var_ObjetoResult.ShowDialog()
+                    Var_ObjetoResult.Dispose()
 
                 End If
             End If
