@@ -118,6 +118,9 @@ Public Class FormInfMaquinaria
 
         Else
             MsgBox("Debe especificar tipo de informe.")
+            Rp.Close()
+            Rp.Dispose()
+            wform.Dispose()
             Exit Sub
         End If
 
@@ -160,6 +163,9 @@ Public Class FormInfMaquinaria
         wform.CrystalReportViewer1.ReportSource = Rp
         ' ShowDialog blocks until the viewer is closed.
         wform.ShowDialog()
+        Rp.Close()
+        Rp.Dispose()
+        wform.Dispose()
 
     End Sub
 
@@ -193,6 +199,9 @@ Public Class FormInfMaquinaria
 
         Else
             MsgBox("Debe especificar tipo de informe.")
+            Rp.Close()
+            Rp.Dispose()
+            wform.Dispose()
             Exit Sub
         End If
 
@@ -231,6 +240,10 @@ Public Class FormInfMaquinaria
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Rp.Close()
+            Rp.Dispose()
+            wform.Dispose()
         End Try
     End Sub
 
@@ -311,6 +324,10 @@ Public Class FormInfMaquinaria
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Rp.Close()
+            Rp.Dispose()
+            wform.Dispose()
         End Try
 
     End Sub
