@@ -10,8 +10,7 @@ Imports System.IO
 ''' </summary>
 Public Class FormInfPlame
     ''' <summary>
-    ''' Fallback folder. Load replaces it with this process's RutaArchivoPLAME value, and
-    ''' getDirectorio returns it when the folder dialog is cancelled.
+    ''' Fallback folder. Load replaces it with this process's RutaArchivoPLAME value.
     ''' </summary>
     Private prvDirectorioDefault As String = "C:\"
     ''' <summary>
@@ -48,8 +47,8 @@ Public Class FormInfPlame
     Private Sub LinkLabelDirectorio_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelDirectorio.LinkClicked
         Dim sDirectorio As String
 
-        ' On cancel getDirectorio returns the folder read at Load. Cancelling after an earlier
-        ' pick therefore resets both the variable and the link to that folder.
+        ' On cancel getDirectorio returns the current RutaArchivoPLAME folder, so cancelling
+        ' keeps the latest pick.
         sDirectorio = getDirectorio()
         Environment.SetEnvironmentVariable("RutaArchivoPLAME", sDirectorio)
 
@@ -133,9 +132,11 @@ Public Class FormInfPlame
         If Not sResult.Contains("Error : ") Then
             dt = Convert2DataTable(sResult)
 
-            ' The RUC is the third column of the first row. A result with no rows makes Rows(0)
-            ' throw, and no handler surrounds this call in Load.
-            prvRUC_Empresa = dt.Rows(0).Item(2).ToString
+            ' The RUC is the third column of the first row. A result with no rows leaves it
+            ' empty.
+            If dt.Rows.Count > 0 Then
+                prvRUC_Empresa = dt.Rows(0).Item(2).ToString
+            End If
         Else
             MsgBox(sResult)
         End If
@@ -266,8 +267,8 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' On a service error no rows are written. The empty file is still closed and reported
-            ' as generated, and the error text is not shown.
+            ' On a service error no rows are written; the empty file is removed and the error
+            ' text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -358,12 +359,18 @@ Public Class FormInfPlame
                                        sComp_Col36 & prvSeparador &
                                        sComp_Col37 & prvSeparador &
                                        sComp_Col38 & prvSeparador &
-                                       sComp_Col39
+                                       sComp_Col39 & prvSeparador &
+                                       sComp_Col40
 
                     ' WriteLine ends each record with Environment.NewLine, which is CR LF on
                     ' Windows.
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -375,8 +382,9 @@ Public Class FormInfPlame
             ' Shown whether or not any rows were written.
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
-            ' Any failure lands here and is shown only as a message box: a locked file, a missing
-            ' column, a failed conversion or a failed call.
+            ' Any failure lands here and is shown as a message box, and the file is released: a
+            ' locked file, a missing column, a failed conversion or a failed call.
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -440,7 +448,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' With an error result the .tra file is left empty but still reported as generated.
+            ' With an error result the empty .tra file is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -497,6 +505,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -506,15 +519,16 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
     'Prestador de Servicios con Rentas de Cuarta categoría
     Private Sub GeneraArchivoPLAME_E07(ByVal sPath As String)
-        ' Writes 0601<year><MM><RUC>.ps4 from TORVEREX_E7_PS_4ta, and each row needs 7 columns. This
-        ' generator has no Try block. Any exception here, including IOException from CreateNew or
-        ' a missing column, leaves through btnGenerar_Click.
+        ' Writes 0601<year><MM><RUC>.ps4 from TORVEREX_E7_PS_4ta, and each row needs 7 columns. Any
+        ' exception here, including IOException from CreateNew or a missing column, is shown as a
+        ' message and the file is released.
         Dim lstParams As List(Of Param)
         Dim sResult As String
         Dim dtInfo As New DataTable
@@ -539,6 +553,8 @@ Public Class FormInfPlame
 
         'SP como será llamado
         sNombreSP = "TORVEREX_E7_PS_4ta"
+
+        Try
 
         ' Same non-empty path precondition as the other generators, checked by GeneraArchivoPLAME.
         If sPath.Substring(Len(sPath) - 1, 1) = "\" Then
@@ -569,7 +585,7 @@ Public Class FormInfPlame
 
         sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-        ' With an error result the file is left empty and the success message still appears.
+        ' With an error result the empty file is removed and the error text is shown.
         If Not sResult.Contains("Error : ") Then
             dtInfo = Convert2DataTable(sResult)
 
@@ -592,6 +608,11 @@ Public Class FormInfPlame
 
                 sw.WriteLine(sCadenaPrincipal)
             Next
+        Else
+            sw.Close()
+            File.Delete(sPathFinal)
+            MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+            Exit Sub
         End If
 
         'Flush the data through to the backing store.
@@ -600,6 +621,10 @@ Public Class FormInfPlame
         fsArchivo.Close()
 
         MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
+        Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
+        End Try
     End Sub
 
     'Trabajador: Otras Rentas de Quinta categoría
@@ -658,7 +683,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' Nothing is written for an error result, yet the file is kept and reported.
+            ' Nothing is written for an error result; the file is removed and the error shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -675,6 +700,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -684,6 +714,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -764,6 +795,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -773,6 +809,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -831,7 +868,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .snl file that is still reported as generated.
+            ' An error result leaves no .snl file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -848,6 +885,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -857,6 +899,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -915,7 +958,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .pen file that is still reported as generated.
+            ' An error result leaves no .pen file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -934,6 +977,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -943,6 +991,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1002,7 +1051,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .4ta file that is still reported as generated.
+            ' An error result leaves no .4ta file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1034,6 +1083,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1043,6 +1097,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1101,7 +1156,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .for file that is still reported as generated.
+            ' An error result leaves no .for file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1116,6 +1171,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1125,6 +1185,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1184,7 +1245,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .pte file that is still reported as generated.
+            ' An error result leaves no .pte file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1201,6 +1262,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1210,6 +1276,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1268,7 +1335,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .tas file that is still reported as generated.
+            ' An error result leaves no .tas file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1285,6 +1352,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1294,6 +1366,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1352,7 +1425,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .toc file that is still reported as generated.
+            ' An error result leaves no .toc file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1373,6 +1446,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1382,6 +1460,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1440,7 +1519,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .poc file that is still reported as generated.
+            ' An error result leaves no .poc file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1455,6 +1534,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1464,6 +1548,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1522,7 +1607,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .sec file that is still reported as generated.
+            ' An error result leaves no .sec file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1541,6 +1626,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1550,6 +1640,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1612,7 +1703,7 @@ Public Class FormInfPlame
 
             sResult = GetWsData(sNombreSP, lstParams, VELTEVIK_Cliente)
 
-            ' An error result leaves an empty .cta file that is still reported as generated.
+            ' An error result leaves no .cta file: it is removed and the error text is shown.
             If Not sResult.Contains("Error : ") Then
                 dtInfo = Convert2DataTable(sResult)
 
@@ -1631,6 +1722,11 @@ Public Class FormInfPlame
 
                     sw.WriteLine(sCadenaPrincipal)
                 Next
+            Else
+                sw.Close()
+                File.Delete(sPathFinal)
+                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Exit Sub
             End If
 
             'Flush the data through to the backing store.
@@ -1640,6 +1736,7 @@ Public Class FormInfPlame
 
             MsgBox("Se ha generado el archivo " & sNombreArchivo & " correctamente.")
         Catch ex As Exception
+            If fsArchivo IsNot Nothing Then fsArchivo.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -1647,7 +1744,7 @@ Public Class FormInfPlame
 
     ''' <summary>
     ''' Opens the folder dialog at the current RutaArchivoPLAME. On OK it returns the picked folder.
-    ''' On any other result it returns prvDirectorioDefault, the folder read at Load, not the latest
+    ''' On any other result it returns the current RutaArchivoPLAME folder, keeping the latest
     ''' pick.
     ''' </summary>
     Private Function getDirectorio() As String
@@ -1663,7 +1760,7 @@ Public Class FormInfPlame
             sDirectorio = lfdbFolderBrowser.SelectedPath
             Return sDirectorio
         Else
-            Return prvDirectorioDefault
+            Return Environment.GetEnvironmentVariable("RutaArchivoPLAME")
         End If
     End Function
 End Class
