@@ -23,6 +23,7 @@ Partial Public Class FormInfPresupuesto
         Dim wfila As List(Of String)
         Dim wreporte As String
 
+        Try
         If ComboInforme.Text = "Presupuesto Resumido (Nivel Areas)" Then
             If wreparteneto = "No" Then
                 ' Option Compare Text makes this comparison, and every other "=" on strings in
@@ -679,6 +680,11 @@ Partial Public Class FormInfPresupuesto
             ' including when it is empty.
             MsgBox("Debe especificar informe.")
         End If
+        Finally
+            wform.Dispose()
+            wreppartntoP.Close()
+            wreppartntoP.Dispose()
+        End Try
     End Sub
 
 End Class
