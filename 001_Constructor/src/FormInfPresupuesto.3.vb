@@ -30,6 +30,8 @@ Partial Public Class FormInfPresupuesto
 
         Dim listaFotos As List(Of String)
 
+        Try
+
         ' Because of Option Compare Text, report titles match regardless of case, and so do all
         ' the combo and country comparisons below. A title that matches no branch falls through to
         ' the message at the end.
@@ -1016,6 +1018,12 @@ Partial Public Class FormInfPresupuesto
             ' loaded or shown.
             MsgBox("Debe especificar informe.")
         End If
+
+        Finally
+            VisorI.Dispose()
+            myRpt.Close()
+            myRpt.Dispose()
+        End Try
 
     End Sub
 
