@@ -289,6 +289,9 @@ Partial Public Class FormInfTrato
             MsgBox("Debe especificar tipo de informe.")
 
         End If
+        fi.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
     ''' <summary>
@@ -329,6 +332,9 @@ Partial Public Class FormInfTrato
         Rpt.SetParameterValue("@IdPer", Val(TxtIdPer2.Text))
         fi.CrystalReportViewer1.ReportSource = Rpt
         fi.ShowDialog()
+        fi.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
     ''' <summary>
@@ -366,6 +372,9 @@ Partial Public Class FormInfTrato
         Rpt.SetParameterValue("@EstadoAprobado", ComboEstadoAprobado3.Text)
         fi.CrystalReportViewer1.ReportSource = Rpt
         fi.ShowDialog()
+        fi.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
     ''' <summary>
@@ -405,6 +414,9 @@ Partial Public Class FormInfTrato
         Rpt.SetParameterValue("@IdPer", Val(TxtIdPer4.Text))
         fi.CrystalReportViewer1.ReportSource = Rpt
         fi.ShowDialog()
+        fi.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
     ''' <summary>
@@ -442,6 +454,9 @@ Partial Public Class FormInfTrato
         Rpt.SetParameterValue("@CodigoArea", TxtCodigoArea5.Text)
         fi.CrystalReportViewer1.ReportSource = Rpt
         fi.ShowDialog()
+        fi.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
     ''' <summary>
@@ -483,6 +498,9 @@ Partial Public Class FormInfTrato
         Rpt.SetParameterValue("@Ltot", wLTot)
         fi.CrystalReportViewer1.ReportSource = Rpt
         fi.ShowDialog()
+        fi.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
 End Class
