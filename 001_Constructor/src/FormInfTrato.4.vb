@@ -52,6 +52,8 @@ Partial Public Class FormInfTrato
  
         ViewerForm.CrystalReportViewer1.ReportSource = ReportDoc
         ViewerForm.ShowDialog()
+        ReportDoc.Close()
+        ReportDoc.Dispose()
 
     End Sub
 
@@ -224,7 +226,7 @@ Partial Public Class FormInfTrato
             ' what was typed before the lookup runs. For example, "123456789" (9 chars) becomes
             ' "0123456789", and "12" gets all 8 available zeros. Input already 10 long is left as
             ' is, so leaving the box again does not pad twice.
-            TxtRut2.Text = Mid("00000000", 1, 10 - Len(TxtRut2.Text)) & TxtRut2.Text
+            TxtRut2.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut2.Text))) & TxtRut2.Text
 
             ' A connection is opened for each lookup and closed again once the reader is done.
             Call Abre_Coneccion(False)
@@ -273,7 +275,7 @@ Partial Public Class FormInfTrato
 
         If TxtRut4.Text <> "" Then
 
-            TxtRut4.Text = Mid("00000000", 1, 10 - Len(TxtRut4.Text)) & TxtRut4.Text
+            TxtRut4.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut4.Text))) & TxtRut4.Text
 
             Call Abre_Coneccion(False)
 
@@ -307,7 +309,7 @@ Partial Public Class FormInfTrato
 
         If TxtRut8.Text <> "" Then
 
-            TxtRut8.Text = Mid("00000000", 1, 10 - Len(TxtRut8.Text)) & TxtRut8.Text
+            TxtRut8.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut8.Text))) & TxtRut8.Text
 
             Call Abre_Coneccion(False)
 
@@ -429,6 +431,8 @@ Partial Public Class FormInfTrato
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
+        ReportDoc.Close()
+        ReportDoc.Dispose()
 
 
     End Sub
