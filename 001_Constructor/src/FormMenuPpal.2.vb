@@ -280,8 +280,10 @@ Partial Public Class FormMenuPpal
                 img = IIf(IsDBNull(loco("FirmaDigital")) = True, loco("FirmaDigital"), loco("FirmaDigital"))
                 Dim ms As New MemoryStream(img)
                 Dim bmp As New Bitmap(ms)
+                If PictureEmpresa.Image IsNot Nothing Then PictureEmpresa.Image.Dispose()
                 PictureEmpresa.Image = bmp
             Else
+                If PictureEmpresa.Image IsNot Nothing Then PictureEmpresa.Image.Dispose()
                 PictureEmpresa.Image = Nothing
             End If
 
