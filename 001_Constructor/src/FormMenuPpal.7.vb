@@ -55,6 +55,8 @@ Partial Public Class FormMenuPpal
 
         resp.CrystalReportViewer1.ReportSource = reporte
         resp.ShowDialog()
+        reporte.Close()
+        reporte.Dispose()
 
     End Sub
     Private Sub RecursosToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -254,7 +256,8 @@ Partial Public Class FormMenuPpal
         CMD.Parameters.AddWithValue("@Usuario", If(VELTEVIK_Usuario, ""))
         CMD.CommandTimeout = 15000
         CMD.Connection = Conn
-        Dim reader As SqlDataReader
+        Dim reader As SqlDataReader = Nothing
+        Try
         reader = CMD.ExecuteReader()
         If reader.Read() Then
             If var <> "" Then
@@ -266,10 +269,12 @@ Partial Public Class FormMenuPpal
         Else
             Lee_MensajeSoporte = ""
         End If
-        reader.Close()
+        Finally
+        If reader IsNot Nothing Then reader.Close()
 
 
         Cierra_Coneccion()
+        End Try
     End Function
 
 
