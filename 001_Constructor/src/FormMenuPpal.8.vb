@@ -530,14 +530,14 @@ Partial Public Class FormMenuPpal
     End Sub
     ''' <summary>
     ''' Returns True only when the form is shown. If an open form already has the same Name, the
-    ''' passed form is activated and the function exits with the default value False.
+    ''' open form is activated and the function exits with the default value False.
     ''' </summary>
     Function OpenSubForm(ByVal form As Form) As Boolean
         ' Matching is by Name only, so two different instances of the same form class count as
         ' already open.
         For Each f As Form In System.Windows.Forms.Application.OpenForms
             If f.Name = form.Name Then
-                form.Activate()
+                f.Activate()
                 Exit Function
             End If
         Next
@@ -656,17 +656,21 @@ Partial Public Class FormMenuPpal
 
 
                 End Select
-            Catch
-
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
             End Try
 
         End If
     End Sub
 
     Private Sub ButtonOmitirTodo_Click(sender As Object, e As EventArgs) Handles ButtonOmitirTodo.Click
+        Dim ids As New List(Of String)
         For x As Integer = 0 To DGVNotSoporte.Rows.Count - 1
-            OmitirSoporte(DGVNotSoporte.Item("IdSoporteDet", DGVNotSoporte.CurrentCell.RowIndex).Value.ToString)
+            ids.Add(DGVNotSoporte.Item("IdSoporteDet", x).Value.ToString)
 
+        Next
+        For Each id As String In ids
+            OmitirSoporte(id)
         Next
 
     End Sub
