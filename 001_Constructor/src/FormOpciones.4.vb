@@ -31,6 +31,7 @@ Partial Public Class FormOpciones
         ' usually NULL. IIf evaluates both branches, so dr("X") is read in every case, and a
         ' missing column raises IndexOutOfRangeException.
         dr = Comando.ExecuteReader
+        Try
 
         ' Only the first row is used; any further rows are ignored.
         If dr.Read Then
@@ -124,11 +125,11 @@ Partial Public Class FormOpciones
             Txttipomonedaopciones.Text = IIf(IsDBNull(dr("TipoMonedaPredet")), "", dr("TipoMonedaPredet"))
 
             ' This runs after the raw values are filled, so IVA, Retencion and RetConstructora
-            ' must hold numbers. CDbl of empty text (a NULL column) throws InvalidCastException.
+            ' are formatted when they hold a value; empty text (a NULL column) is left blank.
             ' N2 uses the current culture, e.g. 1234.5 shows as "1,234.50" under en-US.
-            TxtIVA.Text = CDbl(TxtIVA.Text).ToString("N2")
-            TxtRetencion.Text = CDbl(TxtRetencion.Text).ToString("N2")
-            TxtRetConstructora.Text = CDbl(TxtRetConstructora.Text).ToString("N2")
+            If TxtIVA.Text <> "" Then TxtIVA.Text = CDbl(TxtIVA.Text).ToString("N2")
+            If TxtRetencion.Text <> "" Then TxtRetencion.Text = CDbl(TxtRetencion.Text).ToString("N2")
+            If TxtRetConstructora.Text <> "" Then TxtRetConstructora.Text = CDbl(TxtRetConstructora.Text).ToString("N2")
 
             txtimpfacturaventa.Text = IIf(IsDBNull(dr("impfacturaventa")), "", dr("impfacturaventa")) 'Agregado 06/11/2019
 
@@ -368,10 +369,12 @@ Partial Public Class FormOpciones
 
         ' The reader is closed before Cierra_Coneccion so that Conn no longer has an open reader
         ' when the connection is handled.
+        Finally
         dr.Close()
 
 
         Cierra_Coneccion()
+        End Try
 
         ' This runs after both branches and after the connection is closed, so it sees either the
         ' loaded values or the defaults.
