@@ -113,7 +113,7 @@ Partial Public Class FormOpciones
             Try
                 ' A failure is shown in a message box and the loop moves on to the next control.
                 ' Rows saved before it stay saved.
-                Cmdg.ExecuteReader()
+                Cmdg.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
@@ -167,7 +167,7 @@ Partial Public Class FormOpciones
             End If
 
             Try
-                Cmdg.ExecuteReader()
+                Cmdg.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
@@ -230,7 +230,7 @@ Partial Public Class FormOpciones
 
 
             Try
-                Cmdg.ExecuteReader()
+                Cmdg.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
