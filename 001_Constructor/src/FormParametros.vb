@@ -140,6 +140,7 @@ Public Class FormParametros
             Llena_ComboProyecto()
 
         End If
+        Frompresa.Dispose()
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
