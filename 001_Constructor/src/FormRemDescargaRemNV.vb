@@ -97,6 +97,7 @@ Public Class FormRemDescargaRemNV
                 ' reselect.
                 KeyBuscar = CLng(DGVBuscar.Item("IdRemNotaVenta", DGVBuscar.CurrentCell.RowIndex).Value)
                 f.ShowDialog()
+                f.Dispose()
             End If
         End If
     End Sub
@@ -115,6 +116,7 @@ Public Class FormRemDescargaRemNV
             VELTEVIK_LlaveActual = 0
             VELTEVIK_LlaveActual3 = ""
             f.ShowDialog()
+            f.Dispose()
         End If
     End Sub
     Private Sub DGVBuscar_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
