@@ -63,6 +63,8 @@ Public Class FormRemFichaBRut
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
 
 
@@ -112,6 +114,7 @@ Public Class FormRemFichaBRut
                 f.ShowDialog()
             End If
         End If
+        f.Dispose()
     End Sub
 
     Private Sub ButtonExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportar.Click
