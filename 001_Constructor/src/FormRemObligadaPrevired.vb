@@ -49,10 +49,14 @@ Public Class FormRemObligadaPrevired
         Dim bs As New BindingSource
         Dim dt As New DataTable
 
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            da.Dispose()
+            Call Cierra_Coneccion()
+        End Try
         bs.DataSource = dt
         DGVBuscar.DataSource = bs.DataSource
-        Call Cierra_Coneccion()
 
         ' The grid is rebound to the BindingSource only when a key is pending. That lets Position
         ' select the row last edited.
