@@ -2,12 +2,17 @@ Option Compare Text
 Imports System.Data.SqlClient
 Public Class FormSeguimientoEmailB
     Public MOD_AccionActual, KeyBuscar As String
+    Private BuscarFallo As Boolean
 
     ''' <summary>
-    ''' The grid reloads every time the form regains focus, so edits made in the dialog show up.
+    ''' The grid reloads every time the form regains focus, except right after a failed search, so edits made in the dialog show up.
     ''' </summary>
     Private Sub FormBObras_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Buscar()
+        If BuscarFallo Then
+            BuscarFallo = False
+        Else
+            Buscar()
+        End If
     End Sub
 
     Private Sub FormBObras_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -102,6 +107,7 @@ Public Class FormSeguimientoEmailB
             Fuente.DataSource = Data_table
         Catch ex As Exception
             ' On failure the grid is bound to an empty table.
+            BuscarFallo = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
