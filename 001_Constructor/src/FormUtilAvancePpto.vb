@@ -51,8 +51,10 @@ Public Class FormUtilAvancePpto
             ' "Si" fills the VarChar(2) exactly. A longer value would be cut to two characters.
             Dim Par43 As New SqlParameter("@Reenumera", SqlDbType.VarChar, 2) : Par43.Value = "Si" : Com3.Parameters.Add(Par43)
 
-            Com3.ExecuteReader()
-            Cierra_Coneccion()
+            Using Com3
+                Using Rdr As SqlDataReader = Com3.ExecuteReader()
+                End Using
+            End Using
 
             MsgBox("Proceso Terminado.", MsgBoxStyle.OkOnly)
 
@@ -60,6 +62,7 @@ Public Class FormUtilAvancePpto
             MsgBox(Exc.ToString, MsgBoxStyle.OkOnly)
         Finally
             ' Runs on success and on failure, so the wait cursor never stays on.
+            Cierra_Coneccion()
             Cursor = Cursors.Default
         End Try
     End Sub
@@ -80,14 +83,17 @@ Public Class FormUtilAvancePpto
             Dim Par42 As New SqlParameter("@Obra", SqlDbType.VarChar, 10) : Par42.Value = Me.TxtObra2.Text : Com3.Parameters.Add(Par42)
             Dim Par43 As New SqlParameter("@Reenumera", SqlDbType.VarChar, 2) : Par43.Value = "Si" : Com3.Parameters.Add(Par43)
 
-            Com3.ExecuteReader()
-            Cierra_Coneccion()
+            Using Com3
+                Using Rdr As SqlDataReader = Com3.ExecuteReader()
+                End Using
+            End Using
 
             MsgBox("Proceso Terminado.", MsgBoxStyle.OkOnly)
 
         Catch Exc As Exception
             MsgBox(Exc.ToString, MsgBoxStyle.OkOnly)
         Finally
+            Cierra_Coneccion()
             Cursor = Cursors.Default
         End Try
     End Sub
