@@ -35,7 +35,7 @@ Public Class FormUtilBodega
         ComboTipo2.Items.Add(aTipoBod(8))
         ComboTipo2.Items.Add(aTipoBod(9))
         ComboTipo2.Items.Add(aTipoBod(10))
-        ComboTipo2.SelectedItem = 0
+        ComboTipo2.SelectedIndex = 0
         LabelObra.Text = VELTEVIK_NombreCR.Trim
         LabelObraRecursos.Text = VELTEVIK_NombreCR.Trim
         LabelRecursos.Text = "Cambia Recurso de Actual a Nuevo en los movimientos indicados para actual " & VELTEVIK_NombreCR.Trim
@@ -76,6 +76,7 @@ Public Class FormUtilBodega
                 MsgBox("Proceso Terminado.")
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
             End Try
         Else
             Try
@@ -106,6 +107,7 @@ Public Class FormUtilBodega
                 MsgBox("Proceso Terminado.")
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
             End Try
         End If
 
@@ -212,12 +214,14 @@ Public Class FormUtilBodega
                 Cierra_Coneccion()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
             End Try
 
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
     End Sub
 
