@@ -60,16 +60,17 @@ Public Class FormUtilDocumentos
             ' dialog.
             param8.Value = TxtNombreN1.Text
             com.Parameters.Add(param8)
-            com.ExecuteReader()
-            ' If the procedure raises an error, this line is skipped and the full exception text
-            ' is shown instead.
-            Call Cierra_Coneccion()
+            com.ExecuteNonQuery()
 
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+        Finally
+            ' The connection is closed whether or not the procedure raises an error; on error the
+            ' full exception text is shown.
+            Call Cierra_Coneccion()
         End Try
 
     End Sub
