@@ -104,6 +104,7 @@ Public Class FormUtilGenerales
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -186,11 +187,13 @@ Public Class FormUtilGenerales
                 Call Cierra_Coneccion()
 
             Catch ex As Exception
+                Call Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -259,6 +262,7 @@ Public Class FormUtilGenerales
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -274,7 +278,7 @@ Public Class FormUtilGenerales
             MsgBox("Unidad NO puede ser la unidad del recurso por defecto.")
             Exit Sub
         End If
-        If TxtFactor4.Text = 0 Then
+        If Not IsNumeric(TxtFactor4.Text) OrElse TxtFactor4.Text = 0 Then
             MsgBox("Factor NO puede ser cero.")
             Exit Sub
         End If
@@ -315,6 +319,7 @@ Public Class FormUtilGenerales
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -364,6 +369,7 @@ Public Class FormUtilGenerales
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -416,6 +422,7 @@ Public Class FormUtilGenerales
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -735,6 +742,7 @@ Public Class FormUtilGenerales
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -780,6 +788,7 @@ Public Class FormUtilGenerales
 
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
