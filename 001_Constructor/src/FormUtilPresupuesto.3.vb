@@ -106,6 +106,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             ' Any failure from the database or from parameter conversion is shown here with full
             ' detail.
             MsgBox(ex.ToString)
@@ -150,6 +151,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -192,6 +194,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -290,6 +293,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -333,6 +337,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -363,6 +368,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
