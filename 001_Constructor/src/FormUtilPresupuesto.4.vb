@@ -33,15 +33,17 @@ Partial Public Class FormUtilPresupuesto
             ' failing.
             Cmd.Parameters.AddWithValue("@IdPpto", Val(TxtIdPptoD4.Text))
             Cmd.Parameters.AddWithValue("@Codigo", TxtAreaNueva4.Text)
-            Existe = Cmd.ExecuteReader()
-            If Existe.Read Then
-                VERIF_CODIGO = True
-            Else
-                VERIF_CODIGO = False
-            End If
-            Existe.Close()
-
-            Call Cierra_Coneccion()
+            Try
+                Existe = Cmd.ExecuteReader()
+                If Existe.Read Then
+                    VERIF_CODIGO = True
+                Else
+                    VERIF_CODIGO = False
+                End If
+                Existe.Close()
+            Finally
+                Call Cierra_Coneccion()
+            End Try
         Else
             VERIF_CODIGO = True
 
@@ -91,13 +93,14 @@ Partial Public Class FormUtilPresupuesto
             Parameter12.Value = TxtCodigoAreaNuevo6.Text
             Cmd.Parameters.Add(Parameter12)
 
-            Cmd.ExecuteReader()
+            Cmd.ExecuteReader().Close()
 
             Call Cierra_Coneccion()
 
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -212,6 +215,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
