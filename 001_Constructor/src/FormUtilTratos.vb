@@ -85,14 +85,14 @@ Public Class FormUtilTratos
             param18.Value = TxtNombreN1.Text
             comando.Parameters.Add(param18)
 
-            comando.ExecuteReader()
-
-            Cierra_Coneccion()
+            comando.ExecuteReader().Close()
 
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
 
