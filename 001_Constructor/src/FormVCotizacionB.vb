@@ -212,6 +212,7 @@ Public Class FormVCotizacionB
     Private Sub Imprimir()
         Dim LoadRep As New ReportDocument
         Dim FShow As New FormInformes
+        Try
         LoadRep.Load(ModuloConstructor.VELTEVIK_RutaInformes & "\Lis_VentaNV.rpt")
         LoadRep.SetDatabaseLogon(ModuloConstructor.VELTEVIK_Conn_usuario, ModuloConstructor.VELTEVIK_Conn_clave, ModuloConstructor.VELTEVIK_Conn_ftp, ModuloConstructor.VELTEVIK_Conn_bdatos)
         Dim T1 As CrystalDecisions.CrystalReports.Engine.Table
@@ -244,6 +245,11 @@ Public Class FormVCotizacionB
         LoadRep.SetParameterValue("@NroCotObra", TxtNroCotObra.Text)
         FShow.CrystalReportViewer1.ReportSource = LoadRep
         FShow.ShowDialog()
+        Finally
+            FShow.Dispose()
+            LoadRep.Close()
+            LoadRep.Dispose()
+        End Try
     End Sub
 
     Private Sub Inicia_campos()
