@@ -247,6 +247,10 @@ Public Class FormVIAdminB
             CrForm.ShowDialog()
         Catch ex As Exception
             MessageBox.Show(ex.Message.Trim, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            CrForm.Dispose()
+            rptDoc.Close()
+            rptDoc.Dispose()
         End Try
     End Sub
     Private Sub Llena_ComboProyecto()
