@@ -42,7 +42,7 @@ Partial Public Class FormVIAdminE
         Llena_formato()
 
         'LLENADO DE GRILLAS CON ADJUNTOS
-        If TxtIdAdmin.Text > 0 Then
+        If Val(TxtIdAdmin.Text) > 0 Then
             ' Detail and product grids are filled only when a record id exists.
             LlenaGrillaDetalle()
             BuscarGrillaProductos()
