@@ -124,8 +124,11 @@ Partial Public Class FormVIAdminE
         Cierra_Coneccion()
     End Sub
 
+    Private grabadoOk As Boolean
+
     Private Sub Grabar()
 
+        grabadoOk = False
         Try
             Abre_Coneccion(False)
             Dim cmd As New SqlCommand("TORVEREX_VIAdmin_Grabar", Conn)
@@ -177,10 +180,10 @@ Partial Public Class FormVIAdminE
             total.Value = CDbl(TxtTotal.Text)
             cmd.Parameters.Add(total)
             Dim totalPie As New SqlParameter("@totalPie", SqlDbType.Money)
-            totalPie.Value = CDbl(txtMontoPie.Text)
+            totalPie.Value = If(txtMontoPie.Text = "", 0, CDbl(txtMontoPie.Text))
             cmd.Parameters.Add(totalPie)
             Dim totalReserva As New SqlParameter("@totalReserva", SqlDbType.Money)
-            totalReserva.Value = CDbl(txtMontoReserva.Text)
+            totalReserva.Value = If(txtMontoReserva.Text = "", 0, CDbl(txtMontoReserva.Text))
             cmd.Parameters.Add(totalReserva)
             Dim meson As New SqlParameter("@IdVendedor", SqlDbType.BigInt)
             meson.Value = Val(txtIdVendedor.Text)
@@ -201,6 +204,7 @@ Partial Public Class FormVIAdminE
             ' the form's values so Llena_Campos reloads the saved row instead of exiting on Id 0.
             TxtIdAdmin.Text = IdAdminAct.Value
             TxtNroAdmin.Text = NroAdminAct.Value
+            grabadoOk = True
             Llena_Campos()
             ' A record that was just created goes to edit mode, which enables PanelProductos so
             ' products can be attached to the now-existing Id. An edited record returns to view
@@ -233,9 +237,11 @@ Partial Public Class FormVIAdminE
         End If
         If ok Then
             Grabar()
-            totalproductos()
+            If grabadoOk Then
+                totalproductos()
+                Graba_Notas("AdminCliente", Val(TxtIdAdmin.Text), "Graba", "Graba Administración Clientes Nº" & TxtNroAdmin.Text)
+            End If
         End If
-        Graba_Notas("AdminCliente", Val(TxtIdAdmin.Text), "Graba", "Graba Administración Clientes Nº" & TxtNroAdmin.Text)
     End Sub
 
     Private Sub ButtonNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
@@ -366,7 +372,6 @@ Partial Public Class FormVIAdminE
             TxtDireccion.Text = ""
             TxtComuna.Text = ""
             TxtProvincia.Text = ""
-            TxtTotal.Text = ""
             TxtIdContacto.Text = 0
         End If
     End Sub
