@@ -8,6 +8,9 @@ Partial Public Class FormVIAdminE
         VELTEVIK_varnum1 = 0
         VELTEVIK_varnum2 = 0
         VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr3 = ""
+        VELTEVIK_varstr4 = ""
+        VELTEVIK_varstr5 = ""
         ' The picker is keyed by the client id and name through shared VELTEVIK_ variables. Every
         ' dialog opened from this screen takes its parameters this way.
         VELTEVIK_LlaveActual = TxtIdPer.Text
@@ -40,7 +43,7 @@ Partial Public Class FormVIAdminE
         If TxtRut.Text <> "" Then
             ' Left-pads the tax id with zeros to 10 characters, using at most eight zeros; for
             ' example "1234567-8" (9 characters) gets one zero, and a 10-character id gets none.
-            TxtRut.Text = Mid("00000000", 1, 10 - Len(TxtRut.Text)) + TxtRut.Text
+            TxtRut.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut.Text))) + TxtRut.Text
             Abre_Coneccion(False)
             Dim Consulta_sql As New SqlCommand
             Dim dr As SqlDataReader
@@ -425,10 +428,12 @@ Partial Public Class FormVIAdminE
             ' as expired.
             Dim fechaV As Date = IIf(System.DBNull.Value.Equals(miSqlDataReader!fVigencia), "01/01/1900", miSqlDataReader!fVigencia)
             Dim fechaA As Date = System.DateTime.Now
+            miSqlDataReader.Close()
 
             If Me.importCotizacion = "No chequea precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     ' From here the field holds the mode passed as @importCot to the import
@@ -439,6 +444,7 @@ Partial Public Class FormVIAdminE
             ElseIf Me.importCotizacion = "Obliga a modificar precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     Me.importCotizacion = "Actualiza"
@@ -447,6 +453,7 @@ Partial Public Class FormVIAdminE
             ElseIf fechaV > fechaA And Me.importCotizacion = "Modifica automáticamente precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     Me.importCotizacion = "NoActualiza"
@@ -455,14 +462,16 @@ Partial Public Class FormVIAdminE
             ElseIf fechaV < fechaA And Me.importCotizacion = "Modifica automáticamente precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     Me.importCotizacion = "Actualiza"
                     ImportarCotiza()
                 End If
             End If
-            Cierra_Coneccion()
         End If
+        miSqlDataReader.Close()
+        Cierra_Coneccion()
     End Sub
 
     ''' <summary>
@@ -501,7 +510,7 @@ Partial Public Class FormVIAdminE
             Comando_crea_Producto.Parameters.Add(ParamNroAdmin)
 
 
-            Comando_crea_Producto.ExecuteReader()
+            Comando_crea_Producto.ExecuteNonQuery()
             Cierra_Coneccion()
             ' The output parameters carry the id and number of the file the import produced. They
             ' must be in the text boxes before the grid reload, which filters by TxtIdAdmin.
@@ -515,6 +524,7 @@ Partial Public Class FormVIAdminE
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Cierra_Coneccion()
         End Try
 
     End Sub
