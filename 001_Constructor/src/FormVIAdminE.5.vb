@@ -79,6 +79,12 @@ Partial Public Class FormVIAdminE
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message.Trim, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+        Finally
+
+            CrView2.Dispose()
+            Rpt2.Close()
+            Rpt2.Dispose()
+
         End Try
 
     End Sub
@@ -90,6 +96,8 @@ Partial Public Class FormVIAdminE
         VELTEVIK_LlaveActual = XIdTipodesde                      ' IdTipoDoc
         VELTEVIK_LlaveActual2 = Val(TxtIdAdmin.Text)             ' IdTransaccion
         VELTEVIK_LlaveActual3 = Val(TxtIdAdmin.Text)             ' IdTransaccionMovto
+
+        NewForm.ShowDialog()
 
     End Sub
 
@@ -114,7 +122,7 @@ Partial Public Class FormVIAdminE
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Grabar()
-                Graba_Notas(XIdTipodesde, Val(VELTEVIK_LlaveActual2), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & VELTEVIK_LlaveActual2)
+                If grabadoOk Then Graba_Notas(XIdTipodesde, Val(VELTEVIK_LlaveActual2), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & VELTEVIK_LlaveActual2)
             End If
         End If
 
