@@ -6,6 +6,9 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class FormVICotizacionE
     Inherits System.Windows.Forms.Form
 
+    ' Set by Grabar_Persona when the person, branch and contact were all saved.
+    Private PersonaGrabada As Boolean
+
 #Region "Grabar"
     Private Sub Grabar()
         Try
@@ -132,9 +135,10 @@ Partial Public Class FormVICotizacionE
     End Sub
     ''' <summary>
     ''' Saves the person, then their main branch, then the contact. Each step has its own Try, so a
-    ''' failure shows a message and the next step still runs with whatever ids the form holds.
+    ''' failure shows a message and the remaining steps are skipped.
     ''' </summary>
     Private Sub Grabar_Persona()
+        PersonaGrabada = False
 
         ' If no contact name is entered, the client name is also used as the contact name.
         If TxtNombreContacto.Text = "" Then
@@ -233,6 +237,7 @@ Partial Public Class FormVICotizacionE
             TxtIdPer.Text = Prm19.Value
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
         Try
             Call Abre_Coneccion(False)
@@ -296,6 +301,7 @@ Partial Public Class FormVICotizacionE
             txtIdSucursal.Text = Prm17.Value
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
         Try
             Call Abre_Coneccion(False)
@@ -365,6 +371,7 @@ Partial Public Class FormVICotizacionE
             Call Cierra_Coneccion()
             ' The returned contact id is read by Grabar when it saves the quote.
             TxtIdContacto.Text = Prm16.Value
+            PersonaGrabada = True
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -392,6 +399,7 @@ Partial Public Class FormVICotizacionE
             ' Grabar_Persona must run before Grabar because it fills the person, branch and
             ' contact ids that Grabar sends.
             Grabar_Persona()
+            If Not PersonaGrabada Then Exit Sub
             Grabar()
             ' Grabar handles its own exceptions, so this note is written whether or not the save
             ' succeeded. It uses the quote number Grabar returned.
