@@ -149,6 +149,7 @@ Partial Public Class FormVICotizacionE
             Me.BuscarGrillaDatos()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -204,6 +205,8 @@ Partial Public Class FormVICotizacionE
                 ' equals the full total.
                 Monto = IIf(DBNull.Value.Equals(dbRead("MontoPie")), 0, (dbRead("MontoPie")))
             End If
+            dbRead.Close()
+            Cierra_Coneccion()
             If Me.DGVProductos.Rows.Count > 0 Then
                 For Each row As DataGridViewRow In DGVProductos.Rows
                     If Not row Is Nothing Then
@@ -363,6 +366,12 @@ Partial Public Class FormVICotizacionE
     Private Sub ButtonEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnviar.Click
         ' Sending is refused while the document is approved, and nothing is changed in that case.
         If Not Me.TxtEstadoAprobado.Text = aEstadoAprobado(2) Then
+            ' This check runs before the mail, approver and state steps, so nothing is sent or
+            ' saved when the required data is missing.
+            If Not DatosObligatoriosCotizacion() Then
+                MsgBox("Las características y valores de la cotización son obligatorios, No es posible enviar")
+                Exit Sub
+            End If
             Call Lee_Aprobadores_Mail(Me.TxtCodProy.Text, Me.XIdTipodesde, Me.XIdTipodesde, Me.TxtNroCot.Text, 0)
             Call Graba_Aprobadores(Me.TxtCodProy.Text, Me.XIdTipodesde, Val(Me.TxtNroCot.Text), 0)
             Me.TxtEstadoAprobado.Text = aEstadoAprobado(1)
@@ -387,13 +396,6 @@ Partial Public Class FormVICotizacionE
         If Me.TxtEstado.Text = aEstadoDoc(0) Then
             Me.TxtEstado.Text = aEstadoDoc(1)
             Call Graba_Estados(Me.XIdTipodesde, Val(Me.TxtIdCot.Text), "Estado", Me.TxtEstado.Text)
-        End If
-
-        ' This check runs after the mail, approver and state steps above. Returning here skips
-        ' only the save, the note and the follow-up prompt.
-        If Not DatosObligatoriosCotizacion() Then
-            MsgBox("Las características y valores de la cotización son obligatorios, No es posible enviar")
-            Exit Sub
         End If
 
         Grabar()
