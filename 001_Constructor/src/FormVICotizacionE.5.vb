@@ -203,8 +203,8 @@ Partial Public Class FormVICotizacionE
         RutaInf = "\" & RutaInf & ".rpt"
 
         Me.Cursor = Cursors.WaitCursor
+        Dim myReportDoc As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Try
-            Dim myReportDoc As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim my_Inf As New FormInformes
             Dim myTable As CrystalDecisions.CrystalReports.Engine.Table
             Dim myConnInfo As New CrystalDecisions.Shared.ConnectionInfo
@@ -270,6 +270,9 @@ Partial Public Class FormVICotizacionE
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            myReportDoc.Close()
+            myReportDoc.Dispose()
         End Try
 
         ' Runs after the Try block, so the cursor is restored even when loading or showing the
@@ -449,6 +452,7 @@ Partial Public Class FormVICotizacionE
                         Dim readerParam As SqlDataReader = cmd.ExecuteReader
                         Cierra_Coneccion()
                     Catch ex As Exception
+                        Cierra_Coneccion()
                         MsgBox(ex.ToString)
                     End Try
                     ' The grid is reloaded even when the save threw, so it shows what the database
@@ -513,6 +517,7 @@ Partial Public Class FormVICotizacionE
             Dim rd As SqlDataReader = cmd.ExecuteReader
             Cierra_Coneccion()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
