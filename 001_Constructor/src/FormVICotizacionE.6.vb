@@ -12,16 +12,17 @@ Partial Public Class FormVICotizacionE
         cm.CommandText = String.Format("exec TORVEREX_VICotizSimulacion_mostrar " & Val(TxtIdCot.Text))
         cm.Connection = Conn
         Dr = cm.ExecuteReader
+        Try
         ' If no simulation row exists, every field keeps whatever it showed before.
         If Dr.Read Then
-            ' IIf evaluates both branches, so the formatting conversion runs even when the column
-            ' is null.
-            TxtInteres.Text = IIf(DBNull.Value.Equals(Dr("Interes")), 0, CDbl(Dr("Interes")).ToString("##,##0.00"))
+            ' If evaluates only the chosen branch, so the formatting conversion is skipped when the
+            ' column is null.
+            TxtInteres.Text = If(DBNull.Value.Equals(Dr("Interes")), "0", CDbl(Dr("Interes")).ToString("##,##0.00"))
             TxtCuotas.Text = IIf(DBNull.Value.Equals(Dr("Cuotas")), 0, Dr("Cuotas"))
-            TxtPago.Text = IIf(DBNull.Value.Equals(Dr("Pago")), 0, Format(CDbl(Dr("Pago")), "##,##0.00"))
+            TxtPago.Text = If(DBNull.Value.Equals(Dr("Pago")), "0", Format(CDbl(Dr("Pago")), "##,##0.00"))
 
 
-            txtMonFin.Text = IIf(DBNull.Value.Equals(Dr("MontoFinanciar")), 0, Format(CDbl(Dr("MontoFinanciar")), "##,##0.00"))
+            txtMonFin.Text = If(DBNull.Value.Equals(Dr("MontoFinanciar")), "0", Format(CDbl(Dr("MontoFinanciar")), "##,##0.00"))
 
             If VELTEVIK_Pais.ToUpper = "PERU" Then
                 ' Any value other than exactly "Dolares", including null, selects soles. The
@@ -34,8 +35,10 @@ Partial Public Class FormVICotizacionE
             End If
 
         End If
-        Dr.Close()
-        Cierra_Coneccion()
+        Finally
+            Dr.Close()
+            Cierra_Coneccion()
+        End Try
     End Sub
 
 
@@ -56,10 +59,10 @@ Partial Public Class FormVICotizacionE
 
         Me.Cursor = Cursors.WaitCursor
 
+        Dim myReportDocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Try
 
 
-            Dim myReportDocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim FormArgumentos As New FormInformes
             Dim myTables As CrystalDecisions.CrystalReports.Engine.Tables
             Dim myTable As CrystalDecisions.CrystalReports.Engine.Table
@@ -129,6 +132,9 @@ Partial Public Class FormVICotizacionE
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            myReportDocument.Close()
+            myReportDocument.Dispose()
         End Try
         ' This runs after the viewer closes or after an error, so the wait cursor never stays on.
         Me.Cursor = Cursors.Default
