@@ -140,7 +140,7 @@ Public Class FormVIFacturacionDireccionRoles
         DGVDetalle.Columns("NombreNivel1").DisplayIndex = 12
         DGVDetalle.Columns("NombreNivel2").DisplayIndex = 13
         DGVDetalle.Columns("NombreNivel3").DisplayIndex = 14
-        DGVDetalle.Columns("NombreNivel3").DisplayIndex = 15
+        DGVDetalle.Columns("NombreNivel4").DisplayIndex = 15
         DGVDetalle.Columns("Glosa").DisplayIndex = 16
 
         Cierra_Coneccion()
