@@ -114,9 +114,11 @@ Public Class FormVIFacturacionM
             Dim gridRow As Infragistics.Win.UltraWinGrid.UltraGridRow
 
             recNo = BS.Find("IdODetalle", KeyBuscar)
-            BS.Position = recNo
-            gridRow = Grilla2.Rows(recNo)
-            gridRow.Cells("IdODetalle").Activate()
+            If recNo >= 0 Then
+                BS.Position = recNo
+                gridRow = Grilla2.Rows(recNo)
+                gridRow.Cells("IdODetalle").Activate()
+            End If
         End If
         Me.Cursor = Cursors.Default
 
@@ -545,6 +547,7 @@ Public Class FormVIFacturacionM
             GrabarCabeza = CInt(paramproc60.Value)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Throw
         End Try
 
     End Function
@@ -654,7 +657,7 @@ Public Class FormVIFacturacionM
     ''' <summary>
     ''' Saves one invoice line under header idcab. montoitem takes the grid subtotal as is; it is
     ''' not recomputed from quantity times price. Precio and preciomoneda both receive the same
-    ''' price. An error is shown and the caller goes on with the next line.
+    ''' price. An error is shown and then passed on to the caller.
     ''' </summary>
     Private Sub GrabarDetalle(ByVal oRegistro As DataRow, ByVal idcab As Integer)
 
@@ -757,6 +760,7 @@ Public Class FormVIFacturacionM
 
             Dim paramproc23 As New SqlParameter("@subtot", SqlDbType.Money)
             paramproc23.Value = CDbl(oRegistro.Item("subtotal").ToString)
+            conmd.Parameters.Add(paramproc23)
 
             Dim paramproc24 As New SqlParameter("@IdDTEDetalleAct", SqlDbType.BigInt)
             paramproc24.Direction = ParameterDirection.Output
@@ -767,6 +771,7 @@ Public Class FormVIFacturacionM
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+            Throw
         End Try
 
 
@@ -946,7 +951,7 @@ Public Class FormVIFacturacionM
         w26 = 0
         w27 = 0
         w32 = 0
-        w19 = CDbl(oRegistro.Item("valorMonto").ToString) * CDbl(oRegistro.Item("valorCambio").ToString) + CDbl(oRegistro.Item("valorMonto").ToString)
+        w19 = CDbl(oRegistro.Item("valorMonto").ToString) * CDbl(oRegistro.Item("valorCambio").ToString) + CDbl(oRegistro.Item("valorMonto").ToString) * CDbl(oRegistro.Item("valorCambio").ToString) * H_IVA
 
         diasPlazo = Dias_FVence(w15)
         w12 = CALCULA_FVENCE(f3, f1, f2, diasPlazo)
@@ -1357,12 +1362,14 @@ Public Class FormVIFacturacionM
                     Else
                         'si el documento ya esta en la tabla , aumenta el valor
                         Dim Sumatmp
-                        ' For a repeated key, the line amount is added to valorMonto of the last
-                        ' header row added, and montoValorizado stays as it is. Example: lines of
-                        ' 100 and 50 give valorMonto 150 and montoValorizado 100. GrabarCabeza
+                        ' For a repeated key, the line amount is added to valorMonto and
+                        ' montoValorizado of the header row with that key. Example: lines of
+                        ' 100 and 50 give montoValorizado 150. GrabarCabeza
                         ' bills montoValorizado.
+                        Dim filaCab As DataRow = DTCabeza.DefaultView(DTCabeza.DefaultView.Find(Llave)).Row
                         Sumatmp = DTCabeza.Compute("SUM(valorMonto)", "llave='" & Llave & "'")
-                        DTCabeza.Rows(DTCabeza.Rows.Count - 1).Item("valorMonto") = CDbl(selectedrow.Cells(11).Value) + CDbl(Sumatmp)
+                        filaCab.Item("valorMonto") = CDbl(selectedrow.Cells(11).Value) + CDbl(Sumatmp)
+                        filaCab.Item("montoValorizado") = CDbl(filaCab.Item("montoValorizado")) + CDbl(selectedrow.Cells(11).Value)
                     End If
                     Dim wobra As String = ""
 
@@ -1399,8 +1406,8 @@ Public Class FormVIFacturacionM
                 Dim oRegistros As DataRow()
                 oRegistros = DtDetalle.Select("llave = '" & oRegistro.Item("llave").ToString & "'")
 
-                ' GrabarCabeza shows its own error and returns 0 when the save fails. The detail
-                ' lines below are still sent, with that id.
+                ' GrabarCabeza shows its own error and passes it on when the save fails, so no
+                ' detail lines are sent for that header.
                 nRegistro = GrabarCabeza(oRegistro)
 
                 For Each oReg As DataRow In oRegistros
