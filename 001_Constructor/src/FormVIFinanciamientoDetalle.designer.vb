@@ -185,7 +185,7 @@ Partial Class FormVIFinanciamientoDetalle
         '
         'nombref
         '
-        Me.nombref.DataPropertyName = "NombreFinanciamiento "
+        Me.nombref.DataPropertyName = "NombreFinanciamiento"
         Me.nombref.HeaderText = "nombref"
         Me.nombref.Name = "nombref"
         Me.nombref.ReadOnly = True
