@@ -3,6 +3,8 @@ Option Compare Text
 Partial Public Class FormVIFinanciamientoE
     Inherits System.Windows.Forms.Form
 
+    Private XGrabaOk As Boolean
+
     ''' <summary>
     ''' Reads the VELTEVIK_ globals the caller set before opening the form. Inicia_campos must run before
     ''' Llena_Campos, because the loaded header overwrites the defaults.
@@ -208,6 +210,7 @@ Partial Public Class FormVIFinanciamientoE
 
     Private Sub Grabar()
 
+        XGrabaOk = False
         Try
             Abre_Coneccion(False)
             Dim cmd As New SqlClient.SqlCommand("TORVEREX_VIFinanciamientoCab_Grabar", Conn)
@@ -298,9 +301,10 @@ Partial Public Class FormVIFinanciamientoE
             Else
                 Activa_Campos(3)
             End If
+            XGrabaOk = True
 
         Catch ex As Exception
-            ' Errors are shown but not rethrown. Callers such as ButtonEnviar carry on after a
+            ' Errors are shown but not rethrown. Callers check XGrabaOk to stop after a
             ' failed save.
             MsgBox(ex.ToString)
         End Try
@@ -340,6 +344,7 @@ Partial Public Class FormVIFinanciamientoE
 
         ' Saves after the state changes, so the new approval and document states are stored.
         Grabar()
+        If Not XGrabaOk Then Exit Sub
         Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Enviar", "Envia Mail Aprobadores Reserva Nº" & TxtIdFinanciamiento.Text)
         MsgBox("Proceso terminado.")
     End Sub
@@ -390,10 +395,12 @@ Partial Public Class FormVIFinanciamientoE
         If xVerifica Then
 
             Grabar()
+            ' The note and the switch to view mode happen only after a successful save.
+            If XGrabaOk Then
+                Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Graba", "Graba Financiamiento Nº" & TxtIdFinanciamiento.Text)
+                Activa_Campos(3)
+            End If
         End If
-        ' The note and the switch to view mode happen whether or not validation passed.
-        Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Graba", "Graba Financiamiento Nº" & TxtIdFinanciamiento.Text)
-        Activa_Campos(3)
     End Sub
 
     Private Sub ButtonNuevo_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNuevo.Click
