@@ -46,6 +46,7 @@ Partial Public Class FormVIFinanciamientoE
             Me.Close()
 
         Catch ex As Exception
+            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -72,6 +73,7 @@ Partial Public Class FormVIFinanciamientoE
             comboTipoFinanciamiento.SelectedIndex = 0
             txtIdDetFinanciamiento.Text = 0
             totalUF.Text = 0
+            TxtMontoPagado.Text = 0
 
 
         Catch ex As Exception
@@ -188,6 +190,7 @@ Partial Public Class FormVIFinanciamientoE
             txtIdDetFinanciamiento.Text = ParamIdFinanciamientoDetAct.Value
 
         Catch ex As Exception
+            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -197,6 +200,7 @@ Partial Public Class FormVIFinanciamientoE
         ' A header id of "0" means the plan has not been saved yet, so the grid is left untouched.
         If TxtIdFinanciamiento.Text = "0" Then
         Else
+            Try
 
 
             Abre_Coneccion(False)
@@ -227,6 +231,10 @@ Partial Public Class FormVIFinanciamientoE
                     DGVParametros.FirstDisplayedScrollingRowIndex = nPos
                 End If
             End If
+            Catch ex As Exception
+                If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+                MsgBox(ex.ToString)
+            End Try
         End If
     End Sub
 
@@ -414,11 +422,11 @@ Partial Public Class FormVIFinanciamientoE
         Txt_totalpagado.Text = (CDbl(Txt_totalpagado.Text)).ToString("N2")
 
         ' The label compares planned line totals with the sale total, not amounts paid.
-        If Val(TxtTotalufs.Text) < Val(txttotalNegocio.Text) Then
+        If CDbl(TxtTotalufs.Text) < CDbl(txttotalNegocio.Text) Then
             lblaviso.Text = "Total No Cuadra"
             lblaviso.ForeColor = Color.Red
             lblaviso.Visible = True
-        ElseIf Val(TxtTotalufs.Text) >= Val(txttotalNegocio.Text) Then
+        ElseIf CDbl(TxtTotalufs.Text) >= CDbl(txttotalNegocio.Text) Then
 
             lblaviso.Text = "Pagado"
             lblaviso.ForeColor = Color.Blue
@@ -529,14 +537,14 @@ Partial Public Class FormVIFinanciamientoE
         VELTEVIK_varstr1 = ""
         MiForm.ShowDialog()
 
-        ' An empty result means no state was chosen. The plan is saved and a note logged only when
-        ' the state actually changed.
+        ' An empty result means no state was chosen. The plan is saved only when the state actually
+        ' changed, and a note logged only when that save succeeded.
         If VELTEVIK_varstr1 <> "" Then
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Grabar()
 
-                Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & TxtIdFinanciamiento.Text)
+                If XGrabaOk Then Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & TxtIdFinanciamiento.Text)
 
             End If
         End If
