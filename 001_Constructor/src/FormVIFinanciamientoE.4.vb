@@ -153,6 +153,7 @@ Partial Public Class FormVIFinanciamientoE
             Exit Sub
         End If
         Dim FechaVcto As Date
+        Dim HayError As Boolean = False
 
         FechaVcto = dtpFechaCuotas.Value.Date
         ' The bound is converted to Integer with banker's rounding: 2.5 gives 2 instalments, 3.5
@@ -214,17 +215,17 @@ Partial Public Class FormVIFinanciamientoE
                     Case 0
                         FechaVcto = DateAdd(DateInterval.Day, 15, FechaVcto)
                     Case 1
-                        ' Months are chained from the previous date. Starting on the 31st,
-                        ' February gives the 28th or 29th, and every later month stays on that
-                        ' day.
-                        FechaVcto = DateAdd(DateInterval.Month, 1, FechaVcto)
+                        ' Months are counted from the first date, so a start on the 31st
+                        ' returns to month end after February.
+                        FechaVcto = DateAdd(DateInterval.Month, i1, dtpFechaCuotas.Value.Date)
 
                 End Select
 
             Catch ex As Exception
-                ' A failed instalment is reported and the loop continues, so the closing success
-                ' message can follow partial failures.
+                ' A failed instalment is reported and the loop continues; the closing success
+                ' message is then not shown.
                 MsgBox(ex.ToString)
+                HayError = True
                 Cierra_Coneccion()
             End Try
         Next
@@ -234,7 +235,9 @@ Partial Public Class FormVIFinanciamientoE
 
         iniciarDatosLin()
         totalPagado()
-        MsgBox("Cuotas Generadas correctamente")
+        If Not HayError Then
+            MsgBox("Cuotas Generadas correctamente")
+        End If
         txtNumeroCuotas.Clear()
         txtFormaPagoCuotas.Clear()
         TxtMontoTotalCuotas.Clear()
@@ -389,8 +392,8 @@ Partial Public Class FormVIFinanciamientoE
                     If xValorPagado > 0 Then
                         MsgBox("No es posible eliminar registros con Montos Pagados ")
                         ' A paid row ends the whole run. Marked rows before it are already
-                        ' deleted, and Llena_Detalle below is not reached.
-                        Exit Sub
+                        ' deleted, and Llena_Detalle below still runs.
+                        Exit For
                     End If
 
                     Abre_Coneccion(False)
