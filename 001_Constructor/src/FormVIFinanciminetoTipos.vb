@@ -78,9 +78,8 @@ Public Class FormVIFinanciminetoTipos
                 cmd.Parameters.Add(prm3)
 
                 Dim prm4 As New SqlParameter("@NombreFinanciamiento", SqlDbType.VarChar, 85)
-                ' The name deleted is the one in TxtGlosa, which a grid click fills. The selected
-                ' row itself is not sent.
-                prm4.Value = Me.TxtGlosa.Text
+                ' The name deleted is the one in the selected row.
+                prm4.Value = DGVBuscar.Item("NombreFinanciamiento", DGVBuscar.CurrentCell.RowIndex).Value
                 cmd.Parameters.Add(prm4)
 
                 Dim prm5 As New SqlParameter("@codproy", SqlDbType.VarChar, 10)
@@ -250,7 +249,7 @@ Public Class FormVIFinanciminetoTipos
         ' Quotes are doubled to keep the RowFilter literal valid, e.g. O'Neil gives like
         ' '%O''Neil%'. An empty box gives like '%%', which shows every row.
         Dim str As String = "NombreFinanciamiento" _
-                    & " like '%" & IIf(Me.TxtGlosa.Text <> "", Me.TxtGlosa.Text.Replace("'", "''"), "") & "%'"
+                    & " like '%" & IIf(Me.TxtGlosa.Text <> "", EscaparLike(Me.TxtGlosa.Text), "") & "%'"
 
         Vista.RowFilter = (str)
         Tabla.Select(str)
@@ -258,6 +257,21 @@ Public Class FormVIFinanciminetoTipos
         Me.DGVBuscar.Refresh()
 
     End Sub
+
+    Private Function EscaparLike(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In s
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
     Private Sub Inicia_campos()
 
         Me.TxtGlosa.Text = ""
