@@ -123,6 +123,7 @@ Public Class FormVIParametrosEdit
       ' message.
       Me.Close()
     Catch ex As Exception
+      Cierra_Coneccion()
       MsgBox(ex.ToString)
     End Try
   End Sub
