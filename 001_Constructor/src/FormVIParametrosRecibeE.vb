@@ -236,6 +236,7 @@ Public Class FormVIParametrosRecibeE
             LabelFecha.Text = "Fecha Renovación"
             If ComboTipoPlazoContrato.Text = aComboTipoPlazoContrato(0) Then
                 LabelFvcto.Text = "Fecha Vencimiento Contrato"
+                LabelFvcto.Visible = 1
                 Labeltext.Text = "En caso de ser una renovación del Plazo del contrato, debe llenar fecha Vcto. Contrato:"
                 Labeltext.Visible = 1
                 DTPFechaVcto.Visible = 1
@@ -263,12 +264,15 @@ Public Class FormVIParametrosRecibeE
         If n = 1 Then
             ' Style 103 reads the text as day/month/year, so the text form of wfecha must put the
             ' day first for the stored date to be right.
-            cmd.CommandText = System.String.Format("Update RemFicha set FInicioContra= convert(datetime, '" & wfecha & "', 103)")
+            cmd.CommandText = System.String.Format("Update RemFicha set FInicioContra= convert(datetime, '" & wfecha & "', 103) where Cliente = @Cliente and Empresa = @Empresa and Nficha = @NFicha")
         ElseIf n = 2 Then
-            cmd.CommandText = System.String.Format("Update RemFicha set FContratoVig=convert(datetime, '" & wfecha & "', 103)")
+            cmd.CommandText = System.String.Format("Update RemFicha set FContratoVig=convert(datetime, '" & wfecha & "', 103) where Cliente = @Cliente and Empresa = @Empresa and Nficha = @NFicha")
         ElseIf n = 3 Then
-            cmd.CommandText = System.String.Format("Update RemFicha set FTermContrato=convert(datetime, '" & wfecha & "', 103)")
+            cmd.CommandText = System.String.Format("Update RemFicha set FTermContrato=convert(datetime, '" & wfecha & "', 103) where Cliente = @Cliente and Empresa = @Empresa and Nficha = @NFicha")
         End If
+        cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        cmd.Parameters.AddWithValue("@NFicha", TxtNficha.Text)
 
         cmd.Connection = Conn
         cmd.ExecuteNonQuery()
