@@ -106,6 +106,7 @@ Public Class FormVIParametrosRecibeEdit
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
 
         End Try
 
@@ -166,8 +167,9 @@ Public Class FormVIParametrosRecibeEdit
 
             Dim command As SqlClient.SqlCommand
 
-            Dim dr As SqlClient.SqlDataReader
+            Dim dr As SqlClient.SqlDataReader = Nothing
 
+            Try
             command = New SqlClient.SqlCommand
 
             command.CommandText = String.Format("exec TORVEREX_VIParametrosRecibe_Editar @IdContDet")
@@ -205,9 +207,10 @@ Public Class FormVIParametrosRecibeEdit
                 End If
             End If
 
-            dr.Close()
-
-            Cierra_Coneccion()
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                Cierra_Coneccion()
+            End Try
 
 
         Else
