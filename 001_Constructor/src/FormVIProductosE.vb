@@ -106,6 +106,7 @@ Public Class FormVIProductosE
     ''' </summary>
     Private Sub Activa_Campos(ByVal n As Integer)
         If n = 1 Then 'Agregar
+            ComboTipoProducto.Enabled = True
             TxtCodigo.ReadOnly = False
             PanelCabeza.Enabled = True
             PanelParametros.Enabled = False
@@ -280,6 +281,8 @@ Public Class FormVIProductosE
             Dr.Close()
             Call Cierra_Coneccion()
 
+        Else
+            Call Cierra_Coneccion()
         End If
 
     End Sub
@@ -415,9 +418,11 @@ Public Class FormVIProductosE
 
         If Validar = True Then
             Grabar()
+            ' Grabar switches to view mode only when the save completed.
+            If LblAccion.Text = "Vista" Then
+                Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Graba", "Graba Productos Nº" & TxtCodigo.Text)
+            End If
         End If
-
-        Graba_Notas(XIdTipodesde, Val(TxtIdDocumento.Text), "Graba", "Graba Productos Nº" & TxtCodigo.Text)
 
     End Sub
 
@@ -934,8 +939,8 @@ Public Class FormVIProductosE
         ComboTipoProducto.DisplayMember = "Nombre"
         ComboTipoProducto.ValueMember = "Nombre"
 
-        ' Expects at least one product type. Setting SelectedIndex to 0 on an empty list throws.
-        ComboTipoProducto.SelectedIndex = 0
+        ' An empty list has no index 0, so the first type is selected only when rows exist.
+        If Dt.Rows.Count > 0 Then ComboTipoProducto.SelectedIndex = 0
         Call Cierra_Coneccion()
 
     End Sub
@@ -959,7 +964,7 @@ Public Class FormVIProductosE
             ' returns False.
             Dim ln = Convert.ToInt32(lgt)
             'Prepara un array de bytes que contendra los datos.
-            Dim b(ln) As Byte
+            Dim b(ln - 1) As Byte
             fs.Read(b, 0, ln)
             fs.Close()
 
@@ -1125,6 +1130,7 @@ Public Class FormVIProductosE
             param7.Direction = ParameterDirection.ReturnValue
 
             Dim dr0 As SqlDataReader = Cmd.ExecuteReader
+            dr0.Close()
             Call Cierra_Coneccion()
 
             ' A return value of 1 means the data was imported. Anything else is reported as
