@@ -5,10 +5,15 @@ Public Class FormVIProductosProyectoB
 
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    Private OmitirActivated As Boolean
 
     Private Sub FormVIProductosProyectoB_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' This runs every time the form regains focus, so the grid reloads and the current row is
         ' reset.
+        If OmitirActivated Then
+            OmitirActivated = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
 
@@ -118,6 +123,7 @@ Public Class FormVIProductosProyectoB
             DTA.Fill(Tbl)
             BLS.DataSource = Tbl
         Catch ex As Exception
+            OmitirActivated = True
             MsgBox(ex.ToString)
         End Try
         Cierra_Coneccion()
