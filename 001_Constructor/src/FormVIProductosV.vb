@@ -293,8 +293,10 @@ Public Class FormVIProductosV
         ComboTipoProducto.DataSource = TablaProductos
         ComboTipoProducto.DisplayMember = "Nombre"
         ComboTipoProducto.ValueMember = "Nombre"
-        ' An empty result leaves no item at index 0, and this line then throws.
-        ComboTipoProducto.SelectedIndex = 0
+        ' An empty result leaves no item at index 0, so the first item is selected only when rows exist.
+        If TablaProductos.Rows.Count > 0 Then
+            ComboTipoProducto.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub DGVAdjuntos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVAdjuntos.CellContentClick
