@@ -76,10 +76,10 @@ Public Class FormVIPromesaB
 
     End Sub
     Private Sub Inicia_Usuario()
-        ' ButtonNuevo is enabled only when Valida_Usuario returns False; otherwise it keeps its
+        ' ButtonNuevo is disabled when Valida_Usuario returns False; otherwise it keeps its
         ' designer state.
         If Not Valida_Usuario("M20", 2) Then
-            ButtonNuevo.Enabled = True
+            ButtonNuevo.Enabled = False
         End If
 
     End Sub
@@ -184,6 +184,7 @@ Public Class FormVIPromesaB
             End If
 
         End If
+        Fredit9.Dispose()
         Buscar()
 
     End Sub
@@ -226,7 +227,7 @@ Public Class FormVIPromesaB
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim form2 As New FormAAyuda
         ' The help form reads this key to choose its content.
-        VELTEVIK_LlaveActual = "FormBCompraDoc"
+        VELTEVIK_LlaveActual = "FormVIPromesaB"
         form2.Show()
     End Sub
 
