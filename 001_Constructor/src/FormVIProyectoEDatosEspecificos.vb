@@ -225,8 +225,8 @@ Public Class FormVIProyectoEDatosEspecificos
         ComboTipoProyecto.DataSource = dt
         ComboTipoProyecto.DisplayMember = "Nombre"
         ComboTipoProyecto.ValueMember = "Nombre"
-        ' Setting index 0 requires the type list to hold at least one row.
-        ComboTipoProyecto.SelectedIndex = 0
+        ' Index 0 is set only when the type list holds at least one row.
+        If dt.Rows.Count > 0 Then ComboTipoProyecto.SelectedIndex = 0
     End Sub
     Private Sub ComboOrden_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboOrden.SelectedIndexChanged
         LlenaGrillaDetalle()
@@ -308,16 +308,11 @@ Public Class FormVIProyectoEDatosEspecificos
     End Sub
 
     ''' <summary>
-    ''' Each row's mark is inverted instead of being set from the box, so rows already marked by
-    ''' hand become unmarked.
+    ''' Each row's mark is set from the box, so every row ends up marked or unmarked together.
     ''' </summary>
     Private Sub CheckSeleccionarTodos_CheckedChanged(sender As Object, e As EventArgs) Handles CheckSeleccionarTodos.CheckedChanged
         For n = 0 To Me.DGVDetalle.Rows.Count - 1
-            If Me.DGVDetalle.Rows(n).Cells("Seleccion").Value = True Then
-                Me.DGVDetalle.Rows(n).Cells("Seleccion").Value = False
-            Else
-                Me.DGVDetalle.Rows(n).Cells("Seleccion").Value = True
-            End If
+            Me.DGVDetalle.Rows(n).Cells("Seleccion").Value = CheckSeleccionarTodos.Checked
         Next
         Me.DGVDetalle.Refresh()
 
@@ -329,9 +324,10 @@ Public Class FormVIProyectoEDatosEspecificos
         End If
 
         ' Column positions follow the designer order: 6 is Rol, 7 is Direccion and 16 is
-        ' CampoTexto4. Only edits in these positions trigger a save, so reordering columns changes
-        ' which edits are saved.
-        If e.ColumnIndex = 6 Or e.ColumnIndex = 7 Or e.ColumnIndex = 16 Then
+        ' CampoTexto4. Edits in these positions, or in a level name, special text or delivery date
+        ' column, trigger a save.
+        Dim nombreColumna As String = Me.DGVDetalle.Columns(e.ColumnIndex).Name
+        If e.ColumnIndex = 6 Or e.ColumnIndex = 7 Or e.ColumnIndex = 16 Or nombreColumna.StartsWith("NombreNivel") Or nombreColumna.StartsWith("CampoTexto") Or nombreColumna = "FechaEntrega" Then
             ' The row cannot be saved unless its FechaEntrega holds a date; otherwise the edit is
             ' cancelled and nothing is written.
             If Not IsDate(Me.DGVDetalle.Rows(Me.DGVDetalle.CurrentCell.RowIndex).Cells("FechaEntrega").Value) Then
@@ -457,6 +453,7 @@ Public Class FormVIProyectoEDatosEspecificos
                 ' FormatDateTime drops the picker's time, so only the date is stored in the cell.
                 Me.DGVDetalle.Rows(n).Cells("FechaEntrega").Value = FormatDateTime(DTPFechaEntrega.Value, DateFormat.ShortDate)
 
+                Me.DGVDetalle.CurrentCell = Me.DGVDetalle.Rows(n).Cells("Rol")
                 Grabar()
             End If
         Next
