@@ -123,7 +123,7 @@ Public Class FormVIProyectoMeta
         Dim mes As String
 
         anio = cmbAnio.SelectedItem
-        mes = cmbMes.SelectedIndex
+        mes = cmbMes.SelectedIndex + 1
 
         Dim Dr As SqlDataReader
         Abre_Coneccion(False)
@@ -251,11 +251,14 @@ Public Class FormVIProyectoMeta
         Dim VentaCantReal As Short
         Integer.TryParse(VentaCantReal_aux, VentaCantReal)
 
-        ' Val reads up to the first character it cannot parse and always uses "." as the decimal
-        ' separator, so "1.234,50" becomes 1.234 and "" or "abc" becomes 0.
-        Dim VentaMontoProy As Decimal = Val(txtVentaMontoProy.Text)
-        Dim VentaMontoReal As Decimal = Val(txtVentaMontoReal.Text)
-        Dim PrecioUnitarioProm As Decimal = Val(txtPUnitario.Text)
+        ' The amounts are parsed with the current culture; text that fails to parse, such as ""
+        ' or "abc", leaves 0.
+        Dim VentaMontoProy As Decimal
+        Decimal.TryParse(txtVentaMontoProy.Text, VentaMontoProy)
+        Dim VentaMontoReal As Decimal
+        Decimal.TryParse(txtVentaMontoReal.Text, VentaMontoReal)
+        Dim PrecioUnitarioProm As Decimal
+        Decimal.TryParse(txtPUnitario.Text, PrecioUnitarioProm)
 
         Abre_Coneccion(False)
         Dim Cmdinsert As New SqlCommand("TORVEREX_VIProyectoMetaGrabar", Conn)
@@ -322,6 +325,9 @@ Public Class FormVIProyectoMeta
         ' Editing needs a selected current cell; with FullRowSelect that means a whole row.
         If IsNothing(DGVGlosa.CurrentCell) = False Then
             If DGVGlosa.CurrentCell.Selected = True Then
+                cmbAnio.Text = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
+                ' The grid holds months 1 to 12; the combo index is one less.
+                cmbMes.SelectedIndex = CInt(DGVGlosa.Item("Mes", DGVGlosa.CurrentCell.RowIndex).Value) - 1
                 txtVentaCantProy.Text = DGVGlosa.Item("VentaCantProy", DGVGlosa.CurrentCell.RowIndex).Value
                 txtVentaCantReal.Text = DGVGlosa.Item("VentaCantReal", DGVGlosa.CurrentCell.RowIndex).Value
                 txtVentaMontoProy.Text = DGVGlosa.Item("VentaMontoProy", DGVGlosa.CurrentCell.RowIndex).Value
@@ -330,9 +336,6 @@ Public Class FormVIProyectoMeta
                 MOD_idAux = DGVGlosa.Item("ID", DGVGlosa.CurrentCell.RowIndex).Value
                 MOD_anoAux = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
                 MOD_mesAux = DGVGlosa.Item("Mes", DGVGlosa.CurrentCell.RowIndex).Value
-                cmbAnio.Text = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
-                ' The grid holds months 1 to 12; the combo index is one less.
-                cmbMes.SelectedIndex = CInt(DGVGlosa.Item("Mes", DGVGlosa.CurrentCell.RowIndex).Value) - 1
                 ' From here ButtonGrabar calls Actualizar until Limpia, Grabar or Actualizar sets
                 ' the mode back to "Grabar".
                 MOD_AccionActual = "Actualizar"
@@ -349,9 +352,9 @@ Public Class FormVIProyectoMeta
     ''' Reloads the grid, then the unit price, for the newly selected project.
     ''' </summary>
     Private Sub LbxObras_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LbxObras.SelectedIndexChanged
-        Buscar()
         Limpia()
         If LbxObras.SelectedIndex >= 0 Then
+            Buscar()
             LlenaPrecioU()
         End If
     End Sub
@@ -544,7 +547,7 @@ Public Class FormVIProyectoMeta
         Dim Paramempresa As New SqlParameter("@empresa", SqlDbType.VarChar, 10)
         Paramempresa.Value = VELTEVIK_Empresa
         Cmdinsert.Parameters.Add(Paramempresa)
-        Dim Paramnumero As New SqlParameter("@CodProy", SqlDbType.VarChar, 10)
+        Dim Paramnumero As New SqlParameter("@CodProy", SqlDbType.VarChar, 20)
         Paramnumero.Value = LbxObras.SelectedItem.Item(0).ToString
         Cmdinsert.Parameters.Add(Paramnumero)
         Try
