@@ -180,7 +180,7 @@ Public Class FormVIRecalculo
         Call totalizaPagos()
         ' Recalcular and Grabar are enabled only when the summed equivalent is positive. With no
         ' payments the total is 0 and both stay disabled.
-        If Val(TxtTotalPagos.Text) > 0 Then
+        If CDbl(TxtTotalPagos.Text) > 0 Then
             ButtonRecalcular.Enabled = True
             ButtonGrabarDatos.Enabled = True
             DGVPagos.Focus()
@@ -270,7 +270,7 @@ Public Class FormVIRecalculo
     ''' </summary>
     Private Sub ButtonGrabarDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabarDatos.Click
         ' BLDatosValidos is true only after Recalcular has run or after a previous save. A
-        ' rejected date or rate in the grid sets it back to false.
+        ' rejected date or rate in the grid, or a failed payment save, sets it back to false.
         If Not Me.BLDatosValidos Then
             MsgBox("Verifique datos de recalculo. Existen valores no validos.")
             Exit Sub
@@ -294,6 +294,10 @@ Public Class FormVIRecalculo
             TxtParidadAlVcto.Text = DGVPagos.Rows(I).Cells("ParidadAlVcto").Value
             TxtPagadoReal.Text = DGVPagos.Rows(I).Cells("PagadoReal").Value
             Call ReGrabarPago()
+            If Not Me.BLDatosValidos Then
+                DGVPagos.Enabled = True
+                Exit Sub
+            End If
         Next
         DGVPagos.Enabled = True
         ' The payment grid is not reloaded, so it still shows the recalculated values that were
@@ -407,6 +411,10 @@ Public Class FormVIRecalculo
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                objRd.Close()
+                Call Cierra_Coneccion()
+                Me.BLDatosValidos = False
+                Exit Sub
             End Try
             ' The old and new equivalents give the delta that is applied to the installment and to
             ' the header.
@@ -476,7 +484,7 @@ Public Class FormVIRecalculo
                     Prm_VIFinanciamientoDet_Grabar_IdFinanciamientoDetAct.Direction = ParameterDirection.Output
                     Sql_VIFinanciamientoDet_Grabar.Parameters.Add(Prm_VIFinanciamientoDet_Grabar_IdFinanciamientoDetAct)
 
-                    Sql_VIFinanciamientoDet_Grabar.ExecuteReader()
+                    Sql_VIFinanciamientoDet_Grabar.ExecuteNonQuery()
                     txtIdDetFinanciamiento.Text = Prm_VIFinanciamientoDet_Grabar_IdFinanciamientoDetAct.Value
                     Call Cierra_Coneccion()
                 Catch ex As Exception
@@ -545,7 +553,7 @@ Public Class FormVIRecalculo
                         Prm_VITesoreriaCab_Grabar_TotalTesoreriaDetFinMP.Value = ValorAntPagado
                         SqlCommand_VITesoreriaCab_Grabar.Parameters.Add(Prm_VITesoreriaCab_Grabar_TotalTesoreriaDetFinMP)
 
-                        Dim Prm_VITesoreriaCab_Grabar_TotalTesoreriaDetFinMPais = New SqlClient.SqlParameter("@TotalTesoreriaDetFinMPais", SqlDbType.BigInt)
+                        Dim Prm_VITesoreriaCab_Grabar_TotalTesoreriaDetFinMPais = New SqlClient.SqlParameter("@TotalTesoreriaDetFinMPais", SqlDbType.Money)
                         ' The local-currency total is passed through unchanged, because no local
                         ' amount changes.
                         Prm_VITesoreriaCab_Grabar_TotalTesoreriaDetFinMPais.Value = objRd1("TotalTesoreriaDetFinMPais")
@@ -735,8 +743,7 @@ Public Class FormVIRecalculo
             If DGVPagos.CurrentCell.ColumnIndex = 6 Then
                 If IsDBNull(DGVPagos.Rows(DGVPagos.CurrentCell.RowIndex).Cells("ParidadAlVcto").Value) OrElse Not IsNumeric(DGVPagos.Rows(DGVPagos.CurrentCell.RowIndex).Cells("ParidadAlVcto").Value) OrElse CDbl(DGVPagos.Rows(DGVPagos.CurrentCell.RowIndex).Cells("ParidadAlVcto").Value) <= 0 Then
                     MsgBox("Ingrese Valor Paridad valido.")
-                    DGVPagos.CurrentCell = DGVPagos.Rows(1).Cells(1)
-                    DGVPagos.CurrentCell = DGVPagos(DGVPagos.CurrentCell.RowIndex, DGVPagos.CurrentCell.ColumnIndex)
+                    DGVPagos.CurrentCell = DGVPagos(DGVPagos.CurrentCell.ColumnIndex, DGVPagos.CurrentCell.RowIndex)
                     DGVPagos.CancelEdit()
                     Me.BLDatosValidos = False
                     Exit Sub
