@@ -63,6 +63,7 @@ Public Class FormVIReservaEEdit
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
 
         End Try
