@@ -88,6 +88,7 @@ Public Class FormVISeguimientoB
                 End If
             End If
         End If
+        miform.Dispose()
 
     End Sub
 
@@ -111,8 +112,8 @@ Public Class FormVISeguimientoB
         Dim dt As New DataTable
         Try
             ' If the query fails, the error is shown and the grid is bound to an empty table.
-            da.Fill(dt)
             bs.DataSource = dt
+            da.Fill(dt)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -124,7 +125,7 @@ Public Class FormVISeguimientoB
 
         DGVBuscar.Refresh()
 
-        If KeyBuscar <> "" Then
+        If KeyBuscar <> "" AndAlso dt.Columns.Contains("IdSeg") Then
 
             Dim Posicion As Integer
 
@@ -170,7 +171,7 @@ Public Class FormVISeguimientoB
 
         Dim F15 As New FormAAyuda
 
-        VELTEVIK_LlaveActual = "FormBCompraDoc"
+        VELTEVIK_LlaveActual = "FormVISeguimientoB"
 
         F15.Show()
 
@@ -261,7 +262,7 @@ Public Class FormVISeguimientoB
             report.SetParameterValue("@Cliente", VELTEVIK_Cliente)
             report.SetParameterValue("@Empresa", VELTEVIK_Empresa)
             report.SetParameterValue("@Estado", ComboEstado.Text.Trim)
-            report.SetParameterValue("@idproyecto", VELTEVIK_Proyecto)
+            report.SetParameterValue("@idproyecto", ComboProyecto.Text.ToString)
             report.SetParameterValue("@NombreCliente", TxtCliente.Text.Trim)
             report.SetParameterValue("@Contacto", TxtContacto.Text.Trim)
             report.SetParameterValue("@MedioInf", TxtMedioInf.Text.Trim)
@@ -275,6 +276,11 @@ Public Class FormVISeguimientoB
 
             MessageBox.Show(ex.Message.Trim, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+        Finally
+
+            report.Close()
+            report.Dispose()
+
         End Try
 
     End Sub
@@ -282,12 +288,16 @@ Public Class FormVISeguimientoB
 
         If Valida_Usuario("M13", 2) = False Then
             'Permiso de Usar
-            ButtonNuevo.Enabled = True
+            ButtonNuevo.Enabled = False
         End If
     End Sub
 
     Private Sub DGVBuscar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
 
-        Editar("Editar")
+        If MOD_AccionActual = "Seleccionar" Then
+            Editar("Seleccionar")
+        Else
+            Editar("Editar")
+        End If
     End Sub
 End Class
