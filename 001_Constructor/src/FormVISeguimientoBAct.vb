@@ -94,6 +94,7 @@ Public Class FormVISeguimientoBAct
                 End If
             End If
         End If
+        fm.Dispose()
     End Sub
 
     Private Sub Buscar()
@@ -190,6 +191,9 @@ Public Class FormVISeguimientoBAct
             Fi.ShowDialog()
         Catch ex As Exception
             MessageBox.Show(ex.Message.Trim, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Rp.Close()
+            Rp.Dispose()
         End Try
     End Sub
     Private Sub Inicia_campos()
@@ -256,14 +260,18 @@ Public Class FormVISeguimientoBAct
 
     Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
         Dim fm As New FormAAyuda
-        VELTEVIK_LlaveActual = "FormBCompraDoc"
+        VELTEVIK_LlaveActual = "FormVISeguimientoBAct"
         fm.Show()
     End Sub
 
     ''' <summary>
-    ''' Clicking a cell's text opens the editor as well, not only a double-click.
+    ''' Clicking a cell's text acts like a double-click.
     ''' </summary>
     Private Sub DGVBuscar_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
-        Editar("Editar")
+        If MOD_AccionActual = "Seleccionar" Then
+            Editar("Seleccionar")
+        Else
+            Editar("Editar")
+        End If
     End Sub
 End Class
