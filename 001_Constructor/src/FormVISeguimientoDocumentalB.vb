@@ -42,7 +42,7 @@ Public Class FormVISeguimientoDocumentalB
         Buscar()
 
         If MOD_AccionActual = "Seleccionar" Then
-            ButtonSeleccionar.Visible = False
+            ButtonSeleccionar.Visible = True
         Else
             ButtonSeleccionar.Visible = False
         End If
@@ -119,7 +119,7 @@ Public Class FormVISeguimientoDocumentalB
 
     Private Sub Inicia_Usuario()
         If Not Valida_Usuario("M16", 2) Then
-            ButtonNuevo.Enabled = True
+            ButtonNuevo.Enabled = False
         End If
     End Sub
 
@@ -183,7 +183,7 @@ Public Class FormVISeguimientoDocumentalB
         ' KeyBuscar is a Long, so this tests for non-zero. Find returns -1 when no row matches,
         ' and in that case the grid is not scrolled.
         If KeyBuscar <> Nothing Then
-            Dim position As Integer = BindingSource.Find("idAdminDocum", KeyBuscar)
+            Dim position As Integer = BindingSource.Find("IdAdmin", KeyBuscar)
             BindingSource.Position = position
             ' The grid is rebound to the BindingSource itself so that the Position set above
             ' becomes the current row.
@@ -455,7 +455,7 @@ Public Class FormVISeguimientoDocumentalB
                 MSalida = ""
             End If
 
-            MNotas = DGVBuscar.Item("Notas", DGVBuscar.CurrentCell.RowIndex).Value
+            MNotas = Convert.ToString(DGVBuscar.Item("Notas", DGVBuscar.CurrentCell.RowIndex).Value)
 
 
             ' A row that already exists (IdAdminDocum > 0) is always saved, even when it is being
@@ -504,6 +504,7 @@ Public Class FormVISeguimientoDocumentalB
                 CMD.Parameters.Add(ParIdAdminDocum)
 
                 Dim DReader As SqlDataReader = CMD.ExecuteReader
+                DReader.Close()
                 Cierra_Coneccion()
 
                 XIdAdminDocum = ParIdAdminDocum.Value
