@@ -14,6 +14,7 @@ Public Class FormVITesoreriaE
     Public KeyBuscar As Long
     Public KeyBuscar1 As Long
     Public XIdTipodesde As String
+    Private MOD_Grabado As Boolean
 
     ''' <summary>
     ''' The order matters. Inicia_campos sets defaults that Llena_Campos overwrites. The combo is
@@ -41,7 +42,7 @@ Public Class FormVITesoreriaE
         ' value for the payment date.
         txtparidadcobro.Text = ObtieneValorMoneda(VELTEVIK_Fecha, "UF").ToString("N2")
         Llena_Detalle()
-        TotalizaMontosPagar()
+        If Val(TxtIdTesoreria.Text) = 0 Then TotalizaMontosPagar()
         ' A nonzero treasury id means an existing payment, so it opens read-only. Zero opens in
         ' create mode.
         If Val(TxtIdTesoreria.Text) <> 0 Then
@@ -173,6 +174,7 @@ Public Class FormVITesoreriaE
         Dim param18 As SqlParameter
         Dim param19 As SqlParameter
         Dim param20 As SqlParameter
+        MOD_Grabado = False
         Try
 
             Call Abre_Coneccion(False)
@@ -194,7 +196,7 @@ Public Class FormVITesoreriaE
             cmd.Parameters.Add(param3)
 
             param4 = New SqlParameter("@Fecha", SqlDbType.VarChar, 10)
-            param4.Value = DTPFEmision.Value
+            param4.Value = DTPFechaCobro.Value
             cmd.Parameters.Add(param4)
 
             param6 = New SqlParameter("@Origen", SqlDbType.VarChar, 10)
@@ -260,6 +262,7 @@ Public Class FormVITesoreriaE
 
             Call Cierra_Coneccion()
             TxtIdTesoreria.Text = param8.Value
+            MOD_Grabado = True
             Call MsgBox("Cuota pagada correctamente")
 
             ' Reloads from the database so the screen shows what was stored, then locks the form
@@ -289,6 +292,7 @@ Public Class FormVITesoreriaE
                 Call Graba_Estados(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Estado", TxtEstado.Text)
             End If
             Call Grabar()
+            If Not MOD_Grabado Then Exit Sub
             Call Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Enviar", "Envia Mail Aprobadores Reserva Nº" & TxtIdFinanciamiento.Text)
             MsgBox("Proceso terminado.")
         Else
@@ -362,9 +366,9 @@ Public Class FormVITesoreriaE
 
         If condicion = True Then
             Call Grabar()
+            ' Runs after the save so the note carries the id Grabar returned.
+            If MOD_Grabado Then Call Graba_Notas(XIdTipodesde, Val(TxtIdTesoreria.Text), "Graba", "Graba Tesorerira Nº" & TxtIdTesoreria.Text)
         End If
-        ' Runs after the save so the note carries the id Grabar returned.
-        Call Graba_Notas(XIdTipodesde, Val(TxtIdTesoreria.Text), "Graba", "Graba Tesorerira Nº" & TxtIdTesoreria.Text)
 
     End Sub
 
@@ -602,7 +606,7 @@ Public Class FormVITesoreriaE
             ' The document amount uses the paridad rounded to whole pesos first. For example, 2 ×
             ' 30000,60 becomes 2 × 30001 = 60002, which can differ from the peso total.
             TxtMontodoc.Text = Val(CDbl(txttotalcobrouf.Text) * CDbl(CDbl(txtparidadcobro.Text).ToString("N0")))
-            txttotalpesoscobro.Text = Val(txttotalpesoscobro.Text).ToString("N3")
+            txttotalpesoscobro.Text = CDbl(txttotalpesoscobro.Text).ToString("N3")
         End If
     End Sub
 
@@ -653,7 +657,7 @@ Public Class FormVITesoreriaE
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Call Grabar()
-                Call Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & TxtIdFinanciamiento.Text)
+                If MOD_Grabado Then Call Graba_Notas(XIdTipodesde, Val(TxtIdFinanciamiento.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ".   " & XIdTipodesde & " Nº" & TxtIdFinanciamiento.Text)
             End If
         End If
     End Sub
