@@ -81,7 +81,7 @@ Partial Public Class FormVITesoreriaE2
                 Rpt2.SetParameterValue("@Empresa", VELTEVIK_Empresa)
                 Rpt2.SetParameterValue("@IdAdmin", TxtIdAdmin.Text)
                 Rpt2.SetParameterValue("@IdTesoreria", TxtIdTesoreria.Text)
-                Rpt2.SetParameterValue("@NomUsuario", TxtNombre.Text)
+                Rpt2.SetParameterValue("@NomUsuario", VELTEVIK_UsuarioNombre)
 
                 ' The PDF name is built from the admin and treasury ids, so each payment gets its
                 ' own file name in the temporary folder.
@@ -108,6 +108,8 @@ Partial Public Class FormVITesoreriaE2
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
             Finally
+                Rpt2.Close()
+                Rpt2.Dispose()
                 Me.Cursor = Cursors.Default
             End Try
         End If
@@ -256,6 +258,8 @@ Partial Public Class FormVITesoreriaE2
                 Cierra_Coneccion()
             End If
         Catch ex As Exception
+            Cierra_Coneccion()
+            MsgBox(ex.Message.ToString)
         End Try
     End Sub
 
@@ -292,7 +296,7 @@ Partial Public Class FormVITesoreriaE2
         Try
             ' The calculation runs only for a positive balance. The pesos are shown to two
             ' decimals and the UF balance is rounded to six.
-            If Val(txtSaldoPagar.Text) > 0 Then
+            If IsNumeric(txtSaldoPagar.Text) AndAlso CDbl(txtSaldoPagar.Text) > 0 Then
                 TxtTotalPesosCobro.Text = CDbl(txtSaldoPagar.Text) * CDbl(txtparidadcobro.Text)
                 TxtTotalPesosCobro.Text = CDbl(TxtTotalPesosCobro.Text).ToString("N2")
                 txtSaldoPagar.Text = Math.Round(CDbl(txtSaldoPagar.Text), 6)
@@ -415,13 +419,13 @@ Partial Public Class FormVITesoreriaE2
     Private Sub TxtTotalPesosCobro_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTotalPesosCobro.LostFocus
 
         Try
-            If Val(txtSaldoPagar.Text) > 0 Then
+            If IsNumeric(txtSaldoPagar.Text) AndAlso CDbl(txtSaldoPagar.Text) > 0 Then
                 ' VELTEVIK_varnum1 is kept equal to the recomputed UF balance.
                 VELTEVIK_varnum1 = CDbl(TxtTotalPesosCobro.Text) / CDbl(txtparidadcobro.Text)
                 txtSaldoPagar.Text = CDbl(TxtTotalPesosCobro.Text) / CDbl(txtparidadcobro.Text)
                 txtSaldoPagar.Text = CDbl(txtSaldoPagar.Text).ToString("N6")
             Else
-                txtparidadcobro.Text = 0
+                TxtTotalPesosCobro.Text = 0
             End If
 
         Catch ex As Exception
