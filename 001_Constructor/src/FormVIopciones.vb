@@ -11,9 +11,13 @@ Public Class FormVIopciones
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
 
         Dim va As Boolean = True
-        ' Val turns blank or non-numeric text into 0, so empty levels count as zero. Only the
-        ' total is checked: 3+3+2+2+0 = 10 saves, while 3+3+3+2 = 11 is rejected.
-        If Val(TxtRecNiv1.Text) + Val(TxtRecNiv2.Text) + Val(TxtRecNiv3.Text) + Val(TxtRecNiv4.Text) + Val(TxtRecNiv5.Text) > 10 Then
+        ' Every box must hold a whole number, and the total of the levels must not exceed 10:
+        ' 3+3+2+2+0 = 10 saves, while 3+3+3+2+0 = 11 is rejected.
+        If Not (EsEntero(ComboRecNiv.Text) AndAlso EsEntero(TxtRecNiv1.Text) AndAlso EsEntero(TxtRecNiv2.Text) AndAlso EsEntero(TxtRecNiv3.Text) _
+                AndAlso EsEntero(TxtRecNiv4.Text) AndAlso EsEntero(TxtRecNiv5.Text) AndAlso EsEntero(ComboRecCta.Text)) Then
+            MsgBox("Todos los niveles deben ser números enteros.")
+            va = False
+        ElseIf Val(TxtRecNiv1.Text) + Val(TxtRecNiv2.Text) + Val(TxtRecNiv3.Text) + Val(TxtRecNiv4.Text) + Val(TxtRecNiv5.Text) > 10 Then
             MsgBox("La suma de los niveles de clase de recurso no debe ser mayor a 10.")
             va = False
         End If
@@ -23,6 +27,11 @@ Public Class FormVIopciones
         End If
 
     End Sub
+
+    Private Function EsEntero(ByVal texto As String) As Boolean
+        Dim n As Integer
+        Return Integer.TryParse(texto, n)
+    End Function
 
     ''' <summary>
     ''' Mode 1 is new, 2 is edit and 3 is view. Any other value leaves the controls unchanged.
@@ -97,9 +106,11 @@ Public Class FormVIopciones
         Sq9.Value = ComboRecCta.Text
         sCmd.Parameters.Add(Sq9)
 
-        sCmd.ExecuteReader()
-
-        Cierra_Coneccion()
+        Try
+            sCmd.ExecuteNonQuery()
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         ' After a save the screen returns to view mode, and editing again needs Editar.
         Activa_Campos(3)
