@@ -201,6 +201,8 @@ Public Class FormVIproductosB
         cryRpt.SetParameterValue("@constock", ComboConStock.Text)
         CRForm.CrystalReportViewer1.ReportSource = cryRpt
         CRForm.ShowDialog()
+        cryRpt.Close()
+        cryRpt.Dispose()
 
     End Sub
     Private Sub Inicia_campos()
@@ -229,7 +231,7 @@ Public Class FormVIproductosB
     End Sub
     Private Sub Inicia_Usuario()
         If Not Valida_Usuario("M9", 2) Then
-            ButtonNuevo.Enabled = True
+            ButtonNuevo.Enabled = False
         End If
     End Sub
 
@@ -264,7 +266,7 @@ Public Class FormVIproductosB
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim AyudaForm As New FormAAyuda
-        VELTEVIK_LlaveActual = "FormBCompraDoc"
+        VELTEVIK_LlaveActual = "FormVIproductosB"
         AyudaForm.Show()
     End Sub
     Private Sub ButtonImportaOtraEmp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportaOtraEmp.Click
@@ -320,7 +322,7 @@ Public Class FormVIproductosB
             RetVal.Direction = ParameterDirection.ReturnValue
             ' The return value is filled in only once the reader is closed, so it is read after
             ' Cierra_Coneccion.
-            cmd.ExecuteReader()
+            cmd.ExecuteReader().Close()
             Cierra_Coneccion()
             Dim iRetVal As Integer = RetVal.Value
             ' 1 means rows were copied. Any other return value is reported as already imported.
