@@ -238,6 +238,9 @@ Partial Public Class FormVNotaVentaE
 
         If W_Ok = True Then
             Grabar()
+            If Val(TxtIdOCabeza.Text) = 0 Then
+                Exit Sub
+            End If
             ' After saving, the order's payment terms are compared with the client's stored ones,
             ' and the user may copy them to the client record.
             If TxtFormaPago.Text <> Lee_FormaPago() Then
@@ -267,6 +270,9 @@ Partial Public Class FormVNotaVentaE
         Dim kDup As Long
         ' Capture the original id before the boxes are zeroed below.
         kDup = TxtIdOCabeza.Text
+        Dim kNroDup As String = TxtNroOCObra.Text
+        Dim kEmisionDup As Date = DTPFEmision.Value, kVenceDup As Date = DTPFechaVence.Value
+        Dim kEstadoDup As String = TxtEstadoOC.Text, kAprobadoDup As String = TxtEstadoAprobado.Text
 
         ' Zero id and number, as a new order uses, so the save produces a new header. Dates reset
         ' to VELTEVIK_Fecha and statuses to their first values.
@@ -278,6 +284,15 @@ Partial Public Class FormVNotaVentaE
         TxtEstadoAprobado.Text = aEstadoAprobado(0)
 
         Grabar()
+        If Val(TxtIdOCabeza.Text) = 0 Then
+            TxtIdOCabeza.Text = kDup
+            TxtNroOCObra.Text = kNroDup
+            DTPFEmision.Value = kEmisionDup
+            DTPFechaVence.Value = kVenceDup
+            TxtEstadoOC.Text = kEstadoDup
+            TxtEstadoAprobado.Text = kAprobadoDup
+            Exit Sub
+        End If
 
 
         Graba_Estados("Nota de Venta", CLng(Val(TxtIdOCabeza.Text)), "Estado", TxtEstadoOC.Text)
