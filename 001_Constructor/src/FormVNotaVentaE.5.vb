@@ -12,6 +12,8 @@ Imports System.Drawing.Drawing2D
 Partial Public Class FormVNotaVentaE
     Inherits System.Windows.Forms.Form
 
+    Private WDuplicaError As Boolean
+
     Private Sub ButtonTerminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTerminar.Click
         If TxtEstadoOC.Text = aEstadoDoc(2) Then
             If MsgBox("¿ Esta seguro de dejar Pendiente la Nota de Venta ?", MsgBoxStyle.YesNo) = vbNo Then Exit Sub
@@ -135,12 +137,15 @@ Partial Public Class FormVNotaVentaE
             MessageBox.Show("Ingrese valores numéricos")
         Else
             Duplicar()
-            Me.PanelIncremeto.Visible = False
-            MessageBox.Show("Lineas Duplicadas")
+            If Not WDuplicaError Then
+                Me.PanelIncremeto.Visible = False
+                MessageBox.Show("Lineas Duplicadas")
+            End If
         End If
 
     End Sub
     Private Sub Duplicar()
+        WDuplicaError = False
 
         If Not IsNothing(Me.DGVRecursos.CurrentCell) Then
             If Me.DGVRecursos.CurrentCell.Selected = True Then
@@ -171,6 +176,7 @@ Partial Public Class FormVNotaVentaE
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    WDuplicaError = True
                 End Try
                 Cierra_Coneccion()
 
@@ -193,7 +199,7 @@ Partial Public Class FormVNotaVentaE
     End Sub
 
     Private Sub ButtonContrato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonContrato.Click
-        If TxtIdOCabeza.Text <> 0 Or TxtEstadoAprobado.Text = "Aprobado" Then
+        If TxtIdOCabeza.Text <> 0 And TxtEstadoAprobado.Text = "Aprobado" Then
             Dim FCon As New FormVIReservaE
             VELTEVIK_AccionActual = "Editar"
             VELTEVIK_LlaveActual2 = "Reserva"
@@ -209,7 +215,7 @@ Partial Public Class FormVNotaVentaE
     End Sub
     Private Sub btncorreowpay_Click(sender As System.Object, e As System.EventArgs) Handles btncorreowpay.Click
 
-        If TxtIdOCabeza.Text <> 0 Or TxtEstadoAprobado.Text = "Aprobado" Then
+        If TxtIdOCabeza.Text <> 0 And TxtEstadoAprobado.Text = "Aprobado" Then
 
             If txtcorreocontacto.Text = "" Then
                 MsgBox("Debe especificar un correo de Contacto")
@@ -371,6 +377,7 @@ Partial Public Class FormVNotaVentaE
 
                 MsgBox("Informacion de Pago Enviado a Contacto")
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox("Ocurrio un Error al Enviar Correo" & ex.Message)
             End Try
         Else
@@ -808,7 +815,7 @@ Partial Public Class FormVNotaVentaE
     Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRut.LostFocus
         If TxtRut.Text = "" Then Exit Sub
         If VELTEVIK_Pais = "Chile" Then
-            TxtRut.Text = Mid("00000000", 1, 10 - Len(TxtRut.Text)) & TxtRut.Text
+            TxtRut.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut.Text))) & TxtRut.Text
         End If
         Abre_Coneccion(False)
         Dim Comando As New SqlCommand
