@@ -30,6 +30,7 @@ Partial Public Class FormVNotaVentaE
         VELTEVIK_varnum1 = 0
         VELTEVIK_varnum2 = 0
         VELTEVIK_varstr1 = ""
+        VELTEVIK_varstr3 = ""
         VELTEVIK_LlaveActual = TxtIdPer.Text
         VELTEVIK_LlaveActual2 = TxtNombre.Text
         VELTEVIK_AccionActual = "Seleccionar"
@@ -97,10 +98,11 @@ Partial Public Class FormVNotaVentaE
             Entrega.Parameters.Add(Parameter)
 
             Entrega.ExecuteReader()
-            Cierra_Coneccion()
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
