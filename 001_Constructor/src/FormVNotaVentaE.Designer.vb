@@ -2001,7 +2001,7 @@ Partial Class FormVNotaVentaE
         '
         'SaldoCant
         '
-        Me.SaldoCant.DataPropertyName = "Saldo"
+        Me.SaldoCant.DataPropertyName = "CantSaldo"
         Me.SaldoCant.HeaderText = "#Saldo"
         Me.SaldoCant.MinimumWidth = 65
         Me.SaldoCant.Name = "SaldoCant"
