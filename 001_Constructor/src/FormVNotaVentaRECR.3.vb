@@ -148,10 +148,12 @@ Partial Class FormVNotaVentaRECR
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
 
         End Try
-        ' This reset runs whether the save succeeded or raised an error, because it sits after the
-        ' Try block.
+        ' This reset runs only after a successful save; a failed save leaves the entered line
+        ' data in place.
         TxtIdRec.Text = ""
         TxtNombre.Text = ""
         TxtUnidad.Text = ""
@@ -161,6 +163,7 @@ Partial Class FormVNotaVentaRECR
         VELTEVIK_LlaveActual6 = ""
         TxtCantidad.Text = 0
         TxtPrecio.Text = 0
+        TxtPrecioImp.Text = 0
 
         TxtDescDet.Text = 0
         TxtSubTot.Text = 0
@@ -186,6 +189,7 @@ Partial Class FormVNotaVentaRECR
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
         VELTEVIK_varstr3 = ""
+        VELTEVIK_varnum1 = 0
         VELTEVIK_LlaveActual6 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         ayudanota.ShowDialog()
@@ -309,7 +313,11 @@ Partial Class FormVNotaVentaRECR
             ' quantity equals the quantity and the minimum price equals the price.
             TxtCantMinima.Text = CDbl(TxtCantidad.Text) * CDbl(CDbl(TxtFactor.Text).ToString("N2"))
 
-            TxtPrecMinimo.Text = (CDbl(TxtPrecio.Text) / CDbl(CDbl(TxtFactor.Text).ToString("N2")))
+            If CDbl(CDbl(TxtFactor.Text).ToString("N2")) = 0 Then
+                TxtPrecMinimo.Text = 0
+            Else
+                TxtPrecMinimo.Text = (CDbl(TxtPrecio.Text) / CDbl(CDbl(TxtFactor.Text).ToString("N2")))
+            End If
             TxtSubTotalImp.Text = MontoConIGV(TxtSubTot.Text, 0, 1, 0).ToString("N2")
 
 
@@ -418,6 +426,7 @@ Partial Class FormVNotaVentaRECR
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
 
         End Try
     End Sub
