@@ -95,8 +95,8 @@ Partial Public Class FormVNotaVentaRECR
         ' The parameter names must match those defined in Lis_Recursos.rpt.
         reporte.SetParameterValue("@cliente", VELTEVIK_Cliente)
         reporte.SetParameterValue("@empresa", VELTEVIK_Empresa)
-        reporte.SetParameterValue("@idrec", TxtIdRec.Text)
-        reporte.SetParameterValue("@nombre", TxtNombre.Text)
+        reporte.SetParameterValue("@idrec", TxtIdRec2.Text)
+        reporte.SetParameterValue("@nombre", TxtNombre2.Text)
         reporte.SetParameterValue("@clase", TxtClase.Text)
         reporte.SetParameterValue("@Nombreclase", TxtNombreClase.Text)
         reporte.SetParameterValue("@vigente", ComboVigente.Text)
@@ -105,6 +105,8 @@ Partial Public Class FormVNotaVentaRECR
 
         printf.CrystalReportViewer1.ReportSource = reporte
         printf.ShowDialog()
+        reporte.Close()
+        reporte.Dispose()
     End Sub
 
 
