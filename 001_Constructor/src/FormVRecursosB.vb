@@ -81,6 +81,7 @@ Public Class FormVRecursosB
         VELTEVIK_LlaveActual = ""
         VELTEVIK_varstr1 = ""
         Forma.ShowDialog()
+        Forma.Dispose()
         KeyBuscar = VELTEVIK_varstr1
         Buscar()
     End Sub
@@ -108,6 +109,7 @@ Public Class FormVRecursosB
                         VELTEVIK_varstr3 = DGVBuscar("Unidad", DGVBuscar.CurrentCell.RowIndex).Value
                         VELTEVIK_varstr4 = DGVBuscar("TipoCosto", DGVBuscar.CurrentCell.RowIndex).Value
                         VELTEVIK_varnum1 = DGVBuscar("tarifaneta", DGVBuscar.CurrentCell.RowIndex).Value
+                        Forma.Dispose()
                         Close()
                         Exit Sub
                     End If
@@ -115,6 +117,7 @@ Public Class FormVRecursosB
             End If
 
         End If
+        Forma.Dispose()
     End Sub
 
     'Buscar_Fichas
@@ -219,6 +222,7 @@ Public Class FormVRecursosB
 
         fMuestra.CrystalReportViewer1.ReportSource = Reporte
         fMuestra.ShowDialog()
+        fMuestra.Dispose()
     End Sub
 
     'Inicializa y asigna los elementos en el form
@@ -272,6 +276,7 @@ Public Class FormVRecursosB
         VELTEVIK_varstr2 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         Forma.ShowDialog()
+        Forma.Dispose()
         TxtClase.Text = VELTEVIK_varstr1
     End Sub
 
