@@ -145,7 +145,9 @@ Public Class FormEremInformePrev
         rep.SetParameterValue("@Empresa", VELTEVIK_Empresa)
         rep.SetParameterValue("@mes", ComboMes.Text)
         rep.SetParameterValue("@ano", ComboAno.Text)
+        rep.SetParameterValue("@Cresultado", If(ComboCResultado.Text = "Todos", "", ComboCResultado.Text))
         Dim vresultado As String = EXPORTAR2(rep, VELTEVIK_RutaTemporales + "\Analisis.pdf")
+        If vresultado = "" Then Exit Sub
         Dim correo As String = Lee_Opciones("CorreoSaliente")
         Dim correosmtp As String = Lee_Opciones("SMTPSaliente")
         Dim correoclave As String = Lee_Opciones("ClaveSaliente")
@@ -215,7 +217,7 @@ Public Class FormEremInformePrev
         ComboCResultado.ValueMember = "cresultado"
         ' SelectedValue is set only when the session's centre exists in the list. Otherwise the
         ' bound combo keeps its first row.
-        Dim drw() As DataRow = dtCR.Select("cresultado = '" & VELTEVIK_CResultado & "'")
+        Dim drw() As DataRow = dtCR.Select("cresultado = '" & Replace(VELTEVIK_CResultado & "", "'", "''") & "'")
         If drw.Length <> 0 Then
             ComboCResultado.SelectedValue = VELTEVIK_CResultado
         End If
