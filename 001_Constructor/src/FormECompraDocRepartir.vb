@@ -39,6 +39,7 @@ Public Class FormECompraDocRepartir
         Llena_Cabeza()
         Inicia_campos()
         Llena_Campos()
+        ButtonGrabar.Enabled = (CDbl(TxtSaldo.Text) = 0)
 
     End Sub
     Private Sub Inicia_campos()
@@ -432,6 +433,7 @@ Public Class FormECompraDocRepartir
 
         Catch ex As Exception
             If tr IsNot Nothing AndAlso tr.Connection IsNot Nothing Then tr.Rollback()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -462,7 +464,7 @@ Public Class FormECompraDocRepartir
         lector3 = micon3.ExecuteReader
         wok = lector3.Read
         If wok = True Then
-            widpptotrabajo = IIf(DBNull.Value.Equals(lector3("IdPptoTrabajo")), "", lector3("IdPptoTrabajo"))
+            widpptotrabajo = IIf(DBNull.Value.Equals(lector3("IdPptoTrabajo")), 0, lector3("IdPptoTrabajo"))
             lector3.Close()
             Cierra_Coneccion()
         Else
