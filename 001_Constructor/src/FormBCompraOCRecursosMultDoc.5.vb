@@ -366,7 +366,8 @@ Partial Public Class FormBCompraOCRecursosMultDoc
             Dim dr As SqlDataReader
             Abre_Coneccion(False)
             cmm = New SqlCommand()
-            cmm.CommandText = String.Format("exec TORVEREX_VentaOCCabeza_buscar @cliente,@empresa,@obra,'01/01/2000','01/01/2022','','','Pendiente','','',@numero,''")
+            cmm.CommandText = String.Format("exec TORVEREX_VentaOCCabeza_buscar @cliente,@empresa,@obra,'01/01/2000',@hasta,'','','Pendiente','','',@numero,''")
+            cmm.Parameters.AddWithValue("@hasta", "01/01/" & CStr(Date.Today.Year + 1))
             cmm.Parameters.AddWithValue("@cliente", VELTEVIK_Cliente)
             cmm.Parameters.AddWithValue("@empresa", VELTEVIK_Empresa)
             cmm.Parameters.AddWithValue("@obra", VELTEVIK_Obra)
