@@ -103,6 +103,8 @@ Partial Public Class FormEtrato2
             LblAvisoRec.Text = ""
         End If
     End Sub
+    ' True only when the last Grabar call saved the contract.
+    Private mGrabarOk As Boolean
     Private Sub Grabar()
         Dim cm As SqlCommand
         Dim p1 As SqlParameter
@@ -131,6 +133,7 @@ Partial Public Class FormEtrato2
         Dim p22 As SqlParameter
         Dim p23 As SqlParameter
         Dim rs As SqlDataReader
+        mGrabarOk = False
         Try
             Call Abre_Coneccion(False)
             cm = New SqlCommand("TORVEREX_tratocabeza2_Grabar", Conn)
@@ -240,6 +243,7 @@ Partial Public Class FormEtrato2
             TxtNroTratoObra.Text = frm23e.Value
             ' This step runs only when the procedure call did not throw.
             Call Activa_Campos(3)
+            mGrabarOk = True
         Catch exGra As Exception
             MsgBox(exGra.ToString)
         End Try
@@ -312,7 +316,7 @@ Partial Public Class FormEtrato2
         End If
         If aError Then
             Call Grabar()
-            If Val(TxtIdTCabeza.Text) = 0 Then Exit Sub
+            If Not mGrabarOk OrElse Val(TxtIdTCabeza.Text) = 0 Then Exit Sub
             ' The state entry is logged only when the contract is created. Switching to "Editar"
             ' makes later saves of the same contract log a modification instead. The log uses the
             ' id that Grabar wrote back into TxtIdTCabeza.
