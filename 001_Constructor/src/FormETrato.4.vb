@@ -100,10 +100,12 @@ Partial Public Class FormETrato
     ''' <summary>
     ''' Sends the whole header to TORVEREX_tratocabeza_Grabar and copies the ids returned in the output
     ''' parameters back into TxtIdTCabeza and TxtNroTratoObra. Graba_Estados and Graba_Notas read
-    ''' those boxes afterwards. Errors are only shown in a message box and not returned, so
-    ''' ButtonGrabar_Click skips states and notes only when TxtIdTCabeza is still 0.
+    ''' those boxes afterwards. Errors are only shown in a message box and in mGrabarOk, so
+    ''' ButtonGrabar_Click skips states and notes when the save failed or TxtIdTCabeza is still 0.
     ''' </summary>
+    Private mGrabarOk As Boolean
     Private Sub Grabar()
+        mGrabarOk = False
         Try
             Abre_Coneccion(False)
 
@@ -239,6 +241,7 @@ Partial Public Class FormETrato
             TxtNroTratoObra.Text = wNroTApoyoAct.Value
 
             Activa_Campos(3)
+            mGrabarOk = True
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -336,7 +339,7 @@ Partial Public Class FormETrato
                         End If
 
                         Grabar()
-                        If Val(TxtIdTCabeza.Text) = 0 Then Exit Sub
+                        If Not mGrabarOk OrElse Val(TxtIdTCabeza.Text) = 0 Then Exit Sub
 
                         ' For a new record, states and the creation note are written after Grabar
                         ' so that they carry the id it returned. Switching to "Editar" makes later
