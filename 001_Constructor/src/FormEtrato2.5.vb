@@ -127,6 +127,8 @@ Partial Public Class FormEtrato2
         oReporte.SetParameterValue("@IdTCabeza", TxtIdTCabeza.Text)
         openFormImpre.CrystalReportViewer1.ReportSource = oReporte
         openFormImpre.ShowDialog()
+        oReporte.Close()
+        oReporte.Dispose()
     End Sub
 #End Region
 
@@ -224,7 +226,7 @@ Partial Public Class FormEtrato2
             oConsult.Connection = Conn
             Dim Rs As SqlDataReader = oConsult.ExecuteReader
             If Rs.Read Then
-                xIdPpto = IIf(DBNull.Value.Equals(Rs("IdPptoTrabajo")), "", Rs("IdPptoTrabajo"))
+                xIdPpto = IIf(DBNull.Value.Equals(Rs("IdPptoTrabajo")), 0, Rs("IdPptoTrabajo"))
             End If
             Rs.Close()
             Cierra_Coneccion()
@@ -288,6 +290,8 @@ Partial Public Class FormEtrato2
 
         openFormImpre.CrystalReportViewer1.ReportSource = oReporte
         openFormImpre.ShowDialog()
+        oReporte.Close()
+        oReporte.Dispose()
     End Sub
 
     Private Sub DTPFEmision_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTPFEmision.ValueChanged
@@ -349,6 +353,9 @@ Partial Public Class FormEtrato2
                 parEmpresa = IIf(DBNull.Value.Equals(Rs2("parEmpresa")), "", Rs2("parEmpresa"))
                 parDoc = IIf(DBNull.Value.Equals(Rs2("parDoc")), "", Rs2("parDoc"))
                 CambioAMonedaEmp = IIf(DBNull.Value.Equals(Rs2("CombioAMonedaEmp")), "", Rs2("CombioAMonedaEmp"))
+            Else
+                parDoc = ""
+                CambioAMonedaEmp = ""
             End If
 
             Rs2.Close()
