@@ -111,12 +111,15 @@ Partial Public Class FormETrato
             Try
             lector = comando.ExecuteReader()
 
-            ' If no row is read, parEmpresa, parDoc and CambioAMonedaEmp keep their values from
-            ' the previous call.
+            ' If no row is read, parDoc and CambioAMonedaEmp are cleared so no rate from the
+            ' previous call is reused; parEmpresa keeps its value.
             If lector.Read = True Then
                 parEmpresa = IIf((DBNull.Value.Equals(lector("parEmpresa"))), "", lector("parEmpresa"))
                 parDoc = IIf((DBNull.Value.Equals(lector("parDoc"))), "", lector("parDoc"))
                 CambioAMonedaEmp = IIf((DBNull.Value.Equals(lector("CombioAMonedaEmp"))), "", lector("CombioAMonedaEmp"))
+            Else
+                parDoc = ""
+                CambioAMonedaEmp = ""
             End If
             Finally
                 If lector IsNot Nothing Then lector.Close()
