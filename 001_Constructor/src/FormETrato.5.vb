@@ -127,9 +127,10 @@ Partial Public Class FormETrato
                 Cmd.Parameters.Add(cParam)
 
                 Try
-                    ' A failed delete is only shown in a message. The note, refresh and approval
-                    ' reset below still run.
+                    ' A failed delete is only shown in a message. The refresh and approval reset
+                    ' below still run; the note only after a delete.
                     Cmd.ExecuteReader()
+                    WModif_Detalle = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -270,9 +271,10 @@ Partial Public Class FormETrato
                 Cmd.Parameters.Add(cParam)
 
                 Try
-                    ' A failed delete is only shown in a message. The note, refresh and approval
-                    ' reset below still run.
+                    ' A failed delete is only shown in a message. The refresh and approval reset
+                    ' below still run; the note only after a delete.
                     Cmd.ExecuteReader()
+                    WModif_Detalle1 = True
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
