@@ -1684,4 +1684,36 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Doc. de Compra > Repartir N.Venta (FormErepartirNotaVenta): the line (10) split 9,5 and 0,5 to a sales note, the 0,5
+    ' taken back (X): Grabar refuses while 0,5 is left to assign, and the line stays whole.
+    <Fact>
+    Public Sub RepartirNotaVenta_ConSaldoNoGraba()
+        Iniciar()
+        Dim id As String = "0"
+        Try
+            Using d As New Dialogos
+                Using f = NuevaFactura("86091")
+                    id = f.TxtIdCabeza.Text
+                End Using
+                Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Nombre, Factor, Cantidad, Precio, DescDet, SubTot, CodigoArea, Partida, IdDet) VALUES (8691, " & id & ", 'E8691', 'Arena 86', 1, 10, 100, 0, 1000, 'A1', 'P1', 8671)")
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8691 : VELTEVIK_LlaveActual2 = id
+                Using r As New FormErepartirNotaVenta
+                    r.Show()
+                    r.TxtNumNV.Text = "1" : r.txtIdNV.Text = "1"
+                    For Each c In {"9,5", "0,5"}
+                        r.TxtCantidadAct.Text = c
+                        r.ButtonRepartir.PerformClick()
+                    Next
+                    r.ButtonElimina2.PerformClick()
+                    r.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Contains(d.Vistos, Function(v) v.EndsWith("Saldo debe ser igual a 0"))
+            End Using
+            Assert.Equal("1 10", CStr(Ejecuta("SELECT COUNT(*) FROM compdocdetalle WHERE IdCabeza = " & id)) & " " & CDbl(Ejecuta("SELECT Cantidad FROM compdocdetalle WHERE IdCabeza = " & id)))
+        Finally
+            Ejecuta("DELETE FROM compdocdetalle WHERE IdCabeza = " & id)
+            Ejecuta("DELETE FROM compdoccabeza WHERE IdCabeza = " & id)
+        End Try
+    End Sub
+
 End Class
