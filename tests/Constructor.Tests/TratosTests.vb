@@ -358,4 +358,26 @@ Public Class TratosTests
         End Try
     End Sub
 
+    ' Tratos Cuadrilla's trato (FormEtrato2) > Inicio Partida of a work whose budget id is null: the start of item opens
+    ' with budget 0, and the click does not throw.
+    <Fact>
+    Public Sub TratoCuadrilla_InicioPartidaSinPresupuesto()
+        Iniciar()
+        Try
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = NULL WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                Using t As New FormEtrato2
+                    t.Show()
+                    t.ButtonInicPartida.PerformClick()
+                End Using
+                Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormEInicioPartida"))
+                Assert.Equal(0L, CLng(VELTEVIK_LlaveActual))
+            End Using
+        Finally
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        End Try
+    End Sub
+
 End Class
