@@ -111,6 +111,10 @@ Public Class FormInfContLMayor
             Formulario.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Formulario.Dispose()
+            Reporte.Close()
+            Reporte.Dispose()
         End Try
     End Sub
 End Class
