@@ -1252,4 +1252,27 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ' Balance por C.Resultado, Buscar Cta. (a button the designer hides) with an account typed: the balance
+    ' bound to Grilla with that account's row made active.
+    <Fact>
+    Public Sub BalancePorCentro_BuscarCuentaActivaLaFilaDeLaCuenta()
+        Iniciar()
+        Using d As New Dialogos
+            Dim id As String = Voucher(d, "1101001", "2101001", 150, "", 0)
+            Try
+                Using b As New FormGConBalanceCR
+                    b.Show()
+                    b.ButtomAcercar.Visible = True
+                    b.TxtCuenta.Text = "2101001"
+                    b.ButtomAcercar.PerformClick()
+                    Assert.Equal("2101001", CStr(b.Grilla.ActiveRow.Cells("Cuenta").Value))
+                End Using
+                Assert.Empty(d.Vistos)
+            Finally
+                Ejecuta("DELETE FROM contmovtodetalle WHERE IdMovto = " & id)
+                Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = " & id)
+            End Try
+        End Using
+    End Sub
+
 End Class
