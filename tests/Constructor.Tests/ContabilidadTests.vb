@@ -1275,4 +1275,25 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' Libro Mayor, Imprimir: "Totalizado por Cuenta" prints the per-account ledger, not the per-month one.
+    <Fact>
+    Public Sub LibroMayor_TotalizadoPorCuentaImprimeElMayorPorCuenta()
+        Iniciar()
+        Dim lineas As String() = {}
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormInformes Then lineas = Textos(w).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                      End Sub
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual4 = ""
+            Using m As New FormInfContLMayorP
+                m.Show()
+                m.ComboTipoInforme.Text = "Totalizado por Cuenta"
+                m.ButtonImprimir.PerformClick()
+            End Using
+        End Using
+        Assert.Contains("Inf_LibrosContLMayor", lineas)
+        Assert.DoesNotContain("Inf_LibrosContLMayorMes", lineas)
+    End Sub
+
 End Class
