@@ -86,8 +86,8 @@ Public Class FormGObraConsumos
 
             Dim dv_buscador As New DataView
 
-            ' A failed fill shows the message and leaves the table empty. Execution continues, so
-            ' the connection is still closed and the cursor reset.
+            ' A failed fill shows the message, closes the connection, resets the cursor and leaves
+            ' the search without binding the grids.
             Try
                 dad.Fill(dta)
                 bs.DataSource = dta
@@ -95,6 +95,9 @@ Public Class FormGObraConsumos
                 dv_buscador = New DataView(dta)
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
+                Cursor = Cursors.Default
+                Exit Sub
             End Try
 
             Cierra_Coneccion()
@@ -280,7 +283,7 @@ Public Class FormGObraConsumos
             ' The reader and the connection are closed on both branches before any dialog opens.
             ' When no obra row comes back, the method exits without opening the selector.
             If tbl.Read Then
-                IdPastre = IIf(System.DBNull.Value.Equals(tbl("IdPptoTrabajo")), "", tbl("IdPptoTrabajo"))
+                IdPastre = IIf(System.DBNull.Value.Equals(tbl("IdPptoTrabajo")), 0, tbl("IdPptoTrabajo"))
 
                 tbl.Close()
                 Cierra_Coneccion()
@@ -345,12 +348,14 @@ Public Class FormGObraConsumos
             SaveFile.ShowDialog()
 
             If SaveFile.FileName <> "" Then
+                Dim obj_excel As Excel._Application = Nothing
+                Dim Libro_trabajo As Excel._Workbook = Nothing
+                Dim Hoja_trabajo As Excel._Worksheet = Nothing
                 Try
                     Cursor = Cursors.WaitCursor
 
-                    Dim obj_excel As Excel._Application = New Excel.ApplicationClass 'creamos un objeto ApplicationClass llamado obj_excel
-                    Dim Libro_trabajo As Excel._Workbook = obj_excel.Workbooks.Add
-                    Dim Hoja_trabajo As Excel._Worksheet = Nothing
+                    obj_excel = New Excel.ApplicationClass 'creamos un objeto ApplicationClass llamado obj_excel
+                    Libro_trabajo = obj_excel.Workbooks.Add
 
                     'creamos la hoja de trabajo
                     Hoja_trabajo = Libro_trabajo.Sheets("Hoja1")
@@ -360,23 +365,23 @@ Public Class FormGObraConsumos
                     ColumnasADesplegar = DGVBuscar.Columns.Count
 
                     For Contador = 2 To ColumnasADesplegar
-                        Hoja_trabajo.Cells(1, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Tipo Doc")
-                        Hoja_trabajo.Cells(2, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Nro Doc")
-                        Hoja_trabajo.Cells(3, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Fecha")
-                        Hoja_trabajo.Cells(4, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Codigo Area")
-                        Hoja_trabajo.Cells(5, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Partida")
-                        Hoja_trabajo.Cells(6, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Nombre Partida")
-                        Hoja_trabajo.Cells(7, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Uni Partida")
-                        Hoja_trabajo.Cells(8, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Codigo Rec")
-                        Hoja_trabajo.Cells(9, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Nombre Recurso")
-                        Hoja_trabajo.Cells(10, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Uni_Rec")
-                        Hoja_trabajo.Cells(11, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Grupo Ubic")
-                        Hoja_trabajo.Cells(12, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Ubicacion")
-                        Hoja_trabajo.Cells(13, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Cantidad")
-                        Hoja_trabajo.Cells(14, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Precio")
-                        Hoja_trabajo.Cells(15, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Total")
-                        Hoja_trabajo.Cells(16, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "TipoCosto")
-                        Hoja_trabajo.Cells(17, Contador - 1) = (DGVBuscar.Columns(Contador - 1).Name = "Notas")
+                        Hoja_trabajo.Cells(1, 1) = "Tipo Doc"
+                        Hoja_trabajo.Cells(1, 2) = "Nro Doc"
+                        Hoja_trabajo.Cells(1, 3) = "Fecha"
+                        Hoja_trabajo.Cells(1, 4) = "Codigo Area"
+                        Hoja_trabajo.Cells(1, 5) = "Partida"
+                        Hoja_trabajo.Cells(1, 6) = "Nombre Partida"
+                        Hoja_trabajo.Cells(1, 7) = "Uni Partida"
+                        Hoja_trabajo.Cells(1, 8) = "Codigo Rec"
+                        Hoja_trabajo.Cells(1, 9) = "Nombre Recurso"
+                        Hoja_trabajo.Cells(1, 10) = "Uni_Rec"
+                        Hoja_trabajo.Cells(1, 11) = "Grupo Ubic"
+                        Hoja_trabajo.Cells(1, 12) = "Ubicacion"
+                        Hoja_trabajo.Cells(1, 13) = "Cantidad"
+                        Hoja_trabajo.Cells(1, 14) = "Precio"
+                        Hoja_trabajo.Cells(1, 15) = "Total"
+                        Hoja_trabajo.Cells(1, 16) = "TipoCosto"
+                        Hoja_trabajo.Cells(1, 17) = "Notas"
                     Next
 
 
@@ -404,6 +409,8 @@ Public Class FormGObraConsumos
 
                     Next
 
+                    Libro_trabajo.SaveAs(SaveFile.FileName, IIf(IO.Path.GetExtension(SaveFile.FileName) = ".xls", Excel.XlFileFormat.xlExcel8, Excel.XlFileFormat.xlOpenXMLWorkbook))
+
                     MsgBox("Proceso Terminado.")
 
 
@@ -418,6 +425,10 @@ Public Class FormGObraConsumos
                     GC.Collect()
                 Catch ex As Exception
                     MsgBox("Error durante la exportacion :" & ex.Message.ToString)
+                    ' An export that fails midway closes the hidden spreadsheet instead of leaving
+                    ' it running.
+                    If Libro_trabajo IsNot Nothing Then Libro_trabajo.Close(False)
+                    If obj_excel IsNot Nothing Then obj_excel.Quit()
                 Finally
                     Cursor = Cursors.Default
                 End Try

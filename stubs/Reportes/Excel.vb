@@ -161,7 +161,23 @@ Namespace Microsoft.Office.Interop.Excel
             Libro.SaveAs(archivo)
             _ruta = archivo
         End Sub
+
+        ''' <summary>
+        ''' Writes the workbook to Filename and keeps it open; the file is always an .xlsx, whatever
+        ''' FileFormat asks and whatever the name's extension.
+        ''' </summary>
+        Public Sub SaveAs(ByVal Filename As Object, Optional ByVal FileFormat As Object = Nothing)
+            Using archivo As New IO.FileStream(CStr(Filename), IO.FileMode.Create)
+                Libro.SaveAs(archivo)
+            End Using
+            _ruta = CStr(Filename)
+        End Sub
     End Class
+
+    Public Enum XlFileFormat
+        xlOpenXMLWorkbook = 51
+        xlExcel8 = 56
+    End Enum
 
     Public Class Workbook
         Inherits _Workbook
