@@ -73,4 +73,24 @@ Public Class BodegaConsumosTests
         End Using
     End Sub
 
+    ' Consumos por Ubicacion, the area/item help of a work whose IdPptoTrabajo is null: the picker opens on budget 0
+    ' and the screen does not fail on the empty id.
+    <Fact>
+    Public Sub Consumos_AyudaAreaPartidaDeObraSinPresupuesto()
+        Iniciar()
+        Try
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = NULL WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Using d As New Dialogos
+                Using g As New FormGObraConsumos
+                    g.Show()
+                    g.ButtonAyudaAreaPartida.PerformClick()
+                End Using
+                Assert.Contains(d.Vistos, Function(v) v.StartsWith("FormBAreaPartidaRec2"))
+            End Using
+            Assert.Equal(0L, CLng(VELTEVIK_LlaveActual))
+        Finally
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        End Try
+    End Sub
+
 End Class
