@@ -95,4 +95,36 @@ Public Class ExportarTests
         End Using
     End Function
 
+    ' Consumos por Ubicacion > Exportar Masivo: the workbook is saved to the file chosen in the save dialog, the
+    ' column titles in its first row.
+    <Fact>
+    Public Sub ConsumosUbicacion_ExportarMasivoGuardaElArchivoElegido()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "consumos-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Try
+            Using d As New Dialogos
+                Using g As New FormGObraConsumos
+                    g.Show()
+                    g.ButtonBuscar.PerformClick()
+                    d.Archivo = archivo
+                    g.ButtonExportarMasivo.PerformClick()
+                End Using
+                Assert.Contains(d.Vistos, Function(v) v.Contains("Proceso Terminado"))
+            End Using
+            Using doc = SpreadsheetDocument.Open(archivo, False)
+                Dim textos = doc.WorkbookPart.SharedStringTablePart.SharedStringTable.Elements(Of SharedStringItem)().Select(Function(x) x.InnerText).ToList()
+                Dim primera = doc.WorkbookPart.WorksheetParts.First().Worksheet.Descendants(Of Row)().First()
+                Dim titulos = primera.Elements(Of Cell)().Select(Function(x) If(x.DataType IsNot Nothing AndAlso x.DataType.Value = CellValues.SharedString, textos(CInt(x.CellValue.Text)), x.CellValue?.Text)).ToArray()
+                Assert.Equal(New String() {"Tipo Doc", "Nro Doc", "Fecha"}, titulos.Take(3).ToArray())
+                Assert.Equal("Notas", titulos(16))
+            End Using
+        Finally
+            ' The workbook's window that the export leaves showing.
+            For Each w In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Libro de Excel").ToList()
+                w.Close()
+            Next
+            IO.File.Delete(archivo)
+        End Try
+    End Sub
+
 End Class
