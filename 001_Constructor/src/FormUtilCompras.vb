@@ -48,6 +48,7 @@ Public Class FormUtilCompras
             Call Cierra_Coneccion()
             MsgBox("Proceso Terminado.")
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
