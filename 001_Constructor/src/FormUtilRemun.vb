@@ -90,6 +90,7 @@ Public Class FormUtilRemun
 
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
