@@ -994,4 +994,26 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Carta Gantt > Editar of a saved chart (FormGanECabeza) opens with its data, and Eliminar deletes that chart and no
+    ' other.
+    <Fact>
+    Public Sub CartaGantt_EditarAbreLaCartaYEliminarLaBorra()
+        Iniciar()
+        Ejecuta("INSERT INTO Gan_Cabeza (IdGan, NroGan, Descripcion, Obra) VALUES (7481, 7481, 'Gantt 7481', @o), (7482, 7482, 'Gantt 7482', @o)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7481
+                Using f As New FormGanECabeza
+                    f.Show()
+                    Assert.Equal("Gantt 7481", f.txtDescripcion1.Text)
+                    f.ButtonEliminar.PerformClick()
+                End Using
+            End Using
+            Assert.Equal({0, 1}, {7481, 7482}.Select(Function(id) CInt(Ejecuta("SELECT COUNT(*) FROM Gan_Cabeza WHERE IdGan = " & id))).ToArray())
+        Finally
+            Ejecuta("DELETE FROM Gan_Cabeza WHERE IdGan = 7481")
+            Ejecuta("DELETE FROM Gan_Cabeza WHERE IdGan = 7482")
+        End Try
+    End Sub
+
 End Class
