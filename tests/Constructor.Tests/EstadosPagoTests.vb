@@ -658,4 +658,27 @@ Public Class EstadosPagoTests
         End Try
     End Sub
 
+    ' Informes of a contract (as Asignación > Informes opens it) in a work whose budgets are not set (NULL): the screen
+    ' opens on that contract, with no budget (0), as in a work whose budgets are 0.
+    <Fact>
+    Public Sub InformesEP_AbreEnObraSinPresupuestos()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEPAdmin, NroContrato, IdPer, Rut, Nombre, Moneda, Estado) VALUES (@c, @e, @o, 1203001, 1203001, 1, '77000000-9', 'Proveedor Demo', 'Peso', 'Pendiente')")
+        Try
+            Ejecuta("UPDATE mobras SET IdPpto = NULL, IdPptoTrabajo = NULL WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Using d As New Dialogos
+                VELTEVIK_LlaveActual = 1203001 : VELTEVIK_LlaveActual2 = 0
+                Using f As New FormInfEPago
+                    f.Show()
+                    Assert.Equal({"1203001", "1203001", "1203001"}, {f.TxtIdEPAdmin1.Text, f.TxtNroContrato1.Text, f.TxtNroContrato3.Text})
+                    Assert.Equal({0L, 0L}, {f.wpptoO, f.wpptoW})
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            Ejecuta("UPDATE mobras SET IdPpto = 0, IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Ejecuta("DELETE FROM epadmincabeza WHERE IdEPAdmin = 1203001")
+        End Try
+    End Sub
+
 End Class
