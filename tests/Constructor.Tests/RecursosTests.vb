@@ -275,4 +275,23 @@ Public Class RecursosTests
         End Try
     End Sub
 
+    ' Utilidades > Reparar Factor de Unidades with the factor the lookup proposed erased (the box is editable): refused
+    ' with its message, as a factor of 0 is.
+    <Fact>
+    Public Sub ReparaFactor_SinFactorSeRehusa()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormUtilGenerales
+                f.Show()
+                f.TabControl1.SelectedTab = f.TabPage4
+                f.TxtIdRec4.Text = "R7601"
+                f.TxtUnidadRec4.Text = "m3"
+                f.TxtUnidad4.Text = "kg"
+                f.TxtFactor4.Text = ""
+                f.ButtonGrabar4.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Factor NO puede ser cero."}, d.Vistos)
+        End Using
+    End Sub
+
 End Class
