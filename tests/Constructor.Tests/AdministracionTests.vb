@@ -240,4 +240,23 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' Opciones of a company whose VAT rate was never stored (IVA NULL) open with that box blank and the others shown.
+    <Fact>
+    Public Sub Opciones_AbrenConIvaSinGrabar()
+        Iniciar()
+        Ejecuta("UPDATE opciones SET IVA = NULL WHERE Cliente = @c AND Empresa = @e")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                Using f As New FormOpciones
+                    f.Show()
+                    Assert.Equal({"", "0,00"}, {f.TxtIVA.Text, f.TxtRetencion.Text})
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            Ejecuta("UPDATE opciones SET IVA = 19 WHERE Cliente = @c AND Empresa = @e")
+        End Try
+    End Sub
+
 End Class
