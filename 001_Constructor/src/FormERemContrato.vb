@@ -294,12 +294,15 @@ Public Class FormERemContrato
         Abre_Coneccion()
         Dim cmd As New SqlClient.SqlCommand
         If n = 1 Then
-            cmd.CommandText = String.Format("Update RemFicha set FInicioContra= convert(datetime, '" & wfecha & "', 103)")
+            cmd.CommandText = String.Format("Update RemFicha set FInicioContra= convert(datetime, '" & wfecha & "', 103) where Cliente = @Cliente and Empresa = @Empresa and Nficha = @NFicha")
         ElseIf n = 2 Then
-            cmd.CommandText = String.Format("Update RemFicha set FContratoVig=convert(datetime, '" & wfecha & "', 103)")
+            cmd.CommandText = String.Format("Update RemFicha set FContratoVig=convert(datetime, '" & wfecha & "', 103) where Cliente = @Cliente and Empresa = @Empresa and Nficha = @NFicha")
         ElseIf n = 3 Then
-            cmd.CommandText = String.Format("Update RemFicha set FTermContrato=convert(datetime, '" & wfecha & "', 103)")
+            cmd.CommandText = String.Format("Update RemFicha set FTermContrato=convert(datetime, '" & wfecha & "', 103) where Cliente = @Cliente and Empresa = @Empresa and Nficha = @NFicha")
         End If
+        cmd.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente)
+        cmd.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa)
+        cmd.Parameters.AddWithValue("@NFicha", TxtNficha.Text)
         cmd.Connection = Conn
         cmd.ExecuteNonQuery()
         Cierra_Coneccion()
