@@ -1012,4 +1012,28 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Admin. Clientes: a sale whose Pie and Reserva were never stored (NULL), of a unit of 1.000, saves again with
+    ' Editar > Grabar; the empty Pie failed its conversion and the save showed the error.
+    <Fact>
+    Public Sub Venta_SinPieNiReservaSeGraba()
+        Iniciar()
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre) VALUES (@c, @e, 9621, 9621, 'P1', 1, '77000000-9', 'Proveedor Demo')")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', 9621, 9621, 'U9621', 'Unidad 9621', 1000, 1000)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 9621
+                Using f As New FormVIAdminE
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+            End Using
+        Finally
+            Ejecuta("DELETE FROM VIProductoDet WHERE Modulo = 'Admin' AND IdClave = 9621")
+            Ejecuta("DELETE FROM VIAdmin WHERE IdAdmin = 9621")
+        End Try
+    End Sub
+
 End Class
