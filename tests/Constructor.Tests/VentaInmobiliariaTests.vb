@@ -1036,4 +1036,23 @@ Public Class VentaInmobiliariaTests
         End Try
     End Sub
 
+    ' Cotizaciones (FormVICotizacionE): a quote whose simulation has no interest (NULL) opens with its payment and an
+    ' interest of 0; the null's conversion stopped the screen's load.
+    <Fact>
+    Public Sub Cotizacion_SimulacionSinInteresAbre()
+        Iniciar()
+        Ejecuta("INSERT INTO VICotizSimulacion (IdCot, Cuotas, Pago, MontoFinanciar) VALUES (9631, 12, 50, 1000)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9631 : VELTEVIK_LlaveActual2 = "Cotizacion"
+                Using c As New FormVICotizacionE
+                    c.Show()
+                    Assert.Equal("0 12 50,00", c.TxtInteres.Text & " " & c.TxtCuotas.Text & " " & c.TxtPago.Text)
+                End Using
+            End Using
+        Finally
+            Ejecuta("DELETE FROM VICotizSimulacion WHERE IdCot = 9631")
+        End Try
+    End Sub
+
 End Class
