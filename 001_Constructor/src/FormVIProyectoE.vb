@@ -283,9 +283,9 @@ Partial Public Class FormVIProyectoE
         ComboTipoProyecto.DisplayMember = "Nombre"
         ' Display and value are both the name, so Llena_Campos selects the type by its name text.
         ComboTipoProyecto.ValueMember = "Nombre"
-        ' SelectedIndex = 0 throws if the query returns no rows. Fill opens and closes Conn itself
+        ' SelectedIndex is set only when the query returns rows. Fill opens and closes Conn itself
         ' when it is closed, so no Abre_Coneccion is needed.
-        ComboTipoProyecto.SelectedIndex = 0
+        If dt.Rows.Count > 0 Then ComboTipoProyecto.SelectedIndex = 0
     End Sub
 
     Private Sub ComboOrden_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboOrden.SelectedIndexChanged
@@ -362,7 +362,7 @@ Partial Public Class FormVIProyectoE
             AgregaParametro(myCommand, "@Id", Val(xId))
             Dim dr As SqlDataReader = myCommand.ExecuteReader()
 
-            If dr.Read() Then xadmin = IIf(DBNull.Value.Equals(dr.Item("idadmin")), "", dr.Item("idadmin"))
+            If dr.Read() Then xadmin = IIf(DBNull.Value.Equals(dr.Item("idadmin")), 0, dr.Item("idadmin"))
             dr.Close()
             Cierra_Coneccion()
 
@@ -447,10 +447,10 @@ Partial Public Class FormVIProyectoE
         If SaveFile.FileName <> "" Then
             Try
                 Exportador.Export(Grilla1, SaveFile.FileName)
+                MsgBox("Exportacion completa", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
             End Try
-            MsgBox("Exportacion completa", MsgBoxStyle.Information)
         End If
 
     End Sub
@@ -1010,10 +1010,10 @@ Partial Public Class FormVIProyectoE
         If SaveFile.FileName <> "" Then
             Try
                 Exportador.Export(Grilla, SaveFile.FileName)
+                MsgBox("Exportacion completa", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
             End Try
-            MsgBox("Exportacion completa", MsgBoxStyle.Information)
         End If
     End Sub
 
