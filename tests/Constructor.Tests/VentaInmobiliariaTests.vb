@@ -1055,4 +1055,28 @@ Public Class VentaInmobiliariaTests
         End Try
     End Sub
 
+    ' Financiamiento > Generar Cuotas, one a month from the 31st: after February the due dates go back to the month's
+    ' end (the 31st of March), not the 28th that the dates chained from February gave.
+    <Fact>
+    Public Sub Cuotas_MensualesDesdeElDia31VuelvenAFinDeMes()
+        Iniciar()
+        Using d As New Dialogos
+            Using f = NuevoFinanciamiento(9731, New Date(2027, 6, 15), "5")
+                Try
+                    f.btnGenerarCuotas.PerformClick()
+                    f.dtpFechaCuotas.Value = New Date(2027, 1, 31)
+                    f.ComboPeriocidad.SelectedIndex = 1
+                    f.TxtMontoTotalCuotas.Text = "10"
+                    f.txtNumeroCuotas.Text = "3"
+                    f.txtFormaPagoCuotas.Text = "Cheque"
+                    f.btnGrabarCuotas.PerformClick()
+                    Assert.Equal({"31-01-2027", "28-02-2027", "31-03-2027", "15-06-2027"}, Filas(f.DGVParametros).Select(Function(r) CDate(r.Cells("FechaVcto").Value)).OrderBy(Function(x) x).Select(Function(x) x.ToString("dd-MM-yyyy")).ToArray())
+                Finally
+                    Ejecuta("DELETE FROM VIFinanciamientoDet WHERE IdFinanciamiento = " & Val(f.TxtIdFinanciamiento.Text))
+                    Ejecuta("DELETE FROM VIFinanciamientoCab WHERE IdFinanciamiento = " & Val(f.TxtIdFinanciamiento.Text))
+                End Try
+            End Using
+        End Using
+    End Sub
+
 End Class
