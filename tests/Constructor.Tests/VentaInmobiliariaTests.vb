@@ -1079,4 +1079,44 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Facturación masiva of a sale of two units ticked together: one invoice whose net is both units' amounts (3000 and
+    ' 2000), not the first unit's alone.
+    <Fact>
+    Public Sub FacturacionM_NetoDeLaVentaSumaSusUnidades()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Try
+            Ejecuta("INSERT INTO VIproyecto (Cliente, Empresa, IdDocumento, CodProy, NombreProy) VALUES (@c, @e, 7931, 'PF79', 'Proyecto F79')")
+            Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio) VALUES (@c, @e, 'PF79', 7931, 7931, 'F791', 'Depto 791', 3000), (@c, @e, 'PF79', 7931, 7932, 'F792', 'Depto 792', 2000)")
+            Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, FEmision) VALUES (@c, @e, 7931, 7931, 'PF79', 1, '77000000-9', 'Proveedor Demo', '2026-04-15')")
+            Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', 7931, 7931, 'F791', 'Depto 791', 3000, 3000), ('Admin', 7931, 7932, 'F792', 'Depto 792', 2000, 2000)")
+            VELTEVIK_Proyecto = "PF79"
+            Using d As New Dialogos
+                Using m As New FormVIFacturacionM
+                    m.xdesde = "porfacturar"
+                    m.Show()
+                    Dim grilla As Grilla = m.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                    For Each fila In grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)()
+                        fila.Cells("Sel").Value = True
+                    Next
+                    m.ButtonSeleccionar.PerformClick()
+                End Using
+                Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+            End Using
+            Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F791'")
+            Assert.Equal(5000D, CDec(Ejecuta("SELECT MntNeto FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)))
+        Finally
+            VELTEVIK_Proyecto = proyecto
+            Dim documento = Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE VlrCodigo = 'F791'")
+            If documento IsNot Nothing Then
+                Ejecuta("DELETE FROM FE_DocDetalle WHERE IdDTECabeza = " & documento)
+                Ejecuta("DELETE FROM FE_DocCabeza WHERE IdDTECabeza = " & documento)
+            End If
+            Ejecuta("DELETE FROM VIProductoDet WHERE IdClave = 7931")
+            Ejecuta("DELETE FROM VIAdmin WHERE IdAdmin = 7931")
+            Ejecuta("DELETE FROM VIProyectoDet WHERE IdProy = 7931")
+            Ejecuta("DELETE FROM VIproyecto WHERE IdDocumento = 7931")
+        End Try
+    End Sub
+
 End Class
