@@ -1119,4 +1119,35 @@ Public Class VentaInmobiliariaTests
         End Try
     End Sub
 
+    ' Tipos de Financiamiento > Eliminar: the kind deleted is the row picked in the list, also when the name box was
+    ' changed after the pick; the other kind stays.
+    <Fact>
+    Public Sub TipoFinanciamiento_EliminaLaFilaElegida()
+        Iniciar()
+        Dim proyecto As String = VELTEVIK_Proyecto
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = "PT97"
+                Using f As New FormVIFinanciminetoTipos
+                    f.Show()
+                    For Each nombre In {"Credito A97", "Credito B97"}
+                        f.TxtGlosa.Text = nombre
+                        f.ButtonGrabar.PerformClick()
+                    Next
+                    f.TxtGlosa.Text = ""
+                    f.ButtonBuscar.PerformClick()
+                    f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single(Function(r) CStr(r.Cells("NombreFinanciamiento").Value) = "Credito A97").Cells("NombreFinanciamiento")
+                    GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVBuscar, {EventArgs.Empty})
+                    f.TxtGlosa.Text = "Credito B97"
+                    f.ButtonEliminar.PerformClick()
+                    Assert.Equal({"Credito B97"}, Filas(f.DGVBuscar).Select(Function(r) CStr(r.Cells("NombreFinanciamiento").Value)))
+                End Using
+            End Using
+        Finally
+            VELTEVIK_Proyecto = proyecto
+            Ejecuta("DELETE FROM VIFinanciamiento WHERE Cliente = @c AND Empresa = @e AND CodProy = 'PT97'")
+        End Try
+    End Sub
+
 End Class
