@@ -352,6 +352,7 @@ Public Class FormVIRecclasesEn
             myReportDocument.Close()
             myReportDocument.Dispose()
         Catch ex As Exception
+            MsgBox(ex.ToString)
         End Try
     End Sub
 
@@ -504,7 +505,7 @@ Public Class FormVIRecclasesEn
             Dim RetVal As SqlParameter
             RetVal = cmd.Parameters.Add("RetVal", SqlDbType.Int)
             RetVal.Direction = ParameterDirection.ReturnValue
-            ExecNonQuery = cmd.ExecuteReader
+            ExecNonQuery = cmd.ExecuteNonQuery
             Cierra_Coneccion()
             lcreg = CInt(RetVal.Value)
             ' A return value of 1 means rows were copied. Any other value is reported as data
