@@ -1020,4 +1020,27 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' Nota de Venta > Duplicar of a note whose new header cannot be saved (its Total box emptied): the screen keeps the
+    ' original note, its id and number, so nothing is copied into a header 0 and the note is not lost from the screen.
+    <Fact>
+    Public Sub NotaVenta_DuplicarSinGrabarConservaLaNota()
+        Iniciar()
+        Using d As New Dialogos
+            Dim nota As String = NuevaNotaVenta()
+            Try
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = nota
+                Using n As New FormVNotaVentaE
+                    n.Show()
+                    Dim numero As String = n.TxtNroOCObra.Text
+                    n.TxtTotal.Text = ""
+                    n.ButtonDuplicar.PerformClick()
+                    Assert.Equal(nota & " " & numero, n.TxtIdOCabeza.Text & " " & n.TxtNroOCObra.Text)
+                End Using
+            Finally
+                Ejecuta("DELETE FROM Ventaoccabeza WHERE IdOCabeza = " & Val(nota))
+            End Try
+        End Using
+    End Sub
+
 End Class
