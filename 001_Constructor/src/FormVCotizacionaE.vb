@@ -703,7 +703,7 @@ Partial Public Class FormVCotizacionaE
     Private Sub TxtRut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRut.LostFocus
         If TxtRut.Text = "" Then Exit Sub
         If VELTEVIK_Pais = "Chile" Then
-            TxtRut.Text = Mid("00000000", 1, 10 - Len(TxtRut.Text)) & TxtRut.Text
+            TxtRut.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(TxtRut.Text))) & TxtRut.Text
         End If
         Abre_Coneccion(False)
         Dim Comando As New SqlClient.SqlCommand("exec TORVEREX_mpersonas_editar @Cliente, @Empresa, '', @Rut", Conn)
