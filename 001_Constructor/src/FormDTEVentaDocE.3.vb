@@ -3067,7 +3067,7 @@ Partial Public Class FormDTEVentaDocE
     Private Sub txtRutTransp_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRutTransp.LostFocus
         If txtRutTransp.Text = "" Then Exit Sub
         If VELTEVIK_Pais = "Chile" Then
-            txtRutTransp.Text = Mid("00000000", 1, 10 - Len(txtRutTransp.Text)) & txtRutTransp.Text
+            txtRutTransp.Text = Mid("00000000", 1, Math.Max(0, 10 - Len(txtRutTransp.Text))) & txtRutTransp.Text
         End If
         Abre_Coneccion(False)
         Dim Comando As New SqlClient.SqlCommand("exec TORVEREX_mpersonas_editar @Cliente, @Empresa, '', @Rut", Conn)
