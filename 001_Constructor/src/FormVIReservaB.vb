@@ -85,7 +85,7 @@ Public Class FormVIReservaB
 
     Private Sub Inicia_Usuario()
         If Valida_Usuario("M19", 2) = False Then
-            ButtonNuevo.Enabled = True
+            ButtonNuevo.Enabled = False
         End If
 
     End Sub
@@ -323,7 +323,7 @@ Public Class FormVIReservaB
 
     Private Sub ButtonAyuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAyuda.Click
         Dim F As New FormAAyuda
-        VELTEVIK_LlaveActual = "FormBCompraDoc"
+        VELTEVIK_LlaveActual = "FormVIReservaB"
         F.Show()
     End Sub
 
