@@ -249,7 +249,7 @@ Public Class FormVIFinanciminetoTipos
         ' Quotes are doubled to keep the RowFilter literal valid, e.g. O'Neil gives like
         ' '%O''Neil%'. An empty box gives like '%%', which shows every row.
         Dim str As String = "NombreFinanciamiento" _
-                    & " like '%" & IIf(Me.TxtGlosa.Text <> "", EscaparLike(Me.TxtGlosa.Text), "") & "%'"
+                    & " like '%" & IIf(Me.TxtGlosa.Text <> "", Escapa_Like(Me.TxtGlosa.Text), "") & "%'"
 
         Vista.RowFilter = (str)
         Tabla.Select(str)
@@ -257,21 +257,6 @@ Public Class FormVIFinanciminetoTipos
         Me.DGVBuscar.Refresh()
 
     End Sub
-
-    Private Function EscaparLike(ByVal s As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In s
-            Select Case c
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
     Private Sub Inicia_campos()
 
         Me.TxtGlosa.Text = ""
