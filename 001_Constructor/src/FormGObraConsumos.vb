@@ -361,28 +361,23 @@ Public Class FormGObraConsumos
                     Hoja_trabajo = Libro_trabajo.Sheets("Hoja1")
                     Hoja_trabajo = Libro_trabajo.ActiveSheet
 
-                    Dim ColumnasADesplegar As Integer
-                    ColumnasADesplegar = DGVBuscar.Columns.Count
-
-                    For Contador = 2 To ColumnasADesplegar
-                        Hoja_trabajo.Cells(1, 1) = "Tipo Doc"
-                        Hoja_trabajo.Cells(1, 2) = "Nro Doc"
-                        Hoja_trabajo.Cells(1, 3) = "Fecha"
-                        Hoja_trabajo.Cells(1, 4) = "Codigo Area"
-                        Hoja_trabajo.Cells(1, 5) = "Partida"
-                        Hoja_trabajo.Cells(1, 6) = "Nombre Partida"
-                        Hoja_trabajo.Cells(1, 7) = "Uni Partida"
-                        Hoja_trabajo.Cells(1, 8) = "Codigo Rec"
-                        Hoja_trabajo.Cells(1, 9) = "Nombre Recurso"
-                        Hoja_trabajo.Cells(1, 10) = "Uni_Rec"
-                        Hoja_trabajo.Cells(1, 11) = "Grupo Ubic"
-                        Hoja_trabajo.Cells(1, 12) = "Ubicacion"
-                        Hoja_trabajo.Cells(1, 13) = "Cantidad"
-                        Hoja_trabajo.Cells(1, 14) = "Precio"
-                        Hoja_trabajo.Cells(1, 15) = "Total"
-                        Hoja_trabajo.Cells(1, 16) = "TipoCosto"
-                        Hoja_trabajo.Cells(1, 17) = "Notas"
-                    Next
+                    Hoja_trabajo.Cells(1, 1) = "Tipo Doc"
+                    Hoja_trabajo.Cells(1, 2) = "Nro Doc"
+                    Hoja_trabajo.Cells(1, 3) = "Fecha"
+                    Hoja_trabajo.Cells(1, 4) = "Codigo Area"
+                    Hoja_trabajo.Cells(1, 5) = "Partida"
+                    Hoja_trabajo.Cells(1, 6) = "Nombre Partida"
+                    Hoja_trabajo.Cells(1, 7) = "Uni Partida"
+                    Hoja_trabajo.Cells(1, 8) = "Codigo Rec"
+                    Hoja_trabajo.Cells(1, 9) = "Nombre Recurso"
+                    Hoja_trabajo.Cells(1, 10) = "Uni_Rec"
+                    Hoja_trabajo.Cells(1, 11) = "Grupo Ubic"
+                    Hoja_trabajo.Cells(1, 12) = "Ubicacion"
+                    Hoja_trabajo.Cells(1, 13) = "Cantidad"
+                    Hoja_trabajo.Cells(1, 14) = "Precio"
+                    Hoja_trabajo.Cells(1, 15) = "Total"
+                    Hoja_trabajo.Cells(1, 16) = "TipoCosto"
+                    Hoja_trabajo.Cells(1, 17) = "Notas"
 
 
                     ' Rows.Count holds only data rows because AllowUserToAddRows is False. Excel
