@@ -367,9 +367,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -506,9 +504,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -609,9 +605,7 @@ Public Class FormInfPlame
                 sw.WriteLine(sCadenaPrincipal)
             Next
         Else
-            sw.Close()
-            File.Delete(sPathFinal)
-            MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+            Descarta_Archivo(sw, sPathFinal, sResult)
             Exit Sub
         End If
 
@@ -701,9 +695,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -796,9 +788,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -886,9 +876,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -978,9 +966,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1084,9 +1070,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1172,9 +1156,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1263,9 +1245,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1353,9 +1333,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1447,9 +1425,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1535,9 +1511,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1627,9 +1601,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1723,9 +1695,7 @@ Public Class FormInfPlame
                     sw.WriteLine(sCadenaPrincipal)
                 Next
             Else
-                sw.Close()
-                File.Delete(sPathFinal)
-                MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+                Descarta_Archivo(sw, sPathFinal, sResult)
                 Exit Sub
             End If
 
@@ -1741,6 +1711,16 @@ Public Class FormInfPlame
         End Try
     End Sub
 #End Region
+
+    ''' <summary>
+    ''' Closes and removes the empty file of a generator whose query returned an error, and shows
+    ''' that error.
+    ''' </summary>
+    Private Sub Descarta_Archivo(ByVal sw As StreamWriter, ByVal sPathFinal As String, ByVal sResult As String)
+        sw.Close()
+        File.Delete(sPathFinal)
+        MsgBox(sResult, MsgBoxStyle.Critical, "Error")
+    End Sub
 
     ''' <summary>
     ''' Opens the folder dialog at the current RutaArchivoPLAME. On OK it returns the picked folder.
