@@ -122,6 +122,8 @@ Public Class FormVentaBRecursosFactruados
             MsgBox("Debe seleccionar un registro.")
 
         End If
+        formE.Dispose()
+        formGuia.Dispose()
     End Sub
 
     Private Sub DGVBuscar_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVBuscar.DoubleClick
