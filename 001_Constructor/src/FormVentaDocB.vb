@@ -229,6 +229,9 @@ Public Class FormVentaDocB
 
         FormRep.CrystalReportViewer1.ReportSource = rptRep
         FormRep.ShowDialog()
+        FormRep.Dispose()
+        rptRep.Close()
+        rptRep.Dispose()
     End Sub
 
     Private Sub Inicia_campos()
@@ -322,7 +325,12 @@ Public Class FormVentaDocB
         da = New SqlDataAdapter(q, conn)
         da.SelectCommand.Parameters.AddWithValue("@Cliente", VELTEVIK_Cliente & "")
         da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
-        da.Fill(dt, "obras")
+        Try
+            da.Fill(dt, "obras")
+        Catch
+            Cierra_Coneccion()
+            Throw
+        End Try
 
         ComboObra.DataSource = dt.Tables("obras")
         ComboObra.DisplayMember = "Obra"
