@@ -147,9 +147,9 @@ Partial Public Class FormVentaDocE
             TxtRut.Text = "11111111-1"
             LLENA_CLIENTE()
             TxtFormaPago.Text = "Contado"
-            ' calcularcambio is not called again here, so TxtCambio keeps the rate computed
-            ' earlier for the default currency.
+            ' calcularcambio is called again here, so TxtCambio matches the preset currency.
             TxtMoneda.Text = "Peso"
+            calcularcambio()
             TxtUbicDocto.Text = "Oficina"
             TxtNroDoc.Text = Propone_correlativo(ComboTipoDoc.Text)
         End If
