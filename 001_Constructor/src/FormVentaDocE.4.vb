@@ -103,7 +103,7 @@ Partial Public Class FormVentaDocE
             TxtExento.Visible = True
             TxtExento.Enabled = True
             TxtEspecifico.Visible = True
-            TxtEspecifico.Enabled = Me.Visible
+            TxtEspecifico.Enabled = True
 
             TxtIvaRet.Visible = False
             TxtIvaRet.Enabled = False
@@ -379,12 +379,13 @@ Partial Public Class FormVentaDocE
         cmd.Connection = Conn
         ' Runs on the shared Conn opened just above; an empty or unsaved header id simply finds no
         ' rows and gives False.
-        Dim dr As SqlDataReader = cmd.ExecuteReader()
-        If dr.Read() Then
-            Return True
-        Else
-            Return False
-        End If
+        Using dr As SqlDataReader = cmd.ExecuteReader()
+            If dr.Read() Then
+                Return True
+            Else
+                Return False
+            End If
+        End Using
 
     End Function
 
