@@ -17,9 +17,10 @@ Partial Public Class FormVentaDocE
         If Not (Val(TxtIdCabeza.Text) = 0) Then
 
             Dim Comm As SqlCommand
-            Dim Read As SqlDataReader
+            Dim Read As SqlDataReader = Nothing
 
             Abre_Coneccion(False)
+            Try
 
             Comm = New SqlCommand
             Comm.CommandText = "exec TORVEREX_Ventadoccabeza_editar @Cliente, @Empresa, @IdCabeza"
@@ -204,8 +205,10 @@ Partial Public Class FormVentaDocE
             Call Llena_DocCanc()
             Call Verifica_Totales()
 
-            Read.Close()
-            Cierra_Coneccion()
+            Finally
+                If Read IsNot Nothing Then Read.Close()
+                Cierra_Coneccion()
+            End Try
 
             ' Llena_Detalle opens its own connection, so it is called only after this one has been
             ' released.
