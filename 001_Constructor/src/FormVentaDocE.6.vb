@@ -3,7 +3,10 @@ Imports System.Data.SqlClient
 Partial Public Class FormVentaDocE
     Inherits System.Windows.Forms.Form
 
+    Private bGrabadoOk As Boolean = False
+
     Private Sub Grabar(ByVal vTipoDoc As String)
+        bGrabadoOk = False
         Try
             Abre_Coneccion(False)
             Dim Sqlcmd As SqlCommand = New SqlCommand("TORVEREX_Ventadoccabeza_Grabar", Conn)
@@ -148,7 +151,9 @@ Partial Public Class FormVentaDocE
             TxtIdCabeza.Text = pIdCabezaAct.Value
 
             Activa_Campos(3)
+            bGrabadoOk = True
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -160,7 +165,7 @@ Partial Public Class FormVentaDocE
             MsgBox("Debe especificar Tipo de documento.")
             Exit Sub
         End If
-        If ComboTipoDoc.Text = "" Then
+        If ComboTipoDoc.FindStringExact(ComboTipoDoc.Text) = -1 Then
             MsgBox("Debe agregar Tipo de documento valido.")
             Exit Sub
         End If
@@ -168,7 +173,7 @@ Partial Public Class FormVentaDocE
             MsgBox("Debe agregar forma de pago valido.")
             Exit Sub
         End If
-        If RadioButton1.Checked = False And RadioButton2.Checked = False And RadioButton3.Checked = False And RadioButton4.Checked = False And RadioButton5.Checked = False And RadioButton6.Checked = False Then
+        If RadioButton1.Checked = False And RadioButton2.Checked = False And RadioButton3.Checked = False And RadioButton4.Checked = False And RadioButton5.Checked = False And RadioButton6.Checked = False And RadioButton7.Checked = False Then
             MsgBox("Debe especificar Clase de documento valida.")
             Exit Sub
         End If
@@ -176,7 +181,7 @@ Partial Public Class FormVentaDocE
             MsgBox("Debe agregar Moneda valida.")
             Exit Sub
         End If
-        If IsNumeric(Val(TxtCambio.Text)) = False Then
+        If IsNumeric(TxtCambio.Text) = False Then
             MsgBox("Debe agregar Cambio de moneda valido.")
             Exit Sub
         End If
@@ -254,9 +259,11 @@ Partial Public Class FormVentaDocE
             ButtonAprobado.Enabled = False
             Borra_Aprobadores(ComboTipoDoc.Text, Val(TxtIdCabeza.Text))
         End If
-        ' Grabar catches and shows its own exceptions, so a failed save does not stop the steps
-        ' below. They then run with the TxtIdCabeza value from before the save.
+        ' Grabar catches and shows its own exceptions; a failed save stops the steps below.
         Grabar(ComboTipoDoc.Text)
+        If Not bGrabadoOk Then
+            Exit Sub
+        End If
         If TxtFormaPago.Text <> Lee_FormaPago() Then
         End If
         Suma()
@@ -329,6 +336,7 @@ Partial Public Class FormVentaDocE
                 Exit Sub
             End If
             Abre_Coneccion(False)
+            Try
             Dim SQLSP As SqlCommand = New SqlCommand("TORVEREX_mconversionmoneda_Grabar", Conn)
             SQLSP.CommandType = CommandType.StoredProcedure
 
@@ -351,7 +359,10 @@ Partial Public Class FormVentaDocE
 
             Dim dr_Conversion As SqlDataReader
             dr_Conversion = SQLSP.ExecuteReader()
-            Cierra_Coneccion()
+            dr_Conversion.Close()
+            Finally
+                Cierra_Coneccion()
+            End Try
         End If
     End Sub
     ''' <summary>
@@ -431,11 +442,11 @@ Partial Public Class FormVentaDocE
         End If
 
         ' Once the document has been posted to accounting or is in state aEstadoAprobado(2), the
-        ' amount fields are locked. TxtNeto stays editable in both branches.
+        ' amount fields are locked.
         If Val(TxtIdLibroCabeza.Text) <> 0 Or TxtEstadoAprobado.Text = aEstadoAprobado(2) Then
             TxtTotalDoc.ReadOnly = True
             TxtCambio.ReadOnly = True
-            TxtNeto.ReadOnly = False
+            TxtNeto.ReadOnly = True
             TxtExento.ReadOnly = True
             TxtEspecifico.ReadOnly = True
             TxtIva.ReadOnly = True
