@@ -89,6 +89,7 @@ Partial Public Class FormVentaDocE
             Me.Close()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -256,9 +257,7 @@ Partial Public Class FormVentaDocE
             MsgBox("Debe especificar Ubicacion de documento.")
             Exit Sub
         End If
-        ' Only classes 1 to 6 can be sent. RadioButton7 is not accepted here, although it can
-        ' still be used when deleting.
-        If Not (RadioButton1.Checked Or RadioButton2.Checked Or RadioButton3.Checked Or RadioButton4.Checked Or RadioButton5.Checked Or RadioButton6.Checked) Then
+        If Not (RadioButton1.Checked Or RadioButton2.Checked Or RadioButton3.Checked Or RadioButton4.Checked Or RadioButton5.Checked Or RadioButton6.Checked Or RadioButton7.Checked) Then
             MsgBox("Debe especificar Clase de documento valida.")
             Exit Sub
         End If
@@ -297,6 +296,9 @@ Partial Public Class FormVentaDocE
         TxtEstadoAprobado.Text = aEstadoAprobado(2)
         ButtonAprobado.Enabled = True
         Grabar(ComboTipoDoc.Text)
+        If Not bGrabadoOk Then
+            Exit Sub
+        End If
         ' This note is keyed by the document type text, not by "Doc.Venta".
         Graba_Notas(ComboTipoDoc.Text, Val(TxtIdCabeza.Text), "Enviar", "Envia Mail Aprobadores de " & ComboTipoDoc.Text & " Nº" & TxtNroDoc.Text & " Sucursal:" & TxtObra.Text)
         Suma()
@@ -313,6 +315,7 @@ Partial Public Class FormVentaDocE
         VELTEVIK_varnum1 = 0
         VELTEVIK_varstr1 = ""
         VELTEVIK_varstr2 = ""
+        VELTEVIK_varstr3 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         VELTEVIK_LlaveActual = "Cliente"
         VELTEVIK_LlaveActual3 = TxtRut.Text
@@ -400,10 +403,11 @@ Partial Public Class FormVentaDocE
             cmdx.Connection = Conn
             Dim QueryRDRx As SqlDataReader = cmdx.ExecuteReader()
             If QueryRDRx.Read() Then
-                parDoc = IIf(DBNull.Value.Equals(QueryRDRx("parDoc")), "", QueryRDRx("parDoc"))
+                parDoc = IIf(DBNull.Value.Equals(QueryRDRx("parDoc")), 1, QueryRDRx("parDoc"))
                 CambioAMonedaEmp = IIf(DBNull.Value.Equals(QueryRDRx("CombioAMonedaEmp")), "", QueryRDRx("CombioAMonedaEmp"))
             Else
                 TxtCambio.Text = 1
+                parDoc = 1
             End If
             QueryRDRx.Close()
             Cierra_Coneccion()
@@ -499,6 +503,7 @@ Partial Public Class FormVentaDocE
             Dim QueryRDRx1 As SqlDataReader = cmdx.ExecuteReader()
             Cierra_Coneccion()
         Catch ex As Exception
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
         ' The totals are checked after both recalculations, so they see the updated header.
