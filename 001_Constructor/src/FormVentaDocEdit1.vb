@@ -18,6 +18,7 @@ Public Class FormVentaDocEdit1
     Public xtipodoc As String
     Public xvalor_ini As Double
     Public xcant_ini As Double
+    Private wgrabado As Boolean
 
     Private Sub FormVentaDocEdit1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
@@ -29,11 +30,11 @@ Public Class FormVentaDocEdit1
         TxtIdCabeza.Text = VELTEVIK_LlaveActual2
         xtipodoc = aTipoDoc(29)
         KeyBuscar = 0
-        Inicia_campos()
         Inicia_Usuario()
-        ' Llena_Cabeza sets wclasedoc, wtipodoc, wcambio and widper, which Llena_Campos and
-        ' BuscarGuia, called after it, read.
+        ' Llena_Cabeza sets wclasedoc, wtipodoc, wcambio and widper, which Inicia_campos,
+        ' Llena_Campos and BuscarGuia, called after it, read.
         Llena_Cabeza()
+        Inicia_campos()
         Llena_Campos()
         BuscarGuia()
         lblSiglaMoneda.Text = "Precio " & VELTEVIK_SignoMoneda
@@ -251,8 +252,8 @@ Public Class FormVentaDocEdit1
             MsgBox("Debe agregar Nº Documento Valido.")
             Exit Sub
         End If
-        ' Only a zero quantity stops the save here; a non-numeric one is reported and the steps
-        ' below still run. Class aClaseDoc(3), the class whose TxtSubTot is editable, may save a
+        ' A zero or non-numeric quantity stops the save here. Class aClaseDoc(3), the class whose
+        ' TxtSubTot is editable, may save a
         ' zero quantity and price.
         If IsNumeric(TxtCantidad.Text) Then
             If CDbl(TxtCantidad.Text) = 0 And wclasedoc <> aClaseDoc(3) Then
@@ -261,6 +262,7 @@ Public Class FormVentaDocEdit1
             End If
         Else
             MsgBox("Cantidad No es un numero valido.")
+            Exit Sub
         End If
 
         If IsNumeric(TxtPrecio.Text) Then
@@ -270,6 +272,7 @@ Public Class FormVentaDocEdit1
             End If
         Else
             MsgBox("Precio No es un numero valido.")
+            Exit Sub
         End If
         If ComboLineaExenta.Text = "" Then
             MsgBox("Debe agregar Linea Exenta Valido.")
@@ -286,15 +289,19 @@ Public Class FormVentaDocEdit1
             Exit Sub
         End If
 
-        ' Calcula rebuilds price and subtotal from the currency price. The values checked and
-        ' saved are therefore the computed ones, not a subtotal typed into the box.
-        Calcula()
+        ' Calcula rebuilds price and subtotal from the currency price. Class aClaseDoc(3) keeps
+        ' the subtotal typed into the box.
+        If wclasedoc <> aClaseDoc(3) Then Calcula()
 
         If Not Verifica_Montos() Then
             Exit Sub
         End If
 
         Grabar()
+
+        If Not wgrabado Then
+            Exit Sub
+        End If
 
         If wclasedoc = aClaseDocVta(1) Then
 
@@ -326,7 +333,7 @@ Public Class FormVentaDocEdit1
     ''' <summary>
     ''' Asks TORVEREX_ventadocdetalle_Verificar for the remaining balances and applies the tolerance
     ''' from the options. Returns False when no row comes back or a limit is exceeded. An exception
-    ''' is shown and the result stays True.
+    ''' is shown and the result is False.
     ''' </summary>
     Private Function Verifica_Montos() As Boolean
 
@@ -441,6 +448,7 @@ Public Class FormVentaDocEdit1
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+            x_res = False
 
         End Try
 
@@ -449,10 +457,12 @@ Public Class FormVentaDocEdit1
     End Function
 
     ''' <summary>
-    ''' Saves the line through TORVEREX_ventadocdetalle_Grabar. Errors are shown here and not returned,
-    ''' so ButtonGrabar_Click goes on to the state and accounting updates either way.
+    ''' Saves the line through TORVEREX_ventadocdetalle_Grabar. Errors are shown here and leave wgrabado
+    ''' False, so ButtonGrabar_Click stops before the state and accounting updates.
     ''' </summary>
     Private Sub Grabar()
+
+        wgrabado = False
 
         Try
 
@@ -587,6 +597,7 @@ Public Class FormVentaDocEdit1
             sqlc.ExecuteReader()
 
             Cierra_Coneccion()
+            wgrabado = True
             MsgBox("Grabado Exitosamente")
 
         Catch ex As Exception
@@ -913,11 +924,11 @@ Public Class FormVentaDocEdit1
         rs = sqlc.ExecuteReader
 
         If rs.Read Then
-            ' Open balance plus the subtotal this line had when loaded, minus the current subtotal
-            ' divided by wcambio, must stay at or above -0.9. Example: balance 100, loaded 50,
-            ' subtotal 142,500 at wcambio 950 gives 100 + 50 - 150 = 0, which passes. A rate of 0
-            ' makes the quotient infinite or NaN, and the check fails.
-            If IIf(System.DBNull.Value.Equals(rs.Item("SaldoFactura")), 0, rs.Item("SaldoFactura")) + xvalor_ini - CDbl(TxtSubTot.Text) / wcambio >= -0.9 Then
+            ' Open balance plus the subtotal this line had when loaded, minus the current subtotal,
+            ' both subtotals divided by wcambio, must stay at or above -0.9. Example: balance 100,
+            ' loaded 47,500, subtotal 142,500 at wcambio 950 gives 100 + 50 - 150 = 0, which passes.
+            ' A rate of 0 makes the quotient infinite or NaN, and the check fails.
+            If IIf(System.DBNull.Value.Equals(rs.Item("SaldoFactura")), 0, rs.Item("SaldoFactura")) + xvalor_ini / wcambio - CDbl(TxtSubTot.Text) / wcambio >= -0.9 Then
                 resultado = True
             Else
                 resultado = False
