@@ -124,11 +124,12 @@ Partial Public Class FormVentaNVporFacturar
                             i = i + 1
                         Else
                             sumaTotal = dtCabeza.Compute("SUM(valorMonto)", "llave='" & llave & "'")
-                            ' The sum is written to the last header row added, not to the row Find
-                            ' located. Only valorMonto grows; montoValorizado keeps the amount of
-                            ' the first grid row. Example: a header at 100 and a next row of 50 on
-                            ' the same guide give 150.
-                            dtCabeza.Rows(dtCabeza.Rows.Count - 1).Item("valorMonto") = CDbl(row.Cells(6).Value) + CDbl(sumaTotal)
+                            ' The sum is written to the header row Find located. valorMonto and
+                            ' montoValorizado both grow by the row amount. Example: a header at 100
+                            ' and a next row of 50 on the same guide give 150.
+                            Dim rowCab As DataRow = dtCabeza.DefaultView(dtCabeza.DefaultView.Find(llave)).Row
+                            rowCab.Item("valorMonto") = CDbl(row.Cells(6).Value) + CDbl(sumaTotal)
+                            rowCab.Item("montoValorizado") = CDbl(rowCab.Item("montoValorizado")) + CDbl(row.Cells(6).Value)
                         End If
                         Dim rangoFechas As String = ""
                         Try
@@ -152,14 +153,16 @@ Partial Public Class FormVentaNVporFacturar
             End Try
         Next
         Dim rgCab As DataRow
+        Dim nGrabados As Integer = 0
         Try
             Dim nIdCabezaDoc As Integer
+            nGrabados = 0
             For Each rgCab In dtCabeza.Rows
                 Dim rsDet() As DataRow
                 nIdCabezaDoc = 0
                 rsDet = dtDetalle.Select("llave = '" & rgCab("llave").ToString & "'")
                 ' If npais is neither value, nIdCabezaDoc stays 0 and the lines are saved against
-                ' 0. GrabarCabeza also returns 0 when its own Try fails.
+                ' 0. GrabarCabeza passes its own failures on to the handler below.
                 If npais = "Chile" Then
                     nIdCabezaDoc = GrabarCabeza(rgCab)
                 End If
@@ -169,13 +172,14 @@ Partial Public Class FormVentaNVporFacturar
                 For Each rgDet As DataRow In rsDet
                     GrabarDetalle(rgDet, nIdCabezaDoc)
                 Next
+                nGrabados = nGrabados + 1
 
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            ' Setting i to 0 shows the failure message instead of the count. This happens even
-            ' when headers earlier in this loop were already sent.
-            i = 0
+            ' i becomes the count of headers already saved in this loop, so the failure message
+            ' only shows when none were saved.
+            i = nGrabados
         End Try
         If i > 0 Then
             MessageBox.Show("Se han facturado " & i.ToString & " Documentos con exito")
@@ -258,9 +262,9 @@ Partial Public Class FormVentaNVporFacturar
             Dim o_TipoDTE = New SqlClient.SqlParameter("@TipoDTE", SqlDbType.Int)
             o_TipoDTE.Value = 33
             cmd.Parameters.Add(o_TipoDTE)
-            ' A parameter size of 10 sends only the first 10 characters of the DateTime string.
+            ' The short date fits the parameter size of 10.
             Dim o_FchEmis = New SqlClient.SqlParameter("@FchEmis", SqlDbType.VarChar, 10)
-            o_FchEmis.Value = DTPFechaDoc.Value.ToString
+            o_FchEmis.Value = DTPFechaDoc.Value.ToShortDateString
             cmd.Parameters.Add(o_FchEmis)
             Dim o_IndNoRebaja = New SqlClient.SqlParameter("@IndNoRebaja", SqlDbType.Int)
             o_IndNoRebaja.Value = 0
@@ -288,7 +292,7 @@ Partial Public Class FormVentaNVporFacturar
             cmd.Parameters.Add(o_TermPagoGlosa)
             Dim o_FchVenc = New SqlClient.SqlParameter("@FchVenc", SqlDbType.VarChar, 10)
             ' A due date earlier than the document date is replaced by the document date. An empty
-            ' fechaVence makes CDate throw, which the catch shows before returning 0.
+            ' fechaVence makes CDate throw, which the catch shows and passes on.
             o_FchVenc.Value = IIf(CDate(oRegistro("fechaVence").ToString) < CDate(DTPFechaDoc.Value), DTPFechaDoc.Value.ToString, CStr(oRegistro("fechaVence").ToString))
             cmd.Parameters.Add(o_FchVenc)
             Dim o_sucursal = New SqlClient.SqlParameter("@sucursal", SqlDbType.VarChar, 20)
@@ -362,8 +366,8 @@ Partial Public Class FormVentaNVporFacturar
             o_CiudadDest.Value = DBNull.Value
             cmd.Parameters.Add(o_CiudadDest)
             Dim o_MntNeto = New SqlClient.SqlParameter("@MntNeto", SqlDbType.BigInt)
-            ' Net, IVA and total all come from montoValorizado, the amount of the guide's first
-            ' grid row, not from the accumulated valorMonto.
+            ' Net, IVA and total all come from montoValorizado, the sum of the guide's selected
+            ' grid rows, not from the accumulated valorMonto.
             o_MntNeto.Value = (CDbl(oRegistro("montoValorizado").ToString))
             cmd.Parameters.Add(o_MntNeto)
             Dim o_MntExe = New SqlClient.SqlParameter("@MntExe", SqlDbType.BigInt)
@@ -434,11 +438,14 @@ Partial Public Class FormVentaNVporFacturar
             cmd.ExecuteReader()
 
             Cierra_Coneccion()
-            ' r stays 0 when anything in the Try fails, because the error is only shown.
+            ' When anything in the Try fails, the error is shown and passed on to the caller.
             r = o_IdDTECabezaAct.Value
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Throw
+        Finally
+            Cierra_Coneccion()
         End Try
         Return r
     End Function
