@@ -19,9 +19,8 @@ Partial Public Class FormVentaNVporFacturar
 #Region "Funciones Privadas"
 
     ''' <summary>
-    ''' Builds one electronic invoice header from a sales note row and returns the new header id. It
-    ''' returns 0 when anything inside the Try fails, because the error is only shown in a message
-    ''' box and resultado keeps its default value.
+    ''' Builds one electronic invoice header from a sales note row and returns the new header id. When
+    ''' anything inside the Try fails, the error is shown in a message box and passed on to the caller.
     ''' </summary>
     Private Function GrabarCabezaP(ByVal oRegistro As DataRow) As Integer
         Dim resultado As Integer
@@ -59,7 +58,7 @@ Partial Public Class FormVentaNVporFacturar
 
             ' @FchEmis varchar(10), 4
             Dim PRM_FchEmis As SqlParameter = New SqlParameter("@FchEmis", SqlDbType.VarChar, 10)
-            PRM_FchEmis.Value = DTPFechaDoc.Value.ToString
+            PRM_FchEmis.Value = DTPFechaDoc.Value.ToShortDateString
             CMD.Parameters.Add(PRM_FchEmis)
 
             ' @IndNoRebaja int, 5
@@ -106,7 +105,7 @@ Partial Public Class FormVentaNVporFacturar
             Dim PRM_FchVenc As SqlParameter = New SqlParameter("@FchVenc", SqlDbType.VarChar, 10)
             ' The due date is never earlier than the issue date. A fechaVence before DTPFechaDoc
             ' is replaced by the issue date. A value CDate cannot parse throws, and the Catch then
-            ' makes the function return 0.
+            ' passes it on.
             PRM_FchVenc.Value = IIf(CDate(oRegistro("fechaVence").ToString) < DTPFechaDoc.Value, DTPFechaDoc.Value.ToString, oRegistro("fechaVence").ToString)
             CMD.Parameters.Add(PRM_FchVenc)
 
@@ -382,6 +381,9 @@ Partial Public Class FormVentaNVporFacturar
             resultado = PRM_IdDTECabezaAct.Value
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Throw
+        Finally
+            Cierra_Coneccion()
         End Try
 
         Return resultado
@@ -405,13 +407,15 @@ Partial Public Class FormVentaNVporFacturar
         CMD.Connection = Conn
         Dim dr As SqlDataReader = CMD.ExecuteReader()
         Dim cadena As String = ""
-        ' If no customer row is found, cadena stays empty and only the branch fields below are
-        ' appended.
+        ' If no customer row is found, four empty fields are appended so the branch fields below
+        ' keep their positions.
         If dr.Read() Then
             cadena = If(DBNull.Value.Equals(dr("Rut")), "", dr("Rut")) & "|"
             cadena += If(DBNull.Value.Equals(dr("RazonSocial")), "", dr("RazonSocial")) & "|"
             cadena += If(DBNull.Value.Equals(dr("Giro")), "", dr("Giro")) & "|"
             cadena += If(DBNull.Value.Equals(dr("formaPago")), "", dr("formaPago")) & "|"
+        Else
+            cadena = "||||"
         End If
         ' Only one open reader is allowed per connection unless multiple active result sets are
         ' enabled, so this reader is closed before the second command runs.
