@@ -129,10 +129,11 @@ Partial Public Class FormVentaNVporFacturar
             cmdDB.Parameters.Add(Param141)
 
             cmdDB.ExecuteReader()
-            Cierra_Coneccion()
 
         Catch Ex As Exception
             MsgBox(Ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
     End Sub
