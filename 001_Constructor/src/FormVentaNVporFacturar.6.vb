@@ -118,14 +118,17 @@ Partial Public Class FormVentaNVporFacturar
         End Try
 
 
+        Dim Tx As SqlTransaction = Nothing
         Try
 
             Abre_Coneccion(False)
+            Tx = Conn.BeginTransaction()
 
 
             'INSERTANDO EN EL MAESTRO DE LIBROS
             Dim Cmd As New SqlCommand("TORVEREX_contlibrocabeza_Grabar", Conn)
             Cmd.CommandType = CommandType.StoredProcedure
+            Cmd.Transaction = Tx
 
 
             ' Id and correlative go in as 0; the assigned values come back in @IdLibroCabezaAct
@@ -362,6 +365,7 @@ Partial Public Class FormVentaNVporFacturar
             ' INSERTANDO EN EL DETALLE DE LIBROS
             Dim Cmd1 As New SqlCommand("TORVEREX_contlibrodetalle_GrabarTrasladoE", Conn)
             Cmd1.CommandType = CommandType.StoredProcedure
+            Cmd1.Transaction = Tx
 
 
             Dim P101 As New SqlParameter("@IdLibroCabeza", SqlDbType.BigInt)
@@ -380,13 +384,17 @@ Partial Public Class FormVentaNVporFacturar
             miComando.Parameters.AddWithValue("@IdLibroCabeza", vIdNuevoLibroCabeza)
             miComando.Parameters.AddWithValue("@IdDTECabeza", vIdDTECabeza)
             miComando.Connection = Conn
+            miComando.Transaction = Tx
             miComando.ExecuteNonQuery()
+            Tx.Commit()
 
             Cierra_Coneccion()
 
             Return vIdNuevoLibroCabeza
         Catch ex As Exception
             MsgBox(ex.ToString)
+            If Tx IsNot Nothing AndAlso Tx.Connection IsNot Nothing Then Tx.Rollback()
+            Cierra_Coneccion()
 
             Return 0
         End Try
@@ -411,6 +419,7 @@ Partial Public Class FormVentaNVporFacturar
         If VELTEVIK_Pais.ToUpper.ToString <> "CHILE" Or (VELTEVIK_Cliente.ToUpper.ToString = "TORVEREX" And VELTEVIK_Empresa.ToUpper.ToString <> "TORVEREX") Then
             If TORVEREX_ValidaCuentasCentralizacion(vidlibrocabeza, Year(VELTEVIK_Fecha)) = False Then
                 MsgBox("Documento sin Configuracion de centralización.")
+                Cierra_Coneccion()
                 Exit Sub
             End If
             cmd = New SqlCommand("TORVEREX_contlibrocabeza_centralizarM", Conn)
@@ -436,6 +445,8 @@ Partial Public Class FormVentaNVporFacturar
             cmd.ExecuteReader()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
+            Exit Sub
         End Try
 
         Cierra_Coneccion()
