@@ -258,6 +258,10 @@ Public Class FormVentaSeguimientoBAct
         Catch ex As Exception
             MessageBox.Show(ex.Message.Trim, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
+        Finally
+            FormInf.Dispose()
+            Rep.Close()
+            Rep.Dispose()
         End Try
 
     End Sub
@@ -300,15 +304,20 @@ Public Class FormVentaSeguimientoBAct
 
         Sql = "exec TORVEREX_admin_usuarios_Buscar @Cliente,'',''"
 
-        Abre_Coneccion(False)
-        DA = New SqlDataAdapter(Sql, Conn)
-        DA.SelectCommand.Parameters.AddWithValue("@Cliente", "" & VELTEVIK_Cliente)
-        DA.Fill(DT)
+        Try
+            Abre_Coneccion(False)
+            DA = New SqlDataAdapter(Sql, Conn)
+            DA.SelectCommand.Parameters.AddWithValue("@Cliente", "" & VELTEVIK_Cliente)
+            DA.Fill(DT)
 
-        ComboResponsable.DataSource = DT
-        ComboResponsable.DisplayMember = "Nombre"
-        ComboResponsable.ValueMember = "Nombre"
-        Cierra_Coneccion()
+            ComboResponsable.DataSource = DT
+            ComboResponsable.DisplayMember = "Nombre"
+            ComboResponsable.ValueMember = "Nombre"
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
+        End Try
 
     End Sub
 
