@@ -65,11 +65,12 @@ Public Class FormVentasEDocCta
 
             ' The procedure regenerates the accounting lines; its result rows are not read, and
             ' Buscar then reloads the grid to show them.
-            Cmd.ExecuteReader()
+            Cmd.ExecuteReader().Close()
             Cierra_Coneccion()
             Buscar()
 
         Catch ex As Exception
+            Cierra_Coneccion()
             ' On any failure the full exception text is shown and the grid keeps its previous
             ' rows.
             MsgBox(ex.ToString)
@@ -134,6 +135,9 @@ Public Class FormVentasEDocCta
 
         FrmI.CrystalReportViewer1.ReportSource = rp
         FrmI.ShowDialog()
+        FrmI.Dispose()
+        rp.Close()
+        rp.Dispose()
 
     End Sub
 
