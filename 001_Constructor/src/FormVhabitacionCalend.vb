@@ -79,7 +79,7 @@ Public Class FormVhabitacionCalend
             cmd.CommandText = String.Format("select fecha from mconversionmoneda where cliente = @cliente and empresa = @empresa  and moneda = '' and valorpesos = 1 and fecha between @desde and @hasta")
             cmd.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
             cmd.Parameters.AddWithValue("@empresa", If(VELTEVIK_Empresa, ""))
-            cmd.Parameters.AddWithValue("@desde", DTPDesde.Value.ToString)
+            cmd.Parameters.AddWithValue("@desde", DTPDesde.Value.Date.ToString)
             cmd.Parameters.AddWithValue("@hasta", DTPHasta.Value.ToString)
             cmd.Connection = Conn
             lector = cmd.ExecuteReader()
@@ -184,8 +184,8 @@ Public Class FormVhabitacionCalend
         Dim cmd As SqlCommand
 
         Dim lector As SqlDataReader
-        ' Header clicks give an index of -1 and are ignored.
-        If IsNothing(DGVBuscar.CurrentCell) = False AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+        ' Header clicks give an index of -1 and are ignored, as are the id and ubicacion columns.
+        If IsNothing(DGVBuscar.CurrentCell) = False AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 2 Then
 
             If DGVBuscar.CurrentCell.Selected Then
                 ' The column name is the day, and it is passed as @fecha.
@@ -221,5 +221,6 @@ Public Class FormVhabitacionCalend
                 formnventae.ShowDialog()
             End If
         End If
+        formnventae.Dispose()
     End Sub
 End Class
