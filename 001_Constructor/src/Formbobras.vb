@@ -7,13 +7,19 @@ Imports CrystalDecisions.Shared
 Public Class FormBObras
     Public MOD_AccionActual As String
     Public KeyBuscar As String
+    Private ErrorMostrado As Boolean
 
     ''' <summary>
-    ''' Runs the search every time the form regains focus, so a work saved in the edit dialog shows
+    ''' Runs the search every time the form regains focus, except right after a search error box
+    ''' closes, so a work saved in the edit dialog shows
     ''' up as soon as that dialog closes. On first open this runs after the search in Load, so the
     ''' query runs twice.
     ''' </summary>
     Private Sub FormBObras_Activated(sender As System.Object, e As System.EventArgs) Handles MyBase.Activated
+        If ErrorMostrado Then
+            ErrorMostrado = False
+            Exit Sub
+        End If
         Buscar()
     End Sub
 
@@ -95,6 +101,7 @@ Public Class FormBObras
 
             End If
         End If
+        Nuevo1.Dispose()
     End Sub
 
     Private Sub Buscar()
@@ -123,13 +130,14 @@ Public Class FormBObras
             ' If the fill fails, Recor keeps no data source and the grid below is left empty.
             Recor.DataSource = DT
         Catch ex As Exception
+            ErrorMostrado = True
             MsgBox(ex.ToString)
         End Try
 
         Cierra_Coneccion()
         DGVBuscar.DataSource = Recor.DataSource
         DGVBuscar.Refresh()
-        If KeyBuscar <> "" Then
+        If KeyBuscar <> "" AndAlso Recor.DataSource IsNot Nothing Then
 
             Dim Index As Integer
             Index = Recor.Find("Obra", KeyBuscar)
@@ -143,7 +151,7 @@ Public Class FormBObras
                 DGVBuscar.FirstDisplayedScrollingRowIndex = Index
             End If
         End If
-        ButtonEditar.Enabled = True
+        ButtonEditar.Enabled = Recor.DataSource IsNot Nothing
     End Sub
 
     Private Sub Imprimir()
@@ -178,6 +186,9 @@ Public Class FormBObras
 
         VisorReportes.CrystalReportViewer1.ReportSource = ReporteGenerar
         VisorReportes.ShowDialog()
+        VisorReportes.Dispose()
+        ReporteGenerar.Close()
+        ReporteGenerar.Dispose()
     End Sub
     Private Sub Inicia_campos()
         TxtNombreObra.Text = ""
