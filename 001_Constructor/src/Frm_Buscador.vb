@@ -44,7 +44,7 @@ Public Class Frm_Buscador
             Me.Grilla.DataSource = vista
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             If Conex.State = ConnectionState.Open Then Conex.Close()
         End Try
@@ -58,12 +58,13 @@ Public Class Frm_Buscador
 
 
     Private Sub TXT_Nombre_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXT_Nombre.ValueChanged
+        If Me.vista Is Nothing Then Exit Sub
         If Me.TXT_Nombre.Text = "" Then
             Me.vista.RowFilter = ""
         Else
-            ' Quotes are doubled to keep the filter literal valid, e.g. O'Brien becomes nombre
-            ' like '%O''Brien%', matching the text anywhere in the name.
-            Me.vista.RowFilter = " nombre like '%" & Replace(Me.TXT_Nombre.Text, "'", "''") & "%'"
+            ' Quotes are doubled and LIKE's special characters bracketed to keep the filter literal
+            ' valid, e.g. O'Brien becomes nombre like '%O''Brien%', matching the text anywhere in the name.
+            Me.vista.RowFilter = " nombre like '%" & Escapa_Like(Me.TXT_Nombre.Text) & "%'"
         End If
 
     End Sub
@@ -71,7 +72,7 @@ Public Class Frm_Buscador
     Private Sub BT_Seleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Seleccionar.Click
 
         ' Runs only with an active row whose hidden consulta cell holds query text.
-        If Not IsNothing(Me.Grilla.ActiveRow) AndAlso Me.Grilla.ActiveRow.Cells("consulta").Value <> "" Then
+        If Not IsNothing(Me.Grilla.ActiveRow) AndAlso Not IsDBNull(Me.Grilla.ActiveRow.Cells("consulta").Value) AndAlso Me.Grilla.ActiveRow.Cells("consulta").Value <> "" Then
             Dim mitabla As New DataTable
             mitabla = TraerDataTable(CStr(Me.Grilla.ActiveRow.Cells("consulta").Value), "", 60)
 
