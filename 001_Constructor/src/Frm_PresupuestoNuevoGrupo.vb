@@ -61,7 +61,7 @@ Public Class frm_PresupuestoNuevoGrupo
 
         ' Runs after the connection was closed and the form closed, as a separate call. An error
         ' here is only shown, and Retorno keeps its value.
-        If miIdRef <> 0 Then Call AsociarDetalle(miIdRef, idObraPresupDetaCT)
+        If miIdRef <> 0 AndAlso Retorno Then Call AsociarDetalle(miIdRef, idObraPresupDetaCT)
 
     End Sub
     ''' <summary>
