@@ -15,7 +15,7 @@ Public Class Frm_Visor
     Private Sub BT_Excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Excel.Click
         Try
             Me.Guardador.Filter = "Archivos Excel 97-2003|*.xls|Archivos Excel 2007|*.xlsx"
-            Me.Guardador.ShowDialog()
+            If Me.Guardador.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             ' An empty name means no file was chosen, so nothing is exported.
             If Me.Guardador.FileName <> "" Then
                 Me.Exportador.Export(Me.Grilla, Me.Guardador.FileName)
