@@ -37,7 +37,7 @@ Public Class GeneradorReportes
             Reporte.Desplegar(report)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -48,8 +48,8 @@ Public Class GeneradorReportes
         Try
             Dim Tabla As DataTable = New DataTable
             Tabla = TraerDatos(Commando)
-            ' TraerDatos returns an empty table on any query error, so this message also shows
-            ' when the query itself failed.
+            ' TraerDatos rethrows any query error, so this message shows only for an empty
+            ' result; errors reach the Catch below.
             If IsNothing(Tabla) OrElse Tabla.Rows.Count = 0 Then
                 MsgBox("No hay datos para los filtros indicados.")
                 Exit Sub
@@ -82,9 +82,10 @@ Public Class GeneradorReportes
 
 
         Catch ex As Exception
-            ' Any failure yields an empty table instead of an exception, so callers cannot tell an
+            ' Any failure is rethrown after the connection is closed, so callers can tell an
             ' error from an empty result.
             Tabla = New DataTable
+            Throw
         Finally
             If Conex.State = ConnectionState.Open Then Conex.Close()
         End Try
@@ -94,8 +95,8 @@ Public Class GeneradorReportes
     End Function
 
     ''' <summary>
-    ''' Errors while loading or showing the report are swallowed, so a missing or broken
-    ''' RemFicha2.rpt shows nothing.
+    ''' Errors while loading or showing the report are shown as a message, e.g. for a missing
+    ''' or broken RemFicha2.rpt.
     ''' </summary>
     Public Sub GenerarReporteFicha(ByVal tabla As DataTable)
         If VerificaDatos(tabla) = False Then
@@ -114,7 +115,7 @@ Public Class GeneradorReportes
             Reporte.Desplegar(report)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -209,7 +210,7 @@ Public Class GeneradorReportes
     ''' </summary>
     Public Sub GenerarFichaArray(ByRef arrContrato As ArrayList, ByVal mes As Integer, ByVal mes1 As Integer, ByVal ano As String, ByVal ano1 As String, Optional ByVal creaPdf As Boolean = True)
         Dim data As New DataTable, acumulador As New DataTable, depaso As DataRow
-        data = TraerLiquidaciones(arrContrato, mes, mes1, ano, ano)
+        data = TraerLiquidaciones(arrContrato, mes, mes1, ano, ano1)
         arrContrato.Clear()
         If data.Rows.Count = 0 Then
             MsgBox("No hay registros.")
@@ -324,9 +325,9 @@ Public Class GeneradorReportes
         ObjCmd.Parameters.Add("@mes", SqlDbType.Int).Value = mes
         ObjCmd.Parameters.Add("@mes1", SqlDbType.Int).Value = mes1
         ' ano and ano1 are strings sent as Int, so they must hold whole numbers when the command
-        ' runs.
+        ' runs. An empty ano1 sends ano in its place.
         ObjCmd.Parameters.Add("@ano", SqlDbType.Int).Value = ano
-        ObjCmd.Parameters.Add("@ano1", SqlDbType.Int).Value = ano1
+        ObjCmd.Parameters.Add("@ano1", SqlDbType.Int).Value = If(String.IsNullOrEmpty(ano1), ano, ano1)
 
         ' The timeout is in seconds: 5000 s is about 83 minutes.
         ObjCmd.CommandTimeout = 5000
