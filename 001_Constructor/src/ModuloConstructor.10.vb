@@ -118,9 +118,10 @@ Partial Module ModuloConstructor
 
 
         Dim Cmdx As New SqlCommand
-        Dim Drx As SqlDataReader
+        Dim Drx As SqlDataReader = Nothing
 
         Abre_Coneccion(False)
+        Try
 
         'MontoNeto, RetIVA,RetIR,ImpRent,MontoBase,TipoCalculo,MontoCalculado,MontoIVA,APagar
         Cmdx.CommandText = String.Format("TORVEREX_CalculaMontosDocCompraM" & " '" & TipoCalculo & "','" & Replace(wiva, ",", ".") & "','" & Replace(SumasCab, ",", ".") & "', " &
@@ -161,8 +162,10 @@ Partial Module ModuloConstructor
                 VELTEVIK_MontoBase = 0
             End Try
         End If
-        Drx.Close()
-        Cierra_Coneccion()
+        Finally
+            If Drx IsNot Nothing Then Drx.Close()
+            Cierra_Coneccion()
+        End Try
         ' The results come back only through the VELTEVIK_ fields; a Decimal caller reads this Nothing
         ' as 0.
         Return Nothing
@@ -292,11 +295,15 @@ Partial Module ModuloConstructor
         Cmdx.Connection = Conn
         DAdapter = New SqlDataAdapter(Cmdx)
         ' Zero rows returns Nothing rather than an empty table, so callers must test for Nothing.
-        If DAdapter.Fill(dt) > 0 Then
-            Return dt
-        Else
-            Return Nothing
-        End If
+        Try
+            If DAdapter.Fill(dt) > 0 Then
+                Return dt
+            Else
+                Return Nothing
+            End If
+        Finally
+            Cierra_Coneccion()
+        End Try
 
     End Function
 
