@@ -70,7 +70,9 @@ Partial Module ModuloConstructor
         da = New SqlDataAdapter(cmd)
         ' Returns Nothing rather than an empty table when the type is unknown, so callers must
         ' test for Nothing.
-        If da.Fill(dt) > 0 Then
+        Dim hayFilas As Boolean = da.Fill(dt) > 0
+        Cierra_Coneccion()
+        If hayFilas Then
             Return dt
         Else
             Return Nothing
@@ -201,6 +203,7 @@ Partial Module ModuloConstructor
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
 
     End Sub
@@ -256,6 +259,7 @@ Partial Module ModuloConstructor
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Cierra_Coneccion()
         End Try
 
     End Sub
