@@ -18,6 +18,7 @@ Partial Module ModuloConstructor
         If dar.Read Then
             VELTEVIK_varnum1 = IIf(DBNull.Value.Equals(dar("Id")), 0, dar("Id"))
         Else
+            dar.Close()
 
 
             Try
@@ -632,7 +633,7 @@ Partial Module ModuloConstructor
         End If
     End Function
     ''' <summary>
-    ''' Accepts 13 digits with province 01–24, third digit 9 and suffix 0001. The first eight digits
+    ''' Accepts 13 digits with province 01–24, third digit 6 and suffix 0001. The first eight digits
     ''' are weighted 3,2,7,6,5,4,3,2 against the ninth digit.
     ''' </summary>
     Function RucSociedadPublica(ByVal ruc As String) As Boolean
@@ -651,11 +652,11 @@ Partial Module ModuloConstructor
             prmDigit2 = Convert.ToInt32(ruc(2) & String.Empty)
             digitoVerificador = Convert.ToInt32(ruc(8) & String.Empty)
 
-            If (prmDigit1 >= 1 And prmDigit1 <= 24) And prmDigit2 = 9 And ruc.Substring(9, 4) = "0001" Then
+            If (prmDigit1 >= 1 And prmDigit1 <= 24) And prmDigit2 = 6 And ruc.Substring(9, 4) = "0001" Then
                 For i As Integer = 0 To coeficientePublica.Length - 1
                     sumaCalculo += coeficientePublica(i) * Convert.ToInt32(ruc(i) & String.Empty)
                 Next
-                verificadorRuc = CInt(11 - (sumaCalculo Mod 11))
+                verificadorRuc = CInt(IIf(sumaCalculo Mod 11 = 0, 0, 11 - (sumaCalculo Mod 11)))
                 Return verificadorRuc = digitoVerificador
 
             Else
