@@ -22,7 +22,7 @@ Partial Module ModuloConstructor
 
 
     ''' <summary>
-    ''' Accepts only a 10-character string that Integer.TryParse can read, whose first two digits
+    ''' Accepts only a 10-character string that Long.TryParse can read, whose first two digits
     ''' form a code from 01 to 23 and whose third digit is below 6; anything else returns False.
     ''' </summary>
     Function VerificacionCedula(ByVal Cedula As String) As Boolean
@@ -30,8 +30,8 @@ Partial Module ModuloConstructor
         ' These are the weights for the first nine digits, alternating 2 and 1. The tenth digit is
         ' not weighted.
         Dim Multi = {2, 1, 2, 1, 2, 1, 2, 1, 2}
-        Dim NDigi = 0
-        If Integer.TryParse(Cedula, NDigi) = True And Cedula.Length = 10 Then
+        Dim NDigi As Long = 0
+        If Long.TryParse(Cedula, NDigi) = True And Cedula.Length = 10 Then
             ' The first two characters are joined into one number, so "09..." gives 9, which is
             ' inside the accepted 1–23 range.
             Dim CodProvincia = Convert.ToInt32(Cedula.Chars(0) & Cedula.Chars(1) & String.Empty)
@@ -45,8 +45,8 @@ Partial Module ModuloConstructor
                     DigNum += IIf(p >= 10, p - 9, p)
                 Next
 
-                Dim DigDec As Boolean = IIf(DigNum >= 10, IIf(Not DigNum / 10 = 0, 10 - (DigNum / 10), DigNum / 10), DigNum)
-                If DigDec = DigDec Then
+                Dim DigDec As Integer = (10 - (DigNum Mod 10)) Mod 10
+                If DigDec = UDig Then
                     Return True
                 Else
                     Return False
@@ -530,9 +530,10 @@ Partial Module ModuloConstructor
             End If
             datRazonSocialInvitador.Close()
 
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Function
 
@@ -596,10 +597,14 @@ Partial Module ModuloConstructor
                 Cierra_Coneccion()
                 If ds.Rows.Count > 0 Then
                     Dim ifil As Integer = ds.Rows.Count - 1
+                    VELTEVIK_NombreInvitador = ""
+                    VELTEVIK_RazonSocialInvitador = ""
+                    VELTEVIK_OrigenTipoTexto = "EmpDesdeOC"
+                    VerificaInvitador()
                     For x As Integer = 0 To ifil
                         Rut = ds.Rows(x).Item("Rut").ToString
-                        ' This runs before the inviter globals are reset below, so each check uses
-                        ' the inviter name left by an earlier call.
+                        ' The inviter globals are refilled above, so each check uses the current
+                        ' user's inviter name.
                         Existe = VERIFICA_PROVEEDORES_SC(Rut)
                         If Existe = False Then
                             ' Setting x to Count ends the loop at the first supplier not found,
@@ -608,10 +613,6 @@ Partial Module ModuloConstructor
                             x = ds.Rows.Count
                         End If
                     Next
-                    VELTEVIK_NombreInvitador = ""
-                    VELTEVIK_RazonSocialInvitador = ""
-                    VELTEVIK_OrigenTipoTexto = "EmpDesdeOC"
-                    VerificaInvitador()
                     VELTEVIK_ConfirmaEnvioInvitacion = "NO"
                     ' VELTEVIK_TipoInvitacion is a String, so this stores "41".
                     VELTEVIK_TipoInvitacion = 41
@@ -629,14 +630,15 @@ Partial Module ModuloConstructor
                         ' throws, the Catch below handles it, and the remaining suppliers are not
                         ' invited.
                         Idper = ds.Rows(x).Item("IdPer").ToString
-                        ' resultado keeps only the last supplier's outcome, so earlier failures
-                        ' are not reflected in the return value.
-                        resultado = INVITA_PORTAL(Rut, Idper, 41, "Empresa", ControlInv)
+                        ' resultado stays True only while every supplier's invitation
+                        ' succeeds.
+                        resultado = INVITA_PORTAL(Rut, Idper, 41, "Empresa", ControlInv) And (x = 0 OrElse resultado)
                     Next
                 End If
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
             End Try
         End If
         Return resultado
