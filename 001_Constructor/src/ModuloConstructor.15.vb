@@ -59,13 +59,15 @@ Partial Module ModuloConstructor
                 ' so the function yields False.
                 If miexpreso0 = "" Then
                     MsgBox("El Contacto de Atencion no tiene correo asociado")
+                    dread.Close()
+                    Cierra_Coneccion()
                     GoTo ETI1
                 End If
 
                 Dim mirazonsocial As String
                 ' Example: an attention of "JEFE OBRA" and a name of "Constructora Sur" give "JEFE
                 ' OBRA", a carriage return, then " de CONSTRUCTORA SUR".
-                mirazonsocial = IIf(DBNull.Value.Equals(miexpreso), miexpreso2.Trim.ToUpper, miexpreso.Trim.ToUpper & vbCr & " de " & miexpreso2.Trim.ToUpper)
+                mirazonsocial = IIf(miexpreso.Trim = "", miexpreso2.Trim.ToUpper, miexpreso.Trim.ToUpper & vbCr & " de " & miexpreso2.Trim.ToUpper)
                 wvalida = INVITACIONPORTAL(miexpreso3, wprov, 1, "Empresa", "EmpDesdeOC", mirazonsocial)
 
                 dread.Close()
@@ -73,6 +75,7 @@ Partial Module ModuloConstructor
             Catch ex As Exception
                 ' Any error is shown to the user, and the current wvalida is returned.
                 MsgBox(ex.ToString)
+                Cierra_Coneccion()
             End Try
         End If
 
@@ -413,19 +416,20 @@ ETI1:
         Dim comm As SqlCommand = New SqlCommand()
         Dim dread As SqlDataReader
         Dim sql As String = ""
+        Dim wfechatxt As String = wfecha.ToString("yyyyMMdd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         ' Codes other than UF, Dolar, Euro and UTM fall back to the UF column.
         If wmoneda = "UF" Then
-            ' The date becomes text in the current culture's format, so a row matches only if SQL
-            ' Server reads that text as the same day.
-            sql = "select IndValorUF as cambio from Admin_Indicador where IndFecha = '" & wfecha & "'"
+            ' The date becomes text in a fixed format that SQL Server reads as the same day under
+            ' any language setting.
+            sql = "select IndValorUF as cambio from Admin_Indicador where IndFecha = '" & wfechatxt & "'"
         ElseIf wmoneda = "Dolar" Then
-            sql = "select IndValorDOLAR as cambio from Admin_Indicador where IndFecha = '" & wfecha & "'"
+            sql = "select IndValorDOLAR as cambio from Admin_Indicador where IndFecha = '" & wfechatxt & "'"
         ElseIf wmoneda = "Euro" Then
-            sql = "select IndValorEURO as cambio from Admin_Indicador where IndFecha = '" & wfecha & "'"
+            sql = "select IndValorEURO as cambio from Admin_Indicador where IndFecha = '" & wfechatxt & "'"
         ElseIf wmoneda = "UTM" Then
-            sql = "select IndValorUTM as cambio from Admin_Indicador where IndFecha = '" & wfecha & "'"
+            sql = "select IndValorUTM as cambio from Admin_Indicador where IndFecha = '" & wfechatxt & "'"
         Else
-            sql = "select IndValorUF as cambio from Admin_Indicador where IndFecha = '" & wfecha & "'"
+            sql = "select IndValorUF as cambio from Admin_Indicador where IndFecha = '" & wfechatxt & "'"
         End If
 
         Abre_Coneccion_ADM()
