@@ -83,7 +83,7 @@ Partial Module ModuloConstructor
     Public Sub HideRowGrid(ByRef grid As DataGridView, ByVal cell As Integer, ByVal text As String)
         Dim rows As Integer = grid.Rows.Count - 1
         For i As Integer = 0 To rows
-            If grid.Rows(i).Cells(cell).Value.Equals(text) Then
+            If Not IsNothing(grid.Rows(i).Cells(cell).Value) AndAlso grid.Rows(i).Cells(cell).Value.Equals(text) Then
                 grid.Rows(i).Visible = False
             End If
         Next
@@ -91,7 +91,7 @@ Partial Module ModuloConstructor
 
     Public Sub ShowRowGrid(ByRef grid As DataGridView, ByVal cell As Integer, ByVal text As String)
         For Each dataGridRow As DataGridViewRow In grid.Rows
-            If dataGridRow.Cells(cell).Value.Equals(text) Then
+            If dataGridRow.IsNewRow OrElse Object.Equals(dataGridRow.Cells(cell).Value, text) Then
             Else
                 grid.CurrentCell = Nothing
                 grid.Rows(dataGridRow.Index).Visible = False
@@ -107,9 +107,12 @@ Partial Module ModuloConstructor
         cmdDecimales.Parameters.AddWithValue("@empresa", "" & VELTEVIK_Empresa)
         Dim da As New SqlClient.SqlDataAdapter(cmdDecimales)
         Dim bs As New BindingSource
-        da.Fill(dtParam)
+        Try
+            da.Fill(dtParam)
+        Finally
+            Cierra_Coneccion()
+        End Try
         bs.DataSource = dtParam
-        Cierra_Coneccion()
         Return dtParam
     End Function
     Public Function NParammBuscar(Campo As String, dsParam As DataTable)
@@ -335,7 +338,11 @@ Partial Module ModuloConstructor
 
 
         Dim da As New SqlDataAdapter(cmd)
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            Cierra_Coneccion()
+        End Try
         cbb.DataSource = dt
 
     End Sub
@@ -364,8 +371,9 @@ Partial Module ModuloConstructor
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Cierra_Coneccion()
         End Try
-        Cierra_Coneccion()
         Return Nothing
     End Function
 
@@ -421,10 +429,12 @@ Partial Module ModuloConstructor
             request.ContentLength = 0
             request.Headers.Add("Authorization", "Basic " & acceso)
 
-            Dim response As System.Net.WebResponse = request.GetResponse
-            Dim dataStream As System.IO.Stream = response.GetResponseStream
-            Dim reader As New System.IO.StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
-            xResponse = reader.ReadToEnd()
+            Using response As System.Net.WebResponse = request.GetResponse
+                Dim dataStream As System.IO.Stream = response.GetResponseStream
+                Using reader As New System.IO.StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
+                    xResponse = reader.ReadToEnd()
+                End Using
+            End Using
         Catch ex As Exception
             xResponse = "Servidor Remoto No Disponible: " & ex.Message.ToString
         Finally
@@ -467,12 +477,14 @@ Partial Module ModuloConstructor
                 streamWriter.Flush()
                 streamWriter.Close()
             End Using
-            Dim response As System.Net.WebResponse = request.GetResponse
-            Dim dataStream As System.IO.Stream = response.GetResponseStream
-            Dim reader As New System.IO.StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
-            xResponse = reader.ReadToEnd()
+            Using response As System.Net.WebResponse = request.GetResponse
+                Dim dataStream As System.IO.Stream = response.GetResponseStream
+                Using reader As New System.IO.StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
+                    xResponse = reader.ReadToEnd()
+                End Using
+            End Using
         Catch ex As Exception
-            xResponse = "Servidor Remoto No Disponible: " & ex.Message.ToString
+            xResponse = ""
         Finally
         End Try
         Return xResponse
@@ -492,10 +504,12 @@ Partial Module ModuloConstructor
             request.ContentLength = 0
             request.Headers.Add("Authorization", "Bearer " & Token)
 
-            Dim response As System.Net.WebResponse = request.GetResponse
-            Dim dataStream As System.IO.Stream = response.GetResponseStream
-            Dim reader As New System.IO.StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
-            xResponse = reader.ReadToEnd()
+            Using response As System.Net.WebResponse = request.GetResponse
+                Dim dataStream As System.IO.Stream = response.GetResponseStream
+                Using reader As New System.IO.StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
+                    xResponse = reader.ReadToEnd()
+                End Using
+            End Using
         Catch ex As Exception
             xResponse = "Servidor Remoto No Disponible: " & ex.Message.ToString
         Finally
