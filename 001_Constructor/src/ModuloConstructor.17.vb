@@ -177,6 +177,8 @@ Partial Module ModuloConstructor
             Dim reader As StreamReader = New StreamReader(strean, System.Text.Encoding.GetEncoding("utf-8"))
 
             msg = reader.ReadToEnd
+            reader.Close()
+            res.Close()
 
             Dim value As Respuesta = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Respuesta)(msg)
 
@@ -229,11 +231,13 @@ Partial Module ModuloConstructor
         Try
             req.Credentials = CredentialCache.DefaultCredentials
             req.Headers.Add("Authorization", base)
-            If req.GetResponse().ContentLength > 0 Then
-                Dim sr As New StreamReader(req.GetResponse().GetResponseStream())
-                Msj = sr.ReadToEnd().Replace("\n    ", "").Replace("\n  ", "").Replace("    ", "").Replace("<?xml version=\""1.0\"" encoding=\""UTF-8\""?>", "").Replace("\n", "").Replace("""", "")
-                sr.Close()
-            End If
+            Using resp As WebResponse = req.GetResponse()
+                If resp.ContentLength > 0 Then
+                    Dim sr As New StreamReader(resp.GetResponseStream())
+                    Msj = sr.ReadToEnd().Replace("\n    ", "").Replace("\n  ", "").Replace("    ", "").Replace("<?xml version=\""1.0\"" encoding=\""UTF-8\""?>", "").Replace("\n", "").Replace("""", "")
+                    sr.Close()
+                End If
+            End Using
         Catch ex As Exception
             Throw New System.Exception("Servidor Remoto No Disponible, Reintente :" & ex.Message.ToString)
         End Try
@@ -276,11 +280,13 @@ Partial Module ModuloConstructor
         Try
             req.Credentials = CredentialCache.DefaultCredentials
             req.Headers.Add("Authorization", base)
-            If req.GetResponse().ContentLength > 0 Then
-                Dim sr As New StreamReader(req.GetResponse().GetResponseStream())
-                Msj = sr.ReadToEnd().Replace("\n    ", "").Replace("\n  ", "").Replace("    ", "").Replace("<?xml version=\""1.0\"" encoding=\""UTF-8\""?>", "").Replace("\n", "").Replace("""", "")
-                sr.Close()
-            End If
+            Using resp As WebResponse = req.GetResponse()
+                If resp.ContentLength > 0 Then
+                    Dim sr As New StreamReader(resp.GetResponseStream())
+                    Msj = sr.ReadToEnd().Replace("\n    ", "").Replace("\n  ", "").Replace("    ", "").Replace("<?xml version=\""1.0\"" encoding=\""UTF-8\""?>", "").Replace("\n", "").Replace("""", "")
+                    sr.Close()
+                End If
+            End Using
         Catch ex As Exception
             Throw New System.Exception("Servidor Remoto No Disponible, Reintente :" & ex.Message.ToString)
         End Try
@@ -323,11 +329,13 @@ Partial Module ModuloConstructor
         Try
             req.Credentials = CredentialCache.DefaultCredentials
             req.Headers.Add("Authorization", base)
-            If req.GetResponse().ContentLength > 0 Then
-                Dim sr As New StreamReader(req.GetResponse().GetResponseStream())
-                Msj = sr.ReadToEnd().Replace("\n    ", "").Replace("\n  ", "").Replace("    ", "").Replace("<?xml version=\""1.0\"" encoding=\""UTF-8\""?>", "").Replace("\n", "").Replace("""", "")
-                sr.Close()
-            End If
+            Using resp As WebResponse = req.GetResponse()
+                If resp.ContentLength > 0 Then
+                    Dim sr As New StreamReader(resp.GetResponseStream())
+                    Msj = sr.ReadToEnd().Replace("\n    ", "").Replace("\n  ", "").Replace("    ", "").Replace("<?xml version=\""1.0\"" encoding=\""UTF-8\""?>", "").Replace("\n", "").Replace("""", "")
+                    sr.Close()
+                End If
+            End Using
         Catch ex As Exception
             Throw New System.Exception("Servidor Remoto No Disponible, Reintente :" & ex.Message.ToString)
         End Try
@@ -386,6 +394,8 @@ Partial Module ModuloConstructor
             Dim reader As StreamReader = New StreamReader(strean, System.Text.Encoding.GetEncoding("utf-8"))
 
             resp = reader.ReadToEnd
+            reader.Close()
+            res.Close()
             value = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Respuesta)(resp)
 
 
@@ -505,6 +515,7 @@ Partial Module ModuloConstructor
             Return paisCliente
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "Constructor")
+            Return paisCliente
         Finally
             Cierra_Coneccion()
         End Try
