@@ -13,10 +13,12 @@ Partial Module ModuloConstructor
         Comando.Parameters.AddWithValue("@Empresa", If(VELTEVIK_Empresa, ""))
         Comando.CommandTimeout = 15000
         Comando.Connection = Conn
-        Dim Rec As SqlDataReader = Comando.ExecuteReader()
+        Dim Rec As SqlDataReader = Nothing
 
-        Dim Salir As String
+        Dim Salir As String = ""
 
+        Try
+        Rec = Comando.ExecuteReader()
         If Rec.Read Then
             If var <> "" Then
                 Salir = IIf(DBNull.Value.Equals(Rec.Item(var)) = True, "", Rec.Item(var))
@@ -27,8 +29,10 @@ Partial Module ModuloConstructor
             Salir = ""
         End If
 
-        Rec.Close()
+        Finally
+        If Rec IsNot Nothing Then Rec.Close()
         Cierra_Coneccion()
+        End Try
 
         Lee_DecimalesPpto = Salir
     End Function
@@ -53,7 +57,7 @@ Partial Module ModuloConstructor
                 Next
                 For Each Digito As Char In Invertido.ToCharArray()
                     Dim Letra As String = CStr(Digito)
-                    Resultado = Resultado & CStr(AscW(Letra)) & "-"
+                    Resultado = Resultado & CStr(AscW(Letra)) & miSeparador
                 Next
                 Resultado &= miLlave
             Next
