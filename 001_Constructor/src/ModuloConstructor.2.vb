@@ -197,8 +197,9 @@ Partial Module ModuloConstructor
             End If
 
         Catch ex As Exception
-            ' The error is only shown. The function returns whatever Control_Acceso held at that
-            ' moment, which is False if it was never set.
+            ' The error is shown, the connection is closed and the function returns False.
+            Control_Acceso = False
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Conn.Close()
             MsgBox(ex.ToString())
         Finally
 
@@ -232,6 +233,7 @@ Partial Module ModuloConstructor
             Cierra_Coneccion()
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Conn.Close()
             MsgBox("Error al registrar sesion de usuario: " & ex.ToString)
         Finally
 
@@ -270,6 +272,7 @@ Partial Module ModuloConstructor
             Cierra_Coneccion()
 
         Catch ex As Exception
+            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Conn.Close()
             MsgBox(ex.ToString())
         Finally
 
