@@ -476,15 +476,15 @@ Partial Module ModuloConstructor
 
         aAno(0) = "2017"
         aAno(1) = "2018"
-        aAno(2) = "2018"
-        aAno(3) = "2018"
-        aAno(4) = "2018"
-        aAno(5) = "2018"
-        aAno(6) = "2018"
-        aAno(7) = "2018"
-        aAno(8) = "2018"
-        aAno(9) = "2018"
-        aAno(10) = "2018"
+        aAno(2) = "2019"
+        aAno(3) = "2020"
+        aAno(4) = "2021"
+        aAno(5) = "2022"
+        aAno(6) = "2023"
+        aAno(7) = "2024"
+        aAno(8) = "2025"
+        aAno(9) = "2026"
+        aAno(10) = "2027"
 
     End Sub
 
@@ -543,19 +543,19 @@ Partial Module ModuloConstructor
                         MsgBox("Ruc No valido.")
                         Return wrespuesta
                     End If
-                ElseIf Len(wrut) = 13 And CDbl(Mid$(wrut, 3, 1)) <= 5 Then
+                ElseIf Len(wrut) = 13 AndAlso CDbl(Mid$(wrut, 3, 1)) <= 5 Then
                     If Not RucPersonaNatural(wrut) Then
                         MsgBox("Ruc No valido.")
                         Return wrespuesta
                     End If
 
-                ElseIf Len(wrut) = 13 And CDbl(Mid$(wrut, 3, 1)) = 6 Then
+                ElseIf Len(wrut) = 13 AndAlso CDbl(Mid$(wrut, 3, 1)) = 6 Then
                     If Not RucSociedadPublica(wrut) Then
                         MsgBox("Ruc No valido.")
                         Return wrespuesta
                     End If
 
-                ElseIf Len(wrut) = 13 And CDbl(Mid$(wrut, 3, 1)) = 9 Then
+                ElseIf Len(wrut) = 13 AndAlso CDbl(Mid$(wrut, 3, 1)) = 9 Then
                     If Not RucSociedadPrivada_extranjeroSinCedula(wrut) Then
                         MsgBox("Ruc No valido.")
                         Return wrespuesta
@@ -658,8 +658,12 @@ Partial Module ModuloConstructor
 
         ElseIf VELTEVIK_Pais = "Guatemala" And Len(wrut) > 0 Then
             Dim nit() As String
-            ' The input must contain a hyphen, or nit(1) below throws IndexOutOfRangeException.
+            ' The input must contain a hyphen; otherwise it is rejected as an invalid NIT.
             nit = Split(wrut, "-")
+            If UBound(nit) < 1 Then
+                MsgBox("NIT inválido")
+                Return False
+            End If
 
             Dim tamano As Integer = nit(0).Length
             Dim contador1 As Integer = 0
@@ -685,7 +689,7 @@ Partial Module ModuloConstructor
             contador1 = suma - contador1
 
             ' resultado de la suma 11 -
-            contador1 = 11 - contador1
+            contador1 = (11 - contador1) Mod 11
 
             ' A "K" with a sum other than 10 leaves the result False and shows no message. Only a
             ' numeric check digit that does not match shows "NIT inválido".
