@@ -238,9 +238,9 @@ Partial Module ModuloConstructor
 
                             strSource = "0123456789ABCDEFGHIJKLMN&OPQRSTUVWXYZ Ñ"
                             ' Any length other than 11 is checked only for shape after trimming
-                            ' and uppercasing: 4 letters, 6 digits, 6 letters, 2 digits. No check
-                            ' digit is computed.
-                            strRegex = "^[a-zA-Z]{4,4}[0-9]{6}[a-zA-Z]{6,6}[0-9]{2}$"
+                            ' and uppercasing: 4 letters, 6 digits, 6 letters, a letter or digit,
+                            ' then a digit. No check digit is computed.
+                            strRegex = "^[a-zA-Z]{4,4}[0-9]{6}[a-zA-Z]{6,6}[0-9a-zA-Z][0-9]$"
                             myRegex = New Regex(strRegex)
                             If myRegex.Match(Rut.ToUpper.Trim).Success Then
                                 Return True
@@ -250,9 +250,8 @@ Partial Module ModuloConstructor
                             End If
                         End If
                     End If
-                    If VELTEVIK_Pais = "Panama" Then
-                        ' Identities are accepted without any check, and in this branch only the
-                        ' unaccented spelling matches.
+                    If VELTEVIK_Pais = "Panama" Or VELTEVIK_Pais = "Panamá" Then
+                        ' Identities are accepted without any check, and both spellings match.
                         Return True
                     End If
                 Case VELTEVIK_TipoIdentificador.Empresa
@@ -495,7 +494,9 @@ Partial Module ModuloConstructor
         ' CommandTimeout is in seconds, so 15000 allows a little over four hours.
         comm01.CommandTimeout() = 15000
         comm01.Connection = Conn
-        Dim reader As SqlDataReader = comm01.ExecuteReader()
+        Dim reader As SqlDataReader = Nothing
+        Try
+        reader = comm01.ExecuteReader()
         If reader.Read Then
             If wfuncion = 1 Then
                 If System.DBNull.Value.Equals(reader("Ver")) Then
@@ -541,8 +542,10 @@ Partial Module ModuloConstructor
         Else
             Valida_Usuario = False
         End If
-        reader.Close()
-        Cierra_Coneccion()
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            Cierra_Coneccion()
+        End Try
     End Function
     '------------------------------------------------------------------------------------------------------
     Function validamenu2() As DataTable
@@ -579,15 +582,19 @@ Partial Module ModuloConstructor
         comm01.Parameters.AddWithValue("@opcion", If(wopcion, ""))
         comm01.CommandTimeout() = 15000
         comm01.Connection = Conn
-        Dim reader As SqlDataReader = comm01.ExecuteReader()
+        Dim reader As SqlDataReader = Nothing
+        Try
+        reader = comm01.ExecuteReader()
         If reader.Read Then
             Dim wactivo As String = IIf(System.DBNull.Value.Equals(reader("Activo")) = True, "", reader("Activo"))
             If wactivo = "Si" Then antiguo_Valida_Menu = True Else antiguo_Valida_Menu = False
         Else
             antiguo_Valida_Menu = False
         End If
-        reader.Close()
-        Cierra_Coneccion()
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            Cierra_Coneccion()
+        End Try
     End Function
     Function Valida_Menu() As Collections.Hashtable
         Dim h As New Collections.Hashtable
@@ -597,7 +604,9 @@ Partial Module ModuloConstructor
         comm01.Parameters.AddWithValue("@cliente", If(VELTEVIK_Cliente, ""))
         comm01.CommandTimeout() = 15000
         comm01.Connection = Conn
-        Dim reader As SqlDataReader = comm01.ExecuteReader()
+        Dim reader As SqlDataReader = Nothing
+        Try
+        reader = comm01.ExecuteReader()
 
         Do While reader.Read
             If reader.HasRows Then
@@ -607,8 +616,10 @@ Partial Module ModuloConstructor
                 h.Add(reader(0).ToString, reader(1).ToString)
             End If
         Loop
-        reader.Close()
-        Cierra_Coneccion()
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            Cierra_Coneccion()
+        End Try
         Return h
     End Function
 
@@ -621,7 +632,9 @@ Partial Module ModuloConstructor
         comm01.Parameters.AddWithValue("@usuario", If(VELTEVIK_Usuario, ""))
         comm01.CommandTimeout() = 15000
         comm01.Connection = Conn
-        Dim reader As SqlDataReader = comm01.ExecuteReader()
+        Dim reader As SqlDataReader = Nothing
+        Try
+        reader = comm01.ExecuteReader()
 
         Do While reader.Read
             ' The first row for a key wins and later duplicates are dropped, unlike Valida_Menu,
@@ -631,8 +644,10 @@ Partial Module ModuloConstructor
             End If
         Loop
 
-        reader.Close()
-        Cierra_Coneccion()
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            Cierra_Coneccion()
+        End Try
         Return h
     End Function
 
@@ -679,9 +694,10 @@ Partial Module ModuloConstructor
             comm01.Parameters.Add(p8)
 
             comm01.ExecuteReader()
-            Cierra_Coneccion()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
     End Sub
 
