@@ -59,10 +59,10 @@ Partial Module ModuloConstructor
             Dim UnDr As SqlClient.SqlDataReader
             UnDr = Comando.ExecuteReader()
 
-            Cierra_Coneccion()
-
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
     End Sub
@@ -264,10 +264,10 @@ Partial Module ModuloConstructor
             Dim UnDr As SqlClient.SqlDataReader
             UnDr = Comando.ExecuteReader()
 
-            Cierra_Coneccion()
-
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
     End Sub
@@ -327,10 +327,10 @@ Partial Module ModuloConstructor
             Dim UnDr As SqlClient.SqlDataReader
             UnDr = Comando.ExecuteReader()
 
-            Cierra_Coneccion()
-
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
     End Sub
@@ -368,10 +368,10 @@ Partial Module ModuloConstructor
             Dim UnDr As SqlClient.SqlDataReader
             UnDr = Comando.ExecuteReader()
 
-            Cierra_Coneccion()
-
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            Cierra_Coneccion()
         End Try
 
     End Sub
