@@ -149,6 +149,7 @@ Partial Module ModuloConstructor
                 End If
             End If
         End If
+        Registro1.Close()
     End Sub
 
     ''' <summary>
@@ -270,5 +271,6 @@ Partial Module ModuloConstructor
                 End If
             End If
         End If
+        Registro1.Close()
     End Sub
 End Module
