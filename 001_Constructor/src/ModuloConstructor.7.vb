@@ -58,6 +58,7 @@ Partial Module ModuloConstructor
         ' The password may be empty, but the sender and server may not. Under Option Compare Text
         ' the "Si" check ignores case.
         If wmailsaliente = "" Or wsmtpsaliente = "" Or wauto <> "Si" Then
+            Cierra_Coneccion()
             Exit Sub
         End If
 
