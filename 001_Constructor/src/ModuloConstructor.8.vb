@@ -43,7 +43,7 @@ Partial Module ModuloConstructor
 
         ' Needs a sender and an SMTP server, and MailAprobador equal to "Si". Under Option Compare
         ' Text, "si" or "SI" also pass.
-        If wcorreosaliente = "" Or wsmtpsaliente = "" Or wenviamailaprobador <> "Si" Then Exit Sub
+        If wcorreosaliente = "" Or wsmtpsaliente = "" Or wenviamailaprobador <> "Si" Then Call Cierra_Coneccion() : Exit Sub
         Dim walt2doc As String = convertirtipodoc(wtipodoc)
         Dim O As Integer = 0
 
@@ -249,7 +249,7 @@ Partial Module ModuloConstructor
         End If
         dr.Close()
 
-        If wcorreosaliente = "" Or wsmtpsaliente = "" Then Exit Sub
+        If wcorreosaliente = "" Or wsmtpsaliente = "" Then Call Cierra_Coneccion() : Exit Sub
 
 
         Dim Command As New SqlCommand
@@ -326,6 +326,7 @@ Partial Module ModuloConstructor
         Finally
             ' Disposing the message also releases the attachment files.
             mail.Dispose()
+            SmtpMail.Dispose()
             SmtpMail = Nothing
         End Try
     End Sub
@@ -363,6 +364,7 @@ Partial Module ModuloConstructor
             MsgBox(ex.ToString)
         Finally
             mail.Dispose()
+            SmtpMail.Dispose()
             SmtpMail = Nothing
         End Try
     End Sub
