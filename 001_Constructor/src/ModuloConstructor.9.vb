@@ -189,10 +189,11 @@ Partial Module ModuloConstructor
                 demoRequest.Method = System.Net.WebRequestMethods.Ftp.UploadFile
                 demoRequest.Timeout = 300000
                 Dim fileContents() As Byte = System.IO.File.ReadAllBytes(Path_Archivo)
-                Dim requestStream As System.IO.Stream = demoRequest.GetRequestStream()
-                requestStream.Write(fileContents, 0, fileContents.Length)
-                requestStream.Close()
-                requestStream.Dispose()
+                Using requestStream As System.IO.Stream = demoRequest.GetRequestStream()
+                    requestStream.Write(fileContents, 0, fileContents.Length)
+                    requestStream.Close()
+                    requestStream.Dispose()
+                End Using
                 MessageBox.Show("El archivo se ha enviado correctamente", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As System.Exception
                 Throw New Exception(ex.Message.ToString)
