@@ -612,6 +612,7 @@ Partial Module ModuloConstructor
         Comando.Parameters.AddWithValue("@Mes", If(Mes, ""))
         Comando.Parameters.AddWithValue("@Anyo", If(Anyo, ""))
         Dim dr As SqlDataReader
+        Try
         dr = Comando.ExecuteReader()
 
         If dr.Read() Then
@@ -624,9 +625,11 @@ Partial Module ModuloConstructor
         Else
             PeriodoLAuxiliar = False
         End If
-        ' The reader is closed before the shared connection it belongs to.
-        dr.Close()
-        Call Cierra_Coneccion()
+        Finally
+            ' The reader is closed before the shared connection it belongs to.
+            If dr IsNot Nothing Then dr.Close()
+            Call Cierra_Coneccion()
+        End Try
 
     End Function
 
@@ -649,6 +652,7 @@ Partial Module ModuloConstructor
         Comando.Parameters.AddWithValue("@Mes", If(Mes, ""))
         Comando.Parameters.AddWithValue("@Anyo", If(Anyo, ""))
         Dim dr As SqlDataReader
+        Try
         dr = Comando.ExecuteReader()
 
         If dr.Read() Then
@@ -661,8 +665,10 @@ Partial Module ModuloConstructor
         Else
             PeriodoLVoucher = False
         End If
-        dr.Close()
-        Call Cierra_Coneccion()
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            Call Cierra_Coneccion()
+        End Try
 
     End Function
 
@@ -741,6 +747,7 @@ Partial Module ModuloConstructor
 
             Return DSP
         Catch ex As Exception
+            If Conn IsNot Nothing Then Conn.Close()
             MsgBox(ex.ToString)
             Return Nothing
         End Try
