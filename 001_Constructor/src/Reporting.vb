@@ -79,6 +79,7 @@ Public Class Reporting
             ObjCmd.Connection = Conn
 
             ObjCmd.Parameters.AddWithValue("@Cliente", Cliente).SqlDbType = SqlDbType.VarChar
+            ObjCmd.Parameters.AddWithValue("@Empresa", Empresa).SqlDbType = SqlDbType.VarChar
             ObjCmd.Parameters.AddWithValue("@Reporte", Reporte).SqlDbType = SqlDbType.VarChar
             'instanciamos el IDataAdapter
             Dim AdaptadorTabla As SqlDataAdapter
