@@ -44,8 +44,11 @@ Public Class TipoDoc
         cmd.Parameters.AddWithValue("@Libro", libro)
 
         da.SelectCommand = cmd
-        da.Fill(transacciones)
-        Cierra_Coneccion()
+        Try
+            da.Fill(transacciones)
+        Finally
+            Cierra_Coneccion()
+        End Try
         Return transacciones
     End Function
     Function TipoDoc_Buscar(pais As String, tipo As String) As DataTable
@@ -59,8 +62,11 @@ Public Class TipoDoc
         cmd.Parameters.AddWithValue("@Tipo", tipo)
 
         da.SelectCommand = cmd
-        da.Fill(transacciones)
-        Cierra_Coneccion()
+        Try
+            da.Fill(transacciones)
+        Finally
+            Cierra_Coneccion()
+        End Try
         Return transacciones
     End Function
     Function TipoDocDataTable(Query As String) As DataTable
@@ -71,8 +77,11 @@ Public Class TipoDoc
         cmd.CommandType = CommandType.Text
         cmd.CommandTimeout = 0
         da.SelectCommand = cmd
-        da.Fill(transacciones)
-        Cierra_Coneccion()
+        Try
+            da.Fill(transacciones)
+        Finally
+            Cierra_Coneccion()
+        End Try
         Return transacciones
     End Function
 
@@ -84,8 +93,11 @@ Public Class TipoDoc
         cmd.CommandType = CommandType.Text
         cmd.CommandTimeout = 0
         da.SelectCommand = cmd
-        da.Fill(transacciones)
-        Cierra_Coneccion()
+        Try
+            da.Fill(transacciones)
+        Finally
+            Cierra_Coneccion()
+        End Try
         Return transacciones
     End Function
 
@@ -99,8 +111,11 @@ Public Class TipoDoc
         cmd.Parameters.AddWithValue("@TipoDoc", tipoDoc)
 
         da.SelectCommand = cmd
-        da.Fill(transacciones)
-        Cierra_Coneccion()
+        Try
+            da.Fill(transacciones)
+        Finally
+            Cierra_Coneccion()
+        End Try
 
         ZCodDoc = transacciones.Rows(0).Item("CodigoDoc")
         ZCDTE = transacciones.Rows(0).Item("CDTE")
