@@ -121,17 +121,20 @@ Module ModuloConstructor
                 sw.Flush()
                 sw.Close()
             End Using
-            Dim response As WebResponse = request.GetResponse()
-            Dim dataStream As Stream = response.GetResponseStream()
+            Using response As WebResponse = request.GetResponse()
+                Using dataStream As Stream = response.GetResponseStream()
 
-            ' Open the stream using a StreamReader for easy access.
-            Dim reader As New StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
+                    ' Open the stream using a StreamReader for easy access.
+                    Using reader As New StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
 
-            ' Read the content.
-            Dim responseFromServer As String = reader.ReadToEnd()
-            ObtenToken = responseFromServer
+                        ' Read the content.
+                        Dim responseFromServer As String = reader.ReadToEnd()
+                        ObtenToken = responseFromServer
+                    End Using
+                End Using
+            End Using
         Catch ex As Exception
-            ObtenToken = "Servidor Remoto No Disponible: " & ex.Message.ToString
+            ObtenToken = ""
         Finally
 
         End Try
@@ -165,15 +168,18 @@ Module ModuloConstructor
                 sw.Flush()
                 sw.Close()
             End Using
-            Dim response As WebResponse = request.GetResponse()
-            Dim dataStream As Stream = response.GetResponseStream()
+            Using response As WebResponse = request.GetResponse()
+                Using dataStream As Stream = response.GetResponseStream()
 
-            ' Open the stream using a StreamReader for easy access.
-            Dim reader As New StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
+                    ' Open the stream using a StreamReader for easy access.
+                    Using reader As New StreamReader(dataStream, System.Text.Encoding.GetEncoding("utf-8"))
 
-            ' Read the content.
-            Dim responseFromServer As String = reader.ReadToEnd()
-            ObtenAccesoActualizador = responseFromServer
+                        ' Read the content.
+                        Dim responseFromServer As String = reader.ReadToEnd()
+                        ObtenAccesoActualizador = responseFromServer
+                    End Using
+                End Using
+            End Using
         Catch ex As Exception
             ObtenAccesoActualizador = "Servidor Remoto No Disponible: " & ex.Message.ToString
         Finally
