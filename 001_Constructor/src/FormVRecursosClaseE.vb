@@ -92,6 +92,7 @@ Public Class FormVRecursosClaseE
                 Cierra_Coneccion()
                 Buscar()
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         Else
