@@ -120,6 +120,7 @@ Public Class FormERecursosClase
                 Cierra_Coneccion()
                 Buscar()
             Catch ex As Exception
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         Else
