@@ -468,4 +468,30 @@ Public Class MaquinariaTests
         End Try
     End Sub
 
+    ' Maquinaria with the company in Guatemala: a supplier's NIT whose check digit is 0 (1234566-0, its weighted sum 110
+    ' a multiple of 11) passes VERIF_CI, and the machine is saved.
+    <Fact>
+    Public Sub Guatemala_NitDeDigitoCeroGrabaLaMaquina()
+        Iniciar()
+        Dim pais As String = VELTEVIK_Pais
+        VELTEVIK_Pais = "Guatemala"
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+                Using a As New FormEMaqAdmin
+                    a.Show()
+                    a.ButtonEditar.PerformClick()
+                    a.TxtIdPer.Text = "1"
+                    a.Txtrut.Text = "1234566-0"
+                    a.TxtrazonSocial.Text = "Proveedor Demo"
+                    a.ButtonGrabar.PerformClick()
+                    Assert.NotEqual(0, Val(a.TxtIdMaq.Text))
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            VELTEVIK_Pais = pais
+        End Try
+    End Sub
+
 End Class

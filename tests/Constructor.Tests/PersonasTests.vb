@@ -178,4 +178,21 @@ Public Class PersonasTests
         End Try
     End Sub
 
+    ' Ecuador: an identifier neither a cedula (10) nor a RUC (13), with a letter third (a passport, PAS123456), is given
+    ' back by ChequeaRut as typed, with no message, as the screens that look a person up by it need.
+    <Fact>
+    Public Sub Ecuador_PasaporteVuelveComoSeEscribio()
+        Iniciar()
+        Dim pais As String = VELTEVIK_Pais
+        VELTEVIK_Pais = "Ecuador"
+        Try
+            Using d As New Dialogos
+                Assert.Equal("PAS123456", ChequeaRut("PAS123456"))
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            VELTEVIK_Pais = pais
+        End Try
+    End Sub
+
 End Class
