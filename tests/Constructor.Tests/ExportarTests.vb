@@ -81,6 +81,91 @@ Public Class ExportarTests
         End Try
     End Sub
 
+    ' G.Informes (Frm_Buscador): the name box filters the reports by the text typed, read as text, so a name
+    ' holding a percent sign or a bracket is found (a bracket made the DataView's LIKE pattern invalid, and it threw).
+    <Fact>
+    Public Sub GeneradorInformes_FiltraNombresConPorcentajeYCorchetes()
+        Iniciar()
+        Ejecuta("INSERT INTO GPF_Reportes (consulta, Nombre) VALUES ('SELECT Nombre FROM mempresas', 'Avance 50% [obra]')")
+        Dim vistas As New List(Of Integer), errores As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(v)
+                          Dim b = TryCast(v, Frm_Buscador)
+                          If b Is Nothing Then Return
+                          For Each texto In {"50%", "[obra]"}
+                              Try
+                                  b.TXT_Nombre.Text = texto
+                                  vistas.Add(b.Grilla.Rows.Count)
+                              Catch ex As Exception
+                                  errores.Add(ex.Message)
+                              End Try
+                          Next
+                      End Sub
+            Dim f As New Frm_Buscador(VELTEVIK_Empresa, VELTEVIK_Cliente, VELTEVIK_Coneccion)
+            f.Desplegar("Recursos")
+            f.Dispose()
+        End Using
+        Assert.Empty(errores)
+        Assert.Equal({1, 1}, vistas)
+    End Sub
+
+    ' G.Informes, Seleccionar on a report whose query is NULL opens nothing (the comparison of DBNull with ""
+    ' threw).
+    <Fact>
+    Public Sub GeneradorInformes_SeleccionarSinConsultaNoAbreNada()
+        Iniciar()
+        Ejecuta("INSERT INTO GPF_Reportes (Nombre) VALUES ('Informe sin consulta')")
+        Dim errores As New List(Of String), vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(v)
+                          Dim b = TryCast(v, Frm_Buscador)
+                          If b Is Nothing Then Return
+                          b.TXT_Nombre.Text = "sin consulta"
+                          Try
+                              b.Grilla.ActiveRow = b.Grilla.Rows(0)
+                              b.BT_Seleccionar.PerformClick()
+                          Catch ex As Exception
+                              errores.Add(ex.Message)
+                          End Try
+                      End Sub
+            Dim f As New Frm_Buscador(VELTEVIK_Empresa, VELTEVIK_Cliente, VELTEVIK_Coneccion)
+            f.Desplegar("Recursos")
+            f.Dispose()
+            vistos.AddRange(d.Vistos)
+        End Using
+        Assert.Empty(errores)
+        Assert.DoesNotContain(vistos, Function(v) v.StartsWith("Frm_Visor"))
+    End Sub
+
+    ' The report viewer's Excel button (Frm_Visor): a second export whose save dialog is cancelled writes no file,
+    ' though the dialog keeps the name of the first.
+    <Fact>
+    Public Sub VisorInformes_ExportarCanceladoNoEscribe()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "visor-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Dim tabla As New DataTable
+        tabla.Columns.Add("Nombre")
+        tabla.Rows.Add("Empresa Demo")
+        Try
+            Using d As New Dialogos
+                Using f As New Frm_Visor
+                    f.Grilla.DataSource = tabla
+                    f.Show()
+                    d.Archivo = archivo
+                    f.BT_Excel.PerformClick()
+                    Assert.True(IO.File.Exists(archivo))
+                    IO.File.Delete(archivo)
+                    d.Archivo = Nothing
+                    f.BT_Excel.PerformClick()
+                End Using
+                Assert.Equal(1, d.Vistos.Where(Function(v) v.Contains("Exportacion Completa")).Count())
+            End Using
+            Assert.False(IO.File.Exists(archivo))
+        Finally
+            IO.File.Delete(archivo)
+        End Try
+    End Sub
+
     Private Shared Sub Movimiento(ByVal c As SqlConnection, ByVal sql As String, ByVal fecha As Object)
         Dim cmd As New SqlCommand(sql, c)
         If fecha IsNot Nothing Then cmd.Parameters.AddWithValue("@Fecha", fecha)
