@@ -151,6 +151,24 @@ Public Class PersonasTests
         End Using
     End Sub
 
+    ' ChequeaRut with the company in Chile while the database is out of reach: the person's country can't be read, so
+    ' obtenerPaisCliente says its error and gives its default, Chile, whose rule refuses a wrong check digit (11111111-2).
+    <Fact>
+    Public Sub PaisNoLeido_RutSeVerificaComoChile()
+        Iniciar()
+        Using d As New Dialogos
+            Dim coneccion As String = VELTEVIK_Coneccion, rut As String
+            VELTEVIK_Coneccion = ""
+            Try
+                rut = ChequeaRut("11111111-2")
+            Finally
+                VELTEVIK_Coneccion = coneccion
+            End Try
+            Assert.Equal("", rut)
+            Assert.Equal("MessageBoxForm: Rut No valido.", d.Vistos.Last())
+        End Using
+    End Sub
+
     ' Personas with the company in Peru (FormEPersonasM): a wrong DNI and a wrong RUC each say one message, VERIF_CI's.
     <Fact>
     Public Sub PersonaPeru_IdentificadorErradoDiceUnMensaje()
