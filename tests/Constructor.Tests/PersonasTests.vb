@@ -213,4 +213,31 @@ Public Class PersonasTests
         End Try
     End Sub
 
+    ' Personas with the company in Mexico or in Panamá, spelt with its accent (FormEPersonasM): the CURP of someone born in
+    ' 2000 or later, whose next-to-last character is a letter, and a Panamanian cédula are saved with no message.
+    <Fact>
+    Public Sub PersonaMexicoYPanama_SeGraban()
+        Iniciar()
+        Dim pais As String = VELTEVIK_Pais
+        Try
+            Using d As New Dialogos
+                For Each caso As String() In New String()() {New String() {"Mexico", "GODE010203HDFRRNA5"}, New String() {"Panamá", "8-123-456"}}
+                    VELTEVIK_Pais = caso(0)
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+                    Using f As New FormEPersonasM
+                        f.Show()
+                        f.comboDocIdentidad.SelectedIndex = 0
+                        f.TxtRut.Text = caso(1)
+                        f.TxtRazonSocial.Text = "Persona " & caso(1)
+                        f.ButtonGrabar.PerformClick()
+                        Assert.NotEqual(0, Val(f.TxtIdPer.Text))
+                    End Using
+                Next
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            VELTEVIK_Pais = pais
+        End Try
+    End Sub
+
 End Class
