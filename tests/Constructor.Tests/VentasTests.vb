@@ -347,6 +347,33 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' NV por Facturar > Facturar of two lines whose second note has no due date: that document's header is not saved,
+    ' so its line is saved under none and stays listed, while the first is counted invoiced and leaves the list.
+    <Fact>
+    Public Sub NVporFacturar_CabeceraQueFallaNoSeCuenta()
+        Iniciar()
+        Using d As New Dialogos
+            NotaConLineas("PV-4561")
+            Dim sinVence As String = NotaConLineas("PV-4562")
+            Ejecuta("UPDATE Ventaoccabeza SET FechaVence = NULL WHERE IdOCabeza = " & sinVence)
+            Dim linea = Ejecuta("SELECT IdODetalle FROM Ventaocdetalle WHERE IdRec = 'PV-4562'")
+            d.Vistos.Clear()
+            Using f As New FormVentaNVporFacturar
+                f.xdesde = "porfacturar"
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                Dim grilla As Grilla = f.Controls.Find("Grilla2", True).OfType(Of Grilla)().Single()
+                For Each r In grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Where(Function(x) {"PV-4561", "PV-4562"}.Contains(CStr(x.Cells("IdRec").Value)))
+                    r.Cells("Sel").Value = True
+                Next
+                f.ButtonSeleccionar.PerformClick()
+                Assert.Equal("MessageBoxForm: Se han facturado 1 Documentos con exito", d.Vistos.Last())
+                Assert.Null(Ejecuta("SELECT IdDTECabeza FROM FE_DocDetalle WHERE idguia = " & linea))
+                Assert.Equal({"PV-4562"}, Listadas(f).Select(Function(r) CStr(r("IdRec"))).Where(Function(c) {"PV-4561", "PV-4562"}.Contains(c)))
+            End Using
+        End Using
+    End Sub
+
     ' Venta, a line of a sales-note line (FormVentaDocEdit1 on a document of class Segun N.Venta, which no Venta screen
     ' saves: its header is written here): a second line over what the first left of the note line is refused.
     <Fact>
