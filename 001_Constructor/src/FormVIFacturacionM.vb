@@ -358,10 +358,7 @@ Public Class FormVIFacturacionM
             paramproc2.Value = 33
             conmd.Parameters.Add(paramproc2)
             Dim paramproc3 As New SqlParameter("@FchEmis", SqlDbType.VarChar, 10)
-            ' The parameter size of 10 keeps only the first 10 characters of the date-and-time
-            ' text. The emission date therefore depends on the current culture's short date
-            ' fitting in 10 characters.
-            paramproc3.Value = DTPFechaDoc.Value.ToString
+            paramproc3.Value = DTPFechaDoc.Value.ToShortDateString
             conmd.Parameters.Add(paramproc3)
             Dim paramproc4 As New SqlParameter("@IndNoRebaja", SqlDbType.Int)
             paramproc4.Value = 0
@@ -567,7 +564,7 @@ Public Class FormVIFacturacionM
         conmd.Connection = Conn
         Reader = conmd.ExecuteReader
         Dim Ss As String = ""
-        ' If the person is not found, the first four fields are not written at all.
+        ' If the person is not found, four empty fields keep the branch fields below in their places.
         If Reader.Read Then
 
             Ss = If(IsDBNull(Reader.Item("Rut")), "", Reader.Item("Rut")) & "|"
@@ -575,6 +572,8 @@ Public Class FormVIFacturacionM
             Ss += If(IsDBNull(Reader.Item("Giro")), "", Reader.Item("Giro")) & "|"
             Ss += If(IsDBNull(Reader.Item("formaPago")), "", Reader.Item("formaPago")) & "|"
             'continua leyendo la direccion de la sucursal
+        Else
+            Ss = "||||"
         End If
         Reader.Close()
         Call Cierra_Coneccion()
@@ -1398,6 +1397,7 @@ Public Class FormVIFacturacionM
 
 
         Next
+        Dim nGrabados As Integer = 0
         Try
             ' Headers and their lines are saved one call at a time with no enclosing transaction.
             ' Invoices saved before a failure stay in the database.
@@ -1413,13 +1413,14 @@ Public Class FormVIFacturacionM
                 For Each oReg As DataRow In oRegistros
                     GrabarDetalle(oReg, nRegistro)
                 Next
+                nGrabados = nGrabados + 1
             Next
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            ' Resetting the count makes the final message report that nothing was billed, even
-            ' when some invoices were saved before the error.
-            documento = 0
+            ' documento becomes the count of invoices already saved, so the failure message only
+            ' shows when none were saved.
+            documento = nGrabados
         End Try
 
         ' documento counts distinct keys, that is headers, not grid lines.
