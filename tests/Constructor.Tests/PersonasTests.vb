@@ -240,4 +240,29 @@ Public Class PersonasTests
         End Try
     End Sub
 
+    ' Personas with the company in Ecuador (FormEPersonas): a cédula of province 23 (2300000003) and a public entity's RUC whose
+    ' check digit is 0 (1760001200001) are saved; a cédula of a wrong check digit (1700000002) says "Ruc No valido." and is not.
+    <Fact>
+    Public Sub PersonaEcuador_CedulaYRucSeVerifican()
+        Iniciar()
+        Using d As New Dialogos
+            Dim pais As String = VELTEVIK_Pais
+            VELTEVIK_Pais = "Ecuador"
+            Try
+                For Each rut In {"2300000003", "1700000002", "1760001200001"}
+                    VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+                    Using e As New FormEPersonas
+                        e.Show()
+                        e.TxtRut.Text = rut
+                        e.TxtRazonSocial.Text = "Persona " & rut
+                        e.ButtonGrabar.PerformClick()
+                        Assert.Equal(rut <> "1700000002", Val(e.TxtIdPer.Text) <> 0)
+                    End Using
+                Next
+            Finally
+                VELTEVIK_Pais = pais
+            End Try
+            Assert.Equal({"MessageBoxForm: Ruc No valido."}, d.Vistos.ToArray())
+        End Using
+    End Sub
 End Class
