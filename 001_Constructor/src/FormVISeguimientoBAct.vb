@@ -192,6 +192,7 @@ Public Class FormVISeguimientoBAct
         Catch ex As Exception
             MessageBox.Show(ex.Message.Trim, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            Fi.Dispose()
             Rp.Close()
             Rp.Dispose()
         End Try
