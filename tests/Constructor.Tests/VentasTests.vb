@@ -432,6 +432,60 @@ Public Class VentasTests
         Assert.Equal(10000.0, CDbl(Ejecuta("SELECT SUM(SubTot) FROM ventadocdetalle WHERE IdGuia = 8751001")))
     End Sub
 
+    ' Venta, a saved line of a dollar invoice of guides (FormVentaDocEdit1, rate 950) edited: its guide of US$ 10 is all
+    ' taken by the line (9.500 pesos), so 19.000 pesos (US$ 20) is refused and 9.025 (US$ 9,50) saved; the line's own
+    ' amount is given back in dollars, not in pesos.
+    <Fact>
+    Public Sub VentaDocLinea_EditadaEnDolaresNoSuperaLaGuia()
+        Iniciar()
+        Ejecuta("INSERT INTO ventadoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, EsGuia, NroDoc, ClaseDoc, IdPer, Moneda, Cambio, Neto) VALUES (@c, @e, @o, 9121001, 'GDp.Venta', 'Si', 91210, '', 1, 'Dolar', 950, 10), " &
+                "(@c, @e, @o, 9121002, 'Fac.Vta.Elect.', 'No', 91220, 'Segun G.Despacho', 1, 'Dolar', 950, 10)")
+        Ejecuta("INSERT INTO ventadocdetalle (IdDetalle, IdCabeza, IdGuia, Cantidad, PrecioMoneda, Precio, DescDet, SubTot, LineaExenta, ConStock, ImpuestoRecupera, ImpuestoPorc, ImpuestoValor, ClaseDoc) " &
+                "VALUES (9121002, 9121002, 9121001, 1, 10, 9500, 0, 9500, 'No', 'No', 'No', 0, 0, 'Segun G.Despacho')")
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = 9121002 : VELTEVIK_LlaveActual2 = 9121002
+            Using f As New FormVentaDocEdit1
+                f.Show()
+                f.TxtPrecioMoneda.Text = "20,00" : f.TxtSubTot.Text = "19.000,00" : f.ButtonGrabar.PerformClick()
+                f.TxtPrecioMoneda.Text = "9,50" : f.TxtSubTot.Text = "9.025,00" : f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: El valor ingresado excede el saldo por facturar.", "MessageBoxForm: Grabado Exitosamente"}, d.Vistos)
+        End Using
+        Assert.Equal(9025.0, CDbl(Ejecuta("SELECT SubTot FROM ventadocdetalle WHERE IdDetalle = 9121002")))
+    End Sub
+
+    ' Venta, the line of an approved invoice of guides (FormVentaDocEdit1) opens limited from its first load: the message
+    ' says so, the guides' search is off and its notes can't be typed.
+    <Fact>
+    Public Sub VentaDocLinea_DeDocumentoAprobadoAbreLimitada()
+        Iniciar()
+        Ejecuta("INSERT INTO ventadoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, EsGuia, NroDoc, ClaseDoc, IdPer, Moneda, Cambio, EstadoAprobado) VALUES (@c, @e, @o, 9122001, 'Fac.Vta.Elect.', 'No', 91221, 'Segun G.Despacho', 1, 'Peso', 1, 'Aprobado')")
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9122001
+            Using f As New FormVentaDocEdit1
+                f.Show()
+                Assert.Equal({"MessageBoxForm: Documento aprobado. Acceso limitado a edicion."}, d.Vistos)
+                Assert.Equal({False, True}, {f.PanelBusqueda.Enabled, f.TxtNotas.ReadOnly})
+            End Using
+        End Using
+    End Sub
+
+    ' Calendario de habitaciones (FormVhabitacionCalend): a double-click on a room's name, not on a day, opens no booking.
+    <Fact>
+    Public Sub Calendario_ClicEnLaPiezaNoAbreReserva()
+        Iniciar()
+        Ejecuta("INSERT INTO Zhabitaciones (Cliente, Empresa, Ubicacion) VALUES (@c, @e, 'H-912')")
+        Using d As New Dialogos
+            Using c As New FormVhabitacionCalend
+                c.Show()
+                Dim pieza = Filas(c.DGVBuscar).Single(Function(r) CStr(r.Cells("ubicacion").Value) = "H-912")
+                c.DGVBuscar.CurrentCell = pieza.Cells("ubicacion")
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c.DGVBuscar, {New DataGridViewCellEventArgs(pieza.Cells("ubicacion").ColumnIndex, pieza.Index)})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' Notas de Venta > Rec. Recibidos of a note line invoiced by an electronic invoice (NV por Facturar's: class Segun N.Venta,
     ' its line's idguia) and by a sales document (its line's IdODetalle): both are listed, not the electronic line of the
     ' note's other line, each with its type, number and total, and Ver opens each in its screen (issue 87).
