@@ -517,12 +517,13 @@ Partial Public Class FormECompraDocEdit1
             lector = Comando.ExecuteReader
             Dim vResultado As Boolean
             If lector.Read Then
-                ' Passes when the open balance plus xvalor_ini still covers the subtotal converted
-                ' back to document currency, allowing a shortfall of up to 0.9. A null balance
-                ' counts as 0. For example, balance 100 and xvalor_ini 20 with subtotal 1,205 at
-                ' wcambio 10 gives 100 + 20 - 120.5 = -0.5, which passes. It also passes whenever
-                ' xvalor_ini equals the converted subtotal exactly, whatever the balance.
-                If IIf(System.DBNull.Value.Equals(lector.Item("SaldoFactura")), 0, lector.Item("SaldoFactura")) + xvalor_ini - (TxtSubTot.Text / wcambio) >= -0.9 Or xvalor_ini = (TxtSubTot.Text / wcambio) Then
+                ' Passes when the open balance plus xvalor_ini, the line's loaded subtotal, still
+                ' covers the subtotal, both converted back to document currency, allowing a
+                ' shortfall of up to 0.9. A null balance counts as 0. For example, balance 100 and
+                ' xvalor_ini 200 with subtotal 3,005 at wcambio 10 gives 100 + 20 - 300.5 = -0.5,
+                ' which passes. It also passes whenever the subtotal is the loaded one, whatever
+                ' the balance.
+                If IIf(System.DBNull.Value.Equals(lector.Item("SaldoFactura")), 0, lector.Item("SaldoFactura")) + xvalor_ini / wcambio - (TxtSubTot.Text / wcambio) >= -0.9 Or xvalor_ini / wcambio = (TxtSubTot.Text / wcambio) Then
                     vResultado = True
                 Else
                     vResultado = False
