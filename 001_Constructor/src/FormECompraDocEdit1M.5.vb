@@ -584,11 +584,12 @@ Partial Public Class FormECompraDocEdit1M
         If rd.Read() Then
             ' The line subtotal is in local currency, so it is divided by wcambio to get back to
             ' the source document's currency before comparing it with the pending balance.
-            ' xvalor_ini is added to that balance first. A null SaldoFactura counts as 0. The
+            ' xvalor_ini, the line's loaded subtotal, is converted the same way and added to
+            ' that balance first. A null SaldoFactura counts as 0. The
             ' result may fall as low as -0.9 and still pass. For example, with a balance of 1000,
             ' xvalor_ini 0 and wcambio 950, a subtotal of 950,000 gives 0 and passes, while
             ' 951,000 gives about -1.05 and fails.
-            If (IIf(DBNull.Value.Equals(rd("SaldoFactura")), 0, rd("SaldoFactura")) + xvalor_ini) - ((TxtSubTot.Text) / wcambio) >= -0.9 Then
+            If (IIf(DBNull.Value.Equals(rd("SaldoFactura")), 0, rd("SaldoFactura")) + xvalor_ini / wcambio) - ((TxtSubTot.Text) / wcambio) >= -0.9 Then
                 Return True
             End If
             Return False
