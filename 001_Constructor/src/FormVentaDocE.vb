@@ -198,6 +198,9 @@ Partial Public Class FormVentaDocE
         If MsgBox("¿ Esta seguro de dar por Terminado el Documento ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         TxtEstadoDoc.Text = aEstadoDoc(2)
         Grabar(ComboTipoDoc.Text)
+        If Not bGrabadoOk Then
+            Exit Sub
+        End If
         Graba_Estados("Doc.Venta", Val(TxtIdCabeza.Text), "Estado", TxtEstadoDoc.Text)
     End Sub
 
