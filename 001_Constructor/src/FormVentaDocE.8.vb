@@ -104,6 +104,9 @@ Partial Public Class FormVentaDocE
             If TxtEstadoAprobado.Text <> VELTEVIK_varstr1 Then
                 TxtEstadoAprobado.Text = VELTEVIK_varstr1
                 Grabar(ComboTipoDoc.Text)
+                If Not bGrabadoOk Then
+                    Exit Sub
+                End If
                 Graba_Notas("Doc.venta", Val(TxtIdCabeza.Text), "Aprobar", "Cambio de estado de aprobacion a " & TxtEstadoAprobado.Text & ". " & ComboTipoDoc.Text & " Nº" & TxtNroDoc.Text & " Sucursal:" & TxtObra.Text)
             End If
         End If
@@ -478,6 +481,9 @@ Partial Public Class FormVentaDocE
         End If
         TxtNroDoc.Text = Val(TxtNroDocNro.Text)
         Grabar(ComboTipoDocNro.Text)
+        If Not bGrabadoOk Then
+            Exit Sub
+        End If
         PanelEditarNro.Visible = False
         MsgBox("Proceso Terminado")
         ' The form closes after renumbering, so the caller has to reopen it to see the saved
