@@ -13,6 +13,7 @@ Imports System.Reflection
 ' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year; a
 ' document's Estado and Notas show its own, and those of a sales note made after one deleted too; a new quote takes the
 ' company's next number, and the quotes are listed by their state. A line's specific tax takes that tax's account (issue 81).
+' Venta's Grabar refused notes nothing; its Editar locks the Neto of a document sent, as its other amounts.
 Public Class VentasTests
 
     ' Nuevo line of the sales note (FormVNotaVentaRECR), open.
@@ -1036,6 +1037,62 @@ Public Class VentasTests
             End Using
         End Using
         Assert.Equal({aEstadoDoc(0), "Crea Bol.Vta.Elect. Nº7392 Sucursal:" & VELTEVIK_Obra}, vistos)
+    End Sub
+
+    ' Venta > Grabar refused (the Total Doc. box left empty) notes nothing; saved again with the box filled, the document's
+    ' Estado and Notas show its state and its creation.
+    <Fact>
+    Public Sub Venta_GrabarRechazadoNoAnotaNada()
+        Iniciar()
+        Dim vistos As New List(Of String)
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          If TypeOf w Is FormEEstados Then vistos.AddRange(Filas(CType(w, FormEEstados).DGVRecursos).Select(Function(r) CStr(r.Cells("Estado").Value)))
+                          If TypeOf w Is FormEAuditoria Then vistos.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Notas").Value)))
+                      End Sub
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormVentaDocE
+                f.Show()
+                f.ComboTipoDoc.Text = "Bol.Vta.Elect."
+                f.TxtTotalDoc.Text = ""
+                Assert.Equal("0", GrabaDocumento(f, "Bol.Vta.Elect.", 1, "77000000-9", 7393))
+                f.TxtTotalDoc.Text = "0"
+                f.ButtonGrabar.PerformClick()
+                Assert.NotEqual("0", f.TxtIdCabeza.Text)
+                f.ButtonEstado.PerformClick()
+                f.ButtonNotas.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({aEstadoDoc(0), "Crea Bol.Vta.Elect. Nº7393 Sucursal:" & VELTEVIK_Obra}, vistos)
+    End Sub
+
+    ' Venta > Editar of a saved boleta leaves its amounts open; once the boleta is sent (approved), Editar locks them, the
+    ' Neto too.
+    <Fact>
+    Public Sub Venta_EnviadoEditarBloqueaElNeto()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Dim id As String
+            Using f As New FormVentaDocE
+                f.Show()
+                id = GrabaDocumento(f, "Bol.Vta.Elect.", 1, "77000000-9", 7394)
+            End Using
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = id
+            Using f As New FormVentaDocE
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                Assert.False(f.TxtNeto.ReadOnly)
+                f.ButtonEnviar.PerformClick()
+                Assert.Equal(aEstadoAprobado(2), f.TxtEstadoAprobado.Text)
+                f.ButtonEditar.PerformClick()
+                Assert.True(f.TxtExento.ReadOnly)
+                Assert.True(f.TxtNeto.ReadOnly)
+            End Using
+        End Using
     End Sub
 
     ' Notas de Venta: a note deleted, the next one gets an id of its own (issue 76), so its Estado and Notas list its own
