@@ -20,12 +20,16 @@ Public Class VentaInmobiliariaTests
         f.Grabar_Producto.PerformClick()
     End Sub
 
-    ' A financing of the sale (admin) saved from Nuevo with one installment; its screen, open.
+    ' A financing of the sale (admin) saved from Nuevo with one installment; its screen, open. The keys are those the sale's
+    ' Financiar sets, so no other screen's values are read.
     Private Shared Function NuevoFinanciamiento(ByVal admin As Integer, ByVal vence As Date, ByVal uf As String) As FormVIFinanciamientoE
         VELTEVIK_AccionActual = "Nuevo"
         VELTEVIK_LlaveActual2 = "Financiamiento"
+        VELTEVIK_LlaveActual3 = ""
         VELTEVIK_LlaveActual4 = admin
+        VELTEVIK_LlaveActual5 = ""
         VELTEVIK_LlaveActual8 = 0
+        VELTEVIK_LlaveActual9 = 0
         Dim f As New FormVIFinanciamientoE
         f.Show()
         f.TxtNombreProy.Text = "PG1"
