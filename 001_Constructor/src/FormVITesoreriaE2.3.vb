@@ -108,8 +108,12 @@ Partial Public Class FormVITesoreriaE2
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
             Finally
-                Rpt2.Close()
-                Rpt2.Dispose()
+                ' EXPORTARCRYSTAL closes the report itself and sets Rpt2 to Nothing; a report that
+                ' failed before the export is released here.
+                If Rpt2 IsNot Nothing Then
+                    Rpt2.Close()
+                    Rpt2.Dispose()
+                End If
                 Me.Cursor = Cursors.Default
             End Try
         End If
