@@ -61,16 +61,15 @@ Public Class FormUtilDocumentos
             param8.Value = TxtNombreN1.Text
             com.Parameters.Add(param8)
             com.ExecuteNonQuery()
+            Call Cierra_Coneccion()
 
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-
-            MsgBox(ex.ToString)
-        Finally
             ' The connection is closed whether or not the procedure raises an error; on error the
             ' full exception text is shown.
             Call Cierra_Coneccion()
+            MsgBox(ex.ToString)
         End Try
 
     End Sub

@@ -82,14 +82,14 @@ Public Class FormUtilEPago
 
                 Comando.ExecuteReader()
 
+                Cierra_Coneccion()
                 ' Shown only when the procedure returns without an exception; any error shows the
                 ' full exception text instead.
                 MsgBox("Proceso Terminado.")
 
             Catch ex As Exception
-                MsgBox(ex.ToString)
-            Finally
                 Cierra_Coneccion()
+                MsgBox(ex.ToString)
             End Try
         End If
     End Sub

@@ -87,12 +87,13 @@ Public Class FormUtilTratos
 
             comando.ExecuteReader().Close()
 
+            Cierra_Coneccion()
+
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
-        Finally
             Cierra_Coneccion()
+            MsgBox(ex.ToString)
         End Try
 
 

@@ -429,11 +429,11 @@ Partial Public Class FormVIAdminE
             Dim fechaV As Date = IIf(System.DBNull.Value.Equals(miSqlDataReader!fVigencia), "01/01/1900", miSqlDataReader!fVigencia)
             Dim fechaA As Date = System.DateTime.Now
             miSqlDataReader.Close()
+            Cierra_Coneccion()
 
             If Me.importCotizacion = "No chequea precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
-                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     ' From here the field holds the mode passed as @importCot to the import
@@ -444,7 +444,6 @@ Partial Public Class FormVIAdminE
             ElseIf Me.importCotizacion = "Obliga a modificar precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
-                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     Me.importCotizacion = "Actualiza"
@@ -453,7 +452,6 @@ Partial Public Class FormVIAdminE
             ElseIf fechaV > fechaA And Me.importCotizacion = "Modifica automáticamente precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
-                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     Me.importCotizacion = "NoActualiza"
@@ -462,16 +460,16 @@ Partial Public Class FormVIAdminE
             ElseIf fechaV < fechaA And Me.importCotizacion = "Modifica automáticamente precios actuales" Then
                 If VELTEVIK_varnum1 > 0 Then
                     If MsgBox("¿ Seguro que desea Importar Cotizacion ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
-                        Cierra_Coneccion()
                         Exit Sub
                     End If
                     Me.importCotizacion = "Actualiza"
                     ImportarCotiza()
                 End If
             End If
+        Else
+            miSqlDataReader.Close()
+            Cierra_Coneccion()
         End If
-        miSqlDataReader.Close()
-        Cierra_Coneccion()
     End Sub
 
     ''' <summary>

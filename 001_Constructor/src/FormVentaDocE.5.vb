@@ -199,16 +199,17 @@ Partial Public Class FormVentaDocE
                 End If
             End If
 
-            ' These calls sit outside the Read.Read test, so they run even when the procedure
-            ' returns no header row. They run before the reader is closed.
-            Call Llena_ConvMoneda()
-            Call Llena_DocCanc()
-            Call Verifica_Totales()
-
             Finally
                 If Read IsNot Nothing Then Read.Close()
                 Cierra_Coneccion()
             End Try
+
+            ' These calls sit outside the Read.Read test, so they run even when the procedure
+            ' returns no header row. They run after this connection is released, because each
+            ' opens its own.
+            Call Llena_ConvMoneda()
+            Call Llena_DocCanc()
+            Call Verifica_Totales()
 
             ' Llena_Detalle opens its own connection, so it is called only after this one has been
             ' released.
