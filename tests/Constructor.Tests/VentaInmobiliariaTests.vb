@@ -1154,68 +1154,52 @@ Public Class VentaInmobiliariaTests
         End Try
     End Sub
 
-    ' Financiamiento > Nuevo of Tesorería (FormVITesoreriaE) for an installment of 2 UF: the payment is saved with the
-    ' payment date picked (DTPFechaCobro), not the emission date.
+    ' A payment of Tesorería (FormVITesoreriaE), from Financiamiento > Nuevo, for the one installment (2 UF) of a new
+    ' financing of the sale admin: filled by llena, paid by cheque and saved; the saved payment's campo.
+    Private Shared Function PagoDeCuota(ByVal admin As Integer, ByVal llena As Action(Of FormVITesoreriaE), ByVal campo As String) As Object
+        Dim financiamiento As String = "0", pago As String = "0"
+        Using d As New Dialogos
+            Try
+                Dim idDet As String
+                Using f = NuevoFinanciamiento(admin, New Date(2027, 6, 20), "2")
+                    financiamiento = f.TxtIdFinanciamiento.Text
+                    idDet = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
+                End Using
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = financiamiento : VELTEVIK_LlaveActual3 = idDet
+                VELTEVIK_LlaveActual4 = 1 : VELTEVIK_LlaveActual7 = "Tesoreria" : VELTEVIK_LlaveActual8 = 0
+                Using t As New FormVITesoreriaE
+                    t.Show()
+                    llena(t)
+                    t.txttipodoc.Text = "Cheque"
+                    t.ButtonGrabar.PerformClick()
+                    pago = t.TxtIdTesoreria.Text
+                End Using
+                Return Ejecuta("SELECT " & campo & " FROM VITesoreria WHERE IdTesoreria = " & Val(pago))
+            Finally
+                Ejecuta("DELETE FROM VITesoreria WHERE IdTesoreria = " & Val(pago))
+                Ejecuta("DELETE FROM VIFinanciamientoDet WHERE IdFinanciamiento = " & Val(financiamiento))
+                Ejecuta("DELETE FROM VIFinanciamientoCab WHERE IdFinanciamiento = " & Val(financiamiento))
+            End Try
+        End Using
+    End Function
+
+    ' Tesorería of an installment: the payment is saved with the payment date picked (DTPFechaCobro), not the emission date.
     <Fact>
     Public Sub Pago_SeGrabaConSuFechaDeCobro()
         Iniciar()
-        Dim financiamiento As String = "0", pago As String = "0"
-        Using d As New Dialogos
-            Try
-                Dim idDet As String
-                Using f = NuevoFinanciamiento(9731, New Date(2027, 6, 20), "2")
-                    financiamiento = f.TxtIdFinanciamiento.Text
-                    idDet = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
-                End Using
-                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = financiamiento : VELTEVIK_LlaveActual3 = idDet
-                VELTEVIK_LlaveActual4 = 1 : VELTEVIK_LlaveActual7 = "Tesoreria" : VELTEVIK_LlaveActual8 = 0
-                Using t As New FormVITesoreriaE
-                    t.Show()
-                    t.DTPFechaCobro.Value = New Date(2027, 6, 15)
-                    t.txttipodoc.Text = "Cheque"
-                    t.ButtonGrabar.PerformClick()
-                    pago = t.TxtIdTesoreria.Text
-                End Using
-                Assert.Equal(New Date(2027, 6, 15), CDate(Ejecuta("SELECT Fecha FROM VITesoreria WHERE IdTesoreria = " & Val(pago))))
-            Finally
-                Ejecuta("DELETE FROM VITesoreria WHERE IdTesoreria = " & Val(pago))
-                Ejecuta("DELETE FROM VIFinanciamientoDet WHERE IdFinanciamiento = " & Val(financiamiento))
-                Ejecuta("DELETE FROM VIFinanciamientoCab WHERE IdFinanciamiento = " & Val(financiamiento))
-            End Try
-        End Using
+        Assert.Equal(New Date(2027, 6, 15), CDate(PagoDeCuota(9731, Sub(t) t.DTPFechaCobro.Value = New Date(2027, 6, 15), "Fecha")))
     End Sub
 
-    ' Tesorería of an installment (FormVITesoreriaE): 2 UF typed at a rate of 30000 make 60.000 pesos, which the payment
-    ' is saved with, not 60 (Val stopping at the thousands separator).
+    ' Tesorería of an installment: 2 UF typed at a rate of 30000 make 60.000 pesos, which the payment is saved with, not 60
+    ' (Val stopping at the thousands separator).
     <Fact>
     Public Sub Pago_GrabaLosPesosDeMilOMas()
         Iniciar()
-        Dim financiamiento As String = "0", pago As String = "0"
-        Using d As New Dialogos
-            Try
-                Dim idDet As String
-                Using f = NuevoFinanciamiento(9732, New Date(2027, 6, 20), "2")
-                    financiamiento = f.TxtIdFinanciamiento.Text
-                    idDet = CStr(Filas(f.DGVParametros).Single().Cells("IdDetFinanciamiento").Value)
-                End Using
-                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = financiamiento : VELTEVIK_LlaveActual3 = idDet
-                VELTEVIK_LlaveActual4 = 1 : VELTEVIK_LlaveActual7 = "Tesoreria" : VELTEVIK_LlaveActual8 = 0
-                Using t As New FormVITesoreriaE
-                    t.Show()
-                    t.txtparidadcobro.Text = "30000"
-                    t.txttotalcobrouf.Text = "2"
-                    GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t.txttotalcobrouf, {EventArgs.Empty})
-                    t.txttipodoc.Text = "Cheque"
-                    t.ButtonGrabar.PerformClick()
-                    pago = t.TxtIdTesoreria.Text
-                End Using
-                Assert.Equal(60000D, CDec(Ejecuta("SELECT ValorMoneda FROM VITesoreria WHERE IdTesoreria = " & Val(pago))))
-            Finally
-                Ejecuta("DELETE FROM VITesoreria WHERE IdTesoreria = " & Val(pago))
-                Ejecuta("DELETE FROM VIFinanciamientoDet WHERE IdFinanciamiento = " & Val(financiamiento))
-                Ejecuta("DELETE FROM VIFinanciamientoCab WHERE IdFinanciamiento = " & Val(financiamiento))
-            End Try
-        End Using
+        Assert.Equal(60000D, CDec(PagoDeCuota(9732, Sub(t)
+                                                        t.txtparidadcobro.Text = "30000"
+                                                        t.txttotalcobrouf.Text = "2"
+                                                        GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t.txttotalcobrouf, {EventArgs.Empty})
+                                                    End Sub, "ValorMoneda")))
     End Sub
 
 End Class

@@ -1014,16 +1014,21 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' The states (FormEEstados) and notes (FormEAuditoria) that the screens opened under d list, added to vistos.
+    Private Shared Sub EstadosYNotas(ByVal d As Dialogos, ByVal vistos As List(Of String))
+        d.AlVer = Sub(w)
+                      If TypeOf w Is FormEEstados Then vistos.AddRange(Filas(CType(w, FormEEstados).DGVRecursos).Select(Function(r) CStr(r.Cells("Estado").Value)))
+                      If TypeOf w Is FormEAuditoria Then vistos.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Notas").Value)))
+                  End Sub
+    End Sub
+
     ' Venta > Estado and Notas of the second of two documents show its own state and note, not the first's.
     <Fact>
     Public Sub Venta_EstadoYNotasDelDocumento()
         Iniciar()
         Dim vistos As New List(Of String)
         Using d As New Dialogos
-            d.AlVer = Sub(w)
-                          If TypeOf w Is FormEEstados Then vistos.AddRange(Filas(CType(w, FormEEstados).DGVRecursos).Select(Function(r) CStr(r.Cells("Estado").Value)))
-                          If TypeOf w Is FormEAuditoria Then vistos.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Notas").Value)))
-                      End Sub
+            EstadosYNotas(d, vistos)
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
             Using f As New FormVentaDocE
@@ -1046,10 +1051,7 @@ Public Class VentasTests
         Iniciar()
         Dim vistos As New List(Of String)
         Using d As New Dialogos
-            d.AlVer = Sub(w)
-                          If TypeOf w Is FormEEstados Then vistos.AddRange(Filas(CType(w, FormEEstados).DGVRecursos).Select(Function(r) CStr(r.Cells("Estado").Value)))
-                          If TypeOf w Is FormEAuditoria Then vistos.AddRange(Filas(CType(w, FormEAuditoria).DGVRecursos).Select(Function(r) CStr(r.Cells("Notas").Value)))
-                      End Sub
+            EstadosYNotas(d, vistos)
             VELTEVIK_AccionActual = "Nuevo"
             VELTEVIK_LlaveActual = 0
             Using f As New FormVentaDocE
