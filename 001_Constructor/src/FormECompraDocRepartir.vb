@@ -106,13 +106,6 @@ Public Class FormECompraDocRepartir
         TxtNombrePartida6.Text = ""
 
         wopcion = 0
-        ButtonGrabar.Enabled = False
-        ' A Text compared with 0 is converted to a number, so "0" and "0.00" both count as zero.
-        If TxtSaldo.Text = 0 Then
-            ButtonGrabar.Enabled = True
-        Else
-            ButtonGrabar.Enabled = False
-        End If
 
     End Sub
     ''' <summary>

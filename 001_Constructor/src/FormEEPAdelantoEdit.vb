@@ -228,7 +228,7 @@ Public Class FormEEPAdelantoEdit
         Catch ex As Exception
 
             If Rec IsNot Nothing AndAlso Not Rec.IsClosed Then Rec.Close()
-            If Conn IsNot Nothing AndAlso Conn.State = ConnectionState.Open Then Cierra_Coneccion()
+            Cierra_Coneccion()
 
             MsgBox(ex.ToString)
 

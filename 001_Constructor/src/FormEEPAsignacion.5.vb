@@ -48,7 +48,7 @@ Partial Public Class FormEEPAsignacion
                 Llena_Campos()
 
             Catch ex As Exception
-                If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then ModuloConstructor.Cierra_Coneccion()
+                ModuloConstructor.Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         Else
@@ -95,7 +95,7 @@ Partial Public Class FormEEPAsignacion
                 Llena_Campos()
 
             Catch ex As Exception
-                If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then ModuloConstructor.Cierra_Coneccion()
+                ModuloConstructor.Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         Else

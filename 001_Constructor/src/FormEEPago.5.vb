@@ -9,6 +9,24 @@ Partial Public Class FormEEPago
     Private GrabarOk As Boolean = False
 
     ''' <summary>
+    ''' A statement in state 1 (sent) whose content changed goes back to state 0 and is saved; only
+    ''' when the save succeeds are its approvers deleted, otherwise state 1 and the approval button
+    ''' are restored.
+    ''' </summary>
+    Private Sub Reinicia_Aprobacion()
+        If TxtEstadoAprobado.Text <> aEstadoAprobado(1) Then Exit Sub
+        TxtEstadoAprobado.Text = aEstadoAprobado(0)
+        ButtonAprobado.Enabled = False
+        Grabar()
+        If GrabarOk Then
+            Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
+        Else
+            TxtEstadoAprobado.Text = aEstadoAprobado(1)
+            ButtonAprobado.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Saves the header through TORVEREX_epcabeza_Grabar and writes the returned id and statement
     ''' number back into the form. Any exception is shown as a message and the method returns
     ''' normally. In that case the id fields keep their old values and Activa_Campos(3) is not
@@ -299,20 +317,10 @@ Partial Public Class FormEEPago
             ' reloaded.
             Suma(0)
             Llena_Campos()
-            If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
-                TxtEstadoAprobado.Text = aEstadoAprobado(0)
-                ButtonAprobado.Enabled = False
-                ' Grabar sends every header field from the text boxes. It therefore stays after
-                ' Suma(0) and Llena_Campos, or it would write back the totals as they stood before
-                ' the resource change.
-                Grabar()
-                If GrabarOk Then
-                    Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
-                Else
-                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
-                    ButtonAprobado.Enabled = True
-                End If
-            End If
+            ' Grabar sends every header field from the text boxes. It therefore stays after
+            ' Suma(0) and Llena_Campos, or it would write back the totals as they stood before
+            ' the resource change.
+            Reinicia_Aprobacion()
         Else
             MsgBox("Debe seleccionar un registro.", MsgBoxStyle.OkOnly)
         End If
@@ -348,17 +356,7 @@ Partial Public Class FormEEPago
             End If
             Suma(0)
             Llena_Campos()
-            If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
-                TxtEstadoAprobado.Text = aEstadoAprobado(0)
-                ButtonAprobado.Enabled = False
-                Grabar()
-                If GrabarOk Then
-                    Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
-                Else
-                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
-                    ButtonAprobado.Enabled = True
-                End If
-            End If
+            Reinicia_Aprobacion()
         Else
             MsgBox("Debe seleccionar un registro.", MsgBoxStyle.OkOnly)
         End If

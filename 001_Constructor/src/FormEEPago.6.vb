@@ -97,22 +97,8 @@ Partial Public Class FormEEPago
 
             Llena_Detalle()
 
-            ' Once the detail has been refreshed, a statement in state 1 goes back to state 0. It
-            ' is saved and then its approvers are deleted, and the approval button stays disabled.
-            If TxtEstadoAprobado.Text = aEstadoAprobado(1) Then
-
-                TxtEstadoAprobado.Text = aEstadoAprobado(0)
-                ButtonAprobado.Enabled = False
-
-                Me.Grabar()
-                If GrabarOk Then
-                    Borra_Aprobadores("Estado de Pago", Val(TxtIdEPCabeza.Text))
-                Else
-                    TxtEstadoAprobado.Text = aEstadoAprobado(1)
-                    ButtonAprobado.Enabled = True
-                End If
-
-            End If
+            ' Once the detail has been refreshed, a statement in state 1 goes back to state 0.
+            Reinicia_Aprobacion()
 
         Catch ex As Exception
             MsgBox(ex.ToString, 0, Nothing)

@@ -100,8 +100,7 @@ Public Class FormEEnvioInvitacionesPortal
             sqlParam6.Value = txtUsuarioInvitador.Text
             cmd_OC.Parameters.Add(sqlParam6)
 
-            Using rdr As SqlDataReader = cmd_OC.ExecuteReader()
-            End Using
+            cmd_OC.ExecuteReader().Close()
 
             Cierra_Coneccion()
 
@@ -112,9 +111,7 @@ Public Class FormEEnvioInvitacionesPortal
 
         Catch ex As Exception
             ' On any failure the full exception is shown and the form stays open with its data.
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then
-                Cierra_Coneccion()
-            End If
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 

@@ -76,8 +76,6 @@ Public Class FormEPartidasGrupo
             Exit Sub
         End If
 
-        If IsNothing(TreeView1.SelectedNode) Then Exit Sub
-
         ' Only leaf nodes may be deleted, so a group never loses its children this way.
         If TreeView1.SelectedNode.GetNodeCount(True) = 0 Then
             nodo = TreeView1.SelectedNode

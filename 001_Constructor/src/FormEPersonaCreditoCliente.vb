@@ -9,7 +9,6 @@ Imports Infragistics.Win.UltraWinGrid
 ''' </summary>
 Public Class FormEPersonaCreditoCliente
     Public mod_rut As String
-    Private grabado As Boolean
 
     Private Sub FormEPersonasProv_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
     End Sub
@@ -102,7 +101,6 @@ Public Class FormEPersonaCreditoCliente
     End Sub
 
     Private Sub Grabar()
-        grabado = False
         Try
             Abre_Coneccion()
             'Grabo encabezado
@@ -161,7 +159,6 @@ Public Class FormEPersonaCreditoCliente
             Dim Reader As SqlDataReader
             Reader = Comm.ExecuteReader
             Cierra_Coneccion()
-            grabado = True
             ' The form closes only when the procedure runs without an exception. On an exception,
             ' the message is shown and the form stays open.
             Me.Close()
@@ -235,11 +232,8 @@ Public Class FormEPersonaCreditoCliente
         ' Every check runs before this point, so each missing field gets its own message. Nothing
         ' is saved unless all of them pass.
         If camposOK = True Then
+            ' A saved form closes; one that failed keeps what was typed.
             Grabar()
-            If grabado Then
-                Llena_Campos()
-                Llena_Credito_Disp()
-            End If
         End If
 
     End Sub

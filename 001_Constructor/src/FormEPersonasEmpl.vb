@@ -199,7 +199,7 @@ Public Class FormEPersonasEmpl
             ' message.
             Me.Close()
         Catch e As Exception
-            If Conn IsNot Nothing Then Conn.Close()
+            Cierra_Coneccion()
             MsgBox(e.ToString())
         End Try
     End Sub

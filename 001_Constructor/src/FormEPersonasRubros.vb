@@ -81,7 +81,7 @@ Public Class FormEPersonasRubros
 
             Catch myerror As Exception
 
-                If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+                Cierra_Coneccion()
 
                 MsgBox(myerror.ToString)
 
@@ -135,7 +135,7 @@ Public Class FormEPersonasRubros
 
                 Catch myerror As Exception
 
-                    If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+                    Cierra_Coneccion()
 
                     MsgBox(myerror.ToString)
 

@@ -199,7 +199,6 @@ Partial Public Class FormEPresupuesto
             ButtonImportar.Enabled = False
             btnImportaPresupuesto.Enabled = False
             ButtonUtilidades.Enabled = False
-            ButtonDuplicar.Enabled = Valida_Usuario("C1", 2)
             ButtonInformes.Enabled = False
             PanelFecha.Visible = False
 

@@ -96,7 +96,7 @@ Public Class FormEPresupuestoArea1
                 TxtCantidad.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("Cantidad")) = True, 0, Reader.Item("Cantidad")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_Cantidad", dsN).ToString)
                 TxtVUnitario.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("VUnitario")) = True, 0, Reader.Item("VUnitario")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_VUnitario", dsN).ToString)
                 TxtSubTotal.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("Total")) = True, 0, Reader.Item("Total")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
-                TxtNeto.Text = Convert.ToDouble(IIf(System.DBNull.Value.Equals(Reader.Item("Total")) = True, 0, Reader.Item("Total")), InvariantCulture).ToString("N" + NParammBuscar("Can_ObraPresupArea_Total", dsN).ToString)
+                TxtNeto.Text = TxtSubTotal.Text
             End If
             Reader.Close()
 

@@ -288,8 +288,8 @@ Public Class FormEPresupuestoRecursosDet
 
     Private Sub DGVRecursos_DoubleClick(sender As Object, e As EventArgs) Handles DGVRecursos.DoubleClick
 
-        Dim FormERecursos As New FormERecursos
         If IsNothing(DGVRecursos.CurrentCell) Then Exit Sub
+        Dim FormERecursos As New FormERecursos
         VELTEVIK_AccionActual = "Editar"
         VELTEVIK_LlaveActual = DGVRecursos.Item("IdRec", DGVRecursos.CurrentCell.RowIndex).Value
         KeyBuscar = DGVRecursos.Item("Id", DGVRecursos.CurrentCell.RowIndex).Value

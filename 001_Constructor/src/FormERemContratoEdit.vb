@@ -115,9 +115,7 @@ Public Class FormERemContratoEdit
             ' the form stays open.
             Me.Close()
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then
-                Cierra_Coneccion()
-            End If
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub

@@ -350,8 +350,6 @@ Public Class FormERemDescargaNV
     ''' </summary>
     Private Sub Cargarcalcular()
         Try
-            TotalValor = 0
-            TotalPorcentaje = 0
             Dim contador As Integer = 0
             Dim sumaPorcentaje As Double = 0
             Dim sumaValor As Double = 0
@@ -376,8 +374,6 @@ Public Class FormERemDescargaNV
     ''' the amount or any percentage so stored values match the grid.
     ''' </summary>
     Private Sub calcular()
-        TotalValor = 0
-        TotalPorcentaje = 0
         Dim sumaPorcentaje As Double = 0
         Dim sumaValor As Double = 0
         For Each Item As DataGridViewRow In DGVBuscar.Rows

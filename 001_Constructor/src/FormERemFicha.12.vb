@@ -547,19 +547,14 @@ Partial Public Class FormERemFicha
         XANO = DateAndTime.Year(DtpFhastaVacaciones.Value) - DateAndTime.Year(DtpIngresoVacaciones.Value)
 
         ' One month is subtracted when the end day is before the start day, so the months count
-        ' only completed months.
+        ' only completed months. Leftover days use a 30-day month. Example: from day 10 to day 5
+        ' gives 30 - 10 + 5 + 1 = 26.
         If DateDiff("d", DtpIngresoVacaciones.Value, DtpFhastaVacaciones.Value) >= 1 And XDIAF >= XDIAI Then
             XMESES = DateAndTime.Month(DtpFhastaVacaciones.Value) - DateAndTime.Month(DtpIngresoVacaciones.Value) + XANO * 12
+            XDIAS = XDIAF - XDIAI + 1
         Else
             XMESES = DateAndTime.Month(DtpFhastaVacaciones.Value) - DateAndTime.Month(DtpIngresoVacaciones.Value) - 1 + XANO * 12
-        End If
-
-        ' Leftover days use a 30-day month. Example: from day 10 to day 5 gives 30 - 10 + 5 + 1 =
-        ' 26.
-        If XDIAF < XDIAI Or DateDiff("d", DtpIngresoVacaciones.Value, DtpFhastaVacaciones.Value) < 1 Then
             XDIAS = 30 - XDIAI + XDIAF + 1
-        Else
-            XDIAS = XDIAF - XDIAI + 1
         End If
 
         SumaVacaciones()

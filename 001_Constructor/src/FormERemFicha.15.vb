@@ -416,8 +416,6 @@ Partial Public Class FormERemFicha
             If DR.IsClosed = False Then
                 DR.Close()
             End If
-        Catch ex As Exception
-            Throw
         Finally
             ' The connection is closed on every path, including failures.
             Call Cierra_Coneccion()

@@ -194,7 +194,7 @@ Partial Public Class FormERemFicha
                 Dim PPorcCotVolAFP As New SqlParameter("@PorcCotVolAFP", SqlDbType.Money)
                 ' IsNumeric and CDbl both follow the regional decimal separator, so under a comma
                 ' decimal culture "0,5" is read as 0.5 and txtcotvolnoafp is used.
-                If CheckBoxCAFP.Checked = False AndAlso IsNumeric(txtcotvolnoafp.Text) AndAlso CDbl(txtcotvolnoafp.Text) > 0 Then
+                If CheckBoxCAFP.Checked = False AndAlso NumeroOCero(txtcotvolnoafp.Text) > 0 Then
                     PPorcCotVolAFP.Value = CDbl(txtcotvolnoafp.Text)
                 Else
                     PPorcCotVolAFP.Value = CDbl(TxtPorcCotVolAFP.Text)
@@ -225,7 +225,7 @@ Partial Public Class FormERemFicha
                     Dim PPorcCotVolAFP As New SqlParameter("@PorcCotVolAFP", SqlDbType.Money)
                     ' Unlike the Chile branch, txtcotvolnoafp wins here whenever it holds a
                     ' positive number, even with CheckBoxCAFP checked.
-                    If IsNumeric(txtcotvolnoafp.Text) AndAlso CDbl(txtcotvolnoafp.Text) > 0 Then
+                    If NumeroOCero(txtcotvolnoafp.Text) > 0 Then
                         PPorcCotVolAFP.Value = CDbl(txtcotvolnoafp.Text)
                     Else
                         PPorcCotVolAFP.Value = CDbl(TxtPorcCotVolAFP.Text)
@@ -252,7 +252,7 @@ Partial Public Class FormERemFicha
                     PMonedaCotVolAFP.Value = ComboMonedaCotVolAFP.Text
                     cmdInsertar.Parameters.Add(PMonedaCotVolAFP)
                     Dim PPorcCotVolAFP As New SqlParameter("@PorcCotVolAFP", SqlDbType.Money)
-                    If IsNumeric(txtcotvolnoafp.Text) AndAlso CDbl(txtcotvolnoafp.Text) > 0 Then
+                    If NumeroOCero(txtcotvolnoafp.Text) > 0 Then
                         PPorcCotVolAFP.Value = CDbl(txtcotvolnoafp.Text)
                     Else
                         PPorcCotVolAFP.Value = CDbl(TxtPorcCotVolAFP.Text)

@@ -51,15 +51,13 @@ Public Class FormERemFichaHistorico
             ' the record key from it.
             dgvHistoricoFichas.Columns("IdFicha").Visible = False
             Cierra_Coneccion()
-
-            ' This runs after both grids are bound. If anything above throws, the error is shown
-            ' and the buttons are set from whatever the grids hold.
-            Inicia_Campos()
         Catch ex As Exception
             Cierra_Coneccion()
             MessageBox.Show(ex.Message, "Importante", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Inicia_Campos()
         End Try
+        ' This runs after both grids are bound. If anything above throws, the error is shown
+        ' and the buttons are set from whatever the grids hold.
+        Inicia_Campos()
       
     End Sub
 

@@ -191,7 +191,7 @@ Public Class FormERemImpSubsidioMX
 			Activa_Campos(3)
 
 		Catch ex As Exception
-			If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+			Cierra_Coneccion()
 			MsgBox(ex.ToString)
 		End Try
 
@@ -281,7 +281,7 @@ Public Class FormERemImpSubsidioMX
             Me.Close()
 
         Catch ex As Exception
-            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub

@@ -312,7 +312,7 @@ Partial Public Class FormERemListadoPago
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
         Finally
-            If ModuloConstructor.Conn IsNot Nothing AndAlso ModuloConstructor.Conn.State <> ConnectionState.Closed Then ModuloConstructor.Cierra_Coneccion()
+            ModuloConstructor.Cierra_Coneccion()
             Me.Cursor = Cursors.Default
         End Try
 

@@ -97,13 +97,14 @@ Partial Public Class FormETrato
         End If
     End Sub
 
+    Private mGrabarOk As Boolean
+
     ''' <summary>
     ''' Sends the whole header to TORVEREX_tratocabeza_Grabar and copies the ids returned in the output
     ''' parameters back into TxtIdTCabeza and TxtNroTratoObra. Graba_Estados and Graba_Notas read
     ''' those boxes afterwards. Errors are only shown in a message box and in mGrabarOk, so
     ''' ButtonGrabar_Click skips states and notes when the save failed or TxtIdTCabeza is still 0.
     ''' </summary>
-    Private mGrabarOk As Boolean
     Private Sub Grabar()
         mGrabarOk = False
         Try

@@ -128,7 +128,7 @@ Partial Public Class FormETrato
 
                 Try
                     ' A failed delete is only shown in a message. The refresh and approval reset
-                    ' below still run; the note only after a delete.
+                    ' below still run; a delete sets the note's flag, which a failed one leaves as it was.
                     Cmd.ExecuteReader()
                     WModif_Detalle = True
                 Catch ex As Exception
@@ -272,7 +272,7 @@ Partial Public Class FormETrato
 
                 Try
                     ' A failed delete is only shown in a message. The refresh and approval reset
-                    ' below still run; the note only after a delete.
+                    ' below still run; a delete sets the note's flag, which a failed one leaves as it was.
                     Cmd.ExecuteReader()
                     WModif_Detalle1 = True
                 Catch ex As Exception

@@ -222,7 +222,8 @@ Public Class FormETratoCuadrillaEdit
             Errores = False
         End If
         ' This hits the database even when earlier checks already failed. It returns False after
-        ' an error, so a failed lookup does not block the save.
+        ' an error, so a failed lookup does not block the save. It is skipped when an existing
+        ' entry is saved with its id, ficha and CResultado unchanged.
         If Not (TxtIdTratero.Text <> "" AndAlso TxtIdTratero.Text = idOriginal AndAlso TxtNficha.Text = fichaOriginal AndAlso TxtCresultado.Text = resultadoOriginal) AndAlso validaexiste() Then
             MsgBox("Numero de Ficha ya existe")
             Errores = False

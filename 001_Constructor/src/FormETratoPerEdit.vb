@@ -154,9 +154,7 @@ Public Class FormETratoPerEdit
             cmd.Parameters.Add(par0)
             '
 
-            Dim myReader As SqlDataReader
-            myReader = cmd.ExecuteReader()
-            myReader.Close()
+            cmd.ExecuteNonQuery()
 
             ' For a new line, this is the key the procedure assigned.
             TxtIdTDetallePer.Text = par0.Value

@@ -69,15 +69,6 @@ Public Class FormErepartirNotaVenta
         txtNroNV6.Text = ""
         txtDescripcion6.Text = ""
         wopcion = 0
-        ButtonGrabar.Enabled = False
-
-        ' A string compared with a number is compared as a number, so "0.00" also counts as zero
-        ' here.
-        If TxtSaldo.Text = 0 Then
-            ButtonGrabar.Enabled = True
-        Else
-            ButtonGrabar.Enabled = False
-        End If
 
     End Sub
 

@@ -95,14 +95,11 @@ Public Class FormGObraConsumos
                 dv_buscador = New DataView(dta)
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Exit Sub
+            Finally
                 Cierra_Coneccion()
                 Cursor = Cursors.Default
-                Exit Sub
             End Try
-
-            Cierra_Coneccion()
-
-            Cursor = Cursors.Default
 
             DGVBuscar.DataSource = bs.DataSource
 

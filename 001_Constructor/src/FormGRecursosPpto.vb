@@ -153,18 +153,16 @@ Public Class FormGRecursosPpto
                 End If
             End If
 
-            wReader.Close()
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
             wReader.Close()
+            Cierra_Coneccion()
             DGVBuscar.DataSource = Nothing
             Me.Cursor = Cursors.Default
             MsgBox(ex.ToString)
             MsgBox(ex.Message)
         End Try
-
-        Cierra_Coneccion()
     End Sub
 
     Private Sub Imprimir()

@@ -286,7 +286,6 @@ Public Class FormGanEditar
                     col.Hidden = True
                 End If
             Next
-            Exit Sub
         End If
 
     End Sub
@@ -746,8 +745,8 @@ Public Class FormGanEditar
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim F As New FormEPresupuesto
         If IsNothing(DGVPartidas.ActiveRow) Then Exit Sub
+        Dim F As New FormEPresupuesto
         VELTEVIK_AccionActual = "Editar"
         VELTEVIK_LlaveActual = DGVPartidas.ActiveRow.Cells("A").Value
         F.ShowDialog()

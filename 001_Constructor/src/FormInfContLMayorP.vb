@@ -125,11 +125,10 @@ Public Class FormInfContLMayorP
         ' totals show 0.
         Try
             dat_buscar.Fill(wdatos)
-            bs_buscar.DataSource = wdatos
         Catch ex As Exception
-            bs_buscar.DataSource = wdatos
             MsgBox(ex.ToString)
         End Try
+        bs_buscar.DataSource = wdatos
         Call Cierra_Coneccion()
         ' The visible grid and the hidden Grilla share one DataTable. Grilla is the one exported
         ' to Excel.
@@ -180,7 +179,7 @@ Public Class FormInfContLMayorP
                 Else
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayorMesApaisado1.rpt")
                 End If
-            ElseIf ComboTipoInforme.Text = "Totalizado por Cuenta" Or ComboTipoInforme.Text = "Totalizado por Cuenta-Mes" Then
+            ElseIf ComboTipoInforme.Text = "Totalizado por Cuenta" Then
                 If CheckBoxFolio.Checked = False Then
                     rpt.Load(VELTEVIK_RutaInformes & "\Inf_LibrosContLMayor.rpt")
                 Else

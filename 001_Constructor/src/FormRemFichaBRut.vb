@@ -63,12 +63,12 @@ Public Class FormRemFichaBRut
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBox(ex.ToString)
-            Cierra_Coneccion()
             Exit Sub
+        Finally
+            Cierra_Coneccion()
         End Try
 
 
-        Cierra_Coneccion()
         Grilla.DataSource = bs.DataSource
         ' KeyBuscar holds the IdFicha last opened by Editar, so a new search reselects that
         ' record; "0" means none.

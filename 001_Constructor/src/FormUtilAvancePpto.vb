@@ -51,10 +51,7 @@ Public Class FormUtilAvancePpto
             ' "Si" fills the VarChar(2) exactly. A longer value would be cut to two characters.
             Dim Par43 As New SqlParameter("@Reenumera", SqlDbType.VarChar, 2) : Par43.Value = "Si" : Com3.Parameters.Add(Par43)
 
-            Using Com3
-                Using Rdr As SqlDataReader = Com3.ExecuteReader()
-                End Using
-            End Using
+            Com3.ExecuteReader().Close()
 
             MsgBox("Proceso Terminado.", MsgBoxStyle.OkOnly)
 
@@ -83,10 +80,7 @@ Public Class FormUtilAvancePpto
             Dim Par42 As New SqlParameter("@Obra", SqlDbType.VarChar, 10) : Par42.Value = Me.TxtObra2.Text : Com3.Parameters.Add(Par42)
             Dim Par43 As New SqlParameter("@Reenumera", SqlDbType.VarChar, 2) : Par43.Value = "Si" : Com3.Parameters.Add(Par43)
 
-            Using Com3
-                Using Rdr As SqlDataReader = Com3.ExecuteReader()
-                End Using
-            End Using
+            Com3.ExecuteReader().Close()
 
             MsgBox("Proceso Terminado.", MsgBoxStyle.OkOnly)
 

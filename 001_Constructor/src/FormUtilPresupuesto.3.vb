@@ -106,7 +106,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             ' Any failure from the database or from parameter conversion is shown here with full
             ' detail.
             MsgBox(ex.ToString)
@@ -151,7 +151,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -194,7 +194,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -293,7 +293,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -337,7 +337,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 
@@ -368,7 +368,7 @@ Partial Public Class FormUtilPresupuesto
             MsgBox("Proceso Terminado.")
 
         Catch ex As Exception
-            If Conn IsNot Nothing AndAlso Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
 

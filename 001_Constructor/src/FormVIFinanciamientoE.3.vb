@@ -46,7 +46,7 @@ Partial Public Class FormVIFinanciamientoE
             Me.Close()
 
         Catch ex As Exception
-            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -190,7 +190,7 @@ Partial Public Class FormVIFinanciamientoE
             txtIdDetFinanciamiento.Text = ParamIdFinanciamientoDetAct.Value
 
         Catch ex As Exception
-            If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+            Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class FormVIFinanciamientoE
                 End If
             End If
             Catch ex As Exception
-                If Conn.State <> ConnectionState.Closed Then Cierra_Coneccion()
+                Cierra_Coneccion()
                 MsgBox(ex.ToString)
             End Try
         End If

@@ -259,7 +259,6 @@ Public Class FormVIProductosE
                 End If
             End If
             Dr.Close()
-            Call Cierra_Coneccion()
 
 
         ElseIf wmodulo = "Empresa" Then
@@ -279,11 +278,9 @@ Public Class FormVIProductosE
                 End If
             End If
             Dr.Close()
-            Call Cierra_Coneccion()
 
-        Else
-            Call Cierra_Coneccion()
         End If
+        Call Cierra_Coneccion()
 
     End Sub
 

@@ -85,7 +85,6 @@ Public Class FormVIRecclasesEn
         If Control_Eliminacion("ClaseProductoVI", Mid(TreeView1.SelectedNode.Text, 1, wn1 + wn2 + wn3 + wn4 + wn5)) = "No" Then
             MsgBox("El registro esta en uso. No se puede eliminar.")
         Else
-            If IsNothing(TreeView1.SelectedNode) Then Exit Sub
             ' Only leaf nodes can be deleted, so children must be removed first.
             If TreeView1.SelectedNode.GetNodeCount(True) = 0 Then
                 Dim NodoSeleccionado As TreeNode

@@ -294,10 +294,6 @@ Public Class FormVISeguimientoB
 
     Private Sub DGVBuscar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
 
-        If MOD_AccionActual = "Seleccionar" Then
-            Editar("Seleccionar")
-        Else
-            Editar("Editar")
-        End If
+        DGVBuscar_DoubleClick(sender, e)
     End Sub
 End Class

@@ -269,10 +269,6 @@ Public Class FormVISeguimientoBAct
     ''' Clicking a cell's text acts like a double-click.
     ''' </summary>
     Private Sub DGVBuscar_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVBuscar.CellContentClick
-        If MOD_AccionActual = "Seleccionar" Then
-            Editar("Seleccionar")
-        Else
-            Editar("Editar")
-        End If
+        DGVBuscar_DoubleClick(sender, e)
     End Sub
 End Class

@@ -42,12 +42,12 @@ Public Class FormVITesoreriaE
         ' value for the payment date.
         txtparidadcobro.Text = ObtieneValorMoneda(VELTEVIK_Fecha, "UF").ToString("N2")
         Llena_Detalle()
-        If Val(TxtIdTesoreria.Text) = 0 Then TotalizaMontosPagar()
         ' A nonzero treasury id means an existing payment, so it opens read-only. Zero opens in
-        ' create mode.
+        ' create mode, with the amounts to pay totalled.
         If Val(TxtIdTesoreria.Text) <> 0 Then
             Activa_Campos(3)
         Else
+            TotalizaMontosPagar()
             Activa_Campos(1)
         End If
     End Sub

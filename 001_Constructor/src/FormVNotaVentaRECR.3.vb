@@ -311,12 +311,13 @@ Partial Class FormVNotaVentaRECR
 
             ' The factor is rounded to two decimals before use. With factor 1, the minimum
             ' quantity equals the quantity and the minimum price equals the price.
-            TxtCantMinima.Text = CDbl(TxtCantidad.Text) * CDbl(CDbl(TxtFactor.Text).ToString("N2"))
+            Dim wfactor As Double = CDbl(CDbl(TxtFactor.Text).ToString("N2"))
+            TxtCantMinima.Text = CDbl(TxtCantidad.Text) * wfactor
 
-            If CDbl(CDbl(TxtFactor.Text).ToString("N2")) = 0 Then
+            If wfactor = 0 Then
                 TxtPrecMinimo.Text = 0
             Else
-                TxtPrecMinimo.Text = (CDbl(TxtPrecio.Text) / CDbl(CDbl(TxtFactor.Text).ToString("N2")))
+                TxtPrecMinimo.Text = (CDbl(TxtPrecio.Text) / wfactor)
             End If
             TxtSubTotalImp.Text = MontoConIGV(TxtSubTot.Text, 0, 1, 0).ToString("N2")
 

@@ -327,16 +327,13 @@ Public Class FormVentaDocB
         da.SelectCommand.Parameters.AddWithValue("@Empresa", VELTEVIK_Empresa & "")
         Try
             da.Fill(dt, "obras")
-        Catch
+        Finally
             Cierra_Coneccion()
-            Throw
         End Try
 
         ComboObra.DataSource = dt.Tables("obras")
         ComboObra.DisplayMember = "Obra"
         ComboObra.ValueMember = "Obra"
-
-        Cierra_Coneccion()
 
 
     End Sub

@@ -156,7 +156,6 @@ Partial Public Class FormVentaNVporFacturar
         Dim nGrabados As Integer = 0
         Try
             Dim nIdCabezaDoc As Integer
-            nGrabados = 0
             For Each rgCab In dtCabeza.Rows
                 Dim rsDet() As DataRow
                 nIdCabezaDoc = 0

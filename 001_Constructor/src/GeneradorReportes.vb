@@ -81,12 +81,9 @@ Public Class GeneradorReportes
             AdaptadorTabla.Fill(Tabla)
 
 
-        Catch ex As Exception
-            ' Any failure is rethrown after the connection is closed, so callers can tell an
-            ' error from an empty result.
-            Tabla = New DataTable
-            Throw
         Finally
+            ' Any failure reaches the caller after the connection is closed, so callers can tell
+            ' an error from an empty result.
             If Conex.State = ConnectionState.Open Then Conex.Close()
         End Try
         Return Tabla

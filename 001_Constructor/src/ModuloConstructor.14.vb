@@ -23,7 +23,8 @@ Partial Module ModuloConstructor
 
     ''' <summary>
     ''' Accepts only a 10-character string that Long.TryParse can read, whose first two digits
-    ''' form a code from 01 to 23 and whose third digit is below 6; anything else returns False.
+    ''' form a code from 01 to 23, whose third digit is below 6 and whose tenth digit is the
+    ''' weighted mod-10 check digit of the first nine; anything else returns False.
     ''' </summary>
     Function VerificacionCedula(ByVal Cedula As String) As Boolean
         Dim DigNum = 0

@@ -191,8 +191,6 @@ Partial Module ModuloConstructor
                 Dim fileContents() As Byte = System.IO.File.ReadAllBytes(Path_Archivo)
                 Using requestStream As System.IO.Stream = demoRequest.GetRequestStream()
                     requestStream.Write(fileContents, 0, fileContents.Length)
-                    requestStream.Close()
-                    requestStream.Dispose()
                 End Using
                 MessageBox.Show("El archivo se ha enviado correctamente", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As System.Exception
