@@ -213,6 +213,37 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' Tesoreria > Enviar of a saved movement, with a contact for its receipts: the receipt goes out as a PDF by mail and
+    ' the screen says so, with no error after it.
+    <Fact>
+    Public Sub Tesoreria_EnviarMandaElRecibo()
+        Iniciar()
+        ' The installed program's folder for the PDFs it mails.
+        IO.Directory.CreateDirectory(VELTEVIK_RutaTemporales)
+        Ejecuta("INSERT INTO VIContactosInformes (NomContacto, Email) VALUES ('Caja 97', 'caja97@demo.cl')")
+        Dim carpeta As String = Environment.GetEnvironmentVariable("CARPETA_CORREO")
+        Dim antes = IO.Directory.GetFiles(carpeta).Length
+        Try
+            Using d As New Dialogos
+                Dim financiamiento As String
+                Using f = NuevoFinanciamiento(9778, New Date(2027, 5, 20), "100")
+                    financiamiento = f.TxtIdFinanciamiento.Text
+                End Using
+                VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = financiamiento : VELTEVIK_LlaveActual4 = 1 : VELTEVIK_LlaveActual8 = 0
+                Using t As New FormVITesoreriaE2
+                    t.Show()
+                    t.ButtonGrabar.PerformClick()
+                    d.Vistos.Clear()
+                    t.ButtonEnviar.PerformClick()
+                End Using
+                Assert.Equal({"MessageBoxForm: Se envió PDF tesoreria"}, d.Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")))
+            End Using
+            Assert.Contains("caja97@demo.cl", IO.File.ReadAllText(IO.Directory.GetFiles(carpeta).OrderBy(Function(f) f).Skip(antes).Single()))
+        Finally
+            Ejecuta("DELETE FROM VIContactosInformes WHERE Email = 'caja97@demo.cl'")
+        End Try
+    End Sub
+
     ' Tesoreria: a movement's total is its payments' sum as they are stored: beside a payment Recálculo left at 38,9561,
     ' one of 10 more makes it 48,9561, not the 48,96 its box shows, so a later Recálculo moves it from the payments' own.
     <Fact>
