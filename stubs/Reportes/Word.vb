@@ -180,10 +180,10 @@ Namespace Microsoft.Office.Interop.Word
         ''' the arguments between FindText and ReplaceWith empty; they are not used.
         ''' </summary>
         Public Function Execute(Optional ByVal FindText As Object = Nothing,
-                                Optional ByVal Opcion2 As Object = Nothing, Optional ByVal Opcion3 As Object = Nothing,
-                                Optional ByVal Opcion4 As Object = Nothing, Optional ByVal Opcion5 As Object = Nothing,
-                                Optional ByVal Opcion6 As Object = Nothing, Optional ByVal Opcion7 As Object = Nothing,
-                                Optional ByVal Opcion8 As Object = Nothing, Optional ByVal Opcion9 As Object = Nothing,
+                                Optional ByVal MatchCase As Object = Nothing, Optional ByVal MatchWholeWord As Object = Nothing,
+                                Optional ByVal MatchWildcards As Object = Nothing, Optional ByVal MatchSoundsLike As Object = Nothing,
+                                Optional ByVal MatchAllWordForms As Object = Nothing, Optional ByVal Forward As Object = Nothing,
+                                Optional ByVal Wrap As Object = Nothing, Optional ByVal Format As Object = Nothing,
                                 Optional ByVal ReplaceWith As Object = Nothing, Optional ByVal Replace As Object = Nothing) As Boolean
             Dim buscado = Convert.ToString(FindText)
             If buscado = "" Then Return False
