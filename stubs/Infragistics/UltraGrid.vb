@@ -95,12 +95,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Friend ReadOnly Property RowsIfBuilt As RowsCollection
-            Get
-                Return _rows
-            End Get
-        End Property
-
         Public Overrides Property AllowDrop As Boolean
             Get
                 Return MyBase.AllowDrop

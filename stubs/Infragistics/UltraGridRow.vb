@@ -178,7 +178,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>True for the rows of the first band, which the grid shows.</summary>
         Friend ReadOnly Property IsShown As Boolean
             Get
-                Return _parent Is _grid.RowsIfBuilt
+                Return _parent Is _grid.Rows
             End Get
         End Property
 
