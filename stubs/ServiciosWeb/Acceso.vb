@@ -71,10 +71,10 @@ Module Acceso
     Public Sub Semilla(ByVal ctx As HttpListenerContext)
         Dim basic As String = Autorizacion(ctx, "Basic")
         If String.IsNullOrEmpty(basic) Then
-            Responder(ctx, 401, "text/plain", "Falta Authorization Basic")
+            Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Falta Authorization Basic")
             Return
         End If
-        Responder(ctx, 200, "text/plain", Guid.NewGuid().ToString("N"))
+        Responder(ctx, HttpStatusCode.OK, "text/plain", Guid.NewGuid().ToString("N"))
     End Sub
 
     ''' <summary>
@@ -83,7 +83,7 @@ Module Acceso
     ''' </summary>
     Public Sub Token(ByVal ctx As HttpListenerContext, ByVal cuerpo As String)
         If Autorizacion(ctx, "Basic") Is Nothing Then
-            Responder(ctx, 401, "text/plain", "Falta Authorization Basic")
+            Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Falta Authorization Basic")
             Return
         End If
         Dim claveCifrado As String = System.Configuration.ConfigurationManager.AppSettings("Key3Des")
@@ -91,7 +91,7 @@ Module Acceso
         Try
             j = JObject.Parse(cuerpo)
         Catch ex As Exception
-            Responder(ctx, 400, "text/plain", "JSON incorrecto: " & ex.Message)
+            Responder(ctx, HttpStatusCode.BadRequest, "text/plain", "JSON incorrecto: " & ex.Message)
             Return
         End Try
         Dim k1 As String = CStr(j("key1")), k2 As String = CStr(j("key2")), k3 As String = CStr(j("key3"))
@@ -104,12 +104,12 @@ Module Acceso
                         Vence(t) = DateTime.Now.AddHours(1)
                     End SyncLock
                     Console.WriteLine("  token para " & u.Cliente & "/" & u.Usuario)
-                    Responder(ctx, 200, "text/plain", t)
+                    Responder(ctx, HttpStatusCode.OK, "text/plain", t)
                     Return
                 End If
             Next
         End If
-        Responder(ctx, 401, "text/plain", "Usuario no autorizado")
+        Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Usuario no autorizado")
     End Sub
 
     ''' <summary>
@@ -119,20 +119,20 @@ Module Acceso
     Public Sub GetAccesosActualizador(ByVal ctx As HttpListenerContext, ByVal cuerpo As String)
         Dim u As Usuario = UsuarioDelToken(ctx)
         If u Is Nothing Then
-            Responder(ctx, 401, "text/plain", "Token no valido")
+            Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Token no valido")
             Return
         End If
-        Responder(ctx, 200, "application/json", JsonConvert.SerializeObject(New With {.Codigo = 0, .Dato = u.Cliente, .Observacion = u.Version}))
+        Responder(ctx, HttpStatusCode.OK, "application/json", JsonConvert.SerializeObject(New With {.Codigo = 0, .Dato = u.Cliente, .Observacion = u.Version}))
     End Sub
 
     ''' <summary>Login/GetAccesos: the accesses of the Bearer token's user, as a list of Respuesta.</summary>
     Public Sub GetAccesos(ByVal ctx As HttpListenerContext)
         Dim u As Usuario = UsuarioDelToken(ctx)
         If u Is Nothing Then
-            Responder(ctx, 401, "text/plain", "Token no valido")
+            Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Token no valido")
             Return
         End If
-        Responder(ctx, 200, "application/json", JsonConvert.SerializeObject({New With {.Codigo = 0, .Dato = u.Cliente, .Observacion = u.Version}}))
+        Responder(ctx, HttpStatusCode.OK, "application/json", JsonConvert.SerializeObject({New With {.Codigo = 0, .Dato = u.Cliente, .Observacion = u.Version}}))
     End Sub
 
     ''' <summary>
@@ -146,9 +146,9 @@ Module Acceso
         Catch
         End Try
         If j Is Nothing OrElse j("payload") Is Nothing OrElse j("key") Is Nothing Then
-            Responder(ctx, 200, "application/json", JsonConvert.SerializeObject(New With {.Codigo = 2, .Dato = "", .Observacion = "Falta payload o key"}))
+            Responder(ctx, HttpStatusCode.OK, "application/json", JsonConvert.SerializeObject(New With {.Codigo = 2, .Dato = "", .Observacion = "Falta payload o key"}))
         Else
-            Responder(ctx, 200, "application/json", JsonConvert.SerializeObject(New With {.Codigo = 1, .Dato = "", .Observacion = "El payload viene cifrado con una clave que este servidor no tiene"}))
+            Responder(ctx, HttpStatusCode.OK, "application/json", JsonConvert.SerializeObject(New With {.Codigo = 1, .Dato = "", .Observacion = "El payload viene cifrado con una clave que este servidor no tiene"}))
         End If
     End Sub
 

@@ -62,11 +62,11 @@ Module PlanOK
         Dim basic As String = ctx.Request.Headers("Authorization")
         Dim esperado As String = "Basic " & Convert.ToBase64String(Encoding.UTF8.GetBytes(Ajuste("planokUsuario", "demo") & ":" & Ajuste("planokClave", "demo")))
         If basic <> esperado Then
-            Programa.Responder(ctx, 401, "text/plain", "Usuario o clave incorrectos")
+            Programa.Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Usuario o clave incorrectos")
             Return
         End If
         If q("Key") <> Ajuste("planokKey", "") Then
-            Programa.Responder(ctx, 401, "text/plain", "Key incorrecta")
+            Programa.Responder(ctx, HttpStatusCode.Unauthorized, "text/plain", "Key incorrecta")
             Return
         End If
 
@@ -75,7 +75,7 @@ Module PlanOK
         If operacion.Equals("MarcaPagos", StringComparison.OrdinalIgnoreCase) Then
             elegidos = pagos.Where(Function(p) p.ContainsKey("codigo_pago") AndAlso p("codigo_pago") = q("IdPago")).ToList()
             If elegidos.Count = 0 Then
-                Programa.Responder(ctx, 404, "text/plain", "No existe el pago " & q("IdPago"))
+                Programa.Responder(ctx, HttpStatusCode.NotFound, "text/plain", "No existe el pago " & q("IdPago"))
                 Return
             End If
             SyncLock Marcas
@@ -85,7 +85,7 @@ Module PlanOK
         Else
             elegidos = pagos.Where(Function(p) p.ContainsKey(Negocio) AndAlso p(Negocio) = q("IdNegocio")).ToList()
         End If
-        Programa.Responder(ctx, 200, "application/json", JsonConvert.SerializeObject(Documento(elegidos)))
+        Programa.Responder(ctx, HttpStatusCode.OK, "application/json", JsonConvert.SerializeObject(Documento(elegidos)))
     End Sub
 
     ' <pagos><pago>...</pago>...</pagos> as the service writes it, with its declaration.

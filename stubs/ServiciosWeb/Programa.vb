@@ -51,7 +51,7 @@ Module Programa
             Catch ex As Exception
                 Console.WriteLine("  error: " & ex.Message)
                 Try
-                    Responder(ctx, 500, "text/plain", ex.Message)
+                    Responder(ctx, HttpStatusCode.InternalServerError, "text/plain", ex.Message)
                 Catch
                 End Try
             End Try
@@ -97,7 +97,7 @@ Module Programa
             Case "PLANOK/PAGOS", "PLANOK/MARCAPAGOS"
                 PlanOK.Atender(ctx, partes(partes.Length - 1))
             Case Else
-                Responder(ctx, 404, "text/plain", "No existe: " & ruta)
+                Responder(ctx, HttpStatusCode.NotFound, "text/plain", "No existe: " & ruta)
         End Select
     End Sub
 

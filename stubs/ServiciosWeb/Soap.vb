@@ -775,11 +775,11 @@ Module Soap
     Public Sub PdfRecibido(ByVal ctx As HttpListenerContext, ByVal carpeta As String, ByVal id As String)
         Dim r As Recepciones.Recepcion = Recepciones.PorId(Path.Combine(CarpetaDatos, Path.GetFileName(carpeta)), id)
         If r Is Nothing Then
-            Responder(ctx, 404, "text/plain", "No existe la recepcion " & id)
+            Responder(ctx, HttpStatusCode.NotFound, "text/plain", "No existe la recepcion " & id)
             Return
         End If
         Dim bytes As Byte() = Pdf(Lineas(r.Dte))
-        ctx.Response.StatusCode = 200
+        ctx.Response.StatusCode = HttpStatusCode.OK
         ctx.Response.ContentType = "application/pdf"
         ctx.Response.ContentLength64 = bytes.Length
         ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
@@ -882,10 +882,10 @@ Module Soap
     Public Sub ArchivoCesion(ByVal ctx As HttpListenerContext, ByVal carpeta As String, ByVal nombre As String)
         Dim archivo As String = Path.Combine(CarpetaDatos, Path.GetFileName(carpeta), "cesiones", Path.GetFileName(nombre))
         If Not File.Exists(archivo) Then
-            Responder(ctx, 404, "text/plain", "No existe " & nombre)
+            Responder(ctx, HttpStatusCode.NotFound, "text/plain", "No existe " & nombre)
             Return
         End If
-        Responder(ctx, 200, "text/xml", File.ReadAllText(archivo))
+        Responder(ctx, HttpStatusCode.OK, "text/xml", File.ReadAllText(archivo))
     End Sub
 
     ''' <summary>
@@ -950,7 +950,7 @@ Module Soap
                       End Sub)
     End Sub
 
-    Private Sub Envolver(ByVal ctx As HttpListenerContext, ByVal cuerpo As Action(Of XmlWriter), Optional ByVal estado As Integer = 200)
+    Private Sub Envolver(ByVal ctx As HttpListenerContext, ByVal cuerpo As Action(Of XmlWriter), Optional ByVal estado As Integer = HttpStatusCode.OK)
         Dim sb As New StringBuilder()
         Using w As XmlWriter = XmlWriter.Create(sb, New XmlWriterSettings With {.OmitXmlDeclaration = True})
             w.WriteStartElement("soap", "Envelope", NsSoap)
@@ -970,7 +970,7 @@ Module Soap
                           w.WriteElementString("faultstring", mensaje)
                           w.WriteElementString("detail", "")
                           w.WriteEndElement()
-                      End Sub, 500)
+                      End Sub, HttpStatusCode.InternalServerError)
     End Sub
 
 #End Region
