@@ -1,6 +1,6 @@
 ' Stand-in for the PlanOK payments service (see Programa.vb) that Vouchers Masivos 2
 ' (FormEContPagoM4) calls through GetWsDataPlanOK_ListaPagos and GetWsDataPlanOK_MarcaPagos
-' (ModuloConstructor.17.vb), at the address of Admin_PlanOK.POKuRLaPIaURA:
+' (ModuloConstructor), at the address of Admin_PlanOK.POKuRLaPIaURA:
 '   GET <address>Pagos?Key=..&IdNegocio=..                 the payments of that business
 '   GET <address>MarcaPagos?Key=..&IdPago=..&TipoAccion=..  marks one payment with that action
 ' Both take the key of the setting "planokKey" in Key and the Basic user:password of the settings
