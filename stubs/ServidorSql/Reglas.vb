@@ -96,7 +96,7 @@
 '                                       a line of a document imported line by line, its header made
 '                                       the first time: Reglas.Ventas.vb
 '   traeoc <Lines>, facturaliq <Table>  an order's lines brought into a purchase document, a machine
-'                                       liquidation's invoice: Reglas.ParteRE.vb
+'                                       liquidation's invoice: Reglas.OrdenLiquidacion.vb
 '   centraliza, centralizames, remcentraliza, traslada, lineaslibro, importa
 '                                       a book document's or a month's vouchers, the payroll's voucher, a
 '                                       work's document into a book, a book document's line and amounts, a
@@ -180,7 +180,7 @@ Partial Public Class Interprete
         Next
         Select Case cabeza(0).ToLowerInvariant()
             Case "calendario", "consumos"
-                Return ReglaG(nombre, cabeza, cambios, t, args, resp)
+                Return ReglaCalendarioConsumos(nombre, cabeza, cambios, t, args, resp)
             Case "busca"
                 Renombra(t, args)
                 Dim filas = Filtra(t, args, nombre, "regla").Where(Function(f) Cumple(t, f, Fijos(cabeza, 2), args)).ToList()

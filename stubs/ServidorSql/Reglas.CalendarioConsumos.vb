@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (part G's rule forms, issue 39): the rooms' calendar of the sales notes, the
+' Stand-in for SQL Server (rule forms): the rooms' calendar of the sales notes, the
 ' store exits charged to an area and item, and plain SQL's column names that the schema's aliases give
 ' another name.
 '   calendario <Lines> <RoomCol> <FromCol> <ToCol> <Header> <Key> [<Rooms> <RoomsCol>]
@@ -21,7 +21,7 @@ Imports System.Globalization
 Partial Public Class Interprete
 
     ' True when the form is one of this file's and it answered.
-    Private Function ReglaG(ByVal nombre As String, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
+    Private Function ReglaCalendarioConsumos(ByVal nombre As String, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal t As Tabla, ByVal args As List(Of Argumento), ByVal resp As Respuesta) As Boolean
         Select Case cabeza(0).ToLowerInvariant()
             Case "calendario"
                 resp.Conjuntos.Add(Calendario(cabeza, t, args))

@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (round 2, part R-e): the rules its callers show that the forms of Reglas.vb
+' Stand-in for SQL Server (purchase documents from orders and machine liquidations): the rules its callers show that the forms of Reglas.vb
 ' can't state:
 '   traeoc compdocdetalle
 '                     TORVEREX_compdocdetalle_GrabarOCComp (Documentos de Compra, lines from an order:
