@@ -50,7 +50,7 @@ Public Class Tabla
     End Function
 
     ' Per Id... column, the largest number given: as SQL Server's identity, an id is never given
-    ' twice, not even after its row is deleted (issue 76: a new sale listed the deleted one's states).
+    ' twice, not even after its row is deleted (else a new sale lists the deleted one's states).
     Private Dados As New Dictionary(Of String, Long)(StringComparer.OrdinalIgnoreCase)
 
     Public Function Identidad(ByVal col As String, ByVal n As Long) As Long

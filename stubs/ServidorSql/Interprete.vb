@@ -634,7 +634,7 @@ Partial Public Class Interprete
             ' A declared Id... key of the table that the save does not pass is numbered, as an INSERT
             ' does (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that
             ' Id; madjuntos: IdAdjunto; a PlanOK payment saved by its code: IdDetPago), and so is one its
-            ' `numera` line numbers (issue 81: a budget folder's Carpeta).
+            ' `numera` line numbers (a budget folder's Carpeta).
             Dim propia = Almacen.Claves(t.Nombre).Select(Function(c) c.Split("="c)(0).Trim()).ToList()
             Dim numera As Dictionary(Of String, List(Of String)) = Nothing
             Almacen.NumeraTabla.TryGetValue(t.Nombre, numera)
@@ -642,7 +642,7 @@ Partial Public Class Interprete
                 clave = propia(0)
                 numeradas.Add(clave)
             End If
-            ' A column of the table's `numera` line given 0 or empty (issue 76: a new quote's NroCotObra).
+            ' A column of the table's `numera` line given 0 or empty (a new quote's NroCotObra).
             If numera IsNot Nothing Then numeradas.AddRange(nombrados.Where(Function(a) numera.ContainsKey(a.Nombre) AndAlso
                 (Valores.Vacio(a.Nombre, a.Valor) OrElse EsCero(a.Valor)) AndAlso Not numeradas.Contains(a.Nombre, StringComparer.OrdinalIgnoreCase)).Select(Function(a) a.Nombre).ToList())
             ' Numbers the caller asks back.

@@ -134,7 +134,7 @@ Partial Public Class Interprete
     ' reparte <Lines> <Key> <QtyArg> <Amount>[,<Amount>...] [Col=@Arg...]: the line of the Key argument copied with the next
     ' Key, its quantity (the column of the QtyArg's name) the argument's and each Amount in proportion to it (at the line's
     ' price and discount), and each Col the argument's where the caller passes one not empty or 0: one slot of a purchase
-    ' document line split over areas and items (FormECompraDocRepartir) or sales notes (FormErepartirNotaVenta), issue 86.
+    ' document line split over areas and items (FormECompraDocRepartir) or sales notes (FormErepartirNotaVenta).
     Private Sub RepartirLinea(ByVal nombre As String, ByVal cabeza() As String, ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, cabeza(1)), clave As String = cabeza(2)
         Dim a As Argumento = Arg(args, clave), cantidad As Argumento = Arg(args, cabeza(3))

@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (issue 45: the centralisations and a work's documents brought into the books):
+' Stand-in for SQL Server (the centralisations and a work's documents brought into the books):
 ' rule forms of `regla` lines that make a voucher (contmovtocabeza with its contmovtodetalle lines) or a
 ' book document (contlibrocabeza with its contlibrodetalle lines) from the records their callers show:
 '   centraliza <Books>                  TORVEREX_contlibrocabeza_centralizar @Idlibrocabeza, @estadocont,

@@ -70,7 +70,7 @@ Partial Public Class Interprete
             OrderByDescending(Function(f) ANumero(Campo(f, "NroEP"))).ThenByDescending(Function(f) ANumero(Campo(f, "IdEPCabeza"))).ToList()
     End Function
 
-    ' Issue 83 (LlenarEP, Reglas.Obra.vb): the IdEPDetalle of the lines <Lines> the contract's earlier payment states hold of
+    ' LlenarEP (Reglas.Obra.vb): the IdEPDetalle of the lines <Lines> the contract's earlier payment states hold of
     ' the same assignment line (IdEPAdminDet) as the line idEPDetalle.
     Private Function LineasAnterioresEP(ByVal lineas As String, ByVal idEPDetalle As Object) As List(Of Object)
         Dim t As Tabla = Almacen.ObtenTabla(BaseDatos, lineas)

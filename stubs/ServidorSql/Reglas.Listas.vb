@@ -22,7 +22,7 @@
 '   fila <Proc> <Col>=@Arg [<Arg>...] [: Name = term [+|- term]..., ...]
 '       the rows the rule of procedure <Proc> answers for the Args named (the others select nothing) whose Col
 '       holds @Arg's value, none where it is empty or 0: the row a screen picked from that list, read back by its
-'       id with the figures the list gave it (a document line's balance to invoice, issue 87); after the colon,
+'       id with the figures the list gave it (a document line's balance to invoice); after the colon,
 '       columns worked out on it, a term a number, @Arg, a column or Col*Col (a rate of none counting 1)
 Imports System.Globalization
 Imports System.Text.RegularExpressions
@@ -84,7 +84,7 @@ Partial Public Class Interprete
         Return filas.Where(Function(f) Cumple(vista, f, fijas, args) AndAlso EnRango(f, rangos)).ToList()
     End Function
 
-    ' marca <Table> <Key> <Search>: Col = value, ...: Despacho de Documentos' Selec.Todos (issue 86) marks the documents its
+    ' marca <Table> <Key> <Search>: Col = value, ...: Despacho de Documentos' Selec.Todos marks the documents its
     ' list (TORVEREX_CompDocCabeza_buscarDespacho) shows for the same filters with the dispatch number and place.
     Private Sub Marca(ByVal t As Tabla, ByVal cabeza() As String, ByVal cambios As List(Of String()), ByVal args As List(Of Argumento), ByVal resp As Respuesta)
         Dim dados = args.Where(Function(a) a.Nombre IsNot Nothing AndAlso cambios.Any(Function(x) x(1).StartsWith("@") AndAlso String.Equals(NombreDe(x(1)), a.Nombre, StringComparison.OrdinalIgnoreCase))).ToList()

@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server (the rules of a work's budget resources, critical stock and locations that the
-' forms of Reglas.vb can't state, as their callers show them; issue 61):
+' forms of Reglas.vb can't state, as their callers show them):
 '   recursosppto <Analysis>
 '                     TORVEREX_obrapresupanalisis_VerRecursos (Llenar desde Ppto and the other pickers of the
 '                     budget's resources; VerRecursos2, the store movements' picker, given the work's budget, 0

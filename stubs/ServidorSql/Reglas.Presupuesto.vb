@@ -122,7 +122,7 @@ Partial Public Class Interprete
     End Sub
     ' carpetas <Folders> in a rango's head: the folders of the arguments' client and company made inside the one @Carpeta
     ' names (their CarpetaRaiz; empty: the root), each a row of its Carpeta with its Nombre as NombrePpto and IdPpto and
-    ' NroPpto 0, as FormBPresupuesto tells a folder from a budget (issue 81).
+    ' NroPpto 0, as FormBPresupuesto tells a folder from a budget.
     Private Function Carpetas(ByVal cabeza() As String, ByVal args As List(Of Argumento)) As List(Of Dictionary(Of String, Object))
         Dim k As Integer = Array.FindIndex(cabeza, Function(w) w.Equals("carpetas", StringComparison.OrdinalIgnoreCase))
         If k < 0 OrElse k + 1 >= cabeza.Length Then Return New List(Of Dictionary(Of String, Object))

@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (rules of issue 39, part F): searches by date ranges and years, voucher
+' Stand-in for SQL Server (rules of ranges): searches by date ranges and years, voucher
 ' lines read with their header's columns, the bank reconciliation's lines, the next code of a tree,
 ' and the LIKE patterns of plain SQL. Their `regla` lines are in esquema.txt:
 '   rango <Table> [carpetas <Folders>]: Col >= @Arg, Col <= @Arg, year(Col) = @Arg, Col > 0, Col - Col <> 0, ...

@@ -1,4 +1,4 @@
-' Stand-in for SQL Server (re-saved records and the columns a reopen or a list reads, issue 35): what
+' Stand-in for SQL Server (re-saved records and the columns a reopen or a list reads): what
 ' the schema's `une` lines (columns a read takes from another table, as the procedure's join would)
 ' and `calcula` lines (a column a save works out from the others it passes) do, the value a column
 ' answers where a row holds none (`Col type=value`), and the `niveles` rule (a class with the codes

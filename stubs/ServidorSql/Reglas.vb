@@ -198,7 +198,7 @@ Partial Public Class Interprete
                 Dim fuera As Argumento = args.FirstOrDefault(Function(a) sin IsNot Nothing AndAlso String.Equals(a.Nombre, sin, StringComparison.OrdinalIgnoreCase))
                 Dim filas = Filtra(t, args.Where(Function(a) a IsNot fuera).ToList()).Where(Function(f) Cumple(t, f, Fijos(cabeza, 3), args)).ToList()
                 If fuera IsNot Nothing AndAlso Not Valores.Vacio(fuera.Nombre, fuera.Valor) Then filas = filas.Where(Function(f) Not Valores.Iguales(Campo(f, sin), fuera.Valor, t.TipoDe(sin))).ToList()
-                ' A Name the procedure's line types bit: whether any row is selected (issue 89).
+                ' A Name the procedure's line types bit: whether any row is selected.
                 Dim cols As List(Of String()) = Nothing
                 Dim tipo As String = If(Almacen.ColumnasProc.TryGetValue(nombre, cols) AndAlso cols.Exists(Function(x) x(0) = cabeza(2) AndAlso x(1) = "bit"), "bit", "int")
                 Dim c As New Conjunto With {.Comando = CmdSelect, .Columnas = New List(Of Columna) From {New Columna With {.Nombre = cabeza(2), .Tipo = tipo}}}
@@ -382,7 +382,7 @@ Partial Public Class Interprete
                 ' duplica <Table> <Key> <NewArg> [<Number>]: the selected row copied under the code the
                 ' NewArg argument gives (Key), with the next Number; none when that code is empty or its
                 ' company holds it already. An output NewArg sent without a value is given the next code, as
-                ' a new row's Key (TORVEREX_mrecursos_Duplicar2's @IdRecAct, issue 88).
+                ' a new row's Key (TORVEREX_mrecursos_Duplicar2's @IdRecAct).
                 Renombra(t, args)
                 Dim nuevo As Argumento = Arg(args, cabeza(3))
                 Dim nuevas As New List(Of Dictionary(Of String, Object))
@@ -405,7 +405,7 @@ Partial Public Class Interprete
             Case "repite"
                 ' repite <Table> <Key> <TimesArg> [<MonthsArg> <DateCol>[,<DateCol>...]]: the selected row copied as
                 ' many times as the argument says, each copy with the next Key (and its dates that many months later
-                ' than the copy before: a sales note line's, by @Incremento, issue 86).
+                ' than the copy before: a sales note line's, by @Incremento).
                 Renombra(t, args)
                 Dim veces As Argumento = Arg(args, cabeza(3))
                 Dim cuantas As Integer = If(veces Is Nothing, 0, CInt(ANumero(veces.Valor)))
@@ -484,7 +484,7 @@ Partial Public Class Interprete
                     For Each w In lineas.Skip(1)
                         Dim mas = BorraLineas(w.Split(" "c), suyas, args)
                         suyas.AddRange(mas)
-                        ' Lines of the table itself (a budget folder's subfolders, issue 86): theirs go too, down the tree.
+                        ' Lines of the table itself (a budget folder's subfolders): theirs go too, down the tree.
                         Do While mas.Count > 0 AndAlso String.Equals(w.Split(" "c)(0), t.Nombre, StringComparison.OrdinalIgnoreCase)
                             mas = BorraLineas(w.Split(" "c), mas, args)
                             suyas.AddRange(mas)
