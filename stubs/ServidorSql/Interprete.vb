@@ -628,8 +628,8 @@ Partial Public Class Interprete
             clave = ids(0).Nombre
             fila = t.Filas.FirstOrDefault(Function(f) ids.All(Function(a) Valores.Iguales(Campo(f, columnaDe(a)), a.Valor, t.TipoDe(columnaDe(a)))))
         End If
-        Dim nueva_fila As Boolean = fila Is Nothing
-        If nueva_fila Then
+        Dim filaEsNueva As Boolean = fila Is Nothing
+        If filaEsNueva Then
             fila = t.NuevaFila()
             ' A declared Id... key of the table that the save does not pass is numbered, as an INSERT
             ' does (FormEContBloqueoFactura blocks a document without its Id and unblocks it by that
@@ -667,7 +667,7 @@ Partial Public Class Interprete
             Dim dada As Argumento = nombrados.FirstOrDefault(Function(x) String.Equals(x.Nombre, col, StringComparison.OrdinalIgnoreCase))
             If dada IsNot Nothing Then dada.Valor = fila(col)
         Next
-        If nueva_fila Then t.Filas.Add(fila)
+        If filaEsNueva Then t.Filas.Add(fila)
         Copia(t, fila, nombrados)
         Calcula(t, fila, nombrados)
         Return fila

@@ -241,9 +241,9 @@ Partial Public Class Interprete
                 For Each x In cambios
                     If x(0).StartsWith("@") AndAlso Not x(0).Contains("(") Then
                         ' @Out = Si/No: the output parameter says whether a row was set.
-                        Dim dos2() As String = x(1).Split("/"c)
+                        Dim siNo() As String = x(1).Split("/"c)
                         For Each a In args.Where(Function(y) y.Par IsNot Nothing AndAlso String.Equals(y.Nombre, NombreDe(x(0)), StringComparison.OrdinalIgnoreCase))
-                            a.Par.Valor = If(filas.Count > 0, dos2(0), dos2(dos2.Length - 1))
+                            a.Par.Valor = If(filas.Count > 0, siNo(0), siNo(siNo.Length - 1))
                         Next
                         Continue For
                     End If
