@@ -35,9 +35,9 @@ Public Class FormBCompraNVRecursosMultOC
     Private Sub Buscar()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_Ventaocdetalle_SeleccionarOC @Cliente,@Empresa,@Obra,@IdRec,@Nombre,@NroNV", Conn)
-        cmd.Parameters.Add("@Cliente", SqlDbType.VarChar).Value = CStr(VELTEVIK_Cliente)
-        cmd.Parameters.Add("@Empresa", SqlDbType.VarChar).Value = CStr(VELTEVIK_Empresa)
-        cmd.Parameters.Add("@Obra", SqlDbType.VarChar).Value = CStr(VELTEVIK_Obra)
+        cmd.Parameters.Add("@Cliente", SqlDbType.VarChar).Value = VELTEVIK_Cliente
+        cmd.Parameters.Add("@Empresa", SqlDbType.VarChar).Value = VELTEVIK_Empresa
+        cmd.Parameters.Add("@Obra", SqlDbType.VarChar).Value = VELTEVIK_Obra
         cmd.Parameters.Add("@IdRec", SqlDbType.VarChar).Value = TxtIdRec.Text
         cmd.Parameters.Add("@Nombre", SqlDbType.VarChar).Value = TxtNombre.Text
         cmd.Parameters.Add("@NroNV", SqlDbType.Float).Value = Val(TxtNroNV.Text)

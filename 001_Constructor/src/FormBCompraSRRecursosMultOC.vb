@@ -40,9 +40,9 @@ Public Class FormBCompraSRRecursosMultOC
     Private Sub Buscar()
         Abre_Coneccion(False)
         Dim cmd As New SqlCommand("exec TORVEREX_compsrdetalle_seleccionar @Cliente,@Empresa,@Obra,@Modo,@IdRec,@Nombre,@Clase,@NombreClase,@NroSRObra", Conn)
-        cmd.Parameters.Add("@Cliente", SqlDbType.VarChar).Value = CStr(VELTEVIK_Cliente)
-        cmd.Parameters.Add("@Empresa", SqlDbType.VarChar).Value = CStr(VELTEVIK_Empresa)
-        cmd.Parameters.Add("@Obra", SqlDbType.VarChar).Value = CStr(VELTEVIK_Obra)
+        cmd.Parameters.Add("@Cliente", SqlDbType.VarChar).Value = VELTEVIK_Cliente
+        cmd.Parameters.Add("@Empresa", SqlDbType.VarChar).Value = VELTEVIK_Empresa
+        cmd.Parameters.Add("@Obra", SqlDbType.VarChar).Value = VELTEVIK_Obra
         cmd.Parameters.Add("@Modo", SqlDbType.VarChar).Value = wmodo
         cmd.Parameters.Add("@IdRec", SqlDbType.VarChar).Value = TxtIdRec.Text
         cmd.Parameters.Add("@Nombre", SqlDbType.VarChar).Value = TxtNombre.Text
