@@ -1646,8 +1646,7 @@ Partial Public Class FormDTEVentaDocE
         If n = 1 Then
             ' TxtTotal is not reset by the checks above, so it must already hold a number when n =
             ' 1, or CDbl throws.
-            Dim PorcIvaLocal As Double = CDbl(Lee_Opciones("IVA"))
-            TxtIva.Text = (CDbl(TxtTotal.Text) - CDbl(TxtTotal.Text) / (1 + PorcIvaLocal / 100)).ToString("N" & VELTEVIK_DecimalesMoneda)
+            TxtIva.Text = (CDbl(TxtTotal.Text) - CDbl(TxtTotal.Text) / (1 + CDbl(Lee_Opciones("IVA")) / 100)).ToString("N" & VELTEVIK_DecimalesMoneda)
         End If
 
         TxtTotal.Text = CDbl(CDbl(CDbl(TxtNeto.Text) + CDbl(TxtExento.Text) + CDbl(TxtIva.Text) + CDbl(TxtEspecifico.Text) - CDbl(TxtIvaRet.Text)).ToString("N2")) - CDbl(CDbl(txtcredconst.Text).ToString("N2"))
@@ -2008,8 +2007,7 @@ Partial Public Class FormDTEVentaDocE
             End Try
             ClaseFacturador.DTE_Generar(aDTEGenerado)
             ClaseFacturador.DTE_VistoBueno(iIdTipoDoc, TxtNroDoc.Text)
-            Dim aTrackId As String = ClaseFacturador.DTE_ENVIAR(iIdTipoDoc, TxtNroDoc.Text)
-            ClaseFacturador.Actualiza_EstadoDTE(aEstadoDTE(1), aTrackId, Val(VELTEVIK_IdLibroCabeza))
+            ClaseFacturador.Actualiza_EstadoDTE(aEstadoDTE(1), ClaseFacturador.DTE_ENVIAR(iIdTipoDoc, TxtNroDoc.Text), Val(VELTEVIK_IdLibroCabeza))
             TxtEstadoDTE.Text = aEstadoDTE(1)
             If Val(TxtIdCabeza.Text) <> 0 Then GRABAR_CAMPO("NroDoc", TxtNroDoc.Text, TxtIdCabeza.Text)
             Graba_Notas("Doc.DTE", Val(VELTEVIK_IdLibroCabeza), "Timbrar", "Envia al SII " & ComboTipoDoc.Text & " Nº" & TxtNroDoc.Text & " Sucursal:" & TxtObra.Text)
@@ -3040,8 +3038,7 @@ Partial Public Class FormDTEVentaDocE
 
     ' VAT or retained VAT typed by hand gives the total with the other amounts.
     Private Sub TxtIva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIva.LostFocus, TxtIvaRet.LostFocus
-        Dim Monto As Double = CDbl(TxtNeto.Text) + CDbl(TxtExento.Text) + CDbl(TxtIva.Text) + CDbl(TxtEspecifico.Text) - CDbl(TxtIvaRet.Text) - CDbl(txtcredconst.Text)
-        TxtTotal.Text = Monto.ToString("N0")
+        TxtTotal.Text = (CDbl(TxtNeto.Text) + CDbl(TxtExento.Text) + CDbl(TxtIva.Text) + CDbl(TxtEspecifico.Text) - CDbl(TxtIvaRet.Text) - CDbl(txtcredconst.Text)).ToString("N0")
     End Sub
 
     ' The construction credit lowers the total in the same way.
