@@ -528,11 +528,11 @@ Partial Public Class FormDTEVentaDocE
     ''' Releases memory through ClearMemory when the form closes; nothing else is saved or closed
     ''' here.
     ''' </summary>
-    Private Sub FormECompraDoc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormDTEVentaDocE_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClearMemory()
     End Sub
 
-    Private Sub FormECompraDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDTEVentaDocE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Llena Doc DTE
         DTparDoc = ParamObtenerDocumentosDTE()
 
