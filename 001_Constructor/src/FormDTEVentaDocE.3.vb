@@ -2026,7 +2026,7 @@ Partial Public Class FormDTEVentaDocE
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles imprimirdte.Click
+    Private Sub imprimirdte_Click(sender As Object, e As EventArgs) Handles imprimirdte.Click
         ' Val of an empty or non-numeric number is 0, so an unnumbered document is refused.
         If Val(TxtNroDoc.Text) = 0 Then
             MsgBox("No es posible Imprimir Documento Sin Enviar a SII")
@@ -2320,7 +2320,7 @@ Partial Public Class FormDTEVentaDocE
             MsgBox("Debe seleccionar un registro.")
         End If
     End Sub
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles btnayudadirdestino.Click
+    Private Sub btnayudadirdestino_Click(sender As Object, e As EventArgs) Handles btnayudadirdestino.Click
         Dim MiForm As FormBLocalidades2 = New FormBLocalidades2
         ' Both globals are cleared before the dialog so values left by another lookup cannot land
         ' in the destination fields.
