@@ -152,7 +152,7 @@ Public Class AdministracionTests
     End Sub
 
     ' A country's flag (FormECapturaImagen of Pais, which no menu opens) loaded for Peru is Peru's: reopened for Peru the
-    ' screen shows it, for Chile none (issue 82).
+    ' screen shows it, for Chile none.
     <Fact>
     Public Sub Bandera_EsLaDelPaisQueLaGraba()
         Iniciar()
@@ -202,7 +202,7 @@ Public Class AdministracionTests
     End Sub
 
     ' Administración > Impuestos (FormBImpEspecifico) and the tax screen the lines read a tax's account from
-    ' (FormEImpEspecifico, TORVEREX_mimpespecifico_Editar) share one table (issue 87 item 6): a tax made in the menu's screen
+    ' (FormEImpEspecifico, TORVEREX_mimpespecifico_Editar) share one table: a tax made in the menu's screen
     ' opens there with its account and percentage, one made there is picked in the menu's with its own.
     <Fact>
     Public Sub ImpuestoEspecifico_UnaTablaParaAmbasPantallas()

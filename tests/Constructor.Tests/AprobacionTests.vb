@@ -119,7 +119,7 @@ Public Class AprobacionTests
         End Using
     End Sub
 
-    ' Aprobaciones > Documentos, Notas de Venta (issue 89): the list's entry lists the work's two notes sent for approval,
+    ' Aprobaciones > Documentos, Notas de Venta: the list's entry lists the work's two notes sent for approval,
     ' and Aprobar signs and approves the one chosen (its id read as idadmin, its work as Obra); the other still waits.
     <Fact>
     Public Sub NotasDeVenta_SeApruebaLaElegida()

@@ -301,7 +301,7 @@ Public Class BodegaTests
         End Using
     End Sub
 
-    ' Salida en Partida Completa > Salida Tipo (issue 88; the first commit keeps the section hidden, shown here): a template
+    ' Salida en Partida Completa > Salida Tipo (the program keeps the section hidden, shown here): a template
     ' saved from an exit of an item (15 of E8820, 12 of E8821, all BOD88 held), picked on a new exit of the item after 100
     ' and 4 more came in, lists those two lines, and Grabar saves each as the item's exit builds it: 5 of E8820 (its 20 less
     ' the 15 given) and 4 of E8821 (18 left, 4 in stock), at the work's price; the first exit keeps its lines.

@@ -19,7 +19,7 @@ Imports Constructor
 ' and quote line pickers filter by the resource's class, and a quote's requester brings its own mail. Despacho
 ' de Documentos filters and numbers the dispatches. An order links the sales note of the number typed, and its Desde NV
 ' lists that note's lines. Dash Gestión Compras lists the dashboards of its dates. An order line's Rec. Recibidos lists
-' that line's invoice lines (issue 81).
+' that line's invoice lines.
 Public Class ComprasTests
 
     ' A new invoice (Fac.Elect.) of the seeded supplier, of an order's class, saved from Documentos de Compra's
@@ -170,7 +170,7 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Dash Gestión Compras' list of a range a year back lists a dashboard dated then, not one dated today (issue 76).
+    ' Dash Gestión Compras' list of a range a year back lists a dashboard dated then, not one dated today.
     <Fact>
     Public Sub GestionCompras_ListaLosDashboardsDeSusFechas()
         Iniciar()
@@ -199,7 +199,7 @@ Public Class ComprasTests
     End Sub
 
     ' Dash Gestión Compras: Nuevo on the dashboard just saved starts another, so the second Grabar makes a second dashboard
-    ' and the first keeps its description (issue 104).
+    ' and the first keeps its description.
     <Fact>
     Public Sub GestionCompras_NuevoNoReemplazaElDashboardAnterior()
         Iniciar()
@@ -258,7 +258,7 @@ Public Class ComprasTests
     End Sub
 
     ' Orden de Compra: the sales note typed by its number (Nº NV) is linked by that number, the second of two notes, not
-    ' the first (issue 76).
+    ' the first.
     <Fact>
     Public Sub Orden_NotaDeVentaPorSuNumero()
         Iniciar()
@@ -276,8 +276,8 @@ Public Class ComprasTests
     End Sub
 
     ' Orden de Compra > Desde NV (FormBCompraNVRecursosMultOC; the company's option OC desde NV shows it) of the second of
-    ' two sales notes' number lists that note's line, not the first's (issue 82), and Agregar adds it to the order keeping
-    ' that line's id (IdNVDetalle), the list's IdODetalle, and its balance as Cantidad (issue 87 item 7: they came 0).
+    ' two sales notes' number lists that note's line, not the first's, and Agregar adds it to the order keeping
+    ' that line's id (IdNVDetalle), the list's IdODetalle, and its balance as Cantidad (not 0).
     <Fact>
     Public Sub Orden_DesdeNVListaLasLineasDeLaNota()
         Iniciar()
@@ -612,7 +612,7 @@ Public Class ComprasTests
     End Sub
 
     ' Orden de Compra > Rec. Recibidos of each of an order's two lines (E8101 100 x 6000, E8102 50 x 8000), both invoiced
-    ' from it (30 and 20): each lists its own line's invoice line alone, with the invoice's number (issue 81).
+    ' from it (30 and 20): each lists its own line's invoice line alone, with the invoice's number.
     <Fact>
     Public Sub OrdenRecibidos_SonLosDeSuLinea()
         Iniciar()
@@ -650,7 +650,7 @@ Public Class ComprasTests
     End Sub
 
     ' Orden de Compra > Borrar of an order's two lines, the first invoiced (30 by an invoice of its class, Segun O.Compra): the
-    ' first is refused ("Registro con Compras") and stays, the second, with nothing bought, is deleted (issue 87).
+    ' first is refused ("Registro con Compras") and stays, the second, with nothing bought, is deleted.
     <Fact>
     Public Sub Orden_BorrarRehusaLaLineaComprada()
         Iniciar()
@@ -675,7 +675,7 @@ Public Class ComprasTests
 
     ' Orden de Compra sent to its approvers (Enviar: the work's approver of orders, the order's approval row kept as
     ' O.Compra), then a line deleted by Borrar: the order is back En digitacion and its approval row is gone, so it
-    ' has to be sent again (issue 104).
+    ' has to be sent again.
     <Fact>
     Public Sub OrdenEnviada_BorrarLineaQuitaSusAprobadores()
         Iniciar()
@@ -870,8 +870,7 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Anticipos Proveedores: of two advances, Aprobado lists the approved one, and a N° Referencia the one of that number
-    ' (issue 78).
+    ' Anticipos Proveedores: of two advances, Aprobado lists the approved one, and a N° Referencia the one of that number.
     <Fact>
     Public Sub Anticipo_SeBuscaPorAprobacionYReferencia()
         Iniciar()
@@ -892,7 +891,7 @@ Public Class ComprasTests
     End Sub
 
     ' Orden de Compra's list, June to August: a part of the supplier's name gives July's order of that supplier, not March's
-    ' nor another supplier's, and a Número its own order alone (issues 76.3, 78).
+    ' nor another supplier's, and a Número its own order alone.
     <Fact>
     Public Sub OrdenDeCompra_SeBuscaPorFechasProveedorYNumero()
         Iniciar()
@@ -917,8 +916,8 @@ Public Class ComprasTests
     End Sub
 
     ' Solicitud de Recursos, Convenio de Compra, Documentos de Compra (by F.Emisión) and Bloqueo documento de compra's blocked
-    ' documents, June to August: each list gives July's record, not March's (issue 78); so does Despacho de Documentos, by
-    ' F.Emisión and by F.Vence (issue 82).
+    ' documents, June to August: each list gives July's record, not March's; so does Despacho de Documentos, by
+    ' F.Emisión and by F.Vence.
     <Fact>
     Public Sub ListasDeCompra_SoloLasDeLasFechas()
         Iniciar()
@@ -965,7 +964,7 @@ Public Class ComprasTests
     End Sub
 
     ' Bloqueo documento de compra: the blocked list finds a supplier by part of its name, as the book's list does; the other
-    ' supplier's document is left out (issue 82).
+    ' supplier's document is left out.
     <Fact>
     Public Sub BloqueoDocumentoCompra_BuscaElProveedorPorParte()
         Iniciar()
@@ -1119,8 +1118,7 @@ Public Class ComprasTests
     ' Documentos de Compra: a line of an invoice of each class that invoices a document (FormECompraDocEdit1) picks what is left
     ' of it: of the supplier's two guides (GDp.Compra) the first, 10.000 less the 4.000 an invoice of guides took, is offered
     ' with the second and not the invoice, and so are a machine liquidation, a payment state and an advance of the work's
-    ' contract, each by its number and Neto; its Grabar refuses 9.000 ("excede el saldo por facturar") and saves what is left
-    ' (issue 87).
+    ' contract, each by its number and Neto; its Grabar refuses 9.000 ("excede el saldo por facturar") and saves what is left.
     <Fact>
     Public Sub FacturaLinea_TomaElSaldoDeLoQueFactura()
         Iniciar()
@@ -1202,8 +1200,7 @@ Public Class ComprasTests
     End Sub
 
     ' Anticipos Proveedores > a line's Nro.Doc (FormEDocAnticipoDet) picks the second of the supplier's two pending documents
-    ' in Documentos de Compra (Seleccionar: Suma less Pagado, 0 as nothing pays it): the line takes its id, number and total
-    ' (issue 87).
+    ' in Documentos de Compra (Seleccionar: Suma less Pagado, 0 as nothing pays it): the line takes its id, number and total.
     <Fact>
     Public Sub AnticipoLinea_TomaElDocumentoElegido()
         Iniciar()
@@ -1420,7 +1417,7 @@ Public Class ComprasTests
     End Sub
 
     ' Solicitud de Cotización > Editar of its line (FormECompraSCEdit): a quantity below one typed with its decimal comma,
-    ' 0,5 of the 10 the resource request asked, is saved as 0.5 (issue 104).
+    ' 0,5 of the 10 the resource request asked, is saved as 0.5.
     <Fact>
     Public Sub CotizacionLinea_GuardaMenosDeUnaUnidad()
         Iniciar()
@@ -1579,7 +1576,7 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Despacho de Documentos > Selec.Todos (issue 86): the documents the list shows for its filters (an invoice's number) get
+    ' Despacho de Documentos > Selec.Todos: the documents the list shows for its filters (an invoice's number) get
     ' the dispatch number and place typed; the other invoice keeps none.
     <Fact>
     Public Sub DespachoDeDocumentos_SelecTodosMarcaLoListado()
@@ -1607,7 +1604,7 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Doc. de Compra > Repartir linea (issue 86): the line picked (10 x 100) is split into its slots, 4 to area A2 item P2 and
+    ' Doc. de Compra > Repartir linea: the line picked (10 x 100) is split into its slots, 4 to area A2 item P2 and
     ' 6 to A3 P3, each at the line's price, and is gone; the document's other line stays as it was.
     <Fact>
     Public Sub RepartirLinea_EnSusAreasYPartidas()

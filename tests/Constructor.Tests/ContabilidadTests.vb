@@ -551,7 +551,7 @@ Public Class ContabilidadTests
     End Sub
 
     ' Vouchers > Reversa (FormBContMov) of the first of two vouchers, answered Yes: one new voucher, numbered after it, with
-    ' its lines' Debe and Haber swapped; the second is reversed by none (issue 86).
+    ' its lines' Debe and Haber swapped; the second is reversed by none.
     <Fact>
     Public Sub Vouchers_ReversaInvierteElVoucherElegido()
         Iniciar()
@@ -1009,7 +1009,7 @@ Public Class ContabilidadTests
 
     ' A book document line's Correlativo (FormEContDocEdit) brings the account of that number in the session's year:
     ' number 8161 is Caja 8161 in this year and another account in the year before (mplancuenta_buscarcorrelativo by
-    ' the year; issue 81).
+    ' the year).
     <Fact>
     Public Sub LineaDeLibro_CorrelativoTraeLaCuentaDelAno()
         Iniciar()
@@ -1189,7 +1189,7 @@ Public Class ContabilidadTests
     End Sub
 
     ' Cuentas Conciliables and Configurar Balances Personalizados list the session year's alone: an account and a layout of
-    ' the year before are left out (issue 82).
+    ' the year before are left out.
     <Fact>
     Public Sub CuentasConciliablesYBalances_SoloLosDelAno()
         Iniciar()

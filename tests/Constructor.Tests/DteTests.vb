@@ -289,7 +289,7 @@ Public Class DteTests
 
     ' Aceptación y Rechazo: of a supplier's two invoices 33 received, ERM to Contabilidad books the first and then the
     ' second (another number); the first re-sent is refused as booked already (ContLibroCabeza_BuscaNroDoc by the RUT,
-    ' type and number; issue 81).
+    ' type and number).
     <Fact>
     Public Sub FacturaRecibida_SeContabilizaUnaVezPorNumero()
         Iniciar()
@@ -401,7 +401,7 @@ Public Class DteTests
     End Sub
 
     ' Libros DTE: of two books of a month, the Estado ENVIADO lists the one the tax office was sent, not the INGRESADO
-    ' one (issue 78).
+    ' one.
     <Fact>
     Public Sub LibroDTE_SeBuscaPorSuEstadoSII()
         Iniciar()
@@ -419,7 +419,7 @@ Public Class DteTests
     End Sub
 
     ' Emisión DTE (FormDTEVentaDocB), June to August: the guides' list gives July's guide, the others' list of a customer's
-    ' name July's invoice of that customer, not March's (issue 78), and of a customer's RUT that customer's (issue 82).
+    ' name July's invoice of that customer, not March's, and of a customer's RUT that customer's.
     <Fact>
     Public Sub EmisionDTE_ListaPorTipoFechasYCliente()
         Iniciar()
@@ -447,7 +447,7 @@ Public Class DteTests
     End Sub
 
     ' Fact. Electrónica > a supplier's Estados de Pago (FormBDTEEPago, as FormBDTEContDoc opens it for the document's
-    ' supplier): the payment states of that supplier's contracts, not another supplier's (issue 82).
+    ' supplier): the payment states of that supplier's contracts, not another supplier's.
     <Fact>
     Public Sub EstadosDePagoDelProveedor_LosDeSusContratos()
         Iniciar()
@@ -554,7 +554,7 @@ Public Class DteTests
     End Sub
 
     ' The receiver's address (the address button of FormDTEVentaDocE) is the principal branch, saved in Personas, of the
-    ' document's person, the second of two (issue 69).
+    ' document's person, the second of two.
     <Fact>
     Public Sub Direccion_EsLaSucursalPrincipalDeLaPersona()
         Iniciar()
@@ -581,7 +581,7 @@ Public Class DteTests
     End Sub
 
     ' A document's rate (FormDTEVentaDocE's currency button, the currency picked from list 12) is its currency's of the
-    ' document's day, not another currency's or another day's (issue 69).
+    ' document's day, not another currency's or another day's.
     <Fact>
     Public Sub Cambio_EsElDeSuMonedaYDia()
         Iniciar()

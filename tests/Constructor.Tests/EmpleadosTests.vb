@@ -26,8 +26,7 @@ Public Class EmpleadosTests
         End Using
     End Sub
 
-    ' A new employment of another person (Personas > Empleado) opens blank, not with the first person's work and ficha
-    ' (issue 69).
+    ' A new employment of another person (Personas > Empleado) opens blank, not with the first person's work and ficha.
     <Fact>
     Public Sub EmpleadoNuevo_NoTraeElDeOtraPersona()
         Iniciar()
@@ -50,7 +49,7 @@ Public Class EmpleadosTests
     End Sub
 
     ' A person employed in the work under Tratos and under Fijo (Personas > Empleado): Remuneraciones' line
-    ' (FormERemuneraEdit, by his RUT) takes his Fijo employment's ficha (issue 69).
+    ' (FormERemuneraEdit, by his RUT) takes his Fijo employment's ficha.
     <Fact>
     Public Sub EmpleadoFijo_EsElQueTomaRemuneraciones()
         Iniciar()

@@ -237,7 +237,7 @@ Public Class EstadosPagoTests
 
     ' Estado de Pago > Facturar of two approved states: each without an invoice opens its invoicing (FormEEPFacturar), and
     ' once invoiced opens its own invoice (compdoccabeza_Buscarep: the purchase document of Origen EPago and IdOrigen the
-    ' state; issue 81).
+    ' state).
     <Fact>
     Public Sub Facturar_AbreLaFacturaDeSuEstado()
         Iniciar()
@@ -268,7 +268,7 @@ Public Class EstadosPagoTests
 
     ' Estado de Pago > Facturar of two approved states, the first with no invoice (its invoicing saves one of 1190), the second
     ' taken by a line of a purchase document Segun E.Pago (200 of its 2000), which Facturar opens: Total Facturado shows what
-    ' took each, and once unapproved Editar and Eliminar refuse both (issue 96).
+    ' took each, and once unapproved Editar and Eliminar refuse both.
     <Fact>
     Public Sub Facturar_TomadoPorUnaLineaAbreSuDocumentoYLoSuma()
         Iniciar()
@@ -313,7 +313,7 @@ Public Class EstadosPagoTests
 
     ' Adelantos > Facturar of two advances of an approved contract: each without an invoice opens its invoicing
     ' (FormEEPAdelantoFacturar), and once invoiced opens its own invoice (CompDocCabeza_buscarepadelanto: Origen EPAdelanto,
-    ' IdOrigen the advance; issue 81).
+    ' IdOrigen the advance).
     <Fact>
     Public Sub Adelanto_FacturarAbreSuFactura()
         Iniciar()
@@ -345,7 +345,7 @@ Public Class EstadosPagoTests
 
     ' Adelantos > Eliminar of two advances of a contract not approved, the first with its invoice (as its Facturar saves it:
     ' Origen EPAdelanto): the list shows the invoice's number and Neto as Facturado and refuses it; the second, with no
-    ' invoice (Facturado 0), is deleted (issue 87).
+    ' invoice (Facturado 0), is deleted.
     <Fact>
     Public Sub Adelanto_EliminarRehusaElFacturado()
         Iniciar()
@@ -369,7 +369,7 @@ Public Class EstadosPagoTests
 
     ' Adelantos of two advances of an approved contract, the first taken by a line of a purchase document Segun Adelanto EP
     ' (200 of its 300): the list shows that document's number and 200 as Facturado (so Eliminar refuses it), and its
-    ' Facturar opens that document; the second, taken by none, shows 0 and its Facturar opens its invoicing (issue 93).
+    ' Facturar opens that document; the second, taken by none, shows 0 and its Facturar opens its invoicing.
     <Fact>
     Public Sub Adelanto_TomadoPorUnaLineaMuestraSuDocumento()
         Iniciar()
@@ -465,7 +465,7 @@ Public Class EstadosPagoTests
     End Sub
 
     ' Informe de Control EP lists a contract without payment states as a row of its own, with no state, and Editar opens
-    ' the contract (issue 76).
+    ' the contract.
     <Fact>
     Public Sub InformeControlEP_ListaLosContratosSinEstados()
         Iniciar()
@@ -487,7 +487,7 @@ Public Class EstadosPagoTests
 
     ' Documentos de Compra: the line of an invoice of the contractor Segun E.Pago (FormECompraDocEdit1) offers the payment state
     ' of the contractor's contract in the work, not that of its contract in another work; Segun Adelanto EP, the advance
-    ' likewise (issue 82).
+    ' likewise.
     <Fact>
     Public Sub Factura_OfreceLosEstadosYAdelantosDeLaObra()
         Iniciar()
@@ -529,7 +529,7 @@ Public Class EstadosPagoTests
     End Sub
 
     ' Documentos de Compra: a line Segun E.Pago offers, of two approved payment states of the work's contract, the one Estado
-    ' de Pago > Facturar invoiced (its invoice holds no line) with nothing left, and the other whole (issue 96).
+    ' de Pago > Facturar invoiced (its invoice holds no line) with nothing left, and the other whole.
     <Fact>
     Public Sub Factura_OfreceElEstadoFacturadoSinSaldo()
         Iniciar()
@@ -567,7 +567,7 @@ Public Class EstadosPagoTests
     End Sub
 
     ' Documentos de Compra: a line Segun Adelanto EP offers, of two advances of the work's contract, the one Adelantos >
-    ' Facturar invoiced (its invoice holds no line) with nothing left, and the other whole (issue 93).
+    ' Facturar invoiced (its invoice holds no line) with nothing left, and the other whole.
     <Fact>
     Public Sub Factura_OfreceElAdelantoFacturadoSinSaldo()
         Iniciar()

@@ -73,7 +73,7 @@ Public Class GlosasTests
     End Sub
 
     ' Tesorería's bank list (FormVITesoreriaE2, list 1 written in the exec) holds the banks saved in their list
-    ' (FormBGlosas1), not the electronic document types of list 14 (issue 69).
+    ' (FormBGlosas1), not the electronic document types of list 14.
     <Fact>
     Public Sub Bancos_DeTesoreriaSonLosDeSuLista()
         Iniciar()

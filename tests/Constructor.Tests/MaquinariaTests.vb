@@ -144,7 +144,7 @@ Public Class MaquinariaTests
 
     ' Ingreso (FormEMaq): a new tariff reads the machine terms of the order line of the tariff picked, which has none,
     ' not those another line holds (saved as the order's machine line saves them), and the machine is saved again with
-    ' its factor (issue 69).
+    ' its factor.
     <Fact>
     Public Sub TarifaNueva_LeeLosTerminosDeSuLinea()
         Iniciar()
@@ -316,8 +316,7 @@ Public Class MaquinariaTests
         End Using
     End Sub
 
-    ' A machine's liquidations (FormBMaqLiquidacion) from June to August list the one dated July, not the one of March
-    ' (issue 76).
+    ' A machine's liquidations (FormBMaqLiquidacion) from June to August list the one dated July, not the one of March.
     <Fact>
     Public Sub Liquidaciones_SeListanPorSuFecha()
         Iniciar()

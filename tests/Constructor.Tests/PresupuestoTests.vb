@@ -9,7 +9,7 @@ Imports Constructor
 ' areas, items and resources within its dates, and Ppto Pedido-Comprado-Recibido lists the work's budget alone.
 ' An item's start is sent to its approvers with its total. Importar Presupuesto adds a file's area and its items.
 ' A progress report takes its lines from the work budget and keeps an area's advance. A location group's picker shows
-' that group's locations (issue 81).
+' that group's locations.
 Public Class PresupuestoTests
 
     ' A new budget saved on its screen (10% profit, 19% IVA), which stays open.
@@ -206,7 +206,7 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
-    ' An item's analysis (FormEPartidasSub, issue 88): Duplicar Recurso copies the line's resource (Placa 88) under a new
+    ' An item's analysis (FormEPartidasSub): Duplicar Recurso copies the line's resource (Placa 88) under a new
     ' resource code, once, and the line onto it; Duplicar copies the item with its three lines into the master items (budget
     ' 0, as the screen sends it) under a new code, which the screen reopens, its price the two sums (400 with the new line),
     ' without contingencies and profit; the budget's item keeps its own (415).
@@ -382,8 +382,7 @@ Public Class PresupuestoTests
 
     ' Two budgets with an area QA and an item 000001 each: Leyes Sociales of a work (FormEObrasLlssEdit) picks them
     ' in the work budget and shows that budget's area name and takes its item, open there and closed in the other
-    ' (Nombre_de_Area, CHEQUEA_ASIGNA_PARTIDAS); the budget utility's area copy takes a code the destination budget lacks
-    ' (issue 69).
+    ' (Nombre_de_Area, CHEQUEA_ASIGNA_PARTIDAS); the budget utility's area copy takes a code the destination budget lacks.
     <Fact>
     Public Sub AreaYPartida_SonLasDeSuPresupuesto()
         Iniciar()
@@ -418,7 +417,7 @@ Public Class PresupuestoTests
     End Sub
 
     ' Ubicaciones of a work's working budget (FormEPresupuesto) opens that work's location groups, and the area screen of a
-    ' budget no work holds offers none, of the budget that work holds does (mobras_BuscarPptoAsignado; issue 69).
+    ' budget no work holds offers none, of the budget that work holds does (mobras_BuscarPptoAsignado).
     <Fact>
     Public Sub Ubicaciones_SonDeLaObraDelPresupuesto()
         Iniciar()
@@ -447,7 +446,7 @@ Public Class PresupuestoTests
     End Sub
 
     ' Ubicaciones of the session's work, two groups saved there (G81A with A81-PISO1, G81B with B81-PISO2): the locations
-    ' picker of each group (FormBUbicaciones, as a store exit's line opens it by its group) shows that group's alone (issue 81).
+    ' picker of each group (FormBUbicaciones, as a store exit's line opens it by its group) shows that group's alone.
     <Fact>
     Public Sub UbicacionesDelGrupo_SonLasSuyas()
         Iniciar()
@@ -599,7 +598,7 @@ Public Class PresupuestoTests
 
     ' Presupuestos' folders (FormBPresupuesto): two made at the root are listed; Editar Carpeta renames the second alone and
     ' Eliminar Carpeta removes the first alone (a new folder's Carpeta is numbered, the code the rename's @CodigoCarpeta
-    ' and the delete's @Carpeta name; issue 81).
+    ' and the delete's @Carpeta name).
     <Fact>
     Public Sub Carpetas_SeRenombranYEliminanPorSuCodigo()
         Iniciar()
@@ -665,7 +664,7 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
-    ' Presupuestos' folders (issue 86): Mover a lists each folder by its name and moves the budget clicked into the one
+    ' Presupuestos' folders: Mover a lists each folder by its name and moves the budget clicked into the one
     ' picked, which then lists it; Eliminar Carpeta takes the folders made inside it, and theirs, with it; the other stays.
     <Fact>
     Public Sub Carpetas_MoverAYEliminarConSusSubcarpetas()
@@ -768,7 +767,7 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
-    ' Presupuesto > Utilidades, Act.Precio desde compra (issue 90 item 3) with 50 % allowed: a resource bought last at 120
+    ' Presupuesto > Utilidades, Act.Precio desde compra with 50 % allowed: a resource bought last at 120
     ' (at 90 before) takes 120 for its 100 and its total by it; one bought at 200 for its 100 keeps its price.
     <Fact>
     Public Sub UtilidadPrecios_DesdeUltimaCompra()

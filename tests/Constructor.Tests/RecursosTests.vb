@@ -55,7 +55,7 @@ Public Class RecursosTests
     End Sub
 
     ' Tipo Uso: of a resource saved to buy alone and one saved to sell alone (FormERecursos' Comprable and Vendible boxes),
-    ' Comprable lists the first and Vendible the second (issue 76).
+    ' Comprable lists the first and Vendible the second.
     <Fact>
     Public Sub TipoUso_ListaLosComprablesOLosVendibles()
         Iniciar()
@@ -200,7 +200,7 @@ Public Class RecursosTests
 
     ' Recursos of a company in Mexico (FormERecursosM): a saleable resource saved with its SAT product and unit codes,
     ' picked from their catalogs, reopens with the codes and their descriptions. A text typed in a catalog finds the rows
-    ' whose code or description holds it, not the others (issue 82).
+    ' whose code or description holds it, not the others.
     <Fact>
     Public Sub RecursoMexico_ReabreConLasDescripcionesSAT()
         Iniciar()

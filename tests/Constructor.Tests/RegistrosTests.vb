@@ -1,10 +1,10 @@
 Imports Constructor
 
-' How saves, output parameters and searches answer the screens (the database stand-in's rules, issue
-' 24): amounts of any size, a save of a stored record, the numbers and codes a save answers, keys of 0,
-' free-text searches, mode parameters and the "may delete" check; and (issue 35) the filters searches
-' are given under another name, by position, or over a document's lines, (issue 58) a slip's dates and id and
-' (issue 76) the works and result centres the pickers offer.
+' How saves, output parameters and searches answer the screens (the database stand-in's rules):
+' amounts of any size, a save of a stored record, the numbers and codes a save answers, keys of 0,
+' free-text searches, mode parameters and the "may delete" check; the filters searches
+' are given under another name, by position, or over a document's lines; a slip's dates and id; and
+' the works and result centres the pickers offer.
 Public Class RegistrosTests
 
     Private Shared Function Textos(ByVal g As DataGridView, ByVal col As String) As List(Of String)
@@ -180,7 +180,7 @@ Public Class RegistrosTests
     End Sub
 
     ' The works and result centres pickers (Descarga Remuneraciones' work, Boletas de Garantía's centre) offer the active
-    ' ones alone: the 'Si' their calls write in is Activo (issue 76).
+    ' ones alone: the 'Si' their calls write in is Activo.
     <Fact>
     Public Sub Selectores_OfrecenObrasYCentrosActivos()
         Iniciar()
@@ -450,7 +450,7 @@ Public Class RegistrosTests
     End Sub
 
     ' Partidas > Duplicar (FormEPartidas) of the first of two master items: the copy, a new item, lists the first's two
-    ' analysis lines, each with an id of its own, not the second's (issue 86).
+    ' analysis lines, each with an id of its own, not the second's.
     <Fact>
     Public Sub Partida_DuplicarCopiaSuAnalisis()
         Iniciar()
@@ -471,7 +471,7 @@ Public Class RegistrosTests
     End Sub
 
     ' Partidas: a search leaves the versions grid empty (the screen asks for those of an empty code), and a double click on
-    ' either of two items lists its own versions alone (issue 93).
+    ' either of two items lists its own versions alone.
     <Fact>
     Public Sub Partidas_VersionesSonLasDeLaPartidaElegida()
         Iniciar()
@@ -493,7 +493,7 @@ Public Class RegistrosTests
     End Sub
 
     ' Mantenedor Partidas, opened as its button does: two items in two budgets each are listed once each (so are they in
-    ' Partidas: issue 96), the versions grid is empty, and a double click on either lists its own versions alone.
+    ' Partidas), the versions grid is empty, and a double click on either lists its own versions alone.
     <Fact>
     Public Sub Partidas_CadaPartidaSeListaUnaVez()
         Iniciar()
@@ -519,7 +519,7 @@ Public Class RegistrosTests
         End Using
     End Sub
 
-    ' Issue 99: budget 0 is the master items' own. A version's resources and sub-items are its budget's
+    ' Budget 0 is the master items' own. A version's resources and sub-items are its budget's
     ' and item's alone, for @0 as for another, and none before an item is picked (Presupuesto > Partidas;
     ' the Mantenedor writes the budget into its exec).
     <Fact>
@@ -547,7 +547,7 @@ Public Class RegistrosTests
         End Using
     End Sub
 
-    ' Issue 99: Mantenedor Partidas > Eliminar of an item's budget-0 version deletes that row alone; the
+    ' Mantenedor Partidas > Eliminar of an item's budget-0 version deletes that row alone; the
     ' item's other versions stay and it is still listed.
     <Fact>
     Public Sub Partidas_EliminarLaVersionMaestraDejaLasOtras()
@@ -700,7 +700,7 @@ Public Class RegistrosTests
 
     ' Screens that write their record's id into the exec of its Editar open that record, the second of two saved from them:
     ' a Balance Personalizado's header (FormEContEResulCabeza), a work's Leyes Sociales row (FormEObrasLlssEdit) and a
-    ' budget advance (FormEAvancePpto; issue 69).
+    ' budget advance (FormEAvancePpto).
     <Fact>
     Public Sub Editar_ConSuIdEnLaLlamada_AbreSuRegistro()
         Iniciar()

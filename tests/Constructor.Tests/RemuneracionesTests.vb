@@ -10,7 +10,7 @@ Imports Constructor
 ' Previred fields; a ficha's cargas and licences, each its own; Centralización a Costo's spread, its hours with decimals;
 ' a contract's parameters, copied from the catalog of its use, keep a number or a text; IMSS reopens a month's row of
 ' its kind; a download's line reads its work's budget figures; a finiquito's variable takes a value typed only where its
-' formula is No (issue 81).
+' formula is No.
 Public Class RemuneracionesTests
 
     Private Const Centro As String = "CRD"
@@ -348,7 +348,7 @@ Public Class RemuneracionesTests
     End Sub
 
     ' Variables Obligadas of a month hold the net pay (Id 7) and the base (Id 18): the base's calculation
-    ' (FormERemCalculoBase) takes each by its Id (issue 69).
+    ' (FormERemCalculoBase) takes each by its Id.
     <Fact>
     Public Sub Obligadas_CadaUnaSeLeePorSuId()
         Iniciar()
@@ -496,8 +496,8 @@ Public Class RemuneracionesTests
         Assert.Equal("2", Ejecuta("SELECT Nficha FROM RemContratoCabeza WHERE Cliente = @c AND Empresa = @e AND Causal = 'Despido G68'"))
     End Sub
 
-    ' Fichas > the finiquito's Actualizar, on each of two fichas: its parameters and variables grids list its own contract's
-    ' (issue 69), the parameter its Actualizar copies from the catalog of the finiquito's use (issue 83).
+    ' Fichas > the finiquito's Actualizar, on each of two fichas: its parameters and variables grids list its own contract's,
+    ' the parameter its Actualizar copies from the catalog of the finiquito's use.
     <Fact>
     Public Sub FiniquitoParametros_SonLosDeSuContrato()
         Preparar()
@@ -530,7 +530,7 @@ Public Class RemuneracionesTests
 
     ' Fichas > the finiquito's variables: a value typed for a variable whose formula is No (DHX, added in Modelo de Cálculo >
     ' Variables of the month) is saved and shown again by Actualizar; one typed for a variable of a formula (DLQ) is not, each
-    ' read by its own code and the month (issue 81). Saved once: the grid's reload, committing the cell again under Mono,
+    ' read by its own code and the month. Saved once: the grid's reload, committing the cell again under Mono,
     ' does not save it again and again.
     <Fact>
     Public Sub FiniquitoVariables_SeGrabaLaDeFormulaNo()
@@ -580,7 +580,7 @@ Public Class RemuneracionesTests
     ' A file's contract (FormERemContrato, opened as the ficha's Nuevo opens it) of use Plazo 83: its Grabar, with Actualizar,
     ' lists the two parameters of that use in the catalog (Nombre and TipoDato, as Parámetros Contratos saves them), not the
     ' one of another use; each's Editar (FormERemContratoEdit) saves a Numerico and a Texto value, which the contract opened
-    ' again lists as typed as it opens (issues 76, 83).
+    ' again lists as typed as it opens.
     <Fact>
     Public Sub ContratoParametros_SeCopianDelCatalogoYGuardanSuValor()
         Iniciar()
@@ -624,7 +624,7 @@ Public Class RemuneracionesTests
     End Sub
 
     ' A contract's parameters (FormERemContrato): Limpiar of the first, answered Yes, empties its value; the row stays
-    ' listed, and the second keeps its value (issue 86).
+    ' listed, and the second keeps its value.
     <Fact>
     Public Sub ContratoParametros_LimpiarVaciaElValorDelElegido()
         Iniciar()
@@ -683,7 +683,7 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' Fichas > Nuevo (issue 89): a Rut without fichas is not asked; one with two earlier fichas asks whether to import
+    ' Fichas > Nuevo: a Rut without fichas is not asked; one with two earlier fichas asks whether to import
     ' them, and the ficha double-clicked in the list of FormERemFichaHistorico (B89, the second) is the one imported.
     <Fact>
     Public Sub FichaNueva_RutConFichasAnterioresImportaLaElegida()
@@ -720,7 +720,7 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
-    ' FormERemFichaHistorico's finiquito list (issue 89): of the Rut's three fichas, the two ended by a finiquito, each
+    ' FormERemFichaHistorico's finiquito list: of the Rut's three fichas, the two ended by a finiquito, each
     ' with its number and centre; Seleccionar opens the ficha of the row chosen (B8 of CR2, not C9 of CR2 nor A7).
     <Fact>
     Public Sub FichaHistorico_SeleccionarAbreLaFiniquitadaElegida()
@@ -872,8 +872,7 @@ Public Class RemuneracionesTests
     End Sub
 
     ' Descarga Remuneraciones' new line (FormERemuneraEdit) in a work whose item picked is refused (Partida Cerrada: area,
-    ' item and resource cleared) shows the budget figures of its own work's line, 11, not those of another work's, 22
-    ' (issue 82).
+    ' item and resource cleared) shows the budget figures of its own work's line, 11, not those of another work's, 22.
     <Fact>
     Public Sub DescargaRemuneraciones_LineaLeeElPresupuestoDeSuObra()
         Iniciar()
@@ -973,7 +972,7 @@ Public Class RemuneracionesTests
     ' saved as 400.000 and 10,25, so the screen shows 50 % spread and 400.000 left, and the line clicked comes back into the
     ' fields with its 10,25; 0,5 % is saved too (hours and percentage read as the save reads them, not Val of the text,
     ' which stops at the comma). That line clicked again, another worker picked starts a line of his own (25 %), and the
-    ' first keeps his 0,5 % (issue 83).
+    ' first keeps his 0,5 %.
     <Fact>
     Public Sub CentralizacionACosto_ReparteElPorcentaje()
         Iniciar()
@@ -1017,7 +1016,7 @@ Public Class RemuneracionesTests
     End Sub
 
     ' IMSS (FormBRemIMSS): a month's rates saved from Nuevo (Tipo 1, as its save writes a new one) reopen from Editar with
-    ' their own Invalidez, not that of the month's row of Tipo 0 (issue 82).
+    ' their own Invalidez, not that of the month's row of Tipo 0.
     <Fact>
     Public Sub IMSS_EditarAbreLaFilaDeSuTipo()
         Iniciar()

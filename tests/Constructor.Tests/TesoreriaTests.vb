@@ -53,7 +53,7 @@ Public Class TesoreriaTests
     End Sub
 
     ' Of three movements (saved as FormVITesoreriaE2 saves them), the list of the session's project and state Aprobado
-    ' gives the approved one of a sale of that project, not the pending one nor another project's (issues 76.5, 78.3).
+    ' gives the approved one of a sale of that project, not the pending one nor another project's.
     <Fact>
     Public Sub Tesoreria_ListaPorProyectoDeLaVentaYAprobacion()
         Iniciar()

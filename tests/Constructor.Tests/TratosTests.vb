@@ -70,7 +70,7 @@ Public Class TratosTests
     End Sub
 
     ' Tratos Cuadrilla's trato (FormEtrato2) of a resource priced 111 in budget 7701 and 222 in 7702, the work's budget,
-    ' shows 222 as its budget price, and 0 once the work has no budget (issue 76).
+    ' shows 222 as its budget price, and 0 once the work has no budget.
     <Fact>
     Public Sub TratoCuadrilla_PrecioDelPresupuestoDeLaObra()
         Iniciar()
@@ -181,7 +181,7 @@ Public Class TratosTests
     End Sub
 
     ' Tratos Cuadrilla > Agregar Fichas (FormBTratoCuadrillaFichas) on a day of February lists the worker's ficha of February,
-    ' not his ficha of January (issue 82).
+    ' not his ficha of January.
     <Fact>
     Public Sub Cuadrilla_AgregaLasFichasDelMesDelDia()
         Iniciar()
@@ -204,7 +204,7 @@ Public Class TratosTests
 
     ' Tratos Cuadrilla > Duplicar (FormETratoCuadrilla), answered Yes: the crew row of the day shown is copied to the day
     ' given, with its crew, percentage, attendance and foreman, and the list shows that day; the row of another day is not
-    ' copied, and the day copied keeps its own (issue 86).
+    ' copied, and the day copied keeps its own.
     <Fact>
     Public Sub Cuadrilla_DuplicarCopiaLasDelDia()
         Iniciar()

@@ -3,13 +3,13 @@ Imports System.Reflection
 
 ' Venta Inmobiliaria: a sale keeps its client's Rut and name, which the sale picker hands on; an installment paid
 ' in Tesoreria shows as paid; the product classes follow the seeded level lengths; a sale reopens with its Pie and
-' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project (issue 59); a reservation
+' Reserva, an agenda's activity with its prospect's name and Dirección y Roles the session's project; a reservation
 ' shows its sale's total and the agenda the user who wrote a sale's activity; a product has the characteristics of its
-' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates (issue 71), as
-' the sales and reservations are (issue 78); a characteristic of the numeric type is edited as a number, and Tesorería's
-' total is its payments' sum as stored. A project's additional parameters are those its Actualizar copies (issue 76). Products
-' are listed by type and prospects by project, name and interest (issue 82). A quote's contact is the one of its client's
-' principal branch (issue 81).
+' type and is not deleted while a unit holds it, and the promises and deeds are searched by project and dates, as
+' the sales and reservations are; a characteristic of the numeric type is edited as a number, and Tesorería's
+' total is its payments' sum as stored. A project's additional parameters are those its Actualizar copies. Products
+' are listed by type and prospects by project, name and interest. A quote's contact is the one of its client's
+' principal branch.
 Public Class VentaInmobiliariaTests
 
     ' An installment of the financing, due on vence, of uf UF paid by cheque, added on its screen.
@@ -362,7 +362,7 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
-    ' Importar de otra empresa (issue 88): Opciones, Familias Productos and Productos each copy from the company picked (EMP88A)
+    ' Importar de otra empresa: Opciones, Familias Productos and Productos each copy from the company picked (EMP88A)
     ' into the session's (EMP88B, without them) what they list, its options and level lengths, classes and products, and show
     ' them; a second import finds them there.
     <Fact>
@@ -419,7 +419,7 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
-    ' Admin. Clientes > Importar (issue 88): a new sale is made from the quote picked, of two units, with its customer and
+    ' Admin. Clientes > Importar: a new sale is made from the quote picked, of two units, with its customer and
     ' project, numbered as the next sale, which the screen shows: at the units' current prices (1.200 less the line's 10%,
     ' 2.500) where the project obliges to update them, at the quote's (900, 2.000) where it does not check them; the quote
     ' keeps its lines.
@@ -538,7 +538,7 @@ Public Class VentaInmobiliariaTests
         VELTEVIK_Proyecto = proyecto
     End Sub
 
-    ' Dirección y Roles' Orden (issue 90 item 2): the project's sold units come ordered by the column chosen, NombreProd or
+    ' Dirección y Roles' Orden: the project's sold units come ordered by the column chosen, NombreProd or
     ' Ubicacion.
     <Fact>
     Public Sub DireccionRoles_OrdenaPorLaColumnaElegida()
@@ -714,7 +714,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Productos lists the products of the type chosen (a Casa, not a Departamento); Seguimiento the prospects of the project,
-    ' name and interest given, each not the other's (issue 82).
+    ' name and interest given, each not the other's.
     <Fact>
     Public Sub ProductosYSeguimiento_PorTipoProyectoYCliente()
         Iniciar()
@@ -809,7 +809,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Admin. Clientes and Busquedas > Reservas list, for June to August, the sales issued then of the session's project and
-    ' the reservations made then for them, not March's nor another project's (issue 78). A reservation opened so (without
+    ' the reservations made then for them, not March's nor another project's. A reservation opened so (without
     ' the sale's total) saves its own amounts, not what another screen left in the sale's globals.
     <Fact>
     Public Sub VentasYReservas_DelProyectoEntreLasFechas()
@@ -880,7 +880,7 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
-    ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone (issue 69).
+    ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone.
     <Fact>
     Public Sub Proyecto_ListaSusUnidades()
         Iniciar()
@@ -900,7 +900,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Proyectos > Parámetros Adic. (FormVIParametrosRecibeE) of the first of two projects: none on opening, Actualizar lists
-    ' the parameter of the use chosen (Contrato), and so does the screen reopened; the second project's lists none (issue 76).
+    ' the parameter of the use chosen (Contrato), and so does the screen reopened; the second project's lists none.
     <Fact>
     Public Sub ParametrosAdicionales_ActualizarListaLosDelProyecto()
         Iniciar()
@@ -927,7 +927,7 @@ Public Class VentaInmobiliariaTests
 
     ' Cotizaciones (FormVICotizacionE), the second of two quotes: its Actualizar lists its own parameters (one, of its type's),
     ' not those a machine of the same id holds; it lists its own attachment and shows its own simulation (each saved as the
-    ' program's procedures save them; issue 69).
+    ' program's procedures save them).
     <Fact>
     Public Sub Cotizacion_ParametrosAdjuntosYSimulacionSonLosSuyos()
         Iniciar()
@@ -952,7 +952,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Cotizaciones (FormVICotizacionE): Limpiar of the first of its two parameters, answered Yes, empties its value; the
-    ' row stays listed, and the second keeps its value (issue 86).
+    ' row stays listed, and the second keeps its value.
     <Fact>
     Public Sub Cotizacion_LimpiarVaciaElValorDelParametro()
         Iniciar()
@@ -971,7 +971,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' Proyectos > Parámetros Adic. (FormVIParametrosRecibeE) of a project with two parameters: Editar (FormVIParametrosRecibeEdit)
-    ' saves the first's value, which the list shows, and Limpiar of the second empties its own; the other keeps its value (issue 86).
+    ' saves the first's value, which the list shows, and Limpiar of the second empties its own; the other keeps its value.
     <Fact>
     Public Sub ParametrosAdicionales_EditarYLimpiarElElegido()
         Iniciar()
@@ -1000,7 +1000,7 @@ Public Class VentaInmobiliariaTests
 
     ' Cotizaciones > Nuevo, the client's Rut typed: the contact shown is the one of the client's principal branch, for a
     ' client whose principal branch is its first and for one whose principal is its second (each branch made in Personas
-    ' with a contact of its own; issue 81).
+    ' with a contact of its own).
     <Fact>
     Public Sub Cotizacion_ContactoDeLaSucursalPrincipal()
         Iniciar()

@@ -12,7 +12,7 @@ Imports System.Reflection
 ' Imprimir and Resumen de Compras open their own reports; Facturar Guías Electrónicas lists a guide and invoices it, and
 ' one imported from a file too; a payroll's discharge to sales notes is listed and reopens with its year; a
 ' document's Estado and Notas show its own, and those of a sales note made after one deleted too; a new quote takes the
-' company's next number, and the quotes are listed by their state. A line's specific tax takes that tax's account (issue 81).
+' company's next number, and the quotes are listed by their state. A line's specific tax takes that tax's account.
 ' Venta's Grabar refused notes nothing; its Editar locks the Neto of a document sent, as its other amounts.
 Public Class VentasTests
 
@@ -137,7 +137,7 @@ Public Class VentasTests
         End Using
     End Sub
 
-    ' NV por Facturar (issue 90 item 1): each line shows its note's customer's RazonSocial, and the Cliente box, by part of
+    ' NV por Facturar: each line shows its note's customer's RazonSocial, and the Cliente box, by part of
     ' the name, lists that customer's notes alone.
     <Fact>
     Public Sub NVporFacturar_ClienteDeLaNota()
@@ -410,7 +410,7 @@ Public Class VentasTests
 
     ' Venta, a line of a document of class Segun G.Despacho (FormVentaDocEdit1) offers the customer's two guides (GDp.Venta),
     ' not the invoice itself, and picks the first with what is left of it: 10.000 less the 4.000 an invoice of guides took;
-    ' its Grabar refuses 6.001 and saves 6.000 (issue 87).
+    ' its Grabar refuses 6.001 and saves 6.000.
     <Fact>
     Public Sub VentaDocLinea_TomaElSaldoDeLaGuia()
         Iniciar()
@@ -489,7 +489,7 @@ Public Class VentasTests
 
     ' Notas de Venta > Rec. Recibidos of a note line invoiced by an electronic invoice (NV por Facturar's: class Segun N.Venta,
     ' its line's idguia) and by a sales document (its line's IdODetalle): both are listed, not the electronic line of the
-    ' note's other line, each with its type, number and total, and Ver opens each in its screen (issue 87).
+    ' note's other line, each with its type, number and total, and Ver opens each in its screen.
     <Fact>
     Public Sub NotaVentaRecibidos_SonLosDocumentosDeLaLinea()
         Iniciar()
@@ -524,7 +524,7 @@ Public Class VentasTests
     End Sub
 
     ' Venta > Nuevo (por recursos) line of a factura with a recoverable specific tax: of two taxes saved in their screen
-    ' (FormEImpEspecifico, ILA81A and ILA81B), the line takes the account of the tax typed, not the other's (issue 81).
+    ' (FormEImpEspecifico, ILA81A and ILA81B), the line takes the account of the tax typed, not the other's.
     <Fact>
     Public Sub VentaDocLinea_ImpuestoEspecificoTomaSuCuenta()
         Iniciar()
@@ -605,7 +605,7 @@ Public Class VentasTests
     End Sub
 
     ' A sales document (Venta) and an electronic one of the same id each list the payment made from their own Pago
-    ' (FormVentaDocE's, of kind Doc; FormDteVentaPagoB's, of kind Dt; issue 69).
+    ' (FormVentaDocE's, of kind Doc; FormDteVentaPagoB's, of kind Dt).
     <Fact>
     Public Sub Pagos_CadaDocumentoListaLosDeSuTipo()
         Iniciar()
@@ -641,7 +641,7 @@ Public Class VentasTests
     End Sub
 
     ' Fact. Electrónica > a document's Pagos (FormDteVentaPagoB): of two payments, Eliminar removes the one clicked and the
-    ' other stays (the grid's IdDetalle1 and the delete's @IdDTEDetalle are the payment's IdDetalle; issue 81).
+    ' other stays (the grid's IdDetalle1 and the delete's @IdDTEDetalle are the payment's IdDetalle).
     <Fact>
     Public Sub Pagos_EliminarQuitaElElegido()
         Iniciar()
@@ -670,7 +670,7 @@ Public Class VentasTests
     End Sub
 
     ' Seguimiento Email's state list (FormSeguimientoEmailB, list 3 written in the exec) holds the entries saved in that
-    ' list of the sales code tables (FormVentaGlosas), not another list's (issue 69).
+    ' list of the sales code tables (FormVentaGlosas), not another list's.
     <Fact>
     Public Sub SeguimientoEmail_EstadosSonLosDeSuLista()
         Iniciar()
@@ -722,7 +722,7 @@ Public Class VentasTests
         End Using
     End Sub
 
-    ' Cotización: two quotes made in the screen take the company's next numbers, which it shows after the save (issue 76).
+    ' Cotización: two quotes made in the screen take the company's next numbers, which it shows after the save.
     <Fact>
     Public Sub Cotizacion_NuevaTomaElNumeroSiguiente()
         Iniciar()
@@ -738,8 +738,7 @@ Public Class VentasTests
         End Using
     End Sub
 
-    ' Cotizaciones (FormVCotizacionB) of Estado Terminado list the quote terminated (its Terminar), not the other one
-    ' (issue 82).
+    ' Cotizaciones (FormVCotizacionB) of Estado Terminado list the quote terminated (its Terminar), not the other one.
     <Fact>
     Public Sub Cotizaciones_SeListanPorSuEstado()
         Iniciar()
@@ -817,7 +816,7 @@ Public Class VentasTests
     End Sub
 
     ' The line screens of a sales note (FormVNotaVentaRECR) and of a quotation (FormCotizacionVentaRECR) read their own
-    ' header, the second of two, and show its currency (issue 69).
+    ' header, the second of two, and show its currency.
     <Fact>
     Public Sub LineaNueva_LeeLaMonedaDeSuCabecera()
         Iniciar()
@@ -1097,7 +1096,7 @@ Public Class VentasTests
         End Using
     End Sub
 
-    ' Notas de Venta: a note deleted, the next one gets an id of its own (issue 76), so its Estado and Notas list its own
+    ' Notas de Venta: a note deleted, the next one gets an id of its own, so its Estado and Notas list its own
     ' state and note alone, not the deleted note's.
     <Fact>
     Public Sub NotaVenta_LaSiguienteDeUnaEliminadaListaLoSuyo()
@@ -1124,7 +1123,7 @@ Public Class VentasTests
         Assert.Equal({aEstadoDoc(0), "Crea"}, vistos)
     End Sub
 
-    ' Nota de Venta > Duplicar linea (issue 86): the line picked is copied Lineas times, each copy with a new id and its dates
+    ' Nota de Venta > Duplicar linea: the line picked is copied Lineas times, each copy with a new id and its dates
     ' Incremento months after the copy before; the note's other line stays alone.
     <Fact>
     Public Sub NotaVenta_DuplicaUnaLineaMesAMes()
