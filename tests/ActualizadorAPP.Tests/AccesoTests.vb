@@ -4,7 +4,7 @@ Imports ActualizadorAPP
 ' (the stand-in on 127.0.0.1 that test.sh starts) and hands back the version it was given.
 Public Class AccesoTests
 
-    Private Shared Function Ingresar(ByVal cliente As String, ByVal usuario As String, ByVal clave As String, ByVal dialogos As Dialogos) As FormAcceso
+    Private Shared Function Ingresar(ByVal cliente As String, ByVal usuario As String, ByVal clave As String) As FormAcceso
         Inicia_Variables()
         Dim f As New FormAcceso
         f.Show()
@@ -18,7 +18,7 @@ Public Class AccesoTests
     <Fact>
     Public Sub UsuarioConocido_RecibeLaVersion()
         Using d As New Dialogos
-            Dim f = Ingresar("DEMO", "ADMIN", "demo123", d)
+            Dim f = Ingresar("DEMO", "ADMIN", "demo123")
             Assert.Equal(DialogResult.OK, f.DialogResult)
             Assert.Equal("1.1.4", VELTEVIK_VELTEVIKVersion)
             Assert.Empty(d.Vistos)
@@ -29,7 +29,7 @@ Public Class AccesoTests
     <Fact>
     Public Sub ClaveErronea_EsRechazada()
         Using d As New Dialogos
-            Dim f = Ingresar("DEMO", "ADMIN", "otra", d)
+            Dim f = Ingresar("DEMO", "ADMIN", "otra")
             Assert.NotEqual(DialogResult.OK, f.DialogResult)
             Assert.Contains(d.Vistos, Function(v) v.Contains("Usuario o Clave incorrecta"))
             f.Dispose()

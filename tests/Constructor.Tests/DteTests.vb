@@ -147,8 +147,7 @@ Public Class DteTests
             d.AlVer = Nothing
             Dim folio As String = Timbra(id)
             Assert.Contains("DTE Enviado Correctamente al SII", String.Join(" | ", d.Vistos))
-            Dim xml As XmlDocument = Emitido("61", folio)
-            Dim referencia As XmlElement = xml.DocumentElement("Documento")("Referencia")
+            Dim referencia As XmlElement = Emitido("61", folio).DocumentElement("Documento")("Referencia")
             Assert.Equal({"33", "4801", "1"}, {referencia("TpoDocRef").InnerText, referencia("FolioRef").InnerText, referencia("CodRef").InnerText})
         End Using
     End Sub
