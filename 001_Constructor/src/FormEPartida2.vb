@@ -349,18 +349,18 @@ Partial Class FormEPartida2
     End Sub
 
     Private Sub Imprimir()
-        Dim x As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim Reporte As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim Frm As New FormInformes
 
-        x.Load(VELTEVIK_RutaInformes & "\Lis_Partidas.rpt")
-        x.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
+        Reporte.Load(VELTEVIK_RutaInformes & "\Lis_Partidas.rpt")
+        Reporte.SetDatabaseLogon(VELTEVIK_Conn_usuario, VELTEVIK_Conn_clave, VELTEVIK_Conn_ftp, VELTEVIK_Conn_bdatos)
 
         Dim myTables As CrystalDecisions.CrystalReports.Engine.Tables
         Dim myTable As CrystalDecisions.CrystalReports.Engine.Table
         Dim myConnectionInfo As New CrystalDecisions.Shared.ConnectionInfo()
         Dim myTableLogonInfo As CrystalDecisions.Shared.TableLogOnInfo
 
-        myTables = x.Database.Tables
+        myTables = Reporte.Database.Tables
         ' Logon is applied table by table, pointing each table at the configured server and
         ' database. Location is rewritten as database.dbo.table.
         For Each myTable In myTables
@@ -380,17 +380,17 @@ Partial Class FormEPartida2
         ' These parameter names must match the ones defined in Lis_Partidas.rpt. The values mirror
         ' the search filters, so the printout lists the same items as the grid, ordered by
         ' Partida.
-        x.SetParameterValue("@Cliente", VELTEVIK_Cliente)
-        x.SetParameterValue("@empresa", VELTEVIK_Empresa)
+        Reporte.SetParameterValue("@Cliente", VELTEVIK_Cliente)
+        Reporte.SetParameterValue("@empresa", VELTEVIK_Empresa)
 
-        x.SetParameterValue("@partida", TxtPartida.Text)
-        x.SetParameterValue("@nombre", TxtNombre.Text)
-        x.SetParameterValue("@grupo", TxtGrupo.Text)
-        x.SetParameterValue("@nombregrupo", TxtNombreGrupo.Text)
-        x.SetParameterValue("@Vigente", ComboVigente.Text)
-        x.SetParameterValue("@orden", "Partida")
+        Reporte.SetParameterValue("@partida", TxtPartida.Text)
+        Reporte.SetParameterValue("@nombre", TxtNombre.Text)
+        Reporte.SetParameterValue("@grupo", TxtGrupo.Text)
+        Reporte.SetParameterValue("@nombregrupo", TxtNombreGrupo.Text)
+        Reporte.SetParameterValue("@Vigente", ComboVigente.Text)
+        Reporte.SetParameterValue("@orden", "Partida")
 
-        Frm.CrystalReportViewer1.ReportSource = x
+        Frm.CrystalReportViewer1.ReportSource = Reporte
         Frm.ShowDialog()
 
     End Sub

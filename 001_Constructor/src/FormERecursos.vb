@@ -131,10 +131,10 @@ Partial Public Class FormERecursos
         bs.DataSource = dt
         DGVRecetas.DataSource = bs
         If KeyBuscar <> "" And dt.Columns.Contains("IdRec") Then
-            Dim x As Integer = bs.Find("IdRec", KeyBuscar)
-            If x >= 0 Then
-                bs.Position = x
-                DGVRecetas.FirstDisplayedScrollingRowIndex = x
+            Dim Posicion As Integer = bs.Find("IdRec", KeyBuscar)
+            If Posicion >= 0 Then
+                bs.Position = Posicion
+                DGVRecetas.FirstDisplayedScrollingRowIndex = Posicion
             End If
         End If
         Suma_Receta()
