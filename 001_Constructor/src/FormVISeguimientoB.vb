@@ -262,7 +262,7 @@ Public Class FormVISeguimientoB
             report.SetParameterValue("@Cliente", VELTEVIK_Cliente)
             report.SetParameterValue("@Empresa", VELTEVIK_Empresa)
             report.SetParameterValue("@Estado", ComboEstado.Text.Trim)
-            report.SetParameterValue("@idproyecto", ComboProyecto.Text.ToString)
+            report.SetParameterValue("@idproyecto", ComboProyecto.Text)
             report.SetParameterValue("@NombreCliente", TxtCliente.Text.Trim)
             report.SetParameterValue("@Contacto", TxtContacto.Text.Trim)
             report.SetParameterValue("@MedioInf", TxtMedioInf.Text.Trim)
