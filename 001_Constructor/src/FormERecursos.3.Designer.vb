@@ -1,4 +1,0 @@
-Partial Class FormERecursos
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class FormInfBodega
-    Inherits System.Windows.Forms.Form
-
-End Class
