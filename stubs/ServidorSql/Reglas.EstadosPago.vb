@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server (the rule of payment states): the `lineasep` form of a regla line,
-' TORVEREX_epcabeza_Actualizar (Estados de Pago > Actualizar, FormEEPago.6.vb), the only way lines come
+' TORVEREX_epcabeza_Actualizar (Estados de Pago > Actualizar, FormEEPago.Calculos.vb), the only way lines come
 ' into a payment state.
 Partial Public Class Interprete
 

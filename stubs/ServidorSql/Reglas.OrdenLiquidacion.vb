@@ -7,7 +7,7 @@
 '                     fills one (Seleccionar): the order line (IdGuia), its resource, what is left of it,
 '                     the order's price (PrecioMoneda) and that price by @Cambio, its discount, notes and
 '                     the store @Bodega for a line kept in stock, else the order line's area and item (as the
-'                     line screen keeps one or the other, FormECompraDocEdit1.5.vb),
+'                     line screen keeps one or the other, FormECompraDocEdit1.BotonGrabar.vb),
 '                     not exempt, without specific tax, in the work's result centre;
 '                     a line of the document already taken from that order line takes what is left on
 '                     top of its own instead of a new line.
@@ -16,7 +16,7 @@
 '                     saves it (GrabaRegla), then the machine liquidation it comes from (IdOrigen) takes its IdCabeza
 '                     and NroDoc, which FormEMaqLiquidacion reads as invoiced (no Editar, no Enviar), and the document its work,
 '                     the states of a document saved new from Documento de Compra (En digitacion) and its one
-'                     line, as the line screen fills one of a liquidation (FormECompraDocEdit1.7.vb): quantity 1
+'                     line, as the line screen fills one of a liquidation (FormECompraDocEdit1.Busquedas.vb): quantity 1
 '                     at the liquidation's Neto, by the document's rate, and the totals of compdoccabeza_Suma. The document
 '                     takes the rates TORVEREX_calculacambiomoneda_seleccionar answers for its currency on its date
 '                     (Cambio = parDoc, CambioAMonedaEmp), where that currency has one.
@@ -46,7 +46,7 @@ Partial Public Class Interprete
                 Next
                 fila("PrecioMoneda") = Campo(l, "Precio")
                 fila("Precio") = ANumero(Campo(l, "Precio")) * cambio
-                ' As the picker's own line (FormBCompraOCRecursosMultDoc.4.vb): not exempt, no specific tax, the work's
+                ' As the picker's own line (FormBCompraOCRecursosMultDoc.Grabar.vb): not exempt, no specific tax, the work's
                 ' result centre.
                 fila("LineaExenta") = "No" : fila("ImpuestoRecupera") = "No" : fila("ImpuestoPorc") = 0D : fila("ImpuestoValor") = 0D
                 Dim obra = Almacen.ObtenTabla(BaseDatos, "mobras").Filas.LastOrDefault(Function(x) {"Cliente", "Empresa", "Obra"}.All(Function(n) Valores.Iguales(Campo(x, n), Campo(oc, n), "nvarchar")))

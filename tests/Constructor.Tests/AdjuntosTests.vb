@@ -1,6 +1,6 @@
 Imports Constructor
 
-' Attachments of the documents: Subir_Archivo, Bajar_Archivo and Borrar_Archivo (ModuloConstructor.9)
+' Attachments of the documents: Subir_Archivo, Bajar_Archivo and Borrar_Archivo (ModuloConstructor.NotasArchivos)
 ' through the FTP server on 127.0.0.1 that test.sh starts, under the client and company signed in.
 Public Class AdjuntosTests
 

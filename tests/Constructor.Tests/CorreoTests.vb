@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports Constructor
 
-' Approval notices: NotificarAprobacion (ModuloConstructor.8) mails each recipient set up for the
+' Approval notices: NotificarAprobacion (ModuloConstructor.NotificacionCorreo) mails each recipient set up for the
 ' document type through the options' SMTP server (the mail stand-in that test.sh starts, which writes
 ' each message to the folder in CARPETA_CORREO).
 Public Class CorreoTests
