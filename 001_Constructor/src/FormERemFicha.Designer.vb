@@ -1065,11 +1065,11 @@ Partial Class FormERemFicha
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New System.Drawing.Size(113, 13)
         Me.Label129.TabIndex = 553
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        DisenoPersonalPago()
+        DisenoPrevisionContratos()
+        DisenoFiniquitoPrestamos()
+        DisenoAPVVacaciones()
+        DisenoLicenciasDesplegables()
     End Sub
 
 End Class

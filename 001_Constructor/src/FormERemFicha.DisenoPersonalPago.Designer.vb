@@ -5,7 +5,7 @@ Partial Class FormERemFicha
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub DisenoPersonalPago()
         Me.Label129.Text = "Régimen construcción"
         Me.CbbRegConstruccion.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CbbRegConstruccion.FormattingEnabled = True

@@ -5,7 +5,7 @@ Partial Class FormMenuPpal
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InicializaMenuObraContabilidad()
         '
         'CiudadesYComunasToolStripMenuItem
         '

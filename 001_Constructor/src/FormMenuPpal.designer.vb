@@ -788,9 +788,9 @@ Partial Class FormMenuPpal
         Me.UnidadDeAreaPresupuestoToolStripMenuItem.Name = "UnidadDeAreaPresupuestoToolStripMenuItem"
         Me.UnidadDeAreaPresupuestoToolStripMenuItem.Size = New System.Drawing.Size(223, 22)
         Me.UnidadDeAreaPresupuestoToolStripMenuItem.Text = "Unidad de Area Presupuesto"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InicializaMenuObraContabilidad()
+        InicializaMenuRemuneracionesVentas()
+        InicializaControlesPantalla()
     End Sub
 
 End Class
