@@ -644,6 +644,9 @@ Partial Public Class FormMenuPpal
         Dim vUsuario As String
         Dim vCliente As String
 
+        ' Only the support users, who alone see the support buttons, may look up a user's password.
+        If Not ((VELTEVIK_Usuario = "Mateo" Or VELTEVIK_Usuario = "Lucas") And (VELTEVIK_Cliente = "jalririx" Or VELTEVIK_Cliente = "Belnodex")) Then Exit Sub
+
         vUsuario = InputBox("Ingrese Usuario :", "Busqueda de Clave de Usuario")
 
         vCliente = InputBox("Ingrese Cliente :", "Busqueda de Clave de Usuario")

@@ -124,4 +124,25 @@ Public Class MenuTests
         End Using
     End Sub
 
+    ' Ver Usuario (a hidden support button) asks a user and a client and shows that user's password:
+    ' a user who is not one of the support users is shown none.
+    <Fact>
+    Public Sub VerUsuario_NoMuestraClavesANoSoporte()
+        Iniciar()
+        Using d As New Dialogos
+            Dim respuestas As New Queue(Of String)({"CONSULTA", "DEMO"})
+            d.AlVer = Sub(w)
+                          Dim caja = w.Controls.OfType(Of TextBox)().FirstOrDefault()
+                          If caja Is Nothing OrElse respuestas.Count = 0 Then Return
+                          caja.Text = respuestas.Dequeue()
+                          CType(w.AcceptButton, Button).PerformClick()
+                      End Sub
+            Dim m As New FormMenuPpal
+            m.Show()
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.ButtonVerUsuario, {EventArgs.Empty})
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("consulta123"))
+            m.Dispose()
+        End Using
+    End Sub
+
 End Class
