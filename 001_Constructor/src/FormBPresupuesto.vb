@@ -549,7 +549,8 @@ Public Class FormBPresupuesto
                 xCarpeta = ""
                 xNombCarpeta = ""
             End If
-            xCarpeta = TxtCodCarpeta.Text.Trim
+            ' The folder being viewed is the last code in TxtCodCarpeta, of the last length in TxtLargoCarpeta (none at the root).
+            xCarpeta = Microsoft.VisualBasic.Right(TxtCodCarpeta.Text, Val(Mid(TxtLargoCarpeta.Text, InStrRev(TxtLargoCarpeta.Text, "-") + 1)))
             Buscar()
         End If
     End Sub

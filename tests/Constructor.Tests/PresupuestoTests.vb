@@ -710,6 +710,42 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Presupuestos' folders: Eliminar Carpeta on a folder two levels below the root lists the folder being viewed again,
+    ' with the subfolder left in it.
+    <Fact>
+    Public Sub Carpetas_EliminarEnSubcarpetaListaLaCarpetaVista()
+        Iniciar()
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If d.Vistos.Last().Contains("Desea eliminar") Then w.DialogResult = DialogResult.Yes
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                Dim clic = Sub(doble As Boolean, nombre As String)
+                               b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("NombrePpto").Value) = nombre).Cells("NombrePpto")
+                               GetType(Control).GetMethod(If(doble, "OnDoubleClick", "OnClick"), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                           End Sub
+                Dim nueva = Sub(nombre As String)
+                                b.BtnCCarpeta.PerformClick()
+                                b.TxtNombreCarp.Text = nombre
+                                b.BtnCreaCarp.PerformClick()
+                            End Sub
+                nueva("Carpeta 87A")
+                clic(True, "Carpeta 87A")
+                nueva("Carpeta 87A1")
+                clic(True, "Carpeta 87A1")
+                nueva("Carpeta 87A11")
+                nueva("Carpeta 87A12")
+                clic(False, "Carpeta 87A11")
+                b.BtnElimCarpeta.PerformClick()
+                Assert.Equal({"Carpeta 87A12"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("NombrePpto").Value)).ToArray())
+                b.BtnSubirCarpeta.PerformClick()
+                b.BtnSubirCarpeta.PerformClick()
+                clic(False, "Carpeta 87A")
+                b.BtnElimCarpeta.PerformClick()
+            End Using
+        End Using
+    End Sub
+
     ' Ppto Pedido-Comprado-Recibido (FormGRecursosPpto) lists the analysis of the work's budget, not another's.
     <Fact>
     Public Sub RecursosPpto_SonLosDelPresupuestoDeLaObra()
