@@ -289,7 +289,7 @@ Partial Public Class FormEPartidasSub
                     par2.Value = DGVPartidas.Item("IdDet", DGVPartidas.CurrentCell.RowIndex).Value
                     comd.Parameters.Add(par2)
 
-                    Dim par3 As New SqlParameter("@PartidaPertenece", SqlDbType.BigInt)
+                    Dim par3 As New SqlParameter("@PartidaPertenece", SqlDbType.VarChar, 15)
                     par3.Value = TxtPartida.Text
                     comd.Parameters.Add(par3)
 

@@ -245,6 +245,31 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' An item's sub-items (FormEPartidasSub): Eliminar of a sub-item deletes it under an item code of letters and digits,
+    ' as codes are typed and imported.
+    <Fact>
+    Public Sub SubPartida_SeEliminaConCodigoDeTexto()
+        Iniciar()
+        Ejecuta("INSERT INTO mpartidas (Cliente, Empresa, IdPpto, Partida, Nombre, Unidad) VALUES (@c, @e, 8840, 'P8840', 'Tabique 88', 'm2')")
+        Ejecuta("INSERT INTO ObraPrespSubAnalisis (IdDet, IdPpto, Partida, Descripcion, Unidad, Cantidad, PUnitario, SubTotal, PartidaPertenece) VALUES (8840, '8840', 'P8840', 'Sub 88', 'm2', 1, 10, 10, 'P8840')")
+        Using d As New Dialogos
+            d.AlVer = Sub(w) If d.Vistos.Last().Contains("Esta seguro de Eliminar") Then w.DialogResult = DialogResult.Yes
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = "P8840"
+            VELTEVIK_LlaveActual2 = 8840
+            VELTEVIK_LlaveActual3 = 1
+            VELTEVIK_LlaveActual4 = ""
+            Using f As New FormEPartidasSub
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.DGVPartidas.CurrentCell = Filas(f.DGVPartidas).Single().Cells("Descripcion")
+                f.ButtonParBorrar.PerformClick()
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Exception"))
+        End Using
+        Assert.Equal(0, CInt(Ejecuta("SELECT count(*) FROM ObraPrespSubAnalisis WHERE IdDet = 8840")))
+    End Sub
+
     ' Beside an area without lines, an area of quantity 2 with item lines of 3 x 265 and 1 x 70: its
     ' price is their sum (865), its total 1730 (Editar reopens that area, not the first), the budget's
     ' sum its areas' totals, its net that plus 10% (1903) and its total the net plus 19% IVA (2264.57).
