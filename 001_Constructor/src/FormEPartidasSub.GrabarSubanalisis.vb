@@ -110,7 +110,7 @@ Partial Public Class FormEPartidasSub
     End Sub
     Private Sub DGVRecursos_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVRecursos.CellFormatting
         If e.ColumnIndex = 5 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 ' "N" plus the setting gives fixed decimals with group separators: with 2, 1234.5
                 ' shows as "1,234.50" in an en-US culture.
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDetCant_Cantidad", dsN).ToString)
@@ -119,7 +119,7 @@ Partial Public Class FormEPartidasSub
         End If
 
         If e.ColumnIndex = 6 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 ' Columns 6 and 7 both use the unit-value decimals.
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
@@ -127,28 +127,28 @@ Partial Public Class FormEPartidasSub
         End If
 
         If e.ColumnIndex = 7 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 9 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_Porcent", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 10 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_PorcValor", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 11 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisis_ValorTotal", dsN).ToString)
                 e.FormattingApplied = True
             End If
@@ -162,21 +162,21 @@ Partial Public Class FormEPartidasSub
     Private Sub DGVPartidas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVPartidas.CellFormatting
 
         If e.ColumnIndex = 7 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDetCant_Cantidad", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 8 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisisDet_VUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 9 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupAnalisis_ValorTotal", dsN).ToString)
                 e.FormattingApplied = True
             End If
