@@ -232,7 +232,7 @@ Partial Public Class FormEContPagoM4
                         'Marca TODETALLE COMO TRASLADADO
                         Abre_Coneccion(False)
                         Dim dr18 As New SqlCommand
-                        dr18.CommandText = String.Format("exec TORVEREX_VITesoreriaDetPago_CambiaEstado @Cliente,@Empresa," & xIdDetPago & "," & xidmovtodet.ToString & "")
+                        dr18.CommandText = String.Format("exec TORVEREX_VITesoreriaDetPago_CambiaEstado @Cliente,@Empresa," & xIdDetalle & "," & xidmovtodet.ToString & "")
                         ' If(..., "") sends an empty string when the global is Nothing, because a
                         ' parameter whose Value is Nothing is treated as not supplied and the call
                         ' would fail.
