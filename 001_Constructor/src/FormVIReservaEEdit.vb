@@ -39,18 +39,21 @@ Public Class FormVIReservaEEdit
 
             Abre_Coneccion(False)
 
-            Dim Comm As SqlClient.SqlCommand = New SqlClient.SqlCommand("TORVEREX_Remcarga_Eliminar", Conn)
+            Dim Comm As SqlClient.SqlCommand = New SqlClient.SqlCommand("TORVEREX_VIProductoDet_Eliminar", Conn)
 
-            ' The procedure gets its parameter by name, so @Idcarga must match the procedure's own
-            ' parameter name.
+            ' The procedure gets its parameters by name, so @Modulo and @IdClave must match the
+            ' procedure's own parameter names.
             Comm.CommandType = CommandType.StoredProcedure
 
+            Dim Param_Modulo As New SqlClient.SqlParameter("@Modulo", SqlDbType.VarChar, 20)
+            Param_Modulo.Value = "Reserva"
+            Comm.Parameters.Add(Param_Modulo)
 
-            Dim Param_IdCarga As New SqlClient.SqlParameter("@Idcarga", SqlDbType.Int)
+            Dim Param_IdClave As New SqlClient.SqlParameter("@IdClave", SqlDbType.BigInt)
 
-            Param_IdCarga.Value = VELTEVIK_Cliente
+            Param_IdClave.Value = Val(TxtIdReservaDet.Text)
 
-            Comm.Parameters.Add(Param_IdCarga)
+            Comm.Parameters.Add(Param_IdClave)
 
             Comm.ExecuteReader()
 

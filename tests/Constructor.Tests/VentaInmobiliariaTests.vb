@@ -880,6 +880,21 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
+    ' A reservation's unit line deleted from its screen (FormVIReservaEEdit) is gone.
+    <Fact>
+    Public Sub ReservaLinea_EliminarBorraLaLinea()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd) VALUES ('Reserva', 9740, 9741, 'R9741', 'Depto 9741')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9740 : VELTEVIK_LlaveActual2 = 9741
+            Using f As New FormVIReservaEEdit
+                f.Show()
+                f.ButtonEliminar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal(0, CInt(Ejecuta("SELECT count(*) FROM VIProductoDet WHERE IdClaveDet = 9741")))
+    End Sub
+
     ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone.
     <Fact>
     Public Sub Proyecto_ListaSusUnidades()
