@@ -79,6 +79,8 @@ Public Class FormVIProductosEEdit
                 TxtPrecio.ReadOnly = True
             End If
         End If
+        tDr.Close()
+        Cierra_Coneccion()
     End Sub
 
     Private Sub Llena_Campos()

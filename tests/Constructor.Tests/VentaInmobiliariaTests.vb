@@ -895,6 +895,27 @@ Public Class VentaInmobiliariaTests
         Assert.Equal(0, CInt(Ejecuta("SELECT count(*) FROM VIProductoDet WHERE IdClaveDet = 9741")))
     End Sub
 
+    ' A sale's unit line (FormVIProductosEEdit) opens with its stored values and keeps no connection open: with a pool
+    ' of one connection, each of its reads still gets one.
+    <Fact>
+    Public Sub VentaLinea_AbreConSusValores()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, total) VALUES ('Admin', 9750, 9751, 'U9751', 'Unidad 9751', 1000, 1000)")
+        Dim conexion As String = VELTEVIK_Coneccion
+        VELTEVIK_Coneccion = conexion & "; Max Pool Size=1; Connect Timeout=2"
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9751 : VELTEVIK_LlaveActual2 = 9750 : VELTEVIK_LlaveActual3 = "Admin"
+                Using f As New FormVIProductosEEdit
+                    f.Show()
+                    Assert.Equal("U9751", f.TxtCodProd.Text)
+                End Using
+            End Using
+        Finally
+            VELTEVIK_Coneccion = conexion
+        End Try
+    End Sub
+
     ' Proyectos (FormVIProyectoE): each of two projects lists its own unit alone.
     <Fact>
     Public Sub Proyecto_ListaSusUnidades()
