@@ -173,7 +173,7 @@ Public Class FormVIReservaB
                     VELTEVIK_AccionActual = "Editar"
                     VELTEVIK_LlaveActual2 = "Reserva"
                     VELTEVIK_LlaveActual = DGVBuscar.Item("idAdmin", DGVBuscar.CurrentCell.RowIndex).Value
-                    KeyBuscar = DGVBuscar.Item("idAdmin", DGVBuscar.CurrentCell.RowIndex).Value
+                    KeyBuscar = DGVBuscar.Item("idreserva", DGVBuscar.CurrentCell.RowIndex).Value
                     f.ShowDialog()
                 ElseIf Param = "Seleccionar" Then
                     ' The chosen IdReserva is handed back to the caller through VELTEVIK_varnum1.

@@ -843,23 +843,25 @@ Public Class VentaInmobiliariaTests
         End Using
     End Sub
 
-    ' A sale's reservation, saved from the sale, shows the sale's total from Reservas > Editar too; a follow-up
-    ' activity of the sale shows in Agenda Unificada with the user who wrote it as Responsable.
+    ' A sale's reservation, saved from the sale, shows the sale's total from Reservas > Editar too, and the list stays
+    ' on it after; a follow-up activity of the sale shows in Agenda Unificada with the user who wrote it as Responsable.
     <Fact>
     Public Sub Venta_ReservaYAgendaMuestranTotalYResponsable()
         Iniciar()
-        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, Total) VALUES (@c, @e, 9730, 9730, 'P1', 1, '77000000-9', 'Proveedor Demo', 240180)")
+        Ejecuta("INSERT INTO VIAdmin (Cliente, Empresa, IdAdmin, NroAdmin, CodProy, IdPer, Rut, Nombre, Total) VALUES (@c, @e, 9730, 9730, 'P1', 1, '77000000-9', 'Proveedor Demo', 240180), (@c, @e, 9729, 9729, 'P1', 1, '77000000-9', 'Proveedor Demo', 1000)")
         Using d As New Dialogos
             VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = 9730
             VELTEVIK_LlaveActual3 = "Proveedor Demo"
             VELTEVIK_LlaveActual4 = 1
             VELTEVIK_LlaveActual5 = "77000000-9"
-            Using f As New FormVIReservaE
-                f.Tag = "240.180,00"
-                f.Show()
-                f.ButtonGrabar.PerformClick()
-            End Using
+            For Each id In {9729, 9730}
+                VELTEVIK_LlaveActual = id
+                Using f As New FormVIReservaE
+                    f.Tag = "240.180,00"
+                    f.Show()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
             Using f As New FormVIAdminSeguim
                 f.Show()
                 f.TxtActividad.Text = "Visita 9730"
@@ -871,6 +873,7 @@ Public Class VentaInmobiliariaTests
                 b.Show()
                 b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("idAdmin").Value) = "9730").Cells("Nombre")
                 b.ButtonEditar.PerformClick()
+                Assert.Equal("9730", CStr(b.DGVBuscar.CurrentRow.Cells("idAdmin").Value))
             End Using
             Assert.Equal("240.180,00", total)
             Using a As New FormVIAgendaUnificadaB
