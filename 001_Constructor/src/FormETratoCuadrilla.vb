@@ -162,9 +162,8 @@ Public Class FormETratoCuadrilla
             End If
         End If
 
-        ' On load this runs after Inicia_Usuario, so it replaces the F36 level 3 result for
-        ' ButtonEditar.
-        ButtonEditar.Enabled = True
+        ' Editar is offered again after a search only where the user holds F36 level 3.
+        ButtonEditar.Enabled = IIf(Valida_Usuario("F36", 3) = True, True, False)
 
     End Sub
 

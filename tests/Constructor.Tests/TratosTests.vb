@@ -180,6 +180,24 @@ Public Class TratosTests
         End Using
     End Sub
 
+    ' Tratos Cuadrilla (FormETratoCuadrilla) for a user whose option F36 denies Editar: Editar stays disabled.
+    <Fact>
+    Public Sub Cuadrilla_SinPermisoDeEditarNoOfreceEditar()
+        Iniciar()
+        Using d As New Dialogos
+            Ejecuta("UPDATE admin_usuariosopciones SET Editar = 'Denegado' WHERE Cliente = @c AND Usuario = 'ADMIN' AND Opcion = 'F36'")
+            Try
+                VELTEVIK_AccionActual = "Buscar"
+                Using l As New FormETratoCuadrilla
+                    l.Show()
+                    Assert.False(l.ButtonEditar.Enabled)
+                End Using
+            Finally
+                Ejecuta("UPDATE admin_usuariosopciones SET Editar = 'Permitido' WHERE Cliente = @c AND Usuario = 'ADMIN' AND Opcion = 'F36'")
+            End Try
+        End Using
+    End Sub
+
     ' Tratos Cuadrilla > Agregar Fichas (FormBTratoCuadrillaFichas) on a day of February lists the worker's ficha of February,
     ' not his ficha of January.
     <Fact>
