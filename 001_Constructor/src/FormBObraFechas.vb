@@ -8,7 +8,7 @@ Public Class FormBObraFechas
     ''' Option Compare Text the comparison ignores case.
     ''' </summary>
     Public MOD_AccionActual As String
-    Public MOD_idAux As Int16
+    Public MOD_idAux As Integer
     Public MOD_Obra As String
     '---------------------------------------------------------------------------------------------------------
     Private Sub FormBGlosas2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -306,8 +306,7 @@ Public Class FormBObraFechas
                 txtPrev_Masa.Text = DGVGlosa.Item("Prev_Masa", DGVGlosa.CurrentCell.RowIndex).Value
                 txtPrev_NumAccidente.Text = DGVGlosa.Item("Prev_NumAccidente", DGVGlosa.CurrentCell.RowIndex).Value
                 txtPrev_DiasPerdidos.Text = DGVGlosa.Item("Prev_DiasPerdidos", DGVGlosa.CurrentCell.RowIndex).Value
-                ' Column lookup by name ignores case, so "id" finds the column named ID. MOD_idAux
-                ' is Int16, so an id above 32767 throws OverflowException on this assignment.
+                ' Column lookup by name ignores case, so "id" finds the column named ID.
                 MOD_idAux = DGVGlosa.Item("ID", DGVGlosa.CurrentCell.RowIndex).Value
                 cmbAnio.Text = DGVGlosa.Item("Anio", DGVGlosa.CurrentCell.RowIndex).Value
                 ' The grid stores months as 1–12; subtracting 1 gives the cmbMes index, e.g. 12

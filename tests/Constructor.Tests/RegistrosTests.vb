@@ -179,6 +179,30 @@ Public Class RegistrosTests
         End Using
     End Sub
 
+    ' Avance de obra, a line whose id is past 32767 taken with Editar and saved with Actualizar: its value is updated.
+    <Fact>
+    Public Sub ObraFechas_EditaLineaDeIdGrande()
+        Iniciar()
+        Ejecuta("INSERT INTO mobrasCalendario (id, Cliente, Empresa, Obra, ano, mes, AvFisicoProy, AvFisicoReal, AvFinancieroProy, AvFinancieroReal, Prev_CumpProgPrev, Prev_PorcTasaAccidente, Prev_Masa, Prev_NumAccidente, Prev_DiasPerdidos) VALUES (40061, @c, @e, @o, 2025, 6, 5, 0, 0, 0, 0, 0, 0, 0, 0)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_OpcionObra = 1
+                Using f As New FormBObraFechas
+                    f.Show()
+                    f.lbxObras.SelectedValue = VELTEVIK_Obra
+                    f.DGVGlosa.CurrentCell = Filas(f.DGVGlosa).Single(Function(r) CStr(r.Cells("ID").Value) = "40061").Cells("Anio")
+                    f.btnEditar.PerformClick()
+                    f.txtAvFisicoProy.Text = "20"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+            Assert.Equal(20D, CDec(Ejecuta("SELECT AvFisicoProy FROM mobrasCalendario WHERE id = 40061")))
+        Finally
+            Ejecuta("DELETE FROM mobrasCalendario WHERE id = 40061")
+        End Try
+    End Sub
+
     ' The works and result centres pickers (Descarga Remuneraciones' work, Boletas de Garantía's centre) offer the active
     ' ones alone: the 'Si' their calls write in is Activo.
     <Fact>
