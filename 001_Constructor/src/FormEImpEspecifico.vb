@@ -93,10 +93,10 @@ Public Class FormEImpEspecifico
             Dim Reader As SqlClient.SqlDataReader
             Reader = comm1.ExecuteReader()
             If Reader.Read Then
-                ' Null columns show as empty text.
+                ' Null columns show as empty text, a null percentage as 0.
                 TxtNombre.Text = IIf(IsDBNull(Reader("Nombre")), "", Reader("Nombre"))
                 TxtCuenta.Text = IIf(IsDBNull(Reader("Cuenta")), "", Reader("Cuenta"))
-                TxtPorc.Text = IIf(IsDBNull(Reader("Porc")), "", Reader("Porc"))
+                TxtPorc.Text = IIf(IsDBNull(Reader("Porc")), 0, Reader("Porc"))
                 ComboRecuperaImp.Text = IIf(IsDBNull(Reader("RecuperaImp")), "", Reader("RecuperaImp"))
 
                 ' Shows the percentage with two decimals in the current culture, e.g. 19 becomes

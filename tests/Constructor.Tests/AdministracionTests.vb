@@ -240,6 +240,21 @@ Public Class AdministracionTests
         End Using
     End Sub
 
+    ' A tax stored without a percentage opens in its screen (FormEImpEspecifico) with its name, account and 0.
+    <Fact>
+    Public Sub ImpuestoEspecifico_SinPorcentajeAbreEnCero()
+        Iniciar()
+        Ejecuta("INSERT INTO mimpespecifico (Cliente, Empresa, Codigo, Nombre, Cuenta, RecuperaImp) VALUES (@c, @e, 'IE88A', 'Ila 88', '2108801', 'No')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Ver" : VELTEVIK_LlaveActual = "IE88A"
+            Using f As New FormEImpEspecifico
+                f.Show()
+                Assert.Equal("Ila 88 2108801 0,00 No", f.TxtNombre.Text & " " & f.TxtCuenta.Text & " " & f.TxtPorc.Text & " " & f.ComboRecuperaImp.Text)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
     ' Opciones of a company whose VAT rate was never stored (IVA NULL) open with that box blank and the others shown.
     <Fact>
     Public Sub Opciones_AbrenConIvaSinGrabar()
