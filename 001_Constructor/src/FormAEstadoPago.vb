@@ -130,6 +130,7 @@ Public Class FormAEstadoPago
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Exit Sub
                 End Try
 
                 ' Uses the values captured before the reload, plus the project currently shown in
