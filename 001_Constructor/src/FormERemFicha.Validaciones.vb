@@ -64,7 +64,7 @@ Partial Public Class FormERemFicha
             validacontinuar = False
         End If
 
-        If VELTEVIK_Cliente = "ALVOTOR" And TxtNficha.Text = "" Then
+        If VELTEVIK_Cliente = "ALVOTOR" And TxtCargo1.Text = "" Then
             MsgBox("Debe llenar Cargo")
             validacontinuar = False
         End If

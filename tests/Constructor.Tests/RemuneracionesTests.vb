@@ -662,6 +662,28 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Fichas > Grabar, for the client whose files need a cargo: a new file with its number but no cargo is refused for it.
+    <Fact>
+    Public Sub Ficha_SinCargoPideElCargo()
+        Preparar()
+        Dim cliente As String = VELTEVIK_Cliente
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormERemFicha
+                f.Show()
+                f.TxtNficha.Text = "5"
+                VELTEVIK_Cliente = "ALVOTOR"
+                Try
+                    f.ButtonGrabar.PerformClick()
+                Finally
+                    VELTEVIK_Cliente = cliente
+                End Try
+            End Using
+            Assert.Contains("MessageBoxForm: Debe llenar Cargo", d.Vistos)
+        End Using
+    End Sub
+
     ' Busqueda Fichas x Rut: the fichas of the RUT typed, one of which Editar opens.
     <Fact>
     Public Sub FichasPorRut_ListaYAbreLasDelRut()
