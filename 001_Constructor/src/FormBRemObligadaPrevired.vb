@@ -592,8 +592,8 @@ Public Class FormBRemObligadaPrevired
                         System.IO.Directory.CreateDirectory(sDir)
                     End If
                     ' One log file per day is written under the auxiliaries folder, and the folder
-                    ' is created first if it is missing.
-                    Using sw As StreamWriter = New StreamWriter(VELTEVIK_RutaAuxiliares & "\ERROR_" & Now.Date.ToString("dd_MM_yyyy") & "_Previred" & ".txt", False)
+                    ' is created first if it is missing. Each row's errors are added to the file.
+                    Using sw As StreamWriter = New StreamWriter(VELTEVIK_RutaAuxiliares & "\ERROR_" & Now.Date.ToString("dd_MM_yyyy") & "_Previred" & ".txt", True)
                         For Each d In lista
                             sw.WriteLine("Error en la columna " & d.Key.ToString() & " : " & d.Value.ToString())
                         Next d

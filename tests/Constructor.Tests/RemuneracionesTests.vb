@@ -990,6 +990,30 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Subir a Previred: the errors of each of two employees' lines are both in the day's error log.
+    <Fact>
+    Public Sub Previred_ErroresDeCadaLineaQuedanEnElRegistro()
+        Iniciar()
+        Dim registro As String = VELTEVIK_RutaAuxiliares & "\ERROR_" & Now.Date.ToString("dd_MM_yyyy") & "_Previred.txt"
+        If IO.File.Exists(registro) Then IO.File.Delete(registro)
+        Dim campos As String() = Enumerable.Repeat("0", 105).ToArray()
+        campos(13) = "00"
+        Dim lineas As New List(Of String)
+        For Each rut In {"11111111", "22222222"}
+            campos(0) = rut
+            lineas.Add(String.Join(";", campos) & ";")
+        Next
+        Using d As New Dialogos
+            Using f As New FormBRemObligadaPrevired
+                f.Show()
+                f.Valida_Lineas(lineas)
+            End Using
+        End Using
+        Dim texto As String = IO.File.ReadAllText(registro)
+        Assert.Contains("Rut 11111111", texto)
+        Assert.Contains("Rut 22222222", texto)
+    End Sub
+
     ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20,5 HH) spread to an area and item is
     ' saved as 400.000 and 10,25, so the screen shows 50 % spread and 400.000 left, and the line clicked comes back into the
     ' fields with its 10,25; 0,5 % is saved too (hours and percentage read as the save reads them, not Val of the text,
