@@ -297,12 +297,11 @@ Partial Public Class FormMenuPpal
         VELTEVIK_varstr1 = ""
         VELTEVIK_AccionActual = "Seleccionar"
         MyForm.ShowDialog()
-        ' Assigned even when the dialog returned nothing, so cancelling clears the cost centre and
-        ' its label. The work site and its label keep their old values in that case.
-        VELTEVIK_CResultado = VELTEVIK_varstr1
-        LblCr.Text = VELTEVIK_CResultado
-        ' Llena_Obra reads VELTEVIK_CResultado, so this call must stay after the assignment above.
+        ' A dialog closed without a choice keeps the cost centre, the work site and their labels.
         If VELTEVIK_varstr1 <> "" Then
+            VELTEVIK_CResultado = VELTEVIK_varstr1
+            LblCr.Text = VELTEVIK_CResultado
+            ' Llena_Obra reads VELTEVIK_CResultado, so this call must stay after the assignment above.
             VELTEVIK_Obra = Llena_Obra()
             LblObra.Text = VELTEVIK_Obra
         End If

@@ -45,7 +45,7 @@ Public Class MenuTests
     End Sub
 
     ' Cambio Centro Resultado: the centre chosen (added in its picker) takes the session to its work,
-    ' one the user may enter.
+    ' one the user may enter; the picker closed without a choice changes neither.
     <Fact>
     Public Sub CambioCentroResultado_LlevaASuObra()
         Iniciar()
@@ -71,6 +71,10 @@ Public Class MenuTests
                 m.Show()
                 m.CambioCentroResultadoToolStripMenuItem.PerformClick()
                 Assert.Equal("OBG19", VELTEVIK_Obra)
+                ' The picker closed without a choice keeps the centre and its work.
+                d.AlVer = Nothing
+                m.CambioCentroResultadoToolStripMenuItem.PerformClick()
+                Assert.Equal({"CRG19", "OBG19"}, {VELTEVIK_CResultado, VELTEVIK_Obra})
             Finally
                 m.Dispose()
                 VELTEVIK_Obra = obra
