@@ -117,6 +117,7 @@ Public Class TipoDoc
             Cierra_Coneccion()
         End Try
 
+        If transacciones.Rows.Count = 0 Then Exit Sub
         ZCodDoc = transacciones.Rows(0).Item("CodigoDoc")
         ZCDTE = transacciones.Rows(0).Item("CDTE")
         ZConRetencion = transacciones.Rows(0).Item("ConRetencion")

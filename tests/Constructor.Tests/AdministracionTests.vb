@@ -274,4 +274,13 @@ Public Class AdministracionTests
         End Try
     End Sub
 
+    ' A document type's settings read for a code no type has: none is read, and the reading ends without an error.
+    <Fact>
+    Public Sub TipoDoc_SinRegistroNoLeeNada()
+        Iniciar()
+        Dim t As New TipoDoc
+        t.LlenaVariablesZ("NOHAY")
+        Assert.Null(t.ZCodDoc)
+    End Sub
+
 End Class
