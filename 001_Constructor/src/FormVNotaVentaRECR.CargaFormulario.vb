@@ -156,7 +156,7 @@ Partial Public Class FormVNotaVentaRECR
 
       ComboTipoUso.Items.Add("")
       ComboTipoUso.Items.Add(aComboTipoUsoRec(0))
-      ComboTipoUso.Items.Add(aComboTipoUsoRec(0))
+      ComboTipoUso.Items.Add(aComboTipoUsoRec(1))
       ComboTipoUso.Items.Add(aComboTipoUsoRec(0))
 
       ComboTipoUso.SelectedIndex = 0

@@ -255,7 +255,7 @@ Public Class EsquemaTests
     End Sub
 
     ' Notas de Venta: a resource to sell (Vendible) saved as Recursos does, without a net rate, is picked for a line at
-    ' rate 0.
+    ' rate 0. The search of the matrix offers both kinds of use, Vendible among them.
     <Fact>
     Public Sub RecursoSinTarifa_SeEligeEnUnaLinea()
         Iniciar()
@@ -267,6 +267,7 @@ Public Class EsquemaTests
             VELTEVIK_LlaveActual3 = "desdeRecursos"
             Using f As New FormVNotaVentaRECR
                 f.Show()
+                Assert.Contains(aComboTipoUsoRec(1), f.ComboTipoUso.Items.Cast(Of String)())
                 f.TxtIdRec2.Text = "REC-T35"
                 f.ButtonBuscar.PerformClick()
                 f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single().Cells("IdRec")
