@@ -644,8 +644,8 @@ Partial Public Class FormMenuPpal
         Dim vUsuario As String
         Dim vCliente As String
 
-        ' Only the support users, who alone see the support buttons, may look up a user's password.
-        If Not ((VELTEVIK_Usuario = "Mateo" Or VELTEVIK_Usuario = "Lucas") And (VELTEVIK_Cliente = "jalririx" Or VELTEVIK_Cliente = "Belnodex")) Then Exit Sub
+        ' Only the support users, to whom Activa_Menu shows the support buttons, may look up a user's password.
+        If Not ButtonSoportePriririx.Visible Then Exit Sub
 
         vUsuario = InputBox("Ingrese Usuario :", "Busqueda de Clave de Usuario")
 
