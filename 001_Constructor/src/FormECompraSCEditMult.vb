@@ -126,16 +126,17 @@ Public Class FormECompraSCEditMult
             xIdSCotDetalleAct.Direction = ParameterDirection.Output
             cm2.Parameters.Add(xIdSCotDetalleAct)
 
-            cm2.ExecuteReader()
+            cm2.ExecuteNonQuery()
             Call Cierra_Coneccion()
+            TxtIdSCotDetalle.Text = xIdSCotDetalleAct.Value
             MsgBox("Recurso grabado exitósamente")
 
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
 
-        ' Only the resource fields are cleared for the next entry. The hidden detail keys keep
-        ' their values.
+        ' The resource fields are cleared for the next entry. The hidden detail keys are cleared
+        ' by ButtonGrabar_Click_1 once the saved line's state is updated.
         TxtIdRec.Text = ""
         TxtNombre.Text = ""
         TxtUnidad.Text = ""
@@ -489,6 +490,9 @@ Public Class FormECompraSCEditMult
         ' Grabar catches its own exceptions, so this status update runs after Grabar returns
         ' whether or not the save succeeded.
         Call Actualiza_Estados("S.Cotizacion", Val(TxtIdSCotDetalle.Text))
+        ' The next resource entered is a new line.
+        TxtIdSCotDetalle.Text = 0
+        TxtIdSDetalle.Text = 0
 
     End Sub
 

@@ -1713,4 +1713,30 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ' Solicitud de Cotización's resources (FormECompraSCEditMult) opened on a saved line: the line saved again, then
+    ' another resource picked and saved, is a new line; the first keeps its resource and its new quantity.
+    <Fact>
+    Public Sub CotizacionRecursos_OtroRecursoTrasGrabarEsOtraLinea()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Vigente) VALUES (@c, @e, 4202, 'E4202', 'Arena 42', 'M3', 'Si')")
+        Ejecuta("INSERT INTO compscdetalle (IdSCotDetalle, IdSCotCabeza, IdRec, Nombre, Unidad, UniEmbalaje, Factor, Cantidad) VALUES (4201, 4201, 'E4201', 'Cemento 42', 'SACO', 'SACO', 1, 5)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 4201 : VELTEVIK_LlaveActual2 = 4201
+            Using f As New FormECompraSCEditMult
+                f.Show()
+                f.TxtCantidad.Text = "6"
+                f.ButtonGrabar.PerformClick()
+                f.ComboTipoUsoB.SelectedIndex = 0
+                f.TxtIdRecB.Text = "E4202"
+                f.ButtonBuscarB.PerformClick()
+                f.DGVBuscar.CurrentCell = Filas(f.DGVBuscar).Single().Cells("IdRec")
+                f.ButtonSeleccionarB.PerformClick()
+                f.TxtCantidad.Text = "3"
+                f.ButtonGrabar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("E4201 6", Ejecuta("SELECT IdRec FROM compscdetalle WHERE IdSCotDetalle = 4201") & " " & CDbl(Ejecuta("SELECT Cantidad FROM compscdetalle WHERE IdSCotDetalle = 4201")))
+        Assert.Equal(3.0, CDbl(Ejecuta("SELECT Cantidad FROM compscdetalle WHERE IdSCotCabeza = 4201 AND IdRec = 'E4202'")))
+    End Sub
+
 End Class
