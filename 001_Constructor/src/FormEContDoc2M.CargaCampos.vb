@@ -39,6 +39,7 @@ Partial Public Class FormEContDoc2M
         MOD_AccionActual = VELTEVIK_AccionActual
 
         TxtIdLibroCabeza.Text = VELTEVIK_LlaveActual
+        xIdLibroCabeza = Val(VELTEVIK_LlaveActual)
         VELTEVIK_LLAVEPASO = VELTEVIK_LlaveActual
 
         ' The ledger type must be set before Inicia_campos and Activa_Campos, since both branch on

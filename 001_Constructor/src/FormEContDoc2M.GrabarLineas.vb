@@ -106,7 +106,7 @@ Partial Public Class FormEContDoc2M
 
     ''' <summary>
     ''' Returns True when no matching document exists. With the series box visible, the series
-    ''' procedure is used and the current header id is not passed.
+    ''' procedure is used; it takes no header id, so the current header's own row is skipped here.
     ''' </summary>
     Private Function Chequea_NroDoc() As Boolean
         Abre_Coneccion(False)
@@ -129,11 +129,10 @@ Partial Public Class FormEContDoc2M
 
         Dim dr As SqlClient.SqlDataReader
         dr = cmd.ExecuteReader
-        If dr.Read() Then
-            Chequea_NroDoc = False
-        Else
-            Chequea_NroDoc = True
-        End If
+        Chequea_NroDoc = True
+        Do While dr.Read()
+            If Not TextBoxSerie.Visible OrElse dr("IdLibroCabeza") <> xIdLibroCabeza Then Chequea_NroDoc = False
+        Loop
         dr.Close()
         Cierra_Coneccion()
     End Function

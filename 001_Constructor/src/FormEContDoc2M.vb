@@ -72,9 +72,9 @@ Partial Public Class FormEContDoc2M
     Dim booPeriodoLAuxiliar As Boolean
 
     ''' <summary>
-    ''' The Integer defaults to 0 and cannot hold a missing value, so 0 is the only marker for "no
-    ''' header id yet". The id shown in TxtIdLibroCabeza is text, and it is a separate value from
-    ''' this field.
+    ''' The header id as a number, taken with TxtIdLibroCabeza on load and after each save, for the
+    ''' checks that leave the current header out. The Integer defaults to 0, the only marker for "no
+    ''' header id yet".
     ''' </summary>
     Dim xIdLibroCabeza As Integer
     ''' <summary>
@@ -439,6 +439,7 @@ Partial Public Class FormEContDoc2M
             dr1 = cm.ExecuteReader
             Call Cierra_Coneccion()
             TxtIdLibroCabeza.Text = prmIdLibroCabezaAct.Value
+            xIdLibroCabeza = Val(TxtIdLibroCabeza.Text)
             ' The rest of this screen keys the document by VELTEVIK_LlaveActual.
             VELTEVIK_LlaveActual = TxtIdLibroCabeza.Text
             VELTEVIK_LLAVEPASO = TxtIdLibroCabeza.Text

@@ -737,6 +737,26 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ' A purchase document of the Compras book outside Chile (FormEContDoc2M) with its series, opened, Editar and Grabar:
+    ' neither the series check nor the correlative's refuses it, its own row being no duplicate. (The stand-in does not
+    ' read the type list's join, A.*, so the screen has no types, says so, and the save stops at the type.)
+    <Fact>
+    Public Sub LibroAuxiliarM_SerieNoRechazaAlMismoDocumento()
+        Iniciar()
+        Ejecuta("INSERT INTO contlibrocabeza (Cliente, Empresa, IdLibroCabeza, tipolibro, TipoDoc, NroDoc, Serie, IdPer, Rut, FechaDoc, Mes, Ano, NroCorr) VALUES (@c, @e, 2701, 'Compras', 'Fac.Elect.', 2701, 'F027', 1, '77000000-9', '" &
+                VELTEVIK_Fecha.ToString("yyyy-MM-dd") & "', " & Month(VELTEVIK_Fecha) & ", " & Year(VELTEVIK_Fecha) & ", 2701)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 2701 : VELTEVIK_LlaveActual2 = "Compras"
+            Using f As New FormEContDoc2M
+                f.Show()
+                Assert.Equal("F027", f.TextBoxSerie.Text)
+                f.ButtonEditar.PerformClick()
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Debe agregar Tipo Documento."}, d.Vistos.Where(Function(v) Not v.Contains("Cannot find column [TipoDoc]")))
+        End Using
+    End Sub
+
     ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT and
     ' the specific tax given), with one Afecto line of its net on account 5104401, which the document's Neto
     ' then shows. Answers its IdLibroCabeza.
