@@ -179,6 +179,8 @@ Partial Public Class FormEContDoc2M
         ' A zero key marks a document that has not been saved yet. The document parameters are
         ' reloaded before the fields are filled from them.
         VELTEVIK_LlaveActual = 0
+        TxtIdLibroCabeza.Text = 0
+        xIdLibroCabeza = 0
         MOD_AccionActual = "Nuevo"
 
         DTparDoc = Nothing
