@@ -178,6 +178,10 @@ Partial Public Class FormECompraDoc
             MessageBox.Show("Ingrese valores numéricos")
             Exit Sub
         End If
+        If Not IsNumeric(parEmpresa) OrElse CDbl(parEmpresa) = 0 Then
+            MessageBox.Show("No existe paridad de la empresa para la fecha")
+            Exit Sub
+        End If
 
         ' parEmpresa comes from the last calcularcambio lookup, so that lookup must have run
         ' first. For example, a typed parity of 950 with parEmpresa 2 gives 475.00000000.

@@ -90,10 +90,14 @@ Partial Public Class FormECompraDocM
             MessageBox.Show("Ingrese valores numéricos")
             Exit Sub
         End If
+        If Not IsNumeric(parEmpresa) OrElse CDbl(parEmpresa) = 0 Then
+            MessageBox.Show("No existe paridad de la empresa para la fecha")
+            Exit Sub
+        End If
 
-        ' Manual rate: the entered parity is divided by parEmpresa from the last rate lookup, so
-        ' that lookup must have returned a nonzero number. For example, a parity of 800 with
-        ' parEmpresa 2 gives 400.0000000000.
+        ' Manual rate: the entered parity is divided by parEmpresa from the last rate lookup, which
+        ' must be a nonzero number. For example, a parity of 800 with parEmpresa 2 gives
+        ' 400.0000000000.
         TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N10")
         TxtCambio.Text = CDbl(TxtParidad.Text).ToString("N10")
         PanelParidadDoc.Visible = False
