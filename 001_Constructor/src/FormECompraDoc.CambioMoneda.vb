@@ -184,8 +184,8 @@ Partial Public Class FormECompraDoc
         End If
 
         ' parEmpresa comes from the last calcularcambio lookup, so that lookup must have run
-        ' first. For example, a typed parity of 950 with parEmpresa 2 gives 475.00000000.
-        TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
+        ' first. For example, a typed parity of 950,5 with parEmpresa 2 gives 475,25000000.
+        TxtCambioAMonedaEmp.Text = (CDbl(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N8")
         TxtCambio.Text = CDbl(TxtParidad.Text).ToString("N8")
 
         PanelParidadDoc.Visible = False

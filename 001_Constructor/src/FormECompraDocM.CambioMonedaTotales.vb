@@ -96,9 +96,9 @@ Partial Public Class FormECompraDocM
         End If
 
         ' Manual rate: the entered parity is divided by parEmpresa from the last rate lookup, which
-        ' must be a nonzero number. For example, a parity of 800 with parEmpresa 2 gives
-        ' 400.0000000000.
-        TxtCambioAMonedaEmp.Text = (Val(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N10")
+        ' must be a nonzero number. For example, a parity of 800,5 with parEmpresa 2 gives
+        ' 400,2500000000.
+        TxtCambioAMonedaEmp.Text = (CDbl(TxtParidad.Text) / CDbl(parEmpresa)).ToString("N10")
         TxtCambio.Text = CDbl(TxtParidad.Text).ToString("N10")
         PanelParidadDoc.Visible = False
     End Sub

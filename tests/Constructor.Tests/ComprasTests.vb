@@ -1713,6 +1713,25 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ' Doc. de Compra in a currency without a rate on its date opens the parity panel; a parity typed with its decimal
+    ' comma (950,5) gives the company's rate 950,5 (the company's currency at 1), not 950.
+    <Fact>
+    Public Sub Documento_ParidadConDecimalesDaSuCambio()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = ""
+            Using f As New FormECompraDoc
+                f.Show()
+                f.TxtMoneda.Text = "Dolar T41"
+                f.DTPFechaDoc.Value = New Date(2026, 3, 4)
+                Assert.True(f.PanelParidadDoc.Visible)
+                f.TxtParidad.Text = "950,5"
+                f.BtnParidadAceptar.PerformClick()
+                Assert.Equal({950.5, 950.5}, {CDbl(f.TxtCambio.Text), CDbl(f.TxtCambioAMonedaEmp.Text)})
+            End Using
+        End Using
+    End Sub
+
     ' Solicitud de Cotización's resources (FormECompraSCEditMult) opened on a saved line: the line saved again, then
     ' another resource picked and saved, is a new line; the first keeps its resource and its new quantity.
     <Fact>
