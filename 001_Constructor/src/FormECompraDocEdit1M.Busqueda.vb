@@ -227,7 +227,7 @@ Partial Public Class FormECompraDocEdit1M
         VELTEVIK_AccionActual = "Seleccionar"
         varlocalform.ShowDialog()
         txtImpuestoTipo2.Text = VELTEVIK_varstr1
-        ComboImpuestoRecupera.Text = VELTEVIK_varstr2
+        ComboImpuestoRecupera2.Text = VELTEVIK_varstr2
         ' The percentage is rounded to two decimals here, and the value below is computed from
         ' that rounded text.
         txtImpuestoPorc2.Text = CDec(VELTEVIK_varnum1).ToString("N2")
