@@ -745,16 +745,20 @@ Public Class ContabilidadTests
         Iniciar()
         Ejecuta("INSERT INTO contlibrocabeza (Cliente, Empresa, IdLibroCabeza, tipolibro, TipoDoc, NroDoc, Serie, IdPer, Rut, FechaDoc, Mes, Ano, NroCorr) VALUES (@c, @e, 2701, 'Compras', 'Fac.Elect.', 2701, 'F027', 1, '77000000-9', '" &
                 VELTEVIK_Fecha.ToString("yyyy-MM-dd") & "', " & Month(VELTEVIK_Fecha) & ", " & Year(VELTEVIK_Fecha) & ", 2701)")
-        Using d As New Dialogos
-            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 2701 : VELTEVIK_LlaveActual2 = "Compras"
-            Using f As New FormEContDoc2M
-                f.Show()
-                Assert.Equal("F027", f.TextBoxSerie.Text)
-                f.ButtonEditar.PerformClick()
-                f.ButtonGrabar.PerformClick()
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 2701 : VELTEVIK_LlaveActual2 = "Compras"
+                Using f As New FormEContDoc2M
+                    f.Show()
+                    Assert.Equal("F027", f.TextBoxSerie.Text)
+                    f.ButtonEditar.PerformClick()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Equal({"MessageBoxForm: Debe agregar Tipo Documento."}, d.Vistos.Where(Function(v) Not v.Contains("Cannot find column [TipoDoc]")))
             End Using
-            Assert.Equal({"MessageBoxForm: Debe agregar Tipo Documento."}, d.Vistos.Where(Function(v) Not v.Contains("Cannot find column [TipoDoc]")))
-        End Using
+        Finally
+            Ejecuta("delete from contlibrocabeza where IdLibroCabeza = 2701")
+        End Try
     End Sub
 
     ' The same screen opened on a saved document, then Nuevo: the new document typed and saved is another row; the one
@@ -764,19 +768,24 @@ Public Class ContabilidadTests
         Iniciar()
         Ejecuta("INSERT INTO contlibrocabeza (Cliente, Empresa, IdLibroCabeza, tipolibro, TipoDoc, NroDoc, IdPer, Rut, FechaDoc, Mes, Ano, NroCorr) VALUES (@c, @e, 2711, 'Compras', 'Fac.Elect.', 2711, 1, '77000000-9', '" &
                 VELTEVIK_Fecha.ToString("yyyy-MM-dd") & "', " & Month(VELTEVIK_Fecha) & ", " & Year(VELTEVIK_Fecha) & ", 2711)")
-        Using d As New Dialogos
-            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 2711 : VELTEVIK_LlaveActual2 = "Compras"
-            Using f As New FormEContDoc2M
-                f.Show()
-                f.ButtonNuevo.PerformClick()
-                f.ComboTipoDoc.Text = "Fac.Elect."
-                f.TxtNroDoc.Text = "2712"
-                f.TxtIdPer.Text = "1"
-                f.TxtRut.Text = "77000000-9"
-                f.ButtonGrabar.PerformClick()
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 2711 : VELTEVIK_LlaveActual2 = "Compras"
+                Using f As New FormEContDoc2M
+                    f.Show()
+                    f.ButtonNuevo.PerformClick()
+                    f.ComboTipoDoc.Text = "Fac.Elect."
+                    f.TxtNroDoc.Text = "2712"
+                    f.TxtIdPer.Text = "1"
+                    f.TxtRut.Text = "77000000-9"
+                    f.ButtonGrabar.PerformClick()
+                End Using
             End Using
-        End Using
-        Assert.Equal("2711 1", Ejecuta("select NroDoc from contlibrocabeza where IdLibroCabeza = 2711") & " " & Ejecuta("select count(*) from contlibrocabeza where Cliente = @c and Empresa = @e and NroDoc = 2712"))
+            Assert.Equal("2711 1", Ejecuta("select NroDoc from contlibrocabeza where IdLibroCabeza = 2711") & " " & Ejecuta("select count(*) from contlibrocabeza where Cliente = @c and Empresa = @e and NroDoc = 2712"))
+        Finally
+            Ejecuta("delete from contlibrocabeza where Cliente = @c and Empresa = @e and NroDoc = 2712")
+            Ejecuta("delete from contlibrocabeza where IdLibroCabeza = 2711")
+        End Try
     End Sub
 
     ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT and
