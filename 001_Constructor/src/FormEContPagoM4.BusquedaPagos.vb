@@ -199,9 +199,9 @@ Partial Public Class FormEContPagoM4
 
             ' This runs for every kept payment, before and regardless of the duplicate check
             ' above, so a code that appears twice is sent to TORVEREX_TesoreriaVI_Grabar twice. The
-            ' code and the business number go into Short parameters, so a non-numeric value or one
-            ' outside -32768..32767 fails here, outside ParseRates' own handler, and ends the
-            ' whole loop.
+            ' code and the business number go into Long and Integer parameters, as the procedure
+            ' takes them, so a non-numeric value fails here, outside ParseRates' own handler, and
+            ' ends the whole loop.
             ParseRates(item.glosa_tipo_documento,
                        item.estado_pago,
                        item.codigo_pago,
@@ -241,8 +241,8 @@ Partial Public Class FormEContPagoM4
         Cierra_Coneccion()
     End Sub
 
-    Public Function ParseRates(_glosa As String, _TipoMov As String, _NroMovTo As Short, _Monto As Decimal, _Notas As String, _TipoDoc As String, _FVcto As String,
-                                 _NumDoc As String, _BancoDoc As String, _CodProy As String, _NroAdmin As Short, _Rut As String, _RazonSocial As String,
+    Public Function ParseRates(_glosa As String, _TipoMov As String, _NroMovTo As Long, _Monto As Decimal, _Notas As String, _TipoDoc As String, _FVcto As String,
+                                 _NumDoc As String, _BancoDoc As String, _CodProy As String, _NroAdmin As Integer, _Rut As String, _RazonSocial As String,
                                  _CResultado As String) As Integer
         ' Any failure while saving is shown and swallowed, so the caller moves on to the next
         ' payment.
@@ -256,8 +256,6 @@ Partial Public Class FormEContPagoM4
             Dim TipoMovParam As New SqlParameter("@TipoMov", SqlDbType.VarChar)
             TipoMovParam.Value = _TipoMov
             cmd.Parameters.Add(TipoMovParam)
-            ' The Short movement number is sent as BigInt, so the procedure receives values only
-            ' within the Short range.
             Dim NroMovtoParam As New SqlParameter("@NroMovto", SqlDbType.BigInt)
             NroMovtoParam.Value = _NroMovTo
             cmd.Parameters.Add(NroMovtoParam)

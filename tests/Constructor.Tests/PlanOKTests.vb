@@ -4,13 +4,13 @@ Imports Constructor
 
 ' Vouchers Masivos 2 (FormEContPagoM4, tab VI): the payments of a business come from the PlanOK
 ' service of the company's Admin_PlanOK row (the ServiciosWeb stand-in, whose planok.txt holds
-' business 7), are saved and listed in the treasury grid; the payments the screen turns into
+' business 7, and business 9 with a payment code past 32767), are saved and listed in the treasury grid; the payments the screen turns into
 ' vouchers are marked on the service, whose next listing shows the mark.
 Public Class PlanOKTests
 
-    Private Shared Function Buscar(ByVal f As FormEContPagoM4) As List(Of DataGridViewRow)
+    Private Shared Function Buscar(ByVal f As FormEContPagoM4, Optional ByVal negocio As String = "7") As List(Of DataGridViewRow)
         f.Tab.SelectedTab = f.TabPageVI
-        f.TxtCodProy.Text = "7"
+        f.TxtCodProy.Text = negocio
         f.BuscartesoreriaB.PerformClick()
         Return Filas(f.DGVTesoVI)
     End Function
@@ -39,6 +39,24 @@ Public Class PlanOKTests
         Dim pagos = XDocument.Parse(GetWsDataPlanOK_ListaPagos(VELTEVIK_Cliente, VELTEVIK_Empresa, "7")).Descendants("pago")
         Assert.Equal("1", pagos.First(Function(p) p.Element("codigo_pago").Value = "102").Element("tipo_accion").Value)
         Assert.Equal("", pagos.First(Function(p) p.Element("codigo_pago").Value = "101").Element("tipo_accion").Value)
+    End Sub
+
+    ' Business 9's payment code and business number are past 32767 (a Short's largest): the payment is saved
+    ' and listed with both, and the listing shows no error.
+    <Fact>
+    Public Sub CodigoDePagoGrande_SeGuardaYSeLista()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            VELTEVIK_LlaveActual = 0
+            Using f As New FormEContPagoM4
+                f.Show()
+                Dim pago = Buscar(f, "9").Single()
+                Assert.Empty(d.Vistos)
+                Assert.Equal(40001L, CLng(pago.Cells("NroMovtoT").Value))
+                Assert.Equal(40002, CInt(pago.Cells("NroAdmin").Value))
+            End Using
+        End Using
     End Sub
 
     <Fact>
