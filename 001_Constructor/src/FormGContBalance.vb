@@ -75,9 +75,9 @@ Public Class FormGContBalance
 
         Dim cadena As String
 
-        ' Only "Peru" uses the VerM procedure here. Buscar2 and ButtomAcercar choose by "Chile"
-        ' instead.
-        cadena = "exec " & IIf(VELTEVIK_Pais.ToString = "Peru", "TORVEREX_contBalance_VerM", "TORVEREX_contBalance_Ver") & " @Cliente,@Empresa,@Ano,@Mes"
+        ' Chile uses the Ver procedure and every other country VerM, as Buscar2 (the grid Exportar
+        ' writes) and ButtomAcercar choose.
+        cadena = "exec " & IIf(VELTEVIK_Pais.ToString = "Chile", "TORVEREX_contBalance_Ver", "TORVEREX_contBalance_VerM") & " @Cliente,@Empresa,@Ano,@Mes"
 
         ' Tipo de Saldo
         cadena = cadena + ",@Tipo"

@@ -1303,6 +1303,30 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ' Balance General of a company of neither Chile nor Peru: the grid Exportar writes (Grilla) holds the accounts the
+    ' screen shows.
+    <Fact>
+    Public Sub Balance_OtroPaisExportaLoQueMuestra()
+        Iniciar()
+        Dim pais As String = VELTEVIK_Pais
+        Using d As New Dialogos
+            Dim id As String = Voucher(d, "1101001", "2101001", 160, "", 0)
+            VELTEVIK_Pais = "Mexico"
+            Try
+                Using b As New FormGContBalance
+                    b.Show()
+                    Assert.Equal(Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Cuenta").Value)).ToArray(),
+                                 b.Grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells("Cuenta").Value)).ToArray())
+                End Using
+                Assert.Empty(d.Vistos)
+            Finally
+                VELTEVIK_Pais = pais
+                Ejecuta("DELETE FROM contmovtodetalle WHERE IdMovto = " & id)
+                Ejecuta("DELETE FROM contmovtocabeza WHERE IdMovto = " & id)
+            End Try
+        End Using
+    End Sub
+
     ' Balance por C.Resultado, Buscar Cta. (a button the designer hides) with an account typed: the balance
     ' bound to Grilla with that account's row made active.
     <Fact>
