@@ -45,7 +45,7 @@ Public Class FormEVentaDTETrasladoEdit
     End Sub
 
     Private Sub Inicia_campos()
-
+        TxtTotal.Text = 0
     End Sub
     Private Sub Llena_Campos()
         Dim wcodigo As String
@@ -62,7 +62,7 @@ Public Class FormEVentaDTETrasladoEdit
             cms.Connection = Conn
             Dim da As SqlDataReader = cms.ExecuteReader()
             If da.Read Then
-
+                TxtTotal.Text = IIf(System.DBNull.Value.Equals(da("Total")), 0, da("Total"))
             End If
             da.Close()
             Call Cierra_Coneccion()
@@ -113,8 +113,7 @@ Public Class FormEVentaDTETrasladoEdit
             cms.Parameters.Add(par10)
 
             Dim par11 As New SqlParameter("@total", SqlDbType.Money)
-            ' CDbl fails on an empty or non-numeric total. The Catch below then shows the error
-            ' and the dialog stays open.
+            ' The total is the line's (Llena_Campos), 0 on a new line (Inicia_campos).
             par11.Value = CDbl(TxtTotal.Text)
             cms.Parameters.Add(par11)
 

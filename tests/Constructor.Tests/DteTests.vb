@@ -609,4 +609,27 @@ Public Class DteTests
         End Using
     End Sub
 
+    ' Datos de Traslado (FormEVentaDTETrasladoEdit), Grabar: a new line saves with total 0 and a line edited keeps its
+    ' total, neither showing an error.
+    <Fact>
+    Public Sub DatosDeTraslado_GrabaLaLineaConSuTotal()
+        Iniciar()
+        Ejecuta("INSERT INTO bodsalidavubicdetalle (IdBDetalle, IdBCabeza, GrupoUbic, Ubicacion, Total) VALUES (1116, 1116, 'T1', 'D1116', 700)")
+        Using d As New Dialogos
+            For Each linea In {1116, 0}
+                VELTEVIK_AccionActual = If(linea = 0, "Nuevo", "Editar")
+                VELTEVIK_LlaveActual = linea
+                VELTEVIK_LlaveActual2 = 1116
+                VELTEVIK_LlaveActual3 = aTipoBod(1)
+                Using f As New FormEVentaDTETrasladoEdit
+                    f.Show()
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            Next
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal(700.0, CDbl(Ejecuta("SELECT Total FROM bodsalidavubicdetalle WHERE IdBDetalle = 1116")))
+        Assert.Equal(2, CInt(Ejecuta("SELECT COUNT(*) FROM bodsalidavubicdetalle WHERE IdBCabeza = 1116")))
+    End Sub
+
 End Class
