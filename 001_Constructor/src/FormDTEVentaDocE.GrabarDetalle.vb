@@ -7,14 +7,14 @@ Imports System.Object
 Partial Public Class FormDTEVentaDocE
     Inherits System.Windows.Forms.Form
 
-    Private Sub GrabarFact(ByVal TxtIdDetalle As String, ByVal txtidguia As String, ByVal TxtIdRec As String,
+    Private Function GrabarFact(ByVal TxtIdDetalle As String, ByVal txtidguia As String, ByVal TxtIdRec As String,
                            ByVal TxtNombre As String,
                            ByVal xnotas As String,
                            ByVal txtCantidad As Integer, ByVal TxtUniEmbalaje As String,
                            ByVal TxtPrecio As Double, ByVal TxtPrecioMoneda As Integer,
                            ByVal wcambio As Double,
                            ByVal TxtDescDet As String, ByVal txtdescvalor As Double, ByVal TxtSubTot As Double,
-                           ByVal tasaImp As Double, ByVal txtvalImp As Double, ByVal ComboLineaExenta As String, ByVal ComboImpuesto As String, ByVal TFlete As Double)
+                           ByVal tasaImp As Double, ByVal txtvalImp As Double, ByVal ComboLineaExenta As String, ByVal ComboImpuesto As String, ByVal TFlete As Double) As Boolean
         Try
             Abre_Coneccion(False)
 
@@ -126,17 +126,18 @@ Partial Public Class FormDTEVentaDocE
             ' TxtIdDetalle is passed ByVal, so the id stored here stays inside this method and the
             ' caller does not see it.
             TxtIdDetalle = p104.Value
+            GrabarFact = True
         Catch x As Exception
-            ' A failure on one line only shows the message. GrabarDetNV then carries on with the
-            ' next row, and lines saved before it remain saved.
+            ' A failure on one line shows the message and answers False. GrabarDetNV then
+            ' carries on with the next row, and lines saved before it remain saved.
             MsgBox(x.ToString)
         Finally
             Cierra_Coneccion()
         End Try
-    End Sub
+    End Function
     ''' <summary>
     ''' Sends every row of the first table to GrabarFact, one stored procedure call per row, in
-    ''' table order.
+    ''' table order. Answers how many lines failed to save (0 when all were saved).
     ''' </summary>
     Public Function GrabarDetNV(ByVal dtsDetalleNV As DataSet) As Integer
         'Creando estructura dtsDetalleFactu
@@ -215,10 +216,10 @@ Partial Public Class FormDTEVentaDocE
             ' Cantidad is passed as the quantity and UniEmbalaje as TxtUniEmbalaje, so @unmditem
             ' receives the packing unit. Currency, exchange rate, discount amount, tax rate and tax value are
             ' sent as 0. "No" makes @indexe 0, and "" makes @impuestotipo 0 through Val. The
-            ' detail id "0" goes to @IdDTEDetalle on every call.
-            GrabarFact(CStr(0), CStr(dtsDetalleNV.Tables(0).Rows(item)("IDODetalle")), CStr(dtsDetalleNV.Tables(0).Rows(item)("IdRec")),
+            ' detail id "0" goes to @IdDTEDetalle on every call. A line not saved is counted.
+            If Not GrabarFact(CStr(0), CStr(dtsDetalleNV.Tables(0).Rows(item)("IDODetalle")), CStr(dtsDetalleNV.Tables(0).Rows(item)("IdRec")),
                        CStr(dtsDetalleNV.Tables(0).Rows(item)("Nombre")), CStr(dtsDetalleNV.Tables(0).Rows(item)("Notas")),
-                       CInt(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), CStr(dtsDetalleNV.Tables(0).Rows(item)("UniEmbalaje")), Convert.ToDouble(dtsDetalleNV.Tables(0).Rows(item)("Precio")), 0, 0, CStr(dtsDetalleNV.Tables(0).Rows(item)("DescDet")), 0, CDbl(dtsDetalleNV.Tables(0).Rows(item)("SubTot")), 0, 0, "No", "", CDbl(dtsDetalleNV.Tables(0).Rows(item)("ValorFlete")))
+                       CInt(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), CStr(dtsDetalleNV.Tables(0).Rows(item)("UniEmbalaje")), Convert.ToDouble(dtsDetalleNV.Tables(0).Rows(item)("Precio")), 0, 0, CStr(dtsDetalleNV.Tables(0).Rows(item)("DescDet")), 0, CDbl(dtsDetalleNV.Tables(0).Rows(item)("SubTot")), 0, 0, "No", "", CDbl(dtsDetalleNV.Tables(0).Rows(item)("ValorFlete"))) Then GrabarDetNV += 1
         Next item
     End Function
     ''' <summary>
