@@ -10,7 +10,7 @@ Partial Public Class FormDTEVentaDocE
     Private Function GrabarFact(ByVal TxtIdDetalle As String, ByVal txtidguia As String, ByVal TxtIdRec As String,
                            ByVal TxtNombre As String,
                            ByVal xnotas As String,
-                           ByVal txtCantidad As Integer, ByVal TxtUniEmbalaje As String,
+                           ByVal txtCantidad As Double, ByVal TxtUniEmbalaje As String,
                            ByVal TxtPrecio As Double, ByVal TxtPrecioMoneda As Integer,
                            ByVal wcambio As Double,
                            ByVal TxtDescDet As String, ByVal txtdescvalor As Double, ByVal TxtSubTot As Double,
@@ -210,7 +210,7 @@ Partial Public Class FormDTEVentaDocE
 
         Dim item As Integer
         ' The source rows must have the columns produced by Llena_DetalleFactu. A DBNull in any of
-        ' them makes CStr or CInt throw here, outside any Try, and rows already sent are not
+        ' them makes CStr or CDbl throw here, outside any Try, and rows already sent are not
         ' undone. An empty table makes no calls.
         For item = 0 To dtsDetalleNV.Tables(0).Rows.Count - 1
             ' Cantidad is passed as the quantity and UniEmbalaje as TxtUniEmbalaje, so @unmditem
@@ -219,7 +219,7 @@ Partial Public Class FormDTEVentaDocE
             ' detail id "0" goes to @IdDTEDetalle on every call. A line not saved is counted.
             If Not GrabarFact(CStr(0), CStr(dtsDetalleNV.Tables(0).Rows(item)("IDODetalle")), CStr(dtsDetalleNV.Tables(0).Rows(item)("IdRec")),
                        CStr(dtsDetalleNV.Tables(0).Rows(item)("Nombre")), CStr(dtsDetalleNV.Tables(0).Rows(item)("Notas")),
-                       CInt(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), CStr(dtsDetalleNV.Tables(0).Rows(item)("UniEmbalaje")), Convert.ToDouble(dtsDetalleNV.Tables(0).Rows(item)("Precio")), 0, 0, CStr(dtsDetalleNV.Tables(0).Rows(item)("DescDet")), 0, CDbl(dtsDetalleNV.Tables(0).Rows(item)("SubTot")), 0, 0, "No", "", CDbl(dtsDetalleNV.Tables(0).Rows(item)("ValorFlete"))) Then GrabarDetNV += 1
+                       CDbl(dtsDetalleNV.Tables(0).Rows(item)("Cantidad")), CStr(dtsDetalleNV.Tables(0).Rows(item)("UniEmbalaje")), Convert.ToDouble(dtsDetalleNV.Tables(0).Rows(item)("Precio")), 0, 0, CStr(dtsDetalleNV.Tables(0).Rows(item)("DescDet")), 0, CDbl(dtsDetalleNV.Tables(0).Rows(item)("SubTot")), 0, 0, "No", "", CDbl(dtsDetalleNV.Tables(0).Rows(item)("ValorFlete"))) Then GrabarDetNV += 1
         Next item
     End Function
     ''' <summary>
@@ -239,7 +239,7 @@ Partial Public Class FormDTEVentaDocE
 
         columna = New DataColumn("IDODetalle", Type.GetType("System.Int32"))
         dttDetalleFactu.Columns.Add(columna)
-        columna = New DataColumn("IdRec", Type.GetType("System.Int32"))
+        columna = New DataColumn("IdRec", Type.GetType("System.String"))
         dttDetalleFactu.Columns.Add(columna)
         columna = New DataColumn("Nombre", Type.GetType("System.String"))
         dttDetalleFactu.Columns.Add(columna)
@@ -247,7 +247,7 @@ Partial Public Class FormDTEVentaDocE
         dttDetalleFactu.Columns.Add(columna)
         columna = New DataColumn("UniEmbalaje", Type.GetType("System.String"))
         dttDetalleFactu.Columns.Add(columna)
-        columna = New DataColumn("Cantidad", Type.GetType("System.Int32"))
+        columna = New DataColumn("Cantidad", Type.GetType("System.Double"))
         dttDetalleFactu.Columns.Add(columna)
         columna = New DataColumn("Precio", Type.GetType("System.Double"))
         dttDetalleFactu.Columns.Add(columna)
@@ -305,8 +305,8 @@ Partial Public Class FormDTEVentaDocE
             ' of the row just added.
             While rdr1.Read()
                 dtsDetalleFactu.Tables(0).Rows.Add()
-                ' A NULL becomes "" in the String columns and stays DBNull in the Int32 and Double
-                ' columns. On any other error the Catch
+                ' A NULL becomes "" in the String columns but IdRec and stays DBNull in IdRec and in
+                ' the Int32 and Double columns. On any other error the Catch
                 ' ends the load, and the rows added so far stay in the set, including the partly
                 ' filled one.
                 dtsDetalleFactu.Tables(0).Rows(contador)("IDODetalle") = IIf(DBNull.Value.Equals(rdr1("IDODetalle")), DBNull.Value, rdr1("IDODetalle"))
