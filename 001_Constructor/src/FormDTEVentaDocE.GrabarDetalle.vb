@@ -305,8 +305,8 @@ Partial Public Class FormDTEVentaDocE
             ' of the row just added.
             While rdr1.Read()
                 dtsDetalleFactu.Tables(0).Rows.Add()
-                ' A NULL becomes "" in the String columns but IdRec and stays DBNull in IdRec and in
-                ' the Int32 and Double columns. On any other error the Catch
+                ' A NULL becomes "" in the String columns other than IdRec, and stays DBNull in IdRec
+                ' and in the Int32 and Double columns. On any other error the Catch
                 ' ends the load, and the rows added so far stay in the set, including the partly
                 ' filled one.
                 dtsDetalleFactu.Tables(0).Rows(contador)("IDODetalle") = IIf(DBNull.Value.Equals(rdr1("IDODetalle")), DBNull.Value, rdr1("IDODetalle"))
