@@ -951,7 +951,7 @@ Public Class FormEPresupuestoArea
             dr = cm.ExecuteReader()
 
             If dr.Read Then
-                Xresultado = IIf(DBNull.Value.Equals(dr("resultado")) = True, "", dr("resultado"))
+                Xresultado = IIf(DBNull.Value.Equals(dr("resultado")) = True, 0, dr("resultado"))
 
                 ' BtnEditarmes is shown only when the budget query returns a nonzero resultado. If
                 ' no row is returned, it stays hidden.
