@@ -977,21 +977,21 @@ Public Class FormEPresupuestoArea
     ''' </summary>
     Private Sub DGVPartidas_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVPartidas.CellFormatting
         If e.ColumnIndex = 8 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupDet_Cantidad", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 9 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupDet_PUnitario", dsN).ToString)
                 e.FormattingApplied = True
             End If
         End If
 
         If e.ColumnIndex = 10 Then
-            If Not IsDBNull(e.Value) Or e.Value.ToString <> "" Then
+            If Not IsDBNull(e.Value) AndAlso Convert.ToString(e.Value) <> "" Then
                 e.Value = CDbl(e.Value).ToString("N" + NParammBuscar("Can_ObraPresupDet_SubTotal", dsN).ToString)
                 e.FormattingApplied = True
             End If
