@@ -32,7 +32,7 @@ Public Class frm_PresupuestoNuevoGrupo
         Escritura.Parameters.Add("@idppto", SqlDbType.BigInt).Value = miIdPpto
         Escritura.Parameters.Add("@tipolinea", SqlDbType.VarChar, 20).Value = "Grupo"
         Escritura.Parameters.Add("@partida", SqlDbType.VarChar, 20).Value = ""
-        Escritura.Parameters.Add("@descripcion", SqlDbType.VarChar, 20).Value = Me.TxtDescripcion.Text
+        Escritura.Parameters.Add("@descripcion", SqlDbType.VarChar, 50).Value = Me.TxtDescripcion.Text
         Escritura.Parameters.Add("@cantidad", SqlDbType.Money).Value = 0
         Escritura.Parameters.Add("@subtotal", SqlDbType.Money).Value = 0
         Escritura.Parameters.Add("@comentario", SqlDbType.VarChar, 50).Value = ""

@@ -1054,6 +1054,32 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' An area's grouped lines (FormEPresupuestoArea1): Nuevo Grupo saves the group under the whole name typed (the box takes
+    ' 50 characters), not its first 20.
+    <Fact>
+    Public Sub GrupoNuevo_GrabaSuNombreCompleto()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 9500, 9500, 'A9500', 'Area 9500')")
+        Ejecuta("INSERT INTO obrapresupdet (Cliente, Empresa, IdDet, idppto, codigoarea, tipolinea, partida, descripcion, orden, IdObraPresupDet, IdObraPresupDetRef, color) VALUES (@c, @e, 9500, 9500, 'A9500', 'Partida', 'P9500', 'Linea 9500', 1, 9500, 0, '0')")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim g = TryCast(w, frm_PresupuestoNuevoGrupo)
+                          If g Is Nothing Then Return
+                          g.TxtDescripcion.Text = "Terminaciones interiores 9500"
+                          g.ButtonGrabar.PerformClick()
+                      End Sub
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 9500
+            Using f As New FormEPresupuestoArea1
+                f.Show()
+                f.DGVPartidas.ActiveRow = f.DGVPartidas.Rows(0)
+                f.BT_NuevoGrupo.PerformClick()
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.Contains("Exception"))
+        End Using
+        Assert.Equal("Terminaciones interiores 9500", Ejecuta("SELECT descripcion FROM obrapresupdet WHERE idppto = 9500 AND tipolinea = 'Grupo'"))
+    End Sub
+
     ' Carta Gantt > Editar of a saved chart (FormGanECabeza) opens with its data, and Eliminar deletes that chart and no
     ' other.
     <Fact>
