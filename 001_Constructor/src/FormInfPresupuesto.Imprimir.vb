@@ -284,9 +284,9 @@ Partial Public Class FormInfPresupuesto
             wrep.ShowDialog()
 
         ElseIf ComboInforme.Text = "Presupuesto Clasificado" Then
-            ' The combo text is compared with the number 5. Under loose typing it is converted to
-            ' a number, so it must parse as one; "5" and "5.0" both take the direct-load branch.
-            If ComboNivelClase.Text <> 5 Then
+            ' The combo text is compared as text, so an empty or typed level goes to BuscaReporte
+            ' under its name, as the resources-by-class report does; only "5" takes the direct-load branch.
+            If ComboNivelClase.Text <> "5" Then
 
                 wrep.BuscaReporte(VELTEVIK_Empresa, "Inf_PptoClasificado" & ComboNivelClase.Text)
 

@@ -930,6 +930,26 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Informes > Presupuestos, Presupuesto Clasificado with the class level box emptied: Imprimir shows the report viewer,
+    ' as for the other levels, instead of failing on the empty level.
+    <Fact>
+    Public Sub InformeClasificado_SinNivelNoFalla()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Seleccionar"
+            VELTEVIK_LlaveActual = 1
+            VELTEVIK_LlaveActual2 = 1
+            VELTEVIK_LlaveActual3 = "Ppto informe"
+            Using f As New FormInfPresupuesto
+                f.Show()
+                f.ComboInforme.Text = "Presupuesto Clasificado"
+                f.ComboNivelClase.Text = ""
+                f.ButtonImprimir.PerformClick()
+            End Using
+            Assert.Single(d.Vistos, Function(v) v.StartsWith("Reporting"))
+        End Using
+    End Sub
+
     ' Importar Presupuesto (the budget's import button, FormEImportaPresupuesto): a file of two items in a new area
     ' adds the area once, which the budget lists with its name, and its items, which its Ver Partidas lists with their
     ' amounts (quantity by price).
