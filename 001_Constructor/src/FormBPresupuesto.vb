@@ -620,6 +620,7 @@ Public Class FormBPresupuesto
     ''' </summary>
     Private Sub LimpiarCarpeta()
         xCarpeta = ""
+        xCarpetaRenombr = ""
         TxtNombreCarpetaVista.Text = "Carpeta Raíz"
         TxtCodCarpeta.Text = ""
         TxtLargoCarpeta.Text = ""

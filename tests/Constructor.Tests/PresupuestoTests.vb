@@ -771,6 +771,36 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Presupuestos' folders: after a folder was entered, Buscar goes back to the root, and a folder made there is listed
+    ' with the root's folders, not with those of the folder entered before.
+    <Fact>
+    Public Sub Carpetas_CrearTrasBuscarListaLaRaiz()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormBPresupuesto
+                b.Show()
+                Dim nueva = Sub(nombre As String)
+                                b.BtnCCarpeta.PerformClick()
+                                b.TxtNombreCarp.Text = nombre
+                                b.BtnCreaCarp.PerformClick()
+                            End Sub
+                Try
+                    nueva("Carpeta 38A")
+                    b.DGVBuscar.CurrentCell = Filas(b.DGVBuscar).Single(Function(r) CStr(r.Cells("NombrePpto").Value) = "Carpeta 38A").Cells("NombrePpto")
+                    GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.DGVBuscar, {EventArgs.Empty})
+                    nueva("Carpeta 38A1")
+                    b.ButtonBuscar.PerformClick()
+                    nueva("Carpeta 38B")
+                    Assert.Equal("Carpeta Raíz", b.TxtNombreCarpetaVista.Text)
+                    Assert.Equal({"Carpeta 38A", "Carpeta 38B"}, Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("NombrePpto").Value)).Where(Function(n) n.StartsWith("Carpeta 38")).ToArray())
+                Finally
+                    Ejecuta("DELETE FROM ObraPresupCarp WHERE NombreMostrar LIKE 'Carpeta 38%'")
+                End Try
+            End Using
+        End Using
+    End Sub
+
     ' Ppto Pedido-Comprado-Recibido (FormGRecursosPpto) lists the analysis of the work's budget, not another's.
     <Fact>
     Public Sub RecursosPpto_SonLosDelPresupuestoDeLaObra()
