@@ -1104,6 +1104,24 @@ Public Class PresupuestoTests
         End Using
     End Sub
 
+    ' Ver Partidas of an area (FormEPresupuestoArea): Pegar before anything was copied in the session does nothing, as a
+    ' second paste does, instead of failing on the empty copy.
+    <Fact>
+    Public Sub PegarSinCopiar_NoHaceNada()
+        Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 9510, 9510, 'A9510', 'Area 9510')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 9510
+            Using f As New FormEPresupuestoArea
+                f.Show()
+                f.Button2.PerformClick()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal(0, CInt(Ejecuta("SELECT count(*) FROM obrapresupdet WHERE idppto = 9510")))
+    End Sub
+
     ' An area's grouped lines (FormEPresupuestoArea1): Nuevo Grupo saves the group under the whole name typed (the box takes
     ' 50 characters), not its first 20.
     <Fact>
