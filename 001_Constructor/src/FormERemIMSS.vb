@@ -18,6 +18,8 @@ Public Class FormERemIMSS
         '----- La Accion actual y la llave actual
 
         MOD_AccionActual = VELTEVIK_AccionActual
+        ' The row's type, kept for Grabar: the help button writes the screen's name into the shared key.
+        MOD_LlaveActual = VELTEVIK_LlaveActual
         ' llave actual 2 Año
         Txtano.Text = VELTEVIK_LlaveActual2
 
@@ -262,7 +264,7 @@ Public Class FormERemIMSS
 
 
             Dim prmTipo As New SqlClient.SqlParameter("@Tipo", SqlDbType.Decimal)
-            prmTipo.Value = CBool(VELTEVIK_LlaveActual)
+            prmTipo.Value = CBool(MOD_LlaveActual)
             Comand.Parameters.Add(prmTipo)
 
             Comand.ExecuteReader()

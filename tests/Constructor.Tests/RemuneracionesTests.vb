@@ -1116,6 +1116,34 @@ Public Class RemuneracionesTests
         End Try
     End Sub
 
+    ' IMSS (FormERemIMSS), a month's row of Tipo 0 opened as FormBRemIMSS's Editar opens it: after its help (which writes
+    ' the screen's name into the shared key), Editar and Grabar save the new Invalidez under the row's Tipo.
+    <Fact>
+    Public Sub IMSS_TrasLaAyudaGraba()
+        Iniciar()
+        Ejecuta("INSERT INTO RemIMSS (Id, Cliente, Empresa, Tipo, Ano, Mes, Invalidez, Cesantia) VALUES (11631, @c, @e, 0, 2025, 10, 1, 2)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 2025 : VELTEVIK_LlaveActual3 = 10 : VELTEVIK_LlaveActual4 = 11631
+                Using f As New FormERemIMSS
+                    f.Show()
+                    f.ButtonAyuda.PerformClick()
+                    For Each a In Application.OpenForms.OfType(Of FormAAyuda)().ToList()
+                        a.Close()
+                    Next
+                    f.ButtonEditar.PerformClick()
+                    f.TxtInvalidez.Text = "4"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+            Assert.Equal({4D, 0D}, {CDec(Ejecuta("SELECT Invalidez FROM RemIMSS WHERE Id = 11631")), CDec(Ejecuta("SELECT Tipo FROM RemIMSS WHERE Id = 11631"))})
+        Finally
+            Ejecuta("DELETE FROM RemIMSS WHERE Id = 11631")
+        End Try
+    End Sub
+
     ' Informes of a contract type (FormBRemInformes) > Editar of a template, another Word file chosen for it
     ' (FormERemConfiguraContratosEdit): the template is saved by the file's name, the name it is copied under to
     ' Plantillas, not by its full path.
