@@ -202,7 +202,7 @@ Partial Public Class FormVNotaVentaRECR
             TxtUniEmbalaje.Text = IIf(DBNull.Value.Equals(dr("UniEmbalaje")), "", dr("UniEmbalaje"))
             TxtFactor.Text = IIf(DBNull.Value.Equals(dr("Factor")), "", dr("Factor"))
 
-            TxtCantidad.Text = IIf(DBNull.Value.Equals(dr("Cantidad")), "", dr("Cantidad"))
+            TxtCantidad.Text = IIf(DBNull.Value.Equals(dr("Cantidad")), 0, dr("Cantidad"))
             TxtPrecioPesos.Text = IIf(DBNull.Value.Equals(dr("PrecioPesos")), "", dr("PrecioPesos"))
             TxtPrecio.Text = IIf(DBNull.Value.Equals(dr("Precio")), "", dr("Precio"))
             TxtDescDet.Text = IIf(DBNull.Value.Equals(dr("DescDet")), "", dr("DescDet"))

@@ -835,6 +835,26 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' A sales note's line stored without a quantity, opened in its line screen (FormVNotaVentaRECR) by its key: it loads
+    ' its price, and quantity 0, as its other line screen (FormVNotaVentaEE) reads it.
+    <Fact>
+    Public Sub LineaSinCantidad_SeAbre()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventaoccabeza (Cliente, Empresa, Obra, IdOCabeza, IdPer, Rut, Moneda, Cambio) VALUES (@c, @e, @o, 11648, 1, '77000000-9', 'Peso', 1)")
+        Ejecuta("INSERT INTO Ventaocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Factor, Precio, SubTot) VALUES (11648, 11648, '101', 'Cemento', 1, 100, 0)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 11648
+            VELTEVIK_LlaveActual2 = 11648
+            VELTEVIK_LlaveActual3 = ""
+            VELTEVIK_LlaveActual8 = ""
+            Using l As New FormVNotaVentaRECR
+                l.Show()
+                Assert.Equal({"0,00", "100,0000"}, {l.TxtCantidad.Text, l.TxtPrecio.Text})
+            End Using
+        End Using
+    End Sub
+
     ' Descarga de Remuneraciones Nota venta: a header saved from Nuevo is listed with its year, and Editar reopens it
     ' with its year, month and the state it was saved in (En digitacion).
     <Fact>
