@@ -146,9 +146,8 @@ Partial Public Class FormETrato
             TxtCambioAMonedaEmp.Text = 1
         End If
         If IsNumeric(TxtCambioAMonedaEmp.Text) AndAlso CDbl(TxtCambioAMonedaEmp.Text) <> 0 Then
-            ' The inverse is rounded to a whole number by CLng, e.g. a rate of 0.0025 gives 400,
-            ' while a rate of 2 gives 0.5, which rounds to 0.
-            XInversoCambioAMonedaEmp = CLng(1 / CDbl(TxtCambioAMonedaEmp.Text))
+            ' The inverse keeps its fraction, e.g. a rate of 0.0025 gives 400 and a rate of 2 gives 0.5.
+            XInversoCambioAMonedaEmp = 1 / CDbl(TxtCambioAMonedaEmp.Text)
         Else
             XInversoCambioAMonedaEmp = 1
         End If

@@ -41,10 +41,9 @@ Partial Public Class FormETrato
 #End Region
 #Region "Variables Parametros"
     ''' <summary>
-    ''' Long keeps whole numbers only. With Option Strict Off a fractional value assigned here is
-    ''' rounded to the nearest integer, halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
+    ''' The inverse of the company rate, with its fraction: a rate of 4 gives 0.25.
     ''' </summary>
-    Private XInversoCambioAMonedaEmp As Long
+    Private XInversoCambioAMonedaEmp As Double
 #End Region
 
 

@@ -398,4 +398,40 @@ Public Class TratosTests
         End Try
     End Sub
 
+    ' A new trato in Dolar T32, at 4 pesos on its day (the company's currency the peso), of a resource priced 800 pesos in
+    ' the work's budget, picked with the resource button: its budget price is 200 dollars (800 by the rate's inverse, 0,25),
+    ' not that of the inverse rounded to a whole number (0), which fell back to the resource's purchase price.
+    <Fact>
+    Public Sub Trato_PrecioDelPresupuestoEnSuMoneda()
+        Iniciar()
+        Ejecuta("INSERT INTO mconversionmoneda (Cliente, Empresa, Moneda, Fecha, ValorPesos) VALUES (@c, @e, 'Dolar T32', '2026-02-10', 4)")
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, TipoCosto, ConStock, Vigente, Comprable) VALUES (@c, @e, 11632, 'M11632', 'Moldaje T32', 'M2', 'Materiales', 'No', 'Si', 'Si')")
+        Ejecuta("INSERT INTO obrapresuprec (Cliente, Empresa, IdPpto, IdRec, PUnitario) VALUES (@c, @e, 11632, 'M11632', 800)")
+        Try
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 11632 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            Using d As New Dialogos
+                d.AlVer = Sub(f)
+                              Dim r = TryCast(f, FormBRecursos)
+                              If r Is Nothing Then Return
+                              r.TxtIdRec.Text = "M11632"
+                              r.ButtonBuscar.PerformClick()
+                              r.DGVBuscar.CurrentCell = Filas(r.DGVBuscar).Single().Cells("IdRec")
+                              r.ButtonSeleccionar.PerformClick()
+                          End Sub
+                VELTEVIK_AccionActual = "Nuevo"
+                VELTEVIK_LlaveActual = 0
+                Using t As New FormETrato
+                    t.Show()
+                    t.TxtMoneda.Text = "Dolar T32"
+                    t.DTPFEmision.Value = New Date(2026, 2, 10)
+                    t.ComboModoTrato.Text = "FP-Fuera de Ppto."
+                    t.ButtonAyudaRecurso.PerformClick()
+                    Assert.Equal(200D, CDec(t.TxtPrecioPpto.Text))
+                End Using
+            End Using
+        Finally
+            Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+        End Try
+    End Sub
+
 End Class
