@@ -1014,6 +1014,22 @@ Public Class RemuneracionesTests
         Assert.Contains("Rut 22222222", texto)
     End Sub
 
+    ' Subir a Previred: a line's fields 56, 57 and 58 are written each once and in their places, not 56 twice and 58 left out.
+    <Fact>
+    Public Sub Previred_CadaCampoEnSuLugar()
+        Iniciar()
+        Dim campos As String() = Enumerable.Repeat("0", 105).ToArray()
+        campos(0) = "11111111" : campos(13) = "01"
+        campos(55) = "56" : campos(56) = "57" : campos(57) = "58"
+        Using d As New Dialogos
+            Using f As New FormBRemObligadaPrevired
+                f.Show()
+                Dim linea As String = CType(f.Valida_Lineas(New List(Of String) From {String.Join(";", campos) & ";"})(1), List(Of String)).Single()
+                Assert.Equal({"0000000056", "57        ", "58"}, linea.Split(";"c).Skip(55).Take(3).ToArray())
+            End Using
+        End Using
+    End Sub
+
     ' Costos Obra > Sueldos > Centralización a Costo: 50 % of a worker's 800.000 (20,5 HH) spread to an area and item is
     ' saved as 400.000 and 10,25, so the screen shows 50 % spread and 400.000 left, and the line clicked comes back into the
     ' fields with its 10,25; 0,5 % is saved too (hours and percentage read as the save reads them, not Val of the text,
