@@ -42,19 +42,20 @@ Public Class FormAAsignaEP
                     ' because @fecha1..@fecha4 are read back from these cells.
                     DGVBuscar.Item("Fecha1", DGVBuscar.CurrentCell.RowIndex).Value = FormatDateTime(Now, DateFormat.ShortDate)
                 End If
-                If DGVBuscar.Item("Usuario2", DGVBuscar.CurrentCell.RowIndex).Value = VELTEVIK_Usuario Then
+                If DGVBuscar.Item("Usuario2", DGVBuscar.CurrentCell.RowIndex).Value & "" = VELTEVIK_Usuario Then
                     DGVBuscar.Item("Fecha2", DGVBuscar.CurrentCell.RowIndex).Value = FormatDateTime(Now, DateFormat.ShortDate)
                 End If
-                If DGVBuscar.Item("Usuario3", DGVBuscar.CurrentCell.RowIndex).Value = VELTEVIK_Usuario Then
+                If DGVBuscar.Item("Usuario3", DGVBuscar.CurrentCell.RowIndex).Value & "" = VELTEVIK_Usuario Then
                     DGVBuscar.Item("Fecha3", DGVBuscar.CurrentCell.RowIndex).Value = FormatDateTime(Now, DateFormat.ShortDate)
                 End If
-                If DGVBuscar.Item("Usuario4", DGVBuscar.CurrentCell.RowIndex).Value = VELTEVIK_Usuario Then
+                If DGVBuscar.Item("Usuario4", DGVBuscar.CurrentCell.RowIndex).Value & "" = VELTEVIK_Usuario Then
                     DGVBuscar.Item("Fecha4", DGVBuscar.CurrentCell.RowIndex).Value = FormatDateTime(Now, DateFormat.ShortDate)
                 End If
-                ' Key and contract number are kept here because Buscar() rebinds the grid, after
-                ' which the current row may no longer be this one.
+                ' Key, contract number and project are kept here because Buscar() rebinds the grid,
+                ' after which the current row may no longer be this one.
                 Dim _Llave As Int64 = CLng(DGVBuscar.Item("IdEpAdmin", DGVBuscar.CurrentCell.RowIndex).Value)
                 Dim _NroDoc As String = DGVBuscar.Item("NroContrato", DGVBuscar.CurrentCell.RowIndex).Value.ToString
+                Dim _Obra As String = DGVBuscar.Item("Obra", DGVBuscar.CurrentCell.RowIndex).Value.ToString
                 Try
                     Abre_Coneccion(False)
                     Dim Queryb As New SqlCommand("TORVEREX_mestadosaprob_Aprobar", Conn)
@@ -135,8 +136,8 @@ Public Class FormAAsignaEP
                 End Try
 
                 ' This runs after the Try block and uses the values kept before the refresh. The
-                ' project passed is the text in ComboObra, not the row's Obra column.
-                Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, ComboObra.Text, "Asignacion EP", _Llave, aEstadoAprobado(2), "Asignacion EP", _NroDoc)
+                ' project passed is the row's Obra column, whatever the project filter holds.
+                Cambia_Estado_CabezaForm1(VELTEVIK_Cliente, VELTEVIK_Empresa, _Obra, "Asignacion EP", _Llave, aEstadoAprobado(2), "Asignacion EP", _NroDoc)
 
             End If
         End If

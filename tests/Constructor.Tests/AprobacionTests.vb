@@ -147,4 +147,31 @@ Public Class AprobacionTests
         Assert.Equal("Por Aprobar Aprobado", Ejecuta("SELECT EstadoAprobado FROM Ventaoccabeza WHERE IdOCabeza = 8901") & " " & Ejecuta("SELECT EstadoAprobado FROM Ventaoccabeza WHERE IdOCabeza = 8902"))
     End Sub
 
+    ' Aprobaciones > Asignación EP (FormAAsignaEP), the work filter cleared: an assignment of work OB11637, approved by
+    ' ADMIN, its only approver, is Aprobado and its notice names its own work, not the filter's (empty).
+    <Fact>
+    Public Sub AsignacionEP_ElAvisoNombraSuObra()
+        Iniciar()
+        Ejecuta("INSERT INTO epadmincabeza (Cliente, Empresa, Obra, IdEpAdmin, NroContrato, EstadoAprobado) VALUES (@c, @e, 'OB11637', 11637, 11637, 'Por Aprobar')")
+        Ejecuta("exec TORVEREX_maprobaciones_grabar @Cliente = @c, @Empresa = @e, @Obra = 'OB11637', @Llave = 1, @TipoDoc = 'Asignacion EP', @Usuario1 = 'ADMIN'")
+        Graba_Aprobadores("OB11637", aTipoDocAprobadores(10), 11637, 0)
+        Ejecuta("INSERT INTO mnotificaaprobaciones (Cliente, Empresa, Obra, TipoDoc, Usuario1, Nombre1, EMail1) VALUES (@c, @e, 'OB11637', 'Asignacion EP', 'ADMIN', 'Administrador', 'asignaciones@demo.cl')")
+        Dim carpeta As String = Environment.GetEnvironmentVariable("CARPETA_CORREO")
+        Dim antes = IO.Directory.GetFiles(carpeta).Length
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Buscar"
+            Using a As New FormAAsignaEP
+                a.Show()
+                a.ComboObra.Text = ""
+                a.ButtonBuscar.PerformClick()
+                a.DGVBuscar.CurrentCell = Filas(a.DGVBuscar).Single(Function(r) CLng(r.Cells("IdEpAdmin").Value) = 11637).Cells("IdEpAdmin")
+                a.ButtonAprobar.PerformClick()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal("Aprobado", CStr(Ejecuta("SELECT EstadoAprobado FROM epadmincabeza WHERE IdEpAdmin = 11637")))
+        Dim aviso = IO.Directory.GetFiles(carpeta).OrderBy(Function(f) f).Skip(antes).Select(Function(f) IO.File.ReadAllText(f)).Single(Function(t) t.Contains("asignaciones@demo.cl"))
+        Assert.Contains("Nº11637 de " & VELTEVIK_NombreCR.Trim() & " OB11637, empresa", CorreoTests.Decodificado(aviso))
+    End Sub
+
 End Class
