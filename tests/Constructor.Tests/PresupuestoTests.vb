@@ -1128,7 +1128,7 @@ Public Class PresupuestoTests
     Public Sub GrupoNuevo_GrabaSuNombreCompleto()
         Iniciar()
         Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea) VALUES (@c, @e, 9500, 9500, 'A9500', 'Area 9500')")
-        Ejecuta("INSERT INTO obrapresupdet (Cliente, Empresa, IdDet, idppto, codigoarea, tipolinea, partida, descripcion, orden, IdObraPresupDet, IdObraPresupDetRef, color) VALUES (@c, @e, 9500, 9500, 'A9500', 'Partida', 'P9500', 'Linea 9500', 1, 9500, 0, '0')")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, orden, IdObraPresupDet, IdObraPresupDetRef, color) VALUES (9500, 9500, 'A9500', 'Partida', 'P9500', 'Linea 9500', 1, 9500, 0, '0')")
         Using d As New Dialogos
             d.AlVer = Sub(w)
                           Dim g = TryCast(w, frm_PresupuestoNuevoGrupo)
