@@ -82,9 +82,9 @@ Partial Public Class FormEContDoc2M
     ''' totals.
     ''' </summary>
     Private Sub Llena_Campos()
-        ' Val gives 0 for empty or non-numeric text, so nothing is loaded until a header id is
-        ' present.
-        If Val(TxtIdLibroCabeza.Text) = 0 Then Exit Sub
+        ' Val gives 0 for empty or non-numeric text, so a new document loads only its (empty)
+        ' detail grid, which Activa_Campos(1) clears.
+        If Val(TxtIdLibroCabeza.Text) = 0 Then Llena_Detalle() : Exit Sub
         Abre_Coneccion(False)
         Dim CmdDoc As New SqlCommand
         CmdDoc.CommandText = "exec TORVEREX_contlibrocabeza_editar @Cliente,@Empresa,@IdLibroCabeza"

@@ -788,6 +788,19 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ' Libros Auxiliares > Nuevo outside Chile: the screen loads to its end (the id's label is set after the fields are
+    ' enabled) for a new document with no class lines.
+    <Fact>
+    Public Sub LibroAuxiliarM_NuevoSeAbre()
+        Iniciar()
+        VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = "Compras"
+        Using f As New FormEContDoc2M
+            f.Show()
+            Assert.Equal(VELTEVIK_NombreID, f.lblRut.Text)
+            Assert.Empty(Filas(f.DGVClases))
+        End Using
+    End Sub
+
     ' A purchase document of the Compras book saved from its screen (Fac.Elect. of Proveedor Demo, its VAT and
     ' the specific tax given), with one Afecto line of its net on account 5104401, which the document's Neto
     ' then shows. Answers its IdLibroCabeza.
