@@ -4,8 +4,9 @@ Imports Constructor
 
 ' Vouchers Masivos 2 (FormEContPagoM4, tab VI): the payments of a business come from the PlanOK
 ' service of the company's Admin_PlanOK row (the ServiciosWeb stand-in, whose planok.txt holds
-' business 7, and business 9 with a payment code past 32767), are saved and listed in the treasury grid; the payments the screen turns into
-' vouchers are marked on the service, whose next listing shows the mark.
+' business 7, and business 9 with a payment code past 32767), are saved and listed in the treasury
+' grid; the payments the screen turns into vouchers are marked on the service, whose next listing
+' shows the mark.
 Public Class PlanOKTests
 
     Private Shared Function Buscar(ByVal f As FormEContPagoM4, Optional ByVal negocio As String = "7") As List(Of DataGridViewRow)
