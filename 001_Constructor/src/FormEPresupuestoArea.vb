@@ -745,7 +745,7 @@ Public Class FormEPresupuestoArea
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If setglobal1 IsNot Nothing AndAlso setglobal1.Contains("idPresupuesto") Then
+        If setglobal1.Contains("idPresupuesto") Then
             If Val(setglobal1("Filas").ToString) = 0 Then
                 MsgBox("No Existen filas a Pegar")
                 Exit Sub
@@ -861,7 +861,7 @@ Public Class FormEPresupuestoArea
             Llena_Campos()
             MsgBox("Pegado Exitosamente")
             ' The clipboard is emptied after a paste. A second paste finds no idPresupuesto key
-            ' and does nothing, with no message, as a paste before any copy (no clipboard yet) does.
+            ' and does nothing, with no message, as a paste before any copy (an empty store) does.
             setglobal1.Clear()
         End If
     End Sub

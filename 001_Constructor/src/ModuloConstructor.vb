@@ -408,9 +408,9 @@ Partial Module ModuloConstructor
                             ByVal max As Int32) _
         As Boolean
     ''' <summary>
-    ''' Nothing until assigned; nothing in this module creates it.
+    ''' Empty at start; FormEPresupuestoArea's copy replaces it.
     ''' </summary>
-    Public setglobal1 As Hashtable
+    Public setglobal1 As New Hashtable
 
 #End Region
 
