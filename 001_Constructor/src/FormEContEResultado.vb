@@ -27,6 +27,13 @@ Public Class FormEContEResultado
         ' is edited.
         Inicia_campos()
         Llena_Campos()
+        If MOD_AccionActual = "Nuevo" Then
+            Activa_Campos(1)
+        ElseIf MOD_AccionActual = "Editar" Then
+            Activa_Campos(2)
+        Else
+            Activa_Campos(3)
+        End If
     End Sub
 
     Private Sub Inicia_campos()

@@ -1384,4 +1384,27 @@ Public Class ContabilidadTests
         Assert.DoesNotContain("Inf_LibrosContLMayorMes", lineas)
     End Sub
 
+    ' Configurar Balances Personalizados: a layout's line opened to be seen (Ver) shows its fields closed.
+    <Fact>
+    Public Sub BalancePersonalizado_LineaEnVistaNoSeEdita()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9503 : VELTEVIK_LlaveActual3 = 0
+            Using e As New FormEContEResultado
+                e.Show()
+                e.ComboTipoLinea.Text = "Total"
+                e.TxtDescripcion.Text = "Total vista"
+                e.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Ver" : VELTEVIK_LlaveActual = Ejecuta("SELECT max(IdER) FROM contEResultado WHERE IdERCabeza = 9503")
+            VELTEVIK_LlaveActual2 = 9503 : VELTEVIK_LlaveActual3 = 0
+            Using e As New FormEContEResultado
+                e.Show()
+                Assert.Equal("Total vista", e.TxtDescripcion.Text)
+                Assert.False(e.Panel1.Enabled)
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
