@@ -240,10 +240,12 @@ Public Class FormEImpEspecifico
     End Sub
 
     ''' <summary>
-    ''' Leaving the code field reloads from the database. In create mode, typing an existing code
-    ''' fills in that record's fields, and an unknown code leaves the fields as they are.
+    ''' Leaving the code field reloads from the database in create mode: typing an existing code
+    ''' fills in that record's fields, and an unknown code leaves the fields as they are. Once the
+    ''' code is read-only (edit and view) nothing is reloaded, so edits are kept.
     ''' </summary>
     Private Sub TxtCodigo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCodigo.LostFocus, TxtCodigo.LostFocus
+        If TxtCodigo.ReadOnly Then Exit Sub
         Llena_Campos()
     End Sub
 

@@ -283,4 +283,24 @@ Public Class AdministracionTests
         Assert.Null(t.ZCodDoc)
     End Sub
 
+    ' A tax being edited (FormEImpEspecifico, Editar) keeps the name typed when the code box, which can't change
+    ' then, is entered and left: the name saved is the new one.
+    <Fact>
+    Public Sub ImpuestoEspecifico_EditarConservaLoEscritoAlSalirDelCodigo()
+        Iniciar()
+        Ejecuta("INSERT INTO mimpespecifico (Cliente, Empresa, Codigo, Nombre, Cuenta, Porc, RecuperaImp) VALUES (@c, @e, 'IE89A', 'Ila 89', '2108901', 5, 'Si')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Ver" : VELTEVIK_LlaveActual = "IE89A"
+            Using f As New FormEImpEspecifico
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.TxtNombre.Text = "Ila 89 nueva"
+                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.TxtCodigo, {EventArgs.Empty})
+                f.ButtonGrabar.PerformClick()
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Assert.Equal("Ila 89 nueva", Ejecuta("SELECT Nombre FROM mimpespecifico WHERE Cliente = @c AND Empresa = @e AND Codigo = 'IE89A'"))
+    End Sub
+
 End Class
