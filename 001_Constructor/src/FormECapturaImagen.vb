@@ -186,8 +186,8 @@ Public Class FormECapturaImagen
     End Sub
 
     ''' <summary>
-    ''' Only Usuario and Empresa send a clearing command. For Pais nothing is written, yet the
-    ''' picture is still cleared below.
+    ''' Usuario, Empresa and Pais each send a clearing command before the picture is cleared
+    ''' below.
     ''' </summary>
     Private Sub ButtonBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBorrar.Click
         Try
@@ -230,11 +230,29 @@ Public Class FormECapturaImagen
 
                 cmd.ExecuteReader()
                 Call Cierra_Coneccion()
+            ElseIf Me.wmodulo = "Pais" Then
+                ' Flags are cleared through the ADM connection, as Grabar writes them.
+                Call Cierra_Coneccion()
+                Call Abre_Coneccion_ADM()
+                Dim cmd As New SqlClient.SqlCommand("TORVEREX_MPais_GrabarImagenBandera", Conn)
+                cmd.CommandType = CommandType.StoredProcedure
+
+                Dim prm2 As New SqlClient.SqlParameter("@CodPais", SqlDbType.VarChar, 5)
+                prm2.Value = Me.wclave
+                cmd.Parameters.Add(prm2)
+
+                Dim prm3 As New SqlClient.SqlParameter("@Imagen", SqlDbType.Image)
+                prm3.Value = SqlTypes.SqlInt32.Null
+                cmd.Parameters.Add(prm3)
+
+                cmd.ExecuteReader()
+                Call Cierra_Coneccion()
             Else
                 Call Cierra_Coneccion()
             End If
             PictureFirmaDigital.Image = Nothing
         Catch ex As Exception
+            Call Cierra_Coneccion()
             MsgBox(ex.ToString)
         End Try
     End Sub

@@ -303,4 +303,29 @@ Public Class AdministracionTests
         Assert.Equal("Ila 89 nueva", Ejecuta("SELECT Nombre FROM mimpespecifico WHERE Cliente = @c AND Empresa = @e AND Codigo = 'IE89A'"))
     End Sub
 
+    ' A country's flag cleared with Borrar (FormECapturaImagen of Pais) is gone from the database: reopened, the screen
+    ' shows none.
+    <Fact>
+    Public Sub Bandera_BorrarLaQuitaDelPais()
+        Iniciar()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "BanderaBO.png")
+        Using b As New System.Drawing.Bitmap(4, 3)
+            b.Save(archivo, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using d As New Dialogos With {.Archivo = archivo}
+            VELTEVIK_LlaveActual = "Pais" : VELTEVIK_LlaveActual2 = "BO"
+            Using f As New FormECapturaImagen
+                f.Show()
+                f.ButtonCapturar.PerformClick()
+                f.ButtonBorrar.PerformClick()
+            End Using
+            VELTEVIK_LlaveActual = "Pais" : VELTEVIK_LlaveActual2 = "BO"
+            Using f As New FormECapturaImagen
+                f.Show()
+                Assert.Null(f.PictureFirmaDigital.Image)
+            End Using
+            Assert.DoesNotContain(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+        End Using
+    End Sub
+
 End Class
