@@ -184,9 +184,9 @@ Public Class FormGanECabeza
     Private Sub ButtonGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGrabar.Click
         Dim b As Boolean
         b = True
-        ' An empty Nombre is the only thing that stops the save.
-        If TxtNombre.Text = "" Then
-            MsgBox("Codigo Empresa No valido.")
+        ' An empty Descripcion is the only thing that stops the save.
+        If txtDescripcion1.Text = "" Then
+            MsgBox("Descripción No valida.")
             b = False
         End If
         If b = True Then

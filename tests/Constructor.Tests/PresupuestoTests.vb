@@ -1170,4 +1170,27 @@ Public Class PresupuestoTests
         End Try
     End Sub
 
+    ' Carta Gantt > Editar of a saved chart (FormGanECabeza): a new description is saved, though the chart has no name
+    ' to load.
+    <Fact>
+    Public Sub CartaGantt_EditarGrabaLaDescripcion()
+        Iniciar()
+        Ejecuta("INSERT INTO Gan_Cabeza (IdGan, NroGan, Descripcion, Obra) VALUES (7483, 7483, 'Gantt 7483', @o)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 7483
+                Using f As New FormGanECabeza
+                    f.Show()
+                    f.ButtonEditar.PerformClick()
+                    f.txtDescripcion1.Text = "Gantt 7483 revisada"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+            Assert.Equal("Gantt 7483 revisada", Ejecuta("SELECT Descripcion FROM Gan_Cabeza WHERE IdGan = 7483"))
+        Finally
+            Ejecuta("DELETE FROM Gan_Cabeza WHERE IdGan = 7483")
+        End Try
+    End Sub
+
 End Class
