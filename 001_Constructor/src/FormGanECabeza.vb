@@ -32,6 +32,8 @@ Public Class FormGanECabeza
         ' The start date defaults to the shared VELTEVIK_Fecha.
         dtpComienzo.Text = VELTEVIK_Fecha
         LabelObra.Text = VELTEVIK_NombreCR.Trim
+        ' A new chart belongs to the current work; a loaded one keeps its own.
+        TxtObra.Text = VELTEVIK_Obra
     End Sub
     Private Sub Activa_Campos(ByVal n As Integer) 'activa el estado d elos campos
         ' n =1 = Creando

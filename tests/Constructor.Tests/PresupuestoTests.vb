@@ -1193,4 +1193,25 @@ Public Class PresupuestoTests
         End Try
     End Sub
 
+    ' Carta Gantt > Nuevo (FormGanECabeza): the chart saved is the work's, so the work's list (FormGanBuscar) shows it.
+    <Fact>
+    Public Sub CartaGantt_NuevaSeListaEnLaObra()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = 0
+            Using f As New FormGanECabeza
+                f.Show()
+                f.txtDescripcion1.Text = "Gantt 7484 nueva"
+                f.ButtonGrabar.PerformClick()
+            End Using
+            VELTEVIK_AccionActual = "Buscar"
+            Using b As New FormGanBuscar
+                b.Show()
+                Assert.Contains("Gantt 7484 nueva", Filas(b.DGVBuscar).Select(Function(r) CStr(r.Cells("Descripcion").Value & "")))
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+        Ejecuta("DELETE FROM Gan_Cabeza WHERE Descripcion = 'Gantt 7484 nueva'")
+    End Sub
+
 End Class
