@@ -852,6 +852,10 @@ Partial Public Class ClaseFacturador
             dte.AuthHeaderValue = _autentificacion
 
             resp = dte.DescartarRecepcion(iddocmasestro, VELTEVIK_Usuario)
+            ' Only Codigo "00" counts as a discard; any other code raises Mensaje as the error.
+            If resp.Codigo <> "00" Then
+                Throw New Exception(resp.Mensaje)
+            End If
 
         Catch ex As Exception
             Throw New Exception(ex.Message)

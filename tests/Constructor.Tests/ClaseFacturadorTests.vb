@@ -70,4 +70,13 @@ Public Class ClaseFacturadorTests
         cmd.ExecuteNonQuery()
     End Sub
 
+    ' A discard the document service refuses (a reception id it does not hold) reaches the caller
+    ' as an error, not as a discard done.
+    <Fact>
+    Public Sub DescartarRecibido_RechazadoPorElServicioEsUnError()
+        Iniciar()
+        Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() ClaseFacturador.Descartar_DTERECIBIDO("987654321"))
+        Assert.Contains("No existe la recepcion 987654321", ex.Message)
+    End Sub
+
 End Class
