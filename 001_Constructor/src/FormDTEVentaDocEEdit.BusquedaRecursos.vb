@@ -100,6 +100,8 @@ Partial Public Class FormDTEVentaDocEEdit
             Me.TxtCantidad.Text = "0"
             Me.TxtCantidad.Enabled = True
         End If
+        ' The net price now comes from the other source, so the tax-inclusive one is derived again.
+        Me.TxtPrecioImp.Text = 0
         ' Runs last because the panel height depends on the checkbox state just handled.
         Calcula_Size()
     End Sub
@@ -108,6 +110,7 @@ Partial Public Class FormDTEVentaDocEEdit
         ' Recalculates only while the box is editable.
         If Me.TxtPorcRetencion.Enabled = True Then
             CalculaRetencion()
+            Me.TxtPrecioImp.Text = 0
             Calcula()
         End If
     End Sub
@@ -115,12 +118,15 @@ Partial Public Class FormDTEVentaDocEEdit
     Private Sub TxtAvance_Leave(sender As System.Object, e As System.EventArgs) Handles TxtAvance.Leave
         If Me.TxtAvance.Enabled = True Then
             CalculaRetencion()
+            ' The progress drives the net price, so the tax-inclusive one is derived again.
+            Me.TxtPrecioImp.Text = 0
             Calcula()
         End If
     End Sub
 
     Private Sub CBBTipoRetencion_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CBBTipoRetencion.SelectedIndexChanged
         CalculaRetencion()
+        Me.TxtPrecioImp.Text = 0
         Calcula()
     End Sub
 
@@ -347,6 +353,7 @@ Partial Public Class FormDTEVentaDocEEdit
         Me.TxtNombre.Text = VELTEVIK_varstr2
         Me.TxtUnidad.Text = VELTEVIK_varstr3
         Me.TxtPrecioMoneda.Text = VELTEVIK_varstr5
+        Me.TxtPrecioImp.Text = 0
 
         ' Refreshes the globals from the current row after the text boxes are filled. VELTEVIK_varstr5
         ' keeps the price set by the caller.

@@ -215,6 +215,8 @@ Partial Public Class FormDTEVentaDocEEdit
     End Sub
 
     Private Sub TxtPrecioMoneda_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPrecioMoneda.LostFocus
+        ' A new currency price drives the net price, so the tax-inclusive one is derived again.
+        TxtPrecioImp.Text = 0
         Calcula()
     End Sub
 

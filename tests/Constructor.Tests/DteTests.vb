@@ -632,4 +632,36 @@ Public Class DteTests
         Assert.Equal(2, CInt(Ejecuta("SELECT COUNT(*) FROM bodsalidavubicdetalle WHERE IdBCabeza = 1116")))
     End Sub
 
+    ' A sales line (FormDTEVentaDocEEdit) priced 1.000 in the other currency, then 2.000: the price shown is the new one,
+    ' the subtotal's, and its price with VAT follows it.
+    <Fact>
+    Public Sub LineaVenta_OtroPrecioMonedaCambiaElPrecio()
+        Iniciar()
+        Dim perderFoco = GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim impuestos As New DataTable
+        impuestos.Columns.Add("Nombre")
+        impuestos.Columns.Add("CodigoSII")
+        impuestos.Rows.Add("Seleccione Impuesto", "0")
+        Using d As New Dialogos
+            Using f As New FormDTEVentaDocEEdit With {.wtipodoc = "33", .wcambio = 1}
+                f.Show()
+                f.ComboImpuesto.DisplayMember = "Nombre"
+                f.ComboImpuesto.ValueMember = "CodigoSII"
+                f.ComboImpuesto.DataSource = impuestos
+                For Each caja In {f.TxtDescDet, f.txtdescvalor, f.TxtPrecioMoneda, f.TxtPrecioImp}
+                    caja.Text = "0"
+                Next
+                f.CBBTipoRetencion.Items.AddRange({"Facturada", "No Facturada"})
+                f.ChkRetencion.Checked = False
+                f.TxtCantidad.Text = "1"
+                f.TxtPrecioMoneda.Text = "1000"
+                perderFoco.Invoke(f.TxtPrecioMoneda, {EventArgs.Empty})
+                f.TxtPrecioMoneda.Text = "2000"
+                perderFoco.Invoke(f.TxtPrecioMoneda, {EventArgs.Empty})
+                Assert.Equal({2000.0, 2000.0, CDbl(MontoConIGV("2000", 0, 1, 0))}, {CDbl(f.TxtPrecio.Text), CDbl(f.TxtSubTot.Text), CDbl(f.TxtPrecioImp.Text)})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
