@@ -1091,21 +1091,19 @@ Public Class FormBFacturaDoc
                     ' Lines are matched to their invoice by the key text.
                     Dim rowsdet() As DataRow = ddt1.Select("llave = '" & rowm("llave").ToString.Replace("'", "''") & "'")
 
-                    ' Groups over 15 lines are written only for the two client codes tested here:
-                    ' the header plus the first 15 lines, with no reference record. For any other
-                    ' client, such a group writes nothing.
-                    If rowsdet.Length > 15 Then
-                        If VELTEVIK_Cliente = "MIROTOR" Or VELTEVIK_Cliente = "PRISARIX" Then
-                            Dim i As Integer = 1
-                            idfact = GrabarCabeza(rowm)
-                            If idfact <> 0 Then cantdocsfact = cantdocsfact + 1
-                            For Each rowd As DataRow In rowsdet
-                                If i <= 15 And idfact <> 0 Then
-                                    Me.GrabarDetalle(rowd, idfact)
-                                End If
-                                i = i + 1
-                            Next
-                        End If
+                    ' For the two client codes tested here, a group over 15 lines writes the header
+                    ' plus the first 15 lines, with no reference record. Any other group is written
+                    ' whole below.
+                    If rowsdet.Length > 15 And (VELTEVIK_Cliente = "MIROTOR" Or VELTEVIK_Cliente = "PRISARIX") Then
+                        Dim i As Integer = 1
+                        idfact = GrabarCabeza(rowm)
+                        If idfact <> 0 Then cantdocsfact = cantdocsfact + 1
+                        For Each rowd As DataRow In rowsdet
+                            If i <= 15 And idfact <> 0 Then
+                                Me.GrabarDetalle(rowd, idfact)
+                            End If
+                            i = i + 1
+                        Next
                     Else
                         ' The header goes first because its output id links the reference and the
                         ' lines. If GrabarCabeza fails, it shows the error and returns 0, and the

@@ -1202,4 +1202,37 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide imported in 16 lines (Importar Guías para Facturar) is
+    ' invoiced whole, its 16 lines under its invoice.
+    <Fact>
+    Public Sub FacturarGuias_GuiaDeMasDe15LineasSeFactura()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventamrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad) VALUES (@c, @e, 9583, 'PV-5803', 'Baliza vial', 'UN')")
+        Using d As New Dialogos
+            AbrePeriodo()
+            VELTEVIK_EstadoPeriodo = Estado_Periodo(Year(VELTEVIK_Fecha), Month(VELTEVIK_Fecha))
+            Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "guias-" & Guid.NewGuid().ToString("N") & ".csv")
+            Dim linea As String = "5803;" & VELTEVIK_Fecha.ToString("dd-MM-yyyy") & ";77000000-9;OBRA1;PV-5803;1;100;Despacho"
+            IO.File.WriteAllLines(archivo, {"NroDoc;Fecha;Rut;Obra;IdRec;Cantidad;Precio;Notas"}.Concat(Enumerable.Repeat(linea, 16)))
+            Using f As New FormEGuiaVentaImporta
+                f.Show()
+                d.Archivo = archivo
+                f.ButtonArchivo.PerformClick()
+                f.ButtonImportar.PerformClick()
+            End Using
+            IO.File.Delete(archivo)
+            d.Vistos.Clear()
+            Using f As New FormBFacturaDoc
+                f.Show()
+                f.ButtonBuscar.PerformClick()
+                f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CLng(r.Cells("NroDoc").Value) = 5803).Cells("Sel").Value = True
+                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
+                f.ButtonSeleccionar.PerformClick()
+            End Using
+            Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
+        End Using
+        Dim id As Object = Ejecuta("SELECT IdDTECabeza FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 1904")
+        Assert.Equal(16, CInt(Ejecuta("SELECT COUNT(*) FROM FE_DocDetalle WHERE IdDTECabeza = " & CLng(id))))
+    End Sub
+
 End Class
