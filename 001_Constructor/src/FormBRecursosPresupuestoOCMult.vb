@@ -696,7 +696,7 @@ Public Class FormBRecursosPresupuestoOCMult
         Dim NewForm As New FormBUniEmbalaje
 
         ' The lookup dialog returns its choice through these shared VELTEVIK_ variables. They are reset
-        ' first so a closed dialog leaves blanks, not stale values.
+        ' first so a closed dialog is told apart from a choice, not taken for stale values.
         VELTEVIK_varstr1 = ""
         VELTEVIK_varnum1 = 0
         VELTEVIK_varnum2 = 0
@@ -705,6 +705,8 @@ Public Class FormBRecursosPresupuestoOCMult
         VELTEVIK_AccionActual = "Seleccionar"
         NewForm.ShowDialog()
 
+        ' Closing the lookup without a choice leaves the factor at 0 and keeps the current values.
+        If VELTEVIK_varnum1 = 0 Then Exit Sub
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
 

@@ -1758,4 +1758,31 @@ Public Class ComprasTests
         Assert.Equal(3.0, CDbl(Ejecuta("SELECT Cantidad FROM compscdetalle WHERE IdSCotCabeza = 4201 AND IdRec = 'E4202'")))
     End Sub
 
+    ' Orden de Compra > Llenar desde Ppto (FormBRecursosPresupuestoOCMult): the packing unit lookup closed without a choice
+    ' keeps the line's unit, factor and quantity (150 KG left to order), no longer dividing it by a factor of 0.
+    <Fact>
+    Public Sub OrdenDesdePresupuesto_EmbalajeCerradoSinElegir()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, NombreClase, TipoCosto, ConStock, Vigente) VALUES (@c, @e, 11868, 'E11868', 'Fierro 11868', 'KG', '0101001', 'Fierros', 'Materiales', 'Si', 'Si')")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 11868, 11868, 'A11868', 'Casas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (11868, 11868, 'A11868', 'P', 'P11868', 'Radier', 10)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 11868, 11868, 'P11868', 'E11868', 7.5, 6000)")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 11868, 11868, 1, 'Peso', 1)")
+        Using d As New Dialogos
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 11868 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 11868 : VELTEVIK_LlaveActual2 = 11868 : VELTEVIK_LlaveActual3 = "1" : VELTEVIK_LlaveActual4 = ""
+                Using m As New FormBRecursosPresupuestoOCMult
+                    m.Show()
+                    m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E11868").Cells("IdRec")
+                    m.ButtonSeleccionar.PerformClick()
+                    m.ButtonAyudaUniEmbalaje.PerformClick()
+                    Assert.Equal("KG 1 150", m.TxtUniEmbalaje.Text & " " & CDbl(m.TxtFactor.Text) & " " & CDbl(m.TxtCantidad.Text))
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+        End Using
+    End Sub
+
 End Class
