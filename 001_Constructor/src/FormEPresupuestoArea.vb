@@ -1003,7 +1003,9 @@ Public Class FormEPresupuestoArea
     Private Sub ButtonSelecCot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSelecCot.Click
 
         ' The budget, area, Partida and PUnitario of the current row are handed back through the
-        ' globals, and the form then closes. This requires a current cell.
+        ' globals, and the form then closes. Without a current cell (no lines) nothing is handed
+        ' back and the form stays open.
+        If IsNothing(DGVPartidas.CurrentCell) Then Exit Sub
         VELTEVIK_LlaveActual4 = TxtIdPpto.Text 'ID PRESUPUESTO
         VELTEVIK_LlaveActual5 = TxtIdArea.Text 'ID AREA
         VELTEVIK_LlaveActual6 = DGVPartidas("Partida", DGVPartidas.CurrentCell.RowIndex).Value ' PARTIDA
