@@ -211,6 +211,8 @@ Partial Public Class FormEPartidasSub
 
     Private Sub DGVRecursos_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVRecursos.DoubleClick
         Dim frec As New FormERecursos
+        ' With no current cell (an empty grid) there is no resource to open.
+        If IsNothing(DGVRecursos.CurrentCell) Then Exit Sub
         VELTEVIK_AccionActual = "Editar"
         ' The editor takes the resource id from VELTEVIK_LlaveActual and the analysis row from
         ' KeyBuscar.

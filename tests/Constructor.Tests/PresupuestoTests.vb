@@ -1214,4 +1214,33 @@ Public Class PresupuestoTests
         Ejecuta("DELETE FROM Gan_Cabeza WHERE Descripcion = 'Gantt 7484 nueva'")
     End Sub
 
+    ' Ver Partidas of an area with no lines (FormEPresupuestoArea): Seleccionar para Cotización has no line to hand back,
+    ' and the screen stays open.
+    <Fact>
+    Public Sub AreaSinLineas_SeleccionarParaCotizacionNoFalla()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 0
+            Using f As New FormEPresupuestoArea
+                f.Show()
+                f.ButtonSelecCot.PerformClick()
+                Assert.True(f.Visible)
+            End Using
+        End Using
+    End Sub
+
+    ' A new item's analysis (FormEPartidasSub) has no resource lines: a double click on its empty grid opens nothing.
+    <Fact>
+    Public Sub PartidaSinRecursos_DobleClicEnLaGrillaNoFalla()
+        Iniciar()
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = 0 : VELTEVIK_LlaveActual4 = ""
+            Using f As New FormEPartidasSub
+                f.Show()
+                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVRecursos, {EventArgs.Empty})
+            End Using
+            Assert.Empty(d.Vistos)
+        End Using
+    End Sub
+
 End Class
