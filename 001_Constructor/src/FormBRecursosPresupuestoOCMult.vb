@@ -707,14 +707,15 @@ Public Class FormBRecursosPresupuestoOCMult
 
         ' Closing the lookup without a choice leaves the factor at 0 and keeps the current values.
         If VELTEVIK_varnum1 = 0 Then Exit Sub
+        Dim wFactorAnt As Double = CDbl(TxtFactor.Text)
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
 
-        ' Assumes TxtCantidad still holds the base-unit quantity, then converts it to packaging
-        ' units and rounds up. For example, 50 / 12 = 4.17 becomes 5.00. A zero quantity is left
+        ' Converts TxtCantidad from the previous factor to the new packaging unit and rounds up.
+        ' For example, 50 with factor 1 becomes 50 / 12 = 4.17, then 5.00. A zero quantity is left
         ' untouched.
         If CDbl(TxtCantidad.Text) <> 0 Then
-            TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
+            TxtCantidad.Text = CDbl(TxtCantidad.Text) * wFactorAnt / CDbl(TxtFactor.Text)
             If CDbl(TxtCantidad.Text) - Math.Round(CDbl(TxtCantidad.Text), 0) > 0 And CDbl(TxtCantidad.Text) - Math.Round(CDbl(TxtCantidad.Text), 0) < 0.5 Then
                 TxtCantidad.Text = (Math.Round(CDbl(TxtCantidad.Text) + 1, 0)).ToString("N2")
             Else

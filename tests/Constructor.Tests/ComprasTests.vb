@@ -1785,4 +1785,40 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ' Orden de Compra > Llenar desde Ppto (FormBRecursosPresupuestoOCMult): the 150 KG of E11869 left to order are 13 boxes
+    ' of 12 once the box is picked, and still 13 when it is picked again.
+    <Fact>
+    Public Sub OrdenDesdePresupuesto_EmbalajeElegidoDosVeces()
+        Iniciar()
+        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, Clase, NombreClase, TipoCosto, ConStock, Vigente) VALUES (@c, @e, 11869, 'E11869', 'Fierro 11869', 'KG', '0101001', 'Fierros', 'Materiales', 'Si', 'Si')")
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 11869, 11869, 'A11869', 'Casas', 2)")
+        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (11869, 11869, 'A11869', 'P', 'P11869', 'Radier', 10)")
+        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 11869, 11869, 'P11869', 'E11869', 7.5, 6000)")
+        Ejecuta("INSERT INTO compoccabeza (Cliente, Empresa, Obra, IdOCabeza, NroOCObra, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 11869, 11869, 1, 'Peso', 1)")
+        Ejecuta("INSERT INTO mrecunidades (Cliente, Empresa, IdRec, UniEmbalaje, Factor, Precio) VALUES (@c, @e, 'E11869', 'CAJA', 12, 72000)")
+        Using d As New Dialogos
+            d.AlVer = Sub(w)
+                          Dim u = TryCast(w, FormBUniEmbalaje)
+                          If u Is Nothing Then Return
+                          u.DGVBuscar.CurrentCell = Filas(u.DGVBuscar).First().Cells("UniEmbalaje")
+                          u.ButtonSeleccionar.PerformClick()
+                      End Sub
+            Try
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 11869 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+                VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 11869 : VELTEVIK_LlaveActual2 = 11869 : VELTEVIK_LlaveActual3 = "1" : VELTEVIK_LlaveActual4 = ""
+                Using m As New FormBRecursosPresupuestoOCMult
+                    m.Show()
+                    m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E11869").Cells("IdRec")
+                    m.ButtonSeleccionar.PerformClick()
+                    m.ButtonAyudaUniEmbalaje.PerformClick()
+                    Assert.Equal("CAJA 12 13", m.TxtUniEmbalaje.Text & " " & CDbl(m.TxtFactor.Text) & " " & CDbl(m.TxtCantidad.Text))
+                    m.ButtonAyudaUniEmbalaje.PerformClick()
+                    Assert.Equal("CAJA 12 13", m.TxtUniEmbalaje.Text & " " & CDbl(m.TxtFactor.Text) & " " & CDbl(m.TxtCantidad.Text))
+                End Using
+            Finally
+                Ejecuta("UPDATE mobras SET IdPptoTrabajo = 0 WHERE Cliente = @c AND Empresa = @e AND Obra = @o")
+            End Try
+        End Using
+    End Sub
+
 End Class
