@@ -1219,24 +1219,27 @@ Public Class PresupuestoTests
     <Fact>
     Public Sub AreaSinLineas_SeleccionarParaCotizacionNoFalla()
         Iniciar()
+        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 11855, 11855, 'A11855', 'Sin lineas', 1)")
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 0
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 11855
             Using f As New FormEPresupuestoArea
                 f.Show()
+                Assert.Empty(Filas(f.DGVPartidas))
                 f.ButtonSelecCot.PerformClick()
                 Assert.True(f.Visible)
             End Using
         End Using
     End Sub
 
-    ' A new item's analysis (FormEPartidasSub) has no resource lines: a double click on its empty grid opens nothing.
+    ' A new item's analysis (FormEPartidasSub, P11863) has no resource lines: a double click on its empty grid opens nothing.
     <Fact>
     Public Sub PartidaSinRecursos_DobleClicEnLaGrillaNoFalla()
         Iniciar()
         Using d As New Dialogos
-            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "" : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = 0 : VELTEVIK_LlaveActual4 = ""
+            VELTEVIK_AccionActual = "Nuevo" : VELTEVIK_LlaveActual = "P11863" : VELTEVIK_LlaveActual2 = 11863 : VELTEVIK_LlaveActual3 = 0 : VELTEVIK_LlaveActual4 = ""
             Using f As New FormEPartidasSub
                 f.Show()
+                Assert.Empty(Filas(f.DGVRecursos))
                 GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DGVRecursos, {EventArgs.Empty})
             End Using
             Assert.Empty(d.Vistos)
