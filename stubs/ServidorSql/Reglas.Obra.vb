@@ -10,7 +10,9 @@
 '                     quantity by its area's, none: 1, by the item's analysis quantity), CantPedido and
 '                     TotalPedido what the orders of the works of that budget (mobras IdPptoTrabajo or IdPpto)
 '                     already order of it (in base units, in pesos by each order's rate), PrecioPedido their
-'                     average, CantSaldoPedido and TotalSaldoPedido what is left to order (at PUnitario);
+'                     average, CantSaldoPedido and TotalSaldoPedido what is left to order (at PUnitario), and
+'                     the same of the quotations of those works (compscdetalle: CantCotizado, TotalCotizado,
+'                     PrecioCotizado, CantSaldoCotizado, TotalSaldoCotizado, for Llenar desde Ppto of a quotation);
 '                     filtered by @IdRec, @Nombre, @Clase, @NombreClase (parts), @ConStock and @TipoCosto, and
 '                     @SaldoB Positivo (at least 1 left) or Negativo (less)
 '   stockcritico <Critical>
@@ -115,8 +117,10 @@ Partial Public Class Interprete
         Next
         ' The orders of the budget's works.
         Dim obras = Almacen.ObtenTabla(BaseDatos, "mobras").Filas.Where(Function(o) deLaEmpresa(o) AndAlso (delPpto(o, "IdPptoTrabajo") OrElse delPpto(o, "IdPpto"))).Select(Function(o) Campo(o, "Obra")).ToList()
-        Dim pedidos = Almacen.ObtenTabla(BaseDatos, "compocdetalle").Filas.Select(Function(l) (l:=l, oc:=CabezaDe("compoccabeza", "IdOCabeza", Campo(l, "IdOCabeza")))).
+        Dim deLasObras = Function(det As String, cab As String, id As String) Almacen.ObtenTabla(BaseDatos, det).Filas.Select(Function(l) (l:=l, oc:=CabezaDe(cab, id, Campo(l, id)))).
             Where(Function(x) x.oc IsNot Nothing AndAlso deLaEmpresa(x.oc) AndAlso obras.Any(Function(o) Valores.Iguales(Campo(x.oc, "Obra"), o, "nvarchar"))).ToList()
+        Dim pedidos = deLasObras("compocdetalle", "compoccabeza", "IdOCabeza")
+        Dim cotizados = deLasObras("compscdetalle", "compsccabeza", "IdSCotCabeza")
         Dim elegidas As New List(Of Dictionary(Of String, Object))
         For Each f In filas.Values
             Dim suyos = pedidos.Where(Function(x) Valores.Iguales(Campo(x.l, "IdRec"), Campo(f, "IdRec"), "nvarchar")).ToList()
@@ -127,6 +131,12 @@ Partial Public Class Interprete
             f("PrecioPedido") = If(cantidad = 0D, 0D, total / cantidad)
             f("CantSaldoPedido") = CDec(f("Cantidad")) - cantidad
             f("TotalSaldoPedido") = CDec(f("CantSaldoPedido")) * ANumero(Campo(f, "PUnitario"))
+            Dim cot = cotizados.Where(Function(x) Valores.Iguales(Campo(x.l, "IdRec"), Campo(f, "IdRec"), "nvarchar")).ToList()
+            f("CantCotizado") = cot.Sum(Function(x) ANumero(Campo(x.l, "Cantidad")) * FactorDe(Campo(x.l, "Factor")))
+            f("TotalCotizado") = cot.Sum(Function(x) ANumero(Campo(x.l, "SubTot")) * FactorDe(Campo(x.oc, "cambio")))
+            f("PrecioCotizado") = If(CDec(f("CantCotizado")) = 0D, 0D, CDec(f("TotalCotizado")) / CDec(f("CantCotizado")))
+            f("CantSaldoCotizado") = CDec(f("Cantidad")) - CDec(f("CantCotizado"))
+            f("TotalSaldoCotizado") = CDec(f("CantSaldoCotizado")) * ANumero(Campo(f, "PUnitario"))
             If Not Elegida(f, dado) OrElse {"ConStock", "TipoCosto"}.Any(Function(n) dado(n) IsNot Nothing AndAlso Not Valores.Iguales(Campo(f, n), dado(n), "nvarchar")) Then Continue For
             Dim saldo = Convert.ToString(v("SaldoB")).Trim()
             If String.Equals(saldo, "Positivo", StringComparison.OrdinalIgnoreCase) AndAlso CDec(f("CantSaldoPedido")) < 1D OrElse
