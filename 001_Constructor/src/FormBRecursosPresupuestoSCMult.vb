@@ -383,16 +383,17 @@ Public Class FormBRecursosPresupuestoSCMult
         VELTEVIK_AccionActual = "Seleccionar"
         f.ShowDialog()
         If VELTEVIK_varnum1 = 0 Then Exit Sub
+        Dim wFactorAnt As Double = CDbl(TxtFactor.Text)
         TxtUniEmbalaje.Text = VELTEVIK_varstr1
         TxtFactor.Text = VELTEVIK_varnum1
 
         ' A zero quantity is left as it is; only a nonzero quantity is converted to the new
         ' packaging unit.
         If CDbl(TxtCantidad.Text) <> 0 Then
-            ' Converts the base-unit quantity into packaging units. Example: 25 units with a
-            ' factor of 12 gives 2.0833, which the rounding below turns into 3.00. On save, 3 × 12
-            ' = 36 base units are added to CantCotizado.
-            TxtCantidad.Text = CDbl(TxtCantidad.Text) / CDbl(TxtFactor.Text)
+            ' Converts the quantity from the previous factor into the new packaging units. Example:
+            ' 25 units with a factor of 12 gives 2.0833, which the rounding below turns into 3.00.
+            ' On save, 3 × 12 = 36 base units are added to CantCotizado.
+            TxtCantidad.Text = CDbl(TxtCantidad.Text) * wFactorAnt / CDbl(TxtFactor.Text)
             If ((CDbl(TxtCantidad.Text) - System.Math.Round(CDbl(TxtCantidad.Text), 0) > 0) And
                 (CDbl(TxtCantidad.Text) - System.Math.Round(CDbl(TxtCantidad.Text), 0) < 0.5)) Then
                 TxtCantidad.Text = System.Math.Round(CDbl(TxtCantidad.Text) + 1, 0).ToString("N2")
