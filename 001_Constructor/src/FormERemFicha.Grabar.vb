@@ -721,7 +721,7 @@ Partial Public Class FormERemFicha
             Dim pTipoSueldo As New SqlParameter("@TipoSueldo", SqlDbType.VarChar, 20)
             pTipoSueldo.Value = ComboTipoSueldo.Text
             cmdInsertar.Parameters.Add(pTipoSueldo)
-            Dim pCurp As New SqlParameter("@Curp", SqlDbType.VarChar, 10)
+            Dim pCurp As New SqlParameter("@Curp", SqlDbType.VarChar, 18)
             pCurp.Value = txtCURP.Text
             cmdInsertar.Parameters.Add(pCurp)
             Dim pT1 As New SqlParameter("@T1", SqlDbType.VarChar, 10)

@@ -1260,4 +1260,22 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Fichas > Editar > Grabar of a Mexican file: its CURP, 18 characters, is saved whole (its parameter kept 10).
+    <Fact>
+    Public Sub Ficha_CurpSeGrabaEntero()
+        Preparar()
+        Dim ficha = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '2' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = ficha
+            Using f As New FormERemFicha
+                f.Show()
+                f.ButtonEditar.PerformClick()
+                f.txtCURP.Text = "GODE561231HDFRRN09"
+                f.ButtonGrabar.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("GODE561231HDFRRN09", CStr(Ejecuta("SELECT Curp FROM RemFicha WHERE IdFicha = " & ficha)))
+    End Sub
+
 End Class
