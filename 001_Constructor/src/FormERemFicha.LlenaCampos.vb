@@ -8,8 +8,8 @@ Partial Public Class FormERemFicha
 #Region "Llena_Campos"
     ''' <summary>
     ''' Loads one payroll record into the form by its key Xidficha. The dependants grid is loaded
-    ''' only when the record is found. Any exception is swallowed after closing the connection, so a
-    ''' failure part-way leaves the fields that were already assigned and shows no message.
+    ''' only when the record is found. Any exception is shown and the connection closed; a failure
+    ''' part-way leaves the fields that were already assigned.
     ''' </summary>
     Private Sub Llena_Campos()
         Dim Cmd As SqlClient.SqlCommand
@@ -378,8 +378,9 @@ Partial Public Class FormERemFicha
 
 
         Catch ex As Exception
-            ' Swallows every exception with no message or log. Controls set before the failing
-            ' line keep their new values, and every later control keeps its previous one.
+            ' Controls set before the failing line keep their new values, and every later control
+            ' keeps its previous one, so the user is told the load failed.
+            MsgBox(ex.Message)
             Call Cierra_Coneccion()
         End Try
     End Sub

@@ -1278,4 +1278,24 @@ Public Class RemuneracionesTests
         Assert.Equal("GODE561231HDFRRN09", CStr(Ejecuta("SELECT Curp FROM RemFicha WHERE IdFicha = " & ficha)))
     End Sub
 
+    ' Fichas > Editar of a ficha whose photo is not an image: the load stops at the photo and says so, where it stopped
+    ' silently and left the fields below it as the screen had them.
+    <Fact>
+    Public Sub Ficha_FotoQueNoEsImagenAvisa()
+        Iniciar()
+        Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes, FotoEmpleado) VALUES (@c, @e, 8972, 'V59', 'CR59', '17059059-1', 2020, 1, 'no es foto')")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 8972
+                Using f As New FormERemFicha
+                    f.Show()
+                End Using
+                Assert.Contains(d.Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+            End Using
+        Finally
+            Ejecuta("DELETE FROM RemFicha WHERE IdFicha = 8972")
+        End Try
+    End Sub
+
 End Class
