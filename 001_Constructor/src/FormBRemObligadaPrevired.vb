@@ -147,7 +147,7 @@ Public Class FormBRemObligadaPrevired
     Private Sub ButtonEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditar.Click
         Dim FormAux As FormERemObligasPreviredEdit
         ' Rows with Imputable "NO" are title rows and cannot be edited.
-        If DGVBuscar("imputable", DGVBuscar.CurrentCell.RowIndex).Value = "NO" Then
+        If Not IsNothing(DGVBuscar.CurrentCell) AndAlso DGVBuscar("imputable", DGVBuscar.CurrentCell.RowIndex).Value = "NO" Then
             MsgBox("Fila de Título no es editable")
             Exit Sub
         End If

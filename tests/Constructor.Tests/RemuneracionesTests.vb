@@ -1298,4 +1298,18 @@ Public Class RemuneracionesTests
         End Try
     End Sub
 
+    ' Subir a Previred > Editar with no field chosen (the grid without a current cell) asks for one, where it threw.
+    <Fact>
+    Public Sub Previred_EditarSinFilaPideUna()
+        Iniciar()
+        Using d As New Dialogos
+            Using f As New FormBRemObligadaPrevired
+                f.Show()
+                f.DGVBuscar.CurrentCell = Nothing
+                f.ButtonEditar.PerformClick()
+            End Using
+            Assert.Contains("MessageBoxForm: Debe seleccionar un registro.", d.Vistos)
+        End Using
+    End Sub
+
 End Class
