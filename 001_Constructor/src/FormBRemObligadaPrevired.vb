@@ -973,7 +973,7 @@ Public Class FormBRemObligadaPrevired
             If (Not System.IO.Directory.Exists(sDir)) Then System.IO.Directory.CreateDirectory(sDir)
             ' The name joins "RE", the file type, the month and the year, with no padding. An
             ' existing file with the same name is overwritten.
-            Dim fic As String = VELTEVIK_RutaAuxiliares & "\" & "RE" & Me.combotipo2.Text.Trim & ComboMes.Text & ComboAno.Text & ComboBoxObra.Text & ".txt"
+            Dim fic As String = VELTEVIK_RutaAuxiliares & "\" & "RE" & Me.combotipo2.Text.Trim & ComboMes.Text & ComboAno.Text & combocresultado2.Text & ".txt"
 
             Using w As StreamWriter = New StreamWriter(fic, False)
                 For Each row As String In Lineas

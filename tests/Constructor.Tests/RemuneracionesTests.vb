@@ -1312,4 +1312,23 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Subir a Previred > the collection (RE) file of centre CRD, with another centre chosen in the Previred file's combo:
+    ' the file is named after CRD, the centre it holds.
+    <Fact>
+    Public Sub Previred_ArchivoRecaudacionLlevaSuCentro()
+        Preparar()
+        Using d As New Dialogos
+            Using f As New FormBRemObligadaPrevired
+                f.Show()
+                f.combocresultado2.SelectedValue = Centro
+                f.ComboBoxObra.SelectedIndex = Enumerable.Range(0, f.ComboBoxObra.Items.Count).First(Function(i) f.ComboBoxObra.GetItemText(f.ComboBoxObra.Items(i)) <> Centro)
+                Dim archivo As String = VELTEVIK_RutaAuxiliares & "\RE" & f.combotipo2.Text.Trim & f.ComboMes.Text & f.ComboAno.Text & Centro & ".txt"
+                If IO.File.Exists(archivo) Then IO.File.Delete(archivo)
+                f.TabControl1.SelectedTab = f.TabPage2
+                f.Button1.PerformClick()
+                Assert.True(IO.File.Exists(archivo), archivo)
+            End Using
+        End Using
+    End Sub
+
 End Class
