@@ -357,9 +357,9 @@ Partial Public Class FormERemFicha
                     ComboTipoSueldo.Text = IIf(DBNull.Value.Equals(dr.Item("TipoSueldo")) = True, "", dr.Item("TipoSueldo"))
                     txtCURP.Text = IIf(DBNull.Value.Equals(dr.Item("Curp")) = True, "", dr.Item("Curp"))
                     ' These contact values go into form variables, not controls. A null value is
-                    ' stored as "".
-                    iContSucursal = IIf(DBNull.Value.Equals(dr.Item("ContSucursal")) = True, "", dr.Item("ContSucursal"))
-                    iContIdContacto = IIf(DBNull.Value.Equals(dr.Item("ContIdContacto")) = True, "", dr.Item("ContIdContacto"))
+                    ' stored as "", or 0 in the two Long ids.
+                    iContSucursal = IIf(DBNull.Value.Equals(dr.Item("ContSucursal")) = True, 0, dr.Item("ContSucursal"))
+                    iContIdContacto = IIf(DBNull.Value.Equals(dr.Item("ContIdContacto")) = True, 0, dr.Item("ContIdContacto"))
                     vContContacto = IIf(DBNull.Value.Equals(dr.Item("ContContacto")) = True, "", dr.Item("ContContacto"))
                     vContCargo = IIf(DBNull.Value.Equals(dr.Item("ContCargo")) = True, "", dr.Item("ContCargo"))
                     vContFax = IIf(DBNull.Value.Equals(dr.Item("ContFax")) = True, "", dr.Item("ContFax"))

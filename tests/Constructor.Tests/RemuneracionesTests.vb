@@ -1331,4 +1331,24 @@ Public Class RemuneracionesTests
         End Using
     End Sub
 
+    ' Fichas > Editar of a ficha without a contact (its branch and contact ids null) loads without an error: the null
+    ' id, read as "" into a Long, stopped the load before the contact's values.
+    <Fact>
+    Public Sub Ficha_SinContactoCargaSinError()
+        Iniciar()
+        Ejecuta("INSERT INTO RemFicha (Cliente, Empresa, IdFicha, NFicha, CResultado, Rut, Ano, Mes) VALUES (@c, @e, 8973, 'V60', 'CR60', '17060060-1', 2020, 1)")
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar"
+                VELTEVIK_LlaveActual = 8973
+                Using f As New FormERemFicha
+                    f.Show()
+                End Using
+                Assert.Empty(d.Vistos)
+            End Using
+        Finally
+            Ejecuta("DELETE FROM RemFicha WHERE IdFicha = 8973")
+        End Try
+    End Sub
+
 End Class
