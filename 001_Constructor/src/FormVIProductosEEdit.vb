@@ -34,8 +34,8 @@ Public Class FormVIProductosEEdit
         TxtIdClave.Text = VELTEVIK_LlaveActual2
         TxtIdClaveDet.Text = VELTEVIK_LlaveActual
         xIdTipoDesde = VELTEVIK_LlaveActual3
-        ' Inicia_campos must run before Llena_Campos. It resets the cap and loads the project cap,
-        ' and any stored values then replace the defaults.
+        ' Inicia_campos must run before Llena_Campos. It resets the cap, and the stored values and
+        ' the cap of the stored line's unit then replace the defaults.
         Inicia_campos()
         Llena_Campos()
         LabelTit.Text = xIdTipoDesde
@@ -125,6 +125,8 @@ Public Class FormVIProductosEEdit
         End If
         tDr.Close()
         Cierra_Coneccion()
+        ' The cap of the stored line's unit.
+        obtenertope()
     End Sub
 
     ''' <summary>
@@ -235,9 +237,9 @@ Public Class FormVIProductosEEdit
 
         ' The cap is checked only at save time.
         If TopeDescProducto > 0 Then
-            ' AndAlso keeps CDbl from running when Val gives 0, so a blank or non-numeric discount
-            ' skips this check instead of throwing.
-            If Val(txtDesc.Text) > 0 AndAlso CDbl(txtDesc.Text) > TopeDescProducto Then
+            ' AndAlso keeps CDbl from running on a blank or non-numeric discount, so it skips this
+            ' check instead of throwing, and Grabar then shows the conversion error.
+            If IsNumeric(txtDesc.Text) AndAlso CDbl(txtDesc.Text) > TopeDescProducto Then
                 MsgBox("Descuento mayor al tope permitido para el Producto")
                 ' The discount is clamped to the cap and the save is cancelled. The total is
                 ' recalculated only when txtDesc or TxtPrecio loses focus.
@@ -349,10 +351,11 @@ Public Class FormVIProductosEEdit
     ''' <summary>
     ''' total = price - price * discount / 100. For example, 100000 with 5 gives 95000, shown as
     ''' "95,000.00". Val reads the discount only up to the first non-numeric character, so "1,000"
-    ''' is read as 1. A price that cannot be parsed throws here.
+    ''' is read as 1. A blank or non-numeric price counts as 0.
     ''' </summary>
     Private Sub Calculo()
-        Dim valortotal As Double = CType(TxtPrecio.Text, Double) - (CType(TxtPrecio.Text, Double) * Val(txtDesc.Text)) / 100
+        Dim precio As Double = IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0)
+        Dim valortotal As Double = precio - (precio * Val(txtDesc.Text)) / 100
         txtTotal.Text = valortotal.ToString("N2")
         If IsNumeric(txtTotal.Text) Then
             txtTotal.Text = CType(txtTotal.Text, Double).ToString("N2")
@@ -366,9 +369,10 @@ Public Class FormVIProductosEEdit
         Dim Cmd As SqlClient.SqlCommand, tDr As SqlClient.SqlDataReader
         Abre_Coneccion(False)
         Cmd = New SqlClient.SqlCommand
-        ' Without ORDER BY, TOP 1 returns whichever matching Descuento the server reads first.
-        Cmd.CommandText = String.Format("SELECT TOP 1 d.Descuento FROM VIProyectoDet d  INNER JOIN VIProyectoCab c on d.IdProy = c.IdDocumento WHERE CodProy=@CodProy")
+        ' The cap is the Descuento of the project's unit whose code is in TxtCodProd.
+        Cmd.CommandText = String.Format("SELECT TOP 1 d.Descuento FROM VIProyectoDet d  INNER JOIN VIProyectoCab c on d.IdProy = c.IdDocumento WHERE CodProy=@CodProy AND d.CodProd=@CodProd")
         Cmd.Parameters.AddWithValue("@CodProy", If(VELTEVIK_Proyecto, ""))
+        Cmd.Parameters.AddWithValue("@CodProd", TxtCodProd.Text)
         Cmd.Connection = Conn
         tDr = Cmd.ExecuteReader
         If tDr.Read Then

@@ -1272,4 +1272,71 @@ Public Class VentaInmobiliariaTests
                                                     End Sub, "ValorMoneda")))
     End Sub
 
+    ' A sale's unit line (FormVIProductosEEdit) stored without a price: leaving the price box gives a total of 0 instead
+    ' of stopping on the blank price.
+    <Fact>
+    Public Sub VentaLinea_SinPrecioTotalCero()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd) VALUES ('Admin', 9760, 9761, 'U9761', 'Unidad 9761')")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9761 : VELTEVIK_LlaveActual2 = 9760 : VELTEVIK_LlaveActual3 = "Admin"
+            Using f As New FormVIProductosEEdit
+                f.Show()
+                GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtPrecio, {EventArgs.Empty})
+                Assert.Equal("0,00", f.txtTotal.Text)
+            End Using
+        End Using
+    End Sub
+
+    ' The line (FormVIProductosEEdit) of a sale of a project whose units allow 5% and 10% off, edited: the line of the
+    ' 10% unit saves 8% off, as its own unit allows.
+    <Fact>
+    Public Sub VentaLinea_TopeEsElDeSuUnidad()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProyectoCab (Cliente, Empresa, IdDocumento, CodProy) VALUES (@c, @e, 9770, 'PQ977')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio, Descuento) VALUES (@c, @e, 'PQ977', 9770, 9771, 'U9771', 'Unidad 9771', 1000, 5), (@c, @e, 'PQ977', 9770, 9772, 'U9772', 'Unidad 9772', 1000, 10)")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, pdescuento, total) VALUES ('Admin', 9770, 9772, 'U9772', 'Unidad 9772', 1000, 0, 1000)")
+        Dim proyecto As String = VELTEVIK_Proyecto
+        VELTEVIK_Proyecto = "PQ977"
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9772 : VELTEVIK_LlaveActual2 = 9770 : VELTEVIK_LlaveActual3 = "Admin"
+                Using f As New FormVIProductosEEdit
+                    f.Show()
+                    f.txtDesc.Text = "8"
+                    f.ButtonGrabar.PerformClick()
+                End Using
+            End Using
+        Finally
+            VELTEVIK_Proyecto = proyecto
+        End Try
+        Assert.Equal(8D, CDec(Ejecuta("SELECT pdescuento FROM VIProductoDet WHERE IdClaveDet = 9772")))
+    End Sub
+
+    ' The line (FormVIProductosEEdit) of a unit that allows 10% off, with "12abc" typed as its discount: Grabar saves
+    ' nothing and the screen stays, instead of stopping on the typed text.
+    <Fact>
+    Public Sub VentaLinea_DescuentoConLetrasNoSeGraba()
+        Iniciar()
+        Ejecuta("INSERT INTO VIProyectoCab (Cliente, Empresa, IdDocumento, CodProy) VALUES (@c, @e, 9780, 'PQ978')")
+        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio, Descuento) VALUES (@c, @e, 'PQ978', 9780, 9781, 'U9781', 'Unidad 9781', 1000, 10)")
+        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, pdescuento, total) VALUES ('Admin', 9780, 9781, 'U9781', 'Unidad 9781', 1000, 0, 1000)")
+        Dim proyecto As String = VELTEVIK_Proyecto
+        VELTEVIK_Proyecto = "PQ978"
+        Try
+            Using d As New Dialogos
+                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9781 : VELTEVIK_LlaveActual2 = 9780 : VELTEVIK_LlaveActual3 = "Admin"
+                Using f As New FormVIProductosEEdit
+                    f.Show()
+                    f.txtDesc.Text = "12abc"
+                    f.ButtonGrabar.PerformClick()
+                    Assert.True(f.Visible)
+                End Using
+            End Using
+        Finally
+            VELTEVIK_Proyecto = proyecto
+        End Try
+        Assert.Equal(0D, CDec(Ejecuta("SELECT pdescuento FROM VIProductoDet WHERE IdClaveDet = 9781")))
+    End Sub
+
 End Class
