@@ -200,7 +200,8 @@ Partial Public Class FormVNotaVentaRECR
             TxtNombre.Text = IIf(DBNull.Value.Equals(dr("Nombre")), "", dr("Nombre"))
             TxtUnidad.Text = IIf(DBNull.Value.Equals(dr("Unidad")), "", dr("Unidad"))
             TxtUniEmbalaje.Text = IIf(DBNull.Value.Equals(dr("UniEmbalaje")), "", dr("UniEmbalaje"))
-            TxtFactor.Text = IIf(DBNull.Value.Equals(dr("Factor")), "", dr("Factor"))
+            ' A null factor becomes "1", as Calcula makes a blank one.
+            TxtFactor.Text = IIf(DBNull.Value.Equals(dr("Factor")), "1", dr("Factor"))
 
             TxtCantidad.Text = IIf(DBNull.Value.Equals(dr("Cantidad")), 0, dr("Cantidad"))
             TxtPrecioPesos.Text = IIf(DBNull.Value.Equals(dr("PrecioPesos")), "", dr("PrecioPesos"))
@@ -236,8 +237,8 @@ Partial Public Class FormVNotaVentaRECR
             ' TxtCantMinima holds 0 from Inicia_campos, so this always runs; quantity 3 with
             ' factor 12 gives 36.00.
             If IsNumeric(TxtCantMinima.Text) Then TxtCantMinima.Text = (TxtCantidad.Text * TxtFactor.Text).ToString("N2")
-            ' Price 120 with factor 12 gives a minimum price of 10.00.
-            If IsNumeric(TxtPrecMinimo.Text) Then TxtPrecMinimo.Text = (TxtPrecio.Text / TxtFactor.Text).ToString("N2")
+            ' Price 120 with factor 12 gives a minimum price of 10.00; factor 0 gives 0, as in Calcula.
+            If IsNumeric(TxtPrecMinimo.Text) Then TxtPrecMinimo.Text = If(CDbl(TxtFactor.Text) = 0, 0, TxtPrecio.Text / TxtFactor.Text).ToString("N2")
 
             If IsNumeric(txtValorFlete.Text) Then txtValorFlete.Text = CDbl(txtValorFlete.Text).ToString("N2")
             ' Freight total is quantity times unit freight; 4 units at 2.50 gives 10.00.

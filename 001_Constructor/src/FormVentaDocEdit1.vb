@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class FormVentaDocEdit1
 
-    Public wcambio As Long
+    Public wcambio As Double
     Public widper As Long
     Public widlibrocabeza As Long
     Public wclasedoc As String
@@ -207,9 +207,8 @@ Public Class FormVentaDocEdit1
         If rs.Read Then
 
             wtipodoc = IIf(System.DBNull.Value.Equals(rs.Item("TipoDoc")), "", rs.Item("TipoDoc"))
-            ' wcambio is a Long, so a fractional rate from the header is rounded to a whole number
-            ' on assignment (950.6 becomes 951). Every price on this screen uses the rounded rate.
-            ' A null rate becomes 0.
+            ' wcambio keeps the header's rate with its decimals (950.6 stays 950.6). Every price on
+            ' this screen uses it. A null rate becomes 0.
             widper = IIf(System.DBNull.Value.Equals(rs.Item("IdPer")), "0", rs.Item("IdPer"))
             wcambio = IIf(System.DBNull.Value.Equals(rs.Item("Cambio")), "0", rs.Item("Cambio"))
             westadoaprobado = IIf(System.DBNull.Value.Equals(rs.Item("EstadoAprobado")), "", rs.Item("EstadoAprobado"))

@@ -1235,4 +1235,41 @@ Public Class VentasTests
         Assert.Equal(16, CInt(Ejecuta("SELECT COUNT(*) FROM FE_DocDetalle WHERE IdDTECabeza = " & CLng(id))))
     End Sub
 
+    ' A sales note's line stored with factor 0, opened in its line screen (FormVNotaVentaRECR): its minimum price is 0,
+    ' as Calcula gives, not an infinite one.
+    <Fact>
+    Public Sub LineaFactorCero_SeAbre()
+        Iniciar()
+        Ejecuta("INSERT INTO Ventaoccabeza (Cliente, Empresa, Obra, IdOCabeza, IdPer, Rut, Moneda, Cambio) VALUES (@c, @e, @o, 11659, 1, '77000000-9', 'Peso', 1)")
+        Ejecuta("INSERT INTO Ventaocdetalle (IdODetalle, IdOCabeza, IdRec, Nombre, Factor, Cantidad, Precio, DescDet, SubTot) VALUES (11659, 11659, '101', 'Cemento', 0, 2, 100, 0, 200)")
+        Using d As New Dialogos
+            VELTEVIK_AccionActual = "Editar"
+            VELTEVIK_LlaveActual = 11659
+            VELTEVIK_LlaveActual2 = 11659
+            VELTEVIK_LlaveActual3 = ""
+            VELTEVIK_LlaveActual8 = ""
+            Using l As New FormVNotaVentaRECR
+                l.Show()
+                Assert.Equal("0,00", l.TxtPrecMinimo.Text)
+            End Using
+        End Using
+    End Sub
+
+    ' Venta, a line of a dollar invoice of guides (FormVentaDocEdit1) at a rate of 950,6: US$ 10 make 9.506 pesos, not
+    ' 9.510 (the rate rounded to 951).
+    <Fact>
+    Public Sub VentaDocLinea_CambioConDecimales()
+        Iniciar()
+        Ejecuta("INSERT INTO ventadoccabeza (Cliente, Empresa, Obra, IdCabeza, TipoDoc, EsGuia, NroDoc, ClaseDoc, IdPer, Moneda, Cambio) VALUES (@c, @e, @o, 9123001, 'Fac.Vta.Elect.', 'No', 91231, 'Segun G.Despacho', 1, 'Dolar', 950.6)")
+        Using d As New Dialogos
+            VELTEVIK_LlaveActual = 0 : VELTEVIK_LlaveActual2 = 9123001
+            Using f As New FormVentaDocEdit1
+                f.Show()
+                f.TxtPrecioMoneda.Text = "10"
+                GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtPrecioMoneda, {EventArgs.Empty})
+                Assert.Equal("9.506,00", f.TxtPrecio.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
