@@ -192,7 +192,7 @@ Public Class FormVIReservaB
     Private Sub ButtonImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImprimir.Click
         Dim dt As New DataTable
         dt = TraerDatos()
-        imprimir("C:\Users\jperez_000\Desktop\VI Original\bin\Debug\Variables\Variables.docx", dt)
+        imprimir(DirectorioActivo & "\Variables\Variables.docx", dt)
     End Sub
 
 
