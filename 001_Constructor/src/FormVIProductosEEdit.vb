@@ -350,12 +350,12 @@ Public Class FormVIProductosEEdit
 
     ''' <summary>
     ''' total = price - price * discount / 100. For example, 100000 with 5 gives 95000, shown as
-    ''' "95,000.00". Val reads the discount only up to the first non-numeric character, so "1,000"
-    ''' is read as 1. A blank or non-numeric price counts as 0.
+    ''' "95,000.00". The discount keeps its decimals, as Grabar saves it. A blank or non-numeric
+    ''' price or discount counts as 0.
     ''' </summary>
     Private Sub Calculo()
         Dim precio As Double = IIf(IsNumeric(TxtPrecio.Text), TxtPrecio.Text, 0)
-        Dim valortotal As Double = precio - (precio * Val(txtDesc.Text)) / 100
+        Dim valortotal As Double = precio - (precio * IIf(IsNumeric(txtDesc.Text), txtDesc.Text, 0)) / 100
         txtTotal.Text = valortotal.ToString("N2")
         If IsNumeric(txtTotal.Text) Then
             txtTotal.Text = CType(txtTotal.Text, Double).ToString("N2")

@@ -1273,7 +1273,7 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' A sale's unit line (FormVIProductosEEdit) stored without a price: leaving the price box gives a total of 0 instead
-    ' of stopping on the blank price.
+    ' of stopping on the blank price; then 100.000 at 12,5% off make 87.500, the discount with its decimals.
     <Fact>
     Public Sub VentaLinea_SinPrecioTotalCero()
         Iniciar()
@@ -1284,6 +1284,9 @@ Public Class VentaInmobiliariaTests
                 f.Show()
                 GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.TxtPrecio, {EventArgs.Empty})
                 Assert.Equal("0,00", f.txtTotal.Text)
+                f.TxtPrecio.Text = "100000" : f.txtDesc.Text = "12,5"
+                GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.txtDesc, {EventArgs.Empty})
+                Assert.Equal("87.500,00", f.txtTotal.Text)
             End Using
         End Using
     End Sub
