@@ -1038,7 +1038,8 @@ Public Class ComprasTests
     End Sub
 
     ' Solicitud de Recursos > Llenar desde Ppto (FormBRecursosPresupuestoSRMult): the 24 KG of E6136 left to request are
-    ' 2 boxes of 12 once the box is picked, and still 2 when it is picked again.
+    ' 2 boxes of 12 once the box is picked, and still 2 when it is picked again; so are the 24 KG left to quote in
+    ' Solicitud de Cotizacion's (FormBRecursosPresupuestoSCMult).
     <Fact>
     Public Sub SolicitudDesdePresupuesto_EmbalajeElegidoDosVeces()
         Iniciar()
@@ -1054,46 +1055,20 @@ Public Class ComprasTests
                           u.DGVBuscar.CurrentCell = Filas(u.DGVBuscar).First().Cells("UniEmbalaje")
                           u.ButtonSeleccionar.PerformClick()
                       End Sub
-            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6136 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "FP"
-            Using m As New FormBRecursosPresupuestoSRMult
-                m.Show()
-                m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6136").Cells("IdRec")
-                m.ButtonSeleccionar.PerformClick()
-                For Each vez In {1, 2}
-                    m.ButtonAyudaUniEmbalaje.PerformClick()
-                    Assert.Equal("2 12", CDbl(m.TxtCantidad.Text) & " " & CDbl(m.TxtFactor.Text))
-                Next
-            End Using
-        End Using
-    End Sub
-
-    ' Solicitud de Cotizacion > Llenar desde Ppto (FormBRecursosPresupuestoSCMult): as in the request's screen, the 24 KG
-    ' of E6137 are 2 boxes of 12 once the box is picked, and still 2 when it is picked again.
-    <Fact>
-    Public Sub CotizacionDesdePresupuesto_EmbalajeElegidoDosVeces()
-        Iniciar()
-        Ejecuta("INSERT INTO mrecursos (Cliente, Empresa, IdRecurso, IdRec, Nombre, Unidad, ConStock, Vigente) VALUES (@c, @e, 6137, 'E6137', 'Clavo 6137', 'KG', 'Si', 'Si')")
-        Ejecuta("INSERT INTO obrapresuparea (Cliente, Empresa, IdArea, IdPpto, CodigoArea, NombreArea, Cantidad) VALUES (@c, @e, 6137, 6137, 'A6137', 'Casas', 1)")
-        Ejecuta("INSERT INTO obrapresupdet (IdDet, idppto, codigoarea, tipolinea, partida, descripcion, cantidad) VALUES (6137, 6137, 'A6137', 'P', 'P6137', 'Radier', 1)")
-        Ejecuta("INSERT INTO obrapresupanalisis (Cliente, Empresa, IdAnalisis, IdPpto, Partida, IdRec, Cantidad, PUnitario) VALUES (@c, @e, 6137, 6137, 'P6137', 'E6137', 24, 1000)")
-        Ejecuta("INSERT INTO mrecunidades (Cliente, Empresa, IdRec, UniEmbalaje, Factor, Precio) VALUES (@c, @e, 'E6137', 'CAJA', 12, 12000)")
-        Using d As New Dialogos
-            d.AlVer = Sub(w)
-                          Dim u = TryCast(w, FormBUniEmbalaje)
-                          If u Is Nothing Then Return
-                          u.DGVBuscar.CurrentCell = Filas(u.DGVBuscar).First().Cells("UniEmbalaje")
-                          u.ButtonSeleccionar.PerformClick()
-                      End Sub
-            VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6137 : VELTEVIK_LlaveActual2 = 0
-            Using m As New FormBRecursosPresupuestoSCMult
-                m.Show()
-                m.DGVBuscar.CurrentCell = Filas(m.DGVBuscar).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6137").Cells("IdRec")
-                m.ButtonSeleccionar.PerformClick()
-                For Each vez In {1, 2}
-                    m.ButtonAyudaUniEmbalaje.PerformClick()
-                    Assert.Equal("2 12", CDbl(m.TxtCantidad.Text) & " " & CDbl(m.TxtFactor.Text))
-                Next
-            End Using
+            For Each pantalla In {GetType(FormBRecursosPresupuestoSRMult), GetType(FormBRecursosPresupuestoSCMult)}
+                VELTEVIK_AccionActual = "Seleccionar" : VELTEVIK_LlaveActual = 6136 : VELTEVIK_LlaveActual2 = 0 : VELTEVIK_LlaveActual3 = "FP"
+                Using f As Form = Activator.CreateInstance(pantalla)
+                    f.Show()
+                    Dim c = Function(n As String) f.Controls.Find(n, True)(0)
+                    Dim g As DataGridView = c("DGVBuscar")
+                    g.CurrentCell = Filas(g).Single(Function(r) CStr(r.Cells("IdRec").Value) = "E6136").Cells("IdRec")
+                    CType(c("ButtonSeleccionar"), Button).PerformClick()
+                    For Each vez In {1, 2}
+                        CType(c("ButtonAyudaUniEmbalaje"), Button).PerformClick()
+                        Assert.Equal("2 12", CDbl(c("TxtCantidad").Text) & " " & CDbl(c("TxtFactor").Text))
+                    Next
+                End Using
+            Next
         End Using
     End Sub
 

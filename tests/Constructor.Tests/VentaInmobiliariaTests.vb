@@ -1292,7 +1292,8 @@ Public Class VentaInmobiliariaTests
     End Sub
 
     ' The line (FormVIProductosEEdit) of a sale of a project whose units allow 5% and 10% off, edited: the line of the
-    ' 10% unit saves 8% off, as its own unit allows.
+    ' 10% unit saves 8% off, as its own unit allows; with "12abc" typed as its discount, Grabar saves nothing and the
+    ' screen stays, instead of stopping on the typed text.
     <Fact>
     Public Sub VentaLinea_TopeEsElDeSuUnidad()
         Iniciar()
@@ -1309,26 +1310,6 @@ Public Class VentaInmobiliariaTests
                     f.txtDesc.Text = "8"
                     f.ButtonGrabar.PerformClick()
                 End Using
-            End Using
-        Finally
-            VELTEVIK_Proyecto = proyecto
-        End Try
-        Assert.Equal(8D, CDec(Ejecuta("SELECT pdescuento FROM VIProductoDet WHERE IdClaveDet = 9772")))
-    End Sub
-
-    ' The line (FormVIProductosEEdit) of a unit that allows 10% off, with "12abc" typed as its discount: Grabar saves
-    ' nothing and the screen stays, instead of stopping on the typed text.
-    <Fact>
-    Public Sub VentaLinea_DescuentoConLetrasNoSeGraba()
-        Iniciar()
-        Ejecuta("INSERT INTO VIProyectoCab (Cliente, Empresa, IdDocumento, CodProy) VALUES (@c, @e, 9780, 'PQ978')")
-        Ejecuta("INSERT INTO VIProyectoDet (Cliente, Empresa, CodProy, IdProy, IdProyDet, CodProd, NombreProd, Precio, Descuento) VALUES (@c, @e, 'PQ978', 9780, 9781, 'U9781', 'Unidad 9781', 1000, 10)")
-        Ejecuta("INSERT INTO VIProductoDet (Modulo, IdClave, IdClaveDet, CodProd, NombreProd, Precio, pdescuento, total) VALUES ('Admin', 9780, 9781, 'U9781', 'Unidad 9781', 1000, 0, 1000)")
-        Dim proyecto As String = VELTEVIK_Proyecto
-        VELTEVIK_Proyecto = "PQ978"
-        Try
-            Using d As New Dialogos
-                VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 9781 : VELTEVIK_LlaveActual2 = 9780 : VELTEVIK_LlaveActual3 = "Admin"
                 Using f As New FormVIProductosEEdit
                     f.Show()
                     f.txtDesc.Text = "12abc"
@@ -1339,7 +1320,7 @@ Public Class VentaInmobiliariaTests
         Finally
             VELTEVIK_Proyecto = proyecto
         End Try
-        Assert.Equal(0D, CDec(Ejecuta("SELECT pdescuento FROM VIProductoDet WHERE IdClaveDet = 9781")))
+        Assert.Equal(8D, CDec(Ejecuta("SELECT pdescuento FROM VIProductoDet WHERE IdClaveDet = 9772")))
     End Sub
 
 End Class
