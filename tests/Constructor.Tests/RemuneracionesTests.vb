@@ -1216,7 +1216,7 @@ Public Class RemuneracionesTests
     End Sub
 
     ' Fichas > Editar > Grabar of a file without AFP: the voluntary rate typed with a decimal comma, 0,5, is saved as 0,5
-    ' (Val read it as 0, and the other box's 0 was saved).
+    ' (Val read it as 0, and the other box's 0 was saved); its CURP, 18 characters, is saved whole (its parameter kept 10).
     <Fact>
     Public Sub Ficha_TasaVoluntariaConComaSeGraba()
         Preparar()
@@ -1229,10 +1229,12 @@ Public Class RemuneracionesTests
                     f.Show()
                     f.ButtonEditar.PerformClick()
                     f.txtcotvolnoafp.Text = "0,5"
+                    f.txtCURP.Text = "GODE561231HDFRRN09"
                     f.ButtonGrabar.PerformClick()
                 End Using
             End Using
             Assert.Equal(0.5D, CDec(Ejecuta("SELECT PorcCotVolAFP FROM RemFicha WHERE IdFicha = " & ficha)))
+            Assert.Equal("GODE561231HDFRRN09", CStr(Ejecuta("SELECT Curp FROM RemFicha WHERE IdFicha = " & ficha)))
         Finally
             Ejecuta("UPDATE RemFicha SET PorcCotVolAFP = 0 WHERE IdFicha = " & ficha)
         End Try
@@ -1258,24 +1260,6 @@ Public Class RemuneracionesTests
                 Assert.Equal("600.000", f.TxtHabImpo.Text)
             End Using
         End Using
-    End Sub
-
-    ' Fichas > Editar > Grabar of a Mexican file: its CURP, 18 characters, is saved whole (its parameter kept 10).
-    <Fact>
-    Public Sub Ficha_CurpSeGrabaEntero()
-        Preparar()
-        Dim ficha = Ejecuta("SELECT IdFicha FROM RemFicha WHERE Cliente = @c AND Empresa = @e AND CResultado = 'CRD' AND NFicha = '2' AND Ano = " & Year(VELTEVIK_Fecha) & " AND Mes = " & Month(VELTEVIK_Fecha))
-        Using d As New Dialogos
-            VELTEVIK_AccionActual = "Editar"
-            VELTEVIK_LlaveActual = ficha
-            Using f As New FormERemFicha
-                f.Show()
-                f.ButtonEditar.PerformClick()
-                f.txtCURP.Text = "GODE561231HDFRRN09"
-                f.ButtonGrabar.PerformClick()
-            End Using
-        End Using
-        Assert.Equal("GODE561231HDFRRN09", CStr(Ejecuta("SELECT Curp FROM RemFicha WHERE IdFicha = " & ficha)))
     End Sub
 
     ' Fichas > Editar of a ficha whose photo is not an image: the load stops at the photo and says so, where it stopped
