@@ -123,20 +123,18 @@ Partial Public Class Interprete
         Dim cotizados = deLasObras("compscdetalle", "compsccabeza", "IdSCotCabeza")
         Dim elegidas As New List(Of Dictionary(Of String, Object))
         For Each f In filas.Values
-            Dim suyos = pedidos.Where(Function(x) Valores.Iguales(Campo(x.l, "IdRec"), Campo(f, "IdRec"), "nvarchar")).ToList()
-            Dim cantidad As Decimal = suyos.Sum(Function(x) ANumero(Campo(x.l, "Cantidad")) * FactorDe(Campo(x.l, "Factor")))
-            Dim total As Decimal = suyos.Sum(Function(x) ANumero(Campo(x.l, "SubTot")) * FactorDe(Campo(x.oc, "Cambio")))
-            f("CantPedido") = cantidad
-            f("TotalPedido") = total
-            f("PrecioPedido") = If(cantidad = 0D, 0D, total / cantidad)
-            f("CantSaldoPedido") = CDec(f("Cantidad")) - cantidad
-            f("TotalSaldoPedido") = CDec(f("CantSaldoPedido")) * ANumero(Campo(f, "PUnitario"))
-            Dim cot = cotizados.Where(Function(x) Valores.Iguales(Campo(x.l, "IdRec"), Campo(f, "IdRec"), "nvarchar")).ToList()
-            f("CantCotizado") = cot.Sum(Function(x) ANumero(Campo(x.l, "Cantidad")) * FactorDe(Campo(x.l, "Factor")))
-            f("TotalCotizado") = cot.Sum(Function(x) ANumero(Campo(x.l, "SubTot")) * FactorDe(Campo(x.oc, "cambio")))
-            f("PrecioCotizado") = If(CDec(f("CantCotizado")) = 0D, 0D, CDec(f("TotalCotizado")) / CDec(f("CantCotizado")))
-            f("CantSaldoCotizado") = CDec(f("Cantidad")) - CDec(f("CantCotizado"))
-            f("TotalSaldoCotizado") = CDec(f("CantSaldoCotizado")) * ANumero(Campo(f, "PUnitario"))
+            ' The same columns for the orders (CantPedido to TotalSaldoPedido) and the quotations (CantCotizado to
+            ' TotalSaldoCotizado).
+            For Each docs In {(lineas:=pedidos, sufijo:="Pedido"), (lineas:=cotizados, sufijo:="Cotizado")}
+                Dim suyos = docs.lineas.Where(Function(x) Valores.Iguales(Campo(x.l, "IdRec"), Campo(f, "IdRec"), "nvarchar")).ToList()
+                Dim cantidad As Decimal = suyos.Sum(Function(x) ANumero(Campo(x.l, "Cantidad")) * FactorDe(Campo(x.l, "Factor")))
+                Dim total As Decimal = suyos.Sum(Function(x) ANumero(Campo(x.l, "SubTot")) * FactorDe(Campo(x.oc, "Cambio")))
+                f("Cant" & docs.sufijo) = cantidad
+                f("Total" & docs.sufijo) = total
+                f("Precio" & docs.sufijo) = If(cantidad = 0D, 0D, total / cantidad)
+                f("CantSaldo" & docs.sufijo) = CDec(f("Cantidad")) - cantidad
+                f("TotalSaldo" & docs.sufijo) = CDec(f("CantSaldo" & docs.sufijo)) * ANumero(Campo(f, "PUnitario"))
+            Next
             If Not Elegida(f, dado) OrElse {"ConStock", "TipoCosto"}.Any(Function(n) dado(n) IsNot Nothing AndAlso Not Valores.Iguales(Campo(f, n), dado(n), "nvarchar")) Then Continue For
             Dim saldo = Convert.ToString(v("SaldoB")).Trim()
             If String.Equals(saldo, "Positivo", StringComparison.OrdinalIgnoreCase) AndAlso CDec(f("CantSaldoPedido")) < 1D OrElse
