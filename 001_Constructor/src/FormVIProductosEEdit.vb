@@ -54,7 +54,6 @@ Public Class FormVIProductosEEdit
         txtTerreno.Clear()
         txtconstruido.Clear()
         TopeDescProducto = 0
-        obtenertope()
     End Sub
 
     ''' <summary>
