@@ -846,7 +846,8 @@ Public Class FormBFacturaDoc
                 MsgBox("Seleccione moneda de pago")
                 Exit Sub
             End If
-            If TxtFormaPago.Text = "" And (ComboTipoDoc.SelectedValue = 34 Or ComboTipoDoc.SelectedValue = 33) Then
+            ' The invoice written is always a factura, TipoDTE 33 (GrabarCabeza), one of the two types that need a payment form.
+            If TxtFormaPago.Text = "" Then
                 MsgBox("Debe Seleccionar Forma de Pago.")
                 Exit Sub
             End If

@@ -158,35 +158,35 @@ Public Class FormErepartirNotaVenta
             txtIdNV1.Text = txtIdNV.Text
             txtNroNV1.Text = TxtNumNV.Text
             txtDescripcion1.Text = TxtDescripcionOC.Text
-            TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad1.Text)
+            TxtSaldo.Text = CDec(TxtSaldo.Text) - CDec(TxtCantidad1.Text)
         Else
             If txtIdNV2.Text = "" Then
                 TxtCantidad2.Text = CDbl(TxtCantidadAct.Text)
                 txtIdNV2.Text = txtIdNV.Text
                 txtNroNV2.Text = TxtNumNV.Text
                 txtDescripcion2.Text = TxtDescripcionOC.Text
-                TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad2.Text)
+                TxtSaldo.Text = CDec(TxtSaldo.Text) - CDec(TxtCantidad2.Text)
             Else
                 If txtIdNV3.Text = "" Then
                     TxtCantidad3.Text = CDbl(TxtCantidadAct.Text)
                     txtIdNV3.Text = txtIdNV.Text
                     txtNroNV3.Text = TxtNumNV.Text
                     txtDescripcion3.Text = TxtDescripcionOC.Text
-                    TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad3.Text)
+                    TxtSaldo.Text = CDec(TxtSaldo.Text) - CDec(TxtCantidad3.Text)
                 Else
                     If txtIdNV4.Text = "" Then
                         TxtCantidad4.Text = CDbl(TxtCantidadAct.Text)
                         txtIdNV4.Text = txtIdNV.Text
                         txtNroNV4.Text = TxtNumNV.Text
                         txtDescripcion4.Text = TxtDescripcionOC.Text
-                        TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad4.Text)
+                        TxtSaldo.Text = CDec(TxtSaldo.Text) - CDec(TxtCantidad4.Text)
                     Else
                         If txtIdNV5.Text = "" Then
                             TxtCantidad5.Text = CDbl(TxtCantidadAct.Text)
                             txtIdNV5.Text = txtIdNV.Text
                             txtNroVN5.Text = TxtNumNV.Text
                             txtDescripcion5.Text = TxtDescripcionOC.Text
-                            TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad5.Text)
+                            TxtSaldo.Text = CDec(TxtSaldo.Text) - CDec(TxtCantidad5.Text)
                         Else
                             ' The sixth slot ignores the typed quantity and takes the whole
                             ' remaining balance. Example: balance 3 and typed 1 puts 3 in slot 6
@@ -202,7 +202,7 @@ Public Class FormErepartirNotaVenta
                                 ' Repartir stays disabled after the sixth slot is filled, until a
                                 ' slot is cleared.
                                 ButtonRepartir.Enabled = False
-                                TxtSaldo.Text = CDbl(TxtSaldo.Text) - CDbl(TxtCantidad6.Text)
+                                TxtSaldo.Text = CDec(TxtSaldo.Text) - CDec(TxtCantidad6.Text)
                             End If
                         End If
                     End If

@@ -1686,8 +1686,9 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Doc. de Compra > Repartir N.Venta (FormErepartirNotaVenta): the line (10) split 9,5 and 0,5 to a sales note, the 0,5
-    ' taken back (X): Grabar refuses while 0,5 is left to assign, and the line stays whole.
+    ' Doc. de Compra > Repartir N.Venta (FormErepartirNotaVenta): the line (10) split 9,7 and 0,3 leaves a balance of
+    ' exactly 0, so Grabar is enabled; split 9,5 and 0,5 to a sales note, the 0,5 taken back (X): Grabar refuses while 0,5
+    ' is left to assign, and the line stays whole.
     <Fact>
     Public Sub RepartirNotaVenta_ConSaldoNoGraba()
         Iniciar()
@@ -1699,6 +1700,15 @@ Public Class ComprasTests
                 End Using
                 Ejecuta("INSERT INTO compdocdetalle (IdDetalle, IdCabeza, IdRec, Nombre, Factor, Cantidad, Precio, DescDet, SubTot, CodigoArea, Partida, IdDet) VALUES (8691, " & id & ", 'E8691', 'Arena 86', 1, 10, 100, 0, 1000, 'A1', 'P1', 8671)")
                 VELTEVIK_AccionActual = "Editar" : VELTEVIK_LlaveActual = 8691 : VELTEVIK_LlaveActual2 = id
+                Using r As New FormErepartirNotaVenta
+                    r.Show()
+                    r.TxtNumNV.Text = "1" : r.txtIdNV.Text = "1"
+                    For Each c In {"9,7", "0,3"}
+                        r.TxtCantidadAct.Text = c
+                        r.ButtonRepartir.PerformClick()
+                    Next
+                    Assert.True(r.ButtonGrabar.Enabled)
+                End Using
                 Using r As New FormErepartirNotaVenta
                     r.Show()
                     r.TxtNumNV.Text = "1" : r.txtIdNV.Text = "1"

@@ -1203,7 +1203,7 @@ Public Class VentasTests
     End Sub
 
     ' Facturar Guías Electrónicas (FormBFacturaDoc): a guide imported in 16 lines (Importar Guías para Facturar) is
-    ' invoiced whole, its 16 lines under its invoice.
+    ' invoiced whole, its 16 lines under its invoice; without a payment form, Seleccionar asks for one and writes nothing.
     <Fact>
     Public Sub FacturarGuias_GuiaDeMasDe15LineasSeFactura()
         Iniciar()
@@ -1226,7 +1226,12 @@ Public Class VentasTests
                 f.Show()
                 f.ButtonBuscar.PerformClick()
                 f.GrillaFact.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CLng(r.Cells("NroDoc").Value) = 5803).Cells("Sel").Value = True
-                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1" : f.TxtFormaPago.Text = "Contado"
+                f.TxtMoneda.Text = "Peso" : f.TxtCambio.Text = "1"
+                f.ButtonSeleccionar.PerformClick()
+                Assert.Equal({"MessageBoxForm: Debe Seleccionar Forma de Pago."}, d.Vistos)
+                Assert.Null(Ejecuta("SELECT IdDTECabeza FROM FE_DocCabeza WHERE Descripcion LIKE 'OBRA1%' AND MntTotal = 1904"))
+                d.Vistos.Clear()
+                f.TxtFormaPago.Text = "Contado"
                 f.ButtonSeleccionar.PerformClick()
             End Using
             Assert.Equal({"MessageBoxForm: Se han facturado 1 Documentos con exito"}, d.Vistos)
