@@ -10,6 +10,8 @@ Public NotInheritable Class Dialogos
     Private ReadOnly reloj As New Timer With {.Interval = 100}
     Private ReadOnly previos As New HashSet(Of Form)
     Private ReadOnly aceptados As New HashSet(Of FileDialog)
+    ' The windows whose AlVer is running: a tick while it runs (in a window it opens) leaves them to it.
+    Private ReadOnly enCurso As New HashSet(Of Form)
     Public ReadOnly Vistos As New List(Of String)
     ''' <summary>Called with each window just before it is closed, so a test can read its fields.</summary>
     Public AlVer As Action(Of Form)
@@ -28,9 +30,11 @@ Public NotInheritable Class Dialogos
     ' owner of the message box in front of it.
     Private Sub Cerrar(ByVal sender As Object, ByVal e As EventArgs)
         Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not previos.Contains(x))
-        If f Is Nothing Then Return
+        If f Is Nothing OrElse enCurso.Contains(f) Then Return
         Vistos.Add(f.GetType().Name & ": " & Texto(f))
+        enCurso.Add(f)
         If AlVer IsNot Nothing Then AlVer(f)
+        enCurso.Remove(f)
         If Archivo IsNot Nothing AndAlso Aceptar(f) Then Return
         f.Close()
     End Sub
