@@ -1686,9 +1686,9 @@ Public Class ComprasTests
         End Using
     End Sub
 
-    ' Doc. de Compra > Repartir N.Venta (FormErepartirNotaVenta): the line (10) split 9,7 and 0,3 leaves a balance of
-    ' exactly 0, so Grabar is enabled; split 9,5 and 0,5 to a sales note, the 0,5 taken back (X): Grabar refuses while 0,5
-    ' is left to assign, and the line stays whole.
+    ' Doc. de Compra > Repartir N.Venta (FormErepartirNotaVenta): the line (10) split 9,7 and 0,3 to a sales note leaves a
+    ' balance of exactly 0, so Grabar is enabled; the 0,3 taken back (X), Grabar refuses while 0,3 is left to assign, and
+    ' the line stays whole.
     <Fact>
     Public Sub RepartirNotaVenta_ConSaldoNoGraba()
         Iniciar()
@@ -1708,14 +1708,6 @@ Public Class ComprasTests
                         r.ButtonRepartir.PerformClick()
                     Next
                     Assert.True(r.ButtonGrabar.Enabled)
-                End Using
-                Using r As New FormErepartirNotaVenta
-                    r.Show()
-                    r.TxtNumNV.Text = "1" : r.txtIdNV.Text = "1"
-                    For Each c In {"9,5", "0,5"}
-                        r.TxtCantidadAct.Text = c
-                        r.ButtonRepartir.PerformClick()
-                    Next
                     r.ButtonElimina2.PerformClick()
                     r.ButtonGrabar.PerformClick()
                 End Using
